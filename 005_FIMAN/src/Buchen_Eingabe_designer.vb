@@ -1,0 +1,4 @@
+Partial Class Buchen_Eingabe
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,5 @@
+Module DatumCheckMod
+    Public Sub DatumsFormat_Check()
+    End Sub
+
+End Module

@@ -1,0 +1,52 @@
+Partial Class EinkommensSteuer_Erklärung
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtSolidaritaetszuschlagAufKapitalertraege As TextBox
+    Friend WithEvents Label50 As Label
+    Friend WithEvents TxtSolidaritaetszuschlagAufVersteuerndesEinkommen As TextBox
+    Friend WithEvents Label38 As Label
+    Friend WithEvents Label37 As Label
+    Friend WithEvents TxtSolidaritaetszuschlagBemessungsgrundlage As TextBox
+    Friend WithEvents Label32 As Label
+    Friend WithEvents TxtAltersvorsorgeZuschlaege As TextBox
+    Friend WithEvents Label31 As Label
+    Friend WithEvents TxtZuVersteuernKapitalertraege As TextBox
+    Friend WithEvents Label30 As Label
+    Friend WithEvents Label29 As Label
+    Friend WithEvents TxtSteuerVerbleiben As TextBox
+    Friend WithEvents TxtHandwerkerleistungen As TextBox
+    Friend WithEvents Label25 As Label
+    Friend WithEvents Label24 As Label
+    Friend WithEvents TxtKapitalertraegeEinkuenfte As TextBox
+    Friend WithEvents TxtKapitalertraegeSparerPauschbetrag As TextBox
+    Friend WithEvents TxtKapitalertraegeZwischensumme As TextBox
+    Friend WithEvents TxtGewinneVeraeusserungAktien As TextBox
+    Friend WithEvents TxtKapitalertraege As TextBox
+    Friend WithEvents TxtFestzusetzendeEinkommenssteuer As TextBox
+    Friend WithEvents Label68 As Label
+    Friend WithEvents TxtKirchensteuerSumme As TextBox
+    Friend WithEvents Label77 As Label
+    Friend WithEvents TxtKirchensteuerKapitalertraegeBetrag As TextBox
+    Friend WithEvents Label76 As Label
+    Friend WithEvents Label75 As Label
+    Friend WithEvents TxtKirchensteuerMonate As TextBox
+    Friend WithEvents Label74 As Label
+    Friend WithEvents TxtKirchensteuerBemessungsgrundlageKapitalertragssteuer As TextBox
+    Friend WithEvents Label69 As Label
+    Friend WithEvents TxtKirchensteuerBetrag As TextBox
+    Friend WithEvents Label70 As Label
+    Friend WithEvents TxtKirchensteuerEntfallendeEinkommenssteuer As TextBox
+    Friend WithEvents Label71 As Label
+    Friend WithEvents Label72 As Label
+    Friend WithEvents TxtKirchensteuerZuVersteuendesEinkommen As TextBox
+    Friend WithEvents Label73 As Label
+    Friend WithEvents TxtEinkuenfteVermietungVerpachtungWerbungskosten_Gatte As TextBox
+    Friend WithEvents TxtEinkuenfteVermietungVerpachtungWerbungskosten_Stpf As TextBox
+    Friend WithEvents Label81 As Label
+    Friend WithEvents TxtEinkuenfteSelbstaendigeArbeitWerbungskosten_Gatte As TextBox
+    Friend WithEvents TxtEinkuenfteSelbstaendigeArbeitWerbungskosten_Stpf As TextBox
+    Friend WithEvents Label80 As Label
+    Friend WithEvents TxtEinkuenfteGewerbebetriebWerbungskosten_Gatte As TextBox
+    Friend WithEvents TxtEinkuenfteGewerbebetriebWerbungskosten_Stpf As TextBox
+    Friend WithEvents Label79 As Label
+End Class

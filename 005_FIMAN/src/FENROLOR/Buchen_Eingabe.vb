@@ -1,0 +1,509 @@
+Imports FIMAN
+Imports System.Windows.Forms
+Imports FENROLOR.FENROLORDokumente
+Imports ObteNix
+
+Namespace Global.FENROLOR
+Partial Public Class Buchen_Eingabe
+    Inherits System.Windows.Forms.Form
+
+    Dim tp As TabPage = New TabPage(My.Resources.SpracheRessource.strBuchen)
+    Dim MInt_Offene_Posten_Art As Integer
+    Dim MPag_Ansicht As TabPage
+    ''' <summary>
+    ''' Option1 is indexed by a template's Kontenart_Gliederung_Einfach, so its order must match the
+    ''' stored values.
+    ''' </summary>
+    Dim Option1 As New List(Of RadioButton)
+    Dim Text_3 As New List(Of TextBox)
+    Dim Betrag_S As New List(Of TextBox)
+    Dim Betrag_H As New List(Of TextBox)
+    Dim Combo_S As New List(Of ComboBox)
+    Dim Combo_H As New List(Of ComboBox)
+    Dim Option3D1 As New List(Of RadioButton)
+    Dim MBoo_Berechnung_laeuft As Boolean = False
+    Dim MBoo_BuchenErlaubt As Boolean = False
+    Dim MBoo_UeberweisenErlaubt As Boolean = False
+    ''' <summary>
+    ''' 0 until a template is loaded, then 1 for single-entry and 2 for double-entry.
+    ''' </summary>
+    Dim MInt_Vorbuchung_gewaehlt As Integer = 0
+
+    Friend WithEvents CboKontoHabenErstellung As ComboBox
+    Friend WithEvents CboKontoSollErstellung As ComboBox
+    Friend WithEvents txtBeleg As TextBox
+    Friend WithEvents Text3 As TextBox
+    Friend WithEvents List5 As ListBox
+    Friend WithEvents txtText3 As TextBox
+    Friend WithEvents txtText2 As TextBox
+    Friend WithEvents txtText1 As TextBox
+    Friend WithEvents txtBetrag As TextBox
+    Friend WithEvents dtpEinzelbuchungen As DateTimePicker
+    Friend WithEvents cbKontoSoll2 As ComboBox
+    Friend WithEvents cbKontoSoll1 As ComboBox
+    Friend WithEvents txtZusatzText2 As TextBox
+    Friend WithEvents txtZusatzText1 As TextBox
+    Friend WithEvents txtZusatzText3_1 As TextBox
+    Friend WithEvents txtZusatzText3_2 As TextBox
+    Friend WithEvents txtZusatzText3_3 As TextBox
+    Friend WithEvents txtZusatzText3_4 As TextBox
+    Friend WithEvents txtBetragHaben1 As TextBox
+    Friend WithEvents txtBetragHaben2 As TextBox
+    Friend WithEvents txtBetragHaben3 As TextBox
+    Friend WithEvents txtBetragHaben4 As TextBox
+    Friend WithEvents txtBetragSoll3 As TextBox
+    Friend WithEvents txtBetragSoll4 As TextBox
+    Friend WithEvents txtBetragSoll2 As TextBox
+    Friend WithEvents txtBetragSoll1 As TextBox
+    Friend WithEvents cbKontoHaben1 As ComboBox
+    Friend WithEvents cbKontoHaben2 As ComboBox
+    Friend WithEvents cbKontoHaben3 As ComboBox
+    Friend WithEvents cbKontoHaben4 As ComboBox
+    Friend WithEvents cbKontoSoll3 As ComboBox
+    Friend WithEvents cbKontoSoll4 As ComboBox
+    Friend WithEvents QTCBuchungen As TabControl
+    Friend WithEvents pagEinzelbuchungen As TabPage
+    Friend WithEvents pagDoppelbuchungen As TabPage
+    Friend WithEvents lblDatum As Label
+    Friend WithEvents txtZusatzText3_5 As TextBox
+    Friend WithEvents txtZusatzText3_6 As TextBox
+    Friend WithEvents txtZusatzText3_7 As TextBox
+    Friend WithEvents txtZusatzText3_8 As TextBox
+    Friend WithEvents cbKontoSoll5 As ComboBox
+    Friend WithEvents txtBetragHaben5 As TextBox
+    Friend WithEvents cbKontoSoll6 As ComboBox
+    Friend WithEvents txtBetragHaben6 As TextBox
+    Friend WithEvents txtBetragHaben7 As TextBox
+    Friend WithEvents txtBetragHaben8 As TextBox
+    Friend WithEvents txtBetragSoll7 As TextBox
+    Friend WithEvents cbKontoSoll8 As ComboBox
+    Friend WithEvents txtBetragSoll8 As TextBox
+    Friend WithEvents cbKontoSoll7 As ComboBox
+    Friend WithEvents txtBetragSoll6 As TextBox
+    Friend WithEvents cbKontoHaben8 As ComboBox
+    Friend WithEvents txtBetragSoll5 As TextBox
+    Friend WithEvents cbKontoHaben7 As ComboBox
+    Friend WithEvents cbKontoHaben5 As ComboBox
+    Friend WithEvents cbKontoHaben6 As ComboBox
+    Friend WithEvents cboWaehrungEB As ComboBox
+    Friend WithEvents txtAdresseSchluessel As TextBox
+    Friend WithEvents panOpDoppelbuchung As Panel
+    Friend WithEvents TxtAdresseSchluesselDoppelbuchung As TextBox
+    Friend WithEvents CboKontoSollAusgleich As ComboBox
+    Friend WithEvents CboKontoHabenAusgleich As ComboBox
+    Friend WithEvents LvDatumsBuchungen As ListView
+    Friend WithEvents TxtLink As TextBox
+    Friend WithEvents TxtTitel As TextBox
+    Friend WithEvents LbZwischengespeichert As ListBox
+    Friend WithEvents BtnZwischenspeichernLoeschen As Button
+    Friend WithEvents CbAusgabeArt As ComboBox
+    Friend WithEvents CbObjekt As ComboBox
+    Friend WithEvents CbKostenart As ComboBox
+    Friend WithEvents LblPfad As Label
+    Friend WithEvents ChkSteuerrelevanz As CheckBox
+    Friend WithEvents CboSteuerrelevanzKategorie As ComboBox
+    Friend WithEvents LbVorbuchen As ListBox
+
+    Private Sub Vorbuchen_anzeigen()
+        Dim VorbuchungsID As Integer
+        VorbuchungsID = Helper.Get_Tag(LbVorbuchen)
+        Try
+            ' MPag_Ansicht is assigned only in QTabControl1_Click. Until a tab has been clicked it
+            ' is Nothing, and reading Name throws into the Catch below, so no template is loaded.
+            If MPag_Ansicht.Name = pagEinzelbuchungen.Name Then
+                ' Only template IDs greater than 1 are loaded. An ID of 0 or 1 leaves the form
+                ' unchanged and shows no message.
+                If VorbuchungsID > 1 Then
+                    Dim Vorbuchung As New FENROLORVorbuchen
+                    If Vorbuchung.Read(VorbuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+                        CboKontoSollErstellung.Text = Vorbuchung.Konto_Soll_Erstellung.TrimEnd
+                        CboKontoHabenErstellung.Text = Vorbuchung.Konto_Haben_Erstellung.TrimEnd
+                        CboKontoSollAusgleich.Text = Vorbuchung.Konto_Soll_Ausgleich.TrimEnd
+                        CboKontoHabenAusgleich.Text = Vorbuchung.Konto_Haben_Ausgleich.TrimEnd
+                        ' A zero or negative template amount leaves txtBetrag unchanged, so
+                        ' whatever was typed before remains.
+                        If Vorbuchung.Betrag > 0.0 Then txtBetrag.Text = Helper.Zahlformat(Vorbuchung.Betrag,, False, False, 2)
+                        txtText1.Text = Help.Datum_Wandler(Vorbuchung.Text1.TrimEnd)
+                        txtText2.Text = Help.Datum_Wandler(Vorbuchung.Text2.TrimEnd)
+                        txtText3.Text = Help.Datum_Wandler(Vorbuchung.Text3.TrimEnd)
+                        ' Setting CbKostenart raises its SelectedIndexChanged handler, which
+                        ' passes CbAusgabeArt and CbObjekt to Kostenarten_Objekt_auflisten. The
+                        ' Ausgabeart and Objekt selections come after it so they are made once
+                        ' that call has run. This only happens when the index actually changes.
+                        CbKostenart.SelectedIndex = Vorbuchung.Kostenart
+                        CbAusgabeArt.SelectedIndex = Vorbuchung.Ausgabeart
+                        ' Setting Checked in code does not raise the Click event, so
+                        ' SteuerrelevanzAktivieren does not run here. The category display is set
+                        ' by the next call instead.
+                        ChkSteuerrelevanz.Checked = Vorbuchung.Steuerrelevanz
+                        Anzeige_Steuerrelevanz(CboSteuerrelevanzKategorie, Vorbuchung.SteuerrelevanzKategorie)
+                        ' Every item whose ItemID equals Vorbuchung.Objekt is selected in turn, so
+                        ' with duplicate IDs the last match wins. If nothing matches, the previous
+                        ' selection stays.
+                        If CbObjekt.Items.Count > 0 Then
+                            For i As Integer = 0 To CbObjekt.Items.Count - 1
+                                Dim CBOItem As ListBoxItem = CType(CbObjekt.Items(i), ListBoxItem)
+                                If CInt(CBOItem.ItemID) = Vorbuchung.Objekt Then CbObjekt.SelectedIndex = i
+                            Next
+                        End If
+
+                        FENROLORAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, txtAdresseSchluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+
+                        ' Mwst, Kostenart, Ausgabeart and Kontenart_Gliederung_Einfach are used
+                        ' directly as positions in their lists. A stored value outside a list's
+                        ' range throws and ends the load in the Catch, with the fields set so far
+                        ' left filled.
+                        List5.SetSelected(Vorbuchung.Mwst, True)
+                        Option1(Vorbuchung.Kontenart_Gliederung_Einfach).Checked = True
+                        ' The marker is 1 for a single-entry template and 2 for a double-entry
+                        ' one. It is set before Buchung_Anzeigen runs, whereas the double-entry
+                        ' branch sets it only after Doppelbuchung_anzeigen.
+                        MInt_Vorbuchung_gewaehlt = 1 'für einzelbuchung
+                        Buchung_Anzeigen()
+                    Else
+                        Fehler.Anzeige("Vorbuchen lesen", "Buchen_Eingabe:ComboBox1_SelectedIndexChanged", "Die Vorbuchung konnte nicht gelesen werden.", True, False, False)
+                    End If
+                End If
+            ElseIf MPag_Ansicht.Name = pagDoppelbuchungen.Name Then
+                If VorbuchungsID > 1 Then
+                    Dim Vorbuchung As New FENROLORDoppelVorbuchen
+                    If Vorbuchung.Read(VorbuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+                        cbKontoSoll1.Text = Vorbuchung.Konto_Soll1.TrimEnd
+                        cbKontoSoll2.Text = Vorbuchung.Konto_Soll2.TrimEnd
+                        cbKontoSoll3.Text = Vorbuchung.Konto_Soll3.TrimEnd
+                        cbKontoSoll4.Text = Vorbuchung.Konto_Soll4.TrimEnd
+                        cbKontoSoll5.Text = Vorbuchung.Konto_Soll5.TrimEnd
+                        cbKontoSoll6.Text = Vorbuchung.Konto_Soll6.TrimEnd
+                        cbKontoSoll7.Text = Vorbuchung.Konto_Soll7.TrimEnd
+                        cbKontoSoll8.Text = Vorbuchung.Konto_Soll8.TrimEnd
+                        cbKontoHaben1.Text = Vorbuchung.Konto_Haben1.TrimEnd
+                        cbKontoHaben2.Text = Vorbuchung.Konto_Haben2.TrimEnd
+                        cbKontoHaben3.Text = Vorbuchung.Konto_Haben3.TrimEnd
+                        cbKontoHaben4.Text = Vorbuchung.Konto_Haben4.TrimEnd
+                        cbKontoHaben5.Text = Vorbuchung.Konto_Haben5.TrimEnd
+                        cbKontoHaben6.Text = Vorbuchung.Konto_Haben6.TrimEnd
+                        cbKontoHaben7.Text = Vorbuchung.Konto_Haben7.TrimEnd
+                        cbKontoHaben8.Text = Vorbuchung.Konto_Haben8.TrimEnd
+                        FENROLORAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, TxtAdresseSchluesselDoppelbuchung, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                        ' The same rule applies to every Soll and Haben amount. Zero amounts do
+                        ' not clear their fields, so values from an earlier template or entry can
+                        ' remain next to the new ones.
+                        If Vorbuchung.Betrag_Soll1 > 0.0 Then txtBetragSoll1.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll1,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll2 > 0.0 Then txtBetragSoll2.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll2,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll3 > 0.0 Then txtBetragSoll3.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll3,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll4 > 0.0 Then txtBetragSoll4.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll4,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll5 > 0.0 Then txtBetragSoll5.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll5,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll6 > 0.0 Then txtBetragSoll6.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll6,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll7 > 0.0 Then txtBetragSoll7.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll7,, False, False, 2)
+                        If Vorbuchung.Betrag_Soll8 > 0.0 Then txtBetragSoll8.Text = Helper.Zahlformat(Vorbuchung.Betrag_Soll8,, False, False, 2)
+
+                        If Vorbuchung.Betrag_Haben1 > 0.0 Then txtBetragHaben1.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben1,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben2 > 0.0 Then txtBetragHaben2.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben2,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben3 > 0.0 Then txtBetragHaben3.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben3,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben4 > 0.0 Then txtBetragHaben4.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben4,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben5 > 0.0 Then txtBetragHaben5.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben5,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben6 > 0.0 Then txtBetragHaben6.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben6,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben7 > 0.0 Then txtBetragHaben7.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben7,, False, False, 2)
+                        If Vorbuchung.Betrag_Haben8 > 0.0 Then txtBetragHaben8.Text = Helper.Zahlformat(Vorbuchung.Betrag_Haben8,, False, False, 2)
+
+                        txtZusatzText1.Text = Help.Datum_Wandler(Vorbuchung.Text1.TrimEnd)
+                        txtZusatzText2.Text = Help.Datum_Wandler(Vorbuchung.Text2.TrimEnd)
+                        txtZusatzText3_1.Text = Help.Datum_Wandler(Vorbuchung.Text31.TrimEnd)
+                        txtZusatzText3_2.Text = Help.Datum_Wandler(Vorbuchung.Text32.TrimEnd)
+                        txtZusatzText3_3.Text = Help.Datum_Wandler(Vorbuchung.Text33.TrimEnd)
+                        txtZusatzText3_4.Text = Help.Datum_Wandler(Vorbuchung.Text34.TrimEnd)
+                        txtZusatzText3_5.Text = Help.Datum_Wandler(Vorbuchung.Text35.TrimEnd)
+                        txtZusatzText3_6.Text = Help.Datum_Wandler(Vorbuchung.Text36.TrimEnd)
+                        txtZusatzText3_7.Text = Help.Datum_Wandler(Vorbuchung.Text37.TrimEnd)
+                        txtZusatzText3_8.Text = Help.Datum_Wandler(Vorbuchung.Text38.TrimEnd)
+                        Option1(Vorbuchung.Kontenart_Gliederung_Einfach).Checked = True
+                        ' Besides filling the double-entry address field through the lookup above,
+                        ' this branch writes the raw key into the single-entry address field. It
+                        ' also checks the single-entry Option1 button.
+                        txtAdresseSchluessel.Text = Vorbuchung.Adresse_Schluessel.ToString
+                        Doppelbuchung_anzeigen()
+                        MInt_Vorbuchung_gewaehlt = 2
+                    Else
+                        Fehler.Anzeige("Vorbuchen lesen", "Buchen_Eingabe:ComboBox1_SelectedIndexChanged", "Die Vorbuchung konnte nicht gelesen werden.", True, False, False)
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "ComboBox1_SelectedIndexChanged", ex, ex.Message, True, True, False)
+        End Try
+
+    End Sub
+
+    Sub Offline_Hilfe_anzeigen()
+        Onlinehilfe_anzeigen("ONLINE_HILFE_Buchen")
+    End Sub
+
+    ''' <summary>
+    ''' Leaving the date picker or any of the first four Soll or Haben account boxes redisplays the
+    ''' double-entry bookings.
+    ''' </summary>
+    Private Sub DateTimePicker2_LostFocus(sender As Object, e As EventArgs) Handles dtpDoppelbuchungen.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox4_LostFocus(sender As Object, e As EventArgs) Handles cbKontoSoll1.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox5_LostFocus(sender As Object, e As EventArgs) Handles cbKontoSoll2.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox6_LostFocus(sender As Object, e As EventArgs) Handles cbKontoSoll3.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox7_LostFocus(sender As Object, e As EventArgs) Handles cbKontoSoll4.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox8_LostFocus(sender As Object, e As EventArgs) Handles cbKontoHaben1.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox9_LostFocus(sender As Object, e As EventArgs) Handles cbKontoHaben2.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+    Private Sub ComboBox10_LostFocus(sender As Object, e As EventArgs) Handles cbKontoHaben3.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub ComboBox11_LostFocus(sender As Object, e As EventArgs) Handles cbKontoHaben4.LostFocus
+        Doppelbuchung_anzeigen()
+    End Sub
+
+    Private Sub Button19_Click(sender As Object, e As EventArgs) Handles btnRechner.Click
+        Chat_Eingabe("taschenrechner")
+    End Sub
+
+    Private Sub Button20_Click(sender As Object, e As EventArgs) Handles btnHilfe.Click
+        Agenten_Speak("Steuererkennung", "Damit die Umsatzsteuer autom. herausgebucht wird, muß bei den Erfolgskonten/Bestandskonten, jeweils die Option hinterlegt sein, daß die UST erkannt werden soll.", True, True)
+    End Sub
+
+    Private Sub QToolBar2_Click(sender As Object, e As EventArgs)
+
+    End Sub
+    Private Sub dtpEinzelbuchungen_ValueChanged(sender As Object, e As EventArgs) Handles dtpEinzelbuchungen.ValueChanged
+        Lastbuchen_Datum()
+    End Sub
+    ''' <summary>
+    ''' Public so the date list can be refreshed from outside this form as well. The label uses the
+    ''' short date format of the current culture, and the list is restricted to GStr_BuchungsJahr as
+    ''' well as the picked date.
+    ''' </summary>
+    Public Sub Lastbuchen_Datum()
+        Dim TDate As Date = dtpEinzelbuchungen.Value
+        lblDatum.Text = TDate.ToShortDateString
+        Lastbuchen_Datum_List(GStr_BuchungsJahr, dtpEinzelbuchungen.Value, LvDatumsBuchungen, FENROLORDatenbank.GSQLServer)
+    End Sub
+
+    ''' <summary>
+    ''' The selected tab must be stored before the view and the template list are refreshed, because
+    ''' Vorbuchen_anzeigen chooses single or double entry from MPag_Ansicht.
+    ''' </summary>
+    Private Sub QTabControl1_Click(sender As Object, e As EventArgs) Handles QTCBuchungen.Click
+        MPag_Ansicht = QTCBuchungen.SelectedTab
+        Ansicht_Click(FENROLORDatenbank.GSQLServer)
+        Vorbuchen_auflisten()
+    End Sub
+
+    Sub New()
+        ' Dieser Aufruf ist für den Designer erforderlich.
+        InitializeComponent()
+        ' This must follow InitializeComponent, because before that call the designer's controls
+        ' do not exist yet.
+        FarbenFestlegen()
+        ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+    End Sub
+
+    Private Sub BtnClose_Click(sender As Object, e As EventArgs)
+    End Sub
+
+    Private Sub BtnTerminverwaltung_Click(sender As Object, e As EventArgs)
+    End Sub
+
+    Private Sub BtnOPBuchen_Click(sender As Object, e As EventArgs)
+
+    End Sub
+
+    Private Sub BtmOhneOP_Click(sender As Object, e As EventArgs)
+        ' Resets the open-item mode to 0.
+        MInt_Offene_Posten_Art = 0
+    End Sub
+
+    Private Sub BtnCloseDoppelbuchung_Click(sender As Object, e As EventArgs)
+        panOpDoppelbuchung.Visible = False
+    End Sub
+
+    Private Sub BtnAdresseDoppelbuchung_Click(sender As Object, e As EventArgs) Handles BtnAdresseDoppelbuchung.Click
+        Try
+            ' The result replaces FENROLORDatenbank.GSQLServer, the connection every later read
+            ' and write in this form passes on. The INI values are read only after the call
+            ' returns, so they reflect what was stored there by then.
+            FENROLORDatenbank.GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+            ' A missing INI entry gives an empty string, which then clears the field.
+            Dim Adresse As String = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+            Dim Nummer As String = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", 9)
+            ' The number goes into Tag and the key text into Text. Code reading the double-entry
+            ' address has to take them from those two places.
+            TxtAdresseSchluesselDoppelbuchung.Tag = Nummer
+            TxtAdresseSchluesselDoppelbuchung.Text = Adresse
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe_Modul:Command1_Click", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    Private Sub Label5_Click(sender As Object, e As EventArgs) Handles Label5.Click
+
+    End Sub
+
+    ''' <summary>
+    ''' Rebuilds the template list on request, for example after templates were changed elsewhere.
+    ''' </summary>
+    Private Sub BtnRefreshVorbuchen_Click(sender As Object, e As EventArgs) Handles BtnRefreshVorbuchen.Click
+        Vorbuchen_auflisten()
+    End Sub
+
+    Private Sub TxtBeleg_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBeleg.KeyPress
+        BingBlogger(e)
+    End Sub
+
+    Private Sub TxtBetrag_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtBetrag.KeyPress
+        BingBlogger(e)
+    End Sub
+
+    Private Sub TxtText1_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtText1.KeyPress
+        BingBlogger(e)
+    End Sub
+
+    Private Sub TxtText2_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtText2.KeyPress
+        BingBlogger(e)
+    End Sub
+
+    Private Sub TxtText3_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtText3.KeyPress
+        BingBlogger(e)
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles LvLetzteBuchungen.DrawColumnHeader
+
+    End Sub
+
+    Private Sub LvDatumsBuchungen_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles LvDatumsBuchungen.DrawColumnHeader
+
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles LvLetzteBuchungen.DrawItem
+
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs) Handles LvLetzteBuchungen.DrawSubItem
+
+    End Sub
+
+
+    Private Sub LvDatumsBuchungen_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs) Handles LvDatumsBuchungen.DrawSubItem
+
+    End Sub
+
+    Private Sub LvDatumsBuchungen_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles LvDatumsBuchungen.DrawItem
+
+    End Sub
+
+
+    Private Sub BtnLink_Click(sender As Object, e As EventArgs) Handles BtnLink.Click
+        Dokument_GetFilename(TxtLink, TxtTitel, LblPfad)
+    End Sub
+
+    Private Sub LbZwischengespeichert_Click(sender As Object, e As EventArgs) Handles LbZwischengespeichert.Click
+        Dim TemporaereBuchungsID As Integer
+        TemporaereBuchungsID = Helper.Get_Tag(LbZwischengespeichert)
+        Dim Buchung As New FENROLORJournal
+        If Buchung.ReadTemporary(TemporaereBuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+            ' The amount is formatted with the stored booking's currency, which is also put into
+            ' cboWaehrungEB further down.
+            txtBetrag.Text = Helper.Zahlformat(Buchung.BetragEinzelbuchung,, False, Buchung.Waehrung, 2)
+            txtBeleg.Text = Buchung.Beleg
+            ' Assigning a different date here raises dtpEinzelbuchungen.ValueChanged, so
+            ' Lastbuchen_Datum reloads LvDatumsBuchungen for the stored booking's date. An equal
+            ' date raises nothing and the list stays as it was.
+            dtpEinzelbuchungen.Value = Buchung.Datum
+            CboKontoSollErstellung.Text = Buchung.SollKontoEinzelbuchung_Erstellung
+            CboKontoSollAusgleich.Text = Buchung.SollKontoEinzelbuchung_Ausgleich
+            CboKontoHabenErstellung.Text = Buchung.HabenKontoEinzelbuchung_Erstellung
+            CboKontoHabenAusgleich.Text = Buchung.HabenKontoEinzelbuchung_Ausgleich
+            txtText1.Text = Buchung.Text1
+            txtText2.Text = Buchung.Text2
+            txtText3.Text = Buchung.Text3
+            ' Only keys above 0 are looked up. Otherwise Text and Tag are both cleared, and Tag
+            ' then holds an empty string rather than a number.
+            If Buchung.Adresse_Schluessel > 0 Then
+                txtAdresseSchluessel.Text = FENROLORAdresse.Adresse_Schluessel_ID(Buchung.Adresse_Schluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                txtAdresseSchluessel.Tag = Buchung.Adresse_Schluessel
+            Else
+                txtAdresseSchluessel.Text = ""
+                txtAdresseSchluessel.Tag = ""
+            End If
+            cboWaehrungEB.Text = Buchung.Waehrung
+            ' The delete button becomes visible only after an entry has been read successfully. A
+            ' failed read leaves its visibility as it was.
+            BtnZwischenspeichernLoeschen.Visible = True
+        Else
+            FENROLORLogging.WriteErrorLog("ERROR", "LbZwischengespeichert_Click", "Die zwischengespeicherte Buchung konnte nicht gelesen werden.")
+            Info_Zeile("ERROR", "Die zwischengespeicherte Buchung konnte nicht gelesen werden.", "", False)
+        End If
+    End Sub
+
+    Private Sub BtnZwischenspeichernLoeschen_Click(sender As Object, e As EventArgs) Handles BtnZwischenspeichernLoeschen.Click
+        Try
+            Dim TemporaereBuchungsID As Integer
+            ' The ID is read again from the list's current selection, not taken from the entry
+            ' loaded by LbZwischengespeichert_Click. If the selection has moved since loading, a
+            ' different entry is deleted.
+            TemporaereBuchungsID = Helper.Get_Tag(LbZwischengespeichert)
+            Dim Buchung As New FENROLORJournal
+            If Buchung.DeleteTemporary(TemporaereBuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+                ' The list is rebuilt only after a successful delete. On failure it keeps showing
+                ' the entry, and the error goes to the log and the info line.
+                Zwischengespeichert_auflisten()
+            Else
+                FENROLORLogging.WriteErrorLog("ERROR", "BtnZwischenspeichernLoeschen_Click", "Die zwischengespeicherte Buchung konnte nicht gelöscht werden")
+                Info_Zeile("ERROR", "Die zwischengespeicherte Buchung konnte nicht gelöscht werden", "", False)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:BtnZwischenspeichernLoeschen_Click", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    Private Sub CbKostenart_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CbKostenart.SelectedIndexChanged
+        Kostenarten_Objekt_auflisten(CbKostenart, CbAusgabeArt, CbObjekt)
+    End Sub
+
+    Private Sub Buchen_Eingabe_MouseLeave(sender As Object, e As EventArgs) Handles MyBase.MouseLeave
+    End Sub
+
+    ''' <summary>
+    ''' The handler is on Click rather than CheckedChanged, so it runs only on user clicks and not
+    ''' when a template sets Checked.
+    ''' </summary>
+    Private Sub ChkSteuerrelevanz_Click(sender As Object, e As EventArgs) Handles ChkSteuerrelevanz.Click
+        SteuerrelevanzAktivieren(ChkSteuerrelevanz, CboSteuerrelevanzKategorie)
+    End Sub
+
+    Private Sub LbVorbuchen_Click(sender As Object, e As EventArgs) Handles LbVorbuchen.Click
+        Vorbuchen_anzeigen()
+    End Sub
+End Class
+
+Public Class Buchung
+    Dim _Art As String
+    Sub New()
+
+    End Sub
+
+End Class
+End Namespace

@@ -1,0 +1,52 @@
+Partial Class Hauptmenue_MDIForm
+    Inherits System.Windows.Forms.RibbonForm
+
+    Friend WithEvents rbWachstumswerte As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbKI As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpBank As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbOnlineBanking As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpBankDatenbank As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbBankDatenbank As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbBankkontenVerwalten As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpImmobilien As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbImmobilienVerwalten As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpFuhrpark As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbFuhrparkVerwalten As System.Windows.Forms.RibbonButton
+    Friend WithEvents rsAktionen1 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rsAktionen2 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rsAktionen3 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rsAktionen4 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rbSpeichern As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbKurzKontenplan As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbHilfeRibbon As System.Windows.Forms.RibbonButton
+    Friend WithEvents roEnde As System.Windows.Forms.RibbonOrbOptionButton
+    Friend WithEvents roSystemsteuerung As System.Windows.Forms.RibbonOrbMenuItem
+    Friend WithEvents rpExtrasBWL As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbWirtschaftsdatenbank As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpExtrasOnline As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbInternet As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbProgrammUpdates As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpExtrasDatenbanken As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rpExtrasRente As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rpExtrasSonstiges As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rpExtrasEinstellungen As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbStammdaten As System.Windows.Forms.RibbonButton
+    Friend WithEvents RibbonSeparator6 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rbAdressen As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbTermine As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbRente As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbSteuerZinsen As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbEinkommenssteuer As System.Windows.Forms.RibbonButton
+    Friend WithEvents RibbonSeparator7 As System.Windows.Forms.RibbonSeparator
+    Friend WithEvents rbSkontoVergleich As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbKontokorrent As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbDarlehensentwicklung As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbScriptEditor As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbZugriffscode As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbTaschenrechner As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbProgrammeinstellungen As System.Windows.Forms.RibbonButton
+    Friend WithEvents rpProgramm As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rpHilfeHilfe As System.Windows.Forms.RibbonPanel
+    Friend WithEvents rbLizenz As System.Windows.Forms.RibbonButton
+    Friend WithEvents rbFIMANbestellen As System.Windows.Forms.RibbonButton
+End Class

@@ -1,0 +1,4 @@
+Partial Class Hauptmenue_MDIForm
+    Inherits System.Windows.Forms.RibbonForm
+
+End Class

@@ -1,0 +1,392 @@
+using System;
+using System.Collections.Generic;
+using System.Data;
+using System.Linq;
+using System.Data.Common;
+
+namespace FENROLOR
+{
+    /// <summary>
+    /// One stock movement: a quantity and price for the LagerBestand row whose NR is stored in
+    /// NR_Bestand.
+    /// </summary>
+    public class FENROLORLagerBewegung
+    {
+        public int NR { get; set; }
+        public int NR_Bestand { get; set; }
+        public String Anmerkungen { get; set; }
+
+        public double BewegungMenge { get; set; }
+
+        public double BewegungPreis { get; set; }
+
+        public DateTime BewegungDatum { get; set; }
+        public SQLDatenbank SQLServer { get; set; }
+        public String Waehrung { get; set; }
+
+        // Daten schreiben 
+        /// <summary>
+        /// Schreibt den Datensatz in die Datenbank.
+        /// </summary>
+        public bool Change(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        {
+            String Str_SQL = "";
+            Boolean Rueckmeldung = false;
+            Pruefen(LSQLServer);
+
+            if (nr > 0)
+            {
+                Str_SQL = "";
+                Str_SQL += " Update LagerBewegungen set ";
+                Str_SQL += "NR_Bestand         =@NR_Bestand ,";
+                Str_SQL += "Anmerkungen        =@Anmerkungen ,";
+                Str_SQL += "BewegungMenge      =@BewegungMenge ,";
+                Str_SQL += "BewegungPreis      =@BewegungPreis ,";
+                Str_SQL += "Waehrung           =@Waehrung ,";
+                Str_SQL += "BewegungDatum      =@BewegungDatum ";
+                Str_SQL += "WHERE NR           =@NR ";
+
+                using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+                {
+                    DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                    cmd.CommandText = Str_SQL;
+                    cmd.Connection = conn;
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
+                    // The price is written unchanged. The read methods divide it by the currency
+                    // factor, so a value read and then saved again is stored divided once.
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+
+                    bool conVar = false;
+                    try
+                    {
+                        FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                        conVar = FENROLORDatenbank.conOpen(conn);
+                        cmd.ExecuteNonQuery();
+                        Rueckmeldung = true;
+                    }
+                    catch (Exception ex)
+                    {
+                        Rueckmeldung = false;
+                        FENROLORLogging.Add("FENROLORLagerBewegung:change", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                        throw;
+                    }
+                    finally
+                    {
+                        FENROLORDatenbank.conClose(conVar, conn);
+                    }
+                }
+
+            }
+            return Rueckmeldung;
+        }
+
+        /// <summary>
+        /// Only the remarks are limited, to 250 characters. Waehrung is not shortened.
+        /// </summary>
+        private void Pruefen(SQLDatenbank LSQLServer)
+        {
+            Anmerkungen = FENROLORDatenbank.LaengenPrüfung(Anmerkungen, 250);
+        }
+        #region New
+        /// <summary>
+        /// Erstellt eine neuer Eintrag in LagerBewegungen inklusive der aller benötigter Felder
+        /// </summary>
+        /// <param name="LMandant"></param>
+        /// <param name="LSQLServer"></param>
+        /// <returns></returns>
+        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        {
+            String Str_SQL = "";
+            Boolean Rueckmeldung = false;
+            Pruefen(LSQLServer);
+            Str_SQL = "";
+            Str_SQL += " INSERT INTO LagerBewegungen (";
+            Str_SQL += "NR_Bestand ,";
+            Str_SQL += "Anmerkungen ,";
+            Str_SQL += "BewegungMenge ,";
+            Str_SQL += "BewegungPreis ,";
+            Str_SQL += "Waehrung ,";
+            Str_SQL += "BewegungDatum)";
+            Str_SQL += "Values (@NR_Bestand";
+            Str_SQL += ",@Anmerkungen";
+            Str_SQL += ",@BewegungMenge";
+            Str_SQL += ",@BewegungPreis";
+            Str_SQL += ",@Waehrung";
+            Str_SQL += ",@BewegungDatum)";
+            using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+            {
+                DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                cmd.CommandText = Str_SQL;
+                cmd.Connection = conn;
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
+
+                bool conVar = false;
+                try
+                {
+                    FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                    conVar = FENROLORDatenbank.conOpen(conn);
+                    cmd.ExecuteNonQuery();
+                    Rueckmeldung = true;
+                }
+                catch (Exception ex)
+                {
+                    Rueckmeldung = false;
+                    FENROLORLogging.Add("FENROLORLagerBewegung:add", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                    throw;
+                }
+                finally
+                {
+                    FENROLORDatenbank.conClose(conVar, conn);
+                }
+            }
+            return Rueckmeldung;
+        }
+        #endregion
+        // Datenbankdatensatz auslesen
+        /// <summary>
+        /// Daten aus der Datenbank auslesen nach nr Bereich
+        /// </summary>
+        /// <param name="nr"></param>
+        /// <param name="LSQLServer"></param>
+        /// <returns></returns>
+        public bool read(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        {
+            Boolean Rueckmeldung = false;
+            String Str_SQL = "";
+
+            // Only one row can match NR, so ORDER BY NR DESC has no effect.
+            Str_SQL = "Select * from [LagerBewegungen] WHERE NR=@NR                order by NR DESC";
+            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            cmd.Connection = conn;
+            bool conVar = false;
+            try
+            {
+                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                cmd.CommandText = Str_SQL;
+                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+                conVar = FENROLORDatenbank.conOpen(conn);
+                Rueckmeldung = auslesen(Rueckmeldung, cmd, LMandant);
+
+            }
+            catch (Exception ex)
+            {
+                Rueckmeldung = false;
+                FENROLORLogging.Add("FENROLORLagerBestand:read", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                throw;
+            }
+            finally
+            {
+                FENROLORDatenbank.conClose(conVar, conn);
+            }
+
+            return Rueckmeldung;
+
+        }
+        /// <summary>
+        /// reads the data from the Row. 
+        /// </summary>
+        /// <param name="booRueckmeldung"></param>
+        /// <param name="cmd"></param>
+        /// <param name="LMandant"></param>
+        /// <returns></returns>
+        private Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, FENROLORMandant LMandant)
+        {
+            try
+            {
+                DbDataReader myDataReader = cmd.ExecuteReader();
+                while (myDataReader.Read())
+                {
+                    NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
+                    NR_Bestand = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
+                    // Waehrung is read before the price, because the currency factor below depends
+                    // on it.
+                    Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                    Anmerkungen = FENROLORDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
+                    BewegungDatum = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
+                    BewegungMenge = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
+                    BewegungPreis = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis");
+                    // The stored price is divided by the factor for its currency. For example, 200
+                    // with a factor of 2 gives 100. A factor of 0 would give Infinity or NaN, not
+                    // an exception.
+                    BewegungPreis /= Helper.WaehrungsFaktor(Waehrung);
+                    booRueckmeldung = true;
+                }
+
+            }
+            catch (Exception ex)
+            {
+                booRueckmeldung = false;
+                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                throw;
+            }
+
+            return booRueckmeldung;
+        }
+        /// <summary>
+        /// reads the data from the current row of the reader. 
+        /// </summary>
+        /// <param name="booRueckmeldung"></param>
+        /// <param name="cmd"></param>
+        /// <param name="myDataReader"></param>
+        /// <returns></returns>
+        public bool auslesen(Boolean booRueckmeldung, DbCommand cmd, DbDataReader myDataReader, FENROLORMandant LMandant)
+        {
+            try
+            {
+                NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
+                Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                NR_Bestand = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
+                Anmerkungen = FENROLORDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
+                BewegungDatum = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
+                BewegungMenge = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
+                BewegungPreis = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis") / Helper.WaehrungsFaktor(Waehrung);
+                booRueckmeldung = true;
+            }
+            catch (Exception ex)
+            {
+                booRueckmeldung = false;
+                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                throw;
+            }
+
+            return booRueckmeldung;
+        }
+
+        /// <summary>
+        /// Runs one DELETE statement with the given parameters in its own transaction. The
+        /// parameters are copied onto a new command through FENROLORDatenbank.Parameter.
+        /// </summary>
+        private static bool delete(String LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        {
+            Boolean rueckmeldung = false;
+            DbTransaction tran = null;
+            bool conVar = false;
+            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            cmd.Connection = conn;
+
+            try
+            {
+                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                conVar = FENROLORDatenbank.conOpen(conn);
+                tran = conn.BeginTransaction();
+                cmd.Transaction = tran;
+                foreach (DbParameter DbP in ParameterListe)
+                {
+                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DbP.ParameterName, DbP.DbType, LSQLServer, DbP.Value));
+                }
+                cmd.CommandText = LStr_SQL;
+                cmd.ExecuteNonQuery();
+                tran.Commit();
+                FENROLORDatenbank.conClose(conVar, conn);
+                rueckmeldung = true;
+            }
+            catch (Exception)
+            {
+                // If the connection or BeginTransaction fails, tran is still null and this line
+                // throws in place of the first error.
+                tran.Rollback();
+                rueckmeldung = false;
+                throw;
+            }
+            return rueckmeldung;
+        }
+        public bool deleteNr(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant) 
+        {
+            List<DbParameter> ParameterListe = new List<DbParameter>();
+            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
+            // The parameter is named @NR while the SQL says @Nr. Whether the names match depends
+            // on how the provider treats case.
+            return delete("Delete from [LagerBewegungen] WHERE NR= @Nr", ParameterListe,LSQLServer,LMandant);
+        }
+        /// <summary>
+        /// Removes all movements of one stock item. If there are none, this still counts as
+        /// success.
+        /// </summary>
+        public static bool deleteNrBestand(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        {
+            List<DbParameter> ParameterListe = new List<DbParameter>();
+            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
+            return delete("Delete from [LagerBewegungen] WHERE NR_Bestand= @NR_Bestand", ParameterListe,LSQLServer,LMandant);
+        }
+
+        /// <summary>
+        /// Reads all movements of the given stock entry.
+        /// </summary>
+        public static List<FENROLORLagerBewegung> readListe(SQLDatenbank LSQLServer, int LInt_Nr, FENROLORMandant LMandant)
+        {
+            List<FENROLORLagerBewegung> Lager = new List<FENROLORLagerBewegung>();
+            String Str_SQL = "";
+
+            Str_SQL = "Select * from [LagerBewegungen] where NR_Bestand = @NR_Bestand order by NR DESC";
+            DbCommand myCommand = FENROLORDatenbank.Command(LSQLServer);
+            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            myCommand.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
+            myCommand.Connection = conn;
+            bool conVar = false;
+            try
+            {
+                FENROLORDatenbank.GetTimeout(myCommand, LMandant);
+                myCommand.CommandText = Str_SQL;
+                conVar = FENROLORDatenbank.conOpen(conn);
+
+                Lager = auslesen(myCommand, LMandant);
+            }
+            catch (Exception ex)
+            {
+                FENROLORLogging.Add("FENROLORLagerBestand:Liste", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
+                throw;
+            }
+            finally
+            {
+                FENROLORDatenbank.conClose(conVar, conn);
+            }
+
+            return Lager;
+        }
+        /// <summary>
+        /// reads all rows of the command into a list. 
+        /// </summary>
+        /// <param name="cmd"></param>
+        /// <param name="LMandant"></param>
+        /// <returns></returns>
+        private static List<FENROLORLagerBewegung> auslesen(DbCommand cmd, FENROLORMandant LMandant)
+        {
+            List<FENROLORLagerBewegung> Lagers = new List<FENROLORLagerBewegung>();
+            try
+            {
+
+                DbDataReader myDataReader = cmd.ExecuteReader();
+                while (myDataReader.Read())
+                {
+                    FENROLORLagerBewegung Lager = new FENROLORLagerBewegung();
+                    if (Lager.auslesen(false, cmd, myDataReader, LMandant))
+                    {
+                        if (Lager.NR > 0)
+                        {
+                            Lagers.Add(Lager);
+                        }
+                    }
+                }
+
+            }
+            catch (Exception)
+            {
+                throw;
+            }
+
+            return Lagers;
+        }
+    }
+}

@@ -1,0 +1,34 @@
+using System.Windows.Forms;
+using Help;
+using System.Data.Common;
+using FIMANHelper;
+using System.Net.Http;
+using System.Security.Cryptography;
+
+
+namespace FIMAN
+{
+    /// <summary>
+    /// Settings for how progress messages are shown: the list view that receives them, the progress
+    /// panel, and the display mode.
+    /// </summary>
+    public class FIMANProtokoll
+    {
+        /// <summary>
+        /// Standard shows the full log; nurInfoZeile limits the display to the info line.
+        /// </summary>
+        public enum Art
+        {
+            Standard,
+            nurInfoZeile
+        }
+        public ListView LvProtokoll { get; set; }
+        public Verlaufsanzeige PanVerlaufsanzeige { get; set; }
+        public Art Protokoll_Art { get; set; }
+        /// <summary>
+        /// When true, the window showing the log is brought to the front.
+        /// </summary>
+        public bool LBoo_Fenster_nach_vorne_bringen { get; set; }
+
+    }
+}
