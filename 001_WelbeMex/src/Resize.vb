@@ -1,5 +1,7 @@
 Imports System.Windows.Forms
 
+Namespace ControlMove
+
 ''' <summary>
 ''' Result of Resized.WhereIs. DoResize starts True and only the Nirgends case turns it off.
 ''' </summary>
@@ -292,3 +294,5 @@ Public Class Resized
     End Function
 
 End Class
+
+End Namespace

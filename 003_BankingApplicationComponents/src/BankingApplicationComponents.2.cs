@@ -15,6 +15,8 @@ namespace BankingApplicationComponents
     [ComImport, TypeLibType((short) 0x10c0), Guid("dd000147-3e33-11d1-a006-0060088ff6b8")]
     public interface IBACContact3 : IBACContact2
     {
+        BACAccounts Accounts { [return: MarshalAs(UnmanagedType.Interface)] get; }
+
         /// <summary>
         /// Opens a bank dialog with the passphrase handed in directly, with no prompt. The returned
         /// interface is a COM object the caller owns, so it should be released when finished.

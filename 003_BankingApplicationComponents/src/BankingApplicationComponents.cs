@@ -3,6 +3,8 @@ namespace BankingApplicationComponents
   using System.Runtime.CompilerServices;
   using System.Runtime.InteropServices;
 
+// The COM class needs the registered component; stubs/BankingApplicationComponents stands in for it.
+#if BAC_COM
   /// <summary>
   /// The runtime creates instances through COM from this CLSID. The class has no managed bodies, so
   /// every member is an InternalCall the runtime forwards to the registered component, and that
@@ -34,6 +36,7 @@ namespace BankingApplicationComponents
     [MethodImpl(MethodImplOptions.InternalCall), DispId(0x60020004)]
     public virtual extern int FindContact([In, MarshalAs(UnmanagedType.BStr)] string sContact);
   }
+#endif
 
   /// <summary>
   /// Each explicit interface block below maps a member of one interface version onto the same COM

@@ -339,7 +339,7 @@ namespace BankingApplicationComponents
         {
             // Finalize is called directly. SuppressFinalize then keeps the runtime from calling
             // the finalizer again for this object.
-            Finalize();
+            typeof(object).GetMethod("Finalize", global::System.Reflection.BindingFlags.Instance | global::System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             global::System.GC.SuppressFinalize(this);
         }
         #endregion

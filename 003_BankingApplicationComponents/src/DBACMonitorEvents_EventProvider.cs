@@ -535,7 +535,7 @@ namespace BankingApplicationComponents
         {
             // Finalize runs directly first. SuppressFinalize afterwards stops the runtime from
             // calling the finalizer on this object later.
-            Finalize();
+            typeof(object).GetMethod("Finalize", global::System.Reflection.BindingFlags.Instance | global::System.Reflection.BindingFlags.NonPublic).Invoke(this, null);
             global::System.GC.SuppressFinalize(this);
         }
         #endregion

@@ -93,6 +93,7 @@ namespace BankingApplicationComponents
 		int FindTransactionType([In, MarshalAs(UnmanagedType.BStr)] string sType, [In] int lVersion = 0);
 		[DispId(1610743813)]
 		int FindTransactionSeqNo([In] int lSeqNo);
+		BACTransaction this[[In] int lIndex] { [return: MarshalAs(UnmanagedType.Interface)] get; }
 	}
 
 	[ComImport, Guid("DD000128-3E33-11D1-A006-0060088FF6B8"), TypeLibType((System.Int16)(TypeLibTypeFlags.FDual | TypeLibTypeFlags.FDispatchable | TypeLibTypeFlags.FNonExtensible))]

@@ -1,6 +1,8 @@
 namespace BankingApplicationComponents {
  
  
+// The COM class needs the registered component; stubs/BankingApplicationComponents stands in for it.
+#if BAC_COM
     /// <summary>
     /// ComImport class: the runtime creates the COM object from this Guid, and every extern member
     /// forwards to it, so the Guid and the order and signatures of the interface members must match
@@ -204,6 +206,7 @@ namespace BankingApplicationComponents {
             set;
         }
     }
+#endif
  
     /// <summary>
     /// DefaultMember names Segments, so late-bound callers using the default member reach Segments
@@ -286,6 +289,8 @@ namespace BankingApplicationComponents {
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void Add(
                    [System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] [System.Runtime.InteropServices.In()] IBACAccount piAccount, [System.Runtime.InteropServices.In()] int lBeforeIndex = -1);
+
+        public virtual extern IBACAccount this[int lIndex] { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; }
     }
  
     /// <summary>
@@ -326,5 +331,7 @@ namespace BankingApplicationComponents {
         [System.Runtime.InteropServices.DispId(1610809349)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         public virtual extern void Clear();
+
+        public virtual extern BACSegments Segments { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; }
     }
 }

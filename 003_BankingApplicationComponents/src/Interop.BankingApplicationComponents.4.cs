@@ -15,6 +15,8 @@ namespace BankingApplicationComponents {
         bacCTICCReady = 4,
     }
 
+// The COM class needs the registered component; stubs/BankingApplicationComponents stands in for it.
+#if BAC_COM
     /// <summary>
     /// Runtime-callable wrapper for the COM class with this CLSID. ComImport means the runtime
     /// creates and calls the native object. No method here has a managed body, and each signature
@@ -296,4 +298,5 @@ namespace BankingApplicationComponents {
         [MethodImpl(MethodImplOptions.InternalCall)]
         extern IBACCardTerminal IBACBanking.NewCardTerminal();
     }
+#endif
 }

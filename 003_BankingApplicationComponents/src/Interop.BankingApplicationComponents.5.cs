@@ -18,6 +18,7 @@ namespace BankingApplicationComponents
     [System.Runtime.InteropServices.ClassInterfaceAttribute(((short)(0)))]
     public class BACContactClass : IBACContact3, BACContact, IBACContact, IBACContact2, IBACCustomer4, IBACCustomer3, IBACCustomer2, IBACCustomer
     {
+        public virtual extern BACAccounts Accounts { [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: System.Runtime.InteropServices.MarshalAs(System.Runtime.InteropServices.UnmanagedType.Interface)] get; }
         
         /// <summary>
         /// Every extern member marked InternalCall has its body supplied by the runtime, which

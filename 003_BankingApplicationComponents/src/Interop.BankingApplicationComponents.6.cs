@@ -23,6 +23,8 @@ namespace BankingApplicationComponents
         public virtual extern int FindContact([In, MarshalAs(UnmanagedType.BStr)] string sContact);
     }
 
+// The COM class needs the registered component; stubs/BankingApplicationComponents stands in for it.
+#if BAC_COM
     [Guid("dd000008-3e33-11d1-a006-0060088ff6b8"), ClassInterface(ClassInterfaceType.None)]
     [ComImport]
     [TypeLibType(TypeLibTypeFlags.FCanCreate)]
@@ -75,6 +77,7 @@ namespace BankingApplicationComponents
         [DispId(0x60050003)]
         public virtual extern void ReadFromObject([In, MarshalAs(UnmanagedType.IUnknown)] object piObject);
     }
+#endif
 
     /// <summary>
     /// Events come from the DBACDialogEvents source interface; the string is a null-separated list
@@ -84,6 +87,8 @@ namespace BankingApplicationComponents
     [ComImport]
     public class BACDialogClass : IBACDialog, BACDialog, DBACDialogEvents_Event, IBACDialog1
     {
+        public virtual extern event DBACDialogEvents_OnStateChangeEventHandler OnStateChange;
+
         [DispId(0x60030000)]
         [return: MarshalAs(UnmanagedType.Interface)]
         public virtual extern IBACMessage BeginDialog([In] BankingApplicationComponents.BACDialogTypes nDialogType = BACDialogTypes.bacDialogStandard,

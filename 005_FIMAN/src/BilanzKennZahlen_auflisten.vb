@@ -181,7 +181,7 @@ Public Class BilanzKennZahlen_auflisten
             cboBuchungsJahre.Items.Add(FIMANParameter.GStr_BuchungsJahr)
             cboBuchungsJahre.SelectedIndex = 0
         End If
-        If Werbe_Modu.GEnu_Demo < Demomodus.Vollversion Then
+        If Werbe_Modu.GEnu_Demo < ENUM_DEMO_STATUS.STATUS0VOLLVERSION Then
             'Dieser Button macht nur im Einzelplatz- und Kleinnetzwerk einen Sinn
             'Alle anderen Programmvarianten sind datensicher in die SQL-geschrieben
             befehl4.Visible = False

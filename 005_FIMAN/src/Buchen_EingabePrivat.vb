@@ -41,6 +41,13 @@ Partial Public Class Buchen_EingabePrivat
 	Friend WithEvents Label31 As System.Windows.Forms.Label
 	Friend WithEvents LblPfad As System.Windows.Forms.Label
 
+	Private components As System.ComponentModel.IContainer
+	Private MInt_OP As Integer
+	Private MInt_Buchungs_Art As Integer
+	Private MStr_OffenePosten_KundenNummer As String
+	Private MStr_OffenePosten_Bemerkung As String
+	Private MBoo_Berechnung_laeuft As Boolean
+
 	Private Sub Command11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command11.Click
         Call Module_ausblenden()
 		Me.panBuchen_Uebersicht.Visible = True

@@ -265,7 +265,7 @@ Partial Public Class Dauer_Buchungen
                                 ' Termin neu setzen
                                 Dim LInt_Jahr As Integer = Year(LFiba_ZeileFisch.TERMIN)
                                 Dim LInt_Monat As Integer = Month(LFiba_ZeileFisch.TERMIN)
-                                Dim LInt_Tag As Integer = Day(LFiba_ZeileFisch.TERMIN)
+                                Dim LInt_Tag As Integer = DateAndTime.Day(LFiba_ZeileFisch.TERMIN)
                                 ' FRIST codes: 0 day, 1 week, 2 two weeks, 3 month, 4 quarter, 5
                                 ' half year, 6 year, 7 two months. Any other value leaves the date
                                 ' unchanged and saves it again.
@@ -378,7 +378,7 @@ Partial Public Class Dauer_Buchungen
                                     ' Termin neu setzen
                                     Dim LInt_Jahr As Integer = Year(LFiba_Dauerueberweisung.TERMIN_DATUM)
                                     Dim LInt_Monat As Integer = Month(LFiba_Dauerueberweisung.TERMIN_DATUM)
-                                    Dim LInt_Tag As Integer = Day(LFiba_Dauerueberweisung.TERMIN_DATUM)
+                                    Dim LInt_Tag As Integer = DateAndTime.Day(LFiba_Dauerueberweisung.TERMIN_DATUM)
                                     ' ZEIT_RHYMTMUS counts the other way from FRIST: 5 day, 4
                                     ' week, 3 month, 2 quarter, 1 half year, 0 year. There is no
                                     ' two-week step. Other values leave the date unchanged.

@@ -27,6 +27,16 @@ Module FIBU_Global
     Public GInt_AbSchluss As Integer
     Public GInt_Journal_gebucht_Anzahl As Integer ' Anzahl der EBK-Konten schon gebucht
 
+    Public Const tu As Boolean = True
+    Public Const Nein As Boolean = False
+    Public Const MonateProJahr As Integer = 12
+    Public Const GCInt_Max_Zeile As Integer = Konstanten.GCInt_Plan_Max_Zeilen
+    Public Const GCInt_Max_Klasse As Integer = Konstanten.GCInt_Plan_Max_Klassen
+    Public Const MeineVersion_FIBU As String = CStr_Version
+    Public GStr_Lizenz(1) As String
+    Public GBoo_ts_demo As Boolean
+    Public GBoo_Administrator_Zugriff As Boolean
+
     ''' <summary>
     ''' No explicit values are given, so the members are 0, 1 and 2 in declaration order. Reordering
     ''' them changes the numbers behind any value already stored or compared as an integer.

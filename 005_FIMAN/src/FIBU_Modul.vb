@@ -26,7 +26,7 @@ Partial Module FIBU_Modul
     Private MDou_Betrag_Soll5, MDou_Betrag_Soll6, MDou_Betrag_Soll7, MDou_Betrag_Soll8 As Double
     Private MDou_Betrag_Haben1, MDou_Betrag_Haben2, MDou_Betrag_Haben3, MDou_Betrag_Haben4 As Double
     Private MDou_Betrag_Haben5, MDou_Betrag_Haben6, MDou_Betrag_Haben7, MDou_Betrag_Haben8 As Double
-    Private GStr_Datei_Name As String
+    Public GStr_Datei_Name As String
 
     Private MInt_Save As Integer
     Private MInt_Ok As Integer

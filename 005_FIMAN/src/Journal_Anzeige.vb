@@ -204,7 +204,7 @@ Public Class Journal_Anzeige
     Private Sub Journal_Anzeige_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
         Dim ret As Integer
         ' This setting goes to the FIMANini file. Load reads it from there.
-        ret = INIFile.Schreiben("Fenster", "Einzeilig", chkEinzeilig.Checked, GlobaleEinstellungen.EnumDateiArt.FIMANini)
+        ret = INIFile.Schreiben("Fenster", "Einzeilig", chkEinzeilig.Checked, INIFile.ENUM_INIPROFIL.LOKAL_0)
         SpaltenbreiteSpeichern()
         ' The tab registered by TabSteuerung in Load is removed here when the form closes.
         Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
@@ -217,7 +217,7 @@ Public Class Journal_Anzeige
         ' Column keys are 1-based and padded to two digits, so column index 0 is stored under
         ' "NET_Journal_TAB_SPALTE01". RightS keeps this correct up to 99 columns.
         For MeineSpalte = 1 To With1.Columns.Count
-            ret = INIFile.Schreiben("Fenster", "NET_Journal_TAB_SPALTE" & Helper.RightS("00" & Helper.Trim(MeineSpalte.ToString), 2), With1.Columns(MeineSpalte - 1).Width, GlobaleEinstellungen.EnumDateiArt.Standard)
+            ret = INIFile.Schreiben("Fenster", "NET_Journal_TAB_SPALTE" & Helper.RightS("00" & Helper.Trim(MeineSpalte.ToString), 2), With1.Columns(MeineSpalte - 1).Width, INIFile.ENUM_INIPROFIL.LOKAL_0)
         Next
         With1 = Nothing
     End Sub
@@ -269,7 +269,7 @@ Public Class Journal_Anzeige
 
             ' 0 means ascending and any other value descending. The radio button handlers write
             ' the same key.
-            LInt_Sortierung = INIFile.Auslesen("Fenster", "SortierrichtungJournal", 0, GlobaleEinstellungen.EnumDateiArt.Benutzerini)
+            LInt_Sortierung = INIFile.Auslesen("Fenster", "SortierrichtungJournal", 0, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
             If LInt_Sortierung = 0 Then
                 Me.rbSortierungASC.Checked = True
             Else
@@ -278,7 +278,7 @@ Public Class Journal_Anzeige
 
             ' chkEinzeilig is set before the first listing, so the initial rows use the saved line
             ' mode.
-            chkEinzeilig.Checked = INIFile.Auslesen("Fenster", "Einzeilig", False, GlobaleEinstellungen.EnumDateiArt.FIMANini)
+            chkEinzeilig.Checked = INIFile.Auslesen("Fenster", "Einzeilig", False, INIFile.ENUM_INIPROFIL.LOKAL_0)
             GBoo_Offen_Journal_Anzeige = True
             Info_Zeile("DEBUG", "--- Das Journal wurde aufgerufen ---")
             Text_leer()
@@ -996,7 +996,7 @@ Public Class Journal_Anzeige
     ''' </summary>
     Private Sub rbSortierungASC_Click(sender As Object, e As EventArgs) Handles rbSortierungASC.Click
         Dim r As Integer
-        r = INIFile.Schreiben("Fenster", "SortierrichtungJournal", 0, GlobaleEinstellungen.EnumDateiArt.Benutzerini)
+        r = INIFile.Schreiben("Fenster", "SortierrichtungJournal", 0, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         Journal_aktualisieren()
     End Sub
 
@@ -1005,7 +1005,7 @@ Public Class Journal_Anzeige
     ''' </summary>
     Private Sub rbSortierungDESC_Click(sender As Object, e As EventArgs) Handles rbSortierungDESC.Click
         Dim r As Integer
-        r = INIFile.Schreiben("Fenster", "SortierrichtungJournal", 1, GlobaleEinstellungen.EnumDateiArt.Benutzerini)
+        r = INIFile.Schreiben("Fenster", "SortierrichtungJournal", 1, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         Journal_aktualisieren()
     End Sub
 

@@ -338,7 +338,7 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat != SQLDatenbank.Datenbank_Format.Excel)
+                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.Excel)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();

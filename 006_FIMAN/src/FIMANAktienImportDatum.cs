@@ -3,9 +3,7 @@ using System.Data;
 using System.Data.Common;
 using System.Collections.Generic;
 
-using FIMANDB;
 using FIMANHelper;
-using FIMANKonstante;
 
 namespace FIMAN
 {

@@ -3,7 +3,6 @@ using System.Data;
 using System.Data.Common;
 using System.Collections.Generic;
 
-using FIMANDB;
 using FIMANHelper;
 
 namespace FIMAN
@@ -301,7 +300,7 @@ namespace FIMAN
         private void Pruefen(SQLDatenbank LSQLServer)
         {
             Aktienfirma = Help.LaengePruefung(Aktienfirma, 40);
-            Info = Help.LaengePruefung(Info, FIMANKonstante.Konstante.MaxLaenge_Nachrichtenfeld(LSQLServer));
+            Info = Help.LaengePruefung(Info, Konstante.MaxLaenge_Nachrichtenfeld(LSQLServer));
             Ersatz1 = Help.LaengePruefung(Ersatz1, 40);
             Ersatz2 = Help.LaengePruefung(Ersatz2, 40);
         }

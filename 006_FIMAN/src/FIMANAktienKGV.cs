@@ -3,7 +3,6 @@ using System.Data;
 using System.Data.Common;
 using System.Collections.Generic;
 using FIMANHelper;
-using FIMANDBKlassenV3;
 
 namespace FIMAN
 {

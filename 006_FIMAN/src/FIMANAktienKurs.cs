@@ -10,7 +10,6 @@ using static Helper.Help;
 using static Helper.Helper;
 using static Helper.Konstanten;
 using static Helper.MessageBox_FIMAN;
-using static Konstante.Konstant;
 
 namespace FIMAN
 {

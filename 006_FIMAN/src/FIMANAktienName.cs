@@ -952,7 +952,7 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat != SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -986,7 +986,7 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat != SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1020,7 +1020,7 @@ namespace FIMAN
 
                 // Both branches run the same statement; the format check only chooses between two
                 // identical paths.
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1060,7 +1060,7 @@ namespace FIMAN
             {
                 string STRsql = "Select * from [AKTIEN] WHERE  ISIN = @ISIN ";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1099,7 +1099,7 @@ namespace FIMAN
             {
                 string STRsql = "Select * from [AKTIEN] WHERE  KENNNR = @WKN";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1137,7 +1137,7 @@ namespace FIMAN
             {
                 string STRsql = "Select * from [AKTIEN] WHERE  AKTIE   =@Aktie";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1186,7 +1186,7 @@ namespace FIMAN
 
                 string STRsql = "select * from AKTIEN where " + LStr_Quell_DB + "= @Quellinhalt order by AKTIE";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1223,7 +1223,7 @@ namespace FIMAN
                 int tmpInt; int.TryParse(LStr_Suchtext, out tmpInt);
                 string STRsql = "Select * from [AKTIEN] WHERE  NR      =@nr OR     AKTIE   =@Suchtext1 OR     KENNNR  =@Suchtext2 OR     ISIN    =@Suchtext3 OR     TICKER  =@Suchtext4 ";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1270,7 +1270,7 @@ namespace FIMAN
             {
                 string STRsql = "Select * from [AKTIEN] WHERE  ISIN    =@ISIN ";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1308,7 +1308,7 @@ namespace FIMAN
             {
                 string STRsql = "Select * from [AKTIEN] WHERE  KENNNR    =@WKN ";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1562,7 +1562,7 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
@@ -1702,7 +1702,7 @@ namespace FIMAN
                 //liest erstmal alle Werte
                 string STRsql = "Select * from [AKTIEN] where aktien.AKTIENART=" + ((int)FIMANAktienName.AktieArt.Aktie) + " or aktien.AKTIENART = " + ((int)FIMANAktienName.AktieArt.Statistik) +" order by AKTIE ASC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1739,7 +1739,7 @@ namespace FIMAN
                 //liest erstmal alle Werte
                 string STRsql = "Select * from [AKTIEN] where Favorit=1 order by AKTIE ASC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1811,7 +1811,7 @@ namespace FIMAN
                 //liest erstmal alle Werte
                 string STRsql = "Select * from [AKTIEN] where aktien.ticker != '' order by AKTIE ASC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1847,7 +1847,7 @@ namespace FIMAN
                 //liest erstmal alle Werte
                 string STRsql = "Select * from [AKTIEN] where aktien.isin != '' order by AKTIE ASC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -1884,7 +1884,7 @@ namespace FIMAN
                 //liest erstmal alle Werte
                 string STRsql = "Select * from [AKTIEN] where aktien.isin != '' AND Segment = @Segment order by AKTIE ASC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -2026,7 +2026,7 @@ namespace FIMAN
                 {
                     LStrSQL = "Select * from [AKTIEN] order by AKTIE ASC";
                 }
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -2064,7 +2064,7 @@ namespace FIMAN
                 //'liest erstmal alle Werte
                 string STRsql = "select * from AKTIEN where SEGMENT=@Segment";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -2106,7 +2106,7 @@ namespace FIMAN
                 //'liest erstmal alle Werte
                 string STRsql = "select top " + LInt_Anzahl.ToString() + " * from AKTIEN order by nr DESC";
 
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
 
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
@@ -2494,7 +2494,7 @@ namespace FIMAN
         {
             try
             {
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     DbDataAdapter dataAdapter = FIMANDatenbank.DataAdapter(LSQLServer, LStr_SQL, con);
@@ -2540,7 +2540,7 @@ namespace FIMAN
         {
             try
             {
-                if (LSQLServer.SQLDatenbankFormat == SQLDatenbank.SQLDBFormat.msSQLce)
+                if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     FIMANDatenbank.DataAdapter(LSQLServer, LStr_SQL, con).Fill(ds, "AKTIEN");

@@ -1,4 +1,3 @@
-using FIMANKonstante;
 using System;
 using System.Collections.Generic;
 using System.Data;

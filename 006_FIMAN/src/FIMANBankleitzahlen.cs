@@ -4,7 +4,6 @@ using System.Data.SqlClient;
 using System.Data.SqlServerCe;
 using System.IO;
 using System.Windows.Forms;
-using FIMANAllgemein;
 using FIMANHelper;
 using Newtonsoft.Json;
 using System.Data.Common;
@@ -742,26 +741,26 @@ namespace FIMAN
                         // not stored.
                         if (items.Length == 27)
                         {
-                            objBLZListe.bzBLZ = FIMANSettings.HTML_Wandler(items[1]);
-                            objBLZListe.bzBezeichnung = FIMANSettings.HTML_Wandler(items[3]);
+                            objBLZListe.bzBLZ = FENROLORSettings.HTML_Wandler(items[1]);
+                            objBLZListe.bzBezeichnung = FENROLORSettings.HTML_Wandler(items[3]);
                             objBLZListe.bzPLZ = "";
-                            objBLZListe.bzOrt = FIMANSettings.HTML_Wandler(items[4]);
+                            objBLZListe.bzOrt = FENROLORSettings.HTML_Wandler(items[4]);
                             objBLZListe.bzKurzbezeichnung = "";
-                            objBLZListe.bzBIC = FIMANSettings.HTML_Wandler(items[2]);
-                            objBLZListe.RZ = FIMANSettings.HTML_Wandler(items[5]);
-                            objBLZListe.Organisation = FIMANSettings.HTML_Wandler(items[6]);
-                            objBLZListe.HBCIZugangDNS = FIMANSettings.HTML_Wandler(items[7]);
-                            objBLZListe.HBCIZugangIpAdresse = FIMANSettings.HTML_Wandler(items[8]);
-                            objBLZListe.HBCIVersion = FIMANSettings.HTML_Wandler(items[9]);
+                            objBLZListe.bzBIC = FENROLORSettings.HTML_Wandler(items[2]);
+                            objBLZListe.RZ = FENROLORSettings.HTML_Wandler(items[5]);
+                            objBLZListe.Organisation = FENROLORSettings.HTML_Wandler(items[6]);
+                            objBLZListe.HBCIZugangDNS = FENROLORSettings.HTML_Wandler(items[7]);
+                            objBLZListe.HBCIZugangIpAdresse = FENROLORSettings.HTML_Wandler(items[8]);
+                            objBLZListe.HBCIVersion = FENROLORSettings.HTML_Wandler(items[9]);
                             // Indices 10 to 23 hold the DDV, RDH and RAH columns, which are not
                             // stored. Index 24 is the PIN/TAN URL, 25 the version and 26 the
                             // change date.
-                            objBLZListe.PinTanZugangURL = FIMANSettings.HTML_Wandler(items[24]); 
-                            objBLZListe.Version = FIMANSettings.HTML_Wandler(items[25]);
+                            objBLZListe.PinTanZugangURL = FENROLORSettings.HTML_Wandler(items[24]); 
+                            objBLZListe.Version = FENROLORSettings.HTML_Wandler(items[25]);
                             // An empty change date falls back to the import time.
                             if (items[26] != "")
                             {
-                                objBLZListe.DatumLetzteAenderung = Helper.ConvertToDate(FIMANSettings.HTML_Wandler(items[26]));
+                                objBLZListe.DatumLetzteAenderung = Helper.ConvertToDate(FENROLORSettings.HTML_Wandler(items[26]));
                             }
                             else
                             {
@@ -816,12 +815,12 @@ namespace FIMAN
                         var items = des.Split(new[] { ';' });
                         // Positions follow the header: 0 Bankleitzahl, 2 Bezeichnung, 3 PLZ, 4
                         // Ort, 5 Kurzbezeichnung, 7 BIC and 13 Gültig bis.
-                        objBLZListe.bzBLZ = FIMANSettings.HTML_Wandler(items[0]);
-                        objBLZListe.bzBezeichnung = FIMANSettings.HTML_Wandler(items[2]);
-                        objBLZListe.bzPLZ = FIMANSettings.HTML_Wandler(items[3]);
-                        objBLZListe.bzOrt = FIMANSettings.HTML_Wandler(items[4]);
-                        objBLZListe.bzKurzbezeichnung = FIMANSettings.HTML_Wandler(items[5]);
-                        objBLZListe.bzBIC = FIMANSettings.HTML_Wandler(items[7]);
+                        objBLZListe.bzBLZ = FENROLORSettings.HTML_Wandler(items[0]);
+                        objBLZListe.bzBezeichnung = FENROLORSettings.HTML_Wandler(items[2]);
+                        objBLZListe.bzPLZ = FENROLORSettings.HTML_Wandler(items[3]);
+                        objBLZListe.bzOrt = FENROLORSettings.HTML_Wandler(items[4]);
+                        objBLZListe.bzKurzbezeichnung = FENROLORSettings.HTML_Wandler(items[5]);
+                        objBLZListe.bzBIC = FENROLORSettings.HTML_Wandler(items[7]);
                         //Neue Felder
                         objBLZListe.RZ = "";
                         objBLZListe.Organisation = "";
@@ -836,7 +835,7 @@ namespace FIMAN
                     DateTime blz = DateTime.Now;
                         // TryParse uses the current culture. A value that cannot be parsed sets
                         // the validity to the import time.
-                        if (DateTime.TryParse(FIMANSettings.HTML_Wandler(items[13]), out blz))
+                        if (DateTime.TryParse(FENROLORSettings.HTML_Wandler(items[13]), out blz))
                         {
                             objBLZListe.bzGUELTIGBIS = blz;
                         }

@@ -1,5 +1,4 @@
 using ExcelDataReader;
-using FIMANKonstante;
 using System;
 using System.Data.SqlClient;
 using System.Data.SqlServerCe;

@@ -1,21 +1,12 @@
-using FIMANDatenbank.DatenbankStrukturen;
-using FIMANAbfragen.FiBu;
 using FIMAN;
-using FIMANDatenbankTabellen.Datenbank.FiBu;
-using FIMANDatenbankTabellen.Datenbank.GuV;
-using FIMANFassade;
+using KONST = FIMAN;
 using FIMANHelper;
-using FIMANKonstante;
-using FIMANStruktur;
 using ObteNix;
-using FIMANMailing;
-using FolderListView.FIMAN;
 using Newtonsoft.Json;
 using System;
 using System.Data.SqlClient;
 using System.Data.SqlServerCe;
 using System.Windows.Forms;
-using FIMANErweiterungen;
 
 namespace FIMAN
 {

@@ -1,4 +1,3 @@
-using FIMANDatenbankApp.Bearbeiten;
 using System;
 using System.Data.Odbc;
 using System.Data.SqlClient;

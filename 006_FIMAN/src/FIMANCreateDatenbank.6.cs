@@ -4,13 +4,10 @@ namespace FIMAN
   using System.Data;
   using System.Data.Common;
 
-  using FIMANConstants;
 
-  using global::FIMANKonstante;
   using System.Data.SqlServerCe;
   using System.Data.SqlClient;
   using ObteNix;
-  using FIMANDataRecords;
   using System.Windows.Forms;
   using FIMANHelper;
   public partial class FIMANCreateDatenbank

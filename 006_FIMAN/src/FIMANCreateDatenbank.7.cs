@@ -11,13 +11,9 @@ using System.Security.Principal;
 
 using ObteNix;
 
-using FIMANDatenbank;
-using FIMANLogging;
 
 
-using Ini;
 
-using FIMANKonstante;
 using FIMAN;
 using System.Net.Http;
 using Newtonsoft.Json.Linq;
@@ -181,12 +177,12 @@ namespace FIMAN
             LSQLString = "CREATE TABLE [KursKategorien] ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "NAME             VARCHAR(250) NOT NULL)";
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "NAME             nVARCHAR(250) NOT NULL)";
                     break;
@@ -363,8 +359,8 @@ namespace FIMAN
             LSQLString = "CREATE TABLE [AKTIEN_KGV] ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "AKTIENFIRMA          VARCHAR(40) NOT NULL,";
                     LSQLString += "KGV                  FLOAT NOT NULL,";
@@ -387,7 +383,7 @@ namespace FIMAN
                     LSQLString += "RESERVE3             VARCHAR(40) NOT NULL,";
                     LSQLString += "RESERVE4             VARCHAR(40) NOT NULL)";
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "AKTIENFIRMA          nVARCHAR(40) NOT NULL,";
                     LSQLString += "KGV                  FLOAT NOT NULL,";
@@ -489,8 +485,8 @@ namespace FIMAN
             LSQLString = "CREATE TABLE EINNAHMEN ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY NOT NULL,";
                     LSQLString += "NR_IMMOBILIE                 INT NOT NULL,";
                     LSQLString += "MIETER                       VARCHAR(40) NOT NULL,";
@@ -506,7 +502,7 @@ namespace FIMAN
                     LSQLString += "KONTO_HABEN                  VARCHAR(40) NOT NULL)";
 
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "NR_IMMOBILIE                 INT NOT NULL,";
                     LSQLString += "MIETER                       NVARCHAR(40) NOT NULL,";
@@ -533,8 +529,8 @@ namespace FIMAN
             LSQLString = "CREATE TABLE [FuhrparkEINNAHMEN] ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY NOT NULL,";
                     LSQLString += "NR_Fuhrpark                  INT NOT NULL,";
                     LSQLString += "KUNDE                        VARCHAR(40) NOT NULL,";
@@ -548,7 +544,7 @@ namespace FIMAN
                     LSQLString += "KONTO_HABEN                  VARCHAR(40) NOT NULL)";
 
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "NR_Fuhrpark                  INT NOT NULL,";
                     LSQLString += "KUNDE                        NVARCHAR(40) NOT NULL,";
@@ -738,13 +734,13 @@ namespace FIMAN
             LSQLString = "CREATE TABLE AKTIEN_MAERKTE ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  Not NULL,";
                     LSQLString += "NRWeb        INT Not NULL,";
                     LSQLString += "NAME VARCHAR(250) Not NULL)";
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  Not NULL,";
                     LSQLString += "NRWeb        INT Not NULL,";
                     LSQLString += "NAME         nVARCHAR(250) Not NULL)";
@@ -888,15 +884,15 @@ namespace FIMAN
             LSQLString = "CREATE TABLE [LOGGING] ";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "Modul        VARCHAR(250)  NULL,";
                     LSQLString += "PC           VARCHAR(250)  NULL,";
                     LSQLString += "Text         VARCHAR(2000)  NULL,";
                     LSQLString += "Datum        DATETIME  NULL)";
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     
                     LSQLString += "(NR INT IDENTITY(1,1) PRIMARY KEY  NOT NULL,";
                     LSQLString += "Modul        nVARCHAR(250)  NULL,";
@@ -950,8 +946,8 @@ namespace FIMAN
             LSQLString = "CREATE TABLE LagerBestand";
             switch (LSQLServer.SQLDatenbankFormat)
             {
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2008:
-                case FIMANDatenbank.DatenbankFormat.SQLServer_2014:
+                case DatenbankFormat.SQLServer_2008:
+                case DatenbankFormat.SQLServer_2014:
                     LSQLString += "(NR                          INT IDENTITY(1,1) PRIMARY KEY NOT NULL,";
                     LSQLString += "Bezeichnung                  VARCHAR(250) NOT NULL,";
                     LSQLString += "ArtikelNummer                VARCHAR(250) NOT NULL,";
@@ -960,7 +956,7 @@ namespace FIMAN
                     LSQLString += "KONTO_SOLL                   VARCHAR(40) NOT NULL,";
                     LSQLString += "KONTO_HABEN                  VARCHAR(40) NOT NULL)";
                     break;
-                case FIMANDatenbank.DatenbankFormat.SQLCompact_5:
+                case DatenbankFormat.SQLCompact_5:
                     LSQLString += "(NR                          INT IDENTITY(1,1) PRIMARY KEY NOT NULL,";
                     LSQLString += "Bezeichnung                  NVARCHAR(250) NOT NULL,";
                     LSQLString += "ArtikelNummer                NVARCHAR(250) NOT NULL,";

@@ -4,8 +4,6 @@ using System.Data.SqlServerCe;
 using System.Timers;
 using System.Windows.Forms;
 
-using FIMAN_Core;
-using FIMAN_Core.Interfaces;
 
 using FIMANHelper;
 

@@ -6,7 +6,6 @@ using ObteNix;
 
 using FIMANHelper;
 
-using FIMANKonstante;
 
 
 namespace FIMAN

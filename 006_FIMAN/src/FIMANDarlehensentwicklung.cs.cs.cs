@@ -249,7 +249,7 @@ namespace FIMAN
             {
                 // For the SQL Server Compact format nothing is read, and the method returns false
                 // without touching the properties.
-                if (LSQLServer.SQLDatenbankFormat != FIMAN_SQL_Global.SQLFormatTyp.SQLdbfsCE )
+                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.SQLCompact_5)
                 {
 
                     // die Datenbankverbindung holen

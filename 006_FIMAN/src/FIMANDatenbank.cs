@@ -6,7 +6,6 @@ using System.Data.SqlServerCe;
 using System.Data.SqlClient;
 using ObteNix;
 using FIMANHelper;
-using FIMANKonstante;
 namespace FIMAN
 {
 	public class FIMANDatenbank

@@ -224,7 +224,7 @@ namespace FIMAN
                 {
                     // conClose receives whether this method opened the connection, so a connection
                     // that was already open is left open.
-                    _ = FIMANDatenbank.conClose(blnOpen, cn);
+                    FIMANDatenbank.conClose(blnOpen, cn);
                 }
             }
             return myReturn;
@@ -437,7 +437,7 @@ namespace FIMAN
             }
             finally
             {
-                _ = FIMANDatenbank.conClose(blnOpen, cn);
+                FIMANDatenbank.conClose(blnOpen, cn);
             }
             return myReturn;
         }
@@ -485,7 +485,7 @@ namespace FIMAN
             }
             finally
             {
-                _ = FIMANDatenbank.conClose(blnOpen, myConnection);
+                FIMANDatenbank.conClose(blnOpen, myConnection);
             }
             return myReturn;
         }
@@ -531,7 +531,7 @@ namespace FIMAN
             }
             finally
             {
-                _ = FIMANDatenbank.conClose(blnOpen, myConnection);
+                FIMANDatenbank.conClose(blnOpen, myConnection);
             }
 
             return mylist;
@@ -570,7 +570,7 @@ namespace FIMAN
 
                 myTransaction.Commit();
 
-                _ = FIMANDatenbank.conClose(blnOpen, myConnection);
+                FIMANDatenbank.conClose(blnOpen, myConnection);
 
                 myReturn = true;
             }

@@ -73,7 +73,7 @@ namespace FIMAN
                         }
                         catch (Exception ex)
                         {
-                            HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML3", ex);
+                            FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML3", ex);
                             throw;
                         }
                     }
@@ -85,7 +85,7 @@ namespace FIMAN
                     // and no exception is raised. Any other message is rethrown.
                     if (ex.Message != "Der Wert darf nicht NULL sein.\r\nParametername: source")
                     {
-                        HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML4", ex);
+                        FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML4", ex);
                         throw;
                     }
                 }
@@ -112,7 +112,7 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML2", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML2", ex);
                 throw;
             }
 

@@ -89,7 +89,7 @@ namespace FIMAN
                     catch (Exception ex)
                     {
                         LBoo_erfolg = false;
-                        HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank:Change", ex);
+                        FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank:Change", ex);
                         throw;
                     }
                     finally
@@ -169,7 +169,7 @@ namespace FIMAN
                 catch (Exception ex)
                 {
                     LBoo_erfolg = false;
-                    HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank:Add", ex);
+                    FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank:Add", ex);
                     throw;
                 }
                 finally
@@ -347,7 +347,7 @@ namespace FIMAN
             catch (Exception ex)
             {
                 LBoo_erg = false;
-                HelpProject.FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank_auslesen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FIMANEigeneBank_auslesen", ex);
                 throw;
             }
             return LBoo_erg;

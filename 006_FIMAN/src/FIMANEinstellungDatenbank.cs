@@ -59,7 +59,7 @@ namespace FIMAN
             {
                 // Errors are reported through FIMANFehler and not rethrown, so the dialog stays
                 // open with the fields unchanged.
-                _ = FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_Datenbanken:btnSreverSuchen_Click", ex, ex.Message, true, true, false);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_Datenbanken:btnSreverSuchen_Click", ex, ex.Message, true, true, false);
             }
 
         }
@@ -77,8 +77,8 @@ namespace FIMAN
             DateiPfad = txtPfad.Text;
             _ = FIMANMandant.GMandant;
             
-            _ = FIMANParameter.Parameter_Datenbanken_Format_speichern(FIMANDatenbank.GSQLServer, NotifyIcon1);
-            _ = FIMANParameter.Parameter_Datenbanken_speichern(FIMANDatenbank.GSQLServer, NotifyIcon1);
+            FIMANParameter.Parameter_Datenbanken_Format_speichern(FIMANDatenbank.GSQLServer, NotifyIcon1);
+            FIMANParameter.Parameter_Datenbanken_speichern(FIMANDatenbank.GSQLServer, NotifyIcon1);
 
             // Callers read ButtonEnde after the dialog closes to tell OK from cancel. Closing
             // through the window's close box sets neither value.
@@ -189,16 +189,16 @@ namespace FIMAN
         {
             DoubleBuffered = true;
             Opacity = FIMANFarben.Opacity_auslesen();
-            _ = FIMANFarben.HintergrundAnpassungForm(this, FormArt.Normal);
-            _ = FIMANFarben.SchriftanpassungenAlle(this, FormArt.Normal);
-            _ = FIMANFarben.ButtonAnpassung(btnAbbrechen, FormArt.Normal, true);
-            _ = FIMANFarben.ButtonAnpassung(btnOK, FormArt.Normal, true);
-            _ = FIMANFarben.ButtonAnpassung(btnServerSuchen, FormArt.Normal, true);
-            _ = FIMANFarben.ButtonAnpassung(btnPfad, FormArt.Normal, false);
+            FIMANFarben.HintergrundAnpassungForm(this, FormArt.Normal);
+            FIMANFarben.SchriftanpassungenAlle(this, FormArt.Normal);
+            FIMANFarben.ButtonAnpassung(btnAbbrechen, FormArt.Normal, true);
+            FIMANFarben.ButtonAnpassung(btnOK, FormArt.Normal, true);
+            FIMANFarben.ButtonAnpassung(btnServerSuchen, FormArt.Normal, true);
+            FIMANFarben.ButtonAnpassung(btnPfad, FormArt.Normal, false);
             // This runs after SchriftanpassungenAlle so the label stays black on its yellow
             // background whatever that pass assigns.
             lblInfoProvider.ForeColor = Color.Black;
-            _ = FIMANFarben.StatusleisteAnpassung(statusStrip1, tssInfo);
+            FIMANFarben.StatusleisteAnpassung(statusStrip1, tssInfo, FormArt.Normal);
         }
 
         private void FIMANEinstellungDatenbank_Load(System.Object sender, System.EventArgs e)
@@ -250,7 +250,7 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                _ = FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_Datenbanken_Load", ex, ex.Message, true, true, false);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_Datenbanken_Load", ex, ex.Message, true, true, false);
             }
         }
     }

@@ -6,7 +6,6 @@ using System.Data.SqlServerCe;
 using System.Drawing;
 using System.IO;
 using System.Windows.Forms;
-using static FIMANKonstante.Konstkonstante;
 
 namespace FIMAN
 {
@@ -136,12 +135,12 @@ namespace FIMAN
                 }
                 catch (Exception ex)
                 {
-                    FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:Load", ex, ex.Message);
+                    FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:Load", ex, ex.Message, true, true);
                 }
             }
             catch (Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:Load2", ex, ex.Message);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:Load2", ex, ex.Message, true, true);
             }
         }
 
@@ -170,8 +169,8 @@ namespace FIMAN
             FIMANFarben.HintergrundAnpassungForm(this, FormArt.P);
             FIMANFarben.SchriftanpassungenAlle(this, FormArt.P);
 
-            FIMANFarben.ListBoxAnpassung(lbDatenbanken, true, FormArt.P);
-            FIMANFarben.ListBoxAnpassung(lbServer, true, FormArt.P);
+            FIMANFarben.ListBoxAnpassung(lbDatenbanken, true, FormArt.P, BorderStyle.None, FormName.Standard);
+            FIMANFarben.ListBoxAnpassung(lbServer, true, FormArt.P, BorderStyle.None, FormName.Standard);
 
             FIMANFarben.ButtonAnpassung(btnAbbrechen, FormArt.P, true);
             FIMANFarben.ButtonAnpassung(btnAbbrechen3, FormArt.P, true);
@@ -222,7 +221,7 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:btnListServers_Click", ex, ex.Message);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:btnListServers_Click", ex, ex.Message, true, true);
             }
         }
 
@@ -320,7 +319,7 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:btnWeiter1_Click", ex, ex.Message);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Server:btnWeiter1_Click", ex, ex.Message, true, true);
             }
         }
 
@@ -433,7 +432,7 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Servers:FinSQLservers", ex, ex.Message);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Einstellungen_SQL_Servers:FinSQLservers", ex, ex.Message, true, true);
             }
         }
 

@@ -31,7 +31,7 @@ namespace FIMAN
         /// <summary>
         /// Farbe Nummer für Hintergrundfarben.
         /// </summary>
-        public static ObteNix.Farben.Farbe GFar_Background_Farbe = ObteNix.Farben.Farbe.grau1;
+        public static Farben.Farbe GFar_Background_Farbe = Farben.Farbe.grau1;
 
         public static int GInt_RibbonMenue_Farbe_Nummer = 0;
 
@@ -127,7 +127,7 @@ namespace FIMAN
                 // The stored integer is cast to the enum without a range check. A number that
                 // matches no member reaches the default branches of the switches below, which keep
                 // each method's starting colour. A missing entry reads as 0.
-                GFar_Background_Farbe = (ObteNix.Farben.Farbe)INI.Read("Farben", "Background", 0, INI.INIPROFIL.LOKAL_Registry_0, MandantInfo);
+                GFar_Background_Farbe = (Farben.Farbe)INI.Read("Farben", "Background", 0, INI.INIPROFIL.LOKAL_Registry_0, MandantInfo);
             }
             catch (Exception ex)
             {
@@ -151,19 +151,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.Khaki;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.Khaki;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.Khaki;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.Khaki;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Blue;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.Khaki;
                     break;
                 default:
@@ -183,19 +183,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Farbe = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Farbe = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Farbe = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Farbe = Color.Blue;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Farbe = Color.White;
                             break;
                         default:
@@ -217,19 +217,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.Yellow;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.Yellow;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.Yellow;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.Yellow;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.Khaki;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Black;
                     break;
                 default:
@@ -245,19 +245,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.White;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.Black;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Black;
                     break;
                 default:
@@ -271,19 +271,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.White;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.Black;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Black;
                     break;
                 default:
@@ -297,19 +297,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.OrangeRed;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.OrangeRed;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.OrangeRed;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.OrangeRed;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.Red;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.OrangeRed;
                     break;
                 default:
@@ -325,19 +325,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.Red;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.Red;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.Red;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.Red;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.Red;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Red;
                     break;
                 default:
@@ -351,19 +351,19 @@ namespace FIMAN
             Color LCol_Farbe = Color.White;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Farbe = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Farbe = Color.Black;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Farbe = Color.White;
                     break;
                 default:
@@ -391,26 +391,26 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Vordergrund = Color.Yellow;
                             // The background comes from Tablet_Backcolor so an input field in an
                             // Assistent window blends with the window background. Silber instead
                             // uses a plain white field.
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Vordergrund = Color.Khaki;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Vordergrund = Color.Black;
                             LCol_Hintergrund = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
@@ -448,23 +448,23 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Vordergrund = Color.Khaki;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Vordergrund = Color.Black;
                             LCol_Hintergrund = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Hintergrund = Tablet_Backcolor(frm);
                             break;
@@ -493,23 +493,23 @@ namespace FIMAN
         {
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     pan.BackColor = Color.FromArgb(64, 64, 64);
                     pan.ForeColor = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     pan.BackColor = Color.FromArgb(64, 64, 64);
                     pan.ForeColor = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     pan.BackColor = Color.LightGreen;
                     pan.ForeColor = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     pan.BackColor = Color.FromArgb(0, 112, 158);
                     pan.ForeColor = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     pan.BackColor = Color.FromArgb(240, 240, 240);
                     pan.ForeColor = Color.Black;
                     break;
@@ -538,19 +538,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_BackColor = Color.FromArgb(31, 36, 42);
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_BackColor = Color.FromArgb(66, 66, 66);
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_BackColor = Color.Green;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_BackColor = Color.FromArgb(36, 9, 49);
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_BackColor = Color.White;
                             break;
                         default:
@@ -664,23 +664,23 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Vordergrund_Alternativ = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Vordergrund_Alternativ = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Vordergrund = Color.White;
                             LCol_Vordergrund_Alternativ = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Vordergrund = Color.Yellow;
                             LCol_Vordergrund_Alternativ = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Vordergrund = Color.Black;
                             LCol_Vordergrund_Alternativ = Color.Black;
                             break;
@@ -718,19 +718,19 @@ namespace FIMAN
             Color LCol_Color = Color.Yellow;
             switch (GFar_Background_Farbe)
             {
-                case ObteNix.Farben.Farbe.grau1:
+                case Farben.Farbe.grau1:
                     LCol_Color = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.grau2:
+                case Farben.Farbe.grau2:
                     LCol_Color = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.gruen:
+                case Farben.Farbe.gruen:
                     LCol_Color = Color.Yellow;
                     break;
-                case ObteNix.Farben.Farbe.blau:
+                case Farben.Farbe.blau:
                     LCol_Color = Color.White;
                     break;
-                case ObteNix.Farben.Farbe.silber:
+                case Farben.Farbe.silber:
                     LCol_Color = Color.Gray;
                     break;
                 default:
@@ -760,19 +760,19 @@ namespace FIMAN
                     Lv.BackColor = Tablet_Backcolor(frm);
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             Lv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             Lv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             Lv.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             Lv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             Lv.ForeColor = Color.Black;
                             break;
                         default:
@@ -800,19 +800,19 @@ namespace FIMAN
                     Tv.BackColor = Tablet_Backcolor(frm);
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             Tv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             Tv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             Tv.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             Tv.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             Tv.ForeColor = Color.Black;
                             break;
                         default:
@@ -838,19 +838,19 @@ namespace FIMAN
                     lst.BackColor = Tablet_Backcolor(frm);
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             lst.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             lst.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             lst.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             lst.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             lst.ForeColor = Color.Black;
                             break;
                         default:
@@ -880,19 +880,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             cb.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             cb.ForeColor = Color.Black;
                             break;
                         default:
@@ -917,19 +917,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             cb.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             cb.ForeColor = Color.Black;
                             break;
                         default:
@@ -959,19 +959,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             cb.ForeColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             cb.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             cb.ForeColor = Color.Black;
                             break;
                         default:
@@ -1003,19 +1003,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             lb.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             lb.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             lb.ForeColor = Color.Black;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             lb.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             lb.ForeColor = Color.Black;
                             break;
                         default:
@@ -1040,19 +1040,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             dtp.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             dtp.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             dtp.ForeColor = Color.Black;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             dtp.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             dtp.ForeColor = Color.Black;
                             break;
                         default:
@@ -1082,19 +1082,19 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             lb.ForeColor = Color.White;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             lb.ForeColor = Color.Black;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             lb.ForeColor = Color.Khaki;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             lb.ForeColor = Color.Black;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             lb.ForeColor = Color.White;
                             break;
                         default:
@@ -1118,27 +1118,27 @@ namespace FIMAN
                 case FormArt.Assistent:
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             lbl.ForeColor = Color.LightBlue;
                             lbl.LinkColor = Color.LightBlue;
                             lbl.VisitedLinkColor = Color.LightBlue;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             lbl.ForeColor = Color.LightBlue;
                             lbl.LinkColor = Color.LightBlue;
                             lbl.VisitedLinkColor = Color.LightBlue;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             lbl.ForeColor = Color.LightBlue;
                             lbl.LinkColor = Color.LightBlue;
                             lbl.VisitedLinkColor = Color.LightBlue;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             lbl.ForeColor = Color.Yellow;
                             lbl.LinkColor = Color.Yellow;
                             lbl.VisitedLinkColor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             lbl.ForeColor = Color.DarkBlue;
                             lbl.LinkColor = Color.DarkBlue;
                             lbl.VisitedLinkColor = Color.DarkBlue;
@@ -1608,19 +1608,19 @@ namespace FIMAN
                 {
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Anzeige_Backcolor = Color.FromArgb(31, 36, 42);
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Anzeige_Backcolor = Color.FromArgb(66, 66, 66);
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Anzeige_Backcolor = Color.Green;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Anzeige_Backcolor = Color.FromArgb(36, 9, 49);
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Anzeige_Backcolor = Color.White;
                             break;
                         default:
@@ -1631,19 +1631,19 @@ namespace FIMAN
                 {
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             LCol_Anzeige_Backcolor = Color.Blue;
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             LCol_Anzeige_Backcolor = Color.Blue;
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             LCol_Anzeige_Backcolor = Color.Yellow;
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             LCol_Anzeige_Backcolor = Color.Black;
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             LCol_Anzeige_Backcolor = Color.Yellow;
                             break;
                         default:
@@ -1675,7 +1675,7 @@ namespace FIMAN
 
                     switch (GFar_Background_Farbe)
                     {
-                        case ObteNix.Farben.Farbe.grau1:
+                        case Farben.Farbe.grau1:
                             // chart.BackSecondaryColor is set inside the area loop, so with
                             // several chart areas every pass writes the same value. With no chart
                             // areas it is not set at all.
@@ -1698,7 +1698,7 @@ namespace FIMAN
                             }
 
                             break;
-                        case ObteNix.Farben.Farbe.grau2:
+                        case Farben.Farbe.grau2:
                             chart.BackSecondaryColor = Color.DarkGray;
 
                             area.BackColor = FIMANFarben.Tablet_Backcolor(frm);
@@ -1714,7 +1714,7 @@ namespace FIMAN
                             }
 
                             break;
-                        case ObteNix.Farben.Farbe.gruen:
+                        case Farben.Farbe.gruen:
                             chart.BackSecondaryColor = Color.Green;
 
                             area.BackColor = FIMANFarben.Tablet_Backcolor(frm);
@@ -1730,7 +1730,7 @@ namespace FIMAN
                             }
 
                             break;
-                        case ObteNix.Farben.Farbe.blau:
+                        case Farben.Farbe.blau:
                             chart.BackSecondaryColor = FIMANFarben.Tablet_Backcolor(frm);
 
                             area.BackColor = FIMANFarben.Tablet_Backcolor(frm);
@@ -1746,7 +1746,7 @@ namespace FIMAN
                             }
 
                             break;
-                        case ObteNix.Farben.Farbe.silber:
+                        case Farben.Farbe.silber:
                             chart.BackSecondaryColor = FIMANFarben.Tablet_Backcolor(frm);
 
                             area.BackColor = FIMANFarben.Tablet_Backcolor(frm);

@@ -32,8 +32,8 @@ namespace FIMAN
             DoubleBuffered = true;
             Opacity = FIMANFarben.Opacity_auslesen();
 
-            FIMANFarben.ListViewAnpassung(LvDirectory, true, (int)FormArt.NormalKeine, false, false);
-            FIMANFarben.StatusleisteAnpassung(statusStrip1, tssInfo, (int)FormArt.NormalKeine);
+            FIMANFarben.ListViewAnpassung(LvDirectory, true, FormArt.NormalKeine, false, false, FormName.Standard);
+            FIMANFarben.StatusleisteAnpassung(statusStrip1, tssInfo, FormArt.NormalKeine);
 
         }
 
@@ -66,7 +66,7 @@ namespace FIMAN
                     "ERROR",
                     "LvDirectory_DoubleClick",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
         /// <summary>
@@ -106,7 +106,7 @@ namespace FIMAN
                     "ERROR",
                     "VerzeichnisseFTP_ChangeDirectory",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
 
@@ -138,7 +138,7 @@ namespace FIMAN
                     "ERROR",
                     "VerzeichnisseFTP_auflisten",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
 
@@ -184,7 +184,7 @@ namespace FIMAN
                     "ERROR",
                     "BtnUebernehmen_Click",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
 
@@ -210,7 +210,7 @@ namespace FIMAN
                     "ERROR",
                     "LvDirectory_Click",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
 
@@ -251,7 +251,7 @@ namespace FIMAN
                     "ERROR",
                     "Info_Zeile",
                     ex,
-                    ex.Message);
+                    ex.Message, true, true);
             }
         }
     }

@@ -519,7 +519,7 @@ namespace FIMAN
             catch (Exception e)
             {
                 retval = false;
-                FIMANLogging.WriteErrorLog("ERROR", "FIMANLagerBestand:auslesen", e.Message);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORLagerBestand:auslesen", e.Message);
                 throw;
             }
 

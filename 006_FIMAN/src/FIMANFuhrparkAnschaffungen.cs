@@ -1,4 +1,3 @@
-using FIMANKonstante;
 using Newtonsoft.Json;
 using System;
 using System.Collections.Generic;

@@ -1,7 +1,5 @@
-using FIMAN.Konfiguration;
 using ObteNix;
 using FIMANHelper;
-using FIMANKonstante;
 using System.Data.Common;
 
 

@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using System.Data.Common;
 using System.Data.SqlServerCe;
-using FIMANKonstante;
 
 namespace FIMAN
 {

@@ -3,7 +3,6 @@ namespace FIMAN
 {
     #region Using
 
-    using FIMANTypes;
     using System;
     using System.Collections.Generic;
     using System.Data;

@@ -1,5 +1,4 @@
 using FIMANHelper;
-using FIMANKonstante;
 using ObteNix;
 using System;
 using System.Collections.Generic;
@@ -418,7 +417,7 @@ namespace FIMAN
                 parameter_laden_kassenkonto(NotifyIcon1, LSQLServer);
                 Parameter_laden_Nummern(NotifyIcon1);
                 FIMANOp.Parameter_laden_OP(INI.INI_Mandanten_Namen(), NotifyIcon1);
-                FIMANModule.Module_laden(LBoo_Meldung, NotifyIcon1);
+                FENROLORModule.Module_laden(LBoo_Meldung, NotifyIcon1);
                 Parameter_laden_Intraday(NotifyIcon1, LSQLServer);
                 FIMANMail.Parameter_eMail_laden(NotifyIcon1);
             }
@@ -437,19 +436,19 @@ namespace FIMAN
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
             try
             {
-                GBoo_Sortierte_Ausgabe = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Sort", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_alte_Termine_sichern = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Alte_Termine", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Buchen_BelegText_lassen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Beleg", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Sortierte_Ausgabe = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Sort", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_alte_Termine_sichern = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Alte_Termine", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Buchen_BelegText_lassen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Beleg", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
 
-                GBoo_Kontoauszug_mehrzeilig_anzeigen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Kontoauszug_mehrzeilig_anzeigen", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Buchen_DatumText_lassen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Datum", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Buchen_SollText_lassen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Soll", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Buchen_HabenText_lassen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Haben", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Buchen_BuchungsText_lassen = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Text", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Hauptmenue_HinterGrundBild = FIMAN.INI.Read("Allgemein", "Hauptmenue_HinterGrundBild", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GStr_Hauptmenue_HinterGrundBild_Datei = FIMAN.INI.Read("Allgemein", "Hauptmenue_HinterGrundBild_Datei", "backgr", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Saldenliste_nachBuchung_korrigieren = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "BS_Saldenliste", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_ZwischenBilanz_im_ErweitertemModus = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Zwi_Bi_erweitert", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Kontoauszug_mehrzeilig_anzeigen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Kontoauszug_mehrzeilig_anzeigen", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Buchen_DatumText_lassen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Datum", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Buchen_SollText_lassen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Soll", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Buchen_HabenText_lassen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Haben", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Buchen_BuchungsText_lassen = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Text", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Hauptmenue_HinterGrundBild = INI.Read("Allgemein", "Hauptmenue_HinterGrundBild", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GStr_Hauptmenue_HinterGrundBild_Datei = INI.Read("Allgemein", "Hauptmenue_HinterGrundBild_Datei", "backgr", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Saldenliste_nachBuchung_korrigieren = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "BS_Saldenliste", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_ZwischenBilanz_im_ErweitertemModus = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Zwi_Bi_erweitert", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 // The standard time is stored as an OLE automation date number. A default of 0
                 // gives the OADate base day at midnight, so only the time part carries meaning.
                 GDat_Standard_Uhrzeit = DateTime.FromOADate(Get_Parameter_Mandant_DB("Standard_Uhrzeit", (double)0, LSQLServer, LFIM_Mandant));
@@ -457,11 +456,11 @@ namespace FIMAN
                 // Parameter_laden_WCF, and that call rethrows on failure.
                 Parameter_laden_Standard(NotifyIcon1);
                 FIMANAdresse.Max_Darstellung_Adressen = Get_Parameter_Mandant_DB("max_Darstellung_Adressen", (double)10000, LSQLServer, LFIM_Mandant);
-                FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name = FIMAN.INI.Read("Allgemein", "Auf_Einen_Blick_Top_Chart_Name", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Nummer = FIMAN.INI.Read("Allgemein", "Auf_Einen_Blick_Top_Chart_Nummer", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name = INI.Read("Allgemein", "Auf_Einen_Blick_Top_Chart_Name", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Nummer = INI.Read("Allgemein", "Auf_Einen_Blick_Top_Chart_Nummer", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 // Loads share settings and rebuilds the currency list with a single USD entry. The
                 // DB check flags are read right after.
-                Parameter_Aktien_laden(FIMAN.INI.INI_Mandanten_Namen(), NotifyIcon1);
+                Parameter_Aktien_laden(INI.INI_Mandanten_Namen(), NotifyIcon1);
                 FIMANParameter.Parameter_AktienDB_Check_laden();
                 FIMANFarben.Farben_Chart_festlegen();
             }
@@ -481,19 +480,19 @@ namespace FIMAN
             SQLDatenbank LSQLServer = new SQLDatenbank();
             try
             {
-                LSQLServer.SQLServerName = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", "localhost", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerInstanz = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerUsername = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerUserPW = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerintegrierteSicherheit = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", true, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerFIMANgefunden = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", false, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.SQLServerDatabaseName = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.Dateiname = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                LSQLServer.DateiPfad = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", "", FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerName = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", "localhost", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerInstanz = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerUsername = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerUserPW = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerintegrierteSicherheit = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", true, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerFIMANgefunden = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", false, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.SQLServerDatabaseName = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.Dateiname = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LSQLServer.DateiPfad = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", "", INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
                 int
             LInt_Fomat = 0;
                 // The stored integer is cast to DatenbankFormat without range checking.
-                LInt_Fomat = FIMAN.INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "Format", LInt_Fomat, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                LInt_Fomat = INI.Read(LStr_INI_Mandanten_Namen + "Datenbank", "Format", LInt_Fomat, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
                 LSQLServer.SQLDatenbankFormat = (DatenbankFormat)LInt_Fomat;
                 // Maps the file format to an access type. A value not listed here leaves
                 // Zugriffsart at the default of SQLDatenbank.
@@ -534,10 +533,10 @@ namespace FIMAN
             try
             {
                 // The defaults 1/1 to 31/12 select the whole year.
-                GInt_VTag = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Von_Tag", 1, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_VMonat = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Von_Monat", 1, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_BTag = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Bis_Tag", 31, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_BMonat = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Bis_Monat", 12, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_VTag = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Von_Tag", 1, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_VMonat = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Von_Monat", 1, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_BTag = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Bis_Tag", 31, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_BMonat = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Drucken", "Bis_Monat", 12, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 GStr_Steuer_Text = Get_Parameter_Mandant_DB("STEUER_TEXT", "X", LSQLServer, LFIM_Mandant);
                 GStr_T_Online_Viewer_Pfad = Get_Parameter_Mandant_DB("T_Online_Viewer", Konstante.BootPfad(), LSQLServer, LFIM_Mandant);
                 Parameter_Währung_Laden(INI.INI_Mandanten_Namen(FIMANMandant.GMandant), LSQLServer);
@@ -558,7 +557,7 @@ namespace FIMAN
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
             try
             {
-                GInt_Kontoauszug_Spalte_ZwischenSumme = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Spalte_Kontoauszug", 1, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_Kontoauszug_Spalte_ZwischenSumme = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Spalte_Kontoauszug", 1, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 GBoo_KontoNummer_Anzeige_oder_Namen = Get_Parameter_Mandant_DB("KONTO_ANZEIGE", false, LSQLServer, LFIM_Mandant);
             }
             catch (Exception ex)
@@ -576,10 +575,10 @@ namespace FIMAN
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
             try
             {
-                FIMANSprache.GInt_Sprache = FIMAN.INI.Read("Allgemein", "Sprache", 0, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Einleitung_Anzeige = FIMAN.INI.Read("Allgemein", "Einleitung_Anzeigen", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Begruessung_Anzeige = FIMAN.INI.Read("Allgemein", "Begruessung_Anzeigen", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Lizenz_Anzeige = FIMAN.INI.Read("Allgemein", "Lizenzhinweis_Anzeigen", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                FIMANSprache.GInt_Sprache = INI.Read("Allgemein", "Sprache", 0, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Einleitung_Anzeige = INI.Read("Allgemein", "Einleitung_Anzeigen", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Begruessung_Anzeige = INI.Read("Allgemein", "Begruessung_Anzeigen", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Lizenz_Anzeige = INI.Read("Allgemein", "Lizenzhinweis_Anzeigen", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "FIMANParameter:Parameter_Einleitung_laden", ex, ex.Message, true, true, false); }
             FIMANSprache.SpracheUmschalten(FIMANSprache.GInt_Sprache, NotifyIcon1);
@@ -593,10 +592,10 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write("Allgemein", "Sprache", FIMANSprache.GInt_Sprache, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Einleitung_Anzeigen", GBoo_Einleitung_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Begruessung_Anzeigen", GBoo_Begruessung_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Lizenzhinweis_Anzeigen", GBoo_Lizenz_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Sprache", FIMANSprache.GInt_Sprache, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Einleitung_Anzeigen", GBoo_Einleitung_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Begruessung_Anzeigen", GBoo_Begruessung_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Lizenzhinweis_Anzeigen", GBoo_Lizenz_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "FIMANParameter:Parameter_Einleitung_speichern", ex, ex.Message, true, true, false); throw; }
         }
@@ -609,8 +608,8 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMANAfa.AFA_Grenze = FIMAN.INI.Read("AFA", "AFA_Grenze", 410d, FIMAN.INI.INIPROFIL.LOKALE_GLOBALE_EINSTELLUNGEN_5, LFIM_Mandant);
-                FIMANAfa.AFA_Info = FIMAN.INI.Read("AFA", "AFA_Info", "gültig seit 01.01.2008", FIMAN.INI.INIPROFIL.LOKALE_GLOBALE_EINSTELLUNGEN_5, LFIM_Mandant);
+                FIMANAfa.AFA_Grenze = INI.Read("AFA", "AFA_Grenze", 410d, INI.INIPROFIL.LOKALE_GLOBALE_EINSTELLUNGEN_5, LFIM_Mandant);
+                FIMANAfa.AFA_Info = INI.Read("AFA", "AFA_Info", "gültig seit 01.01.2008", INI.INIPROFIL.LOKALE_GLOBALE_EINSTELLUNGEN_5, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_AFA", ex, ex.Message, true, true, false); }
         }
@@ -623,18 +622,18 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GBoo_Anzeige_Assistent_EBK = FIMAN.INI.Read("Allgemein", "Anzeige_Assistent_EBK", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Anzeige_Assistent_Start = FIMAN.INI.Read("Allgemein", "Anzeige_Assistent_Start", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Anzeige_Assistent_EBK = INI.Read("Allgemein", "Anzeige_Assistent_EBK", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Anzeige_Assistent_Start = INI.Read("Allgemein", "Anzeige_Assistent_Start", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // Only re-reads the language. SpracheUmschalten is not called here, so the UI
                 // keeps the language set at intro time.
-                FIMANSprache.GInt_Sprache = FIMAN.INI.Read("Allgemein", "Sprache", 0, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Assistent_Aktien = FIMAN.INI.Read("Allgemein", "Assistent_Aktien", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Assistent_Aktien_Intraday = FIMAN.INI.Read("Allgemein", "Assistent_Aktien_Intraday", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                Help.GBoo_Anzeige_Assistent_Merlin = FIMAN.INI.Read("Allgemein", "Merlin", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                Help.GBoo_Anzeige_Fehler404 = FIMAN.INI.Read("Allgemein", "Fehler404", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Auto_Update_Berechnung = FIMAN.INI.Read("Allgemein", "Auto_Update_Berechnung", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Assistent_Buchen = FIMAN.INI.Read("Allgemein", "Assistent_Buchen", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Assistent_Konto_anlegen = FIMAN.INI.Read("Allgemein", "Assistent_Konto_anlegen", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                FIMANSprache.GInt_Sprache = INI.Read("Allgemein", "Sprache", 0, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Assistent_Aktien = INI.Read("Allgemein", "Assistent_Aktien", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Assistent_Aktien_Intraday = INI.Read("Allgemein", "Assistent_Aktien_Intraday", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                Help.GBoo_Anzeige_Assistent_Merlin = INI.Read("Allgemein", "Merlin", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                Help.GBoo_Anzeige_Fehler404 = INI.Read("Allgemein", "Fehler404", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Auto_Update_Berechnung = INI.Read("Allgemein", "Auto_Update_Berechnung", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Assistent_Buchen = INI.Read("Allgemein", "Assistent_Buchen", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Assistent_Konto_anlegen = INI.Read("Allgemein", "Assistent_Konto_anlegen", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 Parameter_laden_Microfon(NotifyIcon1);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_Assistenten", ex, ex.Message, true, true, false); }
@@ -648,7 +647,7 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GBoo_Microfon = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Microfon", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Microfon = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Microfon", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_Assistenten", ex, ex.Message, true, true, false); }
         }
@@ -681,8 +680,8 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMANUeberweisung.GBoo_HBCI_Monitor_anzeigen = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "HBCI_Monitor_anzeigen", false, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMANUeberweisung.GDou_BetragSicherheitsabfrageBanking = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "BetragSicherheitsabfrageBanking", 100, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANUeberweisung.GBoo_HBCI_Monitor_anzeigen = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "HBCI_Monitor_anzeigen", false, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANUeberweisung.GDou_BetragSicherheitsabfrageBanking = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "BetragSicherheitsabfrageBanking", 100, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Laden_Banking", ex, ex.Message, true, true, false); }
         }
@@ -691,8 +690,8 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "HBCI_Monitor_anzeigen", FIMANUeberweisung.GBoo_HBCI_Monitor_anzeigen, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "BetragSicherheitsabfrageBanking", FIMANUeberweisung.GDou_BetragSicherheitsabfrageBanking, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "HBCI_Monitor_anzeigen", FIMANUeberweisung.GBoo_HBCI_Monitor_anzeigen, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Banking", "BetragSicherheitsabfrageBanking", FIMANUeberweisung.GDou_BetragSicherheitsabfrageBanking, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Speichern_Banking", ex, ex.Message, true, true, false); }
         }
@@ -705,8 +704,8 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_Chart", true, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMANAktienName.Kursverwaltung_Schnellanzeige_News = FIMAN.INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_News", true, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_Chart", true, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANAktienName.Kursverwaltung_Schnellanzeige_News = INI.Read(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_News", true, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Laden_Boerse", ex, ex.Message, true, true, false); }
         }
@@ -715,8 +714,8 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_Chart", FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_News", FIMANAktienName.Kursverwaltung_Schnellanzeige_News, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_Chart", FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Boerse", "Kursverwaltung_Schnellanzeige_News", FIMANAktienName.Kursverwaltung_Schnellanzeige_News, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
 
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Speichern_Boerse", ex, ex.Message, true, true, false); }
@@ -750,44 +749,44 @@ namespace FIMAN
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
             float LFlo_default=12;
             //Textboxen
-            GStr_SchriftTextboxen.FONT = FIMAN.INI.Read("Schrift", "TextboxenFont", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftTextboxen.FONT = INI.Read("Schrift", "TextboxenFont", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             // The reader returns the type of the default, and Convert.ToSingle turns it into the
             // float stored in SCHRIFT.SIZE.
-            GStr_SchriftTextboxen.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "TextboxenSize", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftTextboxen.SIZE = Convert.ToSingle(INI.Read("Schrift", "TextboxenSize", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Alle Listen
-            GStr_SchriftListen_Standard.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Standard", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Standard.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Standard", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Standard.FONT = INI.Read("Schrift", "ListenFont_Standard", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Standard.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Standard", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
 
             //Alle Listen
-            GStr_SchriftListen_AufEinenBlick.FONT = FIMAN.INI.Read("Schrift", "ListenFont_AufEinenBlick", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_AufEinenBlick.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_AufEinenBlick", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_AufEinenBlick.FONT = INI.Read("Schrift", "ListenFont_AufEinenBlick", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_AufEinenBlick.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_AufEinenBlick", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
 
             //Saldenliste
-            GStr_SchriftListen_Saldenliste.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Saldenliste", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Saldenliste.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Saldenliste", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Saldenliste.FONT = INI.Read("Schrift", "ListenFont_Saldenliste", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Saldenliste.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Saldenliste", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             // Kursverwaltung
-            GStr_SchriftListen_Kursverwaltung.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Kursverwaltung", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Kursverwaltung.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Kursverwaltung", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Kursverwaltung.FONT = INI.Read("Schrift", "ListenFont_Kursverwaltung", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Kursverwaltung.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Kursverwaltung", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Intraday heute
-            GStr_SchriftListen_BoerseHeute.FONT = FIMAN.INI.Read("Schrift", "ListenFont_BoerseHeute", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_BoerseHeute.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_BoerseHeute", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_BoerseHeute.FONT = INI.Read("Schrift", "ListenFont_BoerseHeute", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_BoerseHeute.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_BoerseHeute", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             // Depotverwltung
-            GStr_SchriftListen_Depotverwaltung.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Depotverwaltung", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Depotverwaltung.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Depotverwaltung", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Depotverwaltung.FONT = INI.Read("Schrift", "ListenFont_Depotverwaltung", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Depotverwaltung.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Depotverwaltung", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Kursliste
-            GStr_SchriftListen_Kursliste.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Kursliste", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Kursliste.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Kursliste", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
-            GStr_SchriftListen_Nachrichten.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Nachrichten", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Nachrichten.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Nachrichten", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Kursliste.FONT = INI.Read("Schrift", "ListenFont_Kursliste", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Kursliste.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Kursliste", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Nachrichten.FONT = INI.Read("Schrift", "ListenFont_Nachrichten", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Nachrichten.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Nachrichten", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Überweisungen
-            GStr_SchriftListen_Ueberweisungen.FONT = FIMAN.INI.Read("Schrift", "ListenFont_Ueberweisungen", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListen_Ueberweisungen.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenSize_Ueberweisungen", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListen_Ueberweisungen.FONT = INI.Read("Schrift", "ListenFont_Ueberweisungen", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListen_Ueberweisungen.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenSize_Ueberweisungen", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Buttons
-            GStr_SchriftButtons.FONT = FIMAN.INI.Read("Schrift", "ButtonsFont", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftButtons.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ButtonsSize", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftButtons.FONT = INI.Read("Schrift", "ButtonsFont", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftButtons.SIZE = Convert.ToSingle(INI.Read("Schrift", "ButtonsSize", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
             //Überschriften im Grid 
-            GStr_SchriftListenUeberschriften.FONT = FIMAN.INI.Read("Schrift", "ListenUeberschriftenFont", "Microsoft Sans Serif", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            GStr_SchriftListenUeberschriften.SIZE = Convert.ToSingle(FIMAN.INI.Read("Schrift", "ListenUeberschriftenSize", LFlo_default, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
+            GStr_SchriftListenUeberschriften.FONT = INI.Read("Schrift", "ListenUeberschriftenFont", "Microsoft Sans Serif", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            GStr_SchriftListenUeberschriften.SIZE = Convert.ToSingle(INI.Read("Schrift", "ListenUeberschriftenSize", LFlo_default, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant));
         }
 
 
@@ -799,44 +798,44 @@ namespace FIMAN
         {
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
             //Textboxen
-            FIMAN.INI.Write("Schrift", "TextboxenFont", GStr_SchriftTextboxen.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "TextboxenSize", GStr_SchriftTextboxen.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "TextboxenFont", GStr_SchriftTextboxen.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "TextboxenSize", GStr_SchriftTextboxen.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             // Alle Listen
 
-            FIMAN.INI.Write("Schrift", "ListenFont_Standard", GStr_SchriftListen_Standard.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Standard", GStr_SchriftListen_Standard.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Standard", GStr_SchriftListen_Standard.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Standard", GStr_SchriftListen_Standard.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
 
             // Alle Listen
 
-            FIMAN.INI.Write("Schrift", "ListenFont_AufEinenBlick", GStr_SchriftListen_AufEinenBlick.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_AufEinenBlick", GStr_SchriftListen_AufEinenBlick.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_AufEinenBlick", GStr_SchriftListen_AufEinenBlick.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_AufEinenBlick", GStr_SchriftListen_AufEinenBlick.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
 
             // Saldenliste
-            FIMAN.INI.Write("Schrift", "ListenFont_Saldenliste", GStr_SchriftListen_Saldenliste.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Saldenliste", GStr_SchriftListen_Saldenliste.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Saldenliste", GStr_SchriftListen_Saldenliste.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Saldenliste", GStr_SchriftListen_Saldenliste.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             // Kursverwaltung
-            FIMAN.INI.Write("Schrift", "ListenFont_Kursverwaltung", GStr_SchriftListen_Kursverwaltung.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Kursverwaltung", GStr_SchriftListen_Kursverwaltung.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Kursverwaltung", GStr_SchriftListen_Kursverwaltung.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Kursverwaltung", GStr_SchriftListen_Kursverwaltung.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             //Intraday heute
-            FIMAN.INI.Write("Schrift", "ListenFont_BoerseHeute", GStr_SchriftListen_BoerseHeute.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_BoerseHeute", GStr_SchriftListen_BoerseHeute.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_BoerseHeute", GStr_SchriftListen_BoerseHeute.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_BoerseHeute", GStr_SchriftListen_BoerseHeute.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             // Depotverwltung
-            FIMAN.INI.Write("Schrift", "ListenFont_Depotverwaltung", GStr_SchriftListen_Depotverwaltung.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Depotverwaltung", GStr_SchriftListen_Depotverwaltung.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Depotverwaltung", GStr_SchriftListen_Depotverwaltung.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Depotverwaltung", GStr_SchriftListen_Depotverwaltung.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             //Kursliste
-            FIMAN.INI.Write("Schrift", "ListenFont_Kursliste", GStr_SchriftListen_Kursliste.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Kursliste", GStr_SchriftListen_Kursliste.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenFont_Nachrichten", GStr_SchriftListen_Nachrichten.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Nachrichten", GStr_SchriftListen_Nachrichten.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Kursliste", GStr_SchriftListen_Kursliste.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Kursliste", GStr_SchriftListen_Kursliste.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Nachrichten", GStr_SchriftListen_Nachrichten.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Nachrichten", GStr_SchriftListen_Nachrichten.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             //Überweisungen
-            FIMAN.INI.Write("Schrift", "ListenFont_Ueberweisungen", GStr_SchriftListen_Ueberweisungen.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenSize_Ueberweisungen", GStr_SchriftListen_Ueberweisungen.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenFont_Ueberweisungen", GStr_SchriftListen_Ueberweisungen.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenSize_Ueberweisungen", GStr_SchriftListen_Ueberweisungen.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             //Buttons
-            FIMAN.INI.Write("Schrift", "ButtonsFont", GStr_SchriftButtons.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ButtonsSize", GStr_SchriftButtons.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ButtonsFont", GStr_SchriftButtons.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ButtonsSize", GStr_SchriftButtons.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             // Überschriften im Grid
-            FIMAN.INI.Write("Schrift", "ListenUeberschriftenFont", GStr_SchriftListenUeberschriften.FONT, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-            FIMAN.INI.Write("Schrift", "ListenUeberschriftenSize", GStr_SchriftListenUeberschriften.SIZE, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenUeberschriftenFont", GStr_SchriftListenUeberschriften.FONT, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+            INI.Write("Schrift", "ListenUeberschriftenSize", GStr_SchriftListenUeberschriften.SIZE, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
         }
         /// <summary>
         /// VAT rates come from the settings table. The defaults of 16 and 7 percent apply only when
@@ -967,9 +966,9 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMANAktienName.GInt_HistoryUpdate_Quelle = FIMAN.INI.Read("KurseHistory", "Quelle", 0, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant); // 0 = Yahoo, 1 = WallStreetCode
-                FIMANAktienName.GInt_HistoryUpdate_QuelleYahoo_Kennung = FIMAN.INI.Read("KurseHistory", "QuelleYahooKennung", 3, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMANAktienName.GStr_HistoryUpdate_QuelleFinanceYahooCom_Link = FIMAN.INI.Read("KurseHistory", "QuelleYahooLink", "http://ichart.finance.yahoo.com/table.csv?s=", FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANAktienName.GInt_HistoryUpdate_Quelle = INI.Read("KurseHistory", "Quelle", 0, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant); // 0 = Yahoo, 1 = WallStreetCode
+                FIMANAktienName.GInt_HistoryUpdate_QuelleYahoo_Kennung = INI.Read("KurseHistory", "QuelleYahooKennung", 3, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                FIMANAktienName.GStr_HistoryUpdate_QuelleFinanceYahooCom_Link = INI.Read("KurseHistory", "QuelleYahooLink", "http://ichart.finance.yahoo.com/table.csv?s=", INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_KursHistory", ex, ex.Message, true, true, false); }
         }
@@ -978,11 +977,11 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write("KurseHistory", "Quelle", FIMANAktienName.GInt_HistoryUpdate_Quelle, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("KurseHistory", "Quelle", FIMANAktienName.GInt_HistoryUpdate_Quelle, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
                 // The identifier is written as a string. The reader passes an int default, so the
                 // INI reader must convert it back.
-                FIMAN.INI.Write("KurseHistory", "QuelleYahooKennung", FIMANAktienName.GInt_HistoryUpdate_QuelleYahoo_Kennung.ToString(), FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMAN.INI.Write("KurseHistory", "QuelleYahooLink", FIMANAktienName.GStr_HistoryUpdate_QuelleFinanceYahooCom_Link, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("KurseHistory", "QuelleYahooKennung", FIMANAktienName.GInt_HistoryUpdate_QuelleYahoo_Kennung.ToString(), INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("KurseHistory", "QuelleYahooLink", FIMANAktienName.GStr_HistoryUpdate_QuelleFinanceYahooCom_Link, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_speichern_KursHistory", ex, ex.Message, true, true, false); }
         }
@@ -996,9 +995,9 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GBoo_Host = FIMAN.INI.Read("Allgemein", "Host_verwenden", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Client = FIMAN.INI.Read("Allgemein", "Client_verwenden", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GStr_Host = FIMAN.INI.Read("Allgemein", "Host_Name", "net.tcp://localhost/FIMAN", FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Host = INI.Read("Allgemein", "Host_verwenden", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Client = INI.Read("Allgemein", "Client_verwenden", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GStr_Host = INI.Read("Allgemein", "Host_Name", "net.tcp://localhost/FIMAN", INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "FIMANParameter:Parameter_laden_WCF", ex, ex.Message, true, true, false); throw; }
         }
@@ -1011,9 +1010,9 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GBoo_BenachrichtigungsMail = FIMAN.INI.Read("Allgemein", "Mail_BenachrichtigungsMail", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GStr_BenachtigungsMailadresse = FIMAN.INI.Read("Allgemein", "Mail_BenachtigungsMailadresse", "empfaenger@mailadresse.de", FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GStr_BenachtigungsMailtext = FIMAN.INI.Read("Allgemein", "Mail_BenachtigungsMailtext", "Der Datenimport wurde durchgeführt.", FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_BenachrichtigungsMail = INI.Read("Allgemein", "Mail_BenachrichtigungsMail", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GStr_BenachtigungsMailadresse = INI.Read("Allgemein", "Mail_BenachtigungsMailadresse", "empfaenger@mailadresse.de", INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GStr_BenachtigungsMailtext = INI.Read("Allgemein", "Mail_BenachtigungsMailtext", "Der Datenimport wurde durchgeführt.", INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "FIMANParameter:Parameter_MailBenachrichtigung_laden", ex, ex.Message, true, true, false); throw; }
         }
@@ -1025,52 +1024,52 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GBoo_Bitte_warten_anzeigen = FIMAN.INI.Read("Allgemein", "Bitte_Warten", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Bitte_warten_anzeigen = INI.Read("Allgemein", "Bitte_Warten", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 Parameter_laden_WCF(NotifyIcon1);
-                GBoo_Info_Zeile_Log = FIMAN.INI.Read("Allgemein", "Info_Zeile_Log", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GInt_untere_Statusleiste = FIMAN.INI.Read("Allgemein", "BS_Hauptmenue", 1, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GInt_untere_Statusleiste_Art = FIMAN.INI.Read("Allgemein", "untere_Statusleiste_Art", 0, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Info_Zeile_Log = INI.Read("Allgemein", "Info_Zeile_Log", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_untere_Statusleiste = INI.Read("Allgemein", "BS_Hauptmenue", 1, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_untere_Statusleiste_Art = INI.Read("Allgemein", "untere_Statusleiste_Art", 0, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // The current static value serves as the default, so an unset key keeps the
                 // initial value true.
-                GBoo_Toolbars_Anzeige = FIMAN.INI.Read("Allgemein", "Toolbars_Anzeige", GBoo_Toolbars_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GInt_Menues_Ribbon_Menue_ArtDarstellung = FIMAN.INI.Read("Allgemein", "Menues_Ribbon_Menue_ArtDarstellung", 0, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Fehler_unterdruecken_Fehler1 = FIMAN.INI.Read("Allgemein", "Fehler_unterdruecken_Fehler1", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Fehler_unterdruecken_Fehler2 = FIMAN.INI.Read("Allgemein", "Fehler_unterdruecken_Fehler2", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Fehler_unterdruecken_Fehler3 = FIMAN.INI.Read("Allgemein", "Fehler_unterdruecken_Fehler3", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_auf_einen_Blick_unterdrücken = FIMAN.INI.Read("Allgemein", "auf_einen_Blick", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Toolbars_Anzeige = INI.Read("Allgemein", "Toolbars_Anzeige", GBoo_Toolbars_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_Menues_Ribbon_Menue_ArtDarstellung = INI.Read("Allgemein", "Menues_Ribbon_Menue_ArtDarstellung", 0, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Fehler_unterdruecken_Fehler1 = INI.Read("Allgemein", "Fehler_unterdruecken_Fehler1", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Fehler_unterdruecken_Fehler2 = INI.Read("Allgemein", "Fehler_unterdruecken_Fehler2", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Fehler_unterdruecken_Fehler3 = INI.Read("Allgemein", "Fehler_unterdruecken_Fehler3", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_auf_einen_Blick_unterdrücken = INI.Read("Allgemein", "auf_einen_Blick", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // Indexes 0 to 24 are read, so the array in FIMANAufEinenBlick needs at least 25
                 // entries. The loop default is shown (true).
                 for (int LInt_i = 0; LInt_i <= 24; LInt_i++)
                 {
-                    FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[LInt_i] = FIMAN.INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige" + LInt_i.ToString().Trim(), true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                    FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[LInt_i] = INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige" + LInt_i.ToString().Trim(), true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 }
                 // Windows 9 and 11 are read again with a default of hidden. This overrides the
                 // loop's true default only when the key is missing, and a stored value gives the
                 // same result as before.
-                FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[9] = FIMAN.INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige9", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[11] = FIMAN.INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige11", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[9] = INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige9", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[11] = INI.Read("Allgemein", "auf_einen_Blick_FensterAnzeige11", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
 
-                GInt_3D_Register_Anzeige = FIMAN.INI.Read("Allgemein", "Register_3D", 1, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GInt_Menues_Ansichten_Kontrollcenter_Breite = FIMAN.INI.Read("Allgemein", "Menues_Ansichten_Kontrollcenter_Breite", 0, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_3D_Register_Anzeige = INI.Read("Allgemein", "Register_3D", 1, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_Menues_Ansichten_Kontrollcenter_Breite = INI.Read("Allgemein", "Menues_Ansichten_Kontrollcenter_Breite", 0, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
 
-                GBoo_Update_Saldenliste = FIMAN.INI.Read("Allgemein", "Update_Saldenliste", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Vermoegensuebersicht = FIMAN.INI.Read("Allgemein", "Update_Vermoegensuebersicht", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Depotverwaltung = FIMAN.INI.Read("Allgemein", "Update_Depotverwaltung", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Monatsabschluss = FIMAN.INI.Read("Allgemein", "Update_Monatsabschluss", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Budget = FIMAN.INI.Read("Allgemein", "Update_Budget", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_OnlineBanking = FIMAN.INI.Read("Allgemein", "Update_OnlineBanking", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Internet = FIMAN.INI.Read("Allgemein", "Update_Internet", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_Update_Journal = FIMAN.INI.Read("Allgemein", "Update_Journal", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Saldenliste = INI.Read("Allgemein", "Update_Saldenliste", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Vermoegensuebersicht = INI.Read("Allgemein", "Update_Vermoegensuebersicht", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Depotverwaltung = INI.Read("Allgemein", "Update_Depotverwaltung", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Monatsabschluss = INI.Read("Allgemein", "Update_Monatsabschluss", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Budget = INI.Read("Allgemein", "Update_Budget", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_OnlineBanking = INI.Read("Allgemein", "Update_OnlineBanking", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Internet = INI.Read("Allgemein", "Update_Internet", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_Update_Journal = INI.Read("Allgemein", "Update_Journal", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // The update interval defaults to 5. Its unit is decided by the code that uses
                 // GInt_Update_Zeit.
-                GInt_Update_Zeit = FIMAN.INI.Read("Allgemein", "Update_Zeit", 5, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GInt_Update_Zeit = INI.Read("Allgemein", "Update_Zeit", 5, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // The MDI display flags are stored under the client-prefixed "Fenster" section but
                 // in the per-user profile. The document view flag is not loaded here.
-                GBoo_FensterMDIDarstellung_BoerseHeute = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_BoerseHeute", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_FensterMDIDarstellung_Depotverwaltung = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Depotverwaltung", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_FensterMDIDarstellung_Kursvergleich = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursvergleich", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_FensterMDIDarstellung_Kursverwaltung = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursverwaltung", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                GBoo_FensterMDIDarstellung_Kursfavoriten = FIMAN.INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursfavoriten", true, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_FensterMDIDarstellung_BoerseHeute = INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_BoerseHeute", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_FensterMDIDarstellung_Depotverwaltung = INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Depotverwaltung", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_FensterMDIDarstellung_Kursvergleich = INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursvergleich", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_FensterMDIDarstellung_Kursverwaltung = INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursverwaltung", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                GBoo_FensterMDIDarstellung_Kursfavoriten = INI.Read(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursfavoriten", true, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Laden_Standard", ex, ex.Message, true, true, false); }
         }
@@ -1108,18 +1107,18 @@ namespace FIMAN
                 GBoo_Menues_anzeigen_Sonstiges = false;
                 GBoo_Menues_anzeigen_Online = false;
 
-                GBoo_Menues_anzeigen_FIBU = FIMAN.INI.Read("MODULE", "FIBU_ALLGEMEIN", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_FIBU = INI.Read("MODULE", "FIBU_ALLGEMEIN", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
 
-                GBoo_Menues_anzeigen_FIBU_UST = FIMAN.INI.Read("MODULE", "FIBU_UST", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Menues_anzeigen_AKTIEN = FIMAN.INI.Read("MODULE", "AKTIEN_ALLGEMEIN", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_FIBU_UST = INI.Read("MODULE", "FIBU_UST", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_AKTIEN = INI.Read("MODULE", "AKTIEN_ALLGEMEIN", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
 
-                GBoo_Menues_anzeigen_Aktien_DirektUpdate = FIMAN.INI.Read("MODULE", "AKTIEN_UPDATE", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Menues_anzeigen_HBCI = FIMAN.INI.Read("MODULE", "BANKING_HBCI", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Menues_anzeigen_DTA = FIMAN.INI.Read("MODULE", "BANKING_DTA", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Menues_anzeigen_Anlagen = FIMAN.INI.Read("MODULE", "ANLAGEN_ALLGEMEIN", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_Aktien_DirektUpdate = INI.Read("MODULE", "AKTIEN_UPDATE", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_HBCI = INI.Read("MODULE", "BANKING_HBCI", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_DTA = INI.Read("MODULE", "BANKING_DTA", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_Anlagen = INI.Read("MODULE", "ANLAGEN_ALLGEMEIN", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
 
-                GBoo_Menues_anzeigen_Sonstiges = FIMAN.INI.Read("MODULE", "SONSTIGES_ALLGEMEIN", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_Menues_anzeigen_Online = FIMAN.INI.Read("MODULE", "ONLINE", true, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_Sonstiges = INI.Read("MODULE", "SONSTIGES_ALLGEMEIN", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_Menues_anzeigen_Online = INI.Read("MODULE", "ONLINE", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Menue_Anzeige_Option_Parameter_laden", ex, ex.Message, true, true, false); throw; }
         }
@@ -1132,13 +1131,13 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write("MODULE", "FIBU_ALLGEMEIN", GBoo_Menues_anzeigen_FIBU, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "AKTIEN_ALLGEMEIN", GBoo_Menues_anzeigen_AKTIEN, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "ANLAGEN_ALLGEMEIN", GBoo_Menues_anzeigen_Anlagen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "SONSTIGES_ALLGEMEIN", GBoo_Menues_anzeigen_Sonstiges, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "BANKING_HBCI", GBoo_Menues_anzeigen_HBCI, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "BANKING_DTA", GBoo_Menues_anzeigen_DTA, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("MODULE", "ONLINE", GBoo_Menues_anzeigen_Online, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "FIBU_ALLGEMEIN", GBoo_Menues_anzeigen_FIBU, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "AKTIEN_ALLGEMEIN", GBoo_Menues_anzeigen_AKTIEN, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "ANLAGEN_ALLGEMEIN", GBoo_Menues_anzeigen_Anlagen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "SONSTIGES_ALLGEMEIN", GBoo_Menues_anzeigen_Sonstiges, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "BANKING_HBCI", GBoo_Menues_anzeigen_HBCI, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "BANKING_DTA", GBoo_Menues_anzeigen_DTA, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("MODULE", "ONLINE", GBoo_Menues_anzeigen_Online, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Menue_Anzeige_Option_Parameter_speichern", ex, ex.Message, true, true, false); }
         }
@@ -1153,42 +1152,42 @@ namespace FIMAN
             {
                 int LInt_i = 0;
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Sort", GBoo_Sortierte_Ausgabe, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Alte_Termine", GBoo_alte_Termine_sichern, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Beleg", GBoo_Buchen_BelegText_lassen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Kontoauszug_mehrzeilig_anzeigen", GBoo_Kontoauszug_mehrzeilig_anzeigen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Datum", GBoo_Buchen_DatumText_lassen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Soll", GBoo_Buchen_SollText_lassen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Haben", GBoo_Buchen_HabenText_lassen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Text", GBoo_Buchen_BuchungsText_lassen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "BS_Hauptmenue", GInt_untere_Statusleiste, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "untere_Statusleiste_Art", GInt_untere_Statusleiste_Art, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Toolbars_Anzeige", GBoo_Toolbars_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Menues_Ribbon_Menue_ArtDarstellung", GInt_Menues_Ribbon_Menue_ArtDarstellung, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Menues_Ansichten_Kontrollcenter_Breite", GInt_Menues_Ansichten_Kontrollcenter_Breite, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Fehler_unterdruecken_Fehler1", GBoo_Fehler_unterdruecken_Fehler1, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Fehler_unterdruecken_Fehler2", GBoo_Fehler_unterdruecken_Fehler2, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Fehler_unterdruecken_Fehler3", GBoo_Fehler_unterdruecken_Fehler3, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "auf_einen_Blick", GBoo_auf_einen_Blick_unterdrücken, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Sort", GBoo_Sortierte_Ausgabe, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Alte_Termine", GBoo_alte_Termine_sichern, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Beleg", GBoo_Buchen_BelegText_lassen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Kontoauszug_mehrzeilig_anzeigen", GBoo_Kontoauszug_mehrzeilig_anzeigen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Datum", GBoo_Buchen_DatumText_lassen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Soll", GBoo_Buchen_SollText_lassen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Haben", GBoo_Buchen_HabenText_lassen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Buchen_Text", GBoo_Buchen_BuchungsText_lassen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "BS_Hauptmenue", GInt_untere_Statusleiste, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "untere_Statusleiste_Art", GInt_untere_Statusleiste_Art, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Toolbars_Anzeige", GBoo_Toolbars_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Menues_Ribbon_Menue_ArtDarstellung", GInt_Menues_Ribbon_Menue_ArtDarstellung, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Menues_Ansichten_Kontrollcenter_Breite", GInt_Menues_Ansichten_Kontrollcenter_Breite, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Fehler_unterdruecken_Fehler1", GBoo_Fehler_unterdruecken_Fehler1, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Fehler_unterdruecken_Fehler2", GBoo_Fehler_unterdruecken_Fehler2, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Fehler_unterdruecken_Fehler3", GBoo_Fehler_unterdruecken_Fehler3, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "auf_einen_Blick", GBoo_auf_einen_Blick_unterdrücken, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // Writes indexes 0 to 24, the same range the loader reads.
                 for (LInt_i = 0; LInt_i <= 24; LInt_i++)
                 {
-                    FIMAN.INI.Write("Allgemein", "auf_einen_Blick_FensterAnzeige" + LInt_i.ToString().Trim(), FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[LInt_i], FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                    INI.Write("Allgemein", "auf_einen_Blick_FensterAnzeige" + LInt_i.ToString().Trim(), FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige[LInt_i], INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 }
-                FIMAN.INI.Write("Allgemein", "Hauptmenue_HinterGrundBild", GBoo_Hauptmenue_HinterGrundBild, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Hauptmenue_HinterGrundBild_Datei", GStr_Hauptmenue_HinterGrundBild_Datei, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "Hauptmenue_HinterGrundBild", GBoo_Hauptmenue_HinterGrundBild, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "Hauptmenue_HinterGrundBild_Datei", GStr_Hauptmenue_HinterGrundBild_Datei, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 // Writes the format under the key without a year. The per-year loader reads
                 // "Kontenplan_Format_<year>" instead.
                 Set_Parameter_Mandant_DB("Kontenplan_Format", "Kontenplan-Format", FIMANKontenplan.GInt_Kontenplan_Format, LSQLServer, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Register_3D", GInt_3D_Register_Anzeige, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "BS_Saldenliste", GBoo_Saldenliste_nachBuchung_korrigieren, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Zwi_Bi_erweitert", GBoo_ZwischenBilanz_im_ErweitertemModus, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Spalte_Kontoauszug", GInt_Kontoauszug_Spalte_ZwischenSumme, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Bitte_Warten", GBoo_Bitte_warten_anzeigen, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Host_verwenden", GBoo_Host, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Client_verwenden", GBoo_Client, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Host_Name", GStr_Host, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Info_Zeile_Log", GBoo_Info_Zeile_Log, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Register_3D", GInt_3D_Register_Anzeige, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "BS_Saldenliste", GBoo_Saldenliste_nachBuchung_korrigieren, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Zwi_Bi_erweitert", GBoo_ZwischenBilanz_im_ErweitertemModus, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Allgemein", "Spalte_Kontoauszug", GInt_Kontoauszug_Spalte_ZwischenSumme, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "Bitte_Warten", GBoo_Bitte_warten_anzeigen, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Host_verwenden", GBoo_Host, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Client_verwenden", GBoo_Client, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Host_Name", GStr_Host, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Info_Zeile_Log", GBoo_Info_Zeile_Log, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 Parameter_Assistent_Speichern(NotifyIcon1);
                 // The time is stored as short time text. The loader passes a double default and
                 // parses the stored row with ConvertToDouble before FromOADate, so the stored
@@ -1197,10 +1196,10 @@ namespace FIMAN
                 Set_Parameter_Mandant_DB("max_Darstellung_Adressen", "max. Darstellung von Adressen", FIMANAdresse.Max_Darstellung_Adressen, LSQLServer, LFIM_Mandant);
                 Parameter_Aktien_speichern(NotifyIcon1);
                 FIMANStammdaten.Parameter_speichern_Stammdaten(NotifyIcon1);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Von_Tag", GInt_VTag, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Von_Monat", GInt_VMonat, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Bis_Tag", GInt_BTag, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Bis_Monat", GInt_BMonat, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Von_Tag", GInt_VTag, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Von_Monat", GInt_VMonat, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Bis_Tag", GInt_BTag, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Drucken", "Bis_Monat", GInt_BMonat, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 // Also saves the transfer path and the share database path through the calls
                 // inside it.
                 Parameter_Pfade_Speichern(NotifyIcon1, LSQLServer);
@@ -1222,26 +1221,26 @@ namespace FIMAN
 
                 // ---------------------- Auf einen Blick Top-Chart -------------
 
-                FIMAN.INI.Write("Allgemein", "Auf_Einen_Blick_Top_Chart_Name", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Auf_Einen_Blick_Top_Chart_Nummer", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Nummer, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "Auf_Einen_Blick_Top_Chart_Name", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write("Allgemein", "Auf_Einen_Blick_Top_Chart_Nummer", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Nummer, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 //------------------------------------Update------------------------------
 
-                FIMAN.INI.Write("Allgemein", "Update_Saldenliste", GBoo_Update_Saldenliste, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Vermoegensuebersicht", GBoo_Update_Vermoegensuebersicht, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Depotverwaltung", GBoo_Update_Depotverwaltung, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Monatsabschluss", GBoo_Update_Monatsabschluss, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Budget", GBoo_Update_Budget, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_OnlineBanking", GBoo_Update_OnlineBanking, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Internet", GBoo_Update_Internet, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Journal", GBoo_Update_Journal, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Update_Zeit", GInt_Update_Zeit, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Saldenliste", GBoo_Update_Saldenliste, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Vermoegensuebersicht", GBoo_Update_Vermoegensuebersicht, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Depotverwaltung", GBoo_Update_Depotverwaltung, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Monatsabschluss", GBoo_Update_Monatsabschluss, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Budget", GBoo_Update_Budget, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_OnlineBanking", GBoo_Update_OnlineBanking, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Internet", GBoo_Update_Internet, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Journal", GBoo_Update_Journal, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Update_Zeit", GInt_Update_Zeit, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
 
                 //---- Fensteranzeige ----
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_BoerseHeute", GBoo_FensterMDIDarstellung_BoerseHeute, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Depotverwaltung", GBoo_FensterMDIDarstellung_Depotverwaltung, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursvergleich", GBoo_FensterMDIDarstellung_Kursvergleich, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursverwaltung", GBoo_FensterMDIDarstellung_Kursverwaltung, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursfavoriten", GBoo_FensterMDIDarstellung_Kursfavoriten, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_BoerseHeute", GBoo_FensterMDIDarstellung_BoerseHeute, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Depotverwaltung", GBoo_FensterMDIDarstellung_Depotverwaltung, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursvergleich", GBoo_FensterMDIDarstellung_Kursvergleich, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursverwaltung", GBoo_FensterMDIDarstellung_Kursverwaltung, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Fenster", "DarstellungMDI_Kursfavoriten", GBoo_FensterMDIDarstellung_Kursfavoriten, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 // Mail settings rethrow on failure. That propagates here and ends the save before
                 // the OP texts are written.
                 Parameter_MailBenachrichtigung_speichern(NotifyIcon1);
@@ -1259,9 +1258,9 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write("Allgemein", "Mail_BenachrichtigungsMail", GBoo_BenachrichtigungsMail, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Mail_BenachtigungsMailadresse", GStr_BenachtigungsMailadresse, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Mail_BenachtigungsMailtext", GStr_BenachtigungsMailtext, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Mail_BenachrichtigungsMail", GBoo_BenachrichtigungsMail, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Mail_BenachtigungsMailadresse", GStr_BenachtigungsMailadresse, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Mail_BenachtigungsMailtext", GStr_BenachtigungsMailtext, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "FIMANParameter:Parameter_MailBenachrichtigung_speichern", ex, ex.Message, true, true, false); throw; }
 
@@ -1378,16 +1377,16 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write("Allgemein", "Anzeige_Assistent_EBK", GBoo_Anzeige_Assistent_EBK, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Anzeige_Assistent_Start", GBoo_Anzeige_Assistent_Start, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Sprache", FIMANSprache.GInt_Sprache, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Assistent_Aktien", GBoo_Assistent_Aktien, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Assistent_Aktien_Intraday", GBoo_Assistent_Aktien_Intraday, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Merlin", Help.GBoo_Anzeige_Assistent_Merlin, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Fehler404", Help.GBoo_Anzeige_Fehler404, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Auto_Update_Berechnung", GBoo_Auto_Update_Berechnung, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Assistent_Buchen", GBoo_Assistent_Buchen, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-                FIMAN.INI.Write("Allgemein", "Assistent_Konto_anlegen", GBoo_Assistent_Konto_anlegen, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Anzeige_Assistent_EBK", GBoo_Anzeige_Assistent_EBK, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Anzeige_Assistent_Start", GBoo_Anzeige_Assistent_Start, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Sprache", FIMANSprache.GInt_Sprache, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Assistent_Aktien", GBoo_Assistent_Aktien, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Assistent_Aktien_Intraday", GBoo_Assistent_Aktien_Intraday, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Merlin", Help.GBoo_Anzeige_Assistent_Merlin, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Fehler404", Help.GBoo_Anzeige_Fehler404, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Auto_Update_Berechnung", GBoo_Auto_Update_Berechnung, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Assistent_Buchen", GBoo_Assistent_Buchen, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+                INI.Write("Allgemein", "Assistent_Konto_anlegen", GBoo_Assistent_Konto_anlegen, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Speichern_Assistent", ex, ex.Message, true, true, false); throw; }
         }
@@ -1396,7 +1395,7 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Microfon", GBoo_Microfon, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen(FIMANMandant.GMandant) + "Allgemein", "Microfon", GBoo_Microfon, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Speichern_Microfon", ex, ex.Message, true, true, false); throw; }
         }
@@ -1410,7 +1409,7 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_speichern_Datenbanken_Format", ex, ex.Message, true, true, false); throw; }
         }
@@ -1425,17 +1424,17 @@ namespace FIMAN
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
                 Parameter_Datenbanken_Format_speichern(LSQLServer, NotifyIcon1);
                 string LStr_INI_Mandanten_Namen = INI.INI_Mandanten_Namen(FIMANMandant.GMandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", LSQLServer.SQLServerName, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", LSQLServer.SQLServerInstanz, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", LSQLServer.SQLServerUsername, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", LSQLServer.SQLServerUserPW, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", LSQLServer.SQLServerintegrierteSicherheit, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", LSQLServer.SQLServerFIMANgefunden, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", LSQLServer.SQLServerDatabaseName, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", LSQLServer.Dateiname, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", LSQLServer.DateiPfad, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Zugriffsart", Convert.ToInt32(LSQLServer.Zugriffsart), FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", LSQLServer.SQLServerName, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", LSQLServer.SQLServerInstanz, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", LSQLServer.SQLServerUsername, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", LSQLServer.SQLServerUserPW, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", LSQLServer.SQLServerintegrierteSicherheit, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", LSQLServer.SQLServerFIMANgefunden, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", LSQLServer.SQLServerDatabaseName, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", LSQLServer.Dateiname, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", LSQLServer.DateiPfad, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Zugriffsart", Convert.ToInt32(LSQLServer.Zugriffsart), INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_speichern_Datenbanken", ex, ex.Message, true, true, false); throw; }
         }
@@ -1450,17 +1449,17 @@ namespace FIMAN
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
                 Parameter_Datenbanken_Format_speichern(LSQLServer, NotifyIcon1);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", LSQLServer.SQLServerName, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", LSQLServer.SQLServerInstanz, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", LSQLServer.SQLServerUsername, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", LSQLServer.SQLServerUserPW, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", LSQLServer.SQLServerintegrierteSicherheit, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", LSQLServer.SQLServerFIMANgefunden, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", LSQLServer.SQLServerDatabaseName, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", LSQLServer.Dateiname, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", LSQLServer.DateiPfad, FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Zugriffsart", Convert.ToInt32(LSQLServer.Zugriffsart), FIMAN.INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerName", LSQLServer.SQLServerName, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerInstanz", LSQLServer.SQLServerInstanz, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUsername", LSQLServer.SQLServerUsername, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerUserPW", LSQLServer.SQLServerUserPW, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerintegrierteSicherheit", LSQLServer.SQLServerintegrierteSicherheit, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerFIMANgefunden", LSQLServer.SQLServerFIMANgefunden, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "SQLServerDatabaseName", LSQLServer.SQLServerDatabaseName, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Dateiname", LSQLServer.Dateiname, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "DateiPfad", LSQLServer.DateiPfad, INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Format", Convert.ToInt32(LSQLServer.SQLDatenbankFormat), INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
+                INI.Write(LStr_INI_Mandanten_Namen + "Datenbank", "Zugriffsart", Convert.ToInt32(LSQLServer.Zugriffsart), INI.INIPROFIL.SERVER_MANDANT_1, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_speichern_Datenbanken", ex, ex.Message, true, true, false); throw; }
         }
@@ -1501,7 +1500,7 @@ namespace FIMAN
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
                 for (int LInt_i = 1; LInt_i < 8; LInt_i++)
                 {
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "OP", "Mahntext" + LInt_i.ToString().Trim(), FIMANOp.GStr_Mahntext[LInt_i], FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "OP", "Mahntext" + LInt_i.ToString().Trim(), FIMANOp.GStr_Mahntext[LInt_i], INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 }
             }
             catch (Exception ex) { FIMANLogging.WriteErrorLog("ERROR", "FIMANParameter:Parameter_speichern_op", ex); throw; }
@@ -1517,14 +1516,14 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Darstellung_Aktien", GDou_max_Darstellung_Aktien, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "KursListen_Nicht_Loeschen", GBoo_KursListen_Nicht_Loeschen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Tage_Spekulationsfrist", GDou_Tage_Spekulationsfrist, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Spekulationsteuer_Satz", GDou_Spekulationsteuer_Satz, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Anzahl_AktienZeitRaum", GInt_max_Anzahl_AktienZeitRaum, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Anzahl_Schnellchart", GInt_max_Anzahl_Schnellchart, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Durchschnitts_Zeiträume_Auswahl", GInt_Durchschnitts_Zeiträume_Auswahl, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "NachrichtenUhrzeitDarstellen", GBoo_AktienNews_UhrzeitDarstellen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Darstellung_Aktien", GDou_max_Darstellung_Aktien, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "KursListen_Nicht_Loeschen", GBoo_KursListen_Nicht_Loeschen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Tage_Spekulationsfrist", GDou_Tage_Spekulationsfrist, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Spekulationsteuer_Satz", GDou_Spekulationsteuer_Satz, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Anzahl_AktienZeitRaum", GInt_max_Anzahl_AktienZeitRaum, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "max_Anzahl_Schnellchart", GInt_max_Anzahl_Schnellchart, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "Durchschnitts_Zeiträume_Auswahl", GInt_Durchschnitts_Zeiträume_Auswahl, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                INI.Write(INI.INI_Mandanten_Namen() + "Aktien", "NachrichtenUhrzeitDarstellen", GBoo_AktienNews_UhrzeitDarstellen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Aktien_speichern", ex, ex.Message, true, true, false); FIMANLogging.WriteErrorLog("ERROR", "FIMANParameter:Parameter_Aktien_speichern", ex); throw; }
         }
@@ -1541,12 +1540,12 @@ namespace FIMAN
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
                 foreach (FIMANWaehrung LWaehrung in FIMANWaehrung.WaehrungsListe)
                 {
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_ID", LWaehrung.ID, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Name", LWaehrung.Name, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Kennung", LWaehrung.Kennung, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_ISIN", LWaehrung.ISIN, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_WKN", LWaehrung.WKN, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                    FIMAN.INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Ticker", LWaehrung.Ticker, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_ID", LWaehrung.ID, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Name", LWaehrung.Name, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Kennung", LWaehrung.Kennung, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_ISIN", LWaehrung.ISIN, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_WKN", LWaehrung.WKN, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                    INI.Write(INI.INI_Mandanten_Namen() + "Aktien", LWaehrung.Kennung + "_Ticker", LWaehrung.Ticker, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 }
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_AktienWaehrung_speichern", ex, ex.Message, true, true, false); throw; }
@@ -1613,7 +1612,7 @@ namespace FIMAN
                 FIMANWaehrung.GStr_Währung_Name[4] = Get_Parameter_Mandant_DB("GInt_Währung_Name4", "Peseta", LSQLServer, LFIM_Mandant);
                 // Must run after the names are loaded.
                 Konstanten.EuroFaktor = Konstanten.Euro_Faktor();
-                Konstanten.WaehrungListe = FIMAN.Konstanten.Waehrung_Liste();
+                Konstanten.WaehrungListe = Konstanten.Waehrung_Liste();
                 FIMANWaehrung.GStr_Währung_Textausgabe[0] = Get_Parameter_Mandant_DB("GStr_Währung_Textausgabe0", "Die aktuelle Währung ist Deutsche Mark", LSQLServer, LFIM_Mandant);
                 FIMANWaehrung.GStr_Währung_Textausgabe[1] = Get_Parameter_Mandant_DB("GStr_Währung_Textausgabe1", "Die aktuelle Währung ist EURO", LSQLServer, LFIM_Mandant);
             }
@@ -1628,25 +1627,25 @@ namespace FIMAN
             try
             {
                 FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-                GDou_max_Darstellung_Aktien = FIMAN.INI.Read(LStr_INI + "Aktien", "max_Darstellung_Aktien", GDou_max_Darstellung_Aktien, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_KursListen_Nicht_Loeschen = FIMAN.INI.Read(LStr_INI + "Aktien", "KursListen_Nicht_Loeschen", GBoo_KursListen_Nicht_Loeschen, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GDou_Tage_Spekulationsfrist = FIMAN.INI.Read(LStr_INI + "Aktien", "Tage_Spekulationsfrist", GDou_Tage_Spekulationsfrist, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GDou_Spekulationsteuer_Satz = FIMAN.INI.Read(LStr_INI + "Aktien", "Spekulationsteuer_Satz", GDou_Spekulationsteuer_Satz, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_max_Anzahl_AktienZeitRaum = FIMAN.INI.Read(LStr_INI + "Aktien", "max_Anzahl_AktienZeitRaum", 6, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_max_Anzahl_Schnellchart = FIMAN.INI.Read(LStr_INI + "Aktien", "max_Anzahl_Schnellchart", 6, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GInt_Durchschnitts_Zeiträume_Auswahl = FIMAN.INI.Read(LStr_INI + "Aktien", "Durchschnitts_Zeiträume_Auswahl", 0, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                GBoo_AktienNews_UhrzeitDarstellen = FIMAN.INI.Read(LStr_INI + "Aktien", "NachrichtenUhrzeitDarstellen", false, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GDou_max_Darstellung_Aktien = INI.Read(LStr_INI + "Aktien", "max_Darstellung_Aktien", GDou_max_Darstellung_Aktien, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_KursListen_Nicht_Loeschen = INI.Read(LStr_INI + "Aktien", "KursListen_Nicht_Loeschen", GBoo_KursListen_Nicht_Loeschen, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GDou_Tage_Spekulationsfrist = INI.Read(LStr_INI + "Aktien", "Tage_Spekulationsfrist", GDou_Tage_Spekulationsfrist, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GDou_Spekulationsteuer_Satz = INI.Read(LStr_INI + "Aktien", "Spekulationsteuer_Satz", GDou_Spekulationsteuer_Satz, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_max_Anzahl_AktienZeitRaum = INI.Read(LStr_INI + "Aktien", "max_Anzahl_AktienZeitRaum", 6, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_max_Anzahl_Schnellchart = INI.Read(LStr_INI + "Aktien", "max_Anzahl_Schnellchart", 6, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GInt_Durchschnitts_Zeiträume_Auswahl = INI.Read(LStr_INI + "Aktien", "Durchschnitts_Zeiträume_Auswahl", 0, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                GBoo_AktienNews_UhrzeitDarstellen = INI.Read(LStr_INI + "Aktien", "NachrichtenUhrzeitDarstellen", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
 
                 //Aktien-Währungen
                 FIMANWaehrung.WaehrungsListe = FIMANWaehrung.WaehrungsListe = new List<FIMANWaehrung>(); //Falls z.B. schon Währungen in der Liste vorhanden sind. diese löschen.
                 // Only the USD entry is restored from the profile, and its code defaults to "USD".
                 FIMANWaehrung LWaehrung = new FIMANWaehrung();
-                LWaehrung.ID = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_ID", 0, FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                LWaehrung.Name = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_Name", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                LWaehrung.Kennung = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_Kennung", "USD", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                LWaehrung.ISIN = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_ISIN", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                LWaehrung.WKN = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_WKN", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                LWaehrung.Ticker = FIMAN.INI.Read(LStr_INI + "Aktien", "USD_Ticker", "", FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.ID = INI.Read(LStr_INI + "Aktien", "USD_ID", 0, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.Name = INI.Read(LStr_INI + "Aktien", "USD_Name", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.Kennung = INI.Read(LStr_INI + "Aktien", "USD_Kennung", "USD", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.ISIN = INI.Read(LStr_INI + "Aktien", "USD_ISIN", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.WKN = INI.Read(LStr_INI + "Aktien", "USD_WKN", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
+                LWaehrung.Ticker = INI.Read(LStr_INI + "Aktien", "USD_Ticker", "", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 FIMANWaehrung.WaehrungsListe.Add(LWaehrung);
 
             }
@@ -1666,8 +1665,8 @@ namespace FIMAN
             }
             else { LStr_Mandant = ""; }
             FIMANMandant LFIM_Mandant = FIMANMandant.GMandant;
-            GBoo_AktienDatenbank_beiStart_geprueft_Datenfelder1 = FIMAN.INI.Read(LStr_Mandant + "Aktien", "AktienDatenbank_beiStart_geprueft_Datenfelder1", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
-            GBoo_AktienDatenbank_beiStart_geprueft_Indizierung = FIMAN.INI.Read(LStr_Mandant + "Aktien", "AktienDatenbank_beiStart_geprueft_Indizierung", false, FIMAN.INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+            GBoo_AktienDatenbank_beiStart_geprueft_Datenfelder1 = INI.Read(LStr_Mandant + "Aktien", "AktienDatenbank_beiStart_geprueft_Datenfelder1", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
+            GBoo_AktienDatenbank_beiStart_geprueft_Indizierung = INI.Read(LStr_Mandant + "Aktien", "AktienDatenbank_beiStart_geprueft_Indizierung", false, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
         }
         /// <summary>
         /// Intraday provider flags come from the settings table and all default to off.
@@ -1725,15 +1724,15 @@ namespace FIMAN
                 Set_Parameter_Mandant_DB("Intraday_Update_Intervall_AktualisierungKurse", "Intraday_Update_Intervall_AktualisierungKurse", GInt_Boerse_heute_Update_Intervall_AktualisierungKurse, LSQLServer, LFIM_Mandant);
                 // The loader reads AutoImport and FTP from the settings table, not from this
                 // profile.
-                FIMAN.INI.Write("Intraday", "Intraday_Update_AutoImport", GBoo_Boerse_heute_Update_AutoImport, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMAN.INI.Write("Intraday", "Intraday_Update_FTP", GBoo_Boerse_heute_Update_FTP, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("Intraday", "Intraday_Update_AutoImport", GBoo_Boerse_heute_Update_AutoImport, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("Intraday", "Intraday_Update_FTP", GBoo_Boerse_heute_Update_FTP, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_BoersenzeitName", "Intraday_Update_BoersenzeitName", GInt_Boerse_heute_BoersenzeitName, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_BoersenschlussZeit1", "Intraday_BoersenschlussZeit1", GStr_Boerse_heute_BoersenschlussZeit1, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_BoersenschlussZeit2", "Intraday_BoersenschlussZeit2", GStr_Boerse_heute_BoersenschlussZeit2, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_Boerse_ab", "Intraday_Update_Boerse_ab", GInt_Boerse_heute_BoersenschlussDownloadzeit, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_Pfad", "Intraday_Update_Pfad", GStr_Boerse_heute_Update_Pfad, LSQLServer, LFIM_Mandant);
-                FIMAN.INI.Write("Intraday", "Kurs_Direkt_Update_heute", GBoo_Kurs_Direkt_Update_heute, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                FIMAN.INI.Write(LStr_Mandant + "Intraday", "Intraday_Update_Rolle_Server_Workstation", GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write("Intraday", "Kurs_Direkt_Update_heute", GBoo_Kurs_Direkt_Update_heute, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                INI.Write(LStr_Mandant + "Intraday", "Intraday_Update_Rolle_Server_Workstation", GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Anbieter_Kurse_Link1", "Anbieter_Kurse_Link1", GStr_Anbieter_Kurse_Link1, LSQLServer, LFIM_Mandant);
                 // Link 2 uses the key "Anbieter_Kurse_Link2a", matching the loader.
                 Set_Parameter_Mandant_DB("Anbieter_Kurse_Link2a", "Anbieter_Kurse_Link2a", GStr_Anbieter_Kurse_Link2, LSQLServer, LFIM_Mandant);
@@ -1805,9 +1804,9 @@ namespace FIMAN
 
                 GInt_Boerse_heute_BoersenschlussDownloadzeit = Get_Parameter_Mandant_DB("Intraday_Update_Boerse_ab", 0, LSQLServer, LFIM_Mandant);
                 GStr_Boerse_heute_Update_Pfad = Get_Parameter_Mandant_DB("Intraday_Update_Pfad", Konstante.BootPfad(), LSQLServer, LFIM_Mandant);
-                GBoo_Kurs_Direkt_Update_heute = FIMAN.INI.Read("Intraday", "Kurs_Direkt_Update_heute", false, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                GBoo_Kurs_Direkt_Update_heute = INI.Read("Intraday", "Kurs_Direkt_Update_heute", false, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
                 // The server/workstation role is per client in profile 0, and 0 is the default.
-                GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION = FIMAN.INI.Read(LStr_Mandant + "Intraday", "Intraday_Update_Rolle_Server_Workstation", 0, FIMAN.INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION = INI.Read(LStr_Mandant + "Intraday", "Intraday_Update_Rolle_Server_Workstation", 0, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
 
                 GStr_Anbieter_Kurse_Link1 = Get_Parameter_Mandant_DB("Anbieter_Kurse_Link1", "http://info.consors.de/financeinfos/search.do?pattern=", LSQLServer, LFIM_Mandant);
                 GStr_Anbieter_Kurse_Link2 = Get_Parameter_Mandant_DB("Anbieter_Kurse_Link2a", Anbieter_Kurse_Link2_Standard(), LSQLServer, LFIM_Mandant);
@@ -2054,7 +2053,7 @@ namespace FIMAN
             if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.keineDatenbank_0) { LStr_Wert = LStr_Vogabewert; }
             else
             {
-                FIMANSettings LFIM_Settings = new FIMANSettings();
+                FENROLORSettings LFIM_Settings = new FENROLORSettings();
                 LFIM_Settings.NR = 0;
                 LFIM_Settings.Setting_KeyID = SettingKEYID;
                 if (LFIM_Settings.Read(SettingKEYID, LSQLServer, LMandant)) { LStr_Wert = LFIM_Settings.Setting_KeyValue; }
@@ -2074,7 +2073,7 @@ namespace FIMAN
             if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.keineDatenbank_0) { LDou_Wert = LDou_Vogabewert; }
             else
             {
-                FIMANSettings LFIM_Settings = new FIMANSettings();
+                FENROLORSettings LFIM_Settings = new FENROLORSettings();
                 LFIM_Settings.NR = 0;
                 LFIM_Settings.Setting_KeyID = SettingKEYID;
                 if (LFIM_Settings.Read(SettingKEYID, LSQLServer, LMandant)) { LDou_Wert = Helper.ConvertToDouble(LFIM_Settings.Setting_KeyValue); }
@@ -2092,7 +2091,7 @@ namespace FIMAN
             if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.keineDatenbank_0) { LInt_Wert = LInt_Vogabewert; }
             else
             {
-                FIMANSettings LFIM_Settings = new FIMANSettings();
+                FENROLORSettings LFIM_Settings = new FENROLORSettings();
                 LFIM_Settings.NR = 0;
                 LFIM_Settings.Setting_KeyID = SettingKEYID;
                 if (LFIM_Settings.Read(SettingKEYID, LSQLServer, LMandant)) { LInt_Wert = Helper.ConvertToInteger(LFIM_Settings.Setting_KeyValue); }
@@ -2110,7 +2109,7 @@ namespace FIMAN
             if (LSQLServer.SQLDatenbankFormat == DatenbankFormat.keineDatenbank_0) { LBoo_Wert = LBoo_Vogabewert; }
             else
             {
-                FIMANSettings LFIM_Settings = new FIMANSettings();
+                FENROLORSettings LFIM_Settings = new FENROLORSettings();
                 LFIM_Settings.NR = 0;
                 LFIM_Settings.Setting_KeyID = SettingKEYID;
                 if (LFIM_Settings.Read(SettingKEYID, LSQLServer, LMandant))
@@ -2129,7 +2128,7 @@ namespace FIMAN
         /// </summary>
         public static void Set_Parameter_Mandant_DB(string SettingKEYID, string Setting_KeyBez, double LDou_Wert, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
-            FIMAN.FIMANSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LDou_Wert.ToString(), LMandant);
+            FENROLORSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LDou_Wert.ToString(), LMandant);
 
         }
         /// <summary>
@@ -2138,7 +2137,7 @@ namespace FIMAN
         /// </summary>
         public static void Set_Parameter_Mandant_DB(string SettingKEYID, string Setting_KeyBez, bool LBoo_Wert, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
-            FIMAN.FIMANSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LBoo_Wert.ToString(), LMandant);
+            FENROLORSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LBoo_Wert.ToString(), LMandant);
 
         }
         /// <summary>
@@ -2147,7 +2146,7 @@ namespace FIMAN
         /// </summary>
         public static void Set_Parameter_Mandant_DB(string SettingKEYID, string Setting_KeyBez, string LStr_Wert, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
-            FIMAN.FIMANSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LStr_Wert, LMandant);
+            FENROLORSettings.SettingSchreiben(SettingKEYID, Setting_KeyBez, LSQLServer, LStr_Wert, LMandant);
         }
 
     }

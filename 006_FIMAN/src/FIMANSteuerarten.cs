@@ -1,4 +1,3 @@
-using FIMANFassade;
 using FIMANHelper;
 using System.Data.Common;
 

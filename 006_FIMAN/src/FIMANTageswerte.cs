@@ -1,5 +1,4 @@
 using System;
-using FIMANFassade;
 using FIMANHelper;
 using System.Data.Common;
 

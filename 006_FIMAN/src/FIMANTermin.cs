@@ -1,6 +1,5 @@
 using System;
 using System.Collections.Generic;
-using FIMANFassade;
 using FIMANHelper;
 using System.Data.Common;
 using System.Data;

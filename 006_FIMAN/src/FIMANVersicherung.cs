@@ -1,5 +1,4 @@
 using FIMANHelper;
-using FIMANKonstante;
 using System;
 using System.Collections.Generic;
 using System.Data;

@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using System.Data.Common;
 using System.Data;
-using FIMANKonstante;
 using Newtonsoft.Json;
 
 using FIMANHelper;

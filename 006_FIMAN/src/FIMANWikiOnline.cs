@@ -1,5 +1,4 @@
 using System;
-using FIMANKonstante;
 using Newtonsoft.Json;
 using FIMAN;
 

@@ -1,7 +1,6 @@
 using System;
 using System.Collections.Generic;
 using System.Data.Common;
-using FIMANKonstante;
 using Newtonsoft.Json;
 using System.IO;
 using System.Net;

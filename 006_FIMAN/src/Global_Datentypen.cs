@@ -267,13 +267,31 @@ public struct TYPE_DEF_AUFEINENBLICK_TOP_WERT
 /// The values skip 3 and 4, and the suffix of each name repeats its number, so keep the two equal
 /// when editing.
 /// </summary>
+/// <summary>
+/// Stored as a number (INI key Format). The other names are the ones the parts use for the same
+/// formats: the first of each server pair is the Express format 1, the second the server format 2,
+/// the compact names are 5; formats the program cannot open have numbers of their own.
+/// </summary>
 public enum DatenbankFormat
 {
     keineDatenbank_0 = 0,
     SQL2005Express_1 = 1,
     SQL2005Server_2 = 2,
     SQLCompact_5 = 5,
-    SQLite_6 = 6
+    SQLite_6 = 6,
+    Keine = 0, unknownFormat = 0, un_definiert = 0,
+    SQLExpress = 1, SQLServerExpress = 1, SQLServerName_Express = 1, SQL_Express = 1, SQL_EXPRESS2012 = 1, SQL_LOCALDB = 1,
+    SQL2000 = 1, SQL_2005 = 1, SQL_2014 = 1, SQLExpress_2016 = 1, SQLServer2008_10 = 1, SQLServer_2008 = 1,
+    AccessOLEDB_2000 = 1, SQLCompact_4 = 1, SQLCompact_4_2 = 1,
+    SQLServer = 2, SQL_Server = 2, SQLServerFull = 2, SQLServerName_lokal = 2, MICROSOFT_SQL_SERVER = 2, MS_SQL_Server = 2, SQL2016 = 2,
+    SQL2005 = 2, SQL_2008 = 2, SQL_2019 = 2, MYSQL_5 = 2, SQLServer2010_10 = 2, SQLServer_2014 = 2,
+    AccessOLEDB_2007 = 2, SQLCompact_4_3 = 2, SQLServer_BACPAC = 1,
+    SQLCompact = 5, SQLServerCompact = 5, SQLServerName_Compact = 5, SQL_Compact = 5, MS_SQL_CE = 5, msSQLce = 5,
+    SQLite = 6,
+    SQLCompact_35 = 3,
+    Access = 7, Access97 = 7, ACCESS2007 = 8,
+    FIREBIRD = 9, SQLServerName_FirebirdDb = 9,
+    MariaDB = 10, MICROSOFT_TRANSACTION_SERVER = 11, Excel = 12
 }
 public enum KontoArt
 {
@@ -284,6 +302,14 @@ public enum KontoArt
 /// The numbers differ from DatenbankFormat, e.g. SQLite is 4 here and 6 there, so a cast between
 /// the two enums gives the wrong member.
 /// </summary>
+/// <summary>
+/// Kind of a log line; its name is what the log writes.
+/// </summary>
+public enum ENUM_Exception_Typ { ERROR, INFO }
+/// <summary>
+/// Kind of share as stored in AKTIENART.
+/// </summary>
+public enum ENUM_Aktienart { Rohstoff_8 = 8 }
 public enum ENUM_DB
 {
     NICHT_FESTGELEGT = 0,

@@ -47,14 +47,14 @@ namespace FIMAN
                 for (int i = 0; i < 8; i++)
                 {
                     // With i = 3 the key is "Mahntext3".
-                    GStr_Mahntext[i] = FIMAN.INI.Read(LStr_INI + "OP", "Mahntext" + i.ToString().Trim(),
-                           GStr_Mahntext[i], FIMAN.INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2,
+                    GStr_Mahntext[i] = INI.Read(LStr_INI + "OP", "Mahntext" + i.ToString().Trim(),
+                           GStr_Mahntext[i], INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2,
                            GMandant);
                 }
             }
             catch (System.Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, FIMAN.Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_op", ex, ex.Message, true, true, false);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_laden_op", ex, ex.Message, true, true, false);
             }
         }
     }

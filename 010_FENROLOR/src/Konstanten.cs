@@ -12,6 +12,8 @@ namespace FENROLOR
         // Variablen
         public const bool CBoo_EURO_ZAHL_FALSE = false;
         public const bool CBoo_EURO_ZAHL_TRUE = true;
+        // Kinds of log and message lines
+        public const string ERROR = "ERROR", ERROR_KZ = "ERROR", INFO = "INFO", DEBUG_KZ = "DEBUG";
         /// <summary>
         /// Upper limit for the number of data fields of a stock record. The stock-news limit below
         /// uses the same value, 255.

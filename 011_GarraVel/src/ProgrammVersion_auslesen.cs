@@ -28,7 +28,7 @@ namespace GarraVel
     }    
     internal static void Info_Zeile(Label lbInfos, string LStr_ErrorStatus, string InfoText)
     {
-      FENROLORLogging.WriteInfoZeile_FENROLOR(Konstanten.ProgrammnameTool(), LStr_ErrorStatus, InfoText, "");
+      FIMANLogging.WriteInfoZeile_FIMAN(Konstanten.ProgrammnameTool(), LStr_ErrorStatus, InfoText, "");
       lbInfos.Text = InfoText;
     }
 

@@ -74,6 +74,27 @@ namespace HBCINet
       set { m_oContact = value; }
     }
 
+    /// <summary>
+    /// Opens a dialog for the contact, with the component asking for the PIN, and follows its
+    /// state changes in Dialog_OnStateChange. The dialog stays null when none is opened.
+    /// </summary>
+    public static void NewDialogUI(BACContact oContact)
+    {
+      try
+      {
+        m_oDialog = ((IBACContact3)oContact).NewDialogUI();
+        if (m_oDialog != null)
+        {
+          m_oDialog.OnStateChange += Dialog_OnStateChange;
+        }
+      }
+      catch (Exception ex)
+      {
+        FIMAN.FIMANLogging.WriteErrorLog("ERROR", "DDBAC_NewDialogUI", ex);
+        throw;
+      }
+    }
+
     public static bool DialogHasBeenAborted
     {
       get { return m_fDialogHasBeenAborted; }
@@ -176,8 +197,8 @@ namespace HBCINet
       BACBanking banking = new BACBankingClass();
       try
       {
-        ((IBACBanking4)banking).set_Options("ProductName", FIMAN.Konstanten.FinTS_Produktregistrierungsnummer());
-        ((IBACBanking4)banking).set_Options("CustomizeUI", FIMAN.Konstanten.FinTS_Produktregistrierungsnummer());
+        ((IBACBanking4)banking)["ProductName"] = FIMAN.Konstanten.FinTS_Produktregistrierungsnummer();
+        ((IBACBanking4)banking)["CustomizeUI"] = FIMAN.Konstanten.FinTS_Produktregistrierungsnummer();
         FIMAN.FIMANLogging.WriteErrorLog("INFO", "DDBAC_Get_FinTS_Produktregistrierungsnummer", "FinTS-Produktregistrierung wurde übertragen");
       }
       catch (Exception ex)
@@ -343,8 +364,8 @@ namespace HBCINet
       Helper.Report report = new Helper.Report();
       try
       {
-        int resultCode = ((IBACDialog)Dialog).HBCIResultCode;
-        string resultText = ((IBACDialog)Dialog).HBCIResult;
+        int resultCode = ((IBACDialog1)Dialog).HBCIResultCode;
+        string resultText = ((IBACDialog1)Dialog).HBCIResult;
         // Overwrites both the dialog's code and its text. When oSegment is given, the code is
         // collapsed to 10, 3060 or 9050.
         resultText = FormatResultDisplayString(oMsg, ref cursor, ref resultCode, oSegment);
@@ -400,7 +421,7 @@ namespace HBCINet
         // it to. This needs a non-null contact.
         if (resultText.Length > 0)
         {
-          string remainingSignatures = ((IBACContact3)m_oContact).get_Fields("RemainingSignatures");
+          string remainingSignatures = ((IBACContact3)m_oContact)["RemainingSignatures"];
           if (remainingSignatures != null && remainingSignatures.Length > 0)
           {
             resultText = string.Concat(resultText, "\r\n\r\nNoch verfügbare Signaturen mit diesem Medium: ", remainingSignatures);

@@ -17,7 +17,7 @@ namespace FENROLOR
         /// Writes the kiosk page only when the target folder exists; returns false without touching
         /// anything otherwise, true once page and header image are in place.
         /// </summary>
-        public static bool Export(KursWert[,] KursListe, SQLDatenbank LSQLServer, String LStr_Pfad, FENROLORMandant LMandant)
+        public static bool Export(KursWert[,] KursListe, SQLDatenbank LSQLServer, String LStr_Pfad, FIMANMandant LMandant)
         {
             bool recReturn = false;
             try
@@ -102,7 +102,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORExportHTML_Export", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORExportHTML_Export", ex);
                 // Errors are logged and then rethrown to the caller rather than turned into a
                 // false result.
                 throw;

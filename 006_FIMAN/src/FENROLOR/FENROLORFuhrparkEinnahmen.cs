@@ -46,7 +46,7 @@ namespace FENROLOR
         /// Updates the row whose NR equals Nr. FORDERUNG and Adresse_Schluessel are not in the SET
         /// list, so their stored values stay unchanged here.
         /// </summary>
-        public bool Change(SQLDatenbank LSQLServer, FENROLORMandant LMandant) {
+        public bool Change(SQLDatenbank LSQLServer, FIMANMandant LMandant) {
 
             string str_SQL = "Update [FuhrparkEINNAHMEN] Set ";
             str_SQL = str_SQL + "NR_FUHRPARK = @NR_FUHRPARK, ";
@@ -64,7 +64,7 @@ namespace FENROLOR
             // values as they stand at that moment.
             this.Pruefen(LSQLServer);           
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return this.Change(str_SQL, con, LMandant, LSQLServer);
         }
@@ -88,11 +88,11 @@ namespace FENROLOR
         /// Returns true only when the statement ran; on any error the exception is passed on and
         /// the connection is still closed.
         /// </summary>
-        private bool Change(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Change(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool blnReturn = false;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
@@ -104,25 +104,25 @@ namespace FENROLOR
                 
                 // The parameter names must match the placeholders in the SQL text, including
                 // @KUNDE for Adresse and @NR for the key.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, Nr_Fuhrpark));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));                     
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, Nr_Fuhrpark));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));                     
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSEINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSEINGANG));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.Nr));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.Nr));
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 // The flag records whether this call opened the connection, so conClose in finally
                 // knows what to close.
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 // An update that finds no matching NR still counts as success, because the
                 // affected row count is not checked.
@@ -138,7 +138,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return blnReturn;
@@ -151,7 +151,7 @@ namespace FENROLOR
         /// <summary>
         /// Loads every income entry of one vehicle; returns an empty list when there are none.
         /// </summary>
-        public static List<FENROLORFuhrparkEinnahmen> ReadListeNrFuhrpark(int LInt_NR_FUHRPARK, SQLDatenbank LSQLServer , FENROLORMandant LMandant)
+        public static List<FENROLORFuhrparkEinnahmen> ReadListeNrFuhrpark(int LInt_NR_FUHRPARK, SQLDatenbank LSQLServer , FIMANMandant LMandant)
         {
             List<FENROLORFuhrparkEinnahmen> ItemList = new List<FENROLORFuhrparkEinnahmen>();
 
@@ -159,10 +159,10 @@ namespace FENROLOR
             // sequence.
             string str_SQL = "Select * from FuhrparkEINNAHMEN where NR_Fuhrpark = @NR_FUHRPARK order by NR_FUHRPARK DESC";
          
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);            
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);            
             
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, LInt_NR_FUHRPARK));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, LInt_NR_FUHRPARK));
             
             return FENROLORFuhrparkEinnahmen.ReadListe(str_SQL, con, ParameterListe, LSQLServer, LMandant);
         }
@@ -171,27 +171,27 @@ namespace FENROLOR
         /// Shared reader for list queries. The parameters are rebuilt on the new command, since one
         /// DbParameter cannot belong to two commands.
         /// </summary>
-        private static List<FENROLORFuhrparkEinnahmen> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static List<FENROLORFuhrparkEinnahmen> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORFuhrparkEinnahmen> ItemList = new List<FENROLORFuhrparkEinnahmen>();
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.Connection = con;
 
             bool blnOpen = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 cmd.CommandText = LStrSQL;             
 
                 foreach (DbParameter DBP in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
                 }
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -215,7 +215,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return ItemList;
@@ -231,26 +231,26 @@ namespace FENROLOR
             try
             {
 
-                this.Nr = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
+                this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
 
-                this.Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                this.Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
                 // Waehrung has to be read before the amounts, because their currency factor
                 // depends on it.
-                this.Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
-                this.Adresse = FENROLORDatenbank.StringMyDataReader(myDataReader, "KUNDE");
+                this.Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                this.Adresse = FIMANDatenbank.StringMyDataReader(myDataReader, "KUNDE");
                 
-                this.ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                this.ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
 
                 // Example: with a stored value of 100 and a factor of 2, FORDERUNG becomes 50.
-                this.FORDERUNG = (FENROLORDatenbank.DoubleMyDataReader(myDataReader, "FORDERUNG") / Helper.WaehrungsFaktor(this.Waehrung));
-                this.EINGANG = (FENROLORDatenbank.DoubleMyDataReader(myDataReader, "EINGANG") / Helper.WaehrungsFaktor(this.Waehrung));
-                this.RÜCKSTAND = (FENROLORDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND") / Helper.WaehrungsFaktor(this.Waehrung));
+                this.FORDERUNG = (FIMANDatenbank.DoubleMyDataReader(myDataReader, "FORDERUNG") / Helper.WaehrungsFaktor(this.Waehrung));
+                this.EINGANG = (FIMANDatenbank.DoubleMyDataReader(myDataReader, "EINGANG") / Helper.WaehrungsFaktor(this.Waehrung));
+                this.RÜCKSTAND = (FIMANDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND") / Helper.WaehrungsFaktor(this.Waehrung));
 
-                this.DATUM_FORDERUNG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
-                this.DATUM_ZAHLUNGSEINGANG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSEINGANG");
-                this.KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                this.KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                this.DATUM_FORDERUNG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
+                this.DATUM_ZAHLUNGSEINGANG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSEINGANG");
+                this.KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                this.KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
                 
                 blnReturn = true;
             }
@@ -267,11 +267,11 @@ namespace FENROLOR
         /// Reads into this object; when several rows match, the last row wins. Returns its Nr, or 0
         /// when nothing is found.
         /// </summary>
-        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             int Re = 0;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.Connection = con;
 
@@ -280,14 +280,14 @@ namespace FENROLOR
             {
                 cmd.CommandText = LStr_SQL;
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 foreach (DbParameter DBP in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
                 }
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -308,7 +308,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return Re;
@@ -317,14 +317,14 @@ namespace FENROLOR
         /// <summary>
         /// Loads one entry by NR into this instance and returns its Nr, or 0 when no row exists.
         /// </summary>
-        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string str_SQL = "Select * from [FuhrparkEINNAHMEN] where NR = @NR";
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
             return this.Read(str_SQL, ParameterListe, con, LSQLServer, LMandant);
         }
 
@@ -336,7 +336,7 @@ namespace FENROLOR
         /// Inserts a new row. Nr is not passed, so the database assigns it, and this object's Nr is
         /// left as it was.
         /// </summary>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
 
             string str_SQL = "INSERT INTO [FuhrparkEINNAHMEN] (";
@@ -370,7 +370,7 @@ namespace FENROLOR
             this.Pruefen(LSQLServer);
 
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return this.Add(str_SQL, con, LMandant, LSQLServer);
         }
@@ -379,11 +379,11 @@ namespace FENROLOR
         /// Same pattern as Change: true on success, exceptions passed on, connection closed in
         /// finally.
         /// </summary>
-        private bool Add(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Add(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool blnReturn = false;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
@@ -393,26 +393,26 @@ namespace FENROLOR
             try
             {
                 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, Nr_Fuhrpark));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, Nr_Fuhrpark));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
               
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@FORDERUNG", DbType.Double, LSQLServer, FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@FORDERUNG", DbType.Double, LSQLServer, FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSEINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSEINGANG));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ADRESSE_Schluessel", DbType.Int32, LSQLServer, Adresse_Schluessel));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ADRESSE_Schluessel", DbType.Int32, LSQLServer, Adresse_Schluessel));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 cmd.ExecuteNonQuery();
 
@@ -426,7 +426,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return blnReturn;

@@ -34,7 +34,7 @@ namespace FENROLOR
         /// <summary>
         /// Inserts a new reading; the database assigns NR, and this object's Nr does not change.
         /// </summary>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string str_SQL = "INSERT INTO FuhrparkZAEHLER (";
             str_SQL = str_SQL + "NR_Fuhrpark ,";
@@ -57,7 +57,7 @@ namespace FENROLOR
             // Trim before the parameters are created so that the stored values fit their columns.
             this.Pruefen(LSQLServer);
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return this.Add(str_SQL, con, LMandant, LSQLServer);
         }
@@ -74,11 +74,11 @@ namespace FENROLOR
             ZAEHLER_NUMMER = Help.LaengePruefung(ZAEHLER_NUMMER, 40);
         }
 
-        private bool Add(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Add(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool blnReturn = false;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
@@ -87,20 +87,20 @@ namespace FENROLOR
 
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, Nr_Fuhrpark));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_BESCHREIBUNG", DbType.String, LSQLServer, ZAEHLER_BESCHREIBUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@EINHEIT", DbType.String, LSQLServer, EINHEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_NUMMER", DbType.String, LSQLServer, ZAEHLER_NUMMER));                               
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_STAND_ALT", DbType.Double, LSQLServer, ZAEHLER_STAND_ALT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_STAND_NEU", DbType.Double, LSQLServer, ZAEHLER_STAND_NEU));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM", DbType.DateTime, LSQLServer, DATUM));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, Nr_Fuhrpark));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_BESCHREIBUNG", DbType.String, LSQLServer, ZAEHLER_BESCHREIBUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEIT", DbType.String, LSQLServer, EINHEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_NUMMER", DbType.String, LSQLServer, ZAEHLER_NUMMER));                               
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_STAND_ALT", DbType.Double, LSQLServer, ZAEHLER_STAND_ALT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_STAND_NEU", DbType.Double, LSQLServer, ZAEHLER_STAND_NEU));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM", DbType.DateTime, LSQLServer, DATUM));
                
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 // The flag records whether this call opened the connection, so conClose in finally
                 // knows what to close.
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
 
 
@@ -116,7 +116,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
 
@@ -133,7 +133,7 @@ namespace FENROLOR
         /// Updates every column of the row with NR = Nr. Matching no row is not treated as an
         /// error.
         /// </summary>
-        public bool Change(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
 
             string str_SQL = "Update FuhrparkZAEHLER set ";
@@ -150,17 +150,17 @@ namespace FENROLOR
 
             this.Pruefen(LSQLServer);
            
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return this.Change(str_SQL, con, LMandant, LSQLServer);
         }
 
 
-        private bool Change(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Change(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool blnReturn = false;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
@@ -169,19 +169,19 @@ namespace FENROLOR
 
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, Nr_Fuhrpark));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_BESCHREIBUNG", DbType.String, LSQLServer, ZAEHLER_BESCHREIBUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@EINHEIT", DbType.String, LSQLServer, EINHEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_NUMMER", DbType.String, LSQLServer, ZAEHLER_NUMMER));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_STAND_ALT", DbType.Double, LSQLServer, ZAEHLER_STAND_ALT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ZAEHLER_STAND_NEU", DbType.Double, LSQLServer, ZAEHLER_STAND_NEU));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM", DbType.DateTime, LSQLServer, DATUM));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.Nr));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, Nr_Fuhrpark));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_BESCHREIBUNG", DbType.String, LSQLServer, ZAEHLER_BESCHREIBUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEIT", DbType.String, LSQLServer, EINHEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_NUMMER", DbType.String, LSQLServer, ZAEHLER_NUMMER));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_STAND_ALT", DbType.Double, LSQLServer, ZAEHLER_STAND_ALT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZAEHLER_STAND_NEU", DbType.Double, LSQLServer, ZAEHLER_STAND_NEU));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM", DbType.DateTime, LSQLServer, DATUM));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.Nr));
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
 
 
@@ -194,12 +194,12 @@ namespace FENROLOR
             {
                 blnReturn = false;
                 // Logs the error before rethrowing, so the caller still receives the exception.
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_change", ee);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_change", ee);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return blnReturn;
@@ -216,7 +216,7 @@ namespace FENROLOR
         /// Readings of one vehicle, newest first. Pass a year greater than 0 to keep only that
         /// calendar year; 0 or less returns all years.
         /// </summary>
-        public static List<FENROLORFuhrparkZaehler> ReadListeNrFuhrpark(int LInt_Nr_Fuhrpark, int LInt_Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORFuhrparkZaehler> ReadListeNrFuhrpark(int LInt_Nr_Fuhrpark, int LInt_Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // This list is not used; ReadListe builds the list that is returned.
             List<FENROLORFuhrparkZaehler> ItemList = new List<FENROLORFuhrparkZaehler>();
@@ -224,7 +224,7 @@ namespace FENROLOR
             string str_SQL = "Select * from [FuhrparkZAEHLER] where NR_Fuhrpark = @NR_Fuhrpark order by DATUM DESC";
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, LInt_Nr_Fuhrpark));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR_Fuhrpark", DbType.Int32, LSQLServer, LInt_Nr_Fuhrpark));
             if (LInt_Jahr > 0)
             {
                 str_SQL = "Select * from [FuhrparkZAEHLER] where NR_Fuhrpark = @NR_Fuhrpark and DATUM >= @DatumVon1 and DATUM <= @DatumVon2 order by DATUM DESC";
@@ -234,15 +234,15 @@ namespace FENROLOR
                 // Bis falls at midnight at the start of 31 December, so readings later that same
                 // day are left out when DATUM holds a time.
                 DateTime Bis = DateTime.Parse("31.12." + LInt_Jahr.ToString());
-                ParameterListe.Add(FENROLORDatenbank.Parameter("@DatumVon1", DbType.DateTime, LSQLServer, Von));
-                ParameterListe.Add(FENROLORDatenbank.Parameter("@DatumVon2", DbType.DateTime, LSQLServer, Bis));
+                ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon1", DbType.DateTime, LSQLServer, Von));
+                ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon2", DbType.DateTime, LSQLServer, Bis));
             }
             else
             {
                 str_SQL = "Select * from [FuhrparkZAEHLER] where NR_Fuhrpark = @NR_Fuhrpark order by DATUM DESC";
             }
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return FENROLORFuhrparkZaehler.ReadListe(str_SQL, con, ParameterListe, LSQLServer, LMandant);
         }
@@ -251,27 +251,27 @@ namespace FENROLOR
         /// Shared reader for list queries; every row read is returned. Errors are logged and then
         /// thrown again.
         /// </summary>
-        private static List<FENROLORFuhrparkZaehler> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static List<FENROLORFuhrparkZaehler> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORFuhrparkZaehler> ItemList = new List<FENROLORFuhrparkZaehler>();
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.Connection = con;
 
             bool blnOpen = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 cmd.CommandText = LStrSQL;
 
                 foreach (DbParameter DBP in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
                 }
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -289,12 +289,12 @@ namespace FENROLOR
             }
             catch (Exception ee)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_readListe", ee);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_readListe", ee);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return ItemList;
@@ -310,22 +310,22 @@ namespace FENROLOR
 
             try
             {
-                this.Nr = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");               
+                this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");               
 
-                this.ZAEHLER_BESCHREIBUNG = FENROLORDatenbank.StringMyDataReader(myDataReader, "ZAEHLER_BESCHREIBUNG");
-                this.ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
-                this.EINHEIT = FENROLORDatenbank.StringMyDataReader(myDataReader, "EINHEIT");
-                this.ZAEHLER_NUMMER = FENROLORDatenbank.StringMyDataReader(myDataReader, "ZAEHLER_NUMMER");
-                this.ZAEHLER_STAND_ALT = (FENROLORDatenbank.DoubleMyDataReader(myDataReader, "ZAEHLER_STAND_ALT"));
-                this.ZAEHLER_STAND_NEU = (FENROLORDatenbank.DoubleMyDataReader(myDataReader, "ZAEHLER_STAND_NEU"));
+                this.ZAEHLER_BESCHREIBUNG = FIMANDatenbank.StringMyDataReader(myDataReader, "ZAEHLER_BESCHREIBUNG");
+                this.ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                this.EINHEIT = FIMANDatenbank.StringMyDataReader(myDataReader, "EINHEIT");
+                this.ZAEHLER_NUMMER = FIMANDatenbank.StringMyDataReader(myDataReader, "ZAEHLER_NUMMER");
+                this.ZAEHLER_STAND_ALT = (FIMANDatenbank.DoubleMyDataReader(myDataReader, "ZAEHLER_STAND_ALT"));
+                this.ZAEHLER_STAND_NEU = (FIMANDatenbank.DoubleMyDataReader(myDataReader, "ZAEHLER_STAND_NEU"));
 
-                this.DATUM = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM");
+                this.DATUM = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM");
                 
                 blnReturn = true;
             }
             catch (Exception ee)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_auslesen", ee);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_auslesen", ee);
                 throw;
             }
             return blnReturn;
@@ -337,11 +337,11 @@ namespace FENROLOR
         /// Reads into this object; the last matching row wins. Returns its Nr, or 0 when nothing is
         /// found.
         /// </summary>
-        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             int Re = 0;
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             cmd.Connection = con;
 
@@ -351,14 +351,14 @@ namespace FENROLOR
                 cmd.CommandText = LStr_SQL;
               
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 foreach (DbParameter DBP in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(DBP.ParameterName, DBP.DbType, LSQLServer, DBP.Value));
                 }
 
-                blnOpen = FENROLORDatenbank.conOpen(con);
+                blnOpen = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -375,12 +375,12 @@ namespace FENROLOR
             catch (Exception ee)
             {
                 Re = 0;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_read", ee);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORFuhrparkZaehler_read", ee);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(blnOpen, con);
+                FIMANDatenbank.conClose(blnOpen, con);
             }
 
             return Re;
@@ -389,14 +389,14 @@ namespace FENROLOR
         /// <summary>
         /// Loads one reading by NR into this instance and returns its Nr, or 0 when no row exists.
         /// </summary>
-        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string str_SQL = "Select * from [FuhrparkZAEHLER] where NR = @NR";
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
             return this.Read(str_SQL, ParameterListe, con, LSQLServer, LMandant);
 
         }

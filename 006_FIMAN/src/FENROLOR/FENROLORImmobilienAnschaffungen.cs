@@ -39,7 +39,7 @@ namespace FENROLOR
         /// selects. It returns true on success; any failure is logged and rethrown instead of
         /// returning false.
         /// </summary>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // Builds the INSERT statement. Nr is not among the columns, so the database has to
             // supply the key. The column list and the Values list must stay in the same order.
@@ -73,7 +73,7 @@ namespace FENROLOR
             // values that Add then writes.
             Pruefen(LSQLServer);
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return Add(LStr_SQL, con, LMandant,LSQLServer);
         }
@@ -93,10 +93,10 @@ namespace FENROLOR
             KONTO_HABEN = Help.LaengePruefung(KONTO_HABEN, 15);
 
         }
-        private bool Add(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Add(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool LBol_Return = false;
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
             bool LBol_OpenConnection = false;
@@ -104,24 +104,24 @@ namespace FENROLOR
             {
                 // The Add and Change methods write the amounts as they are held in the properties,
                 // with no currency factor. Only reading applies the factor.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 // conOpen reports whether it opened the connection. conClose gets that flag, so a
                 // connection that was already open when the method began is left open.
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 cmd.ExecuteNonQuery();
                 LBol_Return = true;
@@ -130,14 +130,14 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LBol_Return = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Add", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Add", e);
                 // The exception is rethrown after logging, so a false return never reaches the
                 // caller. The assignment to false only matters if the rethrow is removed.
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LBol_Return;
@@ -146,29 +146,29 @@ namespace FENROLOR
         /// This overload takes a SqlCeConnection and passes parameters without a DbType, leaving
         /// the type to the value itself.
         /// </summary>
-        private bool Add(string LStr_SQL, SqlCeConnection con, FENROLORMandant LMandant)
+        private bool Add(string LStr_SQL, SqlCeConnection con, FIMANMandant LMandant)
         {
             bool LBol_Return = false;
             SqlCeCommand cmd = new SqlCeCommand(LStr_SQL, con);
             bool LBol_OpenConnection = false;
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_IMMOBILIE", Nr_Immobilie));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@QUELLE", QUELLE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@AUSGABE", AUSGABE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@VERBINDLICHKEIT", VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", RÜCKSTAND_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DATUM_ZAHLUNGSAUSGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", Nr_Immobilie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", QUELLE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", GEZAHLTE_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DATUM_ZAHLUNGSAUSGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", KONTO_HABEN));
                 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 cmd.ExecuteNonQuery();
                 LBol_Return = true;
@@ -177,12 +177,12 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LBol_Return = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Add", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Add", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LBol_Return;
@@ -191,35 +191,35 @@ namespace FENROLOR
         /// Updates the row matching Nr with every column. Like Add, it returns true or rethrows
         /// after logging.
         /// </summary>
-        private bool Change(string LStr_SQL, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private bool Change(string LStr_SQL, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool LBol_Return = false;
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = LStr_SQL;
             cmd.Connection = con;
             bool LBol_OpenConnection = false;
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
                 // The @NR parameter is added last, and it feeds the WHERE clause, not a SET
                 // column.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, Nr));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, Nr));
 
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 cmd.ExecuteNonQuery();
                 LBol_Return = true;
@@ -228,17 +228,17 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LBol_Return = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Change", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Change", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LBol_Return;
         }
-        private bool Change(string LStr_SQL, SqlCeConnection con, FENROLORMandant LMandant)
+        private bool Change(string LStr_SQL, SqlCeConnection con, FIMANMandant LMandant)
         {
             bool LBol_Return = false;
             SqlCeCommand cmd = new SqlCeCommand(LStr_SQL, con);
@@ -247,24 +247,24 @@ namespace FENROLOR
             try
             {
                 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_IMMOBILIE", Nr_Immobilie));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@QUELLE", QUELLE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@AUSGABE", AUSGABE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@VERBINDLICHKEIT", VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", RÜCKSTAND_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_FORDERUNG", DATUM_FORDERUNG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DATUM_ZAHLUNGSAUSGANG));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", KONTO_HABEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", Nr));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", Nr_Immobilie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", QUELLE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", GEZAHLTE_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DATUM_FORDERUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DATUM_ZAHLUNGSAUSGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", Nr));
 
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 cmd.ExecuteNonQuery();
                 LBol_Return = true;
@@ -273,17 +273,17 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LBol_Return = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Change", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Change", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LBol_Return;
         }
-        public bool Change(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string LStr_SQL = "Update ANSCHAFFUNGEN set ";
             LStr_SQL += "NR_IMMOBILIE = @NR_IMMOBILIE,";
@@ -305,7 +305,7 @@ namespace FENROLOR
             // values are the ones that get written.
             Pruefen(LSQLServer);
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
             return Change(LStr_SQL, con, LMandant, LSQLServer);
         }
@@ -313,15 +313,15 @@ namespace FENROLOR
         /// Returns every record for one property, newest claim date first. It returns an empty list
         /// when there are no rows, never null.
         /// </summary>
-        public static List<FENROLORImmobilienAnschaffungen> ReadListeNrImmobilie(int LInt_Nr_Immobilie, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORImmobilienAnschaffungen> ReadListeNrImmobilie(int LInt_Nr_Immobilie, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORImmobilienAnschaffungen> LList_Return = new List<FENROLORImmobilienAnschaffungen>();
 
             string LStr_SQL = "Select * from ANSCHAFFUNGEN where NR_IMMOBILIE = @NR_IMMOBILIE order by DATUM_FORDERUNG DESC";
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, LInt_Nr_Immobilie));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, LInt_Nr_Immobilie));
 
             return ReadListe(LStr_SQL, con, ParameterListe, LMandant, LSQLServer);
 
@@ -331,41 +331,41 @@ namespace FENROLOR
         /// Loads the row whose NR equals LInt_Nr into this instance. It returns the loaded Nr, or 0
         /// when no row matched, in which case the properties keep their old values.
         /// </summary>
-        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public int Read(int LInt_Nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // NR selects at most one row, but if several rows matched, the loop would leave the
             // last row read, which is the one with the oldest DATUM_FORDERUNG.
             string LStr_SQL = string.Format("Select * from ANSCHAFFUNGEN where NR = @NR order by DATUM_FORDERUNG DESC");
 
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
 
             return Read(LStr_SQL, ParameterListe, con, LMandant, LSQLServer);
         }
         /// <summary>
-        /// The parameters are rebuilt through FENROLORDatenbank.Parameter for this engine, instead
+        /// The parameters are rebuilt through FIMANDatenbank.Parameter for this engine, instead
         /// of reusing the given objects. A DbParameter can belong to only one command's collection.
         /// </summary>
-        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private int Read(string LStr_SQL, List<DbParameter> ParameterListe, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             int LInt_Return = 0;
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = con;
             bool LBol_OpenConnection = false;
             try
             {
                 cmd.CommandText = LStr_SQL;
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 foreach (DbParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 // The reader is not closed here. The connection is closed in finally through
@@ -384,12 +384,12 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LInt_Return = 0;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LInt_Return;
@@ -399,7 +399,7 @@ namespace FENROLOR
         /// This is the SqlClient version of Read. It returns the last Nr read, or 0 when no row was
         /// found.
         /// </summary>
-        private int Read(string LStr_SQL, List<SqlParameter> ParameterListe, SqlConnection con, FENROLORMandant LMandant)
+        private int Read(string LStr_SQL, List<SqlParameter> ParameterListe, SqlConnection con, FIMANMandant LMandant)
         {
             int LInt_Return = 0;
             SqlCommand cmd = new SqlCommand();
@@ -408,16 +408,16 @@ namespace FENROLOR
             try
             {
                 cmd.CommandText = LStr_SQL;
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 foreach (SqlParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.SqlDbType, LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.SqlDbType, LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 SqlDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -432,12 +432,12 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LInt_Return = 0;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LInt_Return;
@@ -447,7 +447,7 @@ namespace FENROLOR
         /// This is the SQL Server Compact version of Read, with the same return rule as the other
         /// Read overloads.
         /// </summary>
-        private int Read(string LStr_SQL, List<SqlCeParameter> ParameterListe, SqlCeConnection con, FENROLORMandant LMandant)
+        private int Read(string LStr_SQL, List<SqlCeParameter> ParameterListe, SqlCeConnection con, FIMANMandant LMandant)
         {
             int LInt_Return = 0;
             SqlCeCommand cmd = new SqlCeCommand();
@@ -456,16 +456,16 @@ namespace FENROLOR
             try
             {
                 cmd.CommandText = LStr_SQL;
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
 
                 foreach (SqlCeParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 SqlCeDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -480,12 +480,12 @@ namespace FENROLOR
             catch (Exception e)
             {
                 LInt_Return = 0;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Read", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LInt_Return;
@@ -495,11 +495,11 @@ namespace FENROLOR
         /// Builds a new instance for each row, so the records in the list share no state. A row is
         /// added only when Auslesen succeeds; a failure throws and ends the whole read.
         /// </summary>
-        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe,FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, DbConnection con, List<DbParameter> ParameterListe,FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             List<FENROLORImmobilienAnschaffungen> LList_Rückgabe = new List<FENROLORImmobilienAnschaffungen>();
 
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = con;
             bool LBol_OpenConnection = false;
             try
@@ -507,18 +507,18 @@ namespace FENROLOR
 
                 // The timeout is set before CommandText. The order makes no difference here, as
                 // long as both are set before ExecuteReader.
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStrSQL;
                
 
                 foreach (DbParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer,LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer,LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 DbDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -537,12 +537,12 @@ namespace FENROLOR
             }
             catch (Exception e)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_ReadListe", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_ReadListe", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LList_Rückgabe;
@@ -551,7 +551,7 @@ namespace FENROLOR
         /// This is the SqlClient version of ReadListe. SqlParameter keeps its SqlDbType when it is
         /// rebuilt for the new command.
         /// </summary>
-        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, SqlConnection con, List<SqlParameter> ParameterListe, FENROLORMandant LMandant)
+        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, SqlConnection con, List<SqlParameter> ParameterListe, FIMANMandant LMandant)
         {
             List<FENROLORImmobilienAnschaffungen> LList_Rückgabe = new List<FENROLORImmobilienAnschaffungen>();
 
@@ -561,18 +561,18 @@ namespace FENROLOR
             try
             {
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStrSQL;
                 
 
                 foreach (SqlParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.SqlDbType, LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.SqlDbType, LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 SqlDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -591,12 +591,12 @@ namespace FENROLOR
             }
             catch (Exception e)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_ReadListe", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_ReadListe", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LList_Rückgabe;
@@ -605,7 +605,7 @@ namespace FENROLOR
         /// This is the SQL Server Compact version of ReadListe. Its parameters are rebuilt from
         /// name and value only.
         /// </summary>
-        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, SqlCeConnection con, List<SqlCeParameter> ParameterListe, FENROLORMandant LMandant)
+        private static List<FENROLORImmobilienAnschaffungen> ReadListe(string LStrSQL, SqlCeConnection con, List<SqlCeParameter> ParameterListe, FIMANMandant LMandant)
         {
             List<FENROLORImmobilienAnschaffungen> LList_Rückgabe = new List<FENROLORImmobilienAnschaffungen>();
 
@@ -615,18 +615,18 @@ namespace FENROLOR
             try
             {
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStrSQL;
                 
 
                 foreach (SqlCeParameter LParameter in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.Value));
 
                 }
 
 
-                LBol_OpenConnection = FENROLORDatenbank.conOpen(con);
+                LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
                 SqlCeDataReader myDataReader;
                 myDataReader = cmd.ExecuteReader();
@@ -647,12 +647,12 @@ namespace FENROLOR
             {
                 // This log key uses a colon, unlike the underscore in the other overloads.
                 // Searches of the error log must allow for both forms.
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen:ReadListe", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen:ReadListe", e);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(LBol_OpenConnection, con);
+                FIMANDatenbank.conClose(LBol_OpenConnection, con);
             }
 
             return LList_Rückgabe;
@@ -665,36 +665,36 @@ namespace FENROLOR
                 // Fills this instance's properties from the reader's current row. On any read or
                 // conversion error it logs and rethrows, so the true return value is the only
                 // outcome that reaches the caller.
-                Nr = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
-                QUELLE = FENROLORDatenbank.StringMyDataReader(myDataReader, "QUELLE");
-                ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
+                ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
                 // Waehrung must be read before the amounts, because every amount below is divided
                 // by the factor for that currency. Reading the amounts first would divide by the
                 // factor of the previous row or of the default value.
-                AUSGABE = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
+                AUSGABE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
                 // The stored liability is divided by the same currency factor as the expense, so
                 // all four amounts on one record share one scale. For example, a stored 1000 with
                 // a factor of 2 is read as 500.
-                VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
                 // The paid part is scaled the same way as the total liability. This keeps the paid
                 // and outstanding parts comparable to the total after reading.
-                GEZAHLTE_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                GEZAHLTE_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
                 // The outstanding part is read as stored and only scaled. It is not recomputed
                 // from the total and the paid part, so it can differ from their difference if the
                 // stored values disagree.
-                RÜCKSTAND_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                DATUM_FORDERUNG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
-                DATUM_ZAHLUNGSAUSGANG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
-                KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                RÜCKSTAND_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                DATUM_FORDERUNG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
+                DATUM_ZAHLUNGSAUSGANG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
+                KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
 
                 LBol_Rückgabe = true;
             }
             catch (Exception e)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
                 throw;
             }
 
@@ -705,28 +705,28 @@ namespace FENROLOR
             bool LBol_Rückgabe = false;
             try
             {
-                Nr = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
-                QUELLE = FENROLORDatenbank.StringMyDataReader(myDataReader, "QUELLE");
-                ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
+                ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
                 // This does the same currency scaling as the DbDataReader overload, and Waehrung
                 // is read first for the same reason. Keep the three Auslesen overloads in step
                 // when a column changes.
-                AUSGABE = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
-                VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                GEZAHLTE_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                RÜCKSTAND_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                DATUM_FORDERUNG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
-                DATUM_ZAHLUNGSAUSGANG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
-                KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                AUSGABE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
+                VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                GEZAHLTE_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                RÜCKSTAND_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                DATUM_FORDERUNG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
+                DATUM_ZAHLUNGSAUSGANG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
+                KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
 
                 LBol_Rückgabe = true;
             }
             catch (Exception e)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
                 throw;
             }
 
@@ -737,27 +737,27 @@ namespace FENROLOR
             bool LBol_Rückgabe = false;
             try
             {
-                Nr = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
-                QUELLE = FENROLORDatenbank.StringMyDataReader(myDataReader, "QUELLE");
-                ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
+                ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
                 // This does the same currency scaling as the other Auslesen overloads. Waehrung
                 // must already be set from the current row.
-                AUSGABE = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
-                VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                GEZAHLTE_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                RÜCKSTAND_VERBINDLICHKEIT = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
-                DATUM_FORDERUNG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
-                DATUM_ZAHLUNGSAUSGANG = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
-                KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                AUSGABE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
+                VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                GEZAHLTE_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                RÜCKSTAND_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "RÜCKSTAND_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
+                DATUM_FORDERUNG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_FORDERUNG");
+                DATUM_ZAHLUNGSAUSGANG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ZAHLUNGSAUSGANG");
+                KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
 
                 LBol_Rückgabe = true;
             }
             catch (Exception e)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORImmobilienAnschaffungen_Auslesen", e);
                 throw;
             }
 

@@ -20,7 +20,7 @@ namespace FENROLOR
         /// <param name="LSQLServer">SQLDatenbank: Art der SQL-Datenbank</param>
         /// <param name="LStr_SortierungRichtung">String: Gibt die Sortierung an </param>
         /// <param name="LInt_MaximaleAnzahl">Integer: Gibt an wie viele Datenspätze maximal zurückgegeben werden. 0= Keine Begrenzung</param>
-        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_Suchbegriff, string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant, string LStr_SortierungRichtung, int LInt_MaximaleAnzahl)
+        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_Suchbegriff, string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant, string LStr_SortierungRichtung, int LInt_MaximaleAnzahl)
         {
             // The row limit is built into the SQL text because TOP does not take a parameter here.
             // It is safe to concatenate only because the value is an int. A value of 0 or below
@@ -57,24 +57,24 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
 
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff1", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff1", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
                 // Parameters are matched by name, so their order in this list does not have to
                 // follow the order of the placeholders.
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff5", System.Data.DbType.Double, LSQLServer, LDbl_Suchbegriff));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff2", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff3", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff4", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff5", System.Data.DbType.Double, LSQLServer, LDbl_Suchbegriff));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff2", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff3", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff4", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
                 // The error is logged and then rethrown, so callers still receive the original
                 // exception.
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
                 throw;
             }
             return Liste;
@@ -87,7 +87,7 @@ namespace FENROLOR
         /// <param name="LSQLServer">SQLDatenbank: Art der SQL-Datenbank</param>
         /// <param name="LStr_SortierungRichtung">String: Gibt die Sortierung an </param>
         /// <param name="LInt_MaximaleAnzahl">Integer: Gibt an wie viele Datenspätze maximal zurückgegeben werden. 0= Keine Begrenzung</param>
-        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant, string LStr_SortierungRichtung, int LInt_MaximaleAnzahl)
+        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant, string LStr_SortierungRichtung, int LInt_MaximaleAnzahl)
         {
             // This overload has no search text and returns every booking of the year, up to the
             // limit if one is given.
@@ -109,15 +109,15 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
 
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
                 throw;
             }
             return Liste;
@@ -126,7 +126,7 @@ namespace FENROLOR
         /// <summary>
         ///  SQL-Satz um die Liste mit Suchbegriff im Journal über alle Jahre zu suchen
         /// </summary>
-        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_Suchbegriff, string LStr_SortierSpalte, SQLDatenbank LSQLServer, FENROLORMandant LMandant, string LStr_SortierungRichtung)
+        public static List<FENROLORJournal> ReadListeSuchbegriff(string LStr_Suchbegriff, string LStr_SortierSpalte, SQLDatenbank LSQLServer, FIMANMandant LMandant, string LStr_SortierungRichtung)
         {
             // This overload searches across all booking years and has no row limit.
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
@@ -146,18 +146,18 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff1", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff5", System.Data.DbType.Double, LSQLServer, LDbl_Suchbegriff));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff2", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff3", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Suchbegriff4", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff1", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff5", System.Data.DbType.Double, LSQLServer, LDbl_Suchbegriff));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff2", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff3", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Suchbegriff4", System.Data.DbType.String, LSQLServer, "%" + LStr_Suchbegriff + "%"));
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeSuchbegriff", ex);
                 throw;
             }
             return Liste;
@@ -166,7 +166,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Satz um die Liste aller Journal-Eintäge einzulesen
         /// </summary>
-        public static List<FENROLORJournal> ReadListeTemporary(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORJournal> ReadListeTemporary(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
 
@@ -177,7 +177,7 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 // The parameter list is empty because the query has no placeholders. ReadListe
                 // still expects a list, not null.
                 List<DbParameter> Parameterliste = new List<DbParameter>();
@@ -185,7 +185,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeTemporary", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeTemporary", ex);
                 throw;
             }
             return Liste;
@@ -197,7 +197,7 @@ namespace FENROLOR
         /// <param name="LStr_SortierSpalte">String: Spalte nach der sortiert werden soll</param>
         /// <param name="LSQLServer">SQLDatenbank: Art der SQL-Datenbank</param>
         /// <param name="LStr_SortierungRichtung">String: Gibt die Sortierung an </param>
-        public static List<FENROLORJournal> ReadListeAdresse(int Adresse_Schluessel, string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant, string LStr_SortierungRichtung)
+        public static List<FENROLORJournal> ReadListeAdresse(int Adresse_Schluessel, string LStr_SortierSpalte, string LStr_Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant, string LStr_SortierungRichtung)
         {
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
 
@@ -211,15 +211,15 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeAdresse", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeAdresse", ex);
                 throw;
             }
             return Liste;
@@ -228,7 +228,7 @@ namespace FENROLOR
         /// <summary>
         ///  SQL-Satz um die Liste die letzten 15 Buchungen einzulesen
         /// </summary>
-        public static List<FENROLORJournal> ReadListeLast15Buchungen(string LStr_Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORJournal> ReadListeLast15Buchungen(string LStr_Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
             try
@@ -241,15 +241,15 @@ namespace FENROLOR
                 sql += " order by jo_ID DESC";
 
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
 
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeLast15Buchungen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeLast15Buchungen", ex);
                 throw;
             }
             return Liste;
@@ -258,7 +258,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Satz um die Liste aller Journal-Eintäge einzulesen
         /// </summary>
-        public static List<FENROLORJournal> ReadListeLastBuchungenDatum(string LStr_Jahr, DateTime LDat_Datum, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORJournal> ReadListeLastBuchungenDatum(string LStr_Jahr, DateTime LDat_Datum, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
             try
@@ -272,16 +272,16 @@ namespace FENROLOR
                 sql += " ORDER by jo_ID DESC";
 
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 List<DbParameter> Parameterliste = new List<DbParameter>();
-                Parameterliste.Add(FENROLORDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
-                Parameterliste.Add(FENROLORDatenbank.Parameter("@Datum", System.Data.DbType.DateTime, LSQLServer, LDat_Datum));
+                Parameterliste.Add(FIMANDatenbank.Parameter("Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Jahr));
+                Parameterliste.Add(FIMANDatenbank.Parameter("@Datum", System.Data.DbType.DateTime, LSQLServer, LDat_Datum));
 
                 Liste = ReadListe(sql, Parameterliste, con, LMandant, LSQLServer);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeLastBuchungenDatum", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListeLastBuchungenDatum", ex);
                 throw;
             }
             return Liste;
@@ -301,39 +301,39 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Satz um die Liste der Journal-Einträge einzulesen
         /// </summary>
-        private static List<FENROLORJournal> ReadListe(string LStrSQL, List<DbParameter> ParameterListe, DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private static List<FENROLORJournal> ReadListe(string LStrSQL, List<DbParameter> ParameterListe, DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             // booOffen records what conOpen reports. It is handed back to conClose so the close
             // step can match the open step.
             bool booOffen = false;
             List<FENROLORJournal> Liste = new List<FENROLORJournal>();
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             // Each parameter is rebuilt on this command instead of adding the caller's object. A
             // DbParameter cannot belong to two parameter collections.
             foreach (System.Data.Common.DbParameter PLocal in ParameterListe)
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter(PLocal.ParameterName, PLocal.DbType, LSQLServer, PLocal.Value));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter(PLocal.ParameterName, PLocal.DbType, LSQLServer, PLocal.Value));
             }
             cmd.Connection = con;
 
             try
             {
                 // The timeout is set per client before the command runs.
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStrSQL;
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 Liste = Auslesen(cmd);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListe", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:ReadListe", ex);
                 throw;
             }
             finally
             {
                 // conClose runs in finally, so the connection is handled on both success and
                 // error.
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return Liste;
         }
@@ -367,7 +367,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:Auslesen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:Auslesen", ex);
                 throw;
             }
 
@@ -566,7 +566,7 @@ namespace FENROLOR
         /// <summary> 
         /// SQL-Statement um einen Eintrag zu schreiben
         /// </summary>
-        public int Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public int Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // A value of 0 is returned only if no exception occurs before the identity is read.
             // Failures are rethrown.
@@ -574,7 +574,7 @@ namespace FENROLOR
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 // The private overload opens and closes the connection itself.
                 LInt_ID = Add(con, LMandant, LSQLServer);
             }
@@ -588,13 +588,13 @@ namespace FENROLOR
         /// <summary> 
         /// SQL-Statement um einen temporären Eintrag zu schreiben
         /// </summary>
-        public int AddTemporary(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public int AddTemporary(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             int LInt_ID = 0;
             try
             {
                 // SQLServerCE Verbindung öffnen
-                var con = FENROLORDatenbank.GetConnection(LSQLServer);
+                var con = FIMANDatenbank.GetConnection(LSQLServer);
                 // This is the same flow as Add, but it writes to FiBuJournalTemporary.
                 LInt_ID = AddTemporary(con, LMandant, LSQLServer);
             }
@@ -608,7 +608,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um einen Eintrag zu schreiben
         /// </summary>
-        private int Add(DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private int Add(DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             // Pruefen truncates the field values before any parameter is built, so the values
             // written are the shortened ones.
@@ -639,87 +639,87 @@ namespace FENROLOR
                     }
             }
 
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = sql;
             cmd.Connection = con;
             bool booOffen = false;
             try
             {
                 // Zuweisungen
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
                 // The boolean is stored as an int through Help.CInt.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
                 // The amount is written as it stands in the property. The read methods divide
                 // stored amounts by the currency factor.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
                 // This flag is sent as Boolean. Reading it back goes through an int conversion.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
 
                 // Timeout
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 // Return holen
                 switch (LSQLServer.SQLDatenbankFormat)
                 {
@@ -742,7 +742,7 @@ namespace FENROLOR
                             // @@IDENTITY returns the last identity produced on this connection, so
                             // no other insert may run on it between the two commands.
                             string sql1 = " SELECT @@IDENTITY AS ID;";
-                            var cmd1 = FENROLORDatenbank.Command(LSQLServer);
+                            var cmd1 = FIMANDatenbank.Command(LSQLServer);
                             cmd1.CommandText = sql1;
                             cmd1.Connection = con;
                             var newID = cmd1.ExecuteScalar();
@@ -762,7 +762,7 @@ namespace FENROLOR
             {
                 // The connection is closed only after both the insert and the identity query have
                 // finished.
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return LInt_ID;
         }
@@ -770,7 +770,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um einen Eintrag zu schreiben
         /// </summary>
-        private int AddTemporary(DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private int AddTemporary(DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             int LInt_ID = 0;
             // Prüfungen
@@ -794,83 +794,83 @@ namespace FENROLOR
                     }
             }
 
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = sql;
             cmd.Connection = con;
             bool booOffen = false;
             try
             {
                 // Zuweisungen
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
 
                 // Timeout
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 // Return holen
                 switch (LSQLServer.SQLDatenbankFormat)
                 {
@@ -889,7 +889,7 @@ namespace FENROLOR
 
                             // This must run before the connection is closed in finally.
                             string sql1 = " SELECT @@IDENTITY AS ID;";
-                            var cmd1 = FENROLORDatenbank.Command(LSQLServer);
+                            var cmd1 = FIMANDatenbank.Command(LSQLServer);
                             cmd1.CommandText = sql1;
                             cmd1.Connection = con;
                             var newID = cmd1.ExecuteScalar();
@@ -906,7 +906,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return LInt_ID;
         }
@@ -914,23 +914,23 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um die ID zu löschen
         /// </summary>
-        public bool Delete(DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Delete(DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // Only the row whose jo_ID equals the current ID property is deleted. An ID of 0
             // matches no row.
             bool booErfolgreich = false;
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = con;
 
-            cmd.Parameters.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, ID));
+            cmd.Parameters.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, ID));
 
             DbTransaction LTransaction = null;
             bool booOffen = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 // The transaction must be started after the connection is open and assigned to the
                 // command before it executes.
                 LTransaction = con.BeginTransaction();
@@ -951,7 +951,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return booErfolgreich;
         }
@@ -959,26 +959,26 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um die ID zu löschen
         /// </summary>
-        public bool DeleteTemporary(int LInt_ID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool DeleteTemporary(int LInt_ID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // This method deletes by the ID passed in, not by the ID property, and works on the
             // staging table.
             bool booErfolgreich = false;
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             // This method fetches its own connection, unlike Delete, which takes one from the
             // caller.
-            var con = FENROLORDatenbank.GetConnection(LSQLServer);
+            var con = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = con;
 
-            cmd.Parameters.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, LInt_ID));
+            cmd.Parameters.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, LInt_ID));
 
             DbTransaction LTransaction = null;
             bool booOffen = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 LTransaction = con.BeginTransaction();
                 cmd.Transaction = LTransaction;
                 cmd.CommandText = "Delete from [FiBuJournalTemporary] WHERE jo_ID= @jo_ID";
@@ -995,7 +995,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return booErfolgreich;
         }
@@ -1003,7 +1003,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um einen Eintrag zu ändern
         /// </summary>
-        public bool Change(int journalID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(int journalID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // Only true or an exception can come back. A false result is never returned without a
             // throw.
@@ -1078,87 +1078,87 @@ namespace FENROLOR
 
             // This overload fetches its own connection. The overload below uses the caller's
             // connection.
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = sql;
             cmd.Connection = con;
 
             bool booOffen = false;
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
                 // The row is chosen by journalID, not by the ID property, so a record can be
                 // written over another row's key.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, journalID));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, journalID));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
 
                 // Timeout
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 // Ausführen
                 cmd.ExecuteNonQuery();
 
@@ -1171,7 +1171,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return booErfolgreich;
         }
@@ -1179,7 +1179,7 @@ namespace FENROLOR
         /// <summary>
         /// SQL-Statement um einen Eintrag zu ändern
         /// </summary>
-        public bool Change(int journalID, System.Data.Common.DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(int journalID, System.Data.Common.DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // This overload matches the one above, except that the connection comes from the
             // caller.
@@ -1250,7 +1250,7 @@ namespace FENROLOR
                 ",  joSteuerrelevanzKategorie =       @joSteuerrelevanzKategorie " +
                 " WHERE jo_ID = @jo_ID";
 
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.CommandText = sql;
             // The caller's connection is used. booOffen lets conClose follow what conOpen reported
             // for this call.
@@ -1259,77 +1259,77 @@ namespace FENROLOR
             bool booOffen = false;
             try
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, journalID));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBUCHUNGSJAHR", System.Data.DbType.String, LSQLServer, BUCHUNGSJAHR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, journalID));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBeleg", System.Data.DbType.String, LSQLServer, Beleg));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joDatum", System.Data.DbType.DateTime, LSQLServer, Datum));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joKontrolle", System.Data.DbType.Int32, LSQLServer, Help.CInt(Kontrolle)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSOLLNR", System.Data.DbType.Int32, LSQLServer, SOLLNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHABENNR", System.Data.DbType.Int32, LSQLServer, HABENNR));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSplitting", System.Data.DbType.Int32, LSQLServer, Help.CInt(Splitting)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchart", System.Data.DbType.Int32, LSQLServer, Buchart));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBuchungsquelle", System.Data.DbType.Int32, LSQLServer, Buchungsquelle));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText1", System.Data.DbType.String, LSQLServer, Text1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText2", System.Data.DbType.String, LSQLServer, Text2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText3", System.Data.DbType.String, LSQLServer, Text3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText4", System.Data.DbType.String, LSQLServer, Text4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText5", System.Data.DbType.String, LSQLServer, Text5));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joText6", System.Data.DbType.String, LSQLServer, Text6));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Erstellung", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Erstellung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, SollKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKontoEinzelbuchung_Ausgleich", System.Data.DbType.String, LSQLServer, HabenKontoEinzelbuchung_Ausgleich));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragEinzelbuchung", System.Data.DbType.Double, LSQLServer, BetragEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32, LSQLServer, Adresse_Schluessel));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex1", System.Data.DbType.Int32, LSQLServer, Index1));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex2", System.Data.DbType.Int32, LSQLServer, Index2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex3", System.Data.DbType.Double, LSQLServer, Index3));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joIndex4", System.Data.DbType.Double, LSQLServer, Index4));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSollKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, SollKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto1Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto2Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto3Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto4Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto5Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto6Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto7Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joHabenKonto8Doppelbuchung", System.Data.DbType.String, LSQLServer, HabenKonto8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragSoll8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
 
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben1Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben2Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben3Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben4Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben5Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben6Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben7Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joBetragHaben8Doppelbuchung", System.Data.DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanz", System.Data.DbType.Boolean, LSQLServer, Steuerrelevanz));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@joSteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, SteuerrelevanzKategorie));
 
                 // Timeout
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 // SQLServerCE Verbindung öffnen
-                booOffen = FENROLORDatenbank.conOpen(con);
+                booOffen = FIMANDatenbank.conOpen(con);
                 // Ausführen
                 cmd.ExecuteNonQuery();
 
@@ -1342,7 +1342,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
             return booErfolgreich;
         }
@@ -1351,24 +1351,24 @@ namespace FENROLOR
         /// This loads the row with the given jo_ID into this object. It returns false and resets
         /// all fields when no row matches.
         /// </summary>
-        public bool Read(int JournalID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Read(int JournalID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             string LStr_SQL = "select * from [FiBuJOURNAL] WHERE jo_ID=@jo_ID";
             List<DbParameter> Parameterliste = new List<DbParameter>();
-            Parameterliste.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
+            Parameterliste.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
             return Read(con, LSQLServer, LMandant, Parameterliste, LStr_SQL);
         }
 
         /// <summary>
         /// This works like Read but reads from the staging table.
         /// </summary>
-        public bool ReadTemporary(int JournalID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool ReadTemporary(int JournalID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             string LStr_SQL = "select * from [FiBuJournalTemporary] WHERE jo_ID=@jo_ID";
             List<DbParameter> Parameterliste = new List<DbParameter>();
-            Parameterliste.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
+            Parameterliste.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
             return Read(con, LSQLServer, LMandant, Parameterliste, LStr_SQL);
         }
 
@@ -1447,7 +1447,7 @@ namespace FENROLOR
         /// <summary>
         /// Liest den letzten Eintrag
         /// </summary>
-        public bool ReadLastBuchung(SQLDatenbank LSQLServer, FENROLORMandant LMandant, String LStr_Buchungsjahr)
+        public bool ReadLastBuchung(SQLDatenbank LSQLServer, FIMANMandant LMandant, String LStr_Buchungsjahr)
         {
             String sql = "";
 
@@ -1457,9 +1457,9 @@ namespace FENROLOR
             sql += " order by jo_ID DESC";
 
             // SQLServerCE Verbindung öffnen
-            var con = FENROLORDatenbank.GetConnection(LSQLServer);
+            var con = FIMANDatenbank.GetConnection(LSQLServer);
             List<DbParameter> Parameterliste = new List<DbParameter>();
-            Parameterliste.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Buchungsjahr));
+            Parameterliste.Add(FIMANDatenbank.Parameter("@Buchungsjahr", System.Data.DbType.String, LSQLServer, LStr_Buchungsjahr));
             // When the year has no booking, Read returns false and this object is reset by Leer.
             return Read(con, LSQLServer, LMandant, Parameterliste, sql);
         }
@@ -1467,101 +1467,101 @@ namespace FENROLOR
         /// <summary>
         /// Lesen in die Klassen
         /// </summary>
-        private bool Read(DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant, List<DbParameter> ParameterListe, string LStr_SQL)
+        private bool Read(DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant, List<DbParameter> ParameterListe, string LStr_SQL)
         {
             bool booR = false;
-            var cmd = FENROLORDatenbank.Command(LSQLServer);
+            var cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = con;
             cmd.CommandText = LStr_SQL;
             // The parameters are rebuilt on this command, as in ReadListe.
             foreach (System.Data.Common.DbParameter PLocal in ParameterListe)
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter(PLocal.ParameterName, PLocal.DbType, LSQLServer, PLocal.Value));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter(PLocal.ParameterName, PLocal.DbType, LSQLServer, PLocal.Value));
             }
 
             bool booOffen = false;
             // SQLServerCE Verbindung öffnen
-            FENROLORDatenbank.GetTimeout(cmd, LMandant);
+            FIMANDatenbank.GetTimeout(cmd, LMandant);
             // The connection is opened outside the try, so if opening or ExecuteReader fails, the
             // finally close step does not run.
-            booOffen = FENROLORDatenbank.conOpen(con);
+            booOffen = FIMANDatenbank.conOpen(con);
             var myDataReader = cmd.ExecuteReader();
             try
             {
                 // If several rows match, the fields of the last row win.
                 while (myDataReader.Read())
                 {
-                    ID= FENROLORDatenbank.IntMyDataReader(myDataReader, "jo_ID");
-                    BUCHUNGSJAHR= FENROLORDatenbank.StringMyDataReader(myDataReader, "joBUCHUNGSJAHR");
+                    ID= FIMANDatenbank.IntMyDataReader(myDataReader, "jo_ID");
+                    BUCHUNGSJAHR= FIMANDatenbank.StringMyDataReader(myDataReader, "joBUCHUNGSJAHR");
                     // Waehrung is read before any amount, because every amount below is divided by
                     // that currency's factor.
-                    Waehrung= FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
-                    Adresse_Schluessel= FENROLORDatenbank.IntMyDataReader(myDataReader, "Adresse_Schluessel");
-                    Beleg= FENROLORDatenbank.StringMyDataReader(myDataReader, "joBeleg");
-                    Datum= FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "joDatum");
-                    Kontrolle= FENROLORDatenbank.BooleanMyDataReader(myDataReader, "joKontrolle");
-                    SOLLNR= FENROLORDatenbank.IntMyDataReader(myDataReader, "joSOLLNR");
-                    HABENNR= FENROLORDatenbank.IntMyDataReader(myDataReader, "joHABENNR");
-                    Splitting= FENROLORDatenbank.BooleanMyDataReader(myDataReader, "joSplitting");
-                    Buchart= FENROLORDatenbank.IntMyDataReader(myDataReader, "joBuchart");
-                    Buchungsquelle= FENROLORDatenbank.IntMyDataReader(myDataReader, "joBuchungsquelle");
-                    Text1= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText1");
-                    Text2= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText2");
-                    Text3= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText3");
-                    Text4= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText4");
-                    Text5= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText5");
-                    Text6= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText6");
-                    SollKontoEinzelbuchung_Erstellung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung");
-                    HabenKontoEinzelbuchung_Erstellung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung");
-                    SollKontoEinzelbuchung_Ausgleich = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung_Ausgleich");
-                    HabenKontoEinzelbuchung_Ausgleich = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung_Ausgleich");
+                    Waehrung= FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                    Adresse_Schluessel= FIMANDatenbank.IntMyDataReader(myDataReader, "Adresse_Schluessel");
+                    Beleg= FIMANDatenbank.StringMyDataReader(myDataReader, "joBeleg");
+                    Datum= FIMANDatenbank.DatetimeMyDataReader(myDataReader, "joDatum");
+                    Kontrolle= FIMANDatenbank.BooleanMyDataReader(myDataReader, "joKontrolle");
+                    SOLLNR= FIMANDatenbank.IntMyDataReader(myDataReader, "joSOLLNR");
+                    HABENNR= FIMANDatenbank.IntMyDataReader(myDataReader, "joHABENNR");
+                    Splitting= FIMANDatenbank.BooleanMyDataReader(myDataReader, "joSplitting");
+                    Buchart= FIMANDatenbank.IntMyDataReader(myDataReader, "joBuchart");
+                    Buchungsquelle= FIMANDatenbank.IntMyDataReader(myDataReader, "joBuchungsquelle");
+                    Text1= FIMANDatenbank.StringMyDataReader(myDataReader, "joText1");
+                    Text2= FIMANDatenbank.StringMyDataReader(myDataReader, "joText2");
+                    Text3= FIMANDatenbank.StringMyDataReader(myDataReader, "joText3");
+                    Text4= FIMANDatenbank.StringMyDataReader(myDataReader, "joText4");
+                    Text5= FIMANDatenbank.StringMyDataReader(myDataReader, "joText5");
+                    Text6= FIMANDatenbank.StringMyDataReader(myDataReader, "joText6");
+                    SollKontoEinzelbuchung_Erstellung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung");
+                    HabenKontoEinzelbuchung_Erstellung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung");
+                    SollKontoEinzelbuchung_Ausgleich = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung_Ausgleich");
+                    HabenKontoEinzelbuchung_Ausgleich = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung_Ausgleich");
                     // The stored value is divided by the currency factor. For example, with a
                     // factor of 100, a stored 12345 becomes 123.45.
-                    BetragEinzelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragEinzelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragEinzelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragEinzelbuchung") / Helper.WaehrungsFaktor(Waehrung);
 
-                    Index1 = FENROLORDatenbank.IntMyDataReader(myDataReader, "joIndex1");
-                    Index2 = FENROLORDatenbank.IntMyDataReader(myDataReader, "joIndex2");
-                    Index3 = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joIndex3");
-                    Index4 = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joIndex4");
-                    SollKonto1Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto1Doppelbuchung");
-                    SollKonto2Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto2Doppelbuchung");
-                    SollKonto3Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto3Doppelbuchung");
-                    SollKonto4Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto4Doppelbuchung");
-                    SollKonto5Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto5Doppelbuchung");
-                    SollKonto6Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto6Doppelbuchung");
-                    SollKonto7Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto7Doppelbuchung");
-                    SollKonto8Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto8Doppelbuchung");
-                    HabenKonto1Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto1Doppelbuchung");
-                    HabenKonto2Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto2Doppelbuchung");
-                    HabenKonto3Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto3Doppelbuchung");
-                    HabenKonto4Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto4Doppelbuchung");
-                    HabenKonto5Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto5Doppelbuchung");
-                    HabenKonto6Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto6Doppelbuchung");
-                    HabenKonto7Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto7Doppelbuchung");
-                    HabenKonto8Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto8Doppelbuchung");
+                    Index1 = FIMANDatenbank.IntMyDataReader(myDataReader, "joIndex1");
+                    Index2 = FIMANDatenbank.IntMyDataReader(myDataReader, "joIndex2");
+                    Index3 = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joIndex3");
+                    Index4 = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joIndex4");
+                    SollKonto1Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto1Doppelbuchung");
+                    SollKonto2Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto2Doppelbuchung");
+                    SollKonto3Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto3Doppelbuchung");
+                    SollKonto4Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto4Doppelbuchung");
+                    SollKonto5Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto5Doppelbuchung");
+                    SollKonto6Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto6Doppelbuchung");
+                    SollKonto7Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto7Doppelbuchung");
+                    SollKonto8Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto8Doppelbuchung");
+                    HabenKonto1Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto1Doppelbuchung");
+                    HabenKonto2Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto2Doppelbuchung");
+                    HabenKonto3Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto3Doppelbuchung");
+                    HabenKonto4Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto4Doppelbuchung");
+                    HabenKonto5Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto5Doppelbuchung");
+                    HabenKonto6Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto6Doppelbuchung");
+                    HabenKonto7Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto7Doppelbuchung");
+                    HabenKonto8Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto8Doppelbuchung");
                     // All sixteen split amounts use the same currency factor as the single-booking
                     // amount.
-                    BetragSoll1Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll2Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll3Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll4Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll5Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll6Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll7Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragSoll8Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben1Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben2Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben3Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben4Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben5Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben6Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben7Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                    BetragHaben8Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll1Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll2Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll3Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll4Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll5Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll6Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll7Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragSoll8Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben1Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben2Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben3Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben4Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben5Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben6Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben7Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                    BetragHaben8Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
 
                     // The flag is read as an int and then converted, so any non-zero value becomes
                     // true.
-                    Steuerrelevanz = Convert.ToBoolean(FENROLORDatenbank.IntMyDataReader(myDataReader, "joSteuerrelevanz"));
-                    SteuerrelevanzKategorie = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSteuerrelevanzKategorie");
+                    Steuerrelevanz = Convert.ToBoolean(FIMANDatenbank.IntMyDataReader(myDataReader, "joSteuerrelevanz"));
+                    SteuerrelevanzKategorie = FIMANDatenbank.StringMyDataReader(myDataReader, "joSteuerrelevanzKategorie");
 
                     booR = true;
                 }
@@ -1569,12 +1569,12 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 booR = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:Read", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:Read", ex);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(booOffen, con);
+                FIMANDatenbank.conClose(booOffen, con);
             }
 
             // A read that finds no row leaves no stale values behind, because all fields are
@@ -1586,12 +1586,12 @@ namespace FENROLOR
         /// <summary>
         /// Lesen in die Klassen
         /// </summary>
-        public bool Read(int JournalID, DbConnection con, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Read(int JournalID, DbConnection con, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             // This overload reads from FiBuJOURNAL on a connection supplied by the caller.
             string LStr_SQL = "select * from [FiBuJOURNAL] WHERE jo_ID=@jo_ID";
             List<DbParameter> Parameterliste = new List<DbParameter>();
-            Parameterliste.Add(FENROLORDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
+            Parameterliste.Add(FIMANDatenbank.Parameter("@jo_ID", System.Data.DbType.Int32, LSQLServer, JournalID));
             return Read(con, LSQLServer, LMandant, Parameterliste, LStr_SQL);
         }
 
@@ -1605,81 +1605,81 @@ namespace FENROLOR
             try
             {
                 // Auslesen
-                ID= FENROLORDatenbank.IntMyDataReader(myDataReader, "jo_ID");
+                ID= FIMANDatenbank.IntMyDataReader(myDataReader, "jo_ID");
                 // The currency is read before any amount, because the amounts below depend on its
                 // factor.
-                Waehrung= FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
-                Adresse_Schluessel= FENROLORDatenbank.IntMyDataReader(myDataReader, "Adresse_Schluessel");
-                BUCHUNGSJAHR= FENROLORDatenbank.StringMyDataReader(myDataReader, "joBUCHUNGSJAHR");
-                Beleg= FENROLORDatenbank.StringMyDataReader(myDataReader, "joBeleg");
-                Datum= FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "joDatum");
-                Kontrolle= FENROLORDatenbank.BooleanMyDataReader(myDataReader, "joKontrolle");
-                SOLLNR= FENROLORDatenbank.IntMyDataReader(myDataReader, "joSOLLNR");
-                HABENNR= FENROLORDatenbank.IntMyDataReader(myDataReader, "joHABENNR");
-                Splitting= FENROLORDatenbank.BooleanMyDataReader(myDataReader, "joSplitting");
-                Buchart= FENROLORDatenbank.IntMyDataReader(myDataReader, "joBuchart");
-                Buchungsquelle= FENROLORDatenbank.IntMyDataReader(myDataReader, "joBuchungsquelle");
-                Text1= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText1");
-                Text2= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText2");
-                Text3= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText3");
-                Text4= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText4");
-                Text5= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText5");
-                Text6= FENROLORDatenbank.StringMyDataReader(myDataReader, "joText6");
-                SollKontoEinzelbuchung_Erstellung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung");
-                HabenKontoEinzelbuchung_Erstellung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung");
-                SollKontoEinzelbuchung_Ausgleich = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung_Ausgleich");
-                HabenKontoEinzelbuchung_Ausgleich = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung_Ausgleich");
+                Waehrung= FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                Adresse_Schluessel= FIMANDatenbank.IntMyDataReader(myDataReader, "Adresse_Schluessel");
+                BUCHUNGSJAHR= FIMANDatenbank.StringMyDataReader(myDataReader, "joBUCHUNGSJAHR");
+                Beleg= FIMANDatenbank.StringMyDataReader(myDataReader, "joBeleg");
+                Datum= FIMANDatenbank.DatetimeMyDataReader(myDataReader, "joDatum");
+                Kontrolle= FIMANDatenbank.BooleanMyDataReader(myDataReader, "joKontrolle");
+                SOLLNR= FIMANDatenbank.IntMyDataReader(myDataReader, "joSOLLNR");
+                HABENNR= FIMANDatenbank.IntMyDataReader(myDataReader, "joHABENNR");
+                Splitting= FIMANDatenbank.BooleanMyDataReader(myDataReader, "joSplitting");
+                Buchart= FIMANDatenbank.IntMyDataReader(myDataReader, "joBuchart");
+                Buchungsquelle= FIMANDatenbank.IntMyDataReader(myDataReader, "joBuchungsquelle");
+                Text1= FIMANDatenbank.StringMyDataReader(myDataReader, "joText1");
+                Text2= FIMANDatenbank.StringMyDataReader(myDataReader, "joText2");
+                Text3= FIMANDatenbank.StringMyDataReader(myDataReader, "joText3");
+                Text4= FIMANDatenbank.StringMyDataReader(myDataReader, "joText4");
+                Text5= FIMANDatenbank.StringMyDataReader(myDataReader, "joText5");
+                Text6= FIMANDatenbank.StringMyDataReader(myDataReader, "joText6");
+                SollKontoEinzelbuchung_Erstellung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung");
+                HabenKontoEinzelbuchung_Erstellung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung");
+                SollKontoEinzelbuchung_Ausgleich = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKontoEinzelbuchung_Ausgleich");
+                HabenKontoEinzelbuchung_Ausgleich = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKontoEinzelbuchung_Ausgleich");
                 // The same scaling as in Read applies: the stored value is divided by the currency
                 // factor.
-                BetragEinzelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragEinzelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragEinzelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragEinzelbuchung") / Helper.WaehrungsFaktor(Waehrung);
 
-                Index1 = FENROLORDatenbank.IntMyDataReader(myDataReader, "joIndex1");
-                Index2 = FENROLORDatenbank.IntMyDataReader(myDataReader, "joIndex2");
-                Index3 = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joIndex3");
-                Index4 = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joIndex4");
-                SollKonto1Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto1Doppelbuchung");
-                SollKonto2Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto2Doppelbuchung");
-                SollKonto3Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto3Doppelbuchung");
-                SollKonto4Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto4Doppelbuchung");
-                SollKonto5Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto5Doppelbuchung");
-                SollKonto6Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto6Doppelbuchung");
-                SollKonto7Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto7Doppelbuchung");
-                SollKonto8Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSollKonto8Doppelbuchung");
-                HabenKonto1Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto1Doppelbuchung");
-                HabenKonto2Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto2Doppelbuchung");
-                HabenKonto3Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto3Doppelbuchung");
-                HabenKonto4Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto4Doppelbuchung");
-                HabenKonto5Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto5Doppelbuchung");
-                HabenKonto6Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto6Doppelbuchung");
-                HabenKonto7Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto7Doppelbuchung");
-                HabenKonto8Doppelbuchung = FENROLORDatenbank.StringMyDataReader(myDataReader, "joHabenKonto8Doppelbuchung");
-                BetragSoll1Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll2Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll3Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll4Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll5Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll6Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll7Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragSoll8Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben1Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben2Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben3Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben4Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben5Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben6Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben7Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
-                BetragHaben8Doppelbuchung = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                Index1 = FIMANDatenbank.IntMyDataReader(myDataReader, "joIndex1");
+                Index2 = FIMANDatenbank.IntMyDataReader(myDataReader, "joIndex2");
+                Index3 = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joIndex3");
+                Index4 = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joIndex4");
+                SollKonto1Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto1Doppelbuchung");
+                SollKonto2Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto2Doppelbuchung");
+                SollKonto3Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto3Doppelbuchung");
+                SollKonto4Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto4Doppelbuchung");
+                SollKonto5Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto5Doppelbuchung");
+                SollKonto6Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto6Doppelbuchung");
+                SollKonto7Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto7Doppelbuchung");
+                SollKonto8Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joSollKonto8Doppelbuchung");
+                HabenKonto1Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto1Doppelbuchung");
+                HabenKonto2Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto2Doppelbuchung");
+                HabenKonto3Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto3Doppelbuchung");
+                HabenKonto4Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto4Doppelbuchung");
+                HabenKonto5Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto5Doppelbuchung");
+                HabenKonto6Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto6Doppelbuchung");
+                HabenKonto7Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto7Doppelbuchung");
+                HabenKonto8Doppelbuchung = FIMANDatenbank.StringMyDataReader(myDataReader, "joHabenKonto8Doppelbuchung");
+                BetragSoll1Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll2Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll3Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll4Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll5Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll6Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll7Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragSoll8Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragSoll8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben1Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben1Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben2Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben2Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben3Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben3Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben4Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben4Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben5Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben5Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben6Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben6Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben7Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben7Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
+                BetragHaben8Doppelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "joBetragHaben8Doppelbuchung") / Helper.WaehrungsFaktor(Waehrung);
 
                 // Any non-zero stored value becomes true.
-                Steuerrelevanz = Convert.ToBoolean(FENROLORDatenbank.IntMyDataReader(myDataReader, "joSteuerrelevanz"));
-                SteuerrelevanzKategorie = FENROLORDatenbank.StringMyDataReader(myDataReader, "joSteuerrelevanzKategorie");
+                Steuerrelevanz = Convert.ToBoolean(FIMANDatenbank.IntMyDataReader(myDataReader, "joSteuerrelevanz"));
+                SteuerrelevanzKategorie = FIMANDatenbank.StringMyDataReader(myDataReader, "joSteuerrelevanzKategorie");
 
                 booRueckmeldung = true;
             }
             catch (Exception ex)
             {
                 booRueckmeldung = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORJournal:Auslesen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORJournal:Auslesen", ex);
                 throw;
             }
 
@@ -1728,7 +1728,7 @@ namespace FENROLOR
             SteuerrelevanzKategorie = Help.LaengePruefung(SteuerrelevanzKategorie, 250); 
             // The currency uses its own length rule.
             Waehrung = Helper.LaengePruefungWaehrung(Waehrung);
-            SteuerrelevanzKategorie = FENROLORDatenbank.LaengenPrüfung(SteuerrelevanzKategorie, 250);
+            SteuerrelevanzKategorie = FIMANDatenbank.LaengenPrüfung(SteuerrelevanzKategorie, 250);
         }
     }
 }

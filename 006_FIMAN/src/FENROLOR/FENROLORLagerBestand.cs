@@ -28,7 +28,7 @@ namespace FENROLOR
         /// returns false when nr is zero or negative. The caller's nr is used as the key, not the
         /// NR property.
         /// </summary>
-        public bool change(int nr, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        public bool change(int nr, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             String Str_SQL = "";
             Boolean Rueckmeldung = false;
@@ -48,26 +48,26 @@ namespace FENROLOR
                 Str_SQL += "KONTO_HABEN           =@KONTO_HABEN ";
                 Str_SQL += "WHERE NR              =@NR ";
 
-                using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+                using (DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer))
                 {
-                    DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
                     cmd.CommandText = Str_SQL;
                     cmd.Connection = conn;
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, Bezeichnung));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ArtikelNummer", DbType.String, LSQLServer, ArtikelNummer));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ANLAGE", DbType.DateTime, LSQLServer, DATUM_ANLAGE));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, Bezeichnung));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@ArtikelNummer", DbType.String, LSQLServer, ArtikelNummer));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ANLAGE", DbType.DateTime, LSQLServer, DATUM_ANLAGE));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
                     // NR is bound last here, but binding is by name, so the order of the Add calls
                     // does not matter for the SET list.
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
 
                     bool conVar = false;
                     try
                     {
-                        FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                        conVar = FENROLORDatenbank.conOpen(conn);
+                        FIMANDatenbank.GetTimeout(cmd, LMandant);
+                        conVar = FIMANDatenbank.conOpen(conn);
                         cmd.ExecuteNonQuery();
                         // This is true once the statement runs without an exception, even when no
                         // row with that NR exists and nothing is updated.
@@ -76,7 +76,7 @@ namespace FENROLOR
                     catch (Exception ex)
                     {
                         Rueckmeldung = false;
-                        FENROLORLogging.Add("FENROLORLagerBestand:change", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                        FIMANLogging.Add("FENROLORLagerBestand:change", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                         // The error is logged and then rethrown, so callers see the exception and
                         // never a false return from a failed statement.
                         throw;
@@ -85,7 +85,7 @@ namespace FENROLOR
                     {
                         // This runs on success and on failure; conVar holds what conOpen returned,
                         // so conClose gets back the state it needs.
-                        FENROLORDatenbank.conClose(conVar, conn);
+                        FIMANDatenbank.conClose(conVar, conn);
                     }
                 }
 
@@ -99,7 +99,7 @@ namespace FENROLOR
         /// <param name="LMandant"></param>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public bool add(FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        public bool add(FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             String Str_SQL = "";
             Boolean Rueckmeldung = false;
@@ -120,35 +120,35 @@ namespace FENROLOR
             Str_SQL += ",@DATUM_ANLAGE";
             Str_SQL += ",@KONTO_SOLL";
             Str_SQL += ",@KONTO_HABEN)";
-            using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+            using (DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer))
             {
-                DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
                 cmd.CommandText = Str_SQL;
                 cmd.Connection = conn;
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, Bezeichnung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ArtikelNummer", DbType.String, LSQLServer, ArtikelNummer));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@DATUM_ANLAGE", DbType.DateTime, LSQLServer, DATUM_ANLAGE));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, Bezeichnung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ArtikelNummer", DbType.String, LSQLServer, ArtikelNummer));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ANLAGE", DbType.DateTime, LSQLServer, DATUM_ANLAGE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_HABEN", DbType.String, LSQLServer, KONTO_HABEN));
 
                 bool conVar = false;
                 try
                 {
-                    FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                    conVar = FENROLORDatenbank.conOpen(conn);
+                    FIMANDatenbank.GetTimeout(cmd, LMandant);
+                    conVar = FIMANDatenbank.conOpen(conn);
                     cmd.ExecuteNonQuery();
                     Rueckmeldung = true;
                 }
                 catch (Exception ex)
                 {
                     Rueckmeldung = false;
-                    FENROLORLogging.Add("FENROLORLagerBestand:add", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                    FIMANLogging.Add("FENROLORLagerBestand:add", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                     throw;
                 }
                 finally
                 {
-                    FENROLORDatenbank.conClose(conVar, conn);
+                    FIMANDatenbank.conClose(conVar, conn);
                 }
             }
             return Rueckmeldung;
@@ -163,7 +163,7 @@ namespace FENROLOR
         /// <param name="LStr_UID"></param>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public bool pruefen( string LStr_SuchText, string LStr_Institut, long intDB_ID, string LStr_UID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool pruefen( string LStr_SuchText, string LStr_Institut, long intDB_ID, string LStr_UID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
 
             Boolean rueckmeldung = false;
@@ -180,8 +180,8 @@ namespace FENROLOR
                 Str_SQL = "SELECT IsNULL(NR,'') from [LagerBestand] where NR = @NR";
             }
 
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = conn;
             bool conVar = false;
             try
@@ -189,10 +189,10 @@ namespace FENROLOR
                 cmd.CommandText = Str_SQL;
                 // The key is sent as a string parameter, so the database has to convert it to
                 // compare with NR.
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.String, LSQLServer, LStr_UID));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.String, LSQLServer, LStr_UID));
 
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                conVar = FENROLORDatenbank.conOpen(conn);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
+                conVar = FIMANDatenbank.conOpen(conn);
                 DbDataReader myDataReader = cmd.ExecuteReader();
                 // Reading all rows only sets the flag, so the number of matches does not change
                 // the result.
@@ -204,12 +204,12 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 rueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:pruefen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:pruefen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
             }
             return rueckmeldung;
         }
@@ -220,35 +220,35 @@ namespace FENROLOR
         /// <param name="nr"></param>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public bool read(int nr, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        public bool read(int nr, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             Boolean Rueckmeldung = false;
             String Str_SQL = "";
 
             // NR selects a single row, so the ORDER BY does not change the result.
             Str_SQL = "Select * from [LagerBestand] WHERE NR=@NR                order by Bezeichnung DESC";
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = conn;
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = Str_SQL;
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
-                conVar = FENROLORDatenbank.conOpen(conn);
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+                conVar = FIMANDatenbank.conOpen(conn);
                 Rueckmeldung = auslesen(Rueckmeldung, cmd, LMandant);
 
             }
             catch (Exception ex)
             {
                 Rueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:read", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:read", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
             }
 
             return Rueckmeldung;
@@ -257,33 +257,33 @@ namespace FENROLOR
         /// <summary>
         /// Reads the stock entries whose Bezeichnung matches the given pattern.
         /// </summary>
-        public static List<FENROLORLagerBestand> readListe(SQLDatenbank LSQLServer, string LStr_Bezeichnung, FENROLORMandant LMandant)
+        public static List<FENROLORLagerBestand> readListe(SQLDatenbank LSQLServer, string LStr_Bezeichnung, FIMANMandant LMandant)
         {
             List<FENROLORLagerBestand> Organisations = new List<FENROLORLagerBestand>();
             String Str_SQL = "";
 
             Str_SQL = "Select * from [LagerBestand] where Bezeichnung LIKE @Bezeichnung order by Bezeichnung DESC";
-            DbCommand myCommand = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
-            myCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, LStr_Bezeichnung));
+            DbCommand myCommand = FIMANDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Bezeichnung", DbType.String, LSQLServer, LStr_Bezeichnung));
             myCommand.Connection = conn;
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(myCommand, LMandant);
+                FIMANDatenbank.GetTimeout(myCommand, LMandant);
                 myCommand.CommandText = Str_SQL;
-                conVar = FENROLORDatenbank.conOpen(conn);
+                conVar = FIMANDatenbank.conOpen(conn);
 
                 Organisations = auslesen(myCommand, LMandant);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.Add("FENROLORLagerBestand:Liste", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:Liste", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
             }
 
             return Organisations;
@@ -295,7 +295,7 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="LMandant"></param>
         /// <returns></returns>
-        private static List<FENROLORLagerBestand> auslesen(DbCommand cmd, FENROLORMandant LMandant)
+        private static List<FENROLORLagerBestand> auslesen(DbCommand cmd, FIMANMandant LMandant)
         {
             List<FENROLORLagerBestand> Organisations = new List<FENROLORLagerBestand>();
             try
@@ -330,24 +330,24 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="myDataReader"></param>
         /// <returns></returns>
-        public Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, DbDataReader myDataReader, FENROLORMandant LMandant)
+        public Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, DbDataReader myDataReader, FIMANMandant LMandant)
         {
 
             try
             {
-                NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Bezeichnung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Bezeichnung");
-                ArtikelNummer = FENROLORDatenbank.StringMyDataReader(myDataReader, "ArtikelNummer");
-                ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
-                DATUM_ANLAGE = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ANLAGE");
-                KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Bezeichnung = FIMANDatenbank.StringMyDataReader(myDataReader, "Bezeichnung");
+                ArtikelNummer = FIMANDatenbank.StringMyDataReader(myDataReader, "ArtikelNummer");
+                ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                DATUM_ANLAGE = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ANLAGE");
+                KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
                 booRueckmeldung = true;
             }
             catch (Exception ex)
             {
                 booRueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
 
@@ -360,20 +360,20 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="LMandant"></param>
         /// <returns></returns>
-        private Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, FENROLORMandant LMandant)
+        private Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, FIMANMandant LMandant)
         {
             try
             {
                 DbDataReader myDataReader = cmd.ExecuteReader();
                 while (myDataReader.Read())
                 {
-                    NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                    Bezeichnung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Bezeichnung");
-                    ArtikelNummer = FENROLORDatenbank.StringMyDataReader(myDataReader, "ArtikelNummer");
-                    ANMERKUNGEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
-                    DATUM_ANLAGE = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ANLAGE");
-                    KONTO_SOLL = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
-                    KONTO_HABEN = FENROLORDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
+                    NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                    Bezeichnung = FIMANDatenbank.StringMyDataReader(myDataReader, "Bezeichnung");
+                    ArtikelNummer = FIMANDatenbank.StringMyDataReader(myDataReader, "ArtikelNummer");
+                    ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
+                    DATUM_ANLAGE = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM_ANLAGE");
+                    KONTO_SOLL = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_SOLL");
+                    KONTO_HABEN = FIMANDatenbank.StringMyDataReader(myDataReader, "KONTO_HABEN");
                     booRueckmeldung = true;
                 }
 
@@ -381,7 +381,7 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 booRueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
 
@@ -393,18 +393,18 @@ namespace FENROLOR
         /// </summary>
         private void Bestand_pruefen(SQLDatenbank LSQLServer)
         {
-            Bezeichnung = FENROLORDatenbank.LaengenPrüfung(Bezeichnung, 250);
-            ArtikelNummer = FENROLORDatenbank.LaengenPrüfung(ArtikelNummer, 250);
-            ANMERKUNGEN = FENROLORDatenbank.LaengenPrüfung(ANMERKUNGEN, Konstante.MaxLaenge_Nachrichtenfeld(LSQLServer));
-            KONTO_SOLL = FENROLORDatenbank.LaengenPrüfung(KONTO_SOLL, 40);
-            KONTO_HABEN = FENROLORDatenbank.LaengenPrüfung(KONTO_HABEN, 40);
+            Bezeichnung = FIMANDatenbank.LaengenPrüfung(Bezeichnung, 250);
+            ArtikelNummer = FIMANDatenbank.LaengenPrüfung(ArtikelNummer, 250);
+            ANMERKUNGEN = FIMANDatenbank.LaengenPrüfung(ANMERKUNGEN, Konstante.MaxLaenge_Nachrichtenfeld(LSQLServer));
+            KONTO_SOLL = FIMANDatenbank.LaengenPrüfung(KONTO_SOLL, 40);
+            KONTO_HABEN = FIMANDatenbank.LaengenPrüfung(KONTO_HABEN, 40);
         }
 
         /// <summary>
         /// Movements are deleted first and the item only if that worked. Each step commits its own
         /// transaction, so a failure in the second step leaves the movements already deleted.
         /// </summary>
-        public static Boolean delete(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static Boolean delete(int nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean rueckmeldung = false;
 
@@ -416,22 +416,22 @@ namespace FENROLOR
             return rueckmeldung;
         }
 
-        private static bool deleteBestand(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static bool deleteBestand(int nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean rueckmeldung = false;
             DbCommand cmd;
             DbTransaction tran = null;
             DbConnection conn;
 
-            cmd = FENROLORDatenbank.Command(LSQLServer);
-            conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            cmd = FIMANDatenbank.Command(LSQLServer);
+            conn = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = conn;
-            cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+            cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                conVar = FENROLORDatenbank.conOpen(conn);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
+                conVar = FIMANDatenbank.conOpen(conn);
                 // The transaction covers this single DELETE only. No other statement runs inside
                 // it.
                 tran = conn.BeginTransaction();
@@ -442,7 +442,7 @@ namespace FENROLOR
 
                 tran.Commit();
                 // Here the connection is closed only on success; there is no finally block.
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
 
                 rueckmeldung = true;
             }
@@ -456,22 +456,22 @@ namespace FENROLOR
             }
             return rueckmeldung;
         }
-        private static bool deleteBewegung(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static bool deleteBewegung(int nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean rueckmeldung = false;
             DbCommand cmd;
             DbTransaction tran = null;
             DbConnection conn;
 
-            cmd = FENROLORDatenbank.Command(LSQLServer);
-            conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            cmd = FIMANDatenbank.Command(LSQLServer);
+            conn = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = conn;
-            cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, nr));
+            cmd.Parameters.Add(FIMANDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, nr));
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                conVar = FENROLORDatenbank.conOpen(conn);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
+                conVar = FIMANDatenbank.conOpen(conn);
                 tran = conn.BeginTransaction();
                 cmd.Transaction = tran;
 
@@ -481,7 +481,7 @@ namespace FENROLOR
                 cmd.ExecuteNonQuery();
 
                 tran.Commit();
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
 
                 rueckmeldung = true;
             }

@@ -28,7 +28,7 @@ namespace FENROLOR
         /// <summary>
         /// Schreibt den Datensatz in die Datenbank.
         /// </summary>
-        public bool Change(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(int nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             String Str_SQL = "";
             Boolean Rueckmeldung = false;
@@ -46,38 +46,38 @@ namespace FENROLOR
                 Str_SQL += "BewegungDatum      =@BewegungDatum ";
                 Str_SQL += "WHERE NR           =@NR ";
 
-                using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+                using (DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer))
                 {
-                    DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
                     cmd.CommandText = Str_SQL;
                     cmd.Connection = conn;
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
                     // The price is written unchanged. The read methods divide it by the currency
                     // factor, so a value read and then saved again is stored divided once.
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
 
                     bool conVar = false;
                     try
                     {
-                        FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                        conVar = FENROLORDatenbank.conOpen(conn);
+                        FIMANDatenbank.GetTimeout(cmd, LMandant);
+                        conVar = FIMANDatenbank.conOpen(conn);
                         cmd.ExecuteNonQuery();
                         Rueckmeldung = true;
                     }
                     catch (Exception ex)
                     {
                         Rueckmeldung = false;
-                        FENROLORLogging.Add("FENROLORLagerBewegung:change", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                        FIMANLogging.Add("FENROLORLagerBewegung:change", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                         throw;
                     }
                     finally
                     {
-                        FENROLORDatenbank.conClose(conVar, conn);
+                        FIMANDatenbank.conClose(conVar, conn);
                     }
                 }
 
@@ -90,7 +90,7 @@ namespace FENROLOR
         /// </summary>
         private void Pruefen(SQLDatenbank LSQLServer)
         {
-            Anmerkungen = FENROLORDatenbank.LaengenPrüfung(Anmerkungen, 250);
+            Anmerkungen = FIMANDatenbank.LaengenPrüfung(Anmerkungen, 250);
         }
         #region New
         /// <summary>
@@ -99,7 +99,7 @@ namespace FENROLOR
         /// <param name="LMandant"></param>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             String Str_SQL = "";
             Boolean Rueckmeldung = false;
@@ -118,35 +118,35 @@ namespace FENROLOR
             Str_SQL += ",@BewegungPreis";
             Str_SQL += ",@Waehrung";
             Str_SQL += ",@BewegungDatum)";
-            using (DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer))
+            using (DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer))
             {
-                DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+                DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
                 cmd.CommandText = Str_SQL;
                 cmd.Connection = conn;
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
 
                 bool conVar = false;
                 try
                 {
-                    FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                    conVar = FENROLORDatenbank.conOpen(conn);
+                    FIMANDatenbank.GetTimeout(cmd, LMandant);
+                    conVar = FIMANDatenbank.conOpen(conn);
                     cmd.ExecuteNonQuery();
                     Rueckmeldung = true;
                 }
                 catch (Exception ex)
                 {
                     Rueckmeldung = false;
-                    FENROLORLogging.Add("FENROLORLagerBewegung:add", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                    FIMANLogging.Add("FENROLORLagerBewegung:add", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                     throw;
                 }
                 finally
                 {
-                    FENROLORDatenbank.conClose(conVar, conn);
+                    FIMANDatenbank.conClose(conVar, conn);
                 }
             }
             return Rueckmeldung;
@@ -159,35 +159,35 @@ namespace FENROLOR
         /// <param name="nr"></param>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public bool read(int nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool read(int nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean Rueckmeldung = false;
             String Str_SQL = "";
 
             // Only one row can match NR, so ORDER BY NR DESC has no effect.
             Str_SQL = "Select * from [LagerBewegungen] WHERE NR=@NR                order by NR DESC";
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = conn;
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = Str_SQL;
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
-                conVar = FENROLORDatenbank.conOpen(conn);
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
+                conVar = FIMANDatenbank.conOpen(conn);
                 Rueckmeldung = auslesen(Rueckmeldung, cmd, LMandant);
 
             }
             catch (Exception ex)
             {
                 Rueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:read", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:read", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
             }
 
             return Rueckmeldung;
@@ -200,22 +200,22 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="LMandant"></param>
         /// <returns></returns>
-        private Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, FENROLORMandant LMandant)
+        private Boolean auslesen(Boolean booRueckmeldung, DbCommand cmd, FIMANMandant LMandant)
         {
             try
             {
                 DbDataReader myDataReader = cmd.ExecuteReader();
                 while (myDataReader.Read())
                 {
-                    NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                    NR_Bestand = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
+                    NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                    NR_Bestand = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
                     // Waehrung is read before the price, because the currency factor below depends
                     // on it.
-                    Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
-                    Anmerkungen = FENROLORDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
-                    BewegungDatum = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
-                    BewegungMenge = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
-                    BewegungPreis = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis");
+                    Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                    Anmerkungen = FIMANDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
+                    BewegungDatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
+                    BewegungMenge = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
+                    BewegungPreis = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis");
                     // The stored price is divided by the factor for its currency. For example, 200
                     // with a factor of 2 gives 100. A factor of 0 would give Infinity or NaN, not
                     // an exception.
@@ -227,7 +227,7 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 booRueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
 
@@ -240,23 +240,23 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="myDataReader"></param>
         /// <returns></returns>
-        public bool auslesen(Boolean booRueckmeldung, DbCommand cmd, DbDataReader myDataReader, FENROLORMandant LMandant)
+        public bool auslesen(Boolean booRueckmeldung, DbCommand cmd, DbDataReader myDataReader, FIMANMandant LMandant)
         {
             try
             {
-                NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Waehrung = FENROLORDatenbank.StringMyDataReader(myDataReader, "Waehrung");
-                NR_Bestand = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
-                Anmerkungen = FENROLORDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
-                BewegungDatum = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
-                BewegungMenge = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
-                BewegungPreis = FENROLORDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis") / Helper.WaehrungsFaktor(Waehrung);
+                NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
+                NR_Bestand = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_Bestand");
+                Anmerkungen = FIMANDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
+                BewegungDatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "BewegungDatum");
+                BewegungMenge = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BewegungMenge");
+                BewegungPreis = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BewegungPreis") / Helper.WaehrungsFaktor(Waehrung);
                 booRueckmeldung = true;
             }
             catch (Exception ex)
             {
                 booRueckmeldung = false;
-                FENROLORLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:auslesen", ex.Message, Konstanten.FassadeVersion(), SQLServer, LMandant);
                 throw;
             }
 
@@ -265,31 +265,31 @@ namespace FENROLOR
 
         /// <summary>
         /// Runs one DELETE statement with the given parameters in its own transaction. The
-        /// parameters are copied onto a new command through FENROLORDatenbank.Parameter.
+        /// parameters are copied onto a new command through FIMANDatenbank.Parameter.
         /// </summary>
-        private static bool delete(String LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static bool delete(String LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean rueckmeldung = false;
             DbTransaction tran = null;
             bool conVar = false;
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             cmd.Connection = conn;
 
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
-                conVar = FENROLORDatenbank.conOpen(conn);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
+                conVar = FIMANDatenbank.conOpen(conn);
                 tran = conn.BeginTransaction();
                 cmd.Transaction = tran;
                 foreach (DbParameter DbP in ParameterListe)
                 {
-                    cmd.Parameters.Add(FENROLORDatenbank.Parameter(DbP.ParameterName, DbP.DbType, LSQLServer, DbP.Value));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter(DbP.ParameterName, DbP.DbType, LSQLServer, DbP.Value));
                 }
                 cmd.CommandText = LStr_SQL;
                 cmd.ExecuteNonQuery();
                 tran.Commit();
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
                 rueckmeldung = true;
             }
             catch (Exception)
@@ -302,10 +302,10 @@ namespace FENROLOR
             }
             return rueckmeldung;
         }
-        public bool deleteNr(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant) 
+        public bool deleteNr(int LInt_Nr, SQLDatenbank LSQLServer, FIMANMandant LMandant) 
         {
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, LInt_Nr));
             // The parameter is named @NR while the SQL says @Nr. Whether the names match depends
             // on how the provider treats case.
             return delete("Delete from [LagerBewegungen] WHERE NR= @Nr", ParameterListe,LSQLServer,LMandant);
@@ -314,43 +314,43 @@ namespace FENROLOR
         /// Removes all movements of one stock item. If there are none, this still counts as
         /// success.
         /// </summary>
-        public static bool deleteNrBestand(int LInt_Nr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static bool deleteNrBestand(int LInt_Nr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
             return delete("Delete from [LagerBewegungen] WHERE NR_Bestand= @NR_Bestand", ParameterListe,LSQLServer,LMandant);
         }
 
         /// <summary>
         /// Reads all movements of the given stock entry.
         /// </summary>
-        public static List<FENROLORLagerBewegung> readListe(SQLDatenbank LSQLServer, int LInt_Nr, FENROLORMandant LMandant)
+        public static List<FENROLORLagerBewegung> readListe(SQLDatenbank LSQLServer, int LInt_Nr, FIMANMandant LMandant)
         {
             List<FENROLORLagerBewegung> Lager = new List<FENROLORLagerBewegung>();
             String Str_SQL = "";
 
             Str_SQL = "Select * from [LagerBewegungen] where NR_Bestand = @NR_Bestand order by NR DESC";
-            DbCommand myCommand = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection conn = FENROLORDatenbank.GetConnection(LSQLServer);
-            myCommand.Parameters.Add(FENROLORDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
+            DbCommand myCommand = FIMANDatenbank.Command(LSQLServer);
+            DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, LInt_Nr));
             myCommand.Connection = conn;
             bool conVar = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(myCommand, LMandant);
+                FIMANDatenbank.GetTimeout(myCommand, LMandant);
                 myCommand.CommandText = Str_SQL;
-                conVar = FENROLORDatenbank.conOpen(conn);
+                conVar = FIMANDatenbank.conOpen(conn);
 
                 Lager = auslesen(myCommand, LMandant);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.Add("FENROLORLagerBestand:Liste", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
+                FIMANLogging.Add("FENROLORLagerBestand:Liste", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conVar, conn);
+                FIMANDatenbank.conClose(conVar, conn);
             }
 
             return Lager;
@@ -361,7 +361,7 @@ namespace FENROLOR
         /// <param name="cmd"></param>
         /// <param name="LMandant"></param>
         /// <returns></returns>
-        private static List<FENROLORLagerBewegung> auslesen(DbCommand cmd, FENROLORMandant LMandant)
+        private static List<FENROLORLagerBewegung> auslesen(DbCommand cmd, FIMANMandant LMandant)
         {
             List<FENROLORLagerBewegung> Lagers = new List<FENROLORLagerBewegung>();
             try

@@ -1,7 +1,6 @@
 using System;
 using System.IO;
 using System.Windows.Forms;
-using FENROLORKonstante;
 using FENROLOR;
 
 namespace FENROLOR
@@ -18,14 +17,14 @@ namespace FENROLOR
             try
             {
                 // If this flag is off, the balance sheet arrays are left exactly as they were.
-                if (FENROLORParameter.GBoo_Menues_anzeigen_FIBU)              // 21.06.2015
+                if (FIMANParameter.GBoo_Menues_anzeigen_FIBU)              // 21.06.2015
                 {
                     FENROLORModule.Kontenarten_Load(NotifyIcon1);
                 }
             }
             catch (Exception ex)
             {
-                FENROLORFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Module_laden", ex, ex.Message, true, true, false);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Module_laden", ex, ex.Message, true, true, false);
             }
         }
 
@@ -43,11 +42,11 @@ namespace FENROLOR
 
             // The file is looked up in the data folder of the current fiscal year, so each year
             // can have its own structure.
-            if (Helper.Disk_Test(FENROLORParameter.GStr_Datenpfad_Buchungsjahr, "KONTEN.ART", false, NotifyIcon1))
+            if (Helper.Disk_Test(FIMANParameter.GStr_Datenpfad_Buchungsjahr, "KONTEN.ART", false, NotifyIcon1))
             {
                 try
                 {
-                    using (StreamReader MyReader = new StreamReader(Helper.QualifyPath(FENROLORParameter.GStr_Datenpfad_Buchungsjahr) + "KONTEN.ART"))
+                    using (StreamReader MyReader = new StreamReader(Helper.QualifyPath(FIMANParameter.GStr_Datenpfad_Buchungsjahr) + "KONTEN.ART"))
                     {
                         // If the file is empty, ReadLine returns null and the CompareTo below
                         // throws. The catch then reports it as a load error.
@@ -65,17 +64,17 @@ namespace FENROLOR
                             LStr_Buffer = MyReader.ReadLine();
                             // Holds the highest entry index for column 0, not the number of
                             // entries, because the loop below runs up to and including it.
-                            FENROLORKontenplan.GInt_T_KoAnz[0] = Helper.ConvertToInteger(LStr_Buffer);
+                            FIMANKontenplan.GInt_T_KoAnz[0] = Helper.ConvertToInteger(LStr_Buffer);
                             LStr_Buffer = MyReader.ReadLine();
-                            FENROLORKontenplan.GInt_T_KoAnz[1] = Helper.ConvertToInteger(LStr_Buffer);
+                            FIMANKontenplan.GInt_T_KoAnz[1] = Helper.ConvertToInteger(LStr_Buffer);
 
                             LStr_Buffer = MyReader.ReadLine();
-                            FENROLORKontenplan.T_Nichtkonten_Arten[0] = Helper.ConvertToInteger(LStr_Buffer);
+                            FIMANKontenplan.T_Nichtkonten_Arten[0] = Helper.ConvertToInteger(LStr_Buffer);
                             LStr_Buffer = MyReader.ReadLine();
-                            FENROLORKontenplan.T_Nichtkonten_Arten[1] = Helper.ConvertToInteger(LStr_Buffer);
+                            FIMANKontenplan.T_Nichtkonten_Arten[1] = Helper.ConvertToInteger(LStr_Buffer);
 
                             LStr_Buffer = MyReader.ReadLine();
-                            FENROLORKontenplan.GInt_Konten_Arten_Gruppe = Helper.ConvertToInteger(LStr_Buffer);
+                            FIMANKontenplan.GInt_Konten_Arten_Gruppe = Helper.ConvertToInteger(LStr_Buffer);
 
                             // Column 0 is read in full before column 1, which matches the order of
                             // the blocks in the file.
@@ -87,18 +86,18 @@ namespace FENROLOR
                                 // Includes the upper bound, so a stored value of 3 reads entries 0
                                 // to 3. That is 4 blocks of 6 lines in version 4, or 4 blocks of
                                 // 10 lines in version 5.
-                                for (; LInt_I <= FENROLORKontenplan.GInt_T_KoAnz[LInt_B]; LInt_I++)
+                                for (; LInt_I <= FIMANKontenplan.GInt_T_KoAnz[LInt_B]; LInt_I++)
                                 {
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].TEXT = MyReader.ReadLine();
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].TEXT = MyReader.ReadLine();
                                     LStr_Buffer = MyReader.ReadLine();
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ABSCHLUSS_AUF = Helper.ConvertToInteger(LStr_Buffer);
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ART2 = MyReader.ReadLine();
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ABSCHLUSS_AUF = Helper.ConvertToInteger(LStr_Buffer);
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ART2 = MyReader.ReadLine();
                                     LStr_Buffer = MyReader.ReadLine();
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ART3 = Helper.ConvertToInteger(LStr_Buffer);
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].ART3 = Helper.ConvertToInteger(LStr_Buffer);
 
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].INFO = MyReader.ReadLine();
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].INFO = MyReader.ReadLine();
                                     LStr_Buffer = MyReader.ReadLine();
-                                    FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].KOMMENTAR = Helper.ConvertToInteger(LStr_Buffer);
+                                    FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].KOMMENTAR = Helper.ConvertToInteger(LStr_Buffer);
 
                                     // Only version 5 files hold these four extra lines per entry.
                                     // For version 4 files these fields keep whatever values they
@@ -106,16 +105,16 @@ namespace FENROLOR
                                     if (LStr_Buffer1.CompareTo("KONTENARTEN5") >= 0)
                                     {
                                         LStr_Buffer = MyReader.ReadLine();
-                                        FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECHNUNG = Helper.ConvertToInteger(LStr_Buffer);
+                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECHNUNG = Helper.ConvertToInteger(LStr_Buffer);
 
                                         LStr_Buffer = MyReader.ReadLine();
-                                        FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].INDEX1 = Helper.ConvertToInteger(LStr_Buffer);
+                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].INDEX1 = Helper.ConvertToInteger(LStr_Buffer);
 
                                         LStr_Buffer = MyReader.ReadLine();
-                                        FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].POS_KONTENPLAN = Helper.ConvertToInteger(LStr_Buffer);
+                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].POS_KONTENPLAN = Helper.ConvertToInteger(LStr_Buffer);
 
                                         LStr_Buffer = MyReader.ReadLine();
-                                        FENROLORKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECH1 = Help.ConvertToBoolean(LStr_Buffer);
+                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECH1 = Help.ConvertToBoolean(LStr_Buffer);
                                     }
                                 }
                             }
@@ -124,14 +123,14 @@ namespace FENROLOR
                 }
                 catch (Exception ex)
                 {
-                    FENROLORFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "KO_arten_Load", ex, ex.Message, true, true, false);
+                    FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "KO_arten_Load", ex, ex.Message, true, true, false);
                 }
             }
             else
             {
                 // Shows the full path that was tried, so the user can see which fiscal year folder
                 // is missing the file.
-                Helper.Agenten_Speak(NotifyIcon1, "Bilanzgliederung", "Die Bilanzgliederung konnte nicht geladen werden: " + Helper.QualifyPath(FENROLORParameter.GStr_Datenpfad_Buchungsjahr) + "KONTEN.ART" , true, true, AgentenSpeakIcons.Info);
+                Helper.Agenten_Speak(NotifyIcon1, "Bilanzgliederung", "Die Bilanzgliederung konnte nicht geladen werden: " + Helper.QualifyPath(FIMANParameter.GStr_Datenpfad_Buchungsjahr) + "KONTEN.ART" , true, true, AgentenSpeakIcons.Info);
             }
         }
     }

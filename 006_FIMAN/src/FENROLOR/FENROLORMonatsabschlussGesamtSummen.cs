@@ -2,7 +2,6 @@ using System;
 using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
-using FENROLORKonstante;
 using FENROLOR;
 
 
@@ -28,7 +27,7 @@ namespace FENROLOR
         /// year and month, so callers delete the month first if it must not appear twice. It
         /// returns true on success. On failure it logs and rethrows, so it never returns false.
         /// </summary>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string LStr_SQL = "";
             bool LBoo_OK = false;
@@ -50,18 +49,18 @@ namespace FENROLOR
             LStr_SQL += "@Waehrung,";
             LStr_SQL += "@Datum) ";
 
-            using (System.Data.Common.DbConnection MyConnection = FENROLORDatenbank.GetConnection(LSQLServer))
+            using (System.Data.Common.DbConnection MyConnection = FIMANDatenbank.GetConnection(LSQLServer))
             {
-                DbCommand MyCommand = FENROLORDatenbank.Command(LSQLServer);
+                DbCommand MyCommand = FIMANDatenbank.Command(LSQLServer);
                 MyCommand.CommandText = LStr_SQL;
                 MyCommand.Connection = MyConnection;
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SummeSoll", DbType.Double, LSQLServer, SummeSoll));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SummeHaben", DbType.Double, LSQLServer, SummeHaben));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SummeSoll", DbType.Double, LSQLServer, SummeSoll));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SummeHaben", DbType.Double, LSQLServer, SummeHaben));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 // Only the date part is sent here. The per-account table sends a full DateTime.
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Datum", DbType.Date, LSQLServer, Datum));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Datum", DbType.Date, LSQLServer, Datum));
 
                 bool BoolFlag = false;
 
@@ -69,22 +68,22 @@ namespace FENROLOR
                 {
                     // Applies the client's command timeout before the connection is opened and the
                     // command runs.
-                    FENROLORDatenbank.GetTimeout(MyCommand, LMandant);
+                    FIMANDatenbank.GetTimeout(MyCommand, LMandant);
                     // The flag returned here tells conClose whether this method opened the
                     // connection, so only that case gets closed.
-                    BoolFlag = FENROLORDatenbank.conOpen(MyConnection);
+                    BoolFlag = FIMANDatenbank.conOpen(MyConnection);
                     MyCommand.ExecuteNonQuery();
                     LBoo_OK = true;
                 }
                 catch (Exception ex)
                 {
                     LBoo_OK = false;
-                    FENROLORLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_add", ex);
+                    FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_add", ex);
                     throw;
                 }
                 finally
                 {
-                    FENROLORDatenbank.conClose(BoolFlag, MyConnection);
+                    FIMANDatenbank.conClose(BoolFlag, MyConnection);
                 }
             }
             return LBoo_OK;
@@ -94,29 +93,29 @@ namespace FENROLOR
         /// Removes every total row for one fiscal year and month. Nothing to delete is not an
         /// error, and it still returns true.
         /// </summary>
-        public static bool DeleteMonat(string Jahr, int Monat, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static bool DeleteMonat(string Jahr, int Monat, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL = "Delete from [FiBuMonatsabschlussGesamtSummen] WHERE Buchungsjahr = @Jahr AND Monat = @Monat";
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
             return Delete(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
 
         /// <summary>
         /// Diese Methode löscht Datensätze
         /// </summary>
-        private static bool Delete(string SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static bool Delete(string SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             bool LBoo_OK = false;
 
-            DbCommand MyCommand = FENROLORDatenbank.Command(LSQLServer);
-            System.Data.Common.DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand MyCommand = FIMANDatenbank.Command(LSQLServer);
+            System.Data.Common.DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             MyCommand.Connection = con;
 
             foreach (DbParameter LParameter in ParameterListe)
             {
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
             }
 
             DbTransaction transaction = null;
@@ -124,9 +123,9 @@ namespace FENROLOR
             bool BoolFlag = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(MyCommand, LMandant);
+                FIMANDatenbank.GetTimeout(MyCommand, LMandant);
 
-                BoolFlag = FENROLORDatenbank.conOpen(con);
+                BoolFlag = FIMANDatenbank.conOpen(con);
                 // The transaction is started only after the connection is open. The command must
                 // be enrolled in it before it runs.
                 transaction = con.BeginTransaction();
@@ -140,7 +139,7 @@ namespace FENROLOR
 
                 // The connection is closed only on the success path here. The error path rolls
                 // back and rethrows.
-                FENROLORDatenbank.conClose(BoolFlag, con);
+                FIMANDatenbank.conClose(BoolFlag, con);
 
                 LBoo_OK = true;
             }
@@ -150,7 +149,7 @@ namespace FENROLOR
 
                 LBoo_OK = false;
 
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_delete", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_delete", ex);
                 throw;
             }
             return LBoo_OK;
@@ -164,11 +163,11 @@ namespace FENROLOR
         {
             try
             {
-                this.Buchungsjahr = FENROLORDatenbank.LaengenPrüfung(this.Buchungsjahr, 4);
+                this.Buchungsjahr = FIMANDatenbank.LaengenPrüfung(this.Buchungsjahr, 4);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_Stamm_pruefen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_Stamm_pruefen", ex);
                 throw;
             }
         }
@@ -177,35 +176,35 @@ namespace FENROLOR
         /// Shared reader for all queries. The parameters are copied onto a new command for the same
         /// reason as in Delete.
         /// </summary>
-        private static List<FENROLORMonatsabschlussGesamtSummen> ReadListe(string LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static List<FENROLORMonatsabschlussGesamtSummen> ReadListe(string LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             List<FENROLORMonatsabschlussGesamtSummen> aStammListe;
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             foreach (DbParameter LParameter in ParameterListe)
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
             }
 
-            DbConnection MyConnection = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection MyConnection = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = MyConnection;
             bool BoolFlag = false;
 
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStr_SQL;
-                BoolFlag = FENROLORDatenbank.conOpen(MyConnection);
+                BoolFlag = FIMANDatenbank.conOpen(MyConnection);
                 aStammListe = Auslesen(cmd);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_readListe", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_readListe", ex);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(BoolFlag, MyConnection);
+                FIMANDatenbank.conClose(BoolFlag, MyConnection);
             }
 
             return aStammListe;
@@ -214,7 +213,7 @@ namespace FENROLOR
         /// <summary>
         /// Diese Methode liest eine Ergebnisstabelle aus
         /// </summary>
-        public static List<FENROLORMonatsabschlussGesamtSummen> ReadListe(string Buchungsjahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORMonatsabschlussGesamtSummen> ReadListe(string Buchungsjahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL;
 
@@ -222,7 +221,7 @@ namespace FENROLOR
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
 
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
 
             return ReadListe(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
@@ -240,20 +239,20 @@ namespace FENROLOR
                 while (dr.Read())
                 {
                     FENROLORMonatsabschlussGesamtSummen dac = new FENROLORMonatsabschlussGesamtSummen();
-                    dac.ID = FENROLORDatenbank.IntMyDataReader(dr, "ID");
-                    dac.Buchungsjahr = FENROLORDatenbank.StringMyDataReader(dr, "Buchungsjahr");
-                    dac.Monat = FENROLORDatenbank.IntMyDataReader(dr, "Monat");
-                    dac.SummeSoll = FENROLORDatenbank.DoubleMyDataReader(dr, "SummeSoll");
-                    dac.SummeHaben = FENROLORDatenbank.DoubleMyDataReader(dr, "SummeHaben");
-                    dac.Datum = FENROLORDatenbank.DatetimeMyDataReader(dr, "Datum");
-                    dac.Waehrung = FENROLORDatenbank.StringMyDataReader(dr, "Waehrung");
+                    dac.ID = FIMANDatenbank.IntMyDataReader(dr, "ID");
+                    dac.Buchungsjahr = FIMANDatenbank.StringMyDataReader(dr, "Buchungsjahr");
+                    dac.Monat = FIMANDatenbank.IntMyDataReader(dr, "Monat");
+                    dac.SummeSoll = FIMANDatenbank.DoubleMyDataReader(dr, "SummeSoll");
+                    dac.SummeHaben = FIMANDatenbank.DoubleMyDataReader(dr, "SummeHaben");
+                    dac.Datum = FIMANDatenbank.DatetimeMyDataReader(dr, "Datum");
+                    dac.Waehrung = FIMANDatenbank.StringMyDataReader(dr, "Waehrung");
                     FibumonatsabschlussGesamtSummenListe.Add(dac);
                 }
 
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_auslesen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_auslesen", ex);
                 throw;
             }
 

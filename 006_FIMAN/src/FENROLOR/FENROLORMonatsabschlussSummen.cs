@@ -3,7 +3,6 @@ using System.Collections.Generic;
 using System.Data;
 using System.Data.Common;
 using System.Diagnostics.Contracts;
-using FENROLORKonstante;
 using FENROLOR;
 
 namespace FENROLOR
@@ -37,7 +36,7 @@ namespace FENROLOR
         /// month, quarter or GuV rows first if they are rebuilding them. It returns true on success
         /// and rethrows on failure.
         /// </summary>
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string LStr_SQL = "";
             bool LBoo_OK = false;
@@ -73,34 +72,34 @@ namespace FENROLOR
             LStr_SQL += "@Waehrung,";
             LStr_SQL += "@Datum) ";
 
-            using (System.Data.Common.DbConnection MyConnection = FENROLORDatenbank.GetConnection(LSQLServer))
+            using (System.Data.Common.DbConnection MyConnection = FIMANDatenbank.GetConnection(LSQLServer))
             {
-                DbCommand MyCommand = FENROLORDatenbank.Command(LSQLServer);
+                DbCommand MyCommand = FIMANDatenbank.Command(LSQLServer);
                 MyCommand.CommandText = LStr_SQL;
                 MyCommand.Connection = MyConnection;
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Quartal", DbType.Int32, LSQLServer, Quartal));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@GuV", DbType.Int32, LSQLServer, GuV));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Kontenart", DbType.String, LSQLServer, Kontenart));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Nummer", DbType.String, LSQLServer, Nummer));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Kurzzeichen", DbType.String, LSQLServer, Kurzzeichen));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SummeSoll", DbType.Double, LSQLServer, SummeSoll));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SummeHaben", DbType.Double, LSQLServer, SummeHaben));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SaldoSoll", DbType.Double, LSQLServer, SaldoSoll));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@SaldoHaben", DbType.Double, LSQLServer, SaldoHaben));
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Quartal", DbType.Int32, LSQLServer, Quartal));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@GuV", DbType.Int32, LSQLServer, GuV));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kontenart", DbType.String, LSQLServer, Kontenart));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Nummer", DbType.String, LSQLServer, Nummer));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kurzzeichen", DbType.String, LSQLServer, Kurzzeichen));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SummeSoll", DbType.Double, LSQLServer, SummeSoll));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SummeHaben", DbType.Double, LSQLServer, SummeHaben));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SaldoSoll", DbType.Double, LSQLServer, SaldoSoll));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@SaldoHaben", DbType.Double, LSQLServer, SaldoHaben));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 // A full DateTime is sent here, unlike in the overall totals table, which stores
                 // only the date.
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter("@Datum", DbType.DateTime, LSQLServer, Datum));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter("@Datum", DbType.DateTime, LSQLServer, Datum));
 
                 bool BoolFlag = false;
 
                 try
                 {
-                    FENROLORDatenbank.GetTimeout(MyCommand, LMandant);
+                    FIMANDatenbank.GetTimeout(MyCommand, LMandant);
                     // The flag lets conClose close the connection only if this call opened it.
-                    BoolFlag = FENROLORDatenbank.conOpen(MyConnection);
+                    BoolFlag = FIMANDatenbank.conOpen(MyConnection);
                     MyCommand.ExecuteNonQuery();
                     LBoo_OK = true;
                 }
@@ -111,7 +110,7 @@ namespace FENROLOR
                 }
                 finally
                 {
-                    FENROLORDatenbank.conClose(BoolFlag, MyConnection);
+                    FIMANDatenbank.conClose(BoolFlag, MyConnection);
                 }
             }
             return LBoo_OK;
@@ -120,52 +119,52 @@ namespace FENROLOR
         /// <summary>
         /// Deletes the rows of one month. Rows for other months in the same quarter are kept.
         /// </summary>
-        public static bool DeleteMonat(string Jahr, int Monat, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static bool DeleteMonat(string Jahr, int Monat, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL = "Delete from [FiBuMonatsabschlussSummen] WHERE Buchungsjahr = @Jahr AND Monat = @Monat";
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Monat", DbType.Int32, LSQLServer, Monat));
             return Delete(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
 
         /// <summary>
         /// Deletes every row tagged with the quarter, whatever its month.
         /// </summary>
-        public static bool DeleteQuartal(string Jahr, int Quartal, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static bool DeleteQuartal(string Jahr, int Quartal, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL = "Delete from [FiBuMonatsabschlussSummen] WHERE Buchungsjahr = @Jahr AND Quartal = @Quartal";
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Quartal", DbType.Int32, LSQLServer, Quartal));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Quartal", DbType.Int32, LSQLServer, Quartal));
             return Delete(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
 
         /// <summary>
         /// Deletes only the rows with GuV = 1 for the year. Rows with any other GuV value are kept.
         /// </summary>
-        public static bool DeleteGuV(string Jahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static bool DeleteGuV(string Jahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL = "Delete from [FiBuMonatsabschlussSummen] WHERE Buchungsjahr = @Jahr AND GuV = 1";
             List<DbParameter> ParameterListe = new List<DbParameter>();
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Jahr", DbType.String, LSQLServer, Jahr));
             return Delete(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
 
         /// <summary>
         /// Diese Methode löscht Datensätze
         /// </summary>
-        private static bool Delete(string SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static bool Delete(string SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             bool LBoo_OK = false;
 
-            DbCommand MyCommand = FENROLORDatenbank.Command(LSQLServer);
-            System.Data.Common.DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand MyCommand = FIMANDatenbank.Command(LSQLServer);
+            System.Data.Common.DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             MyCommand.Connection = con;
 
             foreach (DbParameter LParameter in ParameterListe)
             {
-                MyCommand.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
+                MyCommand.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
             }
 
             DbTransaction transaction = null;
@@ -173,9 +172,9 @@ namespace FENROLOR
             bool BoolFlag = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(MyCommand, LMandant);
+                FIMANDatenbank.GetTimeout(MyCommand, LMandant);
 
-                BoolFlag = FENROLORDatenbank.conOpen(con);
+                BoolFlag = FIMANDatenbank.conOpen(con);
                 // The transaction must begin after the connection is open. The command is enrolled
                 // in it before it runs.
                 transaction = con.BeginTransaction();
@@ -187,7 +186,7 @@ namespace FENROLOR
 
                 transaction.Commit();
 
-                FENROLORDatenbank.conClose(BoolFlag, con);
+                FIMANDatenbank.conClose(BoolFlag, con);
 
                 LBoo_OK = true;
             }
@@ -211,10 +210,10 @@ namespace FENROLOR
         {
             try
             {
-                this.Buchungsjahr = FENROLORDatenbank.LaengenPrüfung(this.Buchungsjahr, 4);
-                this.Kontenart = FENROLORDatenbank.LaengenPrüfung(this.Kontenart, 40);
-                this.Nummer = FENROLORDatenbank.LaengenPrüfung(this.Nummer, 15);
-                this.Kurzzeichen = FENROLORDatenbank.LaengenPrüfung(this.Kurzzeichen, 15);
+                this.Buchungsjahr = FIMANDatenbank.LaengenPrüfung(this.Buchungsjahr, 4);
+                this.Kontenart = FIMANDatenbank.LaengenPrüfung(this.Kontenart, 40);
+                this.Nummer = FIMANDatenbank.LaengenPrüfung(this.Nummer, 15);
+                this.Kurzzeichen = FIMANDatenbank.LaengenPrüfung(this.Kurzzeichen, 15);
 
             }
             catch (Exception)
@@ -227,26 +226,26 @@ namespace FENROLOR
         /// Shared reader for the month, quarter and GuV queries. The parameters are copied onto a
         /// new command.
         /// </summary>
-        private static List<FENROLORMonatsabschlussSummen> ReadListe(string LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        private static List<FENROLORMonatsabschlussSummen> ReadListe(string LStr_SQL, List<DbParameter> ParameterListe, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
 
             List<FENROLORMonatsabschlussSummen> aStammListe;
-            DbCommand cmd = FENROLORDatenbank.Command(LSQLServer);
+            DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
 
             foreach (DbParameter LParameter in ParameterListe)
             {
-                cmd.Parameters.Add(FENROLORDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter(LParameter.ParameterName, LParameter.DbType, LSQLServer, LParameter.Value));
             }
 
-            DbConnection MyConnection = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbConnection MyConnection = FIMANDatenbank.GetConnection(LSQLServer);
             cmd.Connection = MyConnection;
             bool BoolFlag = false;
 
             try
             {
-                FENROLORDatenbank.GetTimeout(cmd, LMandant);
+                FIMANDatenbank.GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStr_SQL;
-                BoolFlag = FENROLORDatenbank.conOpen(MyConnection);
+                BoolFlag = FIMANDatenbank.conOpen(MyConnection);
                 aStammListe = Auslesen(cmd);
             }
             catch (Exception)
@@ -255,7 +254,7 @@ namespace FENROLOR
             }
             finally
             {
-                FENROLORDatenbank.conClose(BoolFlag, MyConnection);
+                FIMANDatenbank.conClose(BoolFlag, MyConnection);
             }
 
             return aStammListe;
@@ -264,7 +263,7 @@ namespace FENROLOR
         /// <summary>
         /// Diese Methode liest eine Ergebnisstabelle aus
         /// </summary>
-        public static List<FENROLORMonatsabschlussSummen> ReadListeMonat(string Buchungsjahr, int Monat, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORMonatsabschlussSummen> ReadListeMonat(string Buchungsjahr, int Monat, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL;
 
@@ -272,8 +271,8 @@ namespace FENROLOR
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
 
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Monat", DbType.String, LSQLServer, Monat));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Monat", DbType.String, LSQLServer, Monat));
 
             return ReadListe(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
@@ -282,7 +281,7 @@ namespace FENROLOR
         /// Returns the rows for one fiscal year and quarter, including all months that carry that
         /// quarter number.
         /// </summary>
-        public static List<FENROLORMonatsabschlussSummen> ReadListeQuartal(string Buchungsjahr, int Quartal, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORMonatsabschlussSummen> ReadListeQuartal(string Buchungsjahr, int Quartal, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL;
 
@@ -290,8 +289,8 @@ namespace FENROLOR
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
 
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Quartal", DbType.String, LSQLServer, Quartal));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Quartal", DbType.String, LSQLServer, Quartal));
 
             return ReadListe(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
@@ -299,7 +298,7 @@ namespace FENROLOR
         /// <summary>
         /// Returns every row of the fiscal year, whatever its GuV value.
         /// </summary>
-        public static List<FENROLORMonatsabschlussSummen> ReadListeGuV(string Buchungsjahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static List<FENROLORMonatsabschlussSummen> ReadListeGuV(string Buchungsjahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string MyStr_SQL;
 
@@ -307,7 +306,7 @@ namespace FENROLOR
 
             List<DbParameter> ParameterListe = new List<DbParameter>();
 
-            ParameterListe.Add(FENROLORDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Buchungsjahr", DbType.String, LSQLServer, Buchungsjahr));
 
             return ReadListe(MyStr_SQL, ParameterListe, LSQLServer, LMandant);
         }
@@ -323,20 +322,20 @@ namespace FENROLOR
                 while (dr.Read())
                 {
                     FENROLORMonatsabschlussSummen dac = new FENROLORMonatsabschlussSummen();
-                    dac.ID = FENROLORDatenbank.IntMyDataReader(dr, "ID");
-                    dac.Buchungsjahr = FENROLORDatenbank.StringMyDataReader(dr, "Buchungsjahr");
-                    dac.Monat = FENROLORDatenbank.IntMyDataReader(dr, "Monat");
-                    dac.Quartal = FENROLORDatenbank.IntMyDataReader(dr, "Quartal");
-                    dac.GuV = FENROLORDatenbank.IntMyDataReader(dr, "GuV");
-                    dac.Kontenart = FENROLORDatenbank.StringMyDataReader(dr, "Kontenart");
-                    dac.Nummer = FENROLORDatenbank.StringMyDataReader(dr, "Nummer");
-                    dac.Kurzzeichen = FENROLORDatenbank.StringMyDataReader(dr, "Kurzzeichen");
-                    dac.SummeSoll = FENROLORDatenbank.DoubleMyDataReader(dr, "SummeSoll");
-                    dac.SummeHaben = FENROLORDatenbank.DoubleMyDataReader(dr, "SummeHaben");
-                    dac.SaldoSoll = FENROLORDatenbank.DoubleMyDataReader(dr, "SaldoSoll");
-                    dac.SaldoHaben = FENROLORDatenbank.DoubleMyDataReader(dr, "SaldoHaben");
-                    dac.Waehrung = FENROLORDatenbank.StringMyDataReader(dr, "Waehrung");
-                    dac.Datum = FENROLORDatenbank.DatetimeMyDataReader(dr, "Datum");
+                    dac.ID = FIMANDatenbank.IntMyDataReader(dr, "ID");
+                    dac.Buchungsjahr = FIMANDatenbank.StringMyDataReader(dr, "Buchungsjahr");
+                    dac.Monat = FIMANDatenbank.IntMyDataReader(dr, "Monat");
+                    dac.Quartal = FIMANDatenbank.IntMyDataReader(dr, "Quartal");
+                    dac.GuV = FIMANDatenbank.IntMyDataReader(dr, "GuV");
+                    dac.Kontenart = FIMANDatenbank.StringMyDataReader(dr, "Kontenart");
+                    dac.Nummer = FIMANDatenbank.StringMyDataReader(dr, "Nummer");
+                    dac.Kurzzeichen = FIMANDatenbank.StringMyDataReader(dr, "Kurzzeichen");
+                    dac.SummeSoll = FIMANDatenbank.DoubleMyDataReader(dr, "SummeSoll");
+                    dac.SummeHaben = FIMANDatenbank.DoubleMyDataReader(dr, "SummeHaben");
+                    dac.SaldoSoll = FIMANDatenbank.DoubleMyDataReader(dr, "SaldoSoll");
+                    dac.SaldoHaben = FIMANDatenbank.DoubleMyDataReader(dr, "SaldoHaben");
+                    dac.Waehrung = FIMANDatenbank.StringMyDataReader(dr, "Waehrung");
+                    dac.Datum = FIMANDatenbank.DatetimeMyDataReader(dr, "Datum");
                     FibumonatsabschlussSummenListe.Add(dac);
                 }
 

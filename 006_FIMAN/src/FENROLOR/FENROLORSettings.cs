@@ -76,7 +76,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_speichern", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_speichern", ex);
                 throw;
             }
         }
@@ -112,7 +112,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_speichern", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_speichern", ex);
                 throw;
             }
         }
@@ -120,7 +120,7 @@ namespace FENROLOR
         /// Updates all columns of the row identified by NR; the using block disposes the passed
         /// connection, so the caller must not use it afterwards.
         /// </summary>
-        private Boolean Change(DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private Boolean Change(DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             Boolean fBoo_OK = false;
             String LStr_Sql = "";
@@ -136,40 +136,40 @@ namespace FENROLOR
                 using (con)
                 {
                     {
-                        DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                        DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                         Com.CommandText = LStr_Sql;
                         Com.Connection = con;
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@NR", System.Data.DbType.Int32, LSQLServer, NR));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@NR", System.Data.DbType.Int32, LSQLServer, NR));
 
                         bool conOpenedHere = false;
                         try
                         {
-                            FENROLORDatenbank.GetTimeout(Com, LMandant);
-                            conOpenedHere = FENROLORDatenbank.conOpen(con);
+                            FIMANDatenbank.GetTimeout(Com, LMandant);
+                            conOpenedHere = FIMANDatenbank.conOpen(con);
                             Com.ExecuteNonQuery();
                             fBoo_OK = true;
                         }
                         catch (Exception ex)
                         {
                             fBoo_OK = false;
-                            FENROLORLogging.WriteErrorLog("ERROR","FENROLORSettings_change", ex);
+                            FIMANLogging.WriteErrorLog("ERROR","FENROLORSettings_change", ex);
                             throw;
                         }
                         finally
                         {
-                            FENROLORDatenbank.conClose(conOpenedHere, con);
+                            FIMANDatenbank.conClose(conOpenedHere, con);
                         }
                     }
                 }
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:Change", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:Change", ex);
                 throw;
             }
             return fBoo_OK;
@@ -182,13 +182,13 @@ namespace FENROLOR
         {
             try
             {
-                Setting_KeyID = FENROLORDatenbank.LaengenPrüfung(Setting_KeyID, 250);
-                Setting_KeyValue = FENROLORDatenbank.LaengenPrüfung(Setting_KeyValue, 250);
-                Setting_KeyBez = FENROLORDatenbank.LaengenPrüfung(Setting_KeyBez, 250);
+                Setting_KeyID = FIMANDatenbank.LaengenPrüfung(Setting_KeyID, 250);
+                Setting_KeyValue = FIMANDatenbank.LaengenPrüfung(Setting_KeyValue, 250);
+                Setting_KeyBez = FIMANDatenbank.LaengenPrüfung(Setting_KeyBez, 250);
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:Pruefen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:Pruefen", ex);
                 throw;
             }
         }
@@ -197,7 +197,7 @@ namespace FENROLOR
         /// Updates the row by Setting_KeyID instead of NR; the KeyID parameter is not used, and the
         /// key comes from the Setting_KeyID property.
         /// </summary>
-        public bool Change(string KeyID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(string KeyID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             bool fBoo_OK = false;
             try
@@ -210,21 +210,21 @@ namespace FENROLOR
                 LStr_Sql += "Setting_Datum                  = @Setting_Datum ,";
                 LStr_Sql += "Setting_KeyBez                 = @Setting_KeyBez ";
                 LStr_Sql += "WHERE Setting_KeyID            = @Setting_KeyID ";
-                using (DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer))
+                using (DbConnection con = FIMANDatenbank.GetConnection(LSQLServer))
                 {
-                    DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                     Com.CommandText = LStr_Sql;
                     Com.Connection = con;
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
                     bool conOpenedHere = false;
                     try
                     {
-                        FENROLORDatenbank.GetTimeout(Com, LMandant);
-                        conOpenedHere = FENROLORDatenbank.conOpen(con);
+                        FIMANDatenbank.GetTimeout(Com, LMandant);
+                        conOpenedHere = FIMANDatenbank.conOpen(con);
                         if (Com.ExecuteNonQuery() > 0)
                         {
                             fBoo_OK = true;
@@ -233,19 +233,19 @@ namespace FENROLOR
                     catch (Exception ex)
                     {
                         fBoo_OK = false;
-                        FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_change", ex);
+                        FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_change", ex);
                         throw;
                     }
                     finally
                     {
-                        FENROLORDatenbank.conClose(conOpenedHere, con);
+                        FIMANDatenbank.conClose(conOpenedHere, con);
                     }
                 }
             }
             catch (Exception ex)
             {
                 fBoo_OK = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_change2", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_change2", ex);
                 throw;
             }
             return fBoo_OK;
@@ -254,47 +254,47 @@ namespace FENROLOR
         /// Only a record with an NR above zero, such as one loaded by Read, is updated; for a new
         /// object this returns false without touching the database.
         /// </summary>
-        public bool Change(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Change(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             bool fBoo_OK = false;
             Pruefen(LSQLServer);
             if (NR > 0)
             {
-                fBoo_OK = Change(FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+                fBoo_OK = Change(FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
             }
             return fBoo_OK;
         }
 
-        public bool Add(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Pruefen(LSQLServer);
-            return Add(FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+            return Add(FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
         }
 
         /// <summary>
         /// Deletes every row with the given key inside a transaction; the cached entry in
         /// VorgabeListe is left in place.
         /// </summary>
-        public bool Delete(string LStr_Key, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public bool Delete(string LStr_Key, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean fBoo_OK = false;
-            DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand Com = FIMANDatenbank.Command(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             Com.Connection = con;
-            Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, LStr_Key));
+            Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, LStr_Key));
 
             DbTransaction DbT = null;
             bool conOpenedHere = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(Com, LMandant);
-                conOpenedHere = FENROLORDatenbank.conOpen(con);
+                FIMANDatenbank.GetTimeout(Com, LMandant);
+                conOpenedHere = FIMANDatenbank.conOpen(con);
                 DbT = con.BeginTransaction();
                 Com.Transaction = DbT;
                 Com.CommandText = "Delete from [SETTINGS] WHERE Setting_KeyID= @Setting_KeyID";
                 Com.ExecuteNonQuery();
                 DbT.Commit();
-                FENROLORDatenbank.conClose(conOpenedHere, con);
+                FIMANDatenbank.conClose(conOpenedHere, con);
                 fBoo_OK = true;
             }
             catch (Exception ex)
@@ -304,7 +304,7 @@ namespace FENROLOR
                     DbT.Rollback();
                 }
                 fBoo_OK = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSetting_delete", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSetting_delete", ex);
                 throw;
             }
 
@@ -314,7 +314,7 @@ namespace FENROLOR
         /// Inserts a new row without NR, so the number is assigned by the database; the using block
         /// disposes the passed connection.
         /// </summary>
-        private Boolean Add(DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        private Boolean Add(DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             String LStr_Sql = "";
             Boolean fBoo_OK = false;
@@ -336,32 +336,32 @@ namespace FENROLOR
             {
                 {
 
-                    DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                     Com.CommandText = LStr_Sql;
                     Com.Connection = con;
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyValue", System.Data.DbType.String, LSQLServer, Setting_KeyValue));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Cachen", System.Data.DbType.Int32, LSQLServer, Setting_Cachen));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_Datum", System.Data.DbType.DateTime, LSQLServer, Setting_Datum));
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyBez", System.Data.DbType.String, LSQLServer, Setting_KeyBez));
 
                     bool conOpenedHere = false;
                     try
                     {
-                        FENROLORDatenbank.GetTimeout(Com, LMandant);
-                        conOpenedHere = FENROLORDatenbank.conOpen(con);
+                        FIMANDatenbank.GetTimeout(Com, LMandant);
+                        conOpenedHere = FIMANDatenbank.conOpen(con);
                         Com.ExecuteNonQuery();
                         fBoo_OK = true;
                     }
                     catch (Exception ex)
                     {
                         fBoo_OK = false;
-                        FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_add", ex);
+                        FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_add", ex);
                         throw;
                     }
                     finally
                     {
-                        FENROLORDatenbank.conClose(conOpenedHere, con);
+                        FIMANDatenbank.conClose(conOpenedHere, con);
                     }
                 }
             }
@@ -372,21 +372,21 @@ namespace FENROLOR
         /// Loads the row for KeyID into this object; with several rows the last one wins, and with
         /// none the fields stay unchanged and false is returned.
         /// </summary>
-        public Boolean Read(string KeyID, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public Boolean Read(string KeyID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Boolean fBoo_OK = false;
             String LStr_Sql = "";
             LStr_Sql = "Select * from [Settings] WHERE Setting_KeyID=@Setting_KeyID";
-            DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
-            DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            DbCommand Com = FIMANDatenbank.Command(LSQLServer);
+            DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             Com.Connection = con;
             bool conOpenedHere = false;
             try
             {
-                FENROLORDatenbank.GetTimeout(Com, LMandant);
+                FIMANDatenbank.GetTimeout(Com, LMandant);
                 Com.CommandText = LStr_Sql;
-                Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, KeyID));
-                conOpenedHere = FENROLORDatenbank.conOpen(con);
+                Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, KeyID));
+                conOpenedHere = FIMANDatenbank.conOpen(con);
                 DbDataReader myDataReader;
                 myDataReader = Com.ExecuteReader();
                 while (myDataReader.Read())
@@ -397,12 +397,12 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 fBoo_OK = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_Read", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_Read", ex);
                 throw;
             }
             finally
             {
-                FENROLORDatenbank.conClose(conOpenedHere, con);
+                FIMANDatenbank.conClose(conOpenedHere, con);
             }
             return fBoo_OK;
         }
@@ -411,18 +411,18 @@ namespace FENROLOR
             bool fBoo_OK = false;
             try
             {
-                NR = FENROLORDatenbank.IntMyDataReader(myDataReader, "NR");
-                Setting_KeyID = FENROLORDatenbank.StringMyDataReader(myDataReader, "Setting_KeyID");
-                Setting_KeyValue = FENROLORDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
-                Setting_Cachen = FENROLORDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
-                Setting_Datum = FENROLORDatenbank.DatetimeMyDataReader(myDataReader, "Setting_Datum");
-                Setting_KeyBez = FENROLORDatenbank.StringMyDataReader(myDataReader, "Setting_KeyBez");
+                NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Setting_KeyID = FIMANDatenbank.StringMyDataReader(myDataReader, "Setting_KeyID");
+                Setting_KeyValue = FIMANDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
+                Setting_Cachen = FIMANDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
+                Setting_Datum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "Setting_Datum");
+                Setting_KeyBez = FIMANDatenbank.StringMyDataReader(myDataReader, "Setting_KeyBez");
                 fBoo_OK = true;
             }
             catch (Exception ex)
             {
                 fBoo_OK = false;
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_Auslesen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_Auslesen", ex);
                 throw;
             }
             return fBoo_OK;
@@ -432,7 +432,7 @@ namespace FENROLOR
         /// Writes a setting by updating an existing row or inserting a new one, then updates the
         /// in-memory cache.
         /// </summary>
-        public static void SettingSchreiben(string Setting_KeyID, string Setting_KeyBez, SQLDatenbank LSQLServer, string Setting_KeyValue, FENROLORMandant LMandant)
+        public static void SettingSchreiben(string Setting_KeyID, string Setting_KeyBez, SQLDatenbank LSQLServer, string Setting_KeyValue, FIMANMandant LMandant)
         {
             try
             {
@@ -445,11 +445,11 @@ namespace FENROLOR
                 bool ok = FS.Change(Setting_KeyID, LSQLServer, LMandant);
                 if (ok == false)
                 {
-                    FENROLORLogging.WriteErrorLog("Info", "SettingSchreiben", "Diesen Wert gibt es noch nicht:" + Setting_KeyID);
-                    bool ok2 = FS.Add(FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+                    FIMANLogging.WriteErrorLog("Info", "SettingSchreiben", "Diesen Wert gibt es noch nicht:" + Setting_KeyID);
+                    bool ok2 = FS.Add(FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
                     if (ok2 == false)
                     {
-                        FENROLORLogging.WriteErrorLog("ERROR", "SettingSchreiben", "Dieser Wert kann nicht angelegt werden:" + Setting_KeyID);
+                        FIMANLogging.WriteErrorLog("ERROR", "SettingSchreiben", "Dieser Wert kann nicht angelegt werden:" + Setting_KeyID);
                     }
                 }
                 //Wert im Cache speichern
@@ -457,7 +457,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingSchreiben", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingSchreiben", ex);
                 throw;
             }
         }
@@ -539,7 +539,7 @@ namespace FENROLOR
         /// Returns the setting as text and number from the cache or the database, falling back to
         /// VorgabeWert and caching only values that are found.
         /// </summary>
-        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, SQLDatenbank LSQLServer, bool LBoo_TimeOut_pruefen, FENROLORMandant LMandant)
+        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, SQLDatenbank LSQLServer, bool LBoo_TimeOut_pruefen, FIMANMandant LMandant)
         {
             Helper.StringInt R = VorgabeWert;
             try
@@ -554,7 +554,7 @@ namespace FENROLOR
                     // empty string is looked up in the database again on every call.
                     if (R.Text == "")
                     {
-                        R = SettingAuslesen(Setting_KeyID, VorgabeWert, Setting_KeyBez, FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+                        R = SettingAuslesen(Setting_KeyID, VorgabeWert, Setting_KeyBez, FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
                         // A row that holds an empty or null value is treated like a missing row:
                         // the default is returned and nothing is cached.
                         if (R.Text == "" || R.Text == null)
@@ -570,7 +570,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen1", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen1", ex);
                 throw;
             }
             return R;
@@ -579,10 +579,10 @@ namespace FENROLOR
         /// Same as the overload above, but always performs the lookup, without the
         /// LBoo_TimeOut_pruefen switch.
         /// </summary>
-        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Helper.StringInt R = VorgabeWert;
-            R = SettingAuslesen(Setting_KeyID, VorgabeWert, Setting_KeyBez, FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+            R = SettingAuslesen(Setting_KeyID, VorgabeWert, Setting_KeyBez, FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
             if (R.Text == "" || R.Text == null)
             {
                 R = VorgabeWert;
@@ -605,7 +605,7 @@ namespace FENROLOR
         /// <param name="Setting_KeyBez">Feldbeschreibung</param>
         /// <param name="LSQLServer">SQLServer-Daten</param>
         /// <returns></returns>
-        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, System.Data.Common.DbConnection con, FENROLORMandant LMandant, SQLDatenbank LSQLServer)
+        public static Helper.StringInt SettingAuslesen(string Setting_KeyID, Helper.StringInt VorgabeWert, string Setting_KeyBez, System.Data.Common.DbConnection con, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             Helper.StringInt R = VorgabeWert;
             try
@@ -618,29 +618,29 @@ namespace FENROLOR
                     String LStr_SQL = "";
                     bool RBoo_OK = false;
                     LStr_SQL = "select Setting_KeyValue, Setting_Cachen from [Settings] where Setting_KeyID=@Setting_KeyID";
-                    DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                     Com.Connection = con;
                     bool conOpenedHere = false;
                     try
                     {
                         Com.CommandText = LStr_SQL;
-                        FENROLORDatenbank.GetTimeout(Com, LMandant);
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
-                        conOpenedHere = FENROLORDatenbank.conOpen(con);
+                        FIMANDatenbank.GetTimeout(Com, LMandant);
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, Setting_KeyID));
+                        conOpenedHere = FIMANDatenbank.conOpen(con);
                         DbDataReader myDataReader;
                         myDataReader = Com.ExecuteReader();
                         bool ok = false;
                         while (myDataReader.Read())
                         {
-                            R.Text = FENROLORDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
-                            R.Zahl = FENROLORDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
+                            R.Text = FIMANDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
+                            R.Zahl = FIMANDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
                             RBoo_OK = true;
                             ok = true;
                         }
                         // The connection is closed here, before the insert below, because Add
                         // opens the connection itself and disposes it through its using block; the
                         // finally clause closes it a second time.
-                        FENROLORDatenbank.conClose(conOpenedHere, con);
+                        FIMANDatenbank.conClose(conOpenedHere, con);
                         // When no row exists for the key, the default value is inserted as a new
                         // row, while the method still returns the default and does not cache it.
                         if (ok == false)
@@ -658,12 +658,12 @@ namespace FENROLOR
                     catch (Exception ex)
                     {
                         RBoo_OK = false;
-                        FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen1", ex);
+                        FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen1", ex);
                         throw;
                     }
                     finally
                     {
-                        FENROLORDatenbank.conClose(conOpenedHere, con);
+                        FIMANDatenbank.conClose(conOpenedHere, con);
                     }
                     // RBoo_OK stays false when the key was missing, so R falls back to VorgabeWert
                     // instead of any partially filled value.
@@ -679,7 +679,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen2", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen2", ex);
                 throw;
             }
             return R;
@@ -708,7 +708,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_pruefen", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_Werte_in_Cache_pruefen", ex);
                 throw;
             }
             return r;
@@ -722,7 +722,7 @@ namespace FENROLOR
         /// <returns></returns>
         public static bool SettingAuslesen(string Setting_KeyID, SQLDatenbank LSQLServer, bool LBoo_TimeOut_pruefen)
         {
-            System.Data.Common.DbConnection con = FENROLORDatenbank.GetConnection(LSQLServer);
+            System.Data.Common.DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
             return SettingAuslesen(Setting_KeyID, con, LSQLServer);
         }
         /// <summary>
@@ -747,20 +747,20 @@ namespace FENROLOR
                     bool RBoo_OK = false;
                     String LStr_SQL = "";
                     LStr_SQL = "select Setting_KeyValue, Setting_Cachen from [Settings] where Setting_KeyID=@Setting_KeyID";
-                    DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                    DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                     Com.Connection = con;
                     bool conOpenedHere = false;
                     try
                     {
                         Com.CommandText = LStr_SQL;
-                        Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, SettingKEYID));
-                        conOpenedHere = FENROLORDatenbank.conOpen(con);
+                        Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, SettingKEYID));
+                        conOpenedHere = FIMANDatenbank.conOpen(con);
                         DbDataReader myDataReader;
                         myDataReader = Com.ExecuteReader();
                         while (myDataReader.Read())
                         {
-                            R.Text = FENROLORDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
-                            R.Zahl = FENROLORDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
+                            R.Text = FIMANDatenbank.StringMyDataReader(myDataReader, "Setting_KeyValue");
+                            R.Zahl = FIMANDatenbank.IntMyDataReader(myDataReader, "Setting_Cachen");
                             RBoo_OK = true;
                         }
                     }
@@ -771,7 +771,7 @@ namespace FENROLOR
                     }
                     finally
                     {
-                        FENROLORDatenbank.conClose(conOpenedHere, con);
+                        FIMANDatenbank.conClose(conOpenedHere, con);
                     }
                     // Unlike the public overload, a missing key is not inserted here; the default
                     // is only returned.
@@ -787,7 +787,7 @@ namespace FENROLOR
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingAuslesen3", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingAuslesen3", ex);
                 throw;
             }
             return R;
@@ -806,14 +806,14 @@ namespace FENROLOR
             {
                 String LStr_SQL = "";
                 LStr_SQL = "select Setting_KeyValue, Setting_Cachen from [Settings] where Setting_KeyID=@Setting_KeyID";
-                DbCommand Com = FENROLORDatenbank.Command(LSQLServer);
+                DbCommand Com = FIMANDatenbank.Command(LSQLServer);
                 Com.Connection = con;
                 bool conOpenedHere = false;
                 try
                 {
                     Com.CommandText = LStr_SQL;
-                    Com.Parameters.Add(FENROLORDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, SettingKEYID));
-                    conOpenedHere = FENROLORDatenbank.conOpen(con);
+                    Com.Parameters.Add(FIMANDatenbank.Parameter("@Setting_KeyID", System.Data.DbType.String, LSQLServer, SettingKEYID));
+                    conOpenedHere = FIMANDatenbank.conOpen(con);
                     DbDataReader myDataReader;
                     myDataReader = Com.ExecuteReader();
                     while (myDataReader.Read())
@@ -823,12 +823,12 @@ namespace FENROLOR
                 }
                 catch (Exception ex)
                 {
-                    FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen2", ex);
+                    FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings_SettingAuslesen2", ex);
                     throw;
                 }
                 finally
                 {
-                    FENROLORDatenbank.conClose(conOpenedHere, con);
+                    FIMANDatenbank.conClose(conOpenedHere, con);
                 }
             }
             catch (Exception )
@@ -855,17 +855,17 @@ namespace FENROLOR
                 // The string default is also converted to an integer so the StringInt passed on
                 // carries both forms; only Text is returned to the caller.
                 LIn.Zahl = Helper.ConvertToInteger(VorgabeWert);
-                R = SettingAuslesen(SettingKEYID, LIn, FENROLORDatenbank.GetConnection(LSQLServer), LSQLServer, LBoo_CachePruefen).Text;
+                R = SettingAuslesen(SettingKEYID, LIn, FIMANDatenbank.GetConnection(LSQLServer), LSQLServer, LBoo_CachePruefen).Text;
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingAuslesen4", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:SettingAuslesen4", ex);
                 throw;
             }
             return R;
         }
         //Belegnummer lesen
-        public static Int32 Get_Beleg_Nummer(string Buchungsjahr, Boolean SofortSpeichern, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static Int32 Get_Beleg_Nummer(string Buchungsjahr, Boolean SofortSpeichern, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             Int32 intBelegNummer = 0;
             try
@@ -887,10 +887,10 @@ namespace FENROLOR
                     FSettings.Setting_Datum = DateTime.Now;
                     // A new counter row is inserted with no Setting_KeyValue, so the number it
                     // converts to is what the re-read below returns.
-                    bool ok = FSettings.Add(FENROLORDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
+                    bool ok = FSettings.Add(FIMANDatenbank.GetConnection(LSQLServer), LMandant, LSQLServer);
                     if (ok == false)
                     {
-                        FENROLORLogging.WriteErrorLog("ERROR", "Get_Beleg_Nummer:Write_FirstWert", "Die Belegnummer konnte nicht angelegt werden.");
+                        FIMANLogging.WriteErrorLog("ERROR", "Get_Beleg_Nummer:Write_FirstWert", "Die Belegnummer konnte nicht angelegt werden.");
                         throw new Exception("Get_Beleg_Nummer:Write_FirstWert");
                     }
                     // The row is read again after inserting it so that NR holds the number the
@@ -911,14 +911,14 @@ namespace FENROLOR
                     bool ok = FSettings.Change(LSQLServer, LMandant);
                     if (ok == false)
                     {
-                        FENROLORLogging.WriteErrorLog("ERROR", "Get_Beleg_Nummer:Save_Value", "Der Wert konnte nicht geändert werden:" + BelegNummer);
+                        FIMANLogging.WriteErrorLog("ERROR", "Get_Beleg_Nummer:Save_Value", "Der Wert konnte nicht geändert werden:" + BelegNummer);
                         throw new Exception("Get_Beleg_Nummer:Write_FirstWert");
                     }
                 }
             }
             catch (Exception ex)
             {
-                FENROLORLogging.WriteErrorLog("ERROR", "FENROLORSettings:Get_Beleg_Nummer", ex);
+                FIMANLogging.WriteErrorLog("ERROR", "FENROLORSettings:Get_Beleg_Nummer", ex);
                 throw;
             }
             return intBelegNummer;
@@ -927,7 +927,7 @@ namespace FENROLOR
         /// Belegnummer setzen
         /// </summary>
         /// <param name="intBelegNummer">Wert der soll versendet werden</param>
-        public static void Set_Beleg_Nummer(int intBelegNummer, string Buchungsjahr, SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static void Set_Beleg_Nummer(int intBelegNummer, string Buchungsjahr, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             String BelegName = "NrBeleg" + Buchungsjahr;
             String BelegKey = "Beleg-Nummer";

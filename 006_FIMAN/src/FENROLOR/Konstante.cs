@@ -273,7 +273,7 @@ namespace FENROLOR
         public static string Internet_Standard_Bank_Link()
         {
             // Read through the server/client INI profile with the global client, so the result
-            // depends on FENROLORMandant.GMandant being set up before the call.
+            // depends on FIMANMandant.GMandant being set up before the call.
             return INI.Read("Internet", "Standard_Bank", "https://www.comdirekt.de", INI.INIPROFIL.SERVER_MANDANT_1);
         }
 
@@ -371,7 +371,7 @@ namespace FENROLOR
         /// </summary>
         /// <param name="LSQLServer"></param>
         /// <returns></returns>
-        public static string Boot_EigeneDateien(SQLDatenbank LSQLServer, FENROLORMandant LMandant)
+        public static string Boot_EigeneDateien(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
             string LStr_return = "";
             string tempstr = "";
@@ -384,7 +384,7 @@ namespace FENROLOR
             catch (Exception ex)
             {
                 tempstr = Helper.QualifyPath(BootPfad());
-                FENROLORLogging.Add("EIGENE_DATEIEN_PFAD_ermitteln", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
+                FIMANLogging.Add("EIGENE_DATEIEN_PFAD_ermitteln", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
             }
 
             // Relies on QualifyPath leaving a trailing separator. Otherwise "FENROLOR" would be
@@ -405,7 +405,7 @@ namespace FENROLOR
                 }
                 catch (Exception ex)
                 {
-                    FENROLORLogging.Add("EIGENE_DATEIEN_PFAD_anlegen", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
+                    FIMANLogging.Add("EIGENE_DATEIEN_PFAD_anlegen", ex.Message, Konstanten.FassadeVersion(), LSQLServer, LMandant);
                     LStr_return = BootPfad();
                 }
             }
@@ -464,7 +464,7 @@ namespace FENROLOR
         /// Festlegung der Parameter für die Namen ohne jede Änderung durch andere Änderungen oder INI Parameter
         /// </summary>
         /// <returns></returns>
-        public static FENROLORMandant ProgrammName(FENROLORMandant LMandant)
+        public static FIMANMandant ProgrammName(FIMANMandant LMandant)
         {
             LMandant.ProgrammName = "FENROLOR";
             LMandant.ProgrammVollbezeichnung = "FInanzMANager für Windows.net";

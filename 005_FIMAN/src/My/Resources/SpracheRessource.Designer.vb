@@ -1537,5 +1537,23 @@ Namespace My.Resources
                 Return ResourceManager.GetString("strZwischenbilanzBerechnen", resourceCulture)
             End Get
         End Property
+        
+        Friend Shared ReadOnly Property strEditieren() As String
+            Get
+                Return ResourceManager.GetString("strEditieren", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property strModul() As String
+            Get
+                Return ResourceManager.GetString("strModul", resourceCulture)
+            End Get
+        End Property
+        
+        Friend Shared ReadOnly Property strStartseite() As String
+            Get
+                Return ResourceManager.GetString("strStartseite", resourceCulture)
+            End Get
+        End Property
     End Class
 End Namespace

@@ -1,0 +1,163 @@
+''' <summary>
+''' Kontenplan verwalten: lists the used accounts of one class of KontoDB. The Start tab works on
+''' the marked account through Kontenplan_Ribbon_Auswertung; lblKontenZeile and lblKontenKlasse
+''' hold its position in KontoDB.
+''' </summary>
+Public Class Kontenplan_Komplex_Verwalten
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents CboKlasse As New ComboBox
+    Friend WithEvents TxtSuchen As New TextBox
+    Friend WithEvents LvKontenplan As New ListView
+    Friend WithEvents lblKontenZeile As New Label
+    Friend WithEvents lblKontenKlasse As New Label
+    Dim PrintListView As New PrintListView()
+
+    Public Sub New()
+        Text = "Kontenplan"
+        Dim PanOben As New Panel With {.Dock = DockStyle.Top, .Height = 30}
+        CboKlasse.DropDownStyle = ComboBoxStyle.DropDownList
+        CboKlasse.SetBounds(4, 4, 120, 22)
+        TxtSuchen.SetBounds(130, 4, 220, 22)
+        lblKontenZeile.SetBounds(360, 8, 60, 20)
+        lblKontenKlasse.SetBounds(420, 8, 60, 20)
+        PanOben.Controls.AddRange(New Control() {CboKlasse, TxtSuchen, lblKontenZeile, lblKontenKlasse})
+        LvKontenplan.Dock = DockStyle.Fill
+        LvKontenplan.View = View.Details
+        LvKontenplan.FullRowSelect = True
+        LvKontenplan.MultiSelect = False
+        LvKontenplan.Columns.Add("Konto", 100)
+        LvKontenplan.Columns.Add("Kurzzeichen", 100)
+        LvKontenplan.Columns.Add("Bezeichnung", 300)
+        Controls.Add(LvKontenplan)
+        Controls.Add(PanOben)
+        For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+            CboKlasse.Items.Add("Klasse " & LInt_Klasse)
+        Next
+    End Sub
+
+    Private Sub Kontenplan_Komplex_Verwalten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        CboKlasse.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Lists the used accounts (Konto_belegt = 1) of the class whose number, short name or name
+    ''' contains the search text.
+    ''' </summary>
+    Public Sub KontenPlanListen(ByVal LInt_Klasse As Integer, ByVal LStr_Suchbegriff As String)
+        LvKontenplan.BeginUpdate()
+        LvKontenplan.Items.Clear()
+        For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
+            Dim LKonto As FIMANKontenplan = KontoDB(LInt_Zeile, LInt_Klasse)
+            If Not IsNothing(LKonto) AndAlso LKonto.Konto_belegt = 1 Then
+                If LStr_Suchbegriff = "" OrElse InStr(LKonto.Nummer & " " & LKonto.Kurzzeichen & " " & LKonto.Namen1, LStr_Suchbegriff, CompareMethod.Text) > 0 Then
+                    Dim LItem As New ListViewItem(LKonto.Nummer)
+                    LItem.SubItems.Add(LKonto.Kurzzeichen)
+                    LItem.SubItems.Add(LKonto.Namen1)
+                    LItem.Tag = LInt_Zeile
+                    LvKontenplan.Items.Add(LItem)
+                End If
+            End If
+        Next
+        LvKontenplan.EndUpdate()
+        lblKontenKlasse.Text = LInt_Klasse.ToString
+        lblKontenZeile.Text = ""
+    End Sub
+
+    Private Sub CboKlasse_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboKlasse.SelectedIndexChanged
+        KontenPlanListen(CboKlasse.SelectedIndex, TxtSuchen.Text)
+    End Sub
+
+    Private Sub TxtSuchen_TextChanged(sender As Object, e As EventArgs) Handles TxtSuchen.TextChanged
+        KontenPlanListen(CboKlasse.SelectedIndex, TxtSuchen.Text)
+    End Sub
+
+    Private Sub LvKontenplan_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LvKontenplan.SelectedIndexChanged
+        If LvKontenplan.SelectedItems.Count > 0 Then lblKontenZeile.Text = LvKontenplan.SelectedItems(0).Tag.ToString
+    End Sub
+
+    Private Sub LvKontenplan_DoubleClick(sender As Object, e As EventArgs) Handles LvKontenplan.DoubleClick
+        If lblKontenZeile.Text <> "" Then Konto_ansehen(CInt(lblKontenZeile.Text), CInt(lblKontenKlasse.Text))
+    End Sub
+
+    Public Sub Modul_beenden()
+        Me.Close()
+    End Sub
+
+    Public Sub Konto_loeschen()
+        If lblKontenZeile.Text = "" Then Exit Sub
+        If MsgBox("Konto " & LvKontenplan.SelectedItems(0).Text & " löschen?", MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Text) = MsgBoxResult.Yes Then
+            FIBU_Global.konto_loeschen(CInt(lblKontenZeile.Text), CInt(lblKontenKlasse.Text), GSQLServer)
+            KontenPlanListen(CboKlasse.SelectedIndex, TxtSuchen.Text)
+        End If
+    End Sub
+
+    Public Sub Konto_anlegen()
+        Neues_Konto_anlegen_aufrufen(True)
+        KontenPlanListen(CboKlasse.SelectedIndex, TxtSuchen.Text)
+    End Sub
+
+    Public Sub Konto_Info()
+        If lblKontenZeile.Text = "" Then Exit Sub
+        Konten_Info.KontenZeile = CInt(lblKontenZeile.Text)
+        Konten_Info.KontenKlasse = CInt(lblKontenKlasse.Text)
+        Konten_Info.Show()
+        Konten_Info.TopMost = True
+    End Sub
+
+    Public Sub Konto_ansehen(ByVal LInt_Zeile As Integer, ByVal LInt_Klasse As Integer)
+        Kontoauszug_Auflisten.MdiParent = Hauptmenue_MDIForm
+        Kontoauszug_Auflisten.WindowState = FormWindowState.Maximized
+        Kontoauszug_Auflisten.KontenZeile = LInt_Zeile
+        Kontoauszug_Auflisten.KontenKlasse = LInt_Klasse
+        Kontoauszug_Auflisten.Show()
+        Kontoauszug_Auflisten.Auflisten()
+    End Sub
+
+    Public Sub Konto_suchen()
+        TxtSuchen.Focus()
+    End Sub
+
+    Public Sub Kontenplan_sortieren(ByVal LSQLServer As SQLDatenbank)
+        LvKontenplan.Sorting = SortOrder.Ascending
+        LvKontenplan.Sort()
+    End Sub
+
+    Public Sub Konto_kopieren()
+        Noch_Nicht()
+    End Sub
+
+    Public Sub Kontenplan_drucken()
+        Einstellungen_Drucker.Ueberschrift = "Kontenplan " & CboKlasse.Text
+        Einstellungen_Drucker.Landscape = False
+        Einstellungen_Drucker.Farbe = Color.LightBlue
+        Einstellungen_Drucker.SizeColumn = PrintListView.SizeColumn.OPTIMAL
+        Einstellungen_Drucker.ShowDialog()
+        HelperModul.OKON()
+        PrintListView = New PrintListView(LvKontenplan)
+        PrintListView.AutoSizeColumn = Einstellungen_Drucker.SizeColumn
+        PrintListView.Landscape = Einstellungen_Drucker.Landscape
+        PrintListView.Ueberschrift = Einstellungen_Drucker.Ueberschrift
+        PrintListView.HeaderColor = Einstellungen_Drucker.Farbe
+        PrintListView.GitterlinienZeichnen = Einstellungen_Drucker.GitterlinienZeichnen
+        PrintListView.Preview(Einstellungen_Drucker.Drucker)
+        HelperModul.OKOFF()
+    End Sub
+
+    Public Sub Offline_Hilfe_anzeigen()
+        Onlinehilfe_anzeigen("ONLINE_HILFE_Kontenplan")
+    End Sub
+
+    Public Sub Hilfe_Assistent(LBoo_Assistent_unterdruecken As Boolean)
+        If LBoo_Assistent_unterdruecken = False Then
+            Dim LFor_Hilfe As New AssistentAllgemein
+            LFor_Hilfe.ModulName = "Assistent für 'Kontenplan'"
+            LFor_Hilfe.ModulVerwendung = "'Kontenplan' verwenden"
+            LFor_Hilfe.Titel = My.Resources.SpracheRessource.strAufgabeVon & "'Kontenplan'"
+            LFor_Hilfe.Info = "Im Kontenplan werden die Konten einer Kontenklasse angelegt, gelöscht und angesehen."
+            LFor_Hilfe.Show()
+            HelperModul.Vordergrund(LFor_Hilfe, HelperModul.VordergrundArt.BringToFront)
+        End If
+    End Sub
+
+End Class

@@ -1,0 +1,151 @@
+''' <summary>
+''' Kontoblatt: lists the postings of the account at KontoDB(KontenZeile, KontenKlasse) for the
+''' current booking year, with a running balance. Opened by FIBU_Modul.Kontoauszug_aufrufen, the
+''' Saldenliste, the Summenliste and the Monatsabschluss; the Start tab calls the public Subs.
+''' </summary>
+Public Class Kontoauszug_Auflisten
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents LvKontoauszug As New ListView
+    Friend WithEvents TxtSuchen As New TextBox
+    Friend WithEvents LblKonto As New Label
+    Dim PrintListView As New PrintListView()
+
+    Public Property KontenZeile As Integer
+    Public Property KontenKlasse As Integer
+
+    Public Sub New()
+        Text = "Kontoauszug"
+        LblKonto.Dock = DockStyle.Top
+        TxtSuchen.Dock = DockStyle.Top
+        LvKontoauszug.Dock = DockStyle.Fill
+        LvKontoauszug.View = View.Details
+        LvKontoauszug.FullRowSelect = True
+        LvKontoauszug.GridLines = True
+        For Each LStr_Spalte As String In {"Datum", "Beleg", "Gegenkonto", "Text", "Soll", "Haben", "Saldo"}
+            LvKontoauszug.Columns.Add(LStr_Spalte)
+        Next
+        Controls.Add(LvKontoauszug)
+        Controls.Add(TxtSuchen)
+        Controls.Add(LblKonto)
+        Standard_Breiten()
+    End Sub
+
+    Public Sub Auflisten()
+        Dim LStr_Konto As String = KontoDB(KontenZeile, KontenKlasse).Nummer
+        Dim LDou_Saldo As Double = 0
+        OKON()
+        Try
+            LblKonto.Text = LStr_Konto & " " & KontoDB(KontenZeile, KontenKlasse).Namen1 & " (" & GStr_BuchungsJahr & ")"
+            LvKontoauszug.BeginUpdate()
+            LvKontoauszug.Items.Clear()
+            For Each LKo As FIMANKontoauszug In FIMANKontoauszug.ReadlisteJahrKonto(GStr_BuchungsJahr, LStr_Konto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                Dim LStr_Text As String = Trim(LKo.Text1 & " " & LKo.Text2 & " " & LKo.Text3)
+                If TxtSuchen.Text = "" OrElse InStr(LStr_Text & " " & LKo.Beleg, TxtSuchen.Text, CompareMethod.Text) > 0 Then
+                    LDou_Saldo = LDou_Saldo + LKo.BetragSEinzelbuchung - LKo.BetragHEinzelbuchung
+                    Dim LItem As New ListViewItem(LKo.Datum.ToString("dd.MM.yyyy"))
+                    LItem.Tag = LKo.JournalID
+                    LItem.SubItems.Add(LKo.Beleg)
+                    LItem.SubItems.Add(LKo.Gegenkonto)
+                    LItem.SubItems.Add(LStr_Text)
+                    LItem.SubItems.Add(Zahlformat(LKo.BetragSEinzelbuchung, ZAHLFORMAT_ART.Standard, False, True, 2))
+                    LItem.SubItems.Add(Zahlformat(LKo.BetragHEinzelbuchung, ZAHLFORMAT_ART.Standard, False, True, 2))
+                    LItem.SubItems.Add(Zahlformat(LDou_Saldo, ZAHLFORMAT_ART.Standard, False, True, 2))
+                    LvKontoauszug.Items.Add(LItem)
+                End If
+            Next
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Kontoauszug_Auflisten:Auflisten", ex, ex.Message, True, True, False)
+        Finally
+            LvKontoauszug.EndUpdate()
+            OKOFF()
+        End Try
+    End Sub
+
+    Public Sub Kontoauszug_Close()
+        FIBU_Modul.GBoo_Offen_Kontoauszug_Auflisten = False
+        Me.Close()
+    End Sub
+
+    Public Sub Modul_beenden()
+        Kontoauszug_Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the selected posting in Aendern_Buchung, as the journal does.
+    ''' </summary>
+    Public Sub Aendern()
+        If LvKontoauszug.SelectedItems.Count > 0 AndAlso CInt(LvKontoauszug.SelectedItems(0).Tag) > 0 Then
+            Aendern_Buchung.ID = CInt(LvKontoauszug.SelectedItems(0).Tag)
+            Aendern_Buchung.Show()
+            Aendern_Buchung.TopMost = True
+        Else
+            HelperModul.Agenten_Speak("Änderung", "Sie müssen erst eine Buchung auswählen, die geändert werden soll.")
+        End If
+    End Sub
+
+    Public Sub Suchen()
+        TxtSuchen.Focus()
+    End Sub
+
+    Public Sub Grafik_anzeigen()
+        Noch_Nicht()
+    End Sub
+
+    Public Sub ShowInfo()
+        MsgBox(LblKonto.Text & vbCrLf & LvKontoauszug.Items.Count & " Buchungen", MsgBoxStyle.Information, Text)
+    End Sub
+
+    Public Sub Standard_Breiten()
+        For Each LSpalte As ColumnHeader In LvKontoauszug.Columns
+            LSpalte.Width = If(LSpalte.Index = 3, 300, 100)
+        Next
+    End Sub
+
+    Public Sub CopyZwischenablage()
+        Dim LStr_Text As New System.Text.StringBuilder
+        For Each LItem As ListViewItem In LvKontoauszug.SelectedItems
+            For Each LSub As ListViewItem.ListViewSubItem In LItem.SubItems
+                LStr_Text.Append(LSub.Text & vbTab)
+            Next
+            LStr_Text.AppendLine()
+        Next
+        If LStr_Text.Length > 0 Then Clipboard.SetText(LStr_Text.ToString)
+    End Sub
+
+    Public Sub Drucken()
+        Einstellungen_Drucker.Ueberschrift = "Kontoauszug " & LblKonto.Text
+        Einstellungen_Drucker.Landscape = True
+        Einstellungen_Drucker.Farbe = Color.LightBlue
+        Einstellungen_Drucker.SizeColumn = PrintListView.SizeColumn.OPTIMAL
+        Einstellungen_Drucker.ShowDialog()
+        HelperModul.OKON()
+        PrintListView = New PrintListView(LvKontoauszug)
+        PrintListView.AutoSizeColumn = Einstellungen_Drucker.SizeColumn
+        PrintListView.Landscape = Einstellungen_Drucker.Landscape
+        PrintListView.Ueberschrift = Einstellungen_Drucker.Ueberschrift
+        PrintListView.HeaderColor = Einstellungen_Drucker.Farbe
+        PrintListView.GitterlinienZeichnen = Einstellungen_Drucker.GitterlinienZeichnen
+        PrintListView.Preview(Einstellungen_Drucker.Drucker)
+        HelperModul.OKOFF()
+    End Sub
+
+    Public Sub Hilfe_Assistent()
+        Dim LFor_Hilfe As New AssistentAllgemein
+        LFor_Hilfe.ModulName = "Assistent für 'Kontoauszug'"
+        LFor_Hilfe.ModulVerwendung = "'Kontoauszug' verwenden"
+        LFor_Hilfe.Titel = My.Resources.SpracheRessource.strAufgabeVon & "'Kontoauszug'"
+        LFor_Hilfe.Info = "Der Kontoauszug listet alle Buchungen eines Kontos im Buchungsjahr mit dem laufenden Saldo."
+        LFor_Hilfe.Show()
+        HelperModul.Vordergrund(LFor_Hilfe, HelperModul.VordergrundArt.BringToFront)
+    End Sub
+
+    Private Sub TxtSuchen_TextChanged(sender As Object, e As EventArgs) Handles TxtSuchen.TextChanged
+        Auflisten()
+    End Sub
+
+    Private Sub Kontoauszug_Auflisten_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        FIBU_Modul.GBoo_Offen_Kontoauszug_Auflisten = False
+    End Sub
+
+End Class

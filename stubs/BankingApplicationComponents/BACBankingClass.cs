@@ -1,0 +1,99 @@
+// Stand-in for the outside HBCI/FinTS banking component (COM, not to be had here): its classes
+// BACBankingClass, BACContactsClass, BACMonitorClass and BACSyntaxClass, written from the calls of
+// HBCINet.BAC and the transfer screens. Contacts and accounts entered are kept for the run; no bank
+// is ever called (see BACDialogStandIn.cs).
+using System;
+using System.Collections.Generic;
+using System.Runtime.CompilerServices;
+
+namespace BankingApplicationComponents
+{
+    public class BACBankingClass : BACBanking
+    {
+        internal static readonly List<BACContactStandIn> Contacts = new List<BACContactStandIn>();
+        private readonly Dictionary<string, string> m_Options = new Dictionary<string, string>();
+
+        public IBACCustomer NewCustomer(int lCountryCode, string sBankCode, string sUserID = "")
+        {
+            BACContactStandIn contact = new BACContactStandIn { CountryCode = lCountryCode, BankCode = sBankCode, UserID = sUserID };
+            lock (Contacts) Contacts.Add(contact);
+            return contact;
+        }
+
+        public IBACSegment NewSegment(string sSegmentType, int lVersion = 0) => new BACSegmentClass(sSegmentType, lVersion);
+        public BACDialog NewDialog(IBACCustomer piCustomer, IBACTransport piTransport, IBACSecurity piSecurity = null) => new BACDialogStandIn(piCustomer);
+        public BACCustomers Customers { get { lock (Contacts) return new BACListStandIn(Contacts); } }
+
+        [IndexerName("Options")]
+        public string this[string sOptionName]
+        {
+            get { string value; return m_Options.TryGetValue(sOptionName, out value) ? value : ""; }
+            set { m_Options[sOptionName] = value; }
+        }
+
+        // No control panel here: the contacts are managed through the wizard.
+        public void RunContactsCPL() { }
+        public IBACCustomer RunNewContactWizard() => RunNewContactWizardEx("");
+
+        /// <summary>Asks for bank code, user ID and one account; an empty answer cancels.</summary>
+        public IBACCustomer RunNewContactWizardEx(string sParameters)
+        {
+            string bankCode = Microsoft.VisualBasic.Interaction.InputBox("Bankleitzahl", "Neuer Kontakt").Trim();
+            string userID = bankCode.Length == 0 ? "" : Microsoft.VisualBasic.Interaction.InputBox("Benutzerkennung", "Neuer Kontakt").Trim();
+            if (userID.Length == 0) return null;
+            BACContactStandIn contact = (BACContactStandIn)NewCustomer(280, bankCode, userID);
+            string accountNumber = Microsoft.VisualBasic.Interaction.InputBox("Kontonummer", "Neuer Kontakt").Trim();
+            if (accountNumber.Length > 0)
+            {
+                contact.Accounts.Add(new BACAccountClass
+                {
+                    AccountNumber = accountNumber, BankCode = bankCode, CountryCode = "280", CustomerID = userID, Currency = "EUR",
+                    IBAN = Microsoft.VisualBasic.Interaction.InputBox("IBAN (leer ohne SEPA)", "Neuer Kontakt").Trim(),
+                    BIC = Microsoft.VisualBasic.Interaction.InputBox("BIC", "Neuer Kontakt").Trim(),
+                });
+            }
+            return contact;
+        }
+
+        public void DeleteCustomer(int lCountryCode, string sBankCode, string sUserID)
+        {
+            lock (Contacts) Contacts.RemoveAll(c => c.CountryCode == lCountryCode && c.BankCode == sBankCode && c.UserID == sUserID);
+        }
+
+        // No card terminal and no bank: nothing to open or to synchronise.
+        public IBACCardTerminal NewCardTerminal() => null;
+        public bool SynchronizeCustomer(IBACCustomer piCustomer) => false;
+        public string GetSmartcardSecurityProgID(IBACCardTerminal piCT) => "";
+    }
+
+    public class BACContactsClass : BACListStandIn, BACContacts
+    {
+        public BACContactsClass() : base(new object[0]) { }
+
+        public void Populate(string sFilter)
+        {
+            Clear();
+            lock (BACBankingClass.Contacts) AddRange(BACBankingClass.Contacts);
+        }
+    }
+
+    public class BACMonitorClass : BACMonitor
+    {
+        public void Trace(int lSeverity, string sText) { }
+        public void TraceMessage(BACMessageBuffer piMsgBuf) { }
+        public void TracePerformance(int lEntry, int lBeforeSend, int lAfterReceive, int lExit) { }
+        public void MessageBufferHook(int lWhen, BACMessageBuffer piMsgBuf) { }
+    }
+
+    /// <summary>Holds no segment descriptions: FindSegment finds none.</summary>
+    public class BACSyntaxClass : BACSyntax
+    {
+        public BACSyntaxSegment FindSegment(string sName, int lVersion) => null;
+        public int FindSegmentVersion(string sName, int lHBCIVersion) => 0;
+        public void Add(BACSyntaxSegment piSyntaxSegment) { }
+        public void Remove(string strName, int lVersion) { }
+        public void Clear() { }
+        public string ConvertFormat(BACFormatType nFormatType) => "";
+        public void AddSchema(string sName, int lVersion, string sSchema, string sSegmentDescription = "") { }
+    }
+}
