@@ -174,4 +174,91 @@ Partial Public Class Aktien_BoerseHeute
 
 #End Region
 
+#Region "2.Aufrufe aus Intraday_Ribbon_Auswertung"
+    Public Sub Modul_beenden()
+        If MBoo_Berechnung_laeuft = True Then
+            Agenten_Speak("Börse heute", "Es läuft noch eine Berechnung. Bitte auf das Berechnungsende warten.", True, True, AgentenSpeakIcons.Information)
+            Exit Sub
+        End If
+        Me.Close()
+    End Sub
+
+    ''' <summary>
+    ''' Opens the editor of the watch lists and shows the lists again afterwards.
+    ''' </summary>
+    Public Sub Liste_bearbeiten()
+        Aktien_BoerseHeute_Einstellungen.ShowDialog()
+        If Me.Visible Then Aktualisieren()
+    End Sub
+
+    Public Sub Aktualisieren()
+        Berechnung(1, GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION, GSQLServer)
+    End Sub
+
+    ''' <summary>
+    ''' Loads the watch lists, brings their prices up to date and lists them in lvFavoriten.
+    ''' LInt_Art: 0 workstation, 1 all values, 2 push. A second call while one runs is ignored.
+    ''' </summary>
+    Public Sub Berechnung(LInt_Art As Integer, LInt_Rolle As Integer, LSQLServer As SQLDatenbank)
+        If MBoo_Berechnung_laeuft Then Exit Sub
+        MBoo_Berechnung_laeuft = True
+        Try
+            Intraday_Listen_laden()
+            lvFavoriten.Items.Clear()
+            For LInt_Liste As Integer = 0 To GInt_IntradayKurse_Favoriten_Anzahl.GetUpperBound(0)
+                For LInt_Nr As Integer = 1 To GInt_IntradayKurse_Favoriten_Anzahl(LInt_Liste)
+                    Dim LKurs As KursWert = GKla_IntradayKurse_Favoriten_Inhalt(LInt_Nr, LInt_Liste)
+                    If LKurs Is Nothing OrElse LKurs.AKTIE = Nothing Then Continue For
+                    Dim LItem As New ListViewItem(LKurs.AKTIE)
+                    LItem.SubItems.Add(Format(LKurs.KURSCLOSE, "0.00"))
+                    LItem.SubItems.Add(Format(LKurs.KURSCLOSE - LKurs.KURS_ALT, "0.00"))
+                    LItem.SubItems.Add(If(LKurs.KURS_ALT = 0, "", Format((LKurs.KURSCLOSE - LKurs.KURS_ALT) * 100 / LKurs.KURS_ALT, "0.00") & " %"))
+                    LItem.SubItems.Add(LKurs.DATUM.ToString)
+                    lvFavoriten.Items.Add(LItem)
+                Next
+            Next
+            MDat_Datum_Abfrage = Now
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Aktien_BoerseHeute:Berechnung", ex, ex.Message, True, True, False)
+        Finally
+            MBoo_Berechnung_laeuft = False
+        End Try
+    End Sub
+
+    Public Sub InfosAnzeigen()
+        LvProtokoll.Visible = Not LvProtokoll.Visible
+        If LvProtokoll.Visible Then LvProtokoll.BringToFront()
+    End Sub
+
+    Public Sub Anbieter_aufrufen()
+        Einstellungen_AktienIntraday_Anbieter_Aufruf()
+    End Sub
+
+    Public Sub ChartsSortieren()
+        Aktien_Intraday_KursCharts_verwalten.ShowDialog()
+    End Sub
+
+    Public Sub Einstellungen_aufrufen()
+        Einstellungen_Intraday.ShowDialog()
+    End Sub
+
+    Public Sub Offline_Hilfe_anzeigen()
+        Onlinehilfe_anzeigen("ONLINE_HILFE_BoerseHeute")
+    End Sub
+
+    Public Sub Hilfe_Assistent()
+        Dim const_Assi As New AssistentAllgemein
+        Dim ModulName As String = "Börse heute"
+        With const_Assi
+            .ModulName = "Assistent für '" & ModulName & "'"
+            .ModulVerwendung = "'" & ModulName & "' verwenden"
+            .Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & ModulName & "'"
+            .Info = "Die Kurse der Favoriten- und Indexlisten des heutigen Tages."
+            .OfflineHilfe = "ONLINE_HILFE_BoerseHeute"
+            .Show()
+            Vordergrund(const_Assi, VordergrundArt.BringToFront)
+        End With
+    End Sub
+#End Region
+
 End Class

@@ -82,13 +82,13 @@ Public Class Aktien_Import
         Dim Lint_Return As Integer
         ' These keys and stores must match the reads in AktienKurse_Import_Load. M2UEB goes to
         ' ClientDaten and all others to ServerDaten.
-        Lint_Return = INIFile.Schreiben("Aktien", "WDA", MInt_Datums_Art, INIFile.ServerDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "M2DAT", MInt_Datums_Art2, INIFile.ServerDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "M2UEB", chkUebernahmeInStammdaten.Checked, INIFile.ClientDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "Kurse_ueberschreiben", ChkVorhandeneKurseUeberschreiben.Checked, INIFile.ServerDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "M2SUC", MInt_Such_Art2, INIFile.ServerDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "M2FOR", MInt_Format, INIFile.ServerDaten)
-        Lint_Return = INIFile.Schreiben("Aktien", "Import_Pfad_allgemein", Text27.Text, INIFile.ServerDaten)
+        Lint_Return = INIFile.Schreiben("Aktien", "WDA", MInt_Datums_Art, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Lint_Return = INIFile.Schreiben("Aktien", "M2DAT", MInt_Datums_Art2, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Lint_Return = INIFile.Schreiben("Aktien", "M2UEB", chkUebernahmeInStammdaten.Checked, INIFile.ENUM_INIPROFIL.LOKAL_0)
+        Lint_Return = INIFile.Schreiben("Aktien", "Kurse_ueberschreiben", ChkVorhandeneKurseUeberschreiben.Checked, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Lint_Return = INIFile.Schreiben("Aktien", "M2SUC", MInt_Such_Art2, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Lint_Return = INIFile.Schreiben("Aktien", "M2FOR", MInt_Format, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Lint_Return = INIFile.Schreiben("Aktien", "Import_Pfad_allgemein", Text27.Text, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         ' Settings are written before this check, so they are saved even when closing is refused.
         ' Only Formaterkennung sets MBoo_Berechnung_laeuft.
         If MBoo_Berechnung_laeuft = False Then
@@ -169,13 +169,13 @@ Public Class Aktien_Import
         LBoo_Speak = INIFile.Auslesen("Aktien", "Internet_Download_Anzeige", False, 7)
         ' Defaults apply when a key is missing: WDA 0, M2DAT 3, M2SUC 0, M2FOR 0. The import path
         ' falls back to the client's data path.
-        MInt_Datums_Art = INIFile.Auslesen("Aktien", "WDA", 0, INIFile.ServerDaten)
-        MInt_Datums_Art2 = INIFile.Auslesen("Aktien", "M2DAT", 3, INIFile.ServerDaten)
-        chkUebernahmeInStammdaten.Checked = INIFile.Auslesen("Aktien", "M2UEB", False, INIFile.ClientDaten)
-        ChkVorhandeneKurseUeberschreiben.Checked = INIFile.Auslesen("Aktien", "Kurse_ueberschreiben", False, INIFile.ServerDaten)
-        MInt_Such_Art2 = INIFile.Auslesen("Aktien", "M2SUC", 0, INIFile.ServerDaten)
-        MInt_Format = INIFile.Auslesen("Aktien", "M2FOR", 0, INIFile.ServerDaten)
-        Text27.Text = INIFile.Auslesen("Aktien", "Import_Pfad_allgemein", GMandant.Datenpfad, INIFile.ServerDaten)
+        MInt_Datums_Art = INIFile.Auslesen("Aktien", "WDA", 0, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        MInt_Datums_Art2 = INIFile.Auslesen("Aktien", "M2DAT", 3, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        chkUebernahmeInStammdaten.Checked = INIFile.Auslesen("Aktien", "M2UEB", False, INIFile.ENUM_INIPROFIL.LOKAL_0)
+        ChkVorhandeneKurseUeberschreiben.Checked = INIFile.Auslesen("Aktien", "Kurse_ueberschreiben", False, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        MInt_Such_Art2 = INIFile.Auslesen("Aktien", "M2SUC", 0, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        MInt_Format = INIFile.Auslesen("Aktien", "M2FOR", 0, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+        Text27.Text = INIFile.Auslesen("Aktien", "Import_Pfad_allgemein", GMandant.Datenpfad, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
 
         Menue_Währungs_Anzeige_auflisten(False, True, True)
         ' Only two items are listed, so Waehrung_Nr must be 0 or 1 here. Any other index throws.

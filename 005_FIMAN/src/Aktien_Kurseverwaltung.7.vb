@@ -133,7 +133,7 @@ Partial Public Class Aktien_Kurseverwaltung
                         Lboo_Loeschen = Habe_Daten.LOESCHSCHUTZ
                         If Not Lboo_Loeschen Then
                             Darstellen_AKTIEN(Habe_Daten, FIMANDatenbank.GSQLServer)
-                            Loeschen_Stammdaten(Habe_Daten, FIMANDatenbank.GSQLServer, Lstr_Aktie)
+                            Loeschen_Stammdaten(Habe_Daten, FIMANDatenbank.GSQLServer, Lstr_Aktie, CStr(Habe_Daten.NR))
                         Else
                             Agenten_Speak("Löschschutz", "Für " + Lstr_Aktie + " ist ein Löschschutz aktiviert und daher kann dieser Wert nicht gelöscht werden. Bitte bei den Stammdaten entfernen.", True, True)
                         End If

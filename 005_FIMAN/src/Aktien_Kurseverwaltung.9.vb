@@ -117,4 +117,72 @@ Partial Public Class Aktien_Kurseverwaltung
         ProfiChart_darstellen()
     End Sub
 
+
+    ''' <summary>
+    ''' Start-Tab buttons of the price administration: New, Add, Change and Delete work on the
+    ''' selected tab (Kurse_Ribbon_Auswertung).
+    ''' </summary>
+    Public Sub SetMode()
+        Dim NeueAnsicht As New FIMANAnsicht
+        NeueAnsicht.Titel = My.Resources.SpracheRessource.strKursverwaltung
+        NeueAnsicht.TabStart = True
+        NeueAnsicht.GroupModul = True
+        NeueAnsicht.GroupAktualisieren = True
+        NeueAnsicht.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        NeueAnsicht.GroupEditieren = True
+        NeueAnsicht.GroupEditierenNeu = True
+        NeueAnsicht.GroupEditierenAendern = True
+        NeueAnsicht.GroupAktionen = True
+        NeueAnsicht.GroupAnsichtDrucken = True
+        NeueAnsicht.GroupHilfe = True
+        NeueAnsicht.Hilfe = True
+        NeueAnsicht.Assistent = True
+        Hauptmenue_MDIForm.SetMode(NeueAnsicht)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the securities again with the current search term and filter.
+    ''' </summary>
+    Public Sub auflisten(LSQLServer As SQLDatenbank)
+        Aktie_suchen()
+    End Sub
+
+    ''' <summary>
+    ''' The security shown in the master data; an empty class when none is stored under that name.
+    ''' </summary>
+    Private Function Aktie_auslesen(LSQLServer As SQLDatenbank) As FIMANAktienName
+        Dim LAktie As FIMANAktienName = Aktienname_readAktie(TxtAktie.Text, LSQLServer)
+        If LAktie Is Nothing Then LAktie = New FIMANAktienName
+        Return LAktie
+    End Function
+
+    Public Sub Stammdaten_hinzufuegen()
+        Try
+            Dim LAktie As FIMANAktienName = AktienStamm_uebernehmen(New FIMANAktienName)
+            If LAktie.Add(GSQLServer, GMandant) Then
+                MBoo_Neusatz_Stamm = False
+                MBoo_Änderung_Stamm = False
+                auflisten(GSQLServer)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Aktien_Kursverwaltung:Stammdaten_hinzufuegen", ex, ex.Message, True)
+        End Try
+    End Sub
+
+    Public Sub Stammdaten_aendern()
+        Try
+            Dim LAktie As FIMANAktienName = AktienStamm_uebernehmen(Aktie_auslesen(GSQLServer))
+            If LAktie.ChangeAktie(GSQLServer, GMandant) Then
+                MBoo_Änderung_Stamm = False
+                auflisten(GSQLServer)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Aktien_Kursverwaltung:Stammdaten_aendern", ex, ex.Message, True)
+        End Try
+    End Sub
+
+    Public Sub Stammdaten_loeschen()
+        Dim LAktie As FIMANAktienName = Aktie_auslesen(GSQLServer)
+        Loeschen_Stammdaten(LAktie, GSQLServer, TxtAktie.Text, CStr(LAktie.NR))
+    End Sub
 End Class

@@ -264,7 +264,7 @@ Module DB_allg_Modul
         If LBoo_Meldung_senden Then
             ' The subject carries the time to the minute in the form dd.MM.yyyy  HH:mm, with two
             ' spaces between date and time.
-            Dim LStr_Betreff As String = Programmname() & "-Datenbank-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
+            Dim LStr_Betreff As String = Konstanten.Programmname() & "-Datenbank-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
             Dim LStr_Nachricht As String = "Es gibt evtl. einen Datenbank-Fehler (" & LStr_Info & ")"
             Mail_versenden_allgemein(LStr_Betreff, LStr_Nachricht)
         End If

@@ -83,8 +83,6 @@ Partial Class Einstellungen_Internet
         Onlinehilfe_anzeigen("ONLINE_HILFE_Einstellungen_Internet")
     End Sub
 
-    Dim MLon_aendern As Long
-    Dim MInt_DownloadListen_QuelleArt As Integer = 0
 
 
     Private Sub Kurslisten_change()

@@ -19,28 +19,6 @@ Partial Public Class Einstellungen_Internet
     ''' </summary>
     Dim MInt_DownloadListen_QuelleArt As Integer
 
-    Friend WithEvents TcEinstellungen As TabControl
-    Friend WithEvents RbAendern As RibbonButton
-    Friend WithEvents RbLoeschen As RibbonButton
-    Friend WithEvents TxtPfadFinanzenNet As TextBox
-    Friend WithEvents PanMarketstack As Panel
-    Friend WithEvents BtnPfadAuswahlMarketstack As Button
-    Friend WithEvents TxtPfadMarketstack As TextBox
-    Friend WithEvents BtnPfadAuswahlMarketstackTickerdatei As Button
-    Friend WithEvents TxtPfadMarketstackTickerdatei As TextBox
-    Friend WithEvents LvKurslisten As ListView
-    Friend WithEvents PanLeeway As Panel
-    Friend WithEvents BtnPfadAuswahlLeewayTickerdatei As Button
-    Friend WithEvents TxtPfadLeewayTickerdatei As TextBox
-    Friend WithEvents BtnPfadAuswahlLeeway As Button
-    Friend WithEvents TxtPfadLeeway As TextBox
-    Friend WithEvents PanNtvDe As Panel
-    Friend WithEvents TxtPfadNtvDe As TextBox
-    Friend WithEvents PanWaehrungsanbieterECB As Panel
-    Friend WithEvents TxtWaehrungsanbieterECBWaehrungHinten As TextBox
-    Friend WithEvents TxtWaehrungsanbieterECBWaehrungVorne As TextBox
-    Friend WithEvents TxtWaehrungsanbieterECBLink As TextBox
-    Friend WithEvents TxtPfadWaehrungsanbieterECB As TextBox
 
     '*******************************************************************************
     '***Form   : Einstellungen_Internet

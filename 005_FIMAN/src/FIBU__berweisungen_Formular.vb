@@ -411,13 +411,13 @@ Partial Public Class Überweisungen_Formular
                 If BAC.Dialog Is Nothing Then Exit Sub
 
                 ' An unknown version leaves the dialog's own default in place.
-                If BAC.HBCIVersion <> HBCIVersions.Unknown Then
+                If BAC.HBCIVersion <> 0 Then
                     BAC.Dialog.HBCIVersion = BAC.HBCIVersion
                 End If
 
                 BAC.Dialog.Language = BAC.Language
                 '------------------------------------------------------------------------------------------------------------------------
-                aMessage = TryCast(BAC.Dialog.BeginDialog(BACDialogTypes.BankingDialog, BAC.CustomerID, Nothing), BACMessage)
+                aMessage = TryCast(BAC.Dialog.BeginDialog(BACDialogTypes.bacDialogStandard, BAC.CustomerID, Nothing), BACMessage)
 
                 Dim report As HBCINet.Helper.Report = BAC.ReportResult(aMessage)
                 '-------------------------------------------------------------------------------------------------------------------------

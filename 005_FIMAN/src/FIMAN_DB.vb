@@ -19,7 +19,7 @@ Module FIMAN_DB
                                            ByVal LvFehler As ListView, ByVal LBoo_Neuanlage As Boolean) As SQLDatenbank
         FiBu_Datenbank_oeffnen = Nothing
         Try
-            WriteInfoZeile_FIMAN(Programmname, "DEBUG", "FiBu_Datenbank_oeffnen(in):" + Now.ToLongTimeString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname, "DEBUG", "FiBu_Datenbank_oeffnen(in):" + Now.ToLongTimeString, "")
             Dim LBoo_Datei_Gefunden As Boolean = False
             Dim LBoo_Datenbankerstellung_OK As Boolean = False
             Dim LStr_Dateiname As String = ""
@@ -170,7 +170,7 @@ Module FIMAN_DB
             Else
                 Kein_Zugriff()
             End If
-            WriteInfoZeile_FIMAN(Programmname, "DEBUG", "FiBu_Datenbank_oeffnen(out):" + Now.ToLongTimeString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname, "DEBUG", "FiBu_Datenbank_oeffnen(out):" + Now.ToLongTimeString, "")
         Catch ex As Exception
             ' Errors are shown, not rethrown. The caller gets whatever was assigned before the
             ' error.

@@ -74,11 +74,11 @@ Partial Public Class Hauptmenue_MDIForm
                 ' The key "Hauptmenue" must match the one passed to Fenster_Koordinaten_laden in
                 ' ProgrammStart, or the position is not restored.
                 Fenster_Koordinaten_speichern("Hauptmenue", Me)
-                WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_TOP write:" & Top.ToString, "")
-                WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_LEFT write:" & Left.ToString, "")
-                WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_HEIGHT write:" & Height.ToString, "")
-                WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WIDTH write:" & Width.ToString, "")
-                WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WINDOWSTATE write:" & WindowState.ToString, "")
+                WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_TOP write:" & Top.ToString, "")
+                WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_LEFT write:" & Left.ToString, "")
+                WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_HEIGHT write:" & Height.ToString, "")
+                WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WIDTH write:" & Width.ToString, "")
+                WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WINDOWSTATE write:" & WindowState.ToString, "")
             End If
         Catch ex As Exception
             ' Errors while saving the position are shown but cannot stop the close, since the form
@@ -119,6 +119,8 @@ Partial Public Class Hauptmenue_MDIForm
                     Dim binding As New WSHttpBinding
                     binding.Security.Mode = SecurityMode.Message
                     binding.Security.Message.ClientCredentialType = MessageCredentialType.Certificate
+                    client = New FIMANHost.WcfHost
+                    host = New ServiceHost(client, New Uri(GStr_Host))
                     host.Open()
                 End If
             Catch ex As Exception
@@ -171,11 +173,11 @@ Partial Public Class Hauptmenue_MDIForm
             ' Restores the size and position saved under "Hauptmenue" in FormClosed.
             Call Fenster_Koordinaten_laden("Hauptmenue", Me, 1024, 768)
 
-            WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_TOP read:" & Top.ToString, "")
-            WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_LEFT read:" & Left.ToString, "")
-            WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_HEIGHT read:" & Height.ToString, "")
-            WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WIDTH read:" & Width.ToString, "")
-            WriteInfoZeile_FIMAN(Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WINDOWSTATE read:" & WindowState.ToString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_TOP read:" & Top.ToString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_LEFT read:" & Left.ToString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_HEIGHT read:" & Height.ToString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WIDTH read:" & Width.ToString, "")
+            WriteInfoZeile_FIMAN(Konstanten.Programmname(), "DEBUG", "Hauptmenue_Fenster_Koordinate_WINDOWSTATE read:" & WindowState.ToString, "")
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "KOORD_Hauptmenue", ex, ex.Message, True, True, False)
         End Try

@@ -523,7 +523,7 @@ Partial Public Class Hauptmenue_MDIForm
                     Try
                         ' A failure here is reported through Agenten_Speak with the same status
                         ' and text, and the outer Catch is not reached.
-                        WriteInfoZeile_FIMAN(Programmname, LStr_ErrorStatus, LStr_Text1, LStr_Text2)
+                        WriteInfoZeile_FIMAN(Konstanten.Programmname, LStr_ErrorStatus, LStr_Text1, LStr_Text2)
                         '24.06.2019 geändert
 
                     Catch ex As Exception

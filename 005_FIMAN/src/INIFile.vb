@@ -1,23 +1,29 @@
 Imports System.Text
 
 Public Class INIFile
-    Private Declare Auto Function GetPrivateProfileString Lib "kernel32" _
+    Private Shared Function GetPrivateProfileString _
     (ByVal lpAppName As String, _
     ByVal lpKeyName As String, _
     ByVal lpDefault As String, _
     ByVal lpReturnedString As System.Text.StringBuilder, _
     ByVal nSize As Int32, _
     ByVal lpFileName As String) As Int32
-    Private Declare Function WritePrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" _
+        Return Kernel32Profile.Kernel32.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+    End Function
+    Private Shared Function WritePrivateProfileString _
     (ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, _
     ByVal lpString As String, _
     ByVal lpFileName As String) As Int32
-    Private Declare Function GetPrivateProfileInt Lib "kernel32.dll" Alias "GetPrivateProfileIntA" _
+        Return Kernel32Profile.Kernel32.WritePrivateProfileString(lpApplicationName, lpKeyName, lpString, lpFileName)
+    End Function
+    Private Shared Function GetPrivateProfileInt _
     (ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, _
     ByVal nDefault As Int32, _
     ByVal lpFileName As String) As Int32
+        Return Kernel32Profile.Kernel32.GetPrivateProfileInt(lpApplicationName, lpKeyName, nDefault, lpFileName)
+    End Function
     Private Declare Function GetPrivateProfileDouble Lib "kernel32.dll" Alias "GetPrivateProfileDoubleA" _
     (ByVal lpApplicationName As String, _
     ByVal lpKeyName As String, _
@@ -27,11 +33,13 @@ Public Class INIFile
     ''' Same entry point as WritePrivateProfileString. Passing 0 for the three Int32 arguments hands
     ''' NULL pointers to the API, which makes Windows flush its cached copy of the INI file to disk.
     ''' </summary>
-    Private Declare Function FlushPrivateProfileString Lib "kernel32.dll" Alias "WritePrivateProfileStringA" _
+    Private Shared Function FlushPrivateProfileString _
     (ByVal lpApplicationName As Int32, _
     ByVal lpKeyName As Int32, _
     ByVal lpString As Int32, _
     ByVal lpFileName As String) As Int32
+        Return Kernel32Profile.Kernel32.WritePrivateProfileString(lpApplicationName, lpKeyName, lpString, lpFileName)
+    End Function
 
     Private Shared _MStr_INI_Datei As String
 

@@ -1016,4 +1016,139 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
+    Private Sub BtnAdresseAusgabe_Click(sender As Object, e As EventArgs) Handles BtnAdresseAusgabe.Click
+        'Adresse übertragen
+        FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
+        TxtAusgabeAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+    End Sub
+
+    Private Sub BtnStammdatenBemerkungSchriftGelb_Click(sender As Object, e As EventArgs) Handles BtnStammdatenBemerkungSchriftGelb.Click
+        RtbStammdatenBemerkungen.SelectionColor = Color.Yellow
+    End Sub
+
+    ''' <summary>
+    ''' Takes the year of CbJahr for the lists; an empty box lists all years.
+    ''' </summary>
+    Private Sub BtnRefreshJahr_Click(sender As Object, e As EventArgs) Handles BtnRefreshJahr.Click
+        MStr_gewaehltes_Jahr = Trim(CbJahr.Text)
+        Call Immobilie_Listen_fuellen()
+    End Sub
+
+    Private Sub LbImmobilienobjekte_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbImmobilienobjekte.SelectedIndexChanged
+        ' Loads the chosen property into the Stammdaten fields.
+        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(GSQLServer, LbImmobilienobjekte.Text)
+        If MInt_Immobilien_Nummer > 0 Then Call Darstellen_Immobilien_Stamm()
+    End Sub
+
+    Private Sub LbImmobilienobjekte_Click(sender As Object, e As EventArgs) Handles LbImmobilienobjekte.Click
+        If MInt_Immobilien_Nummer > 0 Then Call Immobilie_Listen_fuellen()
+    End Sub
+
+    Private Sub LvAnschaffungen_Click(sender As Object, e As EventArgs) Handles LvAnschaffungen.Click
+        Call Darstellen_Immobilien_Anschaffungen()
+    End Sub
+
+    Private Sub LvZaehler_Click(sender As Object, e As EventArgs) Handles LvZaehler.Click
+        Call Darstellen_Immobilien_Zaehler()
+    End Sub
+
+    Private Sub LvAbrechnungen_Click(sender As Object, e As EventArgs) Handles LvAbrechnungen.Click
+        Call Darstellen_Immobilien_Abrechnung()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the lists of the chosen property for the year MStr_gewaehltes_Jahr.
+    ''' </summary>
+    Private Sub Immobilie_Listen_fuellen()
+        Call Liste_fuellen_Immobilien_Anschaffungen(GSQLServer, True, MStr_gewaehltes_Jahr)
+        Call Liste_fuellen_Immobilien_Einnahmen(GSQLServer, True, MStr_gewaehltes_Jahr)
+        Call Liste_fuellen_Immobilien_Ausgaben(GSQLServer, True, MStr_gewaehltes_Jahr)
+        Call Zaehler_auflisten()
+        Call Abrechnungen_auflisten()
+    End Sub
+
+    Public Sub Abrechnungen_auflisten()
+        Try
+            LvAbrechnungen.Items.Clear()
+            For Each LAbr As FIMANImmobilienAbrechnungen In FIMANImmobilienAbrechnungen.ReadListeNrImmobilie(MInt_Immobilien_Nummer, GSQLServer, GMandant)
+                Dim LItem As New ListViewItem(LAbr.Lieferant)
+                LItem.SubItems.Add(AbrechnungsArten_darstellen(LAbr.Art))
+                LItem.SubItems.Add(Format$(LAbr.DatumVon, "dd.MM.yyyy"))
+                LItem.SubItems.Add(Format$(LAbr.DatumBis, "dd.MM.yyyy"))
+                LItem.SubItems.Add(Zahlformat(LAbr.Verbrauch, , , , 2))
+                LItem.SubItems.Add(LAbr.Einheit)
+                LItem.SubItems.Add(Zahlformat(LAbr.KostenGesamt, , , , 2))
+                LItem.Tag = LAbr.Nr
+                LvAbrechnungen.Items.Add(LItem)
+            Next
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Abrechnungen_auflisten", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    Public Sub Darstellen_Immobilien_Abrechnung()
+        Try
+            Dim LAbr As New FIMANImmobilienAbrechnungen
+            If LAbr.Read(CInt(CStr(LvAbrechnungen.FocusedItem.Tag)), GSQLServer, GMandant) > 0 Then
+                TxtAbrechnungLieferant.Text = LAbr.Lieferant
+                CbAbrechnungArt.SelectedIndex = LAbr.Art
+                DtpAbrechnungDatumVon.Value = LAbr.DatumVon
+                DtpAbrechnungDatumBis.Value = LAbr.DatumBis
+                TxtAbrechnungEinheit.Text = LAbr.Einheit
+                TxtAbrechnungVerbrauch.Text = Zahlformat(LAbr.Verbrauch, , , , 2)
+                TxtAbrechnungKosten.Text = Zahlformat(LAbr.KostenEinheit, , , , 4)
+                TxtAbrechnungGesamtkosten.Text = Zahlformat(LAbr.KostenGesamt, , , , 2)
+                TxtAbrechnungAnmerkungen.Text = LAbr.Anmerkungen
+            End If
+            MBoo_AenderungsModus = True
+            Immobilien_Verwaltung_SetMode()
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Darstellen_Immobilien_Abrechnung", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Tells the main window which edit buttons this screen offers: change and delete only while
+    ''' an entry is shown.
+    ''' </summary>
+    Public Sub Immobilien_Verwaltung_SetMode()
+        Dim FANS As New FIMANAnsicht
+        FANS.Titel = "Immobilien"
+        FANS.TabStart = True
+        FANS.GroupModul = True
+        FANS.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        FANS.Assistent = True
+        FANS.GroupEditieren = True
+        FANS.GroupEditierenNeu = True
+        FANS.GroupEditierenHinzufuegen = True
+        FANS.GroupEditierenAendern = MBoo_AenderungsModus
+        FANS.GroupEditierenLoeschen = MBoo_AenderungsModus
+        FANS.GroupAnsichtDrucken = False
+        Hauptmenue_MDIForm.SetMode(FANS)
+    End Sub
+
+    ''' <summary>
+    ''' Lists the documents of the chosen property in LbDokumente; the Tag of each entry is its number.
+    ''' </summary>
+    Public Sub Dokumente_Auflisten()
+        Try
+            LbDokumente.Items.Clear()
+            For Each LDok As FIMANDokumente In FIMANDokumente.ReadListe(MInt_Immobilien_Nummer, eQuelle.Immobilie, GSQLServer, GMandant)
+                LbDokumente.Items.Add(New ObteNix.ListBoxItem(LDok.Titel, LDok.NR))
+            Next
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Dokumente_Auflisten", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Keeps the sum of the acquisitions in the Stammdaten of the chosen property.
+    ''' </summary>
+    Private Sub Sichern_Summe_Anschaffungen(ByVal LDbl_Summe As Double)
+        If GT_ImmobilienStamm_Daten.Nr = MInt_Immobilien_Nummer And MInt_Immobilien_Nummer > 0 Then
+            GT_ImmobilienStamm_Daten.SUMME_ANSCHAFFUNGEN = LDbl_Summe
+            GT_ImmobilienStamm_Daten.Change(GSQLServer, GMandant)
+        End If
+    End Sub
+
 End Class

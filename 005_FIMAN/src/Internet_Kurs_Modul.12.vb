@@ -452,7 +452,7 @@ Partial Module Internet_Kurs_Modul
 
                             If LokBoo_Daten_Wandlung_OK = True Then
                                 LokAktie_Kurs.DATUM = LokAktie_Kurs.KursDatum.ToOADate
-                                LDat_letztes_ImportDatum = Aktien_Modul.ImportDatum_checken(LokAktie_Kurs.KursDatum, LDat_letztes_ImportDatum)
+                                LDat_letztes_ImportDatum = ImportDatum_checken(LokAktie_Kurs.KursDatum, LDat_letztes_ImportDatum)
                                 LokData_TabImport = LokAktie_Kurs.UebernahmeKurs(LokData_TabImport)
                                 LokBoo_ImportErfolgreich = True
                             End If

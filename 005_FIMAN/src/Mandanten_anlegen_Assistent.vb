@@ -215,7 +215,7 @@ Public Class Mandanten_anlegen_Assistent
             End If
             Button10.Enabled = True
         Catch ex As Exception
-            FIMANFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Programmname(), "ERROR", "Mandanten_anlegen_Assistent:Button10_Click", ex, ex.Message, True, True, False)
+            FIMANFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Konstanten.Programmname(), "ERROR", "Mandanten_anlegen_Assistent:Button10_Click", ex, ex.Message, True, True, False)
         End Try
     End Sub
 

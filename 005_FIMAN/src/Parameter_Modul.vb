@@ -15,46 +15,51 @@ Module Parameter_Modul
     'INI-Dateien können mit Hilfe dieses Befehls gelesen werden.
 
     '(GetPrivateProfileString = GetPrivateProfileString)
-    Private Declare Auto Function GetPrivateProfileString Lib "kernel32" _
+    Private Function GetPrivateProfileString _
         (ByVal lpAppName As String,
         ByVal lpKeyName As String,
         ByVal lpDefault As String,
         ByVal lpReturnedString As StringBuilder,
         ByVal nSize As Integer,
         ByVal lpFileName As String) As Integer
+        Return Kernel32Profile.Kernel32.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName)
+    End Function
 
     'INI-Dateien können mit Hilfe dieses Befehls beschrieben werden.
     '(Prozedur kann ständig überarbeitet werden)
 
     '(WritePrivateProfileString = WritePrivateProfileString)
-    Private Declare Function WritePrivateProfileString Lib _
-       "kernel32.dll" Alias "WritePrivateProfileStringA" _
+    Private Function WritePrivateProfileString _
             (ByVal lpApplicationName As String,
             ByVal lpKeyName As String, ByVal lpString As _
             String, ByVal lpFileName As String) As Integer
+        Return Kernel32Profile.Kernel32.WritePrivateProfileString(lpApplicationName, lpKeyName, lpString, lpFileName)
+    End Function
 
     'INI-Dateien können mit Hilfe dieses Befehls neu geschrieben werden.
     'Befindet sich ein Prozess im Cache und wird nicht an die Datei weitergegeben,
     'kann dieser mit Hilfe dieses Befehls erzwungen werden.
 
     '(FlushPrivateProfileString = WritePrivateProfileString)
-    Private Declare Function FlushPrivateProfileString _
-            Lib "kernel32.dll" Alias "WritePrivateProfileStringA" _
+    Private Function FlushPrivateProfileString _
             (ByVal lpApplicationName As Integer, _
             ByVal lpKeyName As Integer, _
             ByVal lpString As Integer, _
             ByVal lpFileName As String) As Integer
+        Return Kernel32Profile.Kernel32.WritePrivateProfileString(lpApplicationName, lpKeyName, lpString, lpFileName)
+    End Function
 
     'INI-Dateien können mit Hilfe dieses Befehls gelesen werden
     ' Dies dient zu dem Auslesen von Integer
 
     '(GetPrivateProfileInt = GetPrivateProfileIntA)
-    Private Declare Function GetPrivateProfileInt Lib "kernel32.dll" _
-        Alias "GetPrivateProfileIntA" _
+    Private Function GetPrivateProfileInt _
         (ByVal lpApplicationName As String, _
          ByVal lpKeyName As String, _
          ByVal nDefault As Integer, _
          ByVal lpFileName As String) As Integer
+        Return Kernel32Profile.Kernel32.GetPrivateProfileInt(lpApplicationName, lpKeyName, nDefault, lpFileName)
+    End Function
 
 #End Region
 

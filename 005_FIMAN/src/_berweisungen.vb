@@ -420,7 +420,7 @@ Public Class Contact
 
     Public Overrides Function ToString() As String
         Dim aString As String
-        aString = m_aBACContact.Fields.Item("Contact")
+        aString = m_aBACContact.Fields("Contact")
         ' Falls back to "<BankCode> <UserID>" when the "Contact" field is missing or empty, so a
         ' list entry is never blank.
         If aString Is Nothing OrElse aString.Length = 0 Then

@@ -200,7 +200,7 @@ Public Class AktienNews_Importieren
     ''' <summary>
     ''' Runs the whole download while the object is being constructed.
     ''' </summary>
-    Public Sub New(Protokoll As FENROLORProtokoll, LInt_ImportFenster As ImportFenster, LSQLServer As SQLDatenbank)
+    Public Sub New(Protokoll As FIMANProtokoll, LInt_ImportFenster As ImportFenster, LSQLServer As SQLDatenbank)
         Intraday_News_Download(Protokoll, LInt_ImportFenster, LSQLServer)
     End Sub
     ''' <summary>
@@ -245,7 +245,7 @@ Public Class AktienNews_Importieren
         End Try
         Return strX
     End Function
-    Sub Intraday_News_Download(Protokoll As FENROLORProtokoll, LInt_ImportFenster As ImportFenster, LSQLServer As SQLDatenbank)
+    Sub Intraday_News_Download(Protokoll As FIMANProtokoll, LInt_ImportFenster As ImportFenster, LSQLServer As SQLDatenbank)
         Dim Pos_Start, Pos_Ende, Pos_Namenende As Integer
         Dim Link As String
         Dim Linkname As String

@@ -1,40 +1,25 @@
 Imports FIMAN
 Imports System.Windows.Forms.DataVisualization.Charting
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Public Class Aktien_BoerseHeute
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents News_Fenster As Panel
-    Friend WithEvents LvNews As ListView
-    Friend WithEvents btnEnde As Button
-    Friend WithEvents btnAktualisieren As Button
-    Friend WithEvents LblGewaehlterWertDifferenzProzent As Label
-    Friend WithEvents LblGewaehlterWertDatum As Label
-    Friend WithEvents LblGewaehlterWertDifferenz As Label
-    Friend WithEvents LblGewaehlterWertKurs As Label
-    Friend WithEvents LblGewaehlterWertUhrzeit As Label
-    Friend WithEvents LblGewaehlterWertAlterKurs As Label
-    Friend WithEvents lblAnzahlUngelesen As Label
-    Friend WithEvents LvProtokoll As ListView
-    Friend WithEvents ChKurs As DataVisualization.Charting.Chart
 
-    'Intraday Kurse einlesen
-    Private MDat_Datum_Abfrage As DateTime
-    Public Sub Kurse_darstellen(ByVal LStr_INI As String, ByVal LInt_Tag_ab_heute As Integer, ByVal LBoo_Intraday_Update_Rolle_Server As Boolean, ByVal Protokoll As FENROLORProtokoll, LSQLServer As SQLDatenbank, LInt_ImportFenster As ImportFenster)
+    Public Sub Kurse_darstellen(ByVal LStr_INI As String, ByVal LInt_Tag_ab_heute As Integer, ByVal LBoo_Intraday_Update_Rolle_Server As Boolean, ByVal Protokoll As FIMANProtokoll, LSQLServer As SQLDatenbank, LInt_ImportFenster As ImportFenster)
         Try
             '+++++Kurse Favoriten in Array
-            If FENROLORParameter.GInt_IntradayKurse_Favoriten_Anzahl(0) > 0 Then
+            If FIMANParameter.GInt_IntradayKurse_Favoriten_Anzahl(0) > 0 Then
                 Favoriten_Fenster(0).Visible = True
             Else
                 Favoriten_Fenster(0).Visible = False
             End If
-            If FENROLORParameter.GInt_IntradayKurse_Favoriten_Anzahl(1) > 0 Then
+            If FIMANParameter.GInt_IntradayKurse_Favoriten_Anzahl(1) > 0 Then
                 Favoriten_Fenster(1).Visible = True
             Else
                 Favoriten_Fenster(1).Visible = False
             End If
-            If FENROLORParameter.GKla_IntradayKurse_NeueWerte_Inhalt.Count > 0 Then
+            If FIMANParameter.GKla_IntradayKurse_NeueWerte_Inhalt.Count > 0 Then
                 NeueWerte_Fenster.Visible = True
             Else
                 NeueWerte_Fenster.Visible = False
@@ -73,32 +58,6 @@ Partial Public Class Aktien_BoerseHeute
     End Sub
 
 
-    ''' <summary>
-    ''' This is the Win32 message code for a left mouse button press in a window's non-client area.
-    ''' </summary>
-    Private Const WM_NCLBUTTONDOWN As Integer = &HA1
-    ''' <summary>
-    ''' These control arrays are addressed by slot number. The drawing loops use 1 to 20, so each
-    ''' array needs at least 21 elements. Favoriten_Fenster is addressed with 0 and 1.
-    ''' </summary>
-    Private Favoriten_Fenster As Panel()
-    Private MiniChart_Fenster As Panel()
-    Private MiniChart_Label As Label()
-    Private MiniChart_Grafik As DataVisualization.Charting.Chart()
-    Private MiniChart_Wert As Label()
-    Private MiniChart_Differenz As Label()
-    Private MiniChart_Prozent As Label()
-    Private MiniChart_Datum As Label()
-    Private MiniChart_Zeit As Label()
-    Private Metro_Fenster As Panel()
-    Private Metro_Titel As Label()
-    Private Metro_Kurs As Label()
-    Private Metro_Differenz As Label()
-    Private Metro_Prozent As Label()
-    Private Metro_Datum As Label()
-    Private Metro_Icon As PictureBox()
-    Private NeueWerte_Fenster As Panel
-
     Public Sub anzeigen_Einzelwerte(ByVal LStr_INI As String, ByVal LDat_aktuellesDatum As DateTime, ByVal LInt_Tage_zurueck As Integer, LSQLServer As SQLDatenbank)
         Dim LInt_Chart_Nummer As Integer
         Try
@@ -106,15 +65,15 @@ Partial Public Class Aktien_BoerseHeute
             ' Slots are numbered 1 to 20. Slots beyond the tile count are hidden, so tiles left
             ' over from an earlier, longer favourites list disappear.
             For LInt_Chart_Nummer = 1 To 20
-                If LInt_Chart_Nummer <= FENROLORParameter.GInt_IntradayKurse_Favoriten_Anzahl(4) Then
+                If LInt_Chart_Nummer <= FIMANParameter.GInt_IntradayKurse_Favoriten_Anzahl(4) Then
                     ' The setting is read once per slot. When it is off, the info line is logged
                     ' once for each slot within the count.
                     If INIFile.Auslesen(LStr_INI + "Fenster", "INTRADAY_DarstellenEinzelwerte", True, 0) = True Then
                         ' An empty favourites cell within the count leaves its tile's visibility
                         ' unchanged from the previous call.
-                        If FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4) IsNot Nothing Then
-                            Dim Lstr_Eintrag As String = Format(MDat_Datum_Abfrage, "yyyyMMdd") + FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4).AKTIE
-                            Einzelwerte_darstellen_ausDB(FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4), LInt_Chart_Nummer, LDat_aktuellesDatum, LInt_Tage_zurueck, LSQLServer)
+                        If FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4) IsNot Nothing Then
+                            Dim Lstr_Eintrag As String = Format(MDat_Datum_Abfrage, "yyyyMMdd") + FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4).AKTIE
+                            Einzelwerte_darstellen_ausDB(FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 4), LInt_Chart_Nummer, LDat_aktuellesDatum, LInt_Tage_zurueck, LSQLServer)
                         End If
                     Else
                         Metro_Fenster(LInt_Chart_Nummer).Visible = False
@@ -136,19 +95,19 @@ Partial Public Class Aktien_BoerseHeute
             ' This is the same 1 to 20 slot scheme as the tiles, but the count and cells come from
             ' favourites type 3.
             For LInt_Chart_Nummer = 1 To 20
-                If LInt_Chart_Nummer <= FENROLORParameter.GInt_IntradayKurse_Favoriten_Anzahl(3) Then
+                If LInt_Chart_Nummer <= FIMANParameter.GInt_IntradayKurse_Favoriten_Anzahl(3) Then
                     If INIFile.Auslesen(LStr_INI + "Fenster", "INTRADAY_DarstellenMiniChart", True, 0) = True Then
-                        If FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3) IsNot Nothing Then
-                            Dim Lstr_Eintrag As String = Format(MDat_Datum_Abfrage, "yyyyMMdd") + FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE
+                        If FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3) IsNot Nothing Then
+                            Dim Lstr_Eintrag As String = Format(MDat_Datum_Abfrage, "yyyyMMdd") + FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE
                             Dim Lstr_Titel As String = ""
                             ' The title only carries a date when a query date has been set,
                             ' meaning it differs from the default DateTime.
                             If MDat_Datum_Abfrage <> Nothing Then
-                                Lstr_Titel = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE + Space(1) + Format(MDat_Datum_Abfrage, "dd.MM.yyyy")
+                                Lstr_Titel = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE + Space(1) + Format(MDat_Datum_Abfrage, "dd.MM.yyyy")
                             Else
-                                Lstr_Titel = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE
+                                Lstr_Titel = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).AKTIE
                             End If
-                            Chart_zeichnen_ausDB(1, FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).NR_AKTIE, Lstr_Titel, LInt_Chart_Nummer, LDat_aktuellesDatum, FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).KURS_ALT, 0)
+                            Chart_zeichnen_ausDB(1, FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).NR_AKTIE, Lstr_Titel, LInt_Chart_Nummer, LDat_aktuellesDatum, FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Chart_Nummer, 3).KURS_ALT, 0)
                         End If
                     Else
                         MiniChart_Fenster(LInt_Chart_Nummer).Visible = False
@@ -170,7 +129,7 @@ Partial Public Class Aktien_BoerseHeute
         Dim LDou_Boerse_heute_Datum_aktuell As Double = 0
         Info_Zeile("INFO", "zeige " + Aktie.AKTIE, "", False)
         Dim LDou_Boerse_heute_Kurs_alt As Double = Aktie.KURS_ALT
-        Dim LListe_Intraday_Gestern As List(Of FENROLORAktienKurs) = Aktien_Modul.Intraday_TagesKurse_Laden(LSQLServer, Aktie.NR_AKTIE)
+        Dim LListe_Intraday_Gestern As List(Of FIMANAktienKurs) = Aktien_Modul.Intraday_TagesKurse_Laden(LSQLServer, Aktie.NR_AKTIE)
         If LListe_Intraday_Gestern.Count > 0 Then
             ' The last entry of the loaded list is taken as the current price and time, so the
             ' list must end with the latest quote.
@@ -182,14 +141,14 @@ Partial Public Class Aktien_BoerseHeute
             Info_Zeile("ERROR", "für " + Aktie.AKTIE + " ist kein Wert vorhanden.", "", False)
         End If
         Dim Lcol_Schrift As Color
-        Lcol_Schrift = FENROLORFarben.Tablet_ForeColor_PlusAlternativ()
+        Lcol_Schrift = FIMANFarben.Tablet_ForeColor_PlusAlternativ()
         ' The up icon and plus colour are the default. Only a lower or equal current price
         ' replaces them, so a rise keeps these values.
         Metro_Icon(LInt_Chart_Nummer).Image = My.Resources.Vista_hoch
         Dim LStr_Kurs = Zahlformat(LDou_Boerse_heute_Kurs_aktuell, ZAHLFORMAT_ART.WKN, False, False, 4)
         Dim LDou_Differenz As Double = LDou_Boerse_heute_Kurs_aktuell - LDou_Boerse_heute_Kurs_alt
         If LDou_Boerse_heute_Kurs_aktuell < LDou_Boerse_heute_Kurs_alt Then
-            Lcol_Schrift = FENROLORFarben.Tablet_ForeColor_MinusAlternativ()
+            Lcol_Schrift = FIMANFarben.Tablet_ForeColor_MinusAlternativ()
             Metro_Icon(LInt_Chart_Nummer).Image = My.Resources.Vista_runter
         ElseIf LDou_Boerse_heute_Kurs_aktuell = LDou_Boerse_heute_Kurs_alt Then
             Metro_Icon(LInt_Chart_Nummer).Image = My.Resources.Vista_hoch_runter
@@ -254,12 +213,12 @@ Partial Public Class Aktien_BoerseHeute
         ' The query window runs from the given start up to 23:59:00 of the same day. Quotes
         ' stamped later in that last minute fall outside it.
         Dim LDate_DATUM_bis As DateTime = Format(LDat_Datum, "dd.MM.yyyy 23:59:00")
-        LStr_Boerse_heute_Boersenschluss = FENROLORParameter.GStr_Boerse_heute_BoersenschlussZeit1
+        LStr_Boerse_heute_Boersenschluss = FIMANParameter.GStr_Boerse_heute_BoersenschlussZeit1
         LInt_Frinumber = FreeFile()
         Info_Zeile("INFO", "zeichne " + LStr_Titel, "", False)
 
-        Dim LListe_Intraday As List(Of FENROLORAktienKurs) =
-            FENROLORAktienKurs.Intraday_TagesKurse_Laden(ConvertToInteger(LDou_AktienNr), LDate_DATUM_von, LDate_DATUM_bis, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+        Dim LListe_Intraday As List(Of FIMANAktienKurs) =
+            FIMANAktienKurs.Intraday_TagesKurse_Laden(ConvertToInteger(LDou_AktienNr), LDate_DATUM_von, LDate_DATUM_bis, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
         ' At least two quotes are needed to draw anything. With one or none, only the error line
         ' is logged and no labels are touched.
@@ -314,7 +273,7 @@ Partial Public Class Aktien_BoerseHeute
                         MiniChart_Label(LInt_Chart_Nummer).Text = LeftS(LStr_Titel, 15)
                         Info_Zeile("INFO", "Der Chart für " + LeftS(LStr_Titel, 25) + " wird aufgebaut", "", False)
 
-                        ChKurs.Legends(0).Title = "Kurse in " + FENROLORWaehrung.GStr_Währung_Name(Waehrung_Nr)
+                        ChKurs.Legends(0).Title = "Kurse in " + FIMANWaehrung.GStr_Währung_Name(Waehrung_Nr)
 
                         ' Both series are emptied first, so repeated calls do not append to the
                         ' previous day's points.
@@ -346,10 +305,10 @@ Partial Public Class Aktien_BoerseHeute
                         Next
 
                         Try
-                            If LListe_Intraday(LListe_Intraday.Count - 1).DATUM > TimeValue(FENROLORParameter.GStr_Boerse_heute_BoersenschlussZeit1).ToOADate Then
-                                LStr_Boerse_heute_Boersenschluss = FENROLORParameter.GStr_Boerse_heute_BoersenschlussZeit2
+                            If LListe_Intraday(LListe_Intraday.Count - 1).DATUM > TimeValue(FIMANParameter.GStr_Boerse_heute_BoersenschlussZeit1).ToOADate Then
+                                LStr_Boerse_heute_Boersenschluss = FIMANParameter.GStr_Boerse_heute_BoersenschlussZeit2
                             Else
-                                LStr_Boerse_heute_Boersenschluss = FENROLORParameter.GStr_Boerse_heute_BoersenschlussZeit1
+                                LStr_Boerse_heute_Boersenschluss = FIMANParameter.GStr_Boerse_heute_BoersenschlussZeit1
                             End If
 
                             Dim LMiniKursDiagramm As System.Drawing.Graphics = Me.CreateGraphics()
@@ -412,21 +371,20 @@ Partial Public Class Aktien_BoerseHeute
         End If
     End Sub
 
-    Dim MInt_ungelesene_Nachrichten As Integer
     Public Sub NeueWerte_ALT_Kurse_lesen()
         Info_Zeile("INFO", "Vorkurse auslesen ...", "", False)
         OKON()
 
-        Dim Aktie_Intraday As FENROLORAktienName
-        If FENROLORParameter.GKla_IntradayKurse_NeueWerte_Inhalt.Count > 0 Then
-            For Each Aktie_Intraday In FENROLORParameter.GKla_IntradayKurse_NeueWerte_Inhalt
+        Dim Aktie_Intraday As FIMANAktienName
+        If FIMANParameter.GKla_IntradayKurse_NeueWerte_Inhalt.Count > 0 Then
+            For Each Aktie_Intraday In FIMANParameter.GKla_IntradayKurse_NeueWerte_Inhalt
                 If Aktie_Intraday IsNot Nothing Then
                     'Vorkurs aus DB abrufen
                     If Trim(Aktie_Intraday.AKTIE) <> "" Then
                         Dim LDou_Datum_gestern As Double = 0
                         Dim LDou_gestern As Double = 0
 
-                        Dim LTmp_Aktie As New FENROLORAktienName
+                        Dim LTmp_Aktie As New FIMANAktienName
                         LTmp_Aktie.AKTIE = Aktie_Intraday.AKTIE
                         LTmp_Aktie.WKN = Aktie_Intraday.WKN
                         LTmp_Aktie.ISIN = Aktie_Intraday.ISIN
@@ -434,9 +392,9 @@ Partial Public Class Aktien_BoerseHeute
                         LTmp_Aktie.WAEHRUNG = Aktie_Intraday.WAEHRUNG
 
                         Info_Zeile("INFO", "Vorkurse auslesen: " + LTmp_Aktie.AKTIE, "", False)
-                        Dim LTmp_Kurse As New FENROLORAktienKurs
+                        Dim LTmp_Kurse As New FIMANAktienKurs
                         Wait(1)
-                        If LTmp_Kurse.ReadIsinWknKuerzelDatum(LTmp_Aktie.ISIN, LTmp_Aktie.WKN, LTmp_Aktie.TICKER, LTmp_Aktie.WAEHRUNG, Now, 1, FENROLORDatenbank.GSQLServer, LTmp_Aktie.SPLITTINGFAKTOR, LTmp_Aktie.AKTIENART, FENROLORMandant.GMandant) Then
+                        If LTmp_Kurse.ReadIsinWknKuerzelDatum(LTmp_Aktie.ISIN, LTmp_Aktie.WKN, LTmp_Aktie.TICKER, LTmp_Aktie.WAEHRUNG, Now, 1, FIMANDatenbank.GSQLServer, LTmp_Aktie.SPLITTINGFAKTOR, LTmp_Aktie.AKTIENART, FIMANMandant.GMandant) Then
                             LDou_Datum_gestern = LTmp_Kurse.DATUM
                             ' Securities of type 8 take the stored close unchanged, with no split
                             ' adjustment.
@@ -482,30 +440,30 @@ Partial Public Class Aktien_BoerseHeute
         For LInt_Typ = 0 To 5
             If LInt_Typ <> 2 Then
                 ' Favourites rows are 1-based, running from 1 to the count stored for the type.
-                For LInt_Zeile = 1 To FENROLORParameter.GInt_IntradayKurse_Favoriten_Anzahl(LInt_Typ)
-                    If FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ) IsNot Nothing Then
+                For LInt_Zeile = 1 To FIMANParameter.GInt_IntradayKurse_Favoriten_Anzahl(LInt_Typ)
+                    If FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ) IsNot Nothing Then
                         'Vorkurs aus DB abrufen
-                        If Trim(FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIE) <> "" Then
+                        If Trim(FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIE) <> "" Then
                             Dim LDou_Datum_gestern As Double = 0
                             Dim LDou_gestern As Double = 0
 
-                            Dim LTmp_Aktie As New FENROLORAktienName
-                            LTmp_Aktie.AKTIE = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIE
-                            LTmp_Aktie.WKN = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).WKN
-                            LTmp_Aktie.ISIN = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).ISIN
-                            LTmp_Aktie.TICKER = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).TICKER
-                            LTmp_Aktie.WAEHRUNG = FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).WAEHRUNG
+                            Dim LTmp_Aktie As New FIMANAktienName
+                            LTmp_Aktie.AKTIE = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIE
+                            LTmp_Aktie.WKN = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).WKN
+                            LTmp_Aktie.ISIN = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).ISIN
+                            LTmp_Aktie.TICKER = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).TICKER
+                            LTmp_Aktie.WAEHRUNG = FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).WAEHRUNG
 
                             Info_Zeile("INFO", "Vorkurse auslesen: " + LTmp_Aktie.AKTIE, "", False)
-                            Dim LTmp_Kurse As New FENROLORAktienKurs
+                            Dim LTmp_Kurse As New FIMANAktienKurs
                             Wait(1)
 
-                            If LTmp_Kurse.ReadIsinWknKuerzelDatum(LTmp_Aktie.ISIN, LTmp_Aktie.WKN, LTmp_Aktie.TICKER, LTmp_Aktie.WAEHRUNG, Now, 1, FENROLORDatenbank.GSQLServer, LTmp_Aktie.SPLITTINGFAKTOR, LTmp_Aktie.AKTIENART, FENROLORMandant.GMandant) Then
+                            If LTmp_Kurse.ReadIsinWknKuerzelDatum(LTmp_Aktie.ISIN, LTmp_Aktie.WKN, LTmp_Aktie.TICKER, LTmp_Aktie.WAEHRUNG, Now, 1, FIMANDatenbank.GSQLServer, LTmp_Aktie.SPLITTINGFAKTOR, LTmp_Aktie.AKTIENART, FIMANMandant.GMandant) Then
                                 LDou_Datum_gestern = LTmp_Kurse.DATUM
-                                If FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIENART = 8 Then
+                                If FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).AKTIENART = 8 Then
                                     LDou_gestern = LTmp_Kurse.KursClose
-                                ElseIf FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).SPLITTINGFAKTOR > 0 Then
-                                    LDou_gestern = LTmp_Kurse.KursClose * LTmp_Kurse.SPLITTINGFAKTOR / FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).SPLITTINGFAKTOR
+                                ElseIf FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).SPLITTINGFAKTOR > 0 Then
+                                    LDou_gestern = LTmp_Kurse.KursClose * LTmp_Kurse.SPLITTINGFAKTOR / FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).SPLITTINGFAKTOR
                                 Else
                                     LDou_gestern = LTmp_Kurse.KursClose * LTmp_Kurse.SPLITTINGFAKTOR
                                 End If
@@ -517,8 +475,8 @@ Partial Public Class Aktien_BoerseHeute
                             ' The result is written into the shared favourites table in place.
                             ' MiniCharts_zeichnen and anzeigen_Einzelwerte read KURS_ALT from the
                             ' same cells.
-                            FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).KURS_ALT = LDou_gestern
-                            FENROLORParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).DATUM_ALT = Date.FromOADate(LDou_Datum_gestern)
+                            FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).KURS_ALT = LDou_gestern
+                            FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt(LInt_Zeile, LInt_Typ).DATUM_ALT = Date.FromOADate(LDou_Datum_gestern)
                         End If
                     End If
                 Next

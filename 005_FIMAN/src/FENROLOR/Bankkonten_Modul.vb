@@ -36,7 +36,7 @@ Module Bankkonten_Modul
                 Konten_Info.TopMost = True
 
             Case Auswahl.AnzeigeGrafik
-                FENROLORParameter.GEnu_KontoArt = KontoArt.AnzeigeGrafik
+                FIMANParameter.GEnu_KontoArt = KontoArt.AnzeigeGrafik
                 KI.Chat_Eingabe("statistik")
 
             Case Auswahl.Werteingabe

@@ -1,108 +1,12 @@
 Imports FIMAN
 Imports System.Windows.Forms
-Imports FENROLOR.FENROLORDokumente
+Imports FIMAN.FIMANDokumente
 Imports ObteNix
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Public Class Buchen_Eingabe
     Inherits System.Windows.Forms.Form
 
-    Dim tp As TabPage = New TabPage(My.Resources.SpracheRessource.strBuchen)
-    Dim MInt_Offene_Posten_Art As Integer
-    Dim MPag_Ansicht As TabPage
-    ''' <summary>
-    ''' Option1 is indexed by a template's Kontenart_Gliederung_Einfach, so its order must match the
-    ''' stored values.
-    ''' </summary>
-    Dim Option1 As New List(Of RadioButton)
-    Dim Text_3 As New List(Of TextBox)
-    Dim Betrag_S As New List(Of TextBox)
-    Dim Betrag_H As New List(Of TextBox)
-    Dim Combo_S As New List(Of ComboBox)
-    Dim Combo_H As New List(Of ComboBox)
-    Dim Option3D1 As New List(Of RadioButton)
-    Dim MBoo_Berechnung_laeuft As Boolean = False
-    Dim MBoo_BuchenErlaubt As Boolean = False
-    Dim MBoo_UeberweisenErlaubt As Boolean = False
-    ''' <summary>
-    ''' 0 until a template is loaded, then 1 for single-entry and 2 for double-entry.
-    ''' </summary>
-    Dim MInt_Vorbuchung_gewaehlt As Integer = 0
-
-    Friend WithEvents CboKontoHabenErstellung As ComboBox
-    Friend WithEvents CboKontoSollErstellung As ComboBox
-    Friend WithEvents txtBeleg As TextBox
-    Friend WithEvents Text3 As TextBox
-    Friend WithEvents List5 As ListBox
-    Friend WithEvents txtText3 As TextBox
-    Friend WithEvents txtText2 As TextBox
-    Friend WithEvents txtText1 As TextBox
-    Friend WithEvents txtBetrag As TextBox
-    Friend WithEvents dtpEinzelbuchungen As DateTimePicker
-    Friend WithEvents cbKontoSoll2 As ComboBox
-    Friend WithEvents cbKontoSoll1 As ComboBox
-    Friend WithEvents txtZusatzText2 As TextBox
-    Friend WithEvents txtZusatzText1 As TextBox
-    Friend WithEvents txtZusatzText3_1 As TextBox
-    Friend WithEvents txtZusatzText3_2 As TextBox
-    Friend WithEvents txtZusatzText3_3 As TextBox
-    Friend WithEvents txtZusatzText3_4 As TextBox
-    Friend WithEvents txtBetragHaben1 As TextBox
-    Friend WithEvents txtBetragHaben2 As TextBox
-    Friend WithEvents txtBetragHaben3 As TextBox
-    Friend WithEvents txtBetragHaben4 As TextBox
-    Friend WithEvents txtBetragSoll3 As TextBox
-    Friend WithEvents txtBetragSoll4 As TextBox
-    Friend WithEvents txtBetragSoll2 As TextBox
-    Friend WithEvents txtBetragSoll1 As TextBox
-    Friend WithEvents cbKontoHaben1 As ComboBox
-    Friend WithEvents cbKontoHaben2 As ComboBox
-    Friend WithEvents cbKontoHaben3 As ComboBox
-    Friend WithEvents cbKontoHaben4 As ComboBox
-    Friend WithEvents cbKontoSoll3 As ComboBox
-    Friend WithEvents cbKontoSoll4 As ComboBox
-    Friend WithEvents QTCBuchungen As TabControl
-    Friend WithEvents pagEinzelbuchungen As TabPage
-    Friend WithEvents pagDoppelbuchungen As TabPage
-    Friend WithEvents lblDatum As Label
-    Friend WithEvents txtZusatzText3_5 As TextBox
-    Friend WithEvents txtZusatzText3_6 As TextBox
-    Friend WithEvents txtZusatzText3_7 As TextBox
-    Friend WithEvents txtZusatzText3_8 As TextBox
-    Friend WithEvents cbKontoSoll5 As ComboBox
-    Friend WithEvents txtBetragHaben5 As TextBox
-    Friend WithEvents cbKontoSoll6 As ComboBox
-    Friend WithEvents txtBetragHaben6 As TextBox
-    Friend WithEvents txtBetragHaben7 As TextBox
-    Friend WithEvents txtBetragHaben8 As TextBox
-    Friend WithEvents txtBetragSoll7 As TextBox
-    Friend WithEvents cbKontoSoll8 As ComboBox
-    Friend WithEvents txtBetragSoll8 As TextBox
-    Friend WithEvents cbKontoSoll7 As ComboBox
-    Friend WithEvents txtBetragSoll6 As TextBox
-    Friend WithEvents cbKontoHaben8 As ComboBox
-    Friend WithEvents txtBetragSoll5 As TextBox
-    Friend WithEvents cbKontoHaben7 As ComboBox
-    Friend WithEvents cbKontoHaben5 As ComboBox
-    Friend WithEvents cbKontoHaben6 As ComboBox
-    Friend WithEvents cboWaehrungEB As ComboBox
-    Friend WithEvents txtAdresseSchluessel As TextBox
-    Friend WithEvents panOpDoppelbuchung As Panel
-    Friend WithEvents TxtAdresseSchluesselDoppelbuchung As TextBox
-    Friend WithEvents CboKontoSollAusgleich As ComboBox
-    Friend WithEvents CboKontoHabenAusgleich As ComboBox
-    Friend WithEvents LvDatumsBuchungen As ListView
-    Friend WithEvents TxtLink As TextBox
-    Friend WithEvents TxtTitel As TextBox
-    Friend WithEvents LbZwischengespeichert As ListBox
-    Friend WithEvents BtnZwischenspeichernLoeschen As Button
-    Friend WithEvents CbAusgabeArt As ComboBox
-    Friend WithEvents CbObjekt As ComboBox
-    Friend WithEvents CbKostenart As ComboBox
-    Friend WithEvents LblPfad As Label
-    Friend WithEvents ChkSteuerrelevanz As CheckBox
-    Friend WithEvents CboSteuerrelevanzKategorie As ComboBox
-    Friend WithEvents LbVorbuchen As ListBox
 
     Private Sub Vorbuchen_anzeigen()
         Dim VorbuchungsID As Integer
@@ -114,8 +18,8 @@ Partial Public Class Buchen_Eingabe
                 ' Only template IDs greater than 1 are loaded. An ID of 0 or 1 leaves the form
                 ' unchanged and shows no message.
                 If VorbuchungsID > 1 Then
-                    Dim Vorbuchung As New FENROLORVorbuchen
-                    If Vorbuchung.Read(VorbuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+                    Dim Vorbuchung As New FIMANVorbuchen
+                    If Vorbuchung.Read(VorbuchungsID, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
                         CboKontoSollErstellung.Text = Vorbuchung.Konto_Soll_Erstellung.TrimEnd
                         CboKontoHabenErstellung.Text = Vorbuchung.Konto_Haben_Erstellung.TrimEnd
                         CboKontoSollAusgleich.Text = Vorbuchung.Konto_Soll_Ausgleich.TrimEnd
@@ -147,7 +51,7 @@ Partial Public Class Buchen_Eingabe
                             Next
                         End If
 
-                        FENROLORAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, txtAdresseSchluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                        FIMANAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, txtAdresseSchluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
                         ' Mwst, Kostenart, Ausgabeart and Kontenart_Gliederung_Einfach are used
                         ' directly as positions in their lists. A stored value outside a list's
@@ -166,8 +70,8 @@ Partial Public Class Buchen_Eingabe
                 End If
             ElseIf MPag_Ansicht.Name = pagDoppelbuchungen.Name Then
                 If VorbuchungsID > 1 Then
-                    Dim Vorbuchung As New FENROLORDoppelVorbuchen
-                    If Vorbuchung.Read(VorbuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+                    Dim Vorbuchung As New FIMANDoppelVorbuchen
+                    If Vorbuchung.Read(VorbuchungsID, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
                         cbKontoSoll1.Text = Vorbuchung.Konto_Soll1.TrimEnd
                         cbKontoSoll2.Text = Vorbuchung.Konto_Soll2.TrimEnd
                         cbKontoSoll3.Text = Vorbuchung.Konto_Soll3.TrimEnd
@@ -184,7 +88,7 @@ Partial Public Class Buchen_Eingabe
                         cbKontoHaben6.Text = Vorbuchung.Konto_Haben6.TrimEnd
                         cbKontoHaben7.Text = Vorbuchung.Konto_Haben7.TrimEnd
                         cbKontoHaben8.Text = Vorbuchung.Konto_Haben8.TrimEnd
-                        FENROLORAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, TxtAdresseSchluesselDoppelbuchung, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                        FIMANAdresse.Adresse_Schluessel_ID(Vorbuchung.Adresse_Schluessel, TxtAdresseSchluesselDoppelbuchung, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                         ' The same rule applies to every Soll and Haben amount. Zero amounts do
                         ' not clear their fields, so values from an earlier template or entry can
                         ' remain next to the new ones.
@@ -299,7 +203,7 @@ Partial Public Class Buchen_Eingabe
     Public Sub Lastbuchen_Datum()
         Dim TDate As Date = dtpEinzelbuchungen.Value
         lblDatum.Text = TDate.ToShortDateString
-        Lastbuchen_Datum_List(GStr_BuchungsJahr, dtpEinzelbuchungen.Value, LvDatumsBuchungen, FENROLORDatenbank.GSQLServer)
+        Lastbuchen_Datum_List(GStr_BuchungsJahr, dtpEinzelbuchungen.Value, LvDatumsBuchungen, FIMANDatenbank.GSQLServer)
     End Sub
 
     ''' <summary>
@@ -308,11 +212,19 @@ Partial Public Class Buchen_Eingabe
     ''' </summary>
     Private Sub QTabControl1_Click(sender As Object, e As EventArgs) Handles QTCBuchungen.Click
         MPag_Ansicht = QTCBuchungen.SelectedTab
-        Ansicht_Click(FENROLORDatenbank.GSQLServer)
+        Ansicht_Click(FIMANDatenbank.GSQLServer)
         Vorbuchen_auflisten()
     End Sub
 
     Sub New()
+        tp = New TabPage(My.Resources.SpracheRessource.strBuchen)
+        Option1 = New List(Of RadioButton)
+        Text_3 = New List(Of TextBox)
+        Betrag_S = New List(Of TextBox)
+        Betrag_H = New List(Of TextBox)
+        Combo_S = New List(Of ComboBox)
+        Combo_H = New List(Of ComboBox)
+        Option3D1 = New List(Of RadioButton)
         ' Dieser Aufruf ist für den Designer erforderlich.
         InitializeComponent()
         ' This must follow InitializeComponent, because before that call the designer's controls
@@ -342,10 +254,10 @@ Partial Public Class Buchen_Eingabe
 
     Private Sub BtnAdresseDoppelbuchung_Click(sender As Object, e As EventArgs) Handles BtnAdresseDoppelbuchung.Click
         Try
-            ' The result replaces FENROLORDatenbank.GSQLServer, the connection every later read
+            ' The result replaces FIMANDatenbank.GSQLServer, the connection every later read
             ' and write in this form passes on. The INI values are read only after the call
             ' returns, so they reflect what was stored there by then.
-            FENROLORDatenbank.GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+            FIMANDatenbank.GSQLServer = Draveno_Datenbank_oeffnen(True, True)
             ' A missing INI entry gives an empty string, which then clears the field.
             Dim Adresse As String = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
             Dim Nummer As String = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", 9)
@@ -423,7 +335,7 @@ Partial Public Class Buchen_Eingabe
         Dim TemporaereBuchungsID As Integer
         TemporaereBuchungsID = Helper.Get_Tag(LbZwischengespeichert)
         Dim Buchung As New FENROLORJournal
-        If Buchung.ReadTemporary(TemporaereBuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+        If Buchung.ReadTemporary(TemporaereBuchungsID, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
             ' The amount is formatted with the stored booking's currency, which is also put into
             ' cboWaehrungEB further down.
             txtBetrag.Text = Helper.Zahlformat(Buchung.BetragEinzelbuchung,, False, Buchung.Waehrung, 2)
@@ -442,7 +354,7 @@ Partial Public Class Buchen_Eingabe
             ' Only keys above 0 are looked up. Otherwise Text and Tag are both cleared, and Tag
             ' then holds an empty string rather than a number.
             If Buchung.Adresse_Schluessel > 0 Then
-                txtAdresseSchluessel.Text = FENROLORAdresse.Adresse_Schluessel_ID(Buchung.Adresse_Schluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                txtAdresseSchluessel.Text = FIMANAdresse.Adresse_Schluessel_ID(Buchung.Adresse_Schluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                 txtAdresseSchluessel.Tag = Buchung.Adresse_Schluessel
             Else
                 txtAdresseSchluessel.Text = ""
@@ -453,7 +365,7 @@ Partial Public Class Buchen_Eingabe
             ' failed read leaves its visibility as it was.
             BtnZwischenspeichernLoeschen.Visible = True
         Else
-            FENROLORLogging.WriteErrorLog("ERROR", "LbZwischengespeichert_Click", "Die zwischengespeicherte Buchung konnte nicht gelesen werden.")
+            FIMANLogging.WriteErrorLog("ERROR", "LbZwischengespeichert_Click", "Die zwischengespeicherte Buchung konnte nicht gelesen werden.")
             Info_Zeile("ERROR", "Die zwischengespeicherte Buchung konnte nicht gelesen werden.", "", False)
         End If
     End Sub
@@ -466,12 +378,12 @@ Partial Public Class Buchen_Eingabe
             ' different entry is deleted.
             TemporaereBuchungsID = Helper.Get_Tag(LbZwischengespeichert)
             Dim Buchung As New FENROLORJournal
-            If Buchung.DeleteTemporary(TemporaereBuchungsID, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+            If Buchung.DeleteTemporary(TemporaereBuchungsID, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
                 ' The list is rebuilt only after a successful delete. On failure it keeps showing
                 ' the entry, and the error goes to the log and the info line.
                 Zwischengespeichert_auflisten()
             Else
-                FENROLORLogging.WriteErrorLog("ERROR", "BtnZwischenspeichernLoeschen_Click", "Die zwischengespeicherte Buchung konnte nicht gelöscht werden")
+                FIMANLogging.WriteErrorLog("ERROR", "BtnZwischenspeichernLoeschen_Click", "Die zwischengespeicherte Buchung konnte nicht gelöscht werden")
                 Info_Zeile("ERROR", "Die zwischengespeicherte Buchung konnte nicht gelöscht werden", "", False)
             End If
         Catch ex As Exception

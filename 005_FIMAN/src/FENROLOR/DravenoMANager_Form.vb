@@ -23,7 +23,7 @@ Public Class DravenoMANager_Form
     End Sub
 
     Private Sub DravenoMANager_Form_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
-        Call FENROLORKoordinaten.Fenster_Koordinaten_speichern("DravenoMANager", Me)
+        Call FIMANKoordinaten.Fenster_Koordinaten_speichern("DravenoMANager", Me)
         Call SpaltenBreite_speichern_Tabelle("DravenoMANager", LvUeberweisungen)
     End Sub
 
@@ -71,7 +71,7 @@ Public Class DravenoMANager_Form
 
         ' Each load step has its own Try, so a failure in one step still lets the later ones run.
         Try
-            Call FENROLORKoordinaten.Fenster_Koordinaten_laden("DravenoMANager", Me, 819, 556)
+            Call FIMANKoordinaten.Fenster_Koordinaten_laden("DravenoMANager", Me, 819, 556)
 
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "KOORD_DravenoMANager", ex, ex.Message, True, True, False)
@@ -148,7 +148,7 @@ Public Class DravenoMANager_Form
 
         Try
 
-            Call FENROLORAdresse.CreateDataTable_Adressen(List1, LStr_Suchtext, GSQLServer, FENROLORMandant.GMandant)
+            Call FIMANAdresse.CreateDataTable_Adressen(List1, LStr_Suchtext, GSQLServer, FIMANMandant.GMandant)
             ' Every reload of the list ends with no address shown, so change and delete stay off
             ' until Darstellen_DRAVENO turns them back on.
             Me.BtnAendern.Enabled = False
@@ -239,10 +239,10 @@ Public Class DravenoMANager_Form
             '* Überweisung hinzufügen
             '*
             '***************************************
-            Dim LList_Ueberweisung As New List(Of FENROLORUeberweisungErledigt)
+            Dim LList_Ueberweisung As New List(Of FIMANUeberweisungErledigt)
             ' Transfers are matched by account number, bank code and IBAN, not by the address
             ' number used for the journal.
-            LList_Ueberweisung = FENROLORUeberweisungErledigt.EinzelListe(GSQLServer, Kontonummer, BLZ, IBAN, FENROLORMandant.GMandant)
+            LList_Ueberweisung = FIMANUeberweisungErledigt.EinzelListe(GSQLServer, Kontonummer, BLZ, IBAN, FIMANMandant.GMandant)
             If LList_Ueberweisung.Count > 0 Then
 
                 Try
@@ -308,7 +308,7 @@ Public Class DravenoMANager_Form
             ' date in ascending order.
             LLis_Zusatzdaten_Adresse = FENROLORJournal.ReadListeAdresse(Adresse_Schluessel,
                                                           LStr_Sortierung,
-                                                          GStr_BuchungsJahr, GSQLServer, FENROLORMandant.GMandant, LStr_Abfolge)
+                                                          GStr_BuchungsJahr, GSQLServer, FIMANMandant.GMandant, LStr_Abfolge)
             If LLis_Zusatzdaten_Adresse.Count > 0 Then
                 Try
                     For Each N_Jou In LLis_Zusatzdaten_Adresse
@@ -445,7 +445,7 @@ Public Class DravenoMANager_Form
         Dim LBoo_OK As Boolean = False
         Try
 
-            LBoo_OK = GT_Adressen_Daten.Delete(Val(Me.lblDravenoNummer.Text), GSQLServer, FENROLORMandant.GMandant)
+            LBoo_OK = GT_Adressen_Daten.Delete(Val(Me.lblDravenoNummer.Text), GSQLServer, FIMANMandant.GMandant)
             If LBoo_OK = False Then
                 Call Agenten_Speak("Adresse löschen", "Diese Adresse konnte nicht gelöscht werden", True, True, AgentenSpeakIcons.Achtung)
             End If
@@ -845,8 +845,8 @@ Public Class DravenoMANager_Form
     Private Sub TxtBIC_TextChanged(sender As Object, e As EventArgs) Handles txtBIC.TextChanged
         Try
             ' mit BIC suchen
-            Dim FIMANBLZ As New FENROLORBankleitzahlen
-            If FIMANBLZ.FindBIC(txtBIC.Text, GSQLServer, FENROLORMandant.GMandant) Then
+            Dim FIMANBLZ As New FIMANBankleitzahlen
+            If FIMANBLZ.FindBIC(txtBIC.Text, GSQLServer, FIMANMandant.GMandant) Then
                 txtBank.Text = FIMANBLZ.bzBezeichnung
                 txtBIC.Text = FIMANBLZ.bzBIC
             Else
@@ -920,7 +920,7 @@ Public Class DravenoMANager_Form
     End Sub
 
     Private Sub DravenoMANager_Form_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        Call FENROLORKoordinaten.Fenster_Koordinaten_speichern("DravenoMANager", Me)
+        Call FIMANKoordinaten.Fenster_Koordinaten_speichern("DravenoMANager", Me)
         Call SpaltenBreite_speichern_Tabelle("DravenoMANager", LvUeberweisungen)
     End Sub
 

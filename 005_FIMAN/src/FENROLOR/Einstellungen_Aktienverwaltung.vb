@@ -82,12 +82,12 @@ Public Class Einstellungen_Aktienverwaltung
     Public Sub FarbenFestlegen()
 
         Me.DoubleBuffered = True
-        FENROLORFarben.HintergrundAnpassungControl(Me, FormArt.Einstellungsform)
-        FENROLORFarben.SchriftanpassungenAlle(Me, FormArt.Einstellungsform)
-        FENROLORFarben.ButtonAnpassung(Me.btnAbbrechen, FormArt.Einstellungsform, True)
-        FENROLORFarben.ButtonAnpassung(Me.btnOK, FormArt.Einstellungsform, True)
-        FENROLORFarben.ButtonAnpassung(Me.btnUebernehmen, FormArt.Einstellungsform, True)
-        FENROLORFarben.ButtonAnpassung(Me.BtnPfad, FormArt.Einstellungsform, True)
+        FIMANFarben.HintergrundAnpassungControl(Me, FormArt.Einstellungsform)
+        FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Einstellungsform)
+        FIMANFarben.ButtonAnpassung(Me.btnAbbrechen, FormArt.Einstellungsform, True)
+        FIMANFarben.ButtonAnpassung(Me.btnOK, FormArt.Einstellungsform, True)
+        FIMANFarben.ButtonAnpassung(Me.btnUebernehmen, FormArt.Einstellungsform, True)
+        FIMANFarben.ButtonAnpassung(Me.BtnPfad, FormArt.Einstellungsform, True)
 
 
     End Sub

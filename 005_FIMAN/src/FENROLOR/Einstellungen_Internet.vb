@@ -3,7 +3,7 @@ Imports FENROLORFassade.SQL
 Imports FENROLOR_PrintListViewVB
 Imports WelbeMex
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Public Class Einstellungen_Internet
     Inherits System.Windows.Forms.Form
 
@@ -26,15 +26,15 @@ Partial Public Class Einstellungen_Internet
             ' Fetched once and passed to the ECB parameter reads below, which take the database
             ' and the current Mandant explicitly. The other loaders in this method are called
             ' without them.
-            Dim sql As SQLDatenbank = FENROLORDatenbank.GSQLServer
-            Dim mand As FENROLORMandant = FENROLORMandant.GMandant
+            Dim sql As SQLDatenbank = FIMANDatenbank.GSQLServer
+            Dim mand As FIMANMandant = FIMANMandant.GMandant
             ' Column widths are restored under the key "TabelleEinstellungen". This must be the
             ' same key the widths are saved under, or the list keeps its designer widths.
             Helper.SpaltenBreite_laden_Tabelle("TabelleEinstellungen", LvImportListe)
-            ' News and Termine numbers are read through FENROLORDatenbank.GSQLServer directly, not
+            ' News and Termine numbers are read through FIMANDatenbank.GSQLServer directly, not
             ' through the local sql variable.
-            News_Nummer_anzeigen(FENROLORDatenbank.GSQLServer)
-            Termine_Nummer_anzeigen(FENROLORDatenbank.GSQLServer)
+            News_Nummer_anzeigen(FIMANDatenbank.GSQLServer)
+            Termine_Nummer_anzeigen(FIMANDatenbank.GSQLServer)
 
 
             ChkAusfuehrlichesProtokoll.Checked = GBoo_Internet_ausführliches_Protokoll
@@ -54,7 +54,7 @@ Partial Public Class Einstellungen_Internet
             Text19.Text = GStr_Internet_Kurse_FENROLOR_Kennung
             ' Read from the current Mandant object, not from the INI file or a parameter loader
             ' like the fields around it.
-            txtGrundfreigabeKennung.Text = FENROLORMandant.GMandant.Internet_Global_FENROLOR_Kennung
+            txtGrundfreigabeKennung.Text = FIMANMandant.GMandant.Internet_Global_FENROLOR_Kennung
 
             ' Each download path has its own loader, one per source. The text box name and the
             ' loader name must be kept in pairs when a source is added or removed.
@@ -87,13 +87,13 @@ Partial Public Class Einstellungen_Internet
             CboLandImport.Text = Parameter_Intraday_Leeway_LandImport_laden()
             CboExchangeImport.Text = Parameter_Intraday_Leeway_ExchangeImport_laden()
 
-            ' The ECB link and the two currency fields come through FENROLORParameter with the
+            ' The ECB link and the two currency fields come through FIMANParameter with the
             ' database and Mandant passed in. The ECB path above comes from a parameterless
             ' loader.
-            TxtWaehrungsanbieterECBLink.Text = FENROLORParameter.Parameter_Intraday_WaehrungsanbieterECB_Link_laden(sql, mand)
-            TxtWaehrungsanbieterECBWaehrungHinten.Text = FENROLORParameter.Parameter_Intraday_WaehrungsanbieterECB_WaehrungHinten_laden(sql, mand)
-            TxtWaehrungsanbieterECBWaehrungVorne.Text = FENROLORParameter.Parameter_Intraday_WaehrungsanbieterECB_WaehrungVorne_laden(sql, mand)
-            ChkMailFehlerECB.Checked = FENROLORParameter.Parameter_Intraday_WaehrungsanbieterECB_MailFehler_laden(sql, mand)
+            TxtWaehrungsanbieterECBLink.Text = FIMANParameter.Parameter_Intraday_WaehrungsanbieterECB_Link_laden(sql, mand)
+            TxtWaehrungsanbieterECBWaehrungHinten.Text = FIMANParameter.Parameter_Intraday_WaehrungsanbieterECB_WaehrungHinten_laden(sql, mand)
+            TxtWaehrungsanbieterECBWaehrungVorne.Text = FIMANParameter.Parameter_Intraday_WaehrungsanbieterECB_WaehrungVorne_laden(sql, mand)
+            ChkMailFehlerECB.Checked = FIMANParameter.Parameter_Intraday_WaehrungsanbieterECB_MailFehler_laden(sql, mand)
 
             BoersePlaetze_aufbauen()
 
@@ -265,28 +265,28 @@ Partial Public Class Einstellungen_Internet
             ' hold the same type as the stored value (an Integer 17 does not match a String "17").
             ' A value that is not in the list leaves the previous selection as it was, rather than
             ' clearing it.
-            CbBoersenoeffnungszeitAktienBoerseDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_AktienBoerseDe
-            CbBoersenoeffnungszeitArivaDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_ArivaDe_Indexes
-            CbBoersenoeffnungszeitCortalConsorsDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_CortalConsorsDe
-            CbBoersenoeffnungszeitKurseDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_KurseDe
-            CbBoersenoeffnungszeitYahooDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_DownloadYahooDe
-            CbBoersenoeffnungszeitFinanzpartnerDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanzpartnerDe
-            CbBoersenoeffnungszeitMSCIcom.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_MsciCom
-            CbBoersenoeffnungszeitFinanznachrichtenDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanznachrichtenDe
-            CbBoersenoeffnungszeitBoerseFrankfurtDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_BoerseFrankfurtDe
-            CbBoersenoeffnungszeitOnvistaDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_OnvistaDe
-            CbBoersenoeffnungszeitFinanzenNet.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanzenNet
-            CbBoersenoeffnungszeitMarketstack.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_Marketstack
-            CbBoersenoeffnungszeitLeeway.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_Leeway
-            CbBoersenoeffnungszeitNtvDe.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_NtvDe
-            CbBoersenoeffnungszeitWaehrungsanbieterECB.SelectedItem = FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_WaehrungsanbieterECB
+            CbBoersenoeffnungszeitAktienBoerseDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_AktienBoerseDe
+            CbBoersenoeffnungszeitArivaDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_ArivaDe_Indexes
+            CbBoersenoeffnungszeitCortalConsorsDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_CortalConsorsDe
+            CbBoersenoeffnungszeitKurseDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_KurseDe
+            CbBoersenoeffnungszeitYahooDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_DownloadYahooDe
+            CbBoersenoeffnungszeitFinanzpartnerDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanzpartnerDe
+            CbBoersenoeffnungszeitMSCIcom.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_MsciCom
+            CbBoersenoeffnungszeitFinanznachrichtenDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanznachrichtenDe
+            CbBoersenoeffnungszeitBoerseFrankfurtDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_BoerseFrankfurtDe
+            CbBoersenoeffnungszeitOnvistaDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_OnvistaDe
+            CbBoersenoeffnungszeitFinanzenNet.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_FinanzenNet
+            CbBoersenoeffnungszeitMarketstack.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_Marketstack
+            CbBoersenoeffnungszeitLeeway.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_Leeway
+            CbBoersenoeffnungszeitNtvDe.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_NtvDe
+            CbBoersenoeffnungszeitWaehrungsanbieterECB.SelectedItem = FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_WaehrungsanbieterECB
             ' This box is set through Text with ToString, not through SelectedItem. The stored day
             ' count therefore shows even when it is not one of the list entries.
-            CbTageZurueckMSCIcom.Text = FENROLORParameter.GInt_TageZurueck_MsciCom.ToString
+            CbTageZurueckMSCIcom.Text = FIMANParameter.GInt_TageZurueck_MsciCom.ToString
 
             ' Fills LvImportListe with the last import date per source. This runs after the column
             ' widths were restored above.
-            Letztes_Import_Datum_Anzeige(FENROLORDatenbank.GSQLServer, LvImportListe, True)
+            Letztes_Import_Datum_Anzeige(FIMANDatenbank.GSQLServer, LvImportListe, True)
             Optionen_freischalten_Einstellungen()
             KurslistenDownload_auflisten()
 

@@ -2,51 +2,8 @@ Imports FIMAN
 Imports FENROLOR.FENROLORNachbearbeitung
 Imports FENROLOR.FENROLORBuchhalter
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Module FIBU_Modul
-
-#Region "VARIABLEN STRINGS"
-    Dim MStr_Pfad As String
-    Dim MBoo_Anlegen As Boolean
-#End Region
-
-    Public GStr_Neu_Datenpfad As String
-    Public GBoo_Exist As Boolean
-
-    ''' <summary>
-    ''' These key figures are read from the year record with Val, so a non-numeric entry gives 0.
-    ''' </summary>
-    Public GDou_BILANZKENNZAHL_Summe_Aktiv_Konten As Double
-    Public GDou_BILANZKENNZAHL_Summe_Passiv_Konten As Double
-    Public GDou_BILANZKENNZAHL_altes_Kapital As Double
-    Public GDou_Buchungsjahr_Datum_Beginn As Double
-    Public GDou_Buchungsjahr_Datum_Ende As Double
-    Public GDou_BILANZKENNZAHL_neues_Kapital As Double
-    Public GDou_BILANZKENNZAHL_neuer_Gewinn As Double
-    Public GDou_BILANZKENNZAHL_Ertrag As Double
-    Public GDou_BILANZKENNZAHL_Aufwand As Double
-    Public GDou_BILANZKENNZAHL_Summe_kurzfr_Fremdkapital As Double
-    Public GDou_BILANZKENNZAHL_Summe_langfr_Fremdkapital As Double
-    Public GDou_BILANZKENNZAHL_Summe_kurzfr_Forderungen As Double
-    Public GDou_BILANZKENNZAHL_Summe_langfr_Forderungen As Double
-    Public GDou_BILANZKENNZAHL_Summe_Bankkonten As Double
-    Public GDou_BILANZKENNZAHL_Summe_Kassenkonten As Double
-
-    ''' <summary>
-    ''' Path and year of the new year. They are used only when it is built from the closing balance.
-    ''' </summary>
-    Public GStr_SBK_EBK_pfad As String
-    Public GStr_SBK_EBK_jahr As String
-
-    Public GStr_SystemKonto_EBK As String
-    Public GStr_SystemKonto_GUV As String
-    Public GStr_SystemKonto_EigenKapital As String
-    Public GStr_SystemKonto_SBK As String
-
-    ''' <summary>
-    ''' This is compared with Konto_belegt to pick the accounts that get an entry in the new year.
-    ''' </summary>
-    Public CSho_KONTOBELEGT As Short
 #Region "BUCHUNGSJAHR"
 
     ''' <summary>
@@ -73,10 +30,10 @@ Partial Module FIBU_Modul
         If GBoo_Exist = False Then
             Try
                 HelperModul.OKON()
-                Call FENROLORParameter.Parameter_Laden(True, LStr_Mandanten_Pfad, Hauptmenue_MDIForm.NotifyIcon1)
+                Call FIMANParameter.Parameter_Laden(True, LStr_Mandanten_Pfad, Hauptmenue_MDIForm.NotifyIcon1)
                 Try
                     HelperModul.OKON()
-                    Dim LListe_Buchungsjahr As Dictionary(Of String, String) = FENROLORBuchungsjahr.ReadListe(LStr_Buchungsjahr, LSQLServer, FENROLORMandant.GMandant)
+                    Dim LListe_Buchungsjahr As Dictionary(Of String, String) = FIMANBuchungsjahr.ReadListe(LStr_Buchungsjahr, LSQLServer, FIMANMandant.GMandant)
                     ' An empty list means the year has no record in the database.
                     If LListe_Buchungsjahr.Count > 0 Then
                         ' Dictionary.Item throws for a missing key. The inner handler catches this
@@ -195,19 +152,19 @@ Partial Module FIBU_Modul
                                             GInt_JournalVersion = Val(Trim(LListe_Buchungsjahr.Item("JournalVersion")))
                                             GInt_KontoauszugVersion = Val(Trim(LListe_Buchungsjahr.Item("KontoauszugVersion")))
 
-                                            FENROLORProgramm.Mindestversion = Trim(LListe_Buchungsjahr.Item("MindestVersion"))
+                                            FIMANProgramm.Mindestversion = Trim(LListe_Buchungsjahr.Item("MindestVersion"))
                                         Catch ex As Exception
                                             Fehler.Anzeige("ERROR", "BuchungsJahr_LadenDB_Grunddaten", ex, ex.Message, True, True, False)
                                         End Try
                                         Dim LBoo_KontenplanErstellung_ok As Boolean = False
                                         ' Only format 2 skips the dialog. Any other stored value
                                         ' asks the user again and saves the new choice.
-                                        Call FENROLORParameter.Parameter_Laden_Kontenplan_Format(GStr_BuchungsJahr, LSQLServer)
+                                        Call FIMANParameter.Parameter_Laden_Kontenplan_Format(GStr_BuchungsJahr, LSQLServer)
                                         If GInt_Kontenplan_Format <> 2 Then ' Keine Neuanlage
                                             Fibu_Format_Wahl.ShowDialog()
                                             GInt_Kontenplan_Format = Fibu_Format_Wahl.Kontenplan_Format
                                             HelperModul.OKON()
-                                            Call FENROLORParameter.Parameter_speichern_Kontenplan_Format(GStr_BuchungsJahr, LSQLServer)
+                                            Call FIMANParameter.Parameter_speichern_Kontenplan_Format(GStr_BuchungsJahr, LSQLServer)
                                         End If
                                         Select Case GInt_Kontenplan_Format
                                             Case 0  ' Keine Bearbeitung der Kontodateien notwendig

@@ -26,7 +26,7 @@ Module Hauptmenue_Steuerung_Modul
             pForm.AddTabPage(tp)
             Return pForm
         Catch ex As Exception
-            FENROLORFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Programmname(), "ERROR", "TabSteuerung", ex, ex.Message, True, True, False)
+            FIMANFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Programmname(), "ERROR", "TabSteuerung", ex, ex.Message, True, True, False)
         End Try
         ' Reached only after an exception. TabSteuerungRefresh and TabSteuerungRemove skip a
         ' Nothing form, so passing this result on does not throw there.

@@ -3,19 +3,10 @@ Imports System.Data.SqlClient
 Imports System.Drawing.Printing
 Imports System.Drawing.Text
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Public Class Immobilien_Verwaltung
     Inherits System.Windows.Forms.Form
 
-    Dim MInt_Immobilien_Nummer As Integer
-    Friend WithEvents LbImmobilienobjekte As System.Windows.Forms.ListBox
-    Friend WithEvents TxtStammdatenBewohner As System.Windows.Forms.TextBox
-    Friend WithEvents TxtStammdatenVerwalter As System.Windows.Forms.TextBox
-    Friend WithEvents RtbStammdatenBemerkungen As System.Windows.Forms.RichTextBox
-    Friend WithEvents TxtAbrechnungGesamtkosten As System.Windows.Forms.TextBox
-    Friend WithEvents TxtAbrechnungKosten As System.Windows.Forms.TextBox
-    Friend WithEvents TxtAbrechnungVerbrauch As System.Windows.Forms.TextBox
-    Friend WithEvents PanZaehlerGrafik As System.Windows.Forms.Panel
 
 #Region " STAMMDATEN"
     ''' <summary>
@@ -53,7 +44,7 @@ Partial Public Class Immobilien_Verwaltung
     End Sub
 
     Private Sub BtnRefreshAbrechnungen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefreshAbrechnungen.Click
-        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(FENROLORDatenbank.GSQLServer, LbImmobilienobjekte.Text)
+        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(FIMANDatenbank.GSQLServer, LbImmobilienobjekte.Text)
         ' Zero or less means no property matched the list box text, and the statements list is not
         ' refreshed.
         If MInt_Immobilien_Nummer > 0 Then Call Abrechnungen_auflisten()
@@ -82,7 +73,7 @@ Partial Public Class Immobilien_Verwaltung
         Try
             ' This overwrites the shared GSQLServer, which the refresh buttons below also pass to
             ' IMMOBILIENStamm_Auswahl.
-            FENROLORDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
+            FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
             Dim Name As String
             Dim Nr As String
             Name = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
@@ -103,7 +94,7 @@ Partial Public Class Immobilien_Verwaltung
 
     Private Sub BtnAdresseVerwalter_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAdresseVerwalter.Click
         Try
-            FENROLORDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
+            FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
             Dim Name As String
             Dim Nr As String
             Name = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
@@ -123,7 +114,7 @@ Partial Public Class Immobilien_Verwaltung
 
 #Region "ZÄHLER "
     Private Sub BtnRefreshZaehler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnRefreshZaehler.Click
-        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(FENROLORDatenbank.GSQLServer, LbImmobilienobjekte.Text)
+        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(FIMANDatenbank.GSQLServer, LbImmobilienobjekte.Text)
         ' Same lookup as for statements. The meters are only listed for a positive property
         ' number.
         If MInt_Immobilien_Nummer > 0 Then Call Zaehler_auflisten()

@@ -67,7 +67,7 @@ Public Class InternetBrowser_WebView
             ' Activated and FormClosing.
             pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
             Info_Zeile("DEBUG", "--- Der Browser wurde aufgerufen ---", "", False)
-            FENROLORFarben.Schriftanpassung(LbFavoriten, FormName.Keine)
+            FIMANFarben.Schriftanpassung(LbFavoriten, FormName.Keine)
 
             'Einstellungen für WebBrowser
             setupBrowser1()
@@ -78,7 +78,7 @@ Public Class InternetBrowser_WebView
             Internet_Offline_Seiten_auflisten()
 
             'Update-Zeiten sind variabel und können über Parameter festgelegt werden.
-            TimerUpdate_Darstellung.Enabled = FENROLORParameter.GBoo_Update_Internet
+            TimerUpdate_Darstellung.Enabled = FIMANParameter.GBoo_Update_Internet
 
             CreateSuchenTextBox()
 
@@ -102,9 +102,9 @@ Public Class InternetBrowser_WebView
     Private Sub TimerUpdate_Darstellung_Tick(sender As Object, e As EventArgs) Handles TimerUpdate_Darstellung.Tick
         Try
             ' The parameter is checked on every tick as well as when Load enables the timer.
-            If FENROLORParameter.GBoo_Update_Internet = True Then
+            If FIMANParameter.GBoo_Update_Internet = True Then
                 MInt_Update_Zaehler = MInt_Update_Zaehler + 1
-                If MInt_Update_Zaehler >= FENROLORParameter.GInt_Update_Zeit Then
+                If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                     Info_Zeile("INFO", "Die Internet-Seite wird aktualisiert.", "", False)
                     GoLink(TxtLink.Text, WvBrowser)
                     ' Resetting to -1 makes later reloads take one tick longer than the first:
@@ -119,10 +119,10 @@ Public Class InternetBrowser_WebView
 
     Public Sub FarbenFestlegen()
         Me.DoubleBuffered = True
-        FENROLORFarben.HintergrundAnpassungForm(Me, FormArt.Standard)
-        FENROLORFarben.ListBoxAnpassung(LbFavoriten, True, FormArt.Standard, BorderStyle.None, FormName.Keine)
-        FENROLORFarben.ButtonAnpassung(BtnGo, FormArt.Standard, True)
-        FENROLORFarben.ButtonAnpassung(BtnStop, FormArt.Standard, True)
+        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Standard)
+        FIMANFarben.ListBoxAnpassung(LbFavoriten, True, FormArt.Standard, BorderStyle.None, FormName.Keine)
+        FIMANFarben.ButtonAnpassung(BtnGo, FormArt.Standard, True)
+        FIMANFarben.ButtonAnpassung(BtnStop, FormArt.Standard, True)
     End Sub
 
     Private Sub LbFavoriten_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbFavoriten.SelectedIndexChanged
@@ -144,7 +144,7 @@ Public Class InternetBrowser_WebView
     End Sub
 
     Public Sub InternetBrowser_SetMode()
-        Dim wF As FENROLORAnsicht = New FENROLORAnsicht
+        Dim wF As FIMANAnsicht = New FIMANAnsicht
         wF.Titel = My.Resources.SpracheRessource.strInternetWebView
         wF.TabStart = True
         wF.GroupModul = True

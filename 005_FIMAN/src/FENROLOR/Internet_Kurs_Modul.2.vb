@@ -1,7 +1,7 @@
 Imports FIMAN
 Imports System.Reflection
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Module Internet_Kurs_Modul
 
 #Region "Download aller Versionen von FENROLOR.de"
@@ -19,7 +19,7 @@ Partial Module Internet_Kurs_Modul
     ''' <param name="LvGitter_ImportListe">Gitter der Importliste</param>
     ''' <param name="LBoo_UebernahmeInStammdaten">Import in Stammdaten</param>
     ''' <param name="LSQLServer">SQLServer</param>
-    Public Sub Download_von_FENROLOR_DE(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LBoo_Bildschirm_Anzeige As Boolean, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_von_FENROLOR_DE(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LBoo_Bildschirm_Anzeige As Boolean, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
 
         'Deklarierung
         Dim LStr_Börsendatum_bis As String = ""
@@ -59,23 +59,23 @@ Partial Module Internet_Kurs_Modul
         End If
 
         '--------------------------- Prüfung, ob die Währung die richtig ist -------------------
-        If Help.Waehrung_Nr + 1 <> FENROLORWaehrung.GInt_Währung_Vorgabe_import_aktienkurse Then
-            If MsgBox("Sind Sie sicher, doch die Währung " & FENROLORWaehrung.GStr_Währung_Name(Help.Waehrung_Nr) & " zu nehmen ?", vbYesNo, "Währungsprüfung") <> vbYes Then Exit Sub
+        If Help.Waehrung_Nr + 1 <> FIMANWaehrung.GInt_Währung_Vorgabe_import_aktienkurse Then
+            If MsgBox("Sind Sie sicher, doch die Währung " & FIMANWaehrung.GStr_Währung_Name(Help.Waehrung_Nr) & " zu nehmen ?", vbYesNo, "Währungsprüfung") <> vbYes Then Exit Sub
         End If
 
         '----------------------  Downloaddatei mit Börseninfos einlesen ----------------------
-        Dim LStr_Internet_Adresse As String = FENROLORMandant.GHomepage.Domain & "/" & FENROLORMandant.GHomepage.KursePfad & "/" & GStr_Internet_Anbieter_Liste_StatistikDatei & GStr_Internet_Kurse_FENROLOR_Kennung & ".txt"
+        Dim LStr_Internet_Adresse As String = FIMANMandant.GHomepage.Domain & "/" & FIMANMandant.GHomepage.KursePfad & "/" & GStr_Internet_Anbieter_Liste_StatistikDatei & GStr_Internet_Kurse_FENROLOR_Kennung & ".txt"
         Dim LStr_Data As String = Internet_Readfile(LStr_Internet_Adresse, Protokoll, False)
 
         If Helper.DataInService(LStr_Data) Then
             'Anbieterliste sichern
-            Datei_speichern(FENROLORMandant.GMandant.Datenpfad, GStr_Internet_Anbieter_Liste, LStr_Data, LByt_Daten_ungezippt, 0, "", Now.ToOADate, False)
+            Datei_speichern(FIMANMandant.GMandant.Datenpfad, GStr_Internet_Anbieter_Liste, LStr_Data, LByt_Daten_ungezippt, 0, "", Now.ToOADate, False)
 
             Try
                 LInt_FileNummer_Anbieterliste = FreeFile()
                 Try
                     FileClose(LInt_FileNummer_Anbieterliste)
-                    FileOpen(LInt_FileNummer_Anbieterliste, Helper.QualifyPath(FENROLORMandant.GMandant.Datenpfad) & GStr_Internet_Anbieter_Liste, OpenMode.Input, OpenAccess.Read)
+                    FileOpen(LInt_FileNummer_Anbieterliste, Helper.QualifyPath(FIMANMandant.GMandant.Datenpfad) & GStr_Internet_Anbieter_Liste, OpenMode.Input, OpenAccess.Read)
 
                     Do While Not EOF(LInt_FileNummer_Anbieterliste)
                         ' Cancelling while the list is being read leaves the routine without the
@@ -153,7 +153,7 @@ Partial Module Internet_Kurs_Modul
                                 GEnu_Demo = ENUM_DEMO_STATUS.STATUS0VOLLVERSION
                             End If
                         ElseIf LStr_Sektion = "VB:" Then  '---- ist eine B-Version, es kann das Update durchgeführt werden
-                            If FENROLOR_Version.GEnu_PROGRAMM_VERSION = FENROLOR_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_2004 Or FENROLOR_Version.GEnu_PROGRAMM_VERSION = FENROLOR_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_LIGHT_2005 Or FENROLOR_Version.GEnu_PROGRAMM_VERSION = FENROLOR_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
+                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_LIGHT_2005 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
                                 If Mid(LStr_Zeile, 5, 1) = "." Then
                                     LStr_Versionsnummer = "  " & Mid(LStr_Zeile, 4, Len(LStr_Zeile) - 3)
                                 ElseIf Mid(LStr_Zeile, 6, 1) = "." Then
@@ -173,7 +173,7 @@ Partial Module Internet_Kurs_Modul
                                 End If
                             End If
                         ElseIf LStr_Sektion = "VP:" Then  '---- ist eine P-Version, es kann das Update durchgeführt werden
-                            If FENROLOR_Version.GEnu_PROGRAMM_VERSION = FENROLOR_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2004 Or FENROLOR_Version.GEnu_PROGRAMM_VERSION = FENROLOR_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
+                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
                                 If Mid(LStr_Zeile, 5, 1) = "." Then
                                     LStr_Versionsnummer = "  " & Mid(LStr_Zeile, 4, Len(LStr_Zeile) - 3)
                                 ElseIf Mid(LStr_Zeile, 6, 1) = "." Then
@@ -201,7 +201,7 @@ Partial Module Internet_Kurs_Modul
                             If LStr_Anbieter <> "" And Val(LStr_Börsendatum_von) > 0 And (LStr_Belegung <> "" Or LStr_Bezeichung <> "") Then
 
                                 ' Datum des letzten Imports bestimmen:
-                                Dim LSTR_Letztes_import_objeckt As FENROLORAktienImportDatum
+                                Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
                                 LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, Helper.Trim(LStr_Anbieter))
 
                                 If LSTR_Letztes_import_objeckt.Anbieter <> "" Then
@@ -237,7 +237,7 @@ Partial Module Internet_Kurs_Modul
                                             If LInt_Sektion_Datei_Download = 0 Then
                                                 ' Example: folder X and day 15.01.2024 give
                                                 ' Domain/KursePfad/X/2024/20240115.txt.
-                                                LStr_Internet_Dateiname = FENROLORMandant.GHomepage.Domain & "/" & FENROLORMandant.GHomepage.KursePfad & "/" & LStr_Belegung & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyy") & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt"
+                                                LStr_Internet_Dateiname = FIMANMandant.GHomepage.Domain & "/" & FIMANMandant.GHomepage.KursePfad & "/" & LStr_Belegung & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyy") & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt"
                                             ElseIf LInt_Sektion_Datei_Download = 1 Then
                                                 LStr_Internet_Dateiname = LStr_Bezeichung & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyy") & "/" & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt"
                                             End If
@@ -254,9 +254,9 @@ Partial Module Internet_Kurs_Modul
                                                 ' characters of the provider name plus yyyyMMdd.txt.
                                                 ' It must exist on disk before Automatik_Erkennung
                                                 ' reads it, and it is deleted only after the import.
-                                                Datei_speichern(FENROLORMandant.GMandant.Datenpfad, Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt", LStr_Daten, LByt_Daten_ungezippt, 0, "", LDou_Datum, False)
-                                                Automatik_Erkennung("", FENROLORMandant.GMandant.Datenpfad & Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt", False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
-                                                Datei_löschen(FENROLORMandant.GMandant.Datenpfad, Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt")
+                                                Datei_speichern(FIMANMandant.GMandant.Datenpfad, Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt", LStr_Daten, LByt_Daten_ungezippt, 0, "", LDou_Datum, False)
+                                                Automatik_Erkennung("", FIMANMandant.GMandant.Datenpfad & Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt", False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
+                                                Datei_löschen(FIMANMandant.GMandant.Datenpfad, Left(LStr_Anbieter, 4) & Format(DateTime.FromOADate(LDou_Datum), "yyyyMMdd") & ".txt")
                                             End If
                                             'Abbruch
                                             If GBoo_Berechnungs_Abbruch Then
@@ -312,15 +312,15 @@ Partial Module Internet_Kurs_Modul
 
 #Region "Download von Votums V1"
 
-    Public Sub Download_FENROLOR_AktienVotum_V1(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView)
+    Public Sub Download_FENROLOR_AktienVotum_V1(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView)
 
         If GEnu_Demo >= ENUM_DEMO_STATUS.STATUS2DEMO Then Exit Sub 'DEMO  = 2 oder abgelaufen
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(24) = False Then Exit Sub 'Anbieter nicht aktiviert
         If GBoo_Berechnungs_Abbruch Then Exit Sub 'Abbruch wurde gefordert
 
-        Dim LSTR_Letztes_import_objeckt As FENROLORAktienImportDatum
+        Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
         Dim LInt_LetztesImportdatum As Integer
-        Dim LLis_FENROLORAktienEntities As List(Of FENROLORAktienVotum)
+        Dim LLis_FENROLORAktienEntities As List(Of FIMANAktienVotum)
         LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "VotumV1")
 
         LInt_LetztesImportdatum = 1
@@ -329,7 +329,7 @@ Partial Module Internet_Kurs_Modul
         If LSTR_Letztes_import_objeckt.Anbieter = "VotumV1" Then LInt_LetztesImportdatum = ConvertToInteger(LSTR_Letztes_import_objeckt.Datum)
         If LInt_LetztesImportdatum <= 0 Then LInt_LetztesImportdatum = 1
 
-        LLis_FENROLORAktienEntities = New List(Of FENROLORAktienVotum)
+        LLis_FENROLORAktienEntities = New List(Of FIMANAktienVotum)
         LLis_FENROLORAktienEntities = VotumDownload.Download(LInt_LetztesImportdatum, LSQLServer, Protokoll, LvGitter_ImportListe)
 
         ' The number found is logged even when it is 0. The update message follows only when at
@@ -348,15 +348,15 @@ Partial Module Internet_Kurs_Modul
 
 #Region "Download von Aktienkursen V1"
 
-    Public Sub Download_FENROLOR_AktienKurs_V1(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView)
+    Public Sub Download_FENROLOR_AktienKurs_V1(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView)
 
-        Dim LLis_FENROLORAktienKursEntities As List(Of FENROLORAktienKurs)
+        Dim LLis_FENROLORAktienKursEntities As List(Of FIMANAktienKurs)
         If GEnu_Demo >= ENUM_DEMO_STATUS.STATUS2DEMO Then Exit Sub 'DEMO  = 2 oder abgelaufen
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(25) = False Then Exit Sub 'Anbieter nicht aktiviert
         If GBoo_Berechnungs_Abbruch Then Exit Sub 'Abbruch wurde gefordert
 
         Try
-            Dim LSTR_Letztes_import_objeckt As FENROLORAktienImportDatum
+            Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
             Dim LInt_LetztesImportdatum As Integer
 
             LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "AktienKursV1")
@@ -366,7 +366,7 @@ Partial Module Internet_Kurs_Modul
             If LSTR_Letztes_import_objeckt.Anbieter = "AktienKursV1" Then LInt_LetztesImportdatum = ConvertToInteger(LSTR_Letztes_import_objeckt.Datum)
             If LInt_LetztesImportdatum <= 0 Then LInt_LetztesImportdatum = 1
 
-            LLis_FENROLORAktienKursEntities = New List(Of FENROLORAktienKurs)
+            LLis_FENROLORAktienKursEntities = New List(Of FIMANAktienKurs)
             ' The list created above is replaced by the list that KursDownload.Download returns.
             LLis_FENROLORAktienKursEntities = KursDownload.Download(LInt_LetztesImportdatum, LSQLServer, Protokoll, LvGitter_ImportListe)
 
@@ -387,7 +387,7 @@ Partial Module Internet_Kurs_Modul
 
 #Region "Download von Währungen bei Währungsanbieter-ECB"
 
-    Public Sub Download_WaehrungsanbieterECB(ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, ByVal LMandant As FENROLORMandant)
+    Public Sub Download_WaehrungsanbieterECB(ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LMandant As FIMANMandant)
 
         If GEnu_Demo >= ENUM_DEMO_STATUS.STATUS2DEMO Then Exit Sub 'DEMO  = 2 oder abgelaufen
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(45) = False Then Exit Sub 'Anbieter nicht aktiviert
@@ -397,7 +397,7 @@ Partial Module Internet_Kurs_Modul
 
         ' Exchange rates are fetched only once today's download time after the market close has
         ' been reached.
-        Dim LBoe_AktuelleBoersenOeffnungszeit As FENROLORBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_WaehrungsanbieterECB)
+        Dim LBoe_AktuelleBoersenOeffnungszeit As FIMANBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_WaehrungsanbieterECB)
         If Not IsNothing(LBoe_AktuelleBoersenOeffnungszeit) Then LStr_DownloadZeit = LBoe_AktuelleBoersenOeffnungszeit.Downloadzeit
         ' LStr_DownloadZeit starts as an empty string. This branch is therefore taken unless
         ' Downloadzeit itself returned Nothing.
@@ -406,7 +406,7 @@ Partial Module Internet_Kurs_Modul
             ' early" message and fetches nothing.
             If TimeValue(Now.ToShortTimeString) >= TimeValue(LStr_DownloadZeit) Then
 
-                Dim LSTR_Letztes_import_objeckt As FENROLORAktienImportDatum
+                Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
                 Dim LInt_LetztesImportdatum As Integer
 
                 LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "WaehrungsanbieterECB")
@@ -415,7 +415,7 @@ Partial Module Internet_Kurs_Modul
                 If LInt_LetztesImportdatum <= 0 Then LInt_LetztesImportdatum = 1
 
                 Dim LInt_Gefundene_Kurse As Integer = 0
-                LInt_Gefundene_Kurse = FENROLORWaehrungskurse.Aufruf_WährungsKurse(LSQLServer, LMandant)
+                LInt_Gefundene_Kurse = FIMANWaehrungskurse.Aufruf_WährungsKurse(LSQLServer, LMandant)
                 ' The return value is the number of rates read, -1 when no rates could be found,
                 ' or 0 when no new rates were read. Other negative values are not logged.
                 If LInt_Gefundene_Kurse > 0 Then
@@ -440,7 +440,7 @@ Partial Module Internet_Kurs_Modul
 
 #Region "Download von LEEWAY"
 
-    Public Sub Download_Leeway(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LBoo_Protokoll_sichern As Boolean)
+    Public Sub Download_Leeway(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LBoo_Protokoll_sichern As Boolean)
 
         If GEnu_Demo >= ENUM_DEMO_STATUS.STATUS2DEMO Then Exit Sub 'DEMO  = 2 oder abgelaufen
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(44) = False Then Exit Sub 'Anbieter nicht aktiviert
@@ -448,14 +448,14 @@ Partial Module Internet_Kurs_Modul
 
         Dim LStr_DownloadZeit As String = ""
 
-        Dim LBoe_AktuelleBoersenOeffnungszeit As FENROLORBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_Leeway)
+        Dim LBoe_AktuelleBoersenOeffnungszeit As FIMANBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_Leeway)
         If Not IsNothing(LBoe_AktuelleBoersenOeffnungszeit) Then LStr_DownloadZeit = LBoe_AktuelleBoersenOeffnungszeit.Downloadzeit
         If Not IsNothing(LStr_DownloadZeit) Then
             ' The same time gate as for the exchange rates applies, using the Leeway closing-time
             ' parameter.
             If TimeValue(Now.ToShortTimeString) >= TimeValue(LStr_DownloadZeit) Then
 
-                Dim LSTR_Letztes_import_objeckt As FENROLORAktienImportDatum
+                Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
                 Dim LInt_LetztesImportdatum As Integer
 
                 LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "Leeway")

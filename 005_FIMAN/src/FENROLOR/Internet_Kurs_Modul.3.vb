@@ -6,11 +6,11 @@ Imports UserControls
 Imports System.IO
 
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Module Internet_Kurs_Modul
 
     'Import iShares Portfolio
-    Public Function Import_iShares(ByVal LStr_File_Name As String, ByVal LDat_letztes_ImportDatum As Date, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank) As Boolean
+    Public Function Import_iShares(ByVal LStr_File_Name As String, ByVal LDat_letztes_ImportDatum As Date, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank) As Boolean
 
         ' Becomes True as soon as one row is accepted into the import table. It stays False for an
         ' empty file or a file with no valid rows.
@@ -33,7 +33,7 @@ Partial Module Internet_Kurs_Modul
         '----------------------------------------------------------------------------------------------------------------------------------------------------
         'Protokollkopf
         '----------------------------------------------------------------------------------------------------------------------------------------------------
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.Aktien Then GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten Else GBoo_Import_NeuAnlage = False
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.Aktien Then GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten Else GBoo_Import_NeuAnlage = False
 
         'Oberhoheit Netz aus
         OKON()
@@ -69,7 +69,7 @@ Partial Module Internet_Kurs_Modul
             'prog.bar
             Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
 
-            Dim LDty_Import_Table As DataTable = FENROLORAktienKurs.CreateImportTable(LStr_Provider_Name)
+            Dim LDty_Import_Table As DataTable = FIMANAktienKurs.CreateImportTable(LStr_Provider_Name)
 
             '***************************************************************************************************************************************
             'Textdatei einlesen
@@ -115,7 +115,7 @@ Partial Module Internet_Kurs_Modul
 
                             ' A fresh object per row, so no values carry over from the previous
                             ' line.
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             ' NR follows LInt_Import_Zaehler, which counts every row of a known
                             ' layout before validation. Numbers in the table can therefore have
@@ -192,7 +192,7 @@ Partial Module Internet_Kurs_Modul
 
                             ' Layout shifted one column left from the 77-column one: ISIN at 2,
                             ' currency at 12, close price at 24, date at 25.
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             LFIM_Kurs.NR = LInt_Import_Zaehler
                             LFIM_Kurs.AKTIENFIRMA = LStr_DataMaxx(1)
@@ -245,7 +245,7 @@ Partial Module Internet_Kurs_Modul
 
                             ' Three column counts share one layout: ISIN at 2, currency at 12,
                             ' close price at 23, date at 24.
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             LFIM_Kurs.NR = LInt_Import_Zaehler
                             LFIM_Kurs.AKTIENFIRMA = LStr_DataMaxx(1)
@@ -298,12 +298,12 @@ Partial Module Internet_Kurs_Modul
 
                             ' The name is at 2 here, and the close price at 24 may carry thousands
                             ' separators.
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             LFIM_Kurs.NR = LInt_Import_Zaehler
                             ' Unlike the 75 to 80 column layouts, the name here comes from index 2
                             ' and goes through LaengenPrüfung with 40.
-                            LFIM_Kurs.AKTIENFIRMA = FENROLORDatenbank.LaengenPrüfung(LStr_DataMaxx(2), 40)
+                            LFIM_Kurs.AKTIENFIRMA = FIMANDatenbank.LaengenPrüfung(LStr_DataMaxx(2), 40)
                             LFIM_Kurs.ISIN = LStr_DataMaxx(3)
                             LFIM_Kurs.TICKER = ""
 
@@ -360,10 +360,10 @@ Partial Module Internet_Kurs_Modul
 
                             ' Same indexes as the 81-column layout, but the dots in the price are
                             ' kept before PunktUmwandlung.
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             LFIM_Kurs.NR = LInt_Import_Zaehler
-                            LFIM_Kurs.AKTIENFIRMA = FENROLORDatenbank.LaengenPrüfung(LStr_DataMaxx(2), 40)
+                            LFIM_Kurs.AKTIENFIRMA = FIMANDatenbank.LaengenPrüfung(LStr_DataMaxx(2), 40)
                             LFIM_Kurs.ISIN = LStr_DataMaxx(3)
                             LFIM_Kurs.TICKER = ""
                             If Not Double.TryParse(Aktien_Modul.PunktUmwandlung(LStr_DataMaxx(24)), LFIM_Kurs.KursClose) Then LBoo_Zeile_gueltig = False
@@ -444,7 +444,7 @@ Partial Module Internet_Kurs_Modul
                 '******************************************************************************************************************************************
 
                 'Abfrage ob ISIN oder AktienFirma, IsinCommand Standard
-                Dim LStr_Kommando_DatenAbgleich As String = FENROLORAktienKurs.SQLCommandISIN
+                Dim LStr_Kommando_DatenAbgleich As String = FIMANAktienKurs.SQLCommandISIN
 
                 ' This runs inside the inner Try, so the file stays open until the database update
                 ' has finished. An exception there is handled by the Catch below.
@@ -530,7 +530,7 @@ Partial Module Internet_Kurs_Modul
     End Function
 
     'Import FENROLOR_ISIN Portfolio
-    Public Sub Import_FENROLOR_ISIN(ByVal LStr_File_Name As String, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Import_FENROLOR_ISIN(ByVal LStr_File_Name As String, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
 
         Dim LStr_Fehler_Text As String = ""
         ' Starts as the default Date value until the first valid row passes through
@@ -548,7 +548,7 @@ Partial Module Internet_Kurs_Modul
         '----------------------------------------------------------------------------------------------------------------------------------------------------
         'Protokollkopf
         '----------------------------------------------------------------------------------------------------------------------------------------------------
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.Aktien Then GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten Else GBoo_Import_NeuAnlage = False
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.Aktien Then GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten Else GBoo_Import_NeuAnlage = False
 
         'Oberhoheit Netz aus
         OKON()
@@ -581,7 +581,7 @@ Partial Module Internet_Kurs_Modul
             'prog.bar
             Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
 
-            Dim LDty_Import_Table As DataTable = FENROLORAktienKurs.CreateImportTable(LStr_Provider_Name)
+            Dim LDty_Import_Table As DataTable = FIMANAktienKurs.CreateImportTable(LStr_Provider_Name)
 
             '***************************************************************************************************************************************
             'Textdatei einlesen
@@ -614,7 +614,7 @@ Partial Module Internet_Kurs_Modul
                             'Laufende Nummer bei Einlesen von Textdatei
                             LInt_Import_Zaehler += 1
 
-                            Dim LFIM_Kurs As New FENROLORAktienKurs
+                            Dim LFIM_Kurs As New FIMANAktienKurs
 
                             LFIM_Kurs.NR = LInt_Import_Zaehler
 
@@ -671,7 +671,7 @@ Partial Module Internet_Kurs_Modul
                                 ' reading, before the price update in Import_KurseDataTable.
                                 If GBoo_Import_NeuAnlage = True Then
                                     'Fehlendevariable definieren
-                                    Dim LStr_aktienname As FENROLORAktienName = New FENROLORAktienName
+                                    Dim LStr_aktienname As FIMANAktienName = New FIMANAktienName
 
                                     ' If the lookup fails, the error is shown and the row
                                     ' continues with the object created above.
@@ -742,7 +742,7 @@ Partial Module Internet_Kurs_Modul
                 '******************************************************************************************************************************************
 
                 'Abfrage ob ISIN oder AktienFirma, IsinCommand Standard
-                Dim LStr_Kommando_DatenAbgleich As String = FENROLORAktienKurs.SQLCommandISIN
+                Dim LStr_Kommando_DatenAbgleich As String = FIMANAktienKurs.SQLCommandISIN
 
                 ' Unlike the iShares import, the collected date goes in without
                 ' Helper.DatumsPruefung.

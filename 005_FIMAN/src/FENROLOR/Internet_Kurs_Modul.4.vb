@@ -6,7 +6,7 @@ Imports FENROLORFassade
 Imports FENROLORHelper
 
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Module Internet_Kurs_Modul
 
 #Region "StockQuote-CSV"
@@ -16,7 +16,7 @@ Partial Module Internet_Kurs_Modul
     ''' </summary>
     Public Sub Import_StockQuoteCSV_Waehrung(ByVal LStr_File_Name As String, _
                                       ByVal LDat_letztes_ImportDatum As Date, _
-                                   ByVal Protokoll As FENROLORProtokoll, _
+                                   ByVal Protokoll As FIMANProtokoll, _
                                       ByVal LInt_ImportFenster As ImportFenster, _
                                       ByVal LBoo_Kurse_ueberschreiben As Boolean, _
                                       ByVal LvGitter_ImportListe _
@@ -26,7 +26,7 @@ Partial Module Internet_Kurs_Modul
         ' These module-wide flags are set before anything else. New master data is created only
         ' when the import form asks for it, and never for any other protocol type.
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -43,7 +43,7 @@ Partial Module Internet_Kurs_Modul
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDat_ImportDatum As Date
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
             Dim LStr_Reader As System.IO.StreamReader = Nothing
             Try
@@ -68,7 +68,7 @@ Partial Module Internet_Kurs_Modul
                     ' semicolons is counted too. With 100 such lines of which 3 fail, the count
                     ' passed on as LInt_Anzahl_Saetze is still 100.
                     LInt_Satz_nummer += 1
-                    Dim LCls_AktienKurs As New FENROLORAktienKurs()
+                    Dim LCls_AktienKurs As New FIMANAktienKurs()
                     LCls_AktienKurs.NR = LInt_Satz_nummer
                     ' Fields are read by index with no column-count check. A line with fewer than
                     ' nine fields throws, the catch below reports it, and the whole file is
@@ -136,7 +136,7 @@ Partial Module Internet_Kurs_Modul
                 Dim LStr_SQLCommand As String
                 ' ISIN is the only identifier taken from the file here. WKN and TICKER are left
                 ' empty.
-                LStr_SQLCommand = FENROLORAktienKurs.SQLCommandISIN
+                LStr_SQLCommand = FIMANAktienKurs.SQLCommandISIN
                 ' This call sits inside the reading Try. An exception from the database import is
                 ' therefore reported under the reading error name, and the reader is closed only
                 ' after the import finishes.
@@ -165,7 +165,7 @@ Partial Module Internet_Kurs_Modul
     ''' </summary>
     Public Sub Import_StockQuoteCSV(ByVal LStr_File_Name As String, _
                                       ByVal LDat_letztes_ImportDatum As Date, _
-                                   ByVal Protokoll As FENROLORProtokoll, _
+                                   ByVal Protokoll As FIMANProtokoll, _
                                       ByVal LInt_ImportFenster As ImportFenster, _
                                       ByVal LBoo_Kurse_ueberschreiben As Boolean, _
                                       ByVal LvGitter_ImportListe _
@@ -173,7 +173,7 @@ Partial Module Internet_Kurs_Modul
                                       ByVal LBoo_UebernahmeInStammdaten As Boolean, _
                                       ByVal LSQLServer As SQLDatenbank)
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -190,7 +190,7 @@ Partial Module Internet_Kurs_Modul
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDat_ImportDatum As Date
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
             Dim LStr_Reader As System.IO.StreamReader = Nothing
             Try
@@ -204,7 +204,7 @@ Partial Module Internet_Kurs_Modul
                     End If
                     Dim LStr_Spalten() As String = LStr_Zeile.Split(";")
                     LInt_Satz_nummer += 1
-                    Dim LCls_AktienKurs As New FENROLORAktienKurs()
+                    Dim LCls_AktienKurs As New FIMANAktienKurs()
                     LCls_AktienKurs.NR = LInt_Satz_nummer
                     LCls_AktienKurs.ISIN = LStr_Spalten(0)
                     If (DateTime.TryParse(LStr_Spalten(1), LCls_AktienKurs.KursDatum) = False) Then
@@ -258,7 +258,7 @@ Partial Module Internet_Kurs_Modul
                 LDat_letztes_ImportDatum = Helper.DatumsPruefung(LDat_letztes_ImportDatum, 7)
                 Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Werte eingelesen", 20, Protokoll)
                 Dim LStr_SQLCommand As String
-                LStr_SQLCommand = FENROLORAktienKurs.SQLCommandISIN
+                LStr_SQLCommand = FIMANAktienKurs.SQLCommandISIN
                 Import_KurseDataTable(LStr_SQLCommand, LBoo_Einlesen_Ok, LInt_ImportFenster, Protokoll, _
                                       LDtb_AktienKurs_zwischenspeichern, LvGitter_ImportListe, LInt_Anzahl_Saetze, _
                                       LStr_File_Name, LStr_Provider, LDat_letztes_ImportDatum, _
@@ -283,7 +283,7 @@ Partial Module Internet_Kurs_Modul
     ''' </summary>
     Public Sub Import_Yahoo_History(ByVal LStr_YahooTicker As String, _
                                     ByVal LStr_File_Name As String, _
-                                      ByVal Protokoll As FENROLORProtokoll, _
+                                      ByVal Protokoll As FIMANProtokoll, _
                                       ByVal LInt_ImportFenster As ImportFenster, _
                                       ByVal LBoo_Protokoll_sichern As Boolean, _
                                       ByVal LBoo_Kurse_ueberschreiben As Boolean, _
@@ -292,7 +292,7 @@ Partial Module Internet_Kurs_Modul
                                       ByVal LSQLServer As SQLDatenbank)
         Dim LStr_ImportProtokoll As String = ""
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -308,7 +308,7 @@ Partial Module Internet_Kurs_Modul
         Try
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
             Dim LStr_Reader As System.IO.StreamReader = Nothing
             Try
@@ -325,7 +325,7 @@ Partial Module Internet_Kurs_Modul
                     End If
                     Dim LStr_Spalten() As String = LStr_Zeile.Split(",")
                     LInt_Satz_nummer += 1
-                    Dim LCls_AktienKurs As New FENROLORAktienKurs()
+                    Dim LCls_AktienKurs As New FIMANAktienKurs()
                     LCls_AktienKurs.NR = LInt_Satz_nummer
                     LCls_AktienKurs.AKTIENFIRMA = ""
                     LCls_AktienKurs.ISIN = ""
@@ -369,7 +369,7 @@ Partial Module Internet_Kurs_Modul
                 LInt_Anzahl_Saetze = LInt_Satz_nummer
                 Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Werte eingelesen", 20, Protokoll)
                 Dim LStr_SQLCommand As String
-                LStr_SQLCommand = FENROLORAktienKurs.SQLCommandKUERZEL
+                LStr_SQLCommand = FIMANAktienKurs.SQLCommandKUERZEL
                 ' This overload gets no list view and no last-import date, and no latest date is
                 ' tracked for this provider.
                 Import_KurseDataTable(LStr_SQLCommand, LBoo_Einlesen_Ok, LInt_ImportFenster, Protokoll, _
@@ -397,7 +397,7 @@ Partial Module Internet_Kurs_Modul
     ' Die Felder werden über ein Trennzeichen ( Semikolon ) getrennt.
     Public Function Import_Superfund(ByVal LStr_File_Name As String, _
                                      ByVal LDat_letztes_ImportDatum As Date, _
-                                     ByVal Protokoll As FENROLORProtokoll, _
+                                     ByVal Protokoll As FIMANProtokoll, _
                                      ByVal LInt_ImportFenster As ImportFenster, _
                                      ByVal LBoo_Kurse_ueberschreiben As Boolean, _
                                      ByVal LvGitter_ImportListe As System.Windows.Forms.ListView, _
@@ -408,7 +408,7 @@ Partial Module Internet_Kurs_Modul
         Dim LInt_Fehler_Spaltenzahl As Integer = 0
         Dim LInt_Falsche_Spaltenzahl As Integer = 0
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -424,7 +424,7 @@ Partial Module Internet_Kurs_Modul
         Try
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
             Dim LStr_Reader As System.IO.StreamReader = Nothing
             Try
@@ -442,7 +442,7 @@ Partial Module Internet_Kurs_Modul
                     ' of parsed, so a short line cannot cause an index error here.
                     If LStr_Spalten.Length = 9 Or LStr_Spalten.Length = 10 Then
                         LInt_Satz_nummer += 1
-                        Dim LCls_AktienKurs As New FENROLORAktienKurs()
+                        Dim LCls_AktienKurs As New FIMANAktienKurs()
                         LCls_AktienKurs.NR = LInt_Satz_nummer
                         LCls_AktienKurs.WKN = LStr_Spalten(0)
                         ' Date and close price decide validity. The splitting factor in field 6
@@ -495,7 +495,7 @@ Partial Module Internet_Kurs_Modul
                 Dim LStr_SQLCommand As String
                 ' These rows carry WKN and ISIN from the file, and the WKN command is used for
                 ' them.
-                LStr_SQLCommand = FENROLORAktienKurs.SQLCommandWKN
+                LStr_SQLCommand = FIMANAktienKurs.SQLCommandWKN
                 Import_KurseDataTable(LStr_SQLCommand, LBoo_Einlesen_Ok, LInt_ImportFenster, Protokoll, _
                                       LDtb_AktienKurs_zwischenspeichern, LvGitter_ImportListe, LInt_Anzahl_Saetze, _
                                       LStr_File_Name, LStr_Provider, LDat_letztes_ImportDatum, _
@@ -534,7 +534,7 @@ Partial Module Internet_Kurs_Modul
     ' Trennzeichen = Semikolon
     Public Function Import_FinanzNachrichtenDe(ByVal LStr_File_Name As String, _
                                                ByVal LDat_letztes_ImportDatum As Date, _
-                                               ByVal Protokoll As FENROLORProtokoll, _
+                                               ByVal Protokoll As FIMANProtokoll, _
                                    ByVal LInt_ImportFenster As ImportFenster, _
                                       ByVal LBoo_Kurse_ueberschreiben As Boolean, _
                                       ByVal LvGitter_ImportListe As System.Windows.Forms.ListView, _
@@ -546,7 +546,7 @@ Partial Module Internet_Kurs_Modul
         Dim LInt_Fehler_Spaltenzahl As Integer = 0
         Dim LInt_Falsche_Spaltenzahl As Integer = 0
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -561,7 +561,7 @@ Partial Module Internet_Kurs_Modul
         Try
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
             Dim LStr_Reader As System.IO.StreamReader = Nothing
             Dim LStr_SQLCommand As String
@@ -581,7 +581,7 @@ Partial Module Internet_Kurs_Modul
                     ' has only five fields and is counted as a wrong column count.
                     If LStr_Spalten.Length = 6 Then
                         LInt_Satz_nummer += 1
-                        Dim LCls_AktienKurs As New FENROLORAktienKurs()
+                        Dim LCls_AktienKurs As New FIMANAktienKurs()
                         LCls_AktienKurs.NR = LInt_Satz_nummer
                         LCls_AktienKurs.AKTIENFIRMA = LStr_Spalten(0)
                         LCls_AktienKurs.WKN = LStr_Spalten(1)
@@ -637,7 +637,7 @@ Partial Module Internet_Kurs_Modul
             ' This runs after the reading Try, so it also runs when reading failed. In that case
             ' LBoo_Einlesen_Ok is still False. LInt_Anzahl_Saetze keeps its default of 0, and the
             ' table holds whatever rows were accepted before the failure.
-            LStr_SQLCommand = FENROLORAktienKurs.SQLCommandWKN
+            LStr_SQLCommand = FIMANAktienKurs.SQLCommandWKN
             Import_KurseDataTable(LStr_SQLCommand, LBoo_Einlesen_Ok, LInt_ImportFenster, Protokoll, _
                                   LDtb_AktienKurs_zwischenspeichern, LvGitter_ImportListe, LInt_Anzahl_Saetze, _
                                   LStr_File_Name, LStr_Provider, LDat_letztes_ImportDatum, _
@@ -658,7 +658,7 @@ Partial Module Internet_Kurs_Modul
     ' Dies ist der Import für Pimco
     Public Function Import_Pimco(ByVal LStr_File_Name As String, _
                                                  ByVal LDat_letztes_ImportDatum As Date, _
-                                               ByVal Protokoll As FENROLORProtokoll, _
+                                               ByVal Protokoll As FIMANProtokoll, _
                                    ByVal LInt_ImportFenster As ImportFenster, _
                                       ByVal LBoo_Kurse_ueberschreiben As Boolean, _
                                       ByVal LvGitter_ImportListe As System.Windows.Forms.ListView, _
@@ -669,7 +669,7 @@ Partial Module Internet_Kurs_Modul
         Dim LStr_Trennzeichen As String
         Dim LStr_ImportProtokoll As String = ""
         GBoo_Berechnung_läuft = True
-        If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.IMPORTFORMULAR Then
+        If Protokoll.Protokoll_Art = FIMANProtokoll.Art.IMPORTFORMULAR Then
             GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
         Else
             GBoo_Import_NeuAnlage = False
@@ -684,10 +684,10 @@ Partial Module Internet_Kurs_Modul
         Try
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Datenbank-Vorbereitungen", 10, Protokoll)
             Dim LDtb_AktienKurs_zwischenspeichern As DataTable
-            LDtb_AktienKurs_zwischenspeichern = FENROLORAktienKurs.CreateImportTable _
+            LDtb_AktienKurs_zwischenspeichern = FIMANAktienKurs.CreateImportTable _
                 (LStr_Provider)
-            Dim LLst_Kurse As List(Of FENROLORAktienKurs)
-            LLst_Kurse = New List(Of FENROLORAktienKurs)()
+            Dim LLst_Kurse As List(Of FIMANAktienKurs)
+            LLst_Kurse = New List(Of FIMANAktienKurs)()
             Dim LBoo_ISIN_wegschreiben As Boolean = True
             LLst_Kurse = Import_Pimco_Liste(LStr_File_Name, LStr_Provider, LDat_letztes_ImportDatum, LBoo_ISIN_wegschreiben, Protokoll)
 
@@ -712,7 +712,7 @@ Partial Module Internet_Kurs_Modul
             Aktien_Modul.Prozent_Anzeige(LInt_ImportFenster, "Werte eingelesen", 20, Protokoll)
             LDat_letztes_ImportDatum = Helper.DatumsPruefung(LDat_letztes_ImportDatum, 7)
             Dim LStr_SQLCommand As String
-            LStr_SQLCommand = FENROLORAktienKurs.SQLCommandISIN
+            LStr_SQLCommand = FIMANAktienKurs.SQLCommandISIN
             Import_KurseDataTable(LStr_SQLCommand, LBoo_Einlesen_Ok, LInt_ImportFenster, Protokoll, _
                                   LDtb_AktienKurs_zwischenspeichern, LvGitter_ImportListe, LInt_Anzahl_Saetze, _
                                   LStr_File_Name, LStr_Provider, LDat_letztes_ImportDatum, _

@@ -1,18 +1,17 @@
 Imports FIMAN
 Imports System.Web.Script.Serialization
-Imports FENROLOR.FENROLORDatenbank
+Imports FIMAN.FIMANDatenbank
 Imports FENROLOR.Internet_Modul
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Module Internet_Kurs_Modul
-    Dim MDou_Beginn_Zeit As Double
 
     ''' <summary>
     ''' Import der Segmentpflege von FENROLOR
     ''' </summary>
     ''' <param name="LStr_File_Name">Dateiname als Text</param>
     ''' <param name="LStr_Kennung">Kennung als Text</param>
-    Public Sub Import_Methode_FENROLOR_SEGMENTPFLEGE(ByVal LStr_File_Name As String, ByVal LStr_Kennung As String, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Import_Methode_FENROLOR_SEGMENTPFLEGE(ByVal LStr_File_Name As String, ByVal LStr_Kennung As String, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
 
         Dim LStr_Zeile As String = String.Empty
         OKON()
@@ -34,7 +33,7 @@ Module Internet_Kurs_Modul
 
             ' Creating new master records is only allowed for import protocols. Every other
             ' protocol type switches it off.
-            If Protokoll.Protokoll_Art = FENROLORProtokoll.Art.Import Then
+            If Protokoll.Protokoll_Art = FIMANProtokoll.Art.Import Then
                 Aktien_Modul.GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
             Else
                 Aktien_Modul.GBoo_Import_NeuAnlage = False
@@ -81,7 +80,7 @@ Module Internet_Kurs_Modul
                 End If
 
                 Do While Not EOF(LInt_File)
-                    Dim LObj_Kurs As New FENROLORAktienKurs
+                    Dim LObj_Kurs As New FIMANAktienKurs
 
                     ' The cancel flag is checked before each line. Cancelling closes the file and
                     ' returns before the summary and before the progress bar is hidden.
@@ -152,7 +151,7 @@ Module Internet_Kurs_Modul
                                 If LInt_Feld_anzahl = 2 Then
 
                                     Dim LStr_Aktien_Sql As String = ""
-                                    Dim LObjAktienName As New FENROLORAktienName
+                                    Dim LObjAktienName As New FIMANAktienName
                                     ' The share is looked up by KENNNR using the WKN. If no share
                                     ' is found, the line is skipped without a log entry.
                                     LObjAktienName = Aktien_Modul.Aktienname_readQUELLDB(LStr_KennNr_Abgleich, LStr_KennNr_Wert, LSQLServer)
@@ -161,7 +160,7 @@ Module Internet_Kurs_Modul
                                         LStr_Aktien_Sql = "Update AKTIEN set " & LStr_Abgleich_Datenfeld & "= ? WHERE NR =" & Helper.Trim(LObjAktienName.NR.ToString)
                                         ' The column length is passed along, so the update can
                                         ' respect the size of the target column.
-                                        Dim LInt_Feldlaenge As Integer = FENROLORAktienName.SpaltenLaenge_ermitteln(LStr_Abgleich_Datenfeld)
+                                        Dim LInt_Feldlaenge As Integer = FIMANAktienName.SpaltenLaenge_ermitteln(LStr_Abgleich_Datenfeld)
 
                                         If AktienStamm_aendern_nachFelder(LObjAktienName, LStr_Abgleich_Datenfeld, LStr_Eingabe_Datenfeld, LInt_Feldlaenge, LSQLServer) = False Then
                                             Aktien_Modul.Hauptprotokoll_anzeigen("Import-FENROLOR-Segment", Protokoll, Format(LObj_Kurs.KursDatum, "dd.MM.yyyy") & " " & LObj_Kurs.AKTIENFIRMA & " Fehler: Stammdaten konnten nicht geplegt werden.", AgentenSpeakIcons.Error_16x16)
@@ -211,7 +210,7 @@ Module Internet_Kurs_Modul
     ''' Downloads a list into a dated file and turns each row with exactly 7 comma-separated columns
     ''' into one semicolon-separated line. Returns an empty string if nothing could be read.
     ''' </summary>
-    Public Function NTV_de_Liste_laden(ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LStr_Link As String, ByVal LStr_NtvDe_Seitenname As String, ByVal LStr_ImportWaehrung As String) As String
+    Public Function NTV_de_Liste_laden(ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LStr_Link As String, ByVal LStr_NtvDe_Seitenname As String, ByVal LStr_ImportWaehrung As String) As String
         Dim Ergebnis As String = ""
         Dim LStr_ntv_de As String
         Dim Datum As String
@@ -228,7 +227,7 @@ Module Internet_Kurs_Modul
             LStr_ntv_de = Helper.HttpGetNtvDe(LStr_Link)
 
             ' Only a positive result is treated as a usable file in Filename2.
-            Dim Errorcode As Integer = FENROLORDownloadKurslistenNtvDe.GetData(LStr_Link, Filename2)
+            Dim Errorcode As Integer = FIMANDownloadKurslistenNtvDe.GetData(LStr_Link, Filename2)
             If Errorcode > 0 Then
                 Dim Anzahl As Integer = 0
                 Dim listHtmlReport As List(Of String) = New List(Of String)()
@@ -281,7 +280,7 @@ Module Internet_Kurs_Modul
     ''' Like NTV_de_Liste_laden, but it expects 11 columns and appends the currency and the data
     ''' date. The output has 13 fields per line.
     ''' </summary>
-    Public Function Msci_com_Liste_laden(ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LStr_Link As String, ByVal LStr_Msci_com_Seitenname As String, ByVal LStr_ImportWaehrung As String) As String
+    Public Function Msci_com_Liste_laden(ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LStr_Link As String, ByVal LStr_Msci_com_Seitenname As String, ByVal LStr_ImportWaehrung As String) As String
         Dim Ergebnis As String = ""
         Dim LStr_ntv_de As String
         Dim Datum As String
@@ -292,7 +291,7 @@ Module Internet_Kurs_Modul
         Try
             ' The data date lies the configured number of days before today. It fills the {DATE}
             ' placeholder in the link and is also used in the file name.
-            Datum = Format(DateTime.Now.AddDays(-FENROLORParameter.GInt_TageZurueck_MsciCom), "yyyyMMdd")
+            Datum = Format(DateTime.Now.AddDays(-FIMANParameter.GInt_TageZurueck_MsciCom), "yyyyMMdd")
 
             LStr_Link = LStr_Link.Replace("{DATE}", Datum)
             LStr_Link = LStr_Link.Replace("{CURRENCY}", Waehrung)
@@ -363,14 +362,14 @@ Public Class KategorienDownload
     ''' Fetches the category list as JSON and saves each named entry. An entry is changed if its
     ''' NrWeb already exists, otherwise it is added.
     ''' </summary>
-    Public Shared Function Download(ByVal LSQLServer As SQLDatenbank, Protokoll As FENROLORProtokoll, LvGitter_ImportListe As ListView) As List(Of FENROLOR.FENROLORAktienKategorien)
-        Dim LobjKategorien As New List(Of FENROLOR.FENROLORAktienKategorien)
+    Public Shared Function Download(ByVal LSQLServer As SQLDatenbank, Protokoll As FIMANProtokoll, LvGitter_ImportListe As ListView) As List(Of FIMAN.FIMANAktienKategorien)
+        Dim LobjKategorien As New List(Of FIMAN.FIMANAktienKategorien)
         Protokoll.LBoo_Fenster_nach_vorne_bringen = True
         Try
             ' The requested count defaults to 50. After a non-empty result it is stored raised by
             ' 10 (50 is requested, 60 is stored), so each successful run asks for more.
             Dim DOWN_MAX As Integer = INIFile.Auslesen("Aktien", "KategorienDownload_Max", 50, 0)
-            Dim LStrFilename As String = FENROLORMandant.GHomepage.KategorienService & "?format=json&num=" & DOWN_MAX.ToString
+            Dim LStrFilename As String = FIMANMandant.GHomepage.KategorienService & "?format=json&num=" & DOWN_MAX.ToString
             DOWN_MAX += 10
 
             Dim Json As String = Internet_Modul.Internet_Readfile(LStrFilename)
@@ -381,18 +380,18 @@ Public Class KategorienDownload
                     LobjKategorien = RecourseDict(result, 0)
                     If LobjKategorien.Count > 0 Then
                         Dim LInt_Wert_gefunden As Integer = 0
-                        For Each LKategorien As FENROLOR.FENROLORAktienKategorien In LobjKategorien
+                        For Each LKategorien As FIMAN.FIMANAktienKategorien In LobjKategorien
                             LKategorien.SQLServer = GSQLServer
                             ' Entries whose NAME could not be read have an empty name and are
                             ' skipped here.
                             If LKategorien.Name <> "" Then
-                                If FENROLORAktienKategorien.ReadNrWeb(LKategorien.NrWeb, GSQLServer, FENROLORMandant.GMandant) Then
-                                    If LKategorien.Change(LSQLServer, FENROLORMandant.GMandant) Then
+                                If FIMANAktienKategorien.ReadNrWeb(LKategorien.NrWeb, GSQLServer, FIMANMandant.GMandant) Then
+                                    If LKategorien.Change(LSQLServer, FIMANMandant.GMandant) Then
                                         Aktien_Modul.Hauptprotokoll_anzeigen("Download Kategorien", Protokoll, " ändere (" & LKategorien.NrWeb.ToString & ") " & LKategorien.Name, AgentenSpeakIcons.ok_16x16)
                                     End If
 
                                 Else
-                                    If LKategorien.Add(LSQLServer, FENROLORMandant.GMandant) Then
+                                    If LKategorien.Add(LSQLServer, FIMANMandant.GMandant) Then
 
                                         Aktien_Modul.Hauptprotokoll_anzeigen("Download Kategorien", Protokoll, " sichere (" & LKategorien.NrWeb.ToString & ") " & LKategorien.Name, AgentenSpeakIcons.ok_16x16)
                                     End If
@@ -426,8 +425,8 @@ Public Class KategorienDownload
     ''' are objects with NR and NAME. Any other shape throws in a cast, and the Catch returns the
     ''' entries collected so far.
     ''' </summary>
-    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FENROLOR.FENROLORAktienKategorien)
-        Dim LObjKategorienListe As New List(Of FENROLOR.FENROLORAktienKategorien)
+    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FIMAN.FIMANAktienKategorien)
+        Dim LObjKategorienListe As New List(Of FIMAN.FIMANAktienKategorien)
         Try
 
             For Each value In d.Values
@@ -439,7 +438,7 @@ Public Class KategorienDownload
 
                     For Each item In newDict.Values
                         Dim LObjItem = DirectCast(item, Dictionary(Of String, Object))
-                        Dim LObjKategorien As New FENROLOR.FENROLORAktienKategorien
+                        Dim LObjKategorien As New FIMAN.FIMANAktienKategorien
                         LObjKategorien.SQLServer = GSQLServer
                         Try
                             ' If NR is missing or cannot be converted, NrWeb becomes 0 and is
@@ -447,7 +446,7 @@ Public Class KategorienDownload
                             LObjKategorien.NrWeb = ConvertToInteger(LObjItem.Item("NR").ToString)
                         Catch ex As Exception
                             LObjKategorien.NrWeb = 0
-                            FENROLORLogging.Add("SettingsDownload-werte", "Wert (NR) mit Kategorien-NR:" & LObjKategorien.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", GSQLServer, FENROLORMandant.GMandant)
+                            FIMANLogging.Add("SettingsDownload-werte", "Wert (NR) mit Kategorien-NR:" & LObjKategorien.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", GSQLServer, FIMANMandant.GMandant)
                         End Try
 
                         Try
@@ -456,7 +455,7 @@ Public Class KategorienDownload
                             LObjKategorien.Name = Help.HTML_Wandler(LObjItem.Item("NAME").ToString)
                         Catch ex As Exception
                             LObjKategorien.Name = ""
-                            FENROLORLogging.Add("SettingsDownload-werte", "Wert (NR) mit Kategorien-NR:" & LObjKategorien.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", GSQLServer, FENROLORMandant.GMandant)
+                            FIMANLogging.Add("SettingsDownload-werte", "Wert (NR) mit Kategorien-NR:" & LObjKategorien.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", GSQLServer, FIMANMandant.GMandant)
                         End Try
                         LObjKategorienListe.Add(LObjKategorien)
 

@@ -1,7 +1,7 @@
 Imports FIMAN
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Module Internet_Kurs_Modul
-    Public Sub Download_Kurslisten_von_Aktien_Boerse_de(ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_Kurslisten_von_Aktien_Boerse_de(ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(19) Then
             If GBoo_Berechnungs_Abbruch Then
                 Exit Sub
@@ -13,9 +13,9 @@ Partial Module Internet_Kurs_Modul
                 Dim LStr_Boerse_heute_Close_Zeit As String
 
                 Try
-                    Dim Intaday_Datum_Boerse_fertig As FENROLORBoersenoeffnungszeit
+                    Dim Intaday_Datum_Boerse_fertig As FIMANBoersenoeffnungszeit
                     'Close=Schluss 
-                    Intaday_Datum_Boerse_fertig = Einstellungen_Modul.BoersenschlussDownloadZeit_ermitteln(FENROLORParameter.GInt_Boerse_heute_BoersenschlussZeit_AktienBoerseDe)
+                    Intaday_Datum_Boerse_fertig = Einstellungen_Modul.BoersenschlussDownloadZeit_ermitteln(FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_AktienBoerseDe)
 
                     LStr_Boerse_heute_Close_Zeit = ""
                     If Not IsNothing(Intaday_Datum_Boerse_fertig) Then
@@ -77,7 +77,7 @@ Partial Module Internet_Kurs_Modul
     ''' V1 news has no provider option check. It runs whenever the abort flag is off and the edition
     ''' check passes.
     ''' </summary>
-    Public Sub Download_Internet_Direkt_Update_Nachrichten(LInt_ImportFenster As ImportFenster, Browser As WebBrowser, ByVal Protokoll As FENROLORProtokoll, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_Internet_Direkt_Update_Nachrichten(LInt_ImportFenster As ImportFenster, Browser As WebBrowser, ByVal Protokoll As FIMANProtokoll, ByVal LSQLServer As SQLDatenbank)
 
         If GBoo_Berechnungs_Abbruch Then
             Exit Sub
@@ -94,10 +94,10 @@ Partial Module Internet_Kurs_Modul
         End If
     End Sub
 
-    Public Sub Download_FENROLOR_Nachrichten_V2(ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView)
+    Public Sub Download_FENROLOR_Nachrichten_V2(ByVal LBoo_AktienDatum_gefunden As Boolean, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView)
         If CInt(Werbe_Modu.GEnu_Demo) < CInt(Demo_Pro_Anwender_Versionen.FENROLOR_Pro_Version) Then
             If GT_GBoo_InternetOnline_OptionDownload_Anbieter(22) = True And GBoo_Berechnungs_Abbruch = False Then
-                Dim LObj_Import_Datum As FENROLORAktienImportDatum = Aktien_Modul.Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "NachrichtenV2")
+                Dim LObj_Import_Datum As FIMANAktienImportDatum = Aktien_Modul.Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, "NachrichtenV2")
                 ' For NachrichtenV2 the Datum field holds the last imported ID, not a date.
                 ' Download starts at 1 when the stored record belongs to another provider or
                 ' converts to zero or less, e.g. "0" or "-5".
@@ -123,7 +123,7 @@ Partial Module Internet_Kurs_Modul
 
     End Sub
 
-    Public Sub Download_WebSettings(ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView)
+    Public Sub Download_WebSettings(ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView)
         If CInt(Werbe_Modu.GEnu_Demo) < CInt(Demo_Pro_Anwender_Versionen.FENROLOR_Pro_Version) Then
             If GT_GBoo_InternetOnline_OptionDownload_Anbieter(26) = True And GBoo_Berechnungs_Abbruch = False Then
                 Dim LLis_FENROLORSettings As New List(Of FENROLORSettings)
@@ -145,18 +145,18 @@ Partial Module Internet_Kurs_Modul
     ''' Unlike the price and news downloads, this checks neither the abort flag, the edition nor a
     ''' provider option.
     ''' </summary>
-    Public Sub Download_Bankleitzahlen_FinTS(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_Bankleitzahlen_FinTS(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
         'Dateien akualisieren
         Dim Rueckgabe_Internet_Answer As Byte
 
-        Dim LStr_DateiName As String = FENROLORMandant.GHomepage.Domain + "/" + FENROLORMandant.GHomepage.UpdatePfad + "/fints_institute.csv"
+        Dim LStr_DateiName As String = FIMANMandant.GHomepage.Domain + "/" + FIMANMandant.GHomepage.UpdatePfad + "/fints_institute.csv"
 
         Dim LStr_Datei_Inhalt As String = Internet_Readfile(LStr_DateiName, Protokoll, False)
 
         ' A response starting with "<!DOCTYPE" or "<HTML>" is an HTML page, not CSV, and a blank
         ' response has no data. Neither is saved or imported, so the previous file stays in place.
         If Left(LStr_Datei_Inhalt, 9) <> "<!DOCTYPE" And Left(LStr_Datei_Inhalt, 6) <> "<HTML>" And Helper.Trim(LStr_Datei_Inhalt) <> "" Then
-            Datei_speichern(FENROLORMandant.GMandant.Boot_EigeneDateien, "fints_institute.csv", LStr_Datei_Inhalt, Rueckgabe_Internet_Answer, 0, "", Now.ToOADate, False)
+            Datei_speichern(FIMANMandant.GMandant.Boot_EigeneDateien, "fints_institute.csv", LStr_Datei_Inhalt, Rueckgabe_Internet_Answer, 0, "", Now.ToOADate, False)
 
             Hauptprotokoll_anzeigen("Download-Bankleitzahlen", Protokoll, "Folgende Datei wurde aktualisiert " & "'fints_institute.csv'", AgentenSpeakIcons.Information)
 
@@ -167,7 +167,7 @@ Partial Module Internet_Kurs_Modul
             ' The import reads the file just saved by joining folder and name directly, so
             ' Boot_EigeneDateien must end with a path separator for both to name the same file.
             ' LBoo_Verrechnung is True only for the FinTS list.
-            BankleitzahlenImportieren(FENROLORMandant.GMandant.Boot_EigeneDateien & "fints_institute.csv", LInt_ImportFenster, Protokoll, LSQLServer, LBoo_Verrechnung)
+            BankleitzahlenImportieren(FIMANMandant.GMandant.Boot_EigeneDateien & "fints_institute.csv", LInt_ImportFenster, Protokoll, LSQLServer, LBoo_Verrechnung)
 
         Else
             Download_Fehler_anzeigen(LStr_Datei_Inhalt)
@@ -179,16 +179,16 @@ Partial Module Internet_Kurs_Modul
 
     End Sub
 
-    Public Sub Download_Bankleitzahlen_Custom(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_Bankleitzahlen_Custom(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
         'Dateien akualisieren
         Dim Rueckgabe_Internet_Answer As Byte
 
-        Dim LStr_DateiName As String = FENROLORMandant.GHomepage.Domain + "/" + FENROLORMandant.GHomepage.UpdatePfad + "/custom_institute.csv"
+        Dim LStr_DateiName As String = FIMANMandant.GHomepage.Domain + "/" + FIMANMandant.GHomepage.UpdatePfad + "/custom_institute.csv"
 
         Dim LStr_Datei_Inhalt As String = Internet_Readfile(LStr_DateiName, Protokoll, False)
 
         If Left(LStr_Datei_Inhalt, 9) <> "<!DOCTYPE" And Left(LStr_Datei_Inhalt, 6) <> "<HTML>" And Helper.Trim(LStr_Datei_Inhalt) <> "" Then
-            Datei_speichern(FENROLORMandant.GMandant.Boot_EigeneDateien, "custom_institute.csv", LStr_Datei_Inhalt, Rueckgabe_Internet_Answer, 0, "", Now.ToOADate, False)
+            Datei_speichern(FIMANMandant.GMandant.Boot_EigeneDateien, "custom_institute.csv", LStr_Datei_Inhalt, Rueckgabe_Internet_Answer, 0, "", Now.ToOADate, False)
 
             Hauptprotokoll_anzeigen("Download-Bankleitzahlen", Protokoll, "Folgende Datei wurde aktualisiert " & "'custom_institute.csv'", AgentenSpeakIcons.Information)
 
@@ -196,7 +196,7 @@ Partial Module Internet_Kurs_Modul
 
             Dim LBoo_Verrechnung As Boolean = False
             ' Same flow as the FinTS list, but LBoo_Verrechnung is False for the custom list.
-            BankleitzahlenImportieren(FENROLORMandant.GMandant.Boot_EigeneDateien & "custom_institute.csv", LInt_ImportFenster, Protokoll, LSQLServer, LBoo_Verrechnung)
+            BankleitzahlenImportieren(FIMANMandant.GMandant.Boot_EigeneDateien & "custom_institute.csv", LInt_ImportFenster, Protokoll, LSQLServer, LBoo_Verrechnung)
 
         Else
             Download_Fehler_anzeigen(LStr_Datei_Inhalt)
@@ -207,7 +207,7 @@ Partial Module Internet_Kurs_Modul
         Hauptprotokoll_anzeigen_Strich(False, "portal.example Bankleitzahlen", Protokoll)
     End Sub
 
-    Public Sub Download_Newsanbieter_Adhoc(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
+    Public Sub Download_Newsanbieter_Adhoc(ByVal LBoo_SchlußText_anzeigen As Boolean, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_Protokoll_sichern As Boolean, ByVal LBoo_Kurse_ueberschreiben As Boolean, ByVal LvGitter_ImportListe As ListView, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(30) Then
             If GBoo_Berechnungs_Abbruch Then
                 Exit Sub
@@ -219,8 +219,8 @@ Partial Module Internet_Kurs_Modul
                     Dim Link_Mandant = "http://adhoc-infos.de"
                     Dim Link_Nachrichgen As String = "/adhoc"
 
-                    Dim Link1 As String = FENROLORSettings.SettingAuslesen("Link_adhoc1", Link_Mandant, FENROLORDatenbank.GSQLServer, True)
-                    Dim Link2 As String = FENROLORSettings.SettingAuslesen("Link_adhoc2", Link_Nachrichgen, FENROLORDatenbank.GSQLServer, True)
+                    Dim Link1 As String = FENROLORSettings.SettingAuslesen("Link_adhoc1", Link_Mandant, FIMANDatenbank.GSQLServer, True)
+                    Dim Link2 As String = FENROLORSettings.SettingAuslesen("Link_adhoc2", Link_Nachrichgen, FIMANDatenbank.GSQLServer, True)
 
                     Dim Downloadlink As String = Link1 + Link2
 
@@ -246,7 +246,7 @@ Partial Module Internet_Kurs_Modul
                             While LInt_Tr_gefunden > 0
 
                                 'tag > </td>
-                                Dim LOBj_News As New FENROLORNews
+                                Dim LOBj_News As New FIMANNews
 
                                 Dim LStr_Datum As String = ""
                                 ' InStr positions are 1-based and Substring is 0-based, hence the
@@ -306,7 +306,7 @@ Partial Module Internet_Kurs_Modul
                                 ' The next row position is already computed, so a failed Add only
                                 ' skips the log line. An exception while parsing ends the whole
                                 ' page through the Catch, without the closing separator line.
-                                If LOBj_News.Add(LSQLServer, FENROLORMandant.GMandant) Then
+                                If LOBj_News.Add(LSQLServer, FIMANMandant.GMandant) Then
                                     ' Line breaks are removed so each title stays on one log line.
                                     Hauptprotokoll_anzeigen("Download-Newsanbieter-Adhoc", Protokoll, LOBj_News.Titel.Replace(vbCr, "").Replace(vbLf, ""), AgentenSpeakIcons.Information)
                                 End If
@@ -327,7 +327,7 @@ Partial Module Internet_Kurs_Modul
     End Sub
 
 #Region "FENROLOR Portal"
-    Public Sub Download_Kategorien(ByVal Protokoll As FENROLORProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LSQLServer As SQLDatenbank, ByVal LvGitter_ImportListe As Windows.Forms.ListView)
+    Public Sub Download_Kategorien(ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LSQLServer As SQLDatenbank, ByVal LvGitter_ImportListe As Windows.Forms.ListView)
         Dim LBoo_erfolgreich As Boolean = False
         If GT_GBoo_InternetOnline_OptionDownload_Anbieter(0) = True And GBoo_Berechnungs_Abbruch = False Then
             Protokoll.LBoo_Fenster_nach_vorne_bringen = True
@@ -335,13 +335,13 @@ Partial Module Internet_Kurs_Modul
             Try
                 ' Old categories are deleted before the download, so if the download finds none
                 ' the table stays empty. A failed delete is reported and the download still runs.
-                LBoo_erfolgreich = FENROLORAktienKategorien.Delete(LSQLServer, FENROLORMandant.GMandant)
+                LBoo_erfolgreich = FIMANAktienKategorien.Delete(LSQLServer, FIMANMandant.GMandant)
             Catch ex As Exception
 
                 Fehler.Anzeige("ERROR", "News_Kategorien_loeschen", ex, ex.Message, True, True, False)
             End Try
 
-            Dim LLis_FENROLORAktienKategorien As New List(Of FENROLORAktienKategorien)
+            Dim LLis_FENROLORAktienKategorien As New List(Of FIMANAktienKategorien)
             LLis_FENROLORAktienKategorien = KategorienDownload.Download(LSQLServer, Protokoll, LvGitter_ImportListe)
 
             Hauptprotokoll_anzeigen("Download-Kategorien", Protokoll, Format(Now, "HH:mm:ss") & " " & LLis_FENROLORAktienKategorien.Count.ToString & " Kategorien gefunden.", AgentenSpeakIcons.Information)

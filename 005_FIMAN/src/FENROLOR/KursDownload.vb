@@ -17,15 +17,15 @@ Public Class KursDownload
     ''' each non-empty batch and is reset to 1 when the answer cannot be parsed or an exception
     ''' occurs.
     ''' </summary>
-    Public Shared Function Download(StartID As Integer, LSQLServer As SQLDatenbank, Protokoll As FENROLORProtokoll, LvGitter_ImportListe As ListView) As List(Of FENROLORAktienKurs)
-        Dim ListAktienKurs As New List(Of FENROLORAktienKurs)
+    Public Shared Function Download(StartID As Integer, LSQLServer As SQLDatenbank, Protokoll As FIMANProtokoll, LvGitter_ImportListe As ListView) As List(Of FIMANAktienKurs)
+        Dim ListAktienKurs As New List(Of FIMANAktienKurs)
         Dim AnzahlKurs As Integer
         Dim Answer As String
         Dim Such As String
         Try
             AnzahlKurs = INIFile.Auslesen("Aktien", "AktienKurseDownload_Max", 50, 0)
 
-            Such = FENROLORMandant.GHomepage.AktienKursService & "?start=" & StartID.ToString & "&format=json&num=" & AnzahlKurs.ToString
+            Such = FIMANMandant.GHomepage.AktienKursService & "?start=" & StartID.ToString & "&format=json&num=" & AnzahlKurs.ToString
             ' Raised after the URL is built, so the next run asks for one more record: 50
             ' requested now stores 51.
             AnzahlKurs = AnzahlKurs + 1
@@ -44,8 +44,8 @@ Public Class KursDownload
                         If ListAktienKurs.Count > 0 Then
                             Dim RichtigeNr As Integer = 0
 
-                            For Each AktienKurs As FENROLORAktienKurs In ListAktienKurs
-                                AktienKurs.SQLServer = FENROLORDatenbank.GSQLServer
+                            For Each AktienKurs As FIMANAktienKurs In ListAktienKurs
+                                AktienKurs.SQLServer = FIMANDatenbank.GSQLServer
 
                                 ' Records with neither WKN nor ISIN are only processed when their
                                 ' close is zero; skipped records don't move RichtigeNr.
@@ -54,7 +54,7 @@ Public Class KursDownload
                                     ' gives 0 here, and the limit of 10 lets only dates after
                                     ' 09.01.1900 through.
                                     If AktienKurs.KursDatum.ToOADate > 10 Then
-                                        If AktienKurs.Add(LSQLServer, FENROLORMandant.GMandant) Then Hauptprotokoll_anzeigen("Download Kurse", Protokoll, " sichere (" & Format(AktienKurs.KursDatum, "dd.MM.yyyy") & ") " & AktienKurs.PROVIDER & "/" & AktienKurs.ISIN & "/" & AktienKurs.WKN, AgentenSpeakIcons.info)
+                                        If AktienKurs.Add(LSQLServer, FIMANMandant.GMandant) Then Hauptprotokoll_anzeigen("Download Kurse", Protokoll, " sichere (" & Format(AktienKurs.KursDatum, "dd.MM.yyyy") & ") " & AktienKurs.PROVIDER & "/" & AktienKurs.ISIN & "/" & AktienKurs.WKN, AgentenSpeakIcons.info)
                                     End If
 
                                     ' Tracks the highest NR seen, whether or not Add succeeded.
@@ -99,16 +99,16 @@ Public Class KursDownload
     ''' wrong type or a missing key throws; the error is shown and the records parsed so far are
     ''' returned.
     ''' </summary>
-    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FENROLORAktienKurs)
-        Dim LFIMANKursListe As New List(Of FENROLORAktienKurs)
+    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FIMANAktienKurs)
+        Dim LFIMANKursListe As New List(Of FIMANAktienKurs)
 
         Try
             For Each k As ArrayList In d.Values
                 Dim temp2 As String = New String(CChar(vbTab), depth)
                 For Each k2 As Dictionary(Of String, Object) In k
                     For Each k3 As Dictionary(Of String, Object) In k2.Values
-                        Dim AktienKurs As New FENROLORAktienKurs
-                        AktienKurs.SQLServer = FENROLORDatenbank.GSQLServer
+                        Dim AktienKurs As New FIMANAktienKurs
+                        AktienKurs.SQLServer = FIMANDatenbank.GSQLServer
 
                         AktienKurs.NR = ConvertToLong(k3("ID").ToString)
                         AktienKurs.AKTIENFIRMA = k3("Aktienfirma").ToString

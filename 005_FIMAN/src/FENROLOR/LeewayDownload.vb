@@ -15,12 +15,12 @@ Public Class LeewayDownload
     ''' <summary>
     ''' Returns the number of collected price entries, or 0 when there are none or an error occurs.
     ''' </summary>
-    Public Shared Function DownloadKurse(StartID As Integer, LSQLServer As SQLDatenbank, Protokoll As FENROLORProtokoll, LvGitter_ImportListe As ListView, LInt_ImportFenster As ImportFenster, LBoo_Kurse_ueberschreiben As Boolean, LBoo_Protokoll_sichern As Boolean) As Integer
+    Public Shared Function DownloadKurse(StartID As Integer, LSQLServer As SQLDatenbank, Protokoll As FIMANProtokoll, LvGitter_ImportListe As ListView, LInt_ImportFenster As ImportFenster, LBoo_Kurse_ueberschreiben As Boolean, LBoo_Protokoll_sichern As Boolean) As Integer
         Dim Ergebnis As Integer = 0
 
         Dim AnzahlKurs As Integer
         Dim AccesToken As String
-        Dim AktienNameListe As New List(Of FENROLORAktienName)
+        Dim AktienNameListe As New List(Of FIMANAktienName)
         Dim AnzahlMaxAktien As Integer
         Dim Zaehler As Integer
         Dim LandKennzeichen As String
@@ -32,8 +32,8 @@ Public Class LeewayDownload
 
             AccesToken = Parameter_Intraday_Leeway_AccessKey_laden()
 
-            AktienNameListe = New List(Of FENROLORAktienName)
-            AktienNameListe = FENROLORAktienName.ReadListe_Ticker(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+            AktienNameListe = New List(Of FIMANAktienName)
+            AktienNameListe = FIMANAktienName.ReadListe_Ticker(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
             AnzahlMaxAktien = Parameter_Intraday_Leeway_MaximaleAnzahl_laden()
 
@@ -43,14 +43,14 @@ Public Class LeewayDownload
             ' The standard segment takes every entry with an ISIN; any other value filters the
             ' list by that segment.
             If LandKennzeichen = Konstante.Segment_Standard() Then
-                AktienNameListe = FENROLORAktienName.ReadListe_ISIN(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                AktienNameListe = FIMANAktienName.ReadListe_ISIN(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
             Else
-                AktienNameListe = FENROLORAktienName.ReadListe_Segment(LandKennzeichen, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                AktienNameListe = FIMANAktienName.ReadListe_Segment(LandKennzeichen, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
             End If
 
             If AktienNameListe.Count > 0 Then
                 LeewayListe = New List(Of APILeeway)
-                For Each AktienNr As FENROLORAktienName In AktienNameListe
+                For Each AktienNr As FIMANAktienName In AktienNameListe
                     ' Entries with ISIN "-" or empty are skipped and don't count toward the limit.
                     If AktienNr.ISIN <> "-" And AktienNr.ISIN <> "" Then
                         ' The counter is checked before it is raised, so a maximum of 10 allows 11
@@ -61,7 +61,7 @@ Public Class LeewayDownload
                             Dim ISINwert As String = AktienNr.ISIN
                             ' QualifyWebPath supplies the separator before the ISIN; the token
                             ' goes in the query string.
-                            Dim url As String = QualifyWebPath(FENROLORMandant.GHomepage.LeewayKursService, True) & ISINwert & "?apitoken=" & AccesToken.ToString
+                            Dim url As String = QualifyWebPath(FIMANMandant.GHomepage.LeewayKursService, True) & ISINwert & "?apitoken=" & AccesToken.ToString
 
                             'anzhalUpdate festlegen
                             AnzahlKurs = AnzahlKurs + 1
@@ -146,7 +146,7 @@ Public Class LeewayDownload
                     ' The import looks for today's file in the client's Boot_EigeneDateien folder.
                     ' It finds the file written above only when the configured path resolves to
                     ' that folder.
-                    Dim Pfad As String = QualifyPath(FENROLORMandant.GMandant.Boot_EigeneDateien)
+                    Dim Pfad As String = QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien)
                     Dim Dateiname As String = Format(Now, "yyyyMMdd") & ".txt"
                     Dim Datei As String = QualifyPath(Pfad) & Dateiname
 
@@ -170,8 +170,8 @@ Public Class LeewayDownload
     ''' Only the "data" entry becomes prices, reached when its value is neither an object nor a
     ''' string. Object values just print "{" to the console; other keys are ignored.
     ''' </summary>
-    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FENROLORAktienKurs)
-        Dim LFIMANKursListe As New List(Of FENROLORAktienKurs)
+    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FIMANAktienKurs)
+        Dim LFIMANKursListe As New List(Of FIMANAktienKurs)
 
         Try
             For Each k As String In d.Keys
@@ -182,8 +182,8 @@ Public Class LeewayDownload
                 ElseIf TypeOf d(k) Is ArrayList() Then
                 ElseIf k = "data" Then
                     For Each k3 As Dictionary(Of String, Object) In CType(d(k), IEnumerable)
-                        Dim AktienKurs As New FENROLORAktienKurs
-                        AktienKurs.SQLServer = FENROLORDatenbank.GSQLServer
+                        Dim AktienKurs As New FIMANAktienKurs
+                        AktienKurs.SQLServer = FIMANDatenbank.GSQLServer
 
                         ' Fields the service does not deliver get neutral values: prices 0,
                         ' factors 1.
@@ -253,7 +253,7 @@ Public Class LeewayDownload
     ''' Writes the prices to today's dated file; an empty configured path falls back to
     ''' Boot_EigeneDateien. Returns True only when every line was written.
     ''' </summary>
-    Public Shared Function SpeichernKurse(AktienKursListe As List(Of FENROLORAktienKurs)) As Boolean
+    Public Shared Function SpeichernKurse(AktienKursListe As List(Of FIMANAktienKurs)) As Boolean
         Dim Ergebnis As Boolean = False
         Dim Pfad As String = Datum_Wandler(Parameter_Intraday_Leeway_Pfad_laden())
         Dim Dateiname As String
@@ -262,7 +262,7 @@ Public Class LeewayDownload
         Try
             Dateiname = Format(Now, "yyyyMMdd") & ".txt"
             If Pfad = "" Then
-                Pfad = QualifyPath(FENROLORMandant.GMandant.Boot_EigeneDateien)
+                Pfad = QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien)
             End If
 
             If FileExist(QualifyPath(Pfad) & Dateiname) = True Then
@@ -274,7 +274,7 @@ Public Class LeewayDownload
                 System.IO.File.AppendAllText(Datei, "LeewayKurse2022" & Environment.NewLine)
                 System.IO.File.AppendAllText(Datei, "ISIN;Name;Datum;Exchange;Waehrung;Info;close;leer" & Environment.NewLine)
 
-                For Each AktienKurs As FENROLORAktienKurs In AktienKursListe
+                For Each AktienKurs As FIMANAktienKurs In AktienKursListe
                     Dim Zeile As String = ""
                     ' If a field is Nothing, Trim throws, Zeile stays "" and an empty line is
                     ' still written.

@@ -7,8 +7,8 @@ Public Class LizenzHinweis
     Private Sub LizenzHinweis_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         ' The flag takes the checkbox state, which starts checked in the designer. This runs
         ' whichever way the form closes.
-        FENROLORParameter.GBoo_Lizenz_Anzeige = CheckBox5.Checked
-        FENROLORParameter.Parameter_Einleitung_speichern(Hauptmenue_MDIForm.NotifyIcon1)
+        FIMANParameter.GBoo_Lizenz_Anzeige = CheckBox5.Checked
+        FIMANParameter.Parameter_Einleitung_speichern(Hauptmenue_MDIForm.NotifyIcon1)
 
     End Sub
 
@@ -20,14 +20,14 @@ Public Class LizenzHinweis
 
         Me.DoubleBuffered = True
 
-        Me.Opacity = FENROLORFarben.Opacity_auslesen
+        Me.Opacity = FIMANFarben.Opacity_auslesen
 
-        FENROLORFarben.HintergrundAnpassungForm(Me)
-        FENROLORFarben.SchriftanpassungenAlle(Me)
+        FIMANFarben.HintergrundAnpassungForm(Me)
+        FIMANFarben.SchriftanpassungenAlle(Me)
 
-        FENROLORFarben.TitelAnpassung(lblTitel)
-        FENROLORFarben.ButtonAnpassung(btnAnnehmen)
-        FENROLORFarben.ButtonAnpassung(btnAblehnen)
+        FIMANFarben.TitelAnpassung(lblTitel)
+        FIMANFarben.ButtonAnpassung(btnAnnehmen)
+        FIMANFarben.ButtonAnpassung(btnAblehnen)
 
         ' Navigation zum gewünschten Dokument
         brwWebBrowser.Navigate(Helper.QualifyPath(Konstante.BootPfad()) + "Allgemein\Lizenz.html")

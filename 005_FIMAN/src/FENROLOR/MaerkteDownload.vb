@@ -15,15 +15,15 @@ Public Class MaerkteDownload
     ''' more for the next run (80 becomes 90); an unparsable answer or an exception resets it to "
     ''' 1".
     ''' </summary>
-    Public Shared Function Download(LSQLServer As SQLDatenbank, Protokoll As FENROLORProtokoll, LvGitter_ImportListe As ListView) As List(Of FENROLORAktienMarkt)
-        Dim AktienMarktListe As New List(Of FENROLORAktienMarkt)
+    Public Shared Function Download(LSQLServer As SQLDatenbank, Protokoll As FIMANProtokoll, LvGitter_ImportListe As ListView) As List(Of FIMANAktienMarkt)
+        Dim AktienMarktListe As New List(Of FIMANAktienMarkt)
         Dim AnzahlMarkt As Integer
         Dim Antwort As String
         Dim URL As String
         Try
             AnzahlMarkt = INIFile.Auslesen("Aktien", "MaerkteDownload_Max", 80, 0)
 
-            URL = FENROLORMandant.GHomepage.MaerkteService & "?format=json&num=" & AnzahlMarkt.ToString
+            URL = FIMANMandant.GHomepage.MaerkteService & "?format=json&num=" & AnzahlMarkt.ToString
             AnzahlMarkt = AnzahlMarkt + 10
 
             Antwort = Internet_Readfile(URL)
@@ -38,21 +38,21 @@ Public Class MaerkteDownload
                     If AktienMarktListe.Count > 0 Then
                         Dim RichtigeNr As Integer = 0
 
-                        For Each AktienMarkt As FENROLORAktienMarkt In AktienMarktListe
-                            AktienMarkt.SQLServer = FENROLORDatenbank.GSQLServer
+                        For Each AktienMarkt As FIMANAktienMarkt In AktienMarktListe
+                            AktienMarkt.SQLServer = FIMANDatenbank.GSQLServer
                             ' Entries whose name is empty are skipped, including those whose NAME
                             ' could not be read.
                             If AktienMarkt.Name <> "" Then
                                 ' Existence is checked by NrWeb against the global connection,
                                 ' while Change and Add write through LSQLServer.
-                                If FENROLORAktienMarkt.MaerkteAuslesen(AktienMarkt.NrWeb, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) = True Then
+                                If FIMANAktienMarkt.MaerkteAuslesen(AktienMarkt.NrWeb, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = True Then
                                     'Markt ändern
-                                    If AktienMarkt.Change(LSQLServer, FENROLORMandant.GMandant) Then
+                                    If AktienMarkt.Change(LSQLServer, FIMANMandant.GMandant) Then
                                         Call Hauptprotokoll_anzeigen("Download Märkte", Protokoll, " ändere (" & AktienMarkt.NrWeb.ToString & ") " & AktienMarkt.Name, AgentenSpeakIcons.info)
                                     End If
                                 Else
                                     'Markt hinzufügen
-                                    If AktienMarkt.Add(LSQLServer, FENROLORMandant.GMandant) Then
+                                    If AktienMarkt.Add(LSQLServer, FIMANMandant.GMandant) Then
                                         Call Hauptprotokoll_anzeigen("Download Märkte", Protokoll, " sichere (" & AktienMarkt.NrWeb.ToString & ") " & AktienMarkt.Name, AgentenSpeakIcons.info)
                                     End If
                                 End If
@@ -86,30 +86,30 @@ Public Class MaerkteDownload
     ''' market is still added with NrWeb 0 or an empty name; any other failure ends parsing with the
     ''' markets read so far.
     ''' </summary>
-    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FENROLORAktienMarkt)
-        Dim AktienMarktListe As New List(Of FENROLORAktienMarkt)
+    Public Shared Function RecourseDict(d As Dictionary(Of String, Object), depth As Integer) As List(Of FIMANAktienMarkt)
+        Dim AktienMarktListe As New List(Of FIMANAktienMarkt)
 
         Try
             For Each k As ArrayList In d.Values
                 Dim temp2 As String = New String(CChar(vbTab), depth)
                 For Each k2 As Dictionary(Of String, Object) In k
                     For Each k3 As Dictionary(Of String, Object) In k2.Values
-                        Dim AktienMarkt As New FENROLORAktienMarkt
-                        AktienMarkt.SQLServer = FENROLORDatenbank.GSQLServer
+                        Dim AktienMarkt As New FIMANAktienMarkt
+                        AktienMarkt.SQLServer = FIMANDatenbank.GSQLServer
 
                         Try
                             AktienMarkt.NrWeb = ConvertToInteger(k3("NR").ToString)
                         Catch ex As Exception
                             AktienMarkt.NrWeb = 0
                             ' NrWeb was already reset, so the log always shows 0 here.
-                            Call FENROLORLogging.Add("SettingsDownload-werte", "Wert (NR) mit Markt-NR:" & AktienMarkt.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                            Call FIMANLogging.Add("SettingsDownload-werte", "Wert (NR) mit Markt-NR:" & AktienMarkt.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                         End Try
                         Try
                             ' The name goes through HTML_Wandler before it is stored.
                             AktienMarkt.Name = HTML_Wandler(k3("NAME").ToString)
                         Catch ex As Exception
                             AktienMarkt.Name = ""
-                            Call FENROLORLogging.Add("SettingsDownload-werte", "Wert (NR) mit Markt-NR:" & AktienMarkt.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                            Call FIMANLogging.Add("SettingsDownload-werte", "Wert (NR) mit Markt-NR:" & AktienMarkt.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                         End Try
 
                         AktienMarktListe.Add(AktienMarkt)

@@ -163,16 +163,16 @@ Module Mail
                 LStr_Text = "Der folgende Anwender möchte sich registrieren:" + LStr_Zeilenumbruch + LStr_Zeilenumbruch
 
                 ' Every field is followed by two line breaks to give a blank line between entries.
-                LStr_Text = LStr_Text + "Nachname  : " + FENROLORStammdaten.T_STAMMDATEN.name1 + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Vorname   : " + FENROLORStammdaten.T_STAMMDATEN.NAME2 + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Strasse   : " + FENROLORStammdaten.T_STAMMDATEN.STRAßE + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "PLZ       : " + FENROLORStammdaten.T_STAMMDATEN.PLZ + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Ort       : " + FENROLORStammdaten.T_STAMMDATEN.Ort + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Telefon   : " + FENROLORStammdaten.T_STAMMDATEN.TELEFON + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Telefax   : " + FENROLORStammdaten.T_STAMMDATEN.TELEFAX + LStr_Zeilenumbruch + LStr_Zeilenumbruch
-                LStr_Text = LStr_Text + "Mail      : " + FENROLORStammdaten.T_STAMMDATEN.E_MAIL + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Nachname  : " + FIMANStammdaten.T_STAMMDATEN.name1 + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Vorname   : " + FIMANStammdaten.T_STAMMDATEN.NAME2 + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Strasse   : " + FIMANStammdaten.T_STAMMDATEN.STRAßE + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "PLZ       : " + FIMANStammdaten.T_STAMMDATEN.PLZ + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Ort       : " + FIMANStammdaten.T_STAMMDATEN.Ort + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Telefon   : " + FIMANStammdaten.T_STAMMDATEN.TELEFON + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Telefax   : " + FIMANStammdaten.T_STAMMDATEN.TELEFAX + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Mail      : " + FIMANStammdaten.T_STAMMDATEN.E_MAIL + LStr_Zeilenumbruch + LStr_Zeilenumbruch
                 ' GEBURTSTAG is an OLE Automation date number, e.g. 0 formats as 30.12.1899.
-                LStr_Text = LStr_Text + "Geburtstag: " + Format(DateTime.FromOADate(FENROLORStammdaten.T_STAMMDATEN.GEBURTSTAG), "dd.MM.yyyy") + LStr_Zeilenumbruch + LStr_Zeilenumbruch
+                LStr_Text = LStr_Text + "Geburtstag: " + Format(DateTime.FromOADate(FIMANStammdaten.T_STAMMDATEN.GEBURTSTAG), "dd.MM.yyyy") + LStr_Zeilenumbruch + LStr_Zeilenumbruch
                 LStr_Text = LStr_Text + "Programm  : " + GMandant.ProgrammName + Space(1) + GMandant.ProgrammNameZusatz + Space(1) + GMandant.ProgrammNameVersionZusatz + LStr_Zeilenumbruch + LStr_Zeilenumbruch
                 LStr_Text = LStr_Text + "Version   : 24.04.22.2061" + LStr_Zeilenumbruch + LStr_Zeilenumbruch
                 LStr_Text = LStr_Text + "Versions-D: 22.04.2024" + LStr_Zeilenumbruch + LStr_Zeilenumbruch

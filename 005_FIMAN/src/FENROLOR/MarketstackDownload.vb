@@ -4,14 +4,14 @@ Imports System.Web.Script.Serialization
 Imports System.IO
 Imports ObteNix.Aktien_Modul
 Imports ObteNix.DB_allg_Modul
-Imports ObteNix.FENROLORDatenbank
-Imports ObteNix.FENROLORMandant
+Imports ObteNix.FIMANDatenbank
+Imports ObteNix.FIMANMandant
 Imports ObteNix.FENROLORWebHomepagedaten
 
 Namespace Global.FENROLOR
 ''' <summary>
 ''' Fetches the latest quote for every ticker in the ticker file, one request each, turns the JSON
-''' into FENROLORAktienKurs records and can write them to a dated semicolon file.
+''' into FIMANAktienKurs records and can write them to a dated semicolon file.
 ''' </summary>
 Public Class MarketstackDownload
     ''' <summary>
@@ -23,32 +23,32 @@ Public Class MarketstackDownload
     ''' <param name="LvGitter_ImportListe"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, LvGitter_ImportListe As System.Windows.Forms.ListView) As List(Of FENROLORAktienKurs)
+    Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, LvGitter_ImportListe As System.Windows.Forms.ListView) As List(Of FIMANAktienKurs)
         ' Collects the quotes of all tickers. After an exception the list still holds every quote
         ' gathered before it, and it stays empty when the ticker list is empty.
-        Dim AktienListe As New List(Of FENROLORAktienKurs)
+        Dim AktienListe As New List(Of FIMANAktienKurs)
         Try
             'Die Downloadmenge festlegen
             Dim lMax As Integer = INIFile.Auslesen("Aktien", "MarketstackKursDownload_Max", 50, 0)
             Dim lMarketstackAccessKey As String = Aktien_Modul.Parameter_Intraday_Marketstack_AccessKey_laden
             Dim lMarketstackExchange As String = Aktien_Modul.Parameter_Intraday_Marketstack_Exchange_laden
             'Parameter aus wertpapier auslesen
-            Dim wpListe = New List(Of FENROLORAktienName)
-            wpListe = FENROLORAktienName.ReadListe_Ticker(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+            Dim wpListe = New List(Of FIMANAktienName)
+            wpListe = FIMANAktienName.ReadListe_Ticker(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
             Dim lMarketstackTickerdatei_Pfad = Aktien_Modul.Parameter_Intraday_MarketstackTickerdatei_Pfad_laden
             ' This second assignment replaces the list read from the database, so only the tickers
             ' from the ticker file are requested. The file reader is given the exchange suffix
             ' with a leading dot.
-            wpListe = FENROLORAktienName.ReadListe_Ticker_aus_Datei(lMarketstackTickerdatei_Pfad, "." & lMarketstackExchange)
+            wpListe = FIMANAktienName.ReadListe_Ticker_aus_Datei(lMarketstackTickerdatei_Pfad, "." & lMarketstackExchange)
             If wpListe.Count > 0 Then
-                For Each lWP As FENROLORAktienName In wpListe
+                For Each lWP As FIMANAktienName In wpListe
                     ' Entries whose ticker is "-" are skipped and cost no request.
                     If Not lWP.TICKER = "-" Then
                         'Die eigentliche Abfrage
                         Dim lAbfrage As String = lWP.TICKER & "." & lMarketstackExchange
                         ' Each ticker is a separate request to the "/latest" endpoint and counts
                         ' against the monthly usage limit checked below.
-                        Dim Url As String = FENROLORMandant.GHomepage.MarketstackKursService & "/latest" & "?access_key=" & lMarketstackAccessKey.ToString & "&symbols=" & lAbfrage
+                        Dim Url As String = FIMANMandant.GHomepage.MarketstackKursService & "/latest" & "?access_key=" & lMarketstackAccessKey.ToString & "&symbols=" & lAbfrage
                         lMax = lMax + 1
                         Dim Json_Liste_V2 = Internet_Modul.Internet_Readfile(Url)
                         'Prüfung auf Auslastung
@@ -65,7 +65,7 @@ Public Class MarketstackDownload
                                     ' tickers and resets MarketstackKursDownload_Max to 1.
                                     Dim dict = ser.Deserialize(Of Dictionary(Of String, Object))(Json_Liste_V2)
                                     If Not IsNothing(dict) Then
-                                        Dim AktienKursListeTemp As New List(Of FENROLORAktienKurs)
+                                        Dim AktienKursListeTemp As New List(Of FIMANAktienKurs)
                                         ' Only the entries under the top-level "data" key become
                                         ' quotes.
                                         AktienKursListeTemp = RecourseDict(dict, 0)
@@ -111,8 +111,8 @@ Public Class MarketstackDownload
     ''' nor a string, which is how a JSON array arrives (as ArrayList), produces one quote per
     ''' element. All other keys add nothing.
     ''' </summary>
-    Public Shared Function RecourseDict(ByVal d As Dictionary(Of String, Object), ByVal depth As Integer) As List(Of FENROLORAktienKurs)
-        Dim AktienListe As New List(Of FENROLORAktienKurs)
+    Public Shared Function RecourseDict(ByVal d As Dictionary(Of String, Object), ByVal depth As Integer) As List(Of FIMANAktienKurs)
+        Dim AktienListe As New List(Of FIMANAktienKurs)
         Try
             For Each key In d.Keys
                 Dim line = New String(vbTab, depth)
@@ -125,8 +125,8 @@ Public Class MarketstackDownload
                     ' Otherwise the exception is caught at the end, and the quotes parsed before
                     ' it are returned.
                     For Each item2 As Dictionary(Of String, Object) In d(key)
-                        Dim AktienKurs As New FENROLORAktienKurs
-                        AktienKurs.SQLServer = FENROLORDatenbank.GSQLServer
+                        Dim AktienKurs As New FIMANAktienKurs
+                        AktienKurs.SQLServer = FIMANDatenbank.GSQLServer
                         AktienKurs.NR = 0
                         AktienKurs.AKTIENFIRMA = ""
                         AktienKurs.TICKER = WertCheck(item2("symbol")).ToString
@@ -197,13 +197,13 @@ Public Class MarketstackDownload
     ''' Writes the quotes to a file named by today's date in yyyyMMdd form with ".txt" added.
     ''' Returns True only when the header and all rows were written.
     ''' </summary>
-    Public Shared Function Speichern(ByVal AktienKursListe As List(Of FENROLORAktienKurs)) As Boolean
+    Public Shared Function Speichern(ByVal AktienKursListe As List(Of FIMANAktienKurs)) As Boolean
         Speichern = False
         Dim lPfad = Help.Datum_Wandler(Aktien_Modul.Parameter_Intraday_Marketstack_Pfad_laden())
         Try
             Dim lDateiname = Format(Now, "yyyyMMdd") & ".txt"
             ' Without a configured path the file goes to the client's own-files folder.
-            If lPfad = "" Then lPfad = Helper.QualifyPath(FENROLORMandant.GMandant.Boot_EigeneDateien)
+            If lPfad = "" Then lPfad = Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien)
             ' A file of the same day is deleted first, so a second run that day replaces it
             ' instead of appending to it.
             If DB_allg_Modul.FileExist(Helper.QualifyPath(lPfad) & lDateiname) Then File.Delete(Helper.QualifyPath(lPfad) & lDateiname)

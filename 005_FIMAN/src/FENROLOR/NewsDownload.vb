@@ -4,7 +4,7 @@ Imports System.Web
 Imports System.Web.Script.Serialization
 Imports ObteNix.Aktien_Modul
 Imports ObteNix.DB_allg_Modul
-Imports ObteNix.FENROLORMandant
+Imports ObteNix.FIMANMandant
 Imports ObteNix.FENROLORWebHomepagedaten
 
 Namespace Global.FENROLOR
@@ -42,13 +42,13 @@ Public Class NewsDownload
     ''' <param name="LvGitter_ImportListe"></param>
     ''' <returns></returns>
     ''' <remarks></remarks>
-    Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, LvGitter_ImportListe As System.Windows.Forms.ListView) As List(Of NewsDownload)
+    Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, LvGitter_ImportListe As System.Windows.Forms.ListView) As List(Of NewsDownload)
         ' One request fetches up to lMax items starting at StartID, e.g.
         ' "?start=0&format=json&num=50" with the default amount.
         Dim NewsListe As New List(Of NewsDownload)
         Try
             Dim lMax As Integer = INIFile.Auslesen("Aktien", "NewsDownload_Max", 50, 0)   'Downloadmenge
-            Dim Url As String = FENROLORMandant.GHomepage.NewsService & "?start=" & StartID.ToString & "&format=json&num=" & lMax.ToString
+            Dim Url As String = FIMANMandant.GHomepage.NewsService & "?start=" & StartID.ToString & "&format=json&num=" & lMax.ToString
             ' The amount grows only when items arrive. The stored value plus 1, plus another 20
             ' once above 40, capped at 500, is saved back, e.g. 50 becomes 71. After a reset to 1
             ' it rises by one per run until it passes 40.
@@ -152,44 +152,44 @@ Public Class NewsDownload
                                         News.Kennung = item_Dict2("Kennung").ToString
                                     Catch ex As Exception
                                         News.Kennung = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Kennung) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Kennung) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         News.Nachricht = item_Dict2("Text").ToString
                                     Catch ex As Exception
                                         News.Nachricht = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Nachricht) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Nachricht) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         News.Quelle = item_Dict2("Quelle").ToString
                                     Catch ex As Exception
                                         News.Quelle = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Quelle) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Quelle) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         News.Titel = item_Dict2("Titel").ToString
                                     Catch ex As Exception
                                         News.Titel = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Titel) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Titel) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         News.WKN = item_Dict2("WKN").ToString
                                     Catch ex As Exception
                                         News.WKN = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (WKN) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (WKN) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         News.ISIN = item_Dict2("ISIN").ToString
                                     Catch ex As Exception
                                         News.ISIN = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (ISIN) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (ISIN) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
 
                                     Try
                                         News.Ticker = item_Dict2("Ticker").ToString
                                     Catch ex As Exception
                                         News.Ticker = ""
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Ticker) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Ticker) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     Try
                                         ' An unreadable or missing date falls back to the current
@@ -197,7 +197,7 @@ Public Class NewsDownload
                                         News.Datum = HelperModul.ConvertToDate(item_Dict2("Datum").ToString)
                                     Catch ex As Exception
                                         News.Datum = Date.Now
-                                        FENROLORLogging.Add("NewsDownload-werte", "Wert (Datum) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                                        FIMANLogging.Add("NewsDownload-werte", "Wert (Datum) mit news-ID:" & News.ID.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                                     End Try
                                     NewsListe.Add(News)
                                 End If

@@ -43,7 +43,7 @@ Public Class OP_Kreditoren_verwalten
     ''' <remarks>
     ''' </remarks>
     Public Sub OPK_SetMode()
-        Dim pAnsicht As New FENROLORAnsicht
+        Dim pAnsicht As New FIMANAnsicht
 
         pAnsicht.Titel = My.Resources.SpracheRessource.strOPK
         pAnsicht.TabStart = True
@@ -189,7 +189,7 @@ Public Class OP_Kreditoren_verwalten
     ''' <remarks>
     ''' </remarks>
     Public Sub Kreditoren_hinzufuegen()
-        Dim pOPK As FENROLOROpK
+        Dim pOPK As FIMANOpK
 
         ' The seventh argument is taken from txtVorname.Tag, not from a text box. The amounts and
         ' the Mahnstufe are converted from their text.
@@ -198,7 +198,7 @@ Public Class OP_Kreditoren_verwalten
                                       txtKundennummer.Text, Helper.ConvertToInteger(txtVorname.Tag), Helper.ConvertToDouble(txtZahlungen.Text), Helper.ConvertToInteger(CboMahnstufe.Text))
         ' Only on success are the fields cleared and the list reloaded. On failure the input stays
         ' for another attempt.
-        If pOPK.Add(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+        If pOPK.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
             Kreditoren_neu()
             Kreditoren_list()
         Else
@@ -214,8 +214,8 @@ Public Class OP_Kreditoren_verwalten
     ''' This builds the same argument list as Kreditoren_hinzufuegen. If the order or the
     ''' conversions change, both places must change.
     ''' </summary>
-    Private Function mKreditoren_uebernehmen() As FENROLOROpK
-        Dim pOPK As FENROLOROpK
+    Private Function mKreditoren_uebernehmen() As FIMANOpK
+        Dim pOPK As FIMANOpK
 
         pOPK = Kreditoren_uebernehmen(txtBeleg.Text, dtpRechnungsdatum.Value, dtpTermin.Value,
                                       txtBemerkung.Text, HelperModul.ConvertToDouble(txtBetrag.Text),
@@ -228,15 +228,15 @@ Public Class OP_Kreditoren_verwalten
         Dim MDou_Summe As Double = 0
 
         LvOPK.Items.Clear()
-        Dim pListe = FENROLOROpK.ReadListe(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+        Dim pListe = FIMANOpK.ReadListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
         If pListe.Count > 0 Then
-            For Each pOPK As FENROLOROpK In pListe
+            For Each pOPK As FIMANOpK In pListe
 
                 Dim pBezeichnung = ""
-                Dim pAdresse As New FENROLORAdresse
+                Dim pAdresse As New FIMANAdresse
                 ' If the address cannot be read, the first column and the tooltip stay empty, but
                 ' the row is still listed.
-                Dim pAdresseLokalOk As Boolean = pAdresse.Read(pOPK.Adresse_Schluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                Dim pAdresseLokalOk As Boolean = pAdresse.Read(pOPK.Adresse_Schluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                 If pAdresseLokalOk Then
                     pBezeichnung = pAdresse.SCHLUESSEL
                 End If
@@ -272,10 +272,10 @@ Public Class OP_Kreditoren_verwalten
         ' Nothing is deleted unless the user confirms.
         uErg = MsgBox("Wirklich löschen ?", MsgBoxStyle.YesNo, "Verbindlichkeit löschen")
         If uErg = vbYes Then
-            Dim pOPK As New FENROLOROpK
+            Dim pOPK As New FIMANOpK
             pOPK.Nr = MInt_nr
 
-            If pOPK.Delete(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+            If pOPK.Delete(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
                 Kreditoren_neu()
                 Kreditoren_list()
             Else
@@ -335,7 +335,7 @@ Public Class OP_Kreditoren_verwalten
 
     Public Sub Kreditoren_aendern()
         Dim MInt_nr As Integer
-        Dim pOPK As FENROLOROpK
+        Dim pOPK As FIMANOpK
 
 
         ' The record number comes from the focused row, but all values come from the input fields.
@@ -345,7 +345,7 @@ Public Class OP_Kreditoren_verwalten
         ' Nr is set after the object is built so that Change updates this record and does not add
         ' a new one.
         pOPK.Nr = MInt_nr
-        If pOPK.Change(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) Then
+        If pOPK.Change(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
             Kreditoren_neu()
             Kreditoren_list()
         Else
@@ -380,7 +380,7 @@ Public Class OP_Kreditoren_verwalten
             If Trim(Me.txtNachname.Text) <> "" Then
                 OKON()
 
-                Dim pUeb As New FENROLORUeberweisung
+                Dim pUeb As New FIMANUeberweisung
 
                 pUeb.AUFTRAGGEBER_BANK = ""
                 pUeb.AUFTRAGGEBER_BLZ = ""
@@ -415,7 +415,7 @@ Public Class OP_Kreditoren_verwalten
                 pUeb.EMPFAENGER_Zielland = ""
                 MStr_buchen = "0"
                 ' A return of 0 means the transfer was not stored.
-                If pUeb.EinzelHinzufuegen(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) = 0 Then
+                If pUeb.EinzelHinzufuegen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = 0 Then
                     Fehler.Anzeige("Fehler beim Speichern", "OP-Ueberweisung_hinzufuegen", "Die Überweisung kann nicht gesichert werden.", True, False, False)
                 Else
                     OKOFF()
@@ -434,13 +434,13 @@ Public Class OP_Kreditoren_verwalten
         Dim pTermindatum = Me.dtpTermin.Value
 
         ' The appointment uses the due date together with the standard time from the parameters.
-        OPK_Termine(pNachname, pVorname, pBeleg, pTermindatum, FENROLORParameter.GDat_Standard_Uhrzeit)
+        OPK_Termine(pNachname, pVorname, pBeleg, pTermindatum, FIMANParameter.GDat_Standard_Uhrzeit)
     End Sub
 
     Private Sub Command3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command3.Click
         ' This replaces the shared server connection, which every later read and write on this
         ' form uses.
-        FENROLORDatenbank.GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+        FIMANDatenbank.GSQLServer = Draveno_Datenbank_oeffnen(True, True)
 
         Me.txtNachname.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Nachname", "", 9)
         Me.txtVorname.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Vorname", "", 9)
@@ -481,13 +481,13 @@ Public Class OP_Kreditoren_verwalten
             If MInt_nr > 0 Then
                 ' With a record number of 0 or less, the fields simply stay cleared by
                 ' Kreditoren_neu.
-                Dim pOPK As New FENROLOROpK
-                Dim pOKPLokaleOk = pOPK.Read(MInt_nr, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                Dim pOPK As New FIMANOpK
+                Dim pOKPLokaleOk = pOPK.Read(MInt_nr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                 If pOKPLokaleOk Then
-                    Dim pAdresse As New FENROLORAdresse
-                    Dim pAdresseOk = pAdresse.Read(pOPK.Adresse_Schluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                    Dim pAdresse As New FIMANAdresse
+                    Dim pAdresseOk = pAdresse.Read(pOPK.Adresse_Schluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                     If pAdresseOk Then
-                        FENROLORAdresse.Adresse_Schluessel_ID(pOPK.Adresse_Schluessel, TxtAdresseSchluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                        FIMANAdresse.Adresse_Schluessel_ID(pOPK.Adresse_Schluessel, TxtAdresseSchluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                         txtNachname.Text = RTrim(pAdresse.NACHNAME)
                         txtVorname.Text = RTrim(pAdresse.VORNAME)
                         txtName1.Text = RTrim(pAdresse.NACHNAME)
@@ -526,7 +526,7 @@ Public Class OP_Kreditoren_verwalten
                     txtKundennummer.Text = RTrim(pOPK.KD)
                     ' The address remark field shows the payable's remark.
                     txtBemerkung2.Text = RTrim(pOPK.Bemerkung)
-                    FENROLORAdresse.Adresse_Schluessel_ID(pOPK.Adresse_Schluessel, TxtAdresseSchluessel, FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                    FIMANAdresse.Adresse_Schluessel_ID(pOPK.Adresse_Schluessel, TxtAdresseSchluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                     ' Loading a row switches on change and delete in the main menu.
                     MBoo_AenderungsModus = True
 

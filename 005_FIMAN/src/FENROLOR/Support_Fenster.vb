@@ -56,9 +56,9 @@ Public Class Support_Fenster
         Dim uebergabe_direkt_senden As Boolean = True
 
 
-        Mail_checken("Support-Meldung", FENROLORMail.GStr_eMail_SMTP, FENROLORMail.GStr_eMail_SMTP_Port,
-                     FENROLORMail.GBoo_eMail_SMTP_SSL, FENROLORMail.GStr_eMail_Absender,
-                     FENROLORMail.GStr_eMail_AbsenderKennwort, Empfaenger, Betreff, BodyText, False)
+        Mail_checken("Support-Meldung", FIMANMail.GStr_eMail_SMTP, FIMANMail.GStr_eMail_SMTP_Port,
+                     FIMANMail.GBoo_eMail_SMTP_SSL, FIMANMail.GStr_eMail_Absender,
+                     FIMANMail.GStr_eMail_AbsenderKennwort, Empfaenger, Betreff, BodyText, False)
         Me.Close()
 
     End Sub

@@ -10,8 +10,8 @@ Public Class WikiDownloadAendern
     ''' Loads the entries for the day given by StartID, inserts or updates each one by its UID, and
     ''' returns the parsed list. After an exception, it returns whatever had been parsed by then.
     ''' </summary>
-    Public Shared Function Download(ByVal StartID As Long, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FENROLORProtokoll, ByVal LvGitter_ImportListe As ListView) As List(Of FENROLORWiki)
-        Dim A As New List(Of FENROLORWiki)
+    Public Shared Function Download(ByVal StartID As Long, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView) As List(Of FIMANWiki)
+        Dim A As New List(Of FIMANWiki)
         Try
             Dim Max As Integer = INIFile.Auslesen("Aktien", "WikiDownloadAendern_Max", 50, 0)
             ' StartID is read as an OLE Automation date. Only year, month and day are used, so any
@@ -21,7 +21,7 @@ Public Class WikiDownloadAendern
             Dim month As String = Format(Date.FromOADate(StartID), "MM")
             Dim day As String = Format(Date.FromOADate(StartID), "dd")
 
-            Dim url As String = $"{FENROLORMandant.GHomepage.WikiService}?start={Year}&year={cYear}&month={month}&day={day}&format=json&num={Max.ToString}&neu=y"
+            Dim url As String = $"{FIMANMandant.GHomepage.WikiService}?start={Year}&year={cYear}&month={month}&day={day}&format=json&num={Max.ToString}&neu=y"
             Dim Data1 As String = Internet_Modul.Internet_Readfile(url)
             If DataInService(Data1) Then
                 If Data1 <> "" Then
@@ -35,11 +35,11 @@ Public Class WikiDownloadAendern
                         If Not IsNothing(dict) Then
                             A = RecourseDict(dict, 0)
                             If A.Count > 0 Then
-                                For Each [single] As FENROLORWiki In A
-                                    Dim W As New FENROLORWiki
+                                For Each [single] As FIMANWiki In A
+                                    Dim W As New FIMANWiki
                                     'exist
                                     Dim UID As String = Help.HTML_Wandler(Left([single].UID, 50))
-                                    If W.ReadUID(UID, LSQLServer, FENROLORMandant.GMandant) Then
+                                    If W.ReadUID(UID, LSQLServer, FIMANMandant.GMandant) Then
                                         'nicht löschen
                                     Else
 
@@ -87,8 +87,8 @@ Public Class WikiDownloadAendern
     ''' Expects each top-level value to be a list of dictionaries whose values are entry
     ''' dictionaries. A missing key throws, and the entries collected so far are returned.
     ''' </summary>
-    Public Shared Function RecourseDict(ByVal d As Dictionary(Of String, Object), depth As Integer) As List(Of FENROLORWiki)
-        Dim WikiList As New List(Of FENROLORWiki)
+    Public Shared Function RecourseDict(ByVal d As Dictionary(Of String, Object), depth As Integer) As List(Of FIMANWiki)
+        Dim WikiList As New List(Of FIMANWiki)
         Try
             Dim al As ArrayList
             For Each dObj In d.Values
@@ -97,8 +97,8 @@ Public Class WikiDownloadAendern
                 For Each dItem As Object In al
                     ' The keys of the inner dictionary are ignored; only its values are read.
                     For Each kp As Dictionary(Of String, Object) In CType(dItem, Dictionary(Of String, Object)).Values
-                        Dim W As New FENROLORWiki
-                        W.SQLServer = FENROLORDatenbank.GSQLServer
+                        Dim W As New FIMANWiki
+                        W.SQLServer = FIMANDatenbank.GSQLServer
                         W.NR = HelperModul.ConvertToInteger(kp("ID").ToString)
                         W.Bezeichnung = Help.HTML_Wandler(kp("Bezeichnung").ToString)
                         W.Quelle = kp("Quelle").ToString

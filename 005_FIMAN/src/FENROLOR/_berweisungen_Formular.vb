@@ -3,34 +3,12 @@ Imports System.Text
 Imports System.IO
 Imports System.Text.RegularExpressions
 
-Namespace Global.FENROLOR
+Namespace Global.FIMAN
 Partial Public Class Überweisungen_Formular
     Inherits System.Windows.Forms.Form
 
 #Region "Initialization"
 
-    ''' <summary>
-    ''' Set nowhere in the code here, so MainForm returns Nothing until it is assigned elsewhere.
-    ''' </summary>
-    Private Shared m_MainForm As Überweisungen_Formular
-
-    Private MBoo_Berechnung_läuft As Boolean
-    Private MStr_Sortierung As String
-
-    Friend WithEvents LbDurchgefuehrteUeberweisungen As System.Windows.Forms.ListBox
-    Friend WithEvents DTPicker2 As System.Windows.Forms.DateTimePicker
-    Friend WithEvents TxtBelegDurchfuehrung As System.Windows.Forms.TextBox
-    Friend WithEvents cboKontoAusfuehren As System.Windows.Forms.ComboBox
-    Friend WithEvents LblKontonummerLetzterAuszug As System.Windows.Forms.Label
-    Friend WithEvents TxtKontoauszug As System.Windows.Forms.TextBox
-    Friend WithEvents CbBankverbindung_letzterKontoauszug As System.Windows.Forms.ComboBox
-    Friend WithEvents txtDepotauszug As System.Windows.Forms.TextBox
-    Friend WithEvents PanServiceDienste As System.Windows.Forms.Panel
-    Private WithEvents timerState As System.Windows.Forms.Timer
-    Friend WithEvents cboKontoNummer As System.Windows.Forms.ComboBox
-    Friend WithEvents chkSepaSammelueberweisung As System.Windows.Forms.CheckBox
-    Friend WithEvents DtpOPTermin As System.Windows.Forms.DateTimePicker
-    Friend WithEvents LvProtokoll As System.Windows.Forms.ListView
 
 #End Region
 
@@ -140,8 +118,8 @@ Partial Public Class Überweisungen_Formular
                 ' Stays empty unless the chart of accounts has a non-empty number for the selected
                 ' bank connection.
                 Dim LStr_ErsatzKonto As String = ""
-                Dim LKOP_Konto As New FENROLORKontenplan
-                LKOP_Konto = FIBU_Modul.HBCIKonto_inKontenplan_suchen(FENROLORParameter.GStr_BuchungsJahr, Helper.Trim(CbBankverbindung.Text), FENROLORDatenbank.GSQLServer)
+                Dim LKOP_Konto As New FIMANKontenplan
+                LKOP_Konto = FIBU_Modul.HBCIKonto_inKontenplan_suchen(FIMANParameter.GStr_BuchungsJahr, Helper.Trim(CbBankverbindung.Text), FIMANDatenbank.GSQLServer)
                 If Not IsNothing(LKOP_Konto.Nummer) Then
                     If LKOP_Konto.Nummer <> "" Then
                         LStr_ErsatzKonto = LKOP_Konto.Nummer
@@ -176,7 +154,7 @@ Partial Public Class Überweisungen_Formular
             SupplyTAN()
             Dim LIBA_Message As BankingApplicationComponents.IBACMessage = HBCINet.BAC.Dialog.ExecuteSegment(oHKWPD)
             Dim LHBCI_Ergebnis As HBCINet.Helper.Report
-            Dim LueberweisungsAuftragDaten As New FENROLORUeberweisung()
+            Dim LueberweisungsAuftragDaten As New FIMANUeberweisung()
 
             LHBCI_Ergebnis = HBCINet.BAC.ReportResult(LIBA_Message, oHKWPD)
             Protokoll_ergaenzen(LHBCI_Ergebnis.RueckgabeText)
@@ -285,13 +263,13 @@ Partial Public Class Überweisungen_Formular
         Dim LInt_SparteIndex As Integer
         Dim LInt_KontoIndex As Integer
         Dim LStr_ÜberweisungsAuftraggeberKonto As String
-        If FENROLORParameter.GBoo_Menues_anzeigen_FIBU Then
+        If FIMANParameter.GBoo_Menues_anzeigen_FIBU Then
             ' Scans a fixed grid of 10 sections by 331 accounts; every matching entry reloads the
             ' statement, which is read for cboKontoNummer, not for the label just set.
             For LInt_SparteIndex = 0 To 9
                 For LInt_KontoIndex = 0 To 330
-                    If Trim(FENROLORKontenplan.KontoDB(LInt_KontoIndex, LInt_SparteIndex).BankingHBCI_Text) = Trim(CbBankverbindung_letzterKontoauszug.Text) Then
-                        LblKontonummerLetzterAuszug.Text = Trim(FENROLORKontenplan.KontoDB(LInt_KontoIndex, LInt_SparteIndex).Nummer)
+                    If Trim(FIMANKontenplan.KontoDB(LInt_KontoIndex, LInt_SparteIndex).BankingHBCI_Text) = Trim(CbBankverbindung_letzterKontoauszug.Text) Then
+                        LblKontonummerLetzterAuszug.Text = Trim(FIMANKontenplan.KontoDB(LInt_KontoIndex, LInt_SparteIndex).Nummer)
                         LStr_ÜberweisungsAuftraggeberKonto = cboKontoNummer.Text
                         If LStr_ÜberweisungsAuftraggeberKonto <> "" Then
                             TxtKontoauszug.Text = HBCI_Daten_laden(1, LStr_ÜberweisungsAuftraggeberKonto)
@@ -329,11 +307,11 @@ Partial Public Class Überweisungen_Formular
             LStr_Datei = ".DPA"
         End If
         ' A missing file returns an empty string.
-        If Disk_Test2(FENROLORMandant.GMandant.Datenpfad & LStr_Kontakt & LStr_Datei, True) Then
+        If Disk_Test2(FIMANMandant.GMandant.Datenpfad & LStr_Kontakt & LStr_Datei, True) Then
             Dim LStr_Line As String
             Dim LStr_Daten As String = ""
             Try
-                Using LReader As New StreamReader(FENROLORMandant.GMandant.Datenpfad & LStr_Kontakt & LStr_Datei, System.Text.Encoding.Default)
+                Using LReader As New StreamReader(FIMANMandant.GMandant.Datenpfad & LStr_Kontakt & LStr_Datei, System.Text.Encoding.Default)
                     Do While Not LReader.EndOfStream
                         LStr_Line = LReader.ReadLine
                         ' Each line is prefixed with a line break, so a non-empty result always
@@ -404,12 +382,10 @@ Partial Public Class Überweisungen_Formular
         Aufrufen_HBCI_Monitor()
     End Sub
 
-    Private m_fInTimerCall As Boolean
 
 
 #Region "timer"
 
-    Public Shared DialogHasBeenAborted As Boolean
 
     Private Sub timerState_Tick(sender As Object, e As EventArgs) Handles timerState.Tick
         Try
@@ -427,7 +403,7 @@ Partial Public Class Überweisungen_Formular
 
                 Info_Zeile("WARNING", "Die HBCI Verbindung wude vom Banksystem unterbrochen! Sie müssen sich erneut anmelden.", "", False)
 
-                FENROLORLogging.Add("HBCI_Ueberweisungen_Formular", "Die HBCI Verbindung wude vom Banksystem unterbrochen! Sie müssen sich erneut anmelden.", "24.04.22.2061", FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant)
+                FIMANLogging.Add("HBCI_Ueberweisungen_Formular", "Die HBCI Verbindung wude vom Banksystem unterbrochen! Sie müssen sich erneut anmelden.", "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
                 Call Abmelden()
 
@@ -473,9 +449,9 @@ Partial Public Class Überweisungen_Formular
             Dim LInt_Index As Integer
             Dim LStr_Usage As String
             Dim LStr_Valuta As String
-            Dim LLST_Ueberweisungsauftrag As New List(Of FENROLORUeberweisung)
+            Dim LLST_Ueberweisungsauftrag As New List(Of FIMANUeberweisung)
             ' Überweisungen übernehmen und an HBCI weitergeben
-            LLST_Ueberweisungsauftrag = FENROLORUeberweisung.EinzelListe(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant, MStr_Sortierung)
+            LLST_Ueberweisungsauftrag = FIMANUeberweisung.EinzelListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, MStr_Sortierung)
             ' An empty list executes nothing, but booking and the deletion prompt still run.
             If LLST_Ueberweisungsauftrag.Count <= 0 Then
             ElseIf chkSepaSammelueberweisung.Checked = False Then
@@ -517,7 +493,7 @@ Partial Public Class Überweisungen_Formular
         End If
     End Sub
 
-    Function Überweisungen_durchführen_HBCI_Einzel(Ueberweisung As FENROLORUeberweisung, LStr_UeberweisungsKonto As String) As FENROLORUeberweisung
+    Function Überweisungen_durchführen_HBCI_Einzel(Ueberweisung As FIMANUeberweisung, LStr_UeberweisungsKonto As String) As FIMANUeberweisung
         MBoo_Berechnung_läuft = True
         Dim LStr_HBCI_Konto As String = ""
         Try

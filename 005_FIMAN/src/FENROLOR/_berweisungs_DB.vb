@@ -52,7 +52,7 @@ Public Class Überweisungs_Datenbank
     End Sub
 
     Public Sub Überweisungs_Datenbank_SetMode()
-        Dim MFim_Ansicht As New FENROLORAnsicht
+        Dim MFim_Ansicht As New FIMANAnsicht
 
         With MFim_Ansicht
             .Titel = My.Resources.SpracheRessource.strBankingDatenbank
@@ -110,7 +110,7 @@ Public Class Überweisungs_Datenbank
             ' The tree is cleared before reading, so a failed read leaves it empty or only partly
             ' filled.
             trvUeberweisungen.Nodes.Clear()
-            Dim LLst_ÜberweisungsListe As List(Of FIMANÜberweisungen) = FIMANÜberweisungen.ReadListe(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant, LStr_Suchbegriff, LStr_Schluessel)
+            Dim LLst_ÜberweisungsListe As List(Of FIMANÜberweisungen) = FIMANÜberweisungen.ReadListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, LStr_Suchbegriff, LStr_Schluessel)
             If LLst_ÜberweisungsListe.Count > 0 Then
 
 
@@ -178,21 +178,21 @@ Public Class Überweisungs_Datenbank
 
         DoubleBuffered = True
 
-        FENROLORFarben.HintergrundAnpassungForm(Me, FormArt.FENROLOR_Normal)
+        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.FENROLOR_Normal)
 
-        FENROLORFarben.SchriftanpassungenAlle(Me, FormArt.FENROLOR_Normal)
+        FIMANFarben.SchriftanpassungenAlle(Me, FormArt.FENROLOR_Normal)
 
-        FENROLORFarben.Tablet_Textbox_Suchfeld(SuchenTextbox)
+        FIMANFarben.Tablet_Textbox_Suchfeld(SuchenTextbox)
 
-        FENROLORFarben.Tablet_Textbox_Suchfeld(txtEmpfaengerName)
+        FIMANFarben.Tablet_Textbox_Suchfeld(txtEmpfaengerName)
 
-        FENROLORFarben.ButtonAnpassung(SuchenButton, FormArt.FENROLOR_Normal, True)
-        FENROLORFarben.ButtonAnpassung(SuchenZurueck, FormArt.FENROLOR_Normal, True)
+        FIMANFarben.ButtonAnpassung(SuchenButton, FormArt.FENROLOR_Normal, True)
+        FIMANFarben.ButtonAnpassung(SuchenZurueck, FormArt.FENROLOR_Normal, True)
 
         ' Assigned after the form-wide adjustments, so these colours are the ones left on the
         ' tree.
-        trvUeberweisungen.BackColor = FENROLORFarben.Tablet_Backcolor(FormArt.FENROLOR_Normal)
-        trvUeberweisungen.ForeColor = FENROLORFarben.Tablet_ForeColor_Beschriftung()
+        trvUeberweisungen.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.FENROLOR_Normal)
+        trvUeberweisungen.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
     End Sub
 
     Private Sub Überweisungs_Datenbank_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
@@ -201,14 +201,14 @@ Public Class Überweisungs_Datenbank
         pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
 
         OKON()
-        FENROLORFarben.Schriftanpassung(trvUeberweisungen, FormName.Überweisungs_Datenbank)
+        FIMANFarben.Schriftanpassung(trvUeberweisungen, FormName.Überweisungs_Datenbank)
         Info_Zeile("DEBUG", "--- Banking-Datenbank wurde aufgerufen ---", "", False)
 
         Texte_anzeigen_Überweisungens_Dat()
 
         MBoo_beenden = False
 
-        MStr_DatenbankName = FENROLORParameter.GStr_Überweisungen_Pfad & FENROLORParameter.GStr_Überweisungen_Datei & ".MDB"
+        MStr_DatenbankName = FIMANParameter.GStr_Überweisungen_Pfad & FIMANParameter.GStr_Überweisungen_Datei & ".MDB"
 
         Dim LStr_Suchbegriff As String = ""
         ' Same empty term and EMPF_BANK key as Komplettliste.
@@ -217,7 +217,7 @@ Public Class Überweisungs_Datenbank
         Try
             FIBU_Global.Waehrung_Standard(cboWaehrung)
 
-            CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FENROLORDatenbank.GSQLServer)
+            CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FIMANDatenbank.GSQLServer)
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "BankingDB_LOAD", ex, ex.Message, True, True, False)
@@ -437,7 +437,7 @@ Public Class Überweisungs_Datenbank
         Dim LStr_Suchbegriff As String = ""
         Dim LStr_Schluessel As String = "EMPF_BANK"
 
-        CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FENROLORDatenbank.GSQLServer)
+        CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FIMANDatenbank.GSQLServer)
 
 
     End Sub
@@ -491,7 +491,7 @@ Public Class Überweisungs_Datenbank
 
         If Suche.Cancel = False Then
             LStr_Suchbegriff = Suche.Suchbegriff
-            CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FENROLORDatenbank.GSQLServer)
+            CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FIMANDatenbank.GSQLServer)
         Else
         End If
 
@@ -574,7 +574,7 @@ Public Class Überweisungs_Datenbank
 
         Dim LStr_Suchbegriff As String = SuchenTextbox.Text
         Dim LStr_Schluessel As String = "EMPF_NAME"
-        CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FENROLORDatenbank.GSQLServer)
+        CreateDataTable(LStr_Suchbegriff, LStr_Schluessel, FIMANDatenbank.GSQLServer)
 
         MBoo_AenderungsModus = False
         Überweisungs_Datenbank_SetMode()
@@ -594,7 +594,7 @@ Public Class Überweisungs_Datenbank
         If Not e.Node.Group Is Nothing Then
             ' GroupBy must hold a whole number, or CInt throws.
             Dim id As Integer = CInt(e.Node.GroupBy)
-            Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(id, FENROLORDatenbank.GSQLServer)
+            Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(id, FIMANDatenbank.GSQLServer)
             Darstellen()
         End If
     End Sub
@@ -604,7 +604,7 @@ Public Class Überweisungs_Datenbank
             If Label_NR.Text <> "" Then
                 ' Label_NR must hold a whole number, or CInt throws.
                 Dim LngNr As Integer = CInt(Label_NR.Text)
-                Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(LngNr, FENROLORDatenbank.GSQLServer)
+                Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(LngNr, FIMANDatenbank.GSQLServer)
                 Darstellen()
             End If
         End If
@@ -618,7 +618,7 @@ Public Class Überweisungs_Datenbank
             ' Values are taken straight from the form fields, not from T_ÜberweisungsDatenbank.
             ' Unsaved edits are therefore queued as shown, and the sender bank is not shortened
             ' here.
-            Dim MFin_Überweisung As New FENROLORUeberweisung
+            Dim MFin_Überweisung As New FIMANUeberweisung
 
             With MFin_Überweisung
                 .AUFTRAGGEBER_BANK = txtAbsenderBank.Text
@@ -658,7 +658,7 @@ Public Class Überweisungs_Datenbank
                 .EMPFAENGER_BIC = txtEmpfaengerBIC.Text
 
                 ' A result of 0 means the transfer was not stored.
-                If .EinzelHinzufuegen(FENROLORDatenbank.GSQLServer, FENROLORMandant.GMandant) = 0 Then
+                If .EinzelHinzufuegen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = 0 Then
                     Fehler.Anzeige("Fehler bei Überweisung", "MenuUeberweisungDurchfuehren", "Überweisung kann nicht gespeichert werden", True, False, False)
                     Exit Sub
                 End If
@@ -692,7 +692,7 @@ Public Class Überweisungs_Datenbank
         If Not e.Node.Name = Nothing Then
             If e.Node.Name <> "" Then
                 Dim LngNr As Integer = CInt(e.Node.Name)
-                Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(LngNr, FENROLORDatenbank.GSQLServer)
+                Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(LngNr, FIMANDatenbank.GSQLServer)
                 Darstellen()
             Else
                 MenuNeu()

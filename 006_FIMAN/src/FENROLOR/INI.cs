@@ -1,6 +1,7 @@
 using System;
 using System.Text;
 using System.Runtime.InteropServices;
+using FENROLORMandant = FIMAN.FIMANMandant;
 namespace FENROLOR
 {
     public class INI
@@ -10,8 +11,7 @@ namespace FENROLOR
         /// while the writers and the int reader below are pinned to the ANSI entry points. Text
         /// outside the ANSI code page can therefore be read back but not written in the same form.
         /// </summary>
-        [DllImport("kernel32", SetLastError = true, CharSet = CharSet.Auto)]
-        private static extern int GetPrivateProfileString(string lpAppName, string lpKeyName, string lpDefault, StringBuilder lpReturnedString, int nSize, string lpFileName);
+        private static int GetPrivateProfileString(string lpAppName, string lpKeyName, string lpDefault, StringBuilder lpReturnedString, int nSize, string lpFileName) => Kernel32Profile.Kernel32.GetPrivateProfileString(lpAppName, lpKeyName, lpDefault, lpReturnedString, nSize, lpFileName);
 
         /// <summary>
         /// Target file of the instance methods. It is only passed through to the kernel32 calls, so
@@ -24,15 +24,13 @@ namespace FENROLOR
         /// The explicit "A" entry point with ExactSpelling means every string written through this
         /// class goes out as ANSI text.
         /// </summary>
-        [DllImport("kernel32.dll", EntryPoint = "WritePrivateProfileStringA", SetLastError = true, CharSet = CharSet.Ansi, ExactSpelling = true)]
-        private static extern int WritePrivateProfileString(string lpApplicationName, string lpKeyName, string lpString, string lpFileName);
+        private static int WritePrivateProfileString(string lpApplicationName, string lpKeyName, string lpString, string lpFileName) => Kernel32Profile.Kernel32.WritePrivateProfileString(lpApplicationName, lpKeyName, lpString, lpFileName);
 
         /// <summary>
         /// The profile API returns the default when the key is missing and parses leading digits
         /// otherwise, so a value like "12abc" reads as 12.
         /// </summary>
-        [DllImport("kernel32.dll", EntryPoint = "GetPrivateProfileIntA", SetLastError = true, CharSet = CharSet.Ansi, ExactSpelling = true)]
-        private static extern int GetPrivateProfileInt(string lpApplicationName, string lpKeyName, int nDefault, string lpFileName);
+        private static int GetPrivateProfileInt(string lpApplicationName, string lpKeyName, int nDefault, string lpFileName) => Kernel32Profile.Kernel32.GetPrivateProfileInt(lpApplicationName, lpKeyName, nDefault, lpFileName);
 
         /// <summary>
         /// Declared but called nowhere in this class. Its entry point name does not match the
@@ -802,7 +800,7 @@ namespace FENROLOR
                 case INIPROFIL.LOKALE_GLOBALE_EINSTELLUNGEN_5:
                     // The file name is built from the client's global ID plus ".ini". An empty ID
                     // gives a file named only ".ini".
-                    _MStr_INI_Datei = LMandant.Boot_EigeneDateien + LMandant.Internet_Global_FENROLOR_Kennung + ".ini";
+                    _MStr_INI_Datei = LMandant.Boot_EigeneDateien + LMandant.Internet_Global_FIMAN_Kennung + ".ini";
                     LBoo_return = true;
                     break;
 

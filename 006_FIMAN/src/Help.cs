@@ -1,0 +1,106 @@
+using System;
+using System.Windows.Forms;
+using Microsoft.VisualBasic;
+
+namespace FIMAN
+{
+    /// <summary>
+    /// Small shared routines of the parts: text lengths, flags stored as numbers, HTML text and
+    /// screens. Helper builds on this class, so Helper.LaengePruefung and Help.LaengePruefung are one.
+    /// </summary>
+    public class Help
+    {
+        /// <summary>Panel that shows the progress of a long run, and whether it is shown.</summary>
+        public struct Verlaufsanzeige
+        {
+            public Panel PanelName;
+            public bool sichtbar;
+        }
+
+        /// <summary>Index of the chosen currency in FIMANWaehrung.GStr_Währung_Name (1 = EURO).</summary>
+        public static int Waehrung_Nr = 1;
+        public static bool GBoo_Anzeige_Fehler404 = true;
+        public static bool GBoo_Anzeige_Assistent_Merlin = true;
+
+        /// <summary>Cuts the text to the column length; Nothing becomes "".</summary>
+        public static string LaengePruefung(string LStr_Text, int LInt_Laenge)
+        {
+            return Strings.Left(LStr_Text, LInt_Laenge);
+        }
+
+        /// <summary>Visual Basic's CInt of a flag: True is -1, False is 0.</summary>
+        public static int CInt(bool LBoo_Wert)
+        {
+            return LBoo_Wert ? -1 : 0;
+        }
+
+        public static string NewLine()
+        {
+            return Environment.NewLine;
+        }
+
+        /// <summary>
+        /// "-1" and "1" are True (-1 is Visual Basic's True), "0" is False; other text must read
+        /// "True" or "False", else the result is False.
+        /// </summary>
+        public static bool ConvertToBoolean(string LStr_Text)
+        {
+            switch ((LStr_Text ?? "").Trim())
+            {
+                case "-1":
+                case "1":
+                    return true;
+                case "0":
+                    return false;
+            }
+            bool LBoo_Wert;
+            return bool.TryParse(LStr_Text, out LBoo_Wert) && LBoo_Wert;
+        }
+
+        public static bool ConvertToBoolean(int LInt_Wert)
+        {
+            return ConvertToBoolean(LInt_Wert.ToString());
+        }
+
+        public static bool ConvertToBoolean(object LObj_Wert)
+        {
+            return ConvertToBoolean(Convert.ToString(LObj_Wert));
+        }
+
+        /// <summary>Puts today's date into the placeholders [TT], [MM] and [JJJJ] of a text or file name.</summary>
+        public static string Datum_Wandler(string LStr_Text)
+        {
+            DateTime LDat_Heute = DateTime.Today;
+            return (LStr_Text ?? "").Replace("[TT]", LDat_Heute.ToString("dd")).Replace("[MM]", LDat_Heute.ToString("MM"))
+                                    .Replace("[JJJJ]", LDat_Heute.ToString("yyyy"));
+        }
+
+        /// <summary>Turns broken umlauts and HTML entities into plain characters.</summary>
+        public static string HTML_Wandler(string LStr_Text)
+        {
+            return FENROLORSettings.HTML_Wandler(LStr_Text ?? "");
+        }
+
+        /// <summary>Text from a web page as it is to be shown: entities decoded, ends trimmed.</summary>
+        public static string HTML_darstellen(string LStr_Text)
+        {
+            return System.Net.WebUtility.HtmlDecode(LStr_Text ?? "").Trim();
+        }
+
+        /// <summary>True when a screen of that device name is attached.</summary>
+        public static bool GetScreen_ok(string LStr_DeviceName)
+        {
+            foreach (Screen LScreen in Screen.AllScreens)
+            {
+                if (LScreen.DeviceName == LStr_DeviceName) return true;
+            }
+            return false;
+        }
+
+        /// <summary>Device name of the screen that shows most of the form.</summary>
+        public static string GetDeviceName(Form LForm)
+        {
+            return Screen.FromControl(LForm).DeviceName;
+        }
+    }
+}

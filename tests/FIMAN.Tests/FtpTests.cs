@@ -1,0 +1,79 @@
+using System;
+using System.IO;
+using System.Linq;
+using Xunit;
+
+namespace FIMAN.Tests
+{
+    // FIMANFTP: the client's FTP account and folder list in a fresh database, and upload and listing
+    // against the local FTP server of .ci/run (127.0.0.1:2121, user fiman, password fiman).
+    public class FtpTests : IDisposable
+    {
+        const string Server = "127.0.0.1:2121", Benutzer = "fiman", Kennwort = "fiman";
+        readonly string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
+        readonly SQLDatenbank db;
+        readonly FIMANMandant mandant;
+
+        public FtpTests()
+        {
+            Directory.CreateDirectory(dir);
+            db = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
+            mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
+        }
+
+        public void Dispose() => Directory.Delete(dir, true);
+
+        void NeueDatenbank()
+        {
+            Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", db));
+            Assert.True(FIMANCreateDatenbank.Datenbank_Check(db, true, "24.04.22.2061", "Test", mandant, "2024"));
+        }
+
+        [Fact]
+        public void EinstellungenSpeichernUndAendern()
+        {
+            NeueDatenbank();
+            Assert.True(new FIMANFtpServer(Server, Benutzer, "alt") { Mandant = "Test" }.Add(db, mandant));
+            Assert.True(new FIMANFtpServer(Server, Benutzer, Kennwort) { Mandant = "Test" }.Change(db, mandant));
+            var gelesen = new FIMANFtpServer();
+            Assert.True(gelesen.ReadMandant("Test", db, mandant));
+            Assert.Equal(Kennwort, gelesen.Kennwort);
+            Assert.False(new FIMANFtpServer().ReadMandant("Fremd", db, mandant));
+        }
+
+        [Fact]
+        public void VerzeichnislistePflegen()
+        {
+            NeueDatenbank();
+            Assert.True(new FIMANFtpVerzeichnisse { Verzeichnis = dir, VerzeichnisFTP = "belege", Endung = "*.txt" }.Add(db, mandant));
+            var eintrag = FIMANFtpVerzeichnisse.ReadListe(db, mandant).Single();
+            eintrag.Endung = "*.pdf";
+            Assert.True(eintrag.Change(db, mandant));
+            Assert.Equal("*.pdf", FIMANFtpVerzeichnisse.ReadListe(db, mandant).Single().Endung);
+            Assert.True(eintrag.Delete((int)eintrag.NR, db, mandant));
+            Assert.Empty(FIMANFtpVerzeichnisse.ReadListe(db, mandant));
+        }
+
+        [Fact]
+        public void DateiHochladenUndAuflisten()
+        {
+            string name = Path.GetRandomFileName() + ".txt";
+            File.WriteAllText(dir + name, "Umsatz");
+            var ftp = new FIMANFtpServer(Server, Benutzer, Kennwort);
+            try
+            {
+                Assert.Contains("226", FIMANFtpServer.FTPUploadFile(Server, Benutzer, Kennwort, dir, name, ""));
+                var liste = ftp.GetDirectoryDetailList("");
+                var datei = liste.Single(c => c.Name == name);
+                Assert.False(datei.IsDirectory);
+                Assert.Equal("/" + name, datei.Path);
+                Assert.Contains(liste, c => c.Name == ".." && c.IsDirectory);
+            }
+            finally
+            {
+                ftp.DeleteFile(name);
+            }
+            Assert.DoesNotContain(name, ftp.GetDirectoryList(""));
+        }
+    }
+}
