@@ -209,8 +209,6 @@ namespace BankingApplicationComponents
         new string Type { get; }
         new int Version { get; }
         int RefSeqNo { get; }
-        [IndexerName("Value")]
-        new object this[object vGroup, object vElement] { get; set; }
         string GetXML();
     }
 

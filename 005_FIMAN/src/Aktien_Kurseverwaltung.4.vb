@@ -64,7 +64,7 @@ Partial Public Class Aktien_Kurseverwaltung
         ' Runs after the Try block, so the wait display and status line are reset even when
         ' loading fails.
         BitteWarten_Anzeigen(False)
-        Info_Zeile()
+        Info_Zeile("", "")
 
     End Sub
     Private Sub SchnellInfos_anzeigen(aktienName As FIMANAktienName)
@@ -280,7 +280,7 @@ Partial Public Class Aktien_Kurseverwaltung
         ' Runs after the Try block, so the wait display is cleared even when reading the links
         ' fails.
         BitteWarten_Anzeigen(False)
-        Info_Zeile()
+        Info_Zeile("", "")
 
     End Sub
 
@@ -489,7 +489,7 @@ Partial Public Class Aktien_Kurseverwaltung
             Info_Zeile("INFO", "Kurs wurde gespeichert")
 
             Dividende_New()
-            Liste_füllen_Dividende(MAktienName, True, True)
+            Dividende_auflisten(MAktienName, FIMANDatenbank.GSQLServer)
 
         Else
             Meldung_UebernameNichtMoeglich("Dividende")
@@ -801,7 +801,7 @@ Partial Public Class Aktien_Kurseverwaltung
 
         End If
 
-        Info_Zeile()
+        Info_Zeile("", "")
         BitteWarten_Anzeigen(False)
 
     End Sub

@@ -494,7 +494,7 @@ Partial Public Class Aktien_Kurseverwaltung
                 MBoo_Suchbegriff_aendern = False
                 erg = AktienInfo_Auswahl(FIMANDatenbank.GSQLServer, CInt(Litem.ItemID))
                 If erg Then
-                    Darstellen_AKTIENINFO()
+                    Darstellen_AKTIENINFO(0)
                     MBoo_Änderung_Nachrichten = False
                 End If
                 BitteWarten_Anzeigen(False)

@@ -171,10 +171,7 @@ Partial Public Class Buchen_Eingabe
     Private MBoo_AssistentAnzeigen As Boolean
     Private MBoo_KontenplanAnzeigen As Boolean
     Private MInt_AssistentenTitel_Window As Integer
-    ''' <summary>
-    ''' These lists are only declared, not created. They stay Nothing until a New List is assigned,
-    ''' so adding to them or indexing them before that throws a NullReferenceException.
-    ''' </summary>
+    ''' <summary>These lists and tp are created in Sub New (FENROLOR/Buchen_Eingabe.vb).</summary>
     Private Option1 As Generic.List(Of RadioButton)
     Private Text_3 As Generic.List(Of TextBox)
     ''' <summary>

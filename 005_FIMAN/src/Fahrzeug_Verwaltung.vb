@@ -39,11 +39,6 @@ Partial Public Class Fahrzeug_Verwaltung
 
     Private pForm As Hauptmenue_MDIForm
 
-    ''' <summary>
-    ''' Inside this class the name PrintListView refers to this field, not the type of the same
-    ''' name. The field is Nothing until an instance is created.
-    ''' </summary>
-    Dim PrintListView As PrintListView
     Dim MBoo_Neusatz_Einnahmen As Boolean
     ''' <summary>
     ''' MInt_ModulNummer and MInt_Fuhrpark_Nummer start at 0 until assigned.

@@ -1,4 +1,3 @@
-using Helper;
 using System;
 using System.Collections.Generic;
 using System.Data;
@@ -6,10 +5,8 @@ using System.Data.Common;
 using System.Data.SqlClient;
 using System.Data.SqlServerCe;
 using System.Windows.Forms;
-using static Helper.Help;
-using static Helper.Helper;
-using static Helper.Konstanten;
-using static Helper.MessageBox_FIMAN;
+using static FIMAN.Help;
+using static FIMAN.Helper;
 
 namespace FIMAN
 {
@@ -1242,7 +1239,7 @@ namespace FIMAN
                     // factor of 0.9, the stored close becomes 90.
                     if (AktieAKTIENART != (int)ENUM_Aktienart.Rohstoff_8 && Eurofaktor != 0)
                     {
-                        Eurofaktor = Helper.Helper.WaehrungsFaktor(Waehrung);
+                        Eurofaktor = Helper.WaehrungsFaktor(Waehrung);
                         KursClose = KursClose * Eurofaktor;
                         KursOpen = KursOpen * Eurofaktor;
                         KursHigh = KursHigh * Eurofaktor;
@@ -1310,7 +1307,7 @@ namespace FIMAN
                     // type and split factor come from AktienName.
                     if (AktienName.AKTIENART != (int)ENUM_Aktienart.Rohstoff_8 && Eurofaktor != 0)
                     {
-                        Eurofaktor = Helper.Helper.WaehrungsFaktor(Waehrung);
+                        Eurofaktor = Helper.WaehrungsFaktor(Waehrung);
                         KursClose = KursClose * Eurofaktor;
                         KursOpen = KursOpen * Eurofaktor;
                         KursHigh = KursHigh * Eurofaktor;
@@ -2434,7 +2431,7 @@ namespace FIMAN
                     // row's own WAEHRUNG column. The stored EUROFAKTOR is only used as a switch: 0
                     // means "do not convert". With a close of 100 and a factor of 0.9, the stored
                     // prices become 90.
-                    Eurofaktor = Helper.Helper.WaehrungsFaktor(LStr_Waehrung);
+                    Eurofaktor = Helper.WaehrungsFaktor(LStr_Waehrung);
                     KursClose = KursClose * Eurofaktor;
                     KursOpen = KursOpen * Eurofaktor;
                     KursHigh = KursHigh * Eurofaktor;
@@ -2502,7 +2499,7 @@ namespace FIMAN
                 {
                     // The factor is taken from the requested currency, as in the DbDataReader
                     // variant. The Umrechnung block must stay in step with that variant.
-                    Eurofaktor = Helper.Helper.WaehrungsFaktor(LStr_Waehrung);
+                    Eurofaktor = Helper.WaehrungsFaktor(LStr_Waehrung);
                     KursClose = KursClose * Eurofaktor;
                     KursOpen = KursOpen * Eurofaktor;
                     KursHigh = KursHigh * Eurofaktor;

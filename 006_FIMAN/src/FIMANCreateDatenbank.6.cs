@@ -9,7 +9,6 @@ namespace FIMAN
   using System.Data.SqlClient;
   using ObteNix;
   using System.Windows.Forms;
-  using FIMANHelper;
   public partial class FIMANCreateDatenbank
   {
 

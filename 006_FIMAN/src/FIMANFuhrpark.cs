@@ -1,4 +1,3 @@
-using FIMANHelper.html;
 using System;
 using System.Collections.Generic;
 using System.Data;

@@ -2114,7 +2114,7 @@ namespace FIMAN
                 LFIM_Settings.Setting_KeyID = SettingKEYID;
                 if (LFIM_Settings.Read(SettingKEYID, LSQLServer, LMandant))
                 {
-                    LBoo_Wert = ObteNix.Help.ConvertToBoolean(LFIM_Settings.Setting_KeyValue);
+                    LBoo_Wert = Help.ConvertToBoolean(LFIM_Settings.Setting_KeyValue);
                 }
                 else { LBoo_Wert = LBoo_Vogabewert; }
             }

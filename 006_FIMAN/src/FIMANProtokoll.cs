@@ -1,5 +1,4 @@
 using System.Windows.Forms;
-using Help;
 using System.Data.Common;
 using FIMANHelper;
 using System.Net.Http;
@@ -23,7 +22,7 @@ namespace FIMAN
             nurInfoZeile
         }
         public ListView LvProtokoll { get; set; }
-        public Verlaufsanzeige PanVerlaufsanzeige { get; set; }
+        public Help.Verlaufsanzeige PanVerlaufsanzeige { get; set; }
         public Art Protokoll_Art { get; set; }
         /// <summary>
         /// When true, the window showing the log is brought to the front.

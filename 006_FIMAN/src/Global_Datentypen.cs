@@ -307,6 +307,20 @@ public enum KontoArt
 /// </summary>
 public enum ENUM_Exception_Typ { ERROR, INFO }
 /// <summary>
+/// Icon of an assistant balloon. None, ERROR, Info and WARNING are the numbers 0 to 3 that callers pass
+/// as plain numbers; the other icons have no balloon icon of their own.
+/// </summary>
+public enum AgentenSpeakIcons
+{
+    None = 0, ERROR = 1, Info = 2, WARNING = 3,
+    Achtung, AgentIcon, agsIConAusrufezeichen, agsIConGestures, Arrow, Asistent, Asterik, Ausrufezeichen,
+    Bestaetigung, Caution, Computing, Done, Erfolg, ERFOLGREICH, Err, ERRORS, ErrorSpeak, Error_, Error_16x16,
+    Error_32, Exc, ExclamationMark, Fehler, GCI_Icon_Hand, Glaskugel, Harp, HERE_IS_YOUR_OPINION, Hidden_16x16,
+    HINWEIS, Informaion, INFORMATION, Info_0, Keine, Krititsch, LinksOben, MagicWand, Nachdenklich, NotOK,
+    ok_16x16, POPUP_VOLUME, Right, SpeakIconExclamationPoint, SpeakIconMouseUp, Standard, Standard_32, Stern,
+    Stop, Success, Suche, Unsichere_Aktion, verwirrt, Warnung
+}
+/// <summary>
 /// Kind of share as stored in AKTIENART.
 /// </summary>
 public enum ENUM_Aktienart { Rohstoff_8 = 8 }

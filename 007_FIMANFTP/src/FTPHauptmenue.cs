@@ -32,12 +32,12 @@ namespace FIMANFTP
         {
             this.DoubleBuffered = true;
             this.Opacity = FIMANFarben.Opacity_auslesen();
-            FIMANFarben.HintergrundAnpassungForm(this);
-            FIMANFarben.SchriftanpassungenAlle(this);
+            FIMANFarben.HintergrundAnpassungForm(this, FormArt.Gross);
+            FIMANFarben.SchriftanpassungenAlle(this, FormArt.Gross);
             FIMANFarben.RibbonAnpassung(ribbon1, false, false, 200);
-            FIMANFarben.ListBoxAnpassung(LbSyncronisieren);
-            PanSyncronisieren.BackColor = FIMANFarben.Tablet_Backcolor();
-            FIMANFarben.StatusleisteAnpassung(statusStrip, tssInfo);
+            FIMANFarben.ListBoxAnpassung(LbSyncronisieren, true, FormArt.Gross, BorderStyle.None, FormName.Standard);
+            PanSyncronisieren.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.Gross);
+            FIMANFarben.StatusleisteAnpassung(statusStrip, tssInfo, FormArt.Gross);
         }
 
         private void BtnSynchronisieren_Click(object sender, EventArgs e)
@@ -59,7 +59,7 @@ namespace FIMANFTP
                     // With no configured folders the sync does nothing and logs nothing.
                     if (l.Count > 0)
                     {
-                        string syncdat = FIMANSettings.SettingAuslesen("FTP-Sync", "Sync", FIMANDatenbank.GSQLServer);
+                        string syncdat = FIMANSettings.SettingAuslesen("FTP-Sync", "", FIMANDatenbank.GSQLServer, false);
 
                         foreach (FIMANFtpVerzeichnisse v in l)
                         {
@@ -121,7 +121,7 @@ namespace FIMANFTP
                 // Any error outside a single upload ends the whole run, including the remaining
                 // folders.
                 Info_Zeile("ERROR", ex.Message);
-                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFTP(), "ERROR", "BtnSynchronisieren_Click", ex, ex.Message, true);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFTP(), "ERROR", "BtnSynchronisieren_Click", ex, ex.Message, true, true);
 
             }
         }

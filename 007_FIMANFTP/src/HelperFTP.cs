@@ -113,7 +113,7 @@ namespace FIMANFTP {
       bool Ret = false;
 
       try {
-        Hauptmenue_MDIForm_Refresh("Mandanten aufrufen", Modul.Mandanten);
+        Hauptmenue_MDIForm_Refresh("Mandanten aufrufen", Modul.Mandanten_auswaehlen);
 
         var FormMandanten = new FIMANMandantenAuswaehlen();
         FormMandanten.ShowDialog();

@@ -197,8 +197,8 @@ namespace HBCINet
       BACBanking banking = new BACBankingClass();
       try
       {
-        ((IBACBanking4)banking)["ProductName"] = FIMAN.Konstanten.FinTS_Produktregistrierungsnummer();
-        ((IBACBanking4)banking)["CustomizeUI"] = FIMAN.Konstanten.FinTS_Produktregistrierungsnummer();
+        ((IBACBanking4)banking)["ProductName"] = FENROLOR.Konstanten.FinTS_Produktregistrierungsnummer();
+        ((IBACBanking4)banking)["CustomizeUI"] = FENROLOR.Konstanten.FinTS_Produktregistrierungsnummer();
         FIMAN.FIMANLogging.WriteErrorLog("INFO", "DDBAC_Get_FinTS_Produktregistrierungsnummer", "FinTS-Produktregistrierung wurde übertragen");
       }
       catch (Exception ex)

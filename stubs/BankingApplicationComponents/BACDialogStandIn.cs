@@ -188,7 +188,7 @@ namespace BankingApplicationComponents
         public string GetString() => m_Data;
         public void PutData(ref Array ppsaData) { m_Data = Encoding.Default.GetString((byte[])ppsaData); }
         public void GetData(ref Array ppsaData) { ppsaData = Encoding.Default.GetBytes(m_Data); }
-        public void WriteToObject(object piObject) { }
+        public void WriteToObject(object piObject) { (piObject as DDBACSWIFT.IBACSwiftData)?.ReadFromString(m_Data); }
         public void ReadFromObject(object piObject) { }
         public bool IsDirty => false;
         public string CurrentFilename => "";

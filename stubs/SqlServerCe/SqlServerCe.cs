@@ -35,7 +35,8 @@ namespace System.Data.SqlServerCe
             var b = new SqliteConnectionStringBuilder();
             b.DataSource = DataSource(connectionString);
             b.FailIfMissing = true;
-            return b.ConnectionString;
+            // As in SQL Server Compact, a reader left open does not lock out writers on other connections.
+            return b.ConnectionString + ";Journal Mode=WAL";
         }
 
         static readonly Regex Identity = new Regex(@"\bINT\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)(\s+PRIMARY\s+KEY)?", RegexOptions.IgnoreCase);
@@ -353,11 +354,6 @@ namespace System.Data.SqlServerCe
             _inner.Close();
             _command.Dispose();
             if (_closeWith != null) _closeWith.Close();
-        }
-        protected override void Dispose(bool disposing)
-        {
-            if (disposing && !_inner.IsClosed) Close();
-            base.Dispose(disposing);
         }
     }
 

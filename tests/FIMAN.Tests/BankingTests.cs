@@ -23,7 +23,7 @@ public class BankingTests
         BAC.Dialog.BeginDialog();
         Assert.True(BAC.Online);
         Assert.Equal("4711", segment["AuftraggeberKontoverbindung1", "Kontonummer1"]);
-        Helper.Report report = BAC.ReportResult((BACMessage)BAC.Dialog.ExecuteSegment(segment), segment);
+        HBCINet.Helper.Report report = BAC.ReportResult((BACMessage)BAC.Dialog.ExecuteSegment(segment), segment);
         Assert.True(report.RueckgabeStatus);
         Assert.Equal("Auftrag entgegengenommen. (0010)", report.RueckgabeText);
     }
@@ -32,7 +32,7 @@ public class BankingTests
     public void SegmentWithoutDialogGetsNoAnswer()
     {
         BACSegment segment = OpenAccountSegment("HKSAL");
-        Helper.Report report = BAC.ReportResult((BACMessage)BAC.Dialog.ExecuteSegment(segment), segment);
+        HBCINet.Helper.Report report = BAC.ReportResult((BACMessage)BAC.Dialog.ExecuteSegment(segment), segment);
         Assert.False(report.RueckgabeStatus);
         Assert.Equal("Keine Rückmeldung vom Kreditinstitut!", report.RueckgabeText);
     }
@@ -44,7 +44,7 @@ public class BankingTests
         BACSegmentClass ack = new BACSegmentClass("HIRMG", 2);
         ack[2, 1] = "3060"; ack[2, 3] = "Teilweise";
         ack[3, 1] = "9941"; ack[3, 3] = "TAN falsch"; ack[3, 4] = "A";
-        Helper.Report report = BAC.ReportResult(new BACMessageClass { Acknowledgement = ack });
+        HBCINet.Helper.Report report = BAC.ReportResult(new BACMessageClass { Acknowledgement = ack });
         Assert.False(report.RueckgabeStatus);
         Assert.Equal("TAN falsch,A (9941) TAN ungültig! ", report.RueckgabeText);
     }

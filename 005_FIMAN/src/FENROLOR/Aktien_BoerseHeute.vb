@@ -371,6 +371,21 @@ Partial Public Class Aktien_BoerseHeute
         End If
     End Sub
 
+    ''' <summary>Queries the prices of the watch lists through Berechnung (all values, this workstation's role).</summary>
+    Private Sub KurseAbfragen(LStr_INI As String, LInt_Tag_ab_heute As Integer, LBoo_Rolle_Server As Boolean, Protokoll As FIMANProtokoll, LSQLServer As SQLDatenbank, LInt_ImportFenster As ImportFenster)
+        Berechnung(1, GInt_Boerse_heute_Update_Rolle_SERVER_WORKSTATION, LSQLServer)
+    End Sub
+
+    ''' <summary>Reads the previous prices of the favourites when LBoo_Vorkurse is set.</summary>
+    Private Sub auflisten_Favoriten(LBoo_Vorkurse As Boolean, LBoo_nur_Anzeige As Boolean)
+        If LBoo_Vorkurse Then Favoriten_ALT_Kurse_lesen()
+    End Sub
+
+    ''' <summary>Reads the previous prices of the new values when LBoo_Vorkurse is set.</summary>
+    Private Sub auflisten_NeueWerte(LBoo_Vorkurse As Boolean, LBoo_nur_Anzeige As Boolean)
+        If LBoo_Vorkurse Then NeueWerte_ALT_Kurse_lesen()
+    End Sub
+
     Public Sub NeueWerte_ALT_Kurse_lesen()
         Info_Zeile("INFO", "Vorkurse auslesen ...", "", False)
         OKON()

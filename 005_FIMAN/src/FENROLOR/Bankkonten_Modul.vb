@@ -40,7 +40,7 @@ Module Bankkonten_Modul
                 KI.Chat_Eingabe("statistik")
 
             Case Auswahl.Werteingabe
-                WelsaLor.Neues_Konto_anlegen_aufrufen(False)
+                FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
 
             Case Auswahl.Ausdrucken
                 FIBU_Global.Noch_Nicht("Hier gibt es noch keinen Ausdruck")

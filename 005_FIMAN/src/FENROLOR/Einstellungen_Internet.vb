@@ -20,7 +20,7 @@ Partial Public Class Einstellungen_Internet
             Tab_Unsichtbar_machen()
             TcEinstellungen.Visible = True
             TcEinstellungen.TabIndex = 0
-            Parameter_FENROLOR_Anbieter_laden()
+            Parameter_FIMAN_Anbieter_laden()
             Parameter_Proxy_laden()
             Internet_Pfade_laden()
             ' Fetched once and passed to the ECB parameter reads below, which take the database
@@ -51,7 +51,7 @@ Partial Public Class Einstellungen_Internet
             txtQuelle.MaxLength = 255
             txtVerzeichnis.MaxLength = 255
 
-            Text19.Text = GStr_Internet_Kurse_FENROLOR_Kennung
+            Text19.Text = GStr_Internet_Kurse_FIMAN_Kennung
             ' Read from the current Mandant object, not from the INI file or a parameter loader
             ' like the fields around it.
             txtGrundfreigabeKennung.Text = FIMANMandant.GMandant.Internet_Global_FENROLOR_Kennung

@@ -126,8 +126,8 @@ Partial Module FIBU_Modul
                                         Try
                                             GDou_Buchungsjahr_Datum_Beginn = Val(LListe_Buchungsjahr.Item("Buchungsjahr_Datum_Beginn"))
                                             GDou_Buchungsjahr_Datum_Ende = Val(LListe_Buchungsjahr.Item("Buchungsjahr_Datum_Ende"))
-                                            GInt_FENROLOR_Anzahl_Konten = ConvertToInteger(LListe_Buchungsjahr.Item("Plan_Max_Zeilen"))
-                                            GInt_FENROLOR_Anzahl_Klasse = ConvertToInteger(LListe_Buchungsjahr.Item("Plan_Max_Klassen"))
+                                            GInt_FIMAN_Anzahl_Konten = ConvertToInteger(LListe_Buchungsjahr.Item("Plan_Max_Zeilen"))
+                                            GInt_FIMAN_Anzahl_Klasse = ConvertToInteger(LListe_Buchungsjahr.Item("Plan_Max_Klassen"))
                                             GInt_AbSchluss = ConvertToInteger(LListe_Buchungsjahr.Item("AbSchluss"))
                                             GDou_BILANZKENNZAHL_neuer_Gewinn = Val(LListe_Buchungsjahr.Item("BILANZKENNZAHL_neuer_Gewinn"))
                                             GDou_BILANZKENNZAHL_neues_Kapital = Val(LListe_Buchungsjahr.Item("BILANZKENNZAHL_neues_Kapital"))
@@ -261,8 +261,8 @@ Partial Module FIBU_Modul
                                         ' 100 and 9 give 101 by 10 cells, and KontoDB must cover
                                         ' them all. Each occupied account gets an entry dated
                                         ' today as dd.MM.yyyy, and then the journal gets one.
-                                        For Lint_Zeile = 0 To GInt_FENROLOR_Anzahl_Konten
-                                            For Lint_Spalte = 0 To GInt_FENROLOR_Anzahl_Klasse
+                                        For Lint_Zeile = 0 To GInt_FIMAN_Anzahl_Konten
+                                            For Lint_Spalte = 0 To GInt_FIMAN_Anzahl_Klasse
                                                 If KontoDB(Lint_Zeile, Lint_Spalte).Konto_belegt = CSho_KONTOBELEGT Then Buchenanlegen(GStr_BuchungsJahr, KontoDB(Lint_Zeile, Lint_Spalte).Nummer, Format(DateAndTime.Now, "dd.MM.yyyy"))
                                             Next
                                         Next

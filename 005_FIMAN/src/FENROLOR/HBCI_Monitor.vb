@@ -37,6 +37,15 @@ Partial Public Class HBCI_Monitor
 
     End Sub
 
+    ''' <summary>
+    ''' Puts the window where it was closed last (key HBCI_Monitor) and joins frmMonitor_Closed,
+    ''' so the banking form drops its reference when the window closes.
+    ''' </summary>
+    Private Sub frmMonitor_Load(sender As Object, e As EventArgs)
+        Fenster_Koordinaten_laden("HBCI_Monitor", Me, Me.Width, Me.Height)
+        AddHandler Me.FormClosed, AddressOf frmMonitor_Closed
+    End Sub
+
     Private Sub frmMonitor_Closed(sender As Object, e As EventArgs)
         Überweisungen_Formular.MonitorWindowClosed()
     End Sub

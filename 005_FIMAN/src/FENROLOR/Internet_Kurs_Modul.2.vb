@@ -4,6 +4,19 @@ Imports System.Reflection
 Namespace Global.FIMAN
 Partial Module Internet_Kurs_Modul
 
+    ''' <summary>
+    ''' File of the provider list in the Mandant's data path, and the start of its download name,
+    ''' which the subscription ID and ".txt" follow.
+    ''' </summary>
+    Public GStr_Internet_Anbieter_Liste As String = "Anbieterliste.txt"
+    Public GStr_Internet_Anbieter_Liste_StatistikDatei As String = "Anbieterliste_"
+
+    ''' <summary>Deletes a file that Datei_speichern wrote into the folder; a missing file is no error.</summary>
+    Public Sub Datei_löschen(ByVal LStr_Pfad As String, ByVal LStr_Dateiname As String)
+        Dim LStr_Datei As String = Helper.QualifyPath(LStr_Pfad) & LStr_Dateiname
+        If IO.File.Exists(LStr_Datei) Then IO.File.Delete(LStr_Datei)
+    End Sub
+
 #Region "Download aller Versionen von FENROLOR.de"
 
     ''' <summary>
@@ -49,7 +62,7 @@ Partial Module Internet_Kurs_Modul
         LStr_Internet_Dateiname = ""
 
         '--------------------------- Prüfung ob Zugang möglich ---------------------------------
-        Dim LStr_Abo_Kennung As String = Helper.Trim(GStr_Internet_Kurse_FENROLOR_Kennung)
+        Dim LStr_Abo_Kennung As String = Helper.Trim(GStr_Internet_Kurse_FIMAN_Kennung)
         ' Without a subscription ID the routine stops before any network access.
         If LStr_Abo_Kennung = "" Then
             Hauptprotokoll_anzeigen("Download-FENROLOR.de", Protokoll, "!----------------------------------------------------------------------!", AgentenSpeakIcons.verwirrt)
@@ -64,7 +77,7 @@ Partial Module Internet_Kurs_Modul
         End If
 
         '----------------------  Downloaddatei mit Börseninfos einlesen ----------------------
-        Dim LStr_Internet_Adresse As String = FIMANMandant.GHomepage.Domain & "/" & FIMANMandant.GHomepage.KursePfad & "/" & GStr_Internet_Anbieter_Liste_StatistikDatei & GStr_Internet_Kurse_FENROLOR_Kennung & ".txt"
+        Dim LStr_Internet_Adresse As String = FIMANMandant.GHomepage.Domain & "/" & FIMANMandant.GHomepage.KursePfad & "/" & GStr_Internet_Anbieter_Liste_StatistikDatei & GStr_Internet_Kurse_FIMAN_Kennung & ".txt"
         Dim LStr_Data As String = Internet_Readfile(LStr_Internet_Adresse, Protokoll, False)
 
         If Helper.DataInService(LStr_Data) Then
@@ -153,7 +166,7 @@ Partial Module Internet_Kurs_Modul
                                 GEnu_Demo = ENUM_DEMO_STATUS.STATUS0VOLLVERSION
                             End If
                         ElseIf LStr_Sektion = "VB:" Then  '---- ist eine B-Version, es kann das Update durchgeführt werden
-                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FENROLOR_BOERSE_LIGHT_2005 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
+                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FIMAN_BOERSE_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FIMAN_BOERSE_LIGHT_2005 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FIMAN_PROFESSIONAL_2007 Then
                                 If Mid(LStr_Zeile, 5, 1) = "." Then
                                     LStr_Versionsnummer = "  " & Mid(LStr_Zeile, 4, Len(LStr_Zeile) - 3)
                                 ElseIf Mid(LStr_Zeile, 6, 1) = "." Then
@@ -173,7 +186,7 @@ Partial Module Internet_Kurs_Modul
                                 End If
                             End If
                         ElseIf LStr_Sektion = "VP:" Then  '---- ist eine P-Version, es kann das Update durchgeführt werden
-                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.WELSALOR_2007 Then
+                            If FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FIMAN_PROFESSIONAL_2004 Or FIMAN_Version.GEnu_PROGRAMM_VERSION = FIMAN_Version.ENUM_PROGRAMM_VERSION.FIMAN_PROFESSIONAL_2007 Then
                                 If Mid(LStr_Zeile, 5, 1) = "." Then
                                     LStr_Versionsnummer = "  " & Mid(LStr_Zeile, 4, Len(LStr_Zeile) - 3)
                                 ElseIf Mid(LStr_Zeile, 6, 1) = "." Then

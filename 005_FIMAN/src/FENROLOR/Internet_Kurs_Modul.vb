@@ -356,5 +356,19 @@ Partial Module Internet_Kurs_Modul
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Imports a downloaded bank-code list and logs the count. The FinTS list (LBoo_Verrechnung
+    ''' True) replaces the table, the custom list is added to it.
+    ''' </summary>
+    Public Sub BankleitzahlenImportieren(ByVal LStr_Datei As String, ByVal LInt_ImportFenster As ImportFenster, ByVal Protokoll As FIMANProtokoll, ByVal LSQLServer As SQLDatenbank, ByVal LBoo_Verrechnung As Boolean)
+        Dim LDou_Anzahl As Double = New FIMANBankleitzahlen().ImportierenAlle(LStr_Datei, CInt(LSQLServer.SQLDatenbankFormat), LSQLServer, LStr_Datei, FIMANMandant.GMandant, LBoo_Verrechnung)
+        Hauptprotokoll_anzeigen("Import-Bankleitzahlen", Protokoll, LDou_Anzahl.ToString & " Bankleitzahlen wurden importiert.", AgentenSpeakIcons.Information)
+    End Sub
+
+    ''' <summary>Shows in the info line what the server sent instead of the file (an error page or nothing).</summary>
+    Public Sub Download_Fehler_anzeigen(ByVal LStr_Inhalt As String)
+        Info_Zeile("ERROR", "Die Datei wurde nicht geliefert: " & Left(LStr_Inhalt, 200), "", False)
+    End Sub
+
 End Module
 End Namespace

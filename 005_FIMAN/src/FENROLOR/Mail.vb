@@ -177,7 +177,7 @@ Module Mail
                 LStr_Text = LStr_Text + "Version   : 24.04.22.2061" + LStr_Zeilenumbruch + LStr_Zeilenumbruch
                 LStr_Text = LStr_Text + "Versions-D: 22.04.2024" + LStr_Zeilenumbruch + LStr_Zeilenumbruch
 
-                LStr_SeriellerCode = CStr(GInt_Lizenz_Nummer)
+                LStr_SeriellerCode = CStr(GStr_Lizenz_Nummer)
                 LStr_Text = LStr_Text + "Seriennr  : " + LStr_SeriellerCode + LStr_Zeilenumbruch + LStr_Zeilenumbruch
 
                 LStr_Text = LStr_Text + LStr_Zeilenumbruch + LStr_Zeilenumbruch
@@ -196,6 +196,11 @@ Module Mail
                 Fehler.Anzeige("ERROR", "REGISTRIERUNG_DURCHFÜHREN1", ex, ex.Message, True, True)
             End Try
         End If
+    End Sub
+
+    ''' <summary>Opens the shop page set for the homepage (Konstante.Shop_Homepage) with LStr_Artikel appended.</summary>
+    Public Sub InternetShop_aufrufen(ByVal LStr_Artikel As String)
+        Internet_extern_aufrufen(Konstante.Shop_Homepage() & LStr_Artikel)
     End Sub
 
     Public Sub FENROLOR_bestellen()

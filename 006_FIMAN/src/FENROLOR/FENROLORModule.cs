@@ -114,7 +114,7 @@ namespace FENROLOR
                                         FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].POS_KONTENPLAN = Helper.ConvertToInteger(LStr_Buffer);
 
                                         LStr_Buffer = MyReader.ReadLine();
-                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECH1 = Help.ConvertToBoolean(LStr_Buffer);
+                                        FIMANKontenplan.T_BilanzGliederung_Art[LInt_I, LInt_B].BERECH1 = FIMAN.Help.ConvertToBoolean(LStr_Buffer);
                                     }
                                 }
                             }

@@ -1,0 +1,46 @@
+using System.IO;
+using FIMAN;
+using Xunit;
+
+namespace FIMAN.Tests
+{
+    // Börse heute: the intraday favourite lists are saved to FavoritenWerte, counted per list and loaded
+    // back into their slots; a save replaces what was stored before.
+    public class KursWertTests
+    {
+        [Fact]
+        public void FavoritenSpeichernZaehlenUndLaden()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
+            Directory.CreateDirectory(dir);
+            try
+            {
+                var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
+                var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
+                Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
+                Assert.True(FIMANCreateDatenbank.Datenbank_Check(server, true, "24.04.22.2061", "Test", mandant, "2024"));
+
+                var listen = new KursWert[101, 6];
+                listen[1, 2] = new KursWert { AKTIE = "Allianz", WKN = "840400", WAEHRUNG = "EUR", KURSCLOSE = 250.5 };
+                listen[2, 2] = new KursWert { AKTIE = "BASF", WKN = "BASF11" };
+                Assert.True(KursWert.SaveAs(listen, server, mandant));
+                Assert.Equal(2, KursWert.Intraday_Listen_MengenAbfrage(2, server, mandant));
+                Assert.Equal(0, KursWert.Intraday_Listen_MengenAbfrage(0, server, mandant));
+
+                var geladen = KursWert.LoadFrom(new KursWert[101, 6], server, mandant);
+                Assert.Equal("840400", geladen[1, 2].WKN);
+                Assert.Equal(250.5, geladen[1, 2].KURSCLOSE);
+                Assert.Equal("BASF", geladen[2, 2].AKTIE);
+                Assert.Null(geladen[1, 0]);
+
+                listen[2, 2] = null;
+                Assert.True(KursWert.SaveAs(listen, server, mandant));
+                Assert.Equal(1, KursWert.Intraday_Listen_MengenAbfrage(2, server, mandant));
+            }
+            finally
+            {
+                Directory.Delete(dir, true);
+            }
+        }
+    }
+}
