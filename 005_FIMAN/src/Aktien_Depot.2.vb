@@ -238,7 +238,7 @@ Partial Public Class Aktien_Depot
         ' existing GSQLServer is used by Auflisten below.
         If GBoo_Aktien_Anzeige = False Then
             Info_Zeile("DEBUG", "--- Aktien_Depot:AKTIEN_Datenbank_oeffnen/Load ---")
-            GSQLServer = AKTIEN_Datenbank_oeffnen(False, False, ENU_FORMMODULE.AktienKurse_verwalten4)
+            GSQLServer = AKTIEN_Datenbank_oeffnen(False, False, ENU_FORMMODULE.AktienKurse_verwalten4, False)
         End If
         ' Modul_beenden refuses to close the window while this flag is True, so every True set
         ' here needs its matching False.

@@ -77,7 +77,7 @@ Partial Public Class Aktien_Depot_Entwicklung
             Info_Zeile("DEBUG", "--- Aktien_Depot_Depotentwicklung:AKTIEN_Datenbank_oeffnen/Depot_Berechnung ---")
             ' The database is opened here only when GBoo_Aktien_Anzeige is False. Otherwise the
             ' passed LSQLServer is used.
-            LSQLServer = AKTIEN_Datenbank_oeffnen(False, False, ENU_FORMMODULE.AktienKurse_verwalten4)
+            LSQLServer = AKTIEN_Datenbank_oeffnen(False, False, ENU_FORMMODULE.AktienKurse_verwalten4, False)
         End If
 
         Dim LStr_DatumDepot As String

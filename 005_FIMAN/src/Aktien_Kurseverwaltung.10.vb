@@ -332,4 +332,100 @@ Partial Public Class Aktien_Kurseverwaltung
 
     End Sub
 
+    Public Sub FarbenFestlegen()
+        Me.DoubleBuffered = True
+        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Standard)
+        FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Standard)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the share (or category) picked in the list: its master data, the quick info and the
+    ''' list of the tab that is open. Names not found among the shares are categories.
+    ''' </summary>
+    Private Sub LbAktienliste_Click(sender As Object, e As EventArgs) Handles LbAktienliste.Click
+        If LbAktienliste.SelectedIndex < 0 Then Exit Sub
+
+        BitteWarten_Anzeigen(True)
+        Try
+            MStr_Aktiename_Kurse = Helper.Trim(LbAktienliste.Text)
+            Dim LAktie As New FIMANAktienName
+            If LAktie.ReadAktie(MStr_Aktiename_Kurse, GSQLServer, GMandant) Then
+                MAktienName = LAktie
+                MStr_Aktiename_Info = MStr_Aktiename_Kurse
+                MStr_Aktiename_KurseNummer = CStr(LAktie.NR)
+                Aktien_Modul.GStr_Aktien_Chart_Name = MStr_Aktiename_Kurse
+                Aktien_Modul.GStr_Aktien_Chart_Nummer = MStr_Aktiename_KurseNummer
+                For Each Seite As TabPage In TcKursverwaltung.TabPages
+                    Seite.Enabled = True
+                Next
+                TxtAktie.Enabled = True
+                LblKategorie.Visible = False
+                lblGesellschaft.Visible = True
+
+                Darstellen_AKTIEN(LAktie, GSQLServer)
+                SchnellInfos_anzeigen(LAktie)
+
+                Select Case TcKursverwaltung.SelectedTab.Name
+                    Case TpHistorischeKurse.Name
+                        Liste_füllen_AKTIENKURSE(LAktie, True, chaHistory, dtpZeitraumVon.Value.ToOADate, dtpZeitraumBis.Value.ToOADate, True)
+                    Case TpNachrichten.Name
+                        Liste_füllen_Nachrichten(LvNews)
+                    Case TpNotizen.Name
+                        Liste_füllen_AKTIENINFO(GSQLServer)
+                    Case TpKGV.Name
+                        Liste_füllen_KGV(GSQLServer, MStr_Aktiename_Kurse, txtWKN.Text, txtISIN.Text, txtTicker.Text)
+                    Case TpBoerseHeute.Name
+                        BoerseHeute_heute(LAktie, GSQLServer)
+                    Case TpBeteiligungen.Name
+                        Beteiligungen_anzeigen()
+                    Case TpLinks.Name
+                        Links_anzeigen(LAktie, GSQLServer)
+                    Case TpVotum.Name
+                        Votum_auflisten(GSQLServer)
+                    Case TpEntwicklung.Name
+                        Darstellen_Entwicklung()
+                    Case TpDividende.Name
+                        Dividende_auflisten(LAktie, GSQLServer)
+                    Case TpVerknuepfungen.Name
+                        VerknuepfungenZu_auflisten(LAktie, GSQLServer)
+                End Select
+            Else
+                Kategorien_auflisten(GSQLServer, MStr_Aktiename_Kurse)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Aktien_Kurseverwaltung:LbAktienliste_Click", ex, ex.Message, True, True)
+        End Try
+        BitteWarten_Anzeigen(False)
+    End Sub
+
+    ''' <summary>
+    ''' Enter in the list picks the marked entry, as a click does.
+    ''' </summary>
+    Private Sub LbAktienliste_KeyPress(sender As Object, e As KeyPressEventArgs) Handles LbAktienliste.KeyPress
+        If Asc(e.KeyChar) = 13 Then LbAktienliste_Click(sender, e)
+    End Sub
+
+    ''' <summary>
+    ''' Saves the column widths under the keys Load reads them from, and the window position when
+    ''' the form is not shown as a tab.
+    ''' </summary>
+    Private Sub Aktien_Kurseverwaltung_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        SpaltenBreite_speichern_Tabelle("Kursverwaltung", LvKursliste)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungKGV", LvKGV)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungBeteiligungen", LvBeteiligungen)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungAnteilseigner", LvAnteilseigner)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungEntwicklungen", LvEntwicklungen)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungSchnellNews", LvSchnellNews)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungNews", LvNews)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungDividende", LvDividende)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungVerknuepfungenZu", LvVerknuepfungenZu)
+        SpaltenBreite_speichern_Tabelle("KursverwaltungVerknuepfungenIn", LvVerknuepfungenIn)
+        If GBoo_FensterMDIDarstellung_Kursverwaltung = True Then
+            Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
+        Else
+            Fenster_Koordinaten_speichern("Kursverwaltung", Me)
+        End If
+        GBoo_Offen_Aktien_Kurseverwaltung = False
+    End Sub
+
 End Class

@@ -252,6 +252,7 @@ Partial Public Class Hauptmenue_MDIForm
 
     End Sub
 
+    Private l As String = ""
     Private Sub ShowToolTip_MouseOverHandler(sender As Object, e As MouseEventArgs)
 
         'anzeige nur einmal je Steuerelement 

@@ -41,15 +41,18 @@ namespace System.Data.SqlServerCe
 
         static readonly Regex Identity = new Regex(@"\bINT\s+IDENTITY\s*\(\s*\d+\s*,\s*\d+\s*\)(\s+PRIMARY\s+KEY)?", RegexOptions.IgnoreCase);
         static readonly Regex Top = new Regex(@"^(\s*SELECT\s+)TOP\s*\(?\s*(\d+)\s*\)?\s", RegexOptions.IgnoreCase);
-        static readonly Regex Concat = new Regex(@"\)\s*\+\s*(?=COALESCE\s*\()", RegexOptions.IgnoreCase);
+        static readonly Regex IsNull = new Regex(@"\bISNULL\s*\(", RegexOptions.IgnoreCase);
+        static readonly Regex Concat = new Regex(@"\)\s*\+\s*(?=(COALESCE|IFNULL)\s*\()", RegexOptions.IgnoreCase);
         static readonly Regex NoOp = new Regex(@"^\s*(ALTER\s+TABLE\s+\S+\s+ALTER\s+COLUMN\b|DBCC\s+SHRINKFILE\b)", RegexOptions.IgnoreCase);
 
-        /// <summary>The SQLite text of a T-SQL statement; null where SQLite has nothing to do (ALTER COLUMN, DBCC SHRINKFILE).</summary>
+        /// <summary>The SQLite text of a T-SQL statement; null where SQLite has nothing to do (ALTER COLUMN,
+        /// DBCC SHRINKFILE). ISNULL(a, b) is IFNULL, and "+" between such calls joins text.</summary>
         internal static string Rewrite(string sql)
         {
             if (sql == null || NoOp.IsMatch(sql)) return null;
             sql = Identity.Replace(sql, "INTEGER PRIMARY KEY AUTOINCREMENT");
             sql = Regex.Replace(sql, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase);
+            sql = IsNull.Replace(sql, "IFNULL(");
             sql = Concat.Replace(sql, ") || ");
             Match top = Top.Match(sql);
             if (top.Success)
