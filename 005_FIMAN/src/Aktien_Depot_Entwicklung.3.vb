@@ -430,7 +430,7 @@ Partial Public Class Aktien_Depot_Entwicklung
                 End If
 
                 'Depotwerte berechnen und auflisten
-                AktienDepotWerte_auflisten(Aktien_Depot_Limits.chaDepotuebersicht, Aktien_Depot_Limits.LvZusammenfassung, Aktien_Depot_Limits.LvLimits, Aktien_Depot_Limits.tcAuflistungen, LBoo_SummenDarstellung)
+                AktienDepotWerte_auflisten(Aktien_Depot_Limits.chaDepotuebersicht, Aktien_Depot_Limits.LvZusammenfassung, Aktien_Depot_Limits.LvLimits, Aktien_Depot_Limits.tcAuflistungen, LBoo_SummenDarstellung, 0)
 
                 'zuviel checken der zahlen  100% überzeugt sein....
                 Bestände_speichern()

@@ -533,3 +533,13 @@ Partial Module Aktien_Modul
       End If
     End Sub
   End Module
+
+Partial Module Aktien_Modul
+    ''' <summary>
+    ''' True when prices in this currency are shown converted, that is when its factor to the
+    ''' display currency (WaehrungsFaktor) is not 1.
+    ''' </summary>
+    Public Function WaehrungsanzeigeFaktor(ByVal LStr_Waehrung As String) As Boolean
+        Return WaehrungsFaktor(LStr_Waehrung) <> 1
+    End Function
+End Module

@@ -47,7 +47,7 @@ Public Class DividendeDownload
                                 End If
                             Next
                             Dim Datum As String = Now.ToOADate.ToString
-                            Aktien_Modul.Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "AktienDividendeV1", Datum, True, LSQLServer)
+                            Aktien_Modul.Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "AktienDividendeV1", Datum, True, LSQLServer, 2)
                             Dim bo As Integer = INIFile.Schreiben("Aktien", "AktienDividendeDownload_Max", IDMax, 0)
                         End If
                     Else

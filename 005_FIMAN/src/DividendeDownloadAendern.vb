@@ -81,7 +81,7 @@ Public Class DividendeDownloadAendern
                                 Dim Datum As String = Now.ToOADate.ToString
                                 ' Kept under its own key, apart from the add routine's
                                 ' "AktienDividendeV1".
-                                Aktien_Modul.Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "AktienDividendeV1aendern", Datum, True, LSQLServer)
+                                Aktien_Modul.Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "AktienDividendeV1aendern", Datum, True, LSQLServer, 2)
                                 Dim bo As Integer = INIFile.Schreiben("Aktien", "AktienDividendeDownloadAendern_Max", IDMax, 0)
                             End If
                         End If

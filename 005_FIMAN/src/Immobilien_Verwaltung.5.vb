@@ -573,7 +573,7 @@ Partial Public Class Immobilien_Verwaltung
     End Sub
 
 
-    Private Sub Einnahmen_hinzufuegen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Einnahmen_hinzufuegen(ByVal LSQLServer As SQLDatenbank)
 
         TxtEinnahmenMieter.Refresh()
 
@@ -592,7 +592,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Einnahmen_aendern(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Einnahmen_aendern(ByVal LSQLServer As SQLDatenbank)
 
         TxtEinnahmenMieter.Refresh()
 
@@ -609,7 +609,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Einnahmen_loeschen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Einnahmen_loeschen(ByVal LSQLServer As SQLDatenbank)
 
         Dim Result As Integer
         Dim MLng_ID As Long
@@ -680,7 +680,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Ausgaben_loeschen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Ausgaben_loeschen(ByVal LSQLServer As SQLDatenbank)
 
         Dim Result As Integer
         Dim MLng_ID As Long
@@ -711,7 +711,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Ausgaben_aendern(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Ausgaben_aendern(ByVal LSQLServer As SQLDatenbank)
 
         TxtAusgabeAdresse.Refresh()
 
@@ -728,7 +728,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Ausgaben_hinzufuegen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Ausgaben_hinzufuegen(ByVal LSQLServer As SQLDatenbank)
 
         TxtAusgabeAdresse.Refresh()
 
@@ -793,7 +793,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Stammdaten_loeschen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Stammdaten_loeschen(ByVal LSQLServer As SQLDatenbank)
 
         Dim Result As Integer
         Dim erfolg As Boolean
@@ -955,7 +955,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Anschaffungen_loeschen(ByVal LSQLServer As FIMANFassade.SQLDatenbank)
+    Private Sub Anschaffungen_loeschen(ByVal LSQLServer As SQLDatenbank)
 
         Dim Result As Integer
         Dim MLng_ID As Long

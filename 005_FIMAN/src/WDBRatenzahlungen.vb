@@ -286,7 +286,7 @@ Public Class WDBRatenzahlungen
         End Try
 
     End Sub
-    Public Sub CreateDataTable_Ratenzahlung(ByVal LStr_SQL_Text As String, ByVal LSQLServer As FIMANKonstante.SQLDatenbank)
+    Public Sub CreateDataTable_Ratenzahlung(ByVal LStr_SQL_Text As String, ByVal LSQLServer As SQLDatenbank)
         Dim IlstItem As ListViewItem
         ' The calculation flag stays set while the list is rebuilt and is cleared even after an
         ' error.

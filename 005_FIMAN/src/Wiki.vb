@@ -41,7 +41,7 @@ Public Class Wiki
     ' Every window shares the main menu, so on each activation this restores its own button set
     ' from the mode remembered in MBoo_AenderungsModus.
     Wiki_SetMode(MBoo_AenderungsModus)
-    Call Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strWiki, Modul_Start.Modul.Wiki, True, pForm, tp)
+    Call Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strWiki, Modul.Wiki, True, pForm, tp)
   End Sub
   '*******************************************************************************************************
   Sub Wiki_SetMode(ByVal LBoo_AenderungsModus As Boolean)

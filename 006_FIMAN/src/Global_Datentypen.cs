@@ -79,7 +79,24 @@ public enum Modul
     FTP_Hauptmenue = 70,
     Mandanten_anlegen = 71,
     Mandanten_auswaehlen = 72,
-    EXTRAS_Wiki = 73
+    EXTRAS_Wiki = 73,
+    // The names the Visual Basic program uses: each stands for the module of the same number above.
+    // FIBU is what both Eröffnungsbilanz and Bilanzverhältnisse pass; it counts as the EBK. Internet, passed
+    // by both browsers, counts as the WebView browser.
+    OPD_Modul = 1, mOPD = 1, Monatsabschluß_Modul = 2, KONTENPLAN_Modul = 3, KONTOAUSZUG_Modul = 4, Journal_Modul = 5, FIBUJournal = 5,
+    SALDENLISTEN_Modul = 6, Salden = 6, TERMINE_Modul = 7, Termine = 7, VORBUCHUNG_Modul = 8, Module_Vorbuchungen = 8, AFA_LISTE_Modul = 9, AFA = 9,
+    STATISTIKEN_Modul = 10, Statistik = 10, KONTENVERGLEICH_Modul = 11, Kontenvergleich = 11, VERMÖGENSSPIEGEL_MODUL = 12, VERM = 12,
+    OPK_Modul = 14, Offene_Posten = 14, STAMMDATEN_Modul = 15, Stammdaten = 15, BUDGET_Modul = 16, ERFOLGSKONTEN_MODUL = 17, KONTENPLAN_ERSTELLEN = 18,
+    BILANZ_VERHÄLTNISSE = 19, ONLINE_BANKING = 20, Banking = 20, BUCHEN = 21, Buchen_Eingabe_Modul = 21, Kassenbuch = 22, Kassenbuch_Form = 22,
+    Analyse_Konto_Zuordnung = 23, BANKING_DB = 24, Message = 24, GESAMTÜBERSICHT_ERFOLGSKONTEN = 25, ROHBILANZ_GRAFIK = 26, EBK = 27, FIBU = 27,
+    KontenDetailsAnzeigen = 29, Kontendeatil = 29, WIRTSCHAFTSDATENBANK = 30, BUDGETPLANUNG = 31, SBK = 32, INTERNETAPP = 33, Browser_WebApp = 34, Internet = 34,
+    CHART = 35, BOERSE = 36, Auf_einen_Blick = 37, AufEinenBlick = 37, TIPPS = 38, TippsUndNews = 38, Offset_Monat = 39, UMSATZ_S = 40, UST_Voranmeldung = 41,
+    Aktien_Depot = 42, Depotverwaltung = 42, Kurse_einlesen = 43, Kurse = 43, Immobilien_Modul = 44, Fahrzeuge_Modul = 45, PRGINI_Fahrzeug_Verwaltung = 45,
+    STAND_ERFOLGSKONTEN = 46, Monatsabschluß_Grafik = 47, News_intraday = 48, News_Liste = 49, Aktiendepot_Limits = 50, Depot = 50,
+    Vergleich_Chart = 51, ModulChart_Kursvergleich = 51, Bilanzkennzahlen = 52, Buchhaltung = 52, Schlussbilanz = 53, Wachstumswerte = 54,
+    OrderEingabe = 55, Weltkarte = 56, Boersen_Globus = 56, BuchenAssi = 57, Bankkonten = 58, ScriptEditor = 59, Aktien_Kursliste = 60,
+    const_Modul_Kurslisten = 60, InternetUpdates_Ribbon = 61, KI = 62, Einstellungen_Ribbon = 63, Einstellungen = 63, Logging_Ribbon = 64, Logging = 64,
+    Rentenübersicht = 65, MODUL_RentenUebersicht = 65, Rentenantrag = 66, Renten = 66, Lager_Modul = 67, Wiki = 73
 }
 /// <summary>
 /// beenden = 0 is also what default(Auswahl) yields.
@@ -108,7 +125,56 @@ public enum Auswahl
     Drucken = 19,
     Aktualisieren = 20,
     Assistent = 21,
-    Grafik = 22
+    Grafik = 22,
+    // The ribbon buttons send E0EXIT to E22GRAFIK; each module reads the number under names of its own.
+    E0EXIT = 0, E1NEU = 1, E2HINZUFUEGEN = 2, E3AENDERN = 3, E4LOESCHEN = 4, E5LVSOFORTANZEIGE = 5,
+    E6LVDETAILANZEIGE = 6, E7LVABSCHLUSSANZEIGE = 7, E8LVOHNEABSCHLUSSANZEIGE = 8, E9LVMITSALDENANZEIGE = 9,
+    E10LVOHNESALDENANZEIGE = 10, E11LVKONTOAUSZUGANZEIGE = 11, E12LVSACHKONTENBUECHER = 12,
+    E13LVJAHRSUEBERSICHT = 13, E14LVMONATSUEBERSICHT = 14, E15LVQUARTALSANZEIGE = 15, E16LVSAHLWERT = 16,
+    E17EINSTELLUNGEN = 17, E18HELP = 18, E19DRUCKEN = 19, E20AKTUALISIEREN = 20, E21ASSISTENT = 21,
+    E22GRAFIK = 22,
+    // Module names whose number the order of the cases in the Visual Basic evaluations fixes.
+    Aktien_Modul_beenden = 0, Close = 0, Programm_Reiter_Beenden = 0, Programmende = 0, Programmstart = 0,
+    Schließen = 0, Verlassen = 0, WikiBeenden = 0, KontenVergleichEditNeu = 1, Neueingabe = 1, NeuO = 1,
+    VorbuchungNeu = 1, Wiki_Neu = 1, Hinzufuegen = 2, HinzufügenO = 2, KontenVergleichEditHinzufügen = 2,
+    Neuanlegen = 2, VorbuchungZufuegen = 2, Wiki_Hinzufügen = 2, Aendern = 3, Editieren = 3,
+    KontenVergleichEditÄndern = 3, VorbuchungAendern = 3, Wiki_Ändern = 3, ÄndernO = 3,
+    KontenVergleichEditLöschen = 4, KontoLoeschen = 4, Loeschen = 4, LöschenO = 4, VorbuchungLoeschen = 4,
+    Wiki_Löschen = 4, KontoAnlegen = 5, KontoInfo = 5, KontoZeigen = 5, Suchen = 5, SaldenSummenZeigen = 6,
+    Vermoegensspiegel = 7, SaldenNeuberechnen = 8, Speichern = 9, Offline_Hilfe = 18, OffLineHilfe = 18,
+    aktualis = 20, Hilfe_Assistent = 21, HilfeAssistent = 21,
+    // Module names whose number nothing in the code fixes: no ribbon button sends them, so their cases do
+    // nothing when clicked.
+    Abbruch = 100, AktualisierenO = 101, Allgemein = 102, Anbieter = 103, Anlagendeckung = 104,
+    Anmeldung = 105, Anzeige_aktualisieren = 106, AnzeigeGrafik = 107, Auflisten = 108, Ausdrucken = 109,
+    Berechnen = 110, Berechnen_Alle = 111, Berechnen_Push = 112, Berechnen_Workstation = 113,
+    BudgetGesamtuebersicht = 114, BudgetGleichsetzen = 115, BudgetLoeschen = 116, BudgetPlanungGrafik = 117,
+    BudgetSpeichernLaden = 118, BudgetVergleichen = 119, CashFlow = 120, Chart_aufrufen = 121,
+    ChartsListe = 122, CopyZwischenablage = 123, DarstellungEntwicklung = 124, Datenbank = 125,
+    Depotauszug = 126, Dividenden = 127, Drucken_Druckansicht = 128, DTA = 129, EBK_abschliessen = 130,
+    EBK_Assstent = 131, EBK_Drucken = 132, EBK_neu = 133, EBK_neues_Konto = 134,
+    EBK_nur_Einzelbuchung_durchfühnrem = 135, Einstellungen_aufrufen = 136, EXCEL_vorbereiten_Tab = 137,
+    Favoriten_berechnen = 138, FIMANAssistent = 139, Formular = 140, GesamtÜbersichtErfolgskonten = 141,
+    GrafikErfolgskonten = 142, Halt = 143, Hilfe_Assistent_Dialog = 144, Hilfe_Halbjahr = 145,
+    Hilfe_Hilfeassistent = 146, Hilfe_Inhalt = 147, Hilfe_Kontext = 148, Hilfe_Monat = 149,
+    Hilfe_neuen_Bericht_Anlegen = 150, Hilfe_Offline = 151, Hilfe_Offline_Hilfe = 152, Hilfe_Online = 153,
+    Hilfe_Quartal = 154, Importieren = 155, Info = 156, Infos = 157, InternetEinstellungen = 158,
+    journal = 159, Kategorien = 160, KaufVerkauf = 161, KIChat = 162, KontenplanExport = 163,
+    KontenplanSortieren = 164, KontenPlanStruktur = 165, Kontoauszug = 166, kontoauszugsgrafik = 167,
+    KontoKopieren = 168, KontoMarkiert = 169, KontoSuchen = 170, KursChartsÖffnen = 171,
+    Kurse_aktualisieren = 172, Kurse_einrichten = 173, Laden = 174, Letzter_Auszug = 175, Liquidität = 176,
+    Liste_bearbeiten = 177, Liste_drucken = 178, Mustereintraege = 179, NeueEingabe = 180, News_aendern = 181,
+    News_auflisten_Abfrage = 182, News_aufrufen = 183, News_Einstellungen = 184, News_loeschen = 185,
+    News_neu = 186, News_suchen = 187, News_wird_abgerufen = 188, NewsGemeldet = 189, NewsMelden = 190,
+    NotizenAendern = 191, Offline_Hilfe_anzeigen = 192, OK = 193, ProfiCHarts = 194, Protokoll = 195,
+    Reiter_Einstellungen_Programm = 196, Reiter_File_Drucken = 197, Reiter_File_Laden = 198,
+    Reiter_File_Loeschen = 199, Reiter_File_Neu = 200, Reiter_File_Oeffnen = 201, Reiter_File_Speichern = 202,
+    Reiter_File_Suchen_Finden = 203, Reiter_Hilfe_Hilfe = 204, Reiter_Info_Assistenten = 205,
+    Reiter_Info_Ausdruck = 206, Rentabilität = 207, Sortierung = 208, Splitting = 209, StandardBreiten = 210,
+    Stapelbuchungen = 211, Uebersicht = 212, Ueberweisung_durchfuehren = 213, Ueberweisungen_ausfuehren = 214,
+    Umsatztext = 215, VorbuchenAusfuehren = 216, VorbuchungenEinstellungen = 217, VotumGemeldet = 218,
+    Wachstumswerte = 219, WebHilfe = 220, Werteingabe = 221, Wirtschaftlichkeit = 222, zuruecksetzen = 223,
+    Zwischenspeichern = 224, Öffnen = 225, ÜbersichtObersicht = 226
 }
 public enum Suchmuster
 {

@@ -644,11 +644,11 @@ Public Class DravenoMANager_Form
             Dim Start_zeile As String
             ' The result is Anrede, then Nachname and Vorname on one line, then Titel, then
             ' Straße, a blank line, and PLZ and Ort on the last line.
-            Start_zeile = Text1(1).Text & Chr$(13)
+            Start_zeile = Text1(1).Text & Chr(13)
             Start_zeile &= Text1(2).Text & " "
-            Start_zeile &= Text1(3).Text & Chr$(13)
-            Start_zeile &= Text1(4).Text & Chr$(13)
-            Start_zeile &= Text1(5).Text & Chr$(13) & Chr$(13)
+            Start_zeile &= Text1(3).Text & Chr(13)
+            Start_zeile &= Text1(4).Text & Chr(13)
+            Start_zeile &= Text1(5).Text & Chr(13) & Chr(13)
             Start_zeile &= Text1(6).Text & " "
             Start_zeile &= Text1(7).Text
 

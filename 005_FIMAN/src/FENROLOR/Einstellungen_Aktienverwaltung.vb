@@ -37,11 +37,11 @@ Public Class Einstellungen_Aktienverwaltung
 
         ' Kurse starten beim Start bei Ansicht der Grafik
         '-----------------------------
-        Kursverwaltung_Schnellanzeige_Chart = CbSchnellChart.Checked
+        FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart = CbSchnellChart.Checked
 
         ' News starten beim Start bei Ansicht der Grafik
         '-----------------------------
-        Kursverwaltung_Schnellanzeige_News = CbSchnellNachrichten.Checked
+        FIMANAktienName.Kursverwaltung_Schnellanzeige_News = CbSchnellNachrichten.Checked
 
         ' Datenbank überprüfen
         ' ------------------------------
@@ -115,8 +115,8 @@ Public Class Einstellungen_Aktienverwaltung
             Text1.Text = Zahlformat(GDou_Spekulationsteuer_Satz, ZAHLFORMAT_ART.Dezimal_0_Stellen, True, False, 0)
 
             CbKurslistenNichtLoeschen.Checked = GBoo_KursListen_Nicht_Loeschen
-            CbSchnellChart.Checked = Kursverwaltung_Schnellanzeige_Chart
-            CbSchnellNachrichten.Checked = Kursverwaltung_Schnellanzeige_News
+            CbSchnellChart.Checked = FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart
+            CbSchnellNachrichten.Checked = FIMANAktienName.Kursverwaltung_Schnellanzeige_News
             CbDatenbankBeiStartNichtPruefen.Checked = GBoo_AktienDatenbank_beiStart_geprueft_Datenfelder1
 
             chkUhrzeitNews.Checked = GBoo_AktienNews_UhrzeitDarstellen

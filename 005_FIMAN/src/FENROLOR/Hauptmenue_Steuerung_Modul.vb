@@ -26,7 +26,7 @@ Module Hauptmenue_Steuerung_Modul
             pForm.AddTabPage(tp)
             Return pForm
         Catch ex As Exception
-            FIMANFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Programmname(), "ERROR", "TabSteuerung", ex, ex.Message, True, True, False)
+            FIMANFehler.Anzeige(Hauptmenue_MDIForm.NotifyIcon1, Konstanten.Programmname(), "ERROR", "TabSteuerung", ex, ex.Message, True, True, False)
         End Try
         ' Reached only after an exception. TabSteuerungRefresh and TabSteuerungRemove skip a
         ' Nothing form, so passing this result on does not throw there.
@@ -60,7 +60,7 @@ Module Hauptmenue_Steuerung_Modul
     ''' </summary>
     Public Function Modulaufruf_Hauptmenue_MDIForm_FormClosing() As Boolean
         '---------------------------------------------------------------------------------------------------------------
-        GBoo_Programm_Ende_Option = INI.Read("Allgemein", "Programm_Ende_Option", False, INI.INIPROFIL.Benutzer, GMandant)
+        GBoo_Programm_Ende_Option = INI.Read("Allgemein", "Programm_Ende_Option", False, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, GMandant)
         ' When GInt_AbSchluss is 2, every path that returns False first announces the open EBK and
         ' saves it for GStr_BuchungsJahr.
         If GInt_AbSchluss <> 2 Then
@@ -97,7 +97,7 @@ Module Hauptmenue_Steuerung_Modul
             End If
         End If
         ' The setting is written back on every path, after the dialog has closed.
-        Dim intErg As Integer = INI.Write("Allgemein", "Programm_Ende_Option", GBoo_Programm_Ende_Option, INI.INIPROFIL.Benutzer, GMandant)
+        Dim intErg As Integer = INI.Write("Allgemein", "Programm_Ende_Option", GBoo_Programm_Ende_Option, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, GMandant)
 
     End Function
     ''' <summary>

@@ -1,0 +1,35 @@
+Imports System.IO
+Imports FIMAN
+
+' Bankleitzahlen: rows written into a fresh database are found again by bank code and by BIC.
+Public Class BankLeitZahlenTests
+
+    <Fact>
+    Public Sub SucheNachBLZUndBIC()
+        Dim Verzeichnis As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        Directory.CreateDirectory(Verzeichnis)
+        Try
+            Dim Server As New SQLDatenbank With {.SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, .Zugriffsart = ENUM_DB.SQLCompact, .DateiPfad = Verzeichnis, .Dateiname = "FIMAN"}
+            Dim Mandant As New FIMANMandant With {.Name = "Test", .Datenpfad = Verzeichnis, .Boot_EigeneDateien = Verzeichnis, .ProgrammName = "FIMANTest", .ProgrammNameZusatz = ""}
+            Assert.True(FIMANDatenbank.Create_DB_SQLCompact(Verzeichnis, "FIMAN", Server))
+            Assert.True(FIMANCreateDatenbank.Datenbank_Check(Server, True, "24.04.22.2061", "Test", Mandant, "2024"))
+            Bank(Server, Mandant, "10020030", "TESTDEBBXXX", "Testbank Berlin")
+            Bank(Server, Mandant, "20030040", "MUSTDEHHXXX", "Musterbank Hamburg")
+
+            Dim Suche As New FIMANBankleitzahlen
+            Assert.True(Suche.Find("20030040", 0, Server, Mandant))
+            Assert.Equal("Musterbank Hamburg", Suche.bzBezeichnung)
+            Assert.True(Suche.FindBIC("TESTDEBBXXX", Server, Mandant))
+            Assert.Equal("10020030", Suche.bzBLZ)
+            Assert.False(New FIMANBankleitzahlen().Find("99999999", 0, Server, Mandant))
+        Finally
+            Directory.Delete(Verzeichnis, True)
+        End Try
+    End Sub
+
+    Private Shared Sub Bank(Server As SQLDatenbank, Mandant As FIMANMandant, BLZ As String, BIC As String, Name As String)
+        Assert.True(New FIMANBankleitzahlen With {.bzBLZ = BLZ, .bzBIC = BIC, .bzBezeichnung = Name, .bzKurzbezeichnung = Name,
+            .bzPLZ = "10115", .bzOrt = "Berlin", .bzBTX_Kennung = "", .bzGUELTIGBIS = Date.Today}.Add(Server, Mandant))
+    End Sub
+
+End Class
