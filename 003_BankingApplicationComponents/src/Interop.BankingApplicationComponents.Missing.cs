@@ -77,7 +77,11 @@ namespace BankingApplicationComponents
         }
     }
 
-    public interface IBACSecurity { }
+    public interface IBACSecurity
+    {
+        [IndexerName("Parameter")]
+        string this[string sName] { get; set; }
+    }
     public interface IBACCardTerminal { }
     public interface IBACCardTerminal3 : IBACCardTerminal { }
 

@@ -4,7 +4,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Imports CalendarLibrary
 Imports WelbeMex
 Imports ObteNix
-Imports Interop.DDBACSWIFT
+Imports DDBACSWIFT
 Imports Microsoft.VisualBasic.Logging
 
 Partial Public Class Aktien_Kurseverwaltung

@@ -173,7 +173,7 @@ Partial Public Class Aktien_Kurseverwaltung
                 ' A row is removed if any one of the five keys matches: name, number, ISIN, WKN or
                 ' ticker. Single quotes are doubled in every value so they stay inside their
                 ' string literal.
-                Lstr_Sql = "Delete from AKTIENKURSE where (AKTIENFIRMA='" & Replace(Helper.Trim(LAktie.AKTIENFIRMA), "'", "''") & "' OR AKTIENFIRMA='" & Replace(Helper.Trim(LAktie.NR.ToString), "'", "''") & "' OR ISIN='" & Replace(Helper.Trim(LAktie.ISIN), "'", "''") & "' OR WKN='" & Replace(Helper.Trim(LAktie.WKN), "'", "''") & "' OR KUERZEL='" & Replace(Helper.Trim(LAktie.TICKER), "'", "''") & "' )" & "AND DATUM >=" & Lbln_DatumVon.ToString & " AND DATUM <=" & Lbln_DatumBis.ToString
+                Lstr_Sql = "Delete from AKTIENKURSE where (AKTIENFIRMA='" & Strings.Replace(Helper.Trim(LAktie.AKTIENFIRMA), "'", "''") & "' OR AKTIENFIRMA='" & Strings.Replace(Helper.Trim(LAktie.NR.ToString), "'", "''") & "' OR ISIN='" & Strings.Replace(Helper.Trim(LAktie.ISIN), "'", "''") & "' OR WKN='" & Strings.Replace(Helper.Trim(LAktie.WKN), "'", "''") & "' OR KUERZEL='" & Strings.Replace(Helper.Trim(LAktie.TICKER), "'", "''") & "' )" & "AND DATUM >=" & Lbln_DatumVon.ToString & " AND DATUM <=" & Lbln_DatumBis.ToString
                 FIMANDatenbank.Datenbank_Befehl(Lstr_Sql, LSQLServer, FIMANMandant.GMandant)
                 MBoo_Aktie_suchen = False
                 ' The list is rebuilt after the delete so removed prices disappear from the form.
@@ -605,7 +605,7 @@ Partial Public Class Aktien_Kurseverwaltung
         EinzelkursAnzeige()
         ' A number of zero or less shows a message instead of reading prices.
         If Llon_Nr > 0 Then
-            Lstr_Nr = Trim(Str(Llon_Nr))
+            Lstr_Nr = Strings.Trim(Str(Llon_Nr))
             Lstr_SQL = "Select * from AKTIENKURSE where nr=" + Lstr_Nr
             Dim Habe_Daten As New FIMANAktienKurs
             Dim Lbln_Datum As Double = 0

@@ -69,24 +69,4 @@ Module Aktien_Modul
         Uhrzeit = 1
     End Enum
 
-    ''' <summary>
-    ''' Opens the editor of the exchange opening hours (Einstellungen Intraday/Internet).
-    ''' </summary>
-    Public Sub BoersenOeffnungszeiten_aufrufen()
-        Aktien_Boersenzeiten.ShowDialog()
-    End Sub
-
-    ''' <summary>
-    ''' Fills the combo box with the stored exchange opening hours, each item carrying its Nr,
-    ''' and selects the one with Nr LInt_Nr.
-    ''' </summary>
-    Public Sub BoersenOeffnungszeiten_auflisten(Cbo As ComboBox, LInt_Nr As Integer)
-        Cbo.Items.Clear()
-        For Each LZeit As FIMANBoersenoeffnungszeit In FIMANBoersenoeffnungszeit.ReadListe(GSQLServer, GMandant)
-            Dim LItem As New ObteNix.ListBoxItem(LZeit.Name, LZeit.Nr)
-            Cbo.Items.Add(LItem)
-            If LZeit.Nr = LInt_Nr Then Cbo.SelectedItem = LItem
-        Next
-    End Sub
-
 End Module

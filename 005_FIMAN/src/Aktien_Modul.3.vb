@@ -602,7 +602,7 @@ Partial Module Aktien_Modul
     ''' </summary>
     Public Function Stelenexport(LStr_StelenPfad As String) As Boolean
         Try
-            Stelenexport = FIMANExportHTML.Export(FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt, FIMANDatenbank.GSQLServer, LStr_StelenPfad, FIMANMandant.GMandant)
+            Stelenexport = FENROLORExportHTML.Export(FIMANParameter.GKla_IntradayKurse_Favoriten_Inhalt, FIMANDatenbank.GSQLServer, LStr_StelenPfad, FIMANMandant.GMandant)
 
         Catch ex As Exception
             Fehler.Anzeige(Konstanten.ERROR_KZ, "Stelenexport", ex, ex.Message, True, True, False)

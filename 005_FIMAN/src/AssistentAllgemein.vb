@@ -64,10 +64,10 @@ Public Class AssistentAllgemein
     Public Sub FarbenFestlegen()
         Me.DoubleBuffered = True
         Me.Opacity = FIMANFarben.Opacity_auslesen
-        FIMANFarben.HintergrundAnpassungForm(Me, FIMANFarben.FormArt.Transparent)
+        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Transparent)
         lblInfo.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung
-        FIMANFarben.TitelAnpassung(txtModulName, FIMANFarben.FormArt.Transparent)
-        FIMANFarben.ButtonAnpassung(btnVerwenden, FIMANFarben.FormArt.Transparent, True)
+        FIMANFarben.TitelAnpassung(txtModulName, FormArt.Transparent)
+        FIMANFarben.ButtonAnpassung(btnVerwenden, FormArt.Transparent, True)
     End Sub
 
     Private Sub AktienDepot_Datenbank_Assistent_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load

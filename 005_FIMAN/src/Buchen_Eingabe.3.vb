@@ -201,12 +201,12 @@ Partial Public Class Buchen_Eingabe
 
                         LStr_Konto1a = KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Nummer
 
-                        LStr_Konto2a = GT_STEUERN(MInt_Steuer_Art).Konto
+                        LStr_Konto2a = FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).Konto
 
                         ' Extracts the tax share from a gross amount: amount × rate / (100 +
                         ' rate). For example, 119.00 at a rate of 19 gives 119 × 19 / 119 = 19.00,
                         ' and 100.00 at a rate of 7 gives about 6.54.
-                        LDou_Betrag1a = LDou_Betrag * GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + GT_STEUERN(MInt_Steuer_Art).SATZ)
+                        LDou_Betrag1a = LDou_Betrag * FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ)
                     End If
 
                     ' The credit account is checked only if the debit account exists. Otherwise no
@@ -222,9 +222,9 @@ Partial Public Class Buchen_Eingabe
 
                             ' When the credit account carries the tax flag, the tax account takes
                             ' the debit side. This swaps the roles set at 224/226.
-                            LStr_Konto1a = GT_STEUERN(MInt_Steuer_Art).Konto
+                            LStr_Konto1a = FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).Konto
 
-                            LDou_Betrag1a = LDou_Betrag * GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + GT_STEUERN(MInt_Steuer_Art).SATZ)
+                            LDou_Betrag1a = LDou_Betrag * FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ)
 
 
                         End If
@@ -534,13 +534,13 @@ Partial Public Class Buchen_Eingabe
 
                                             LStr_Konto1_1 = KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Nummer
 
-                                            LStr_Konto2_1 = GT_STEUERN(MInt_Steuer_Art).Konto
+                                            LStr_Konto2_1 = FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).Konto
 
                                             ' Uses the same gross-to-tax formula as the preview,
                                             ' so the preview and the posting show the same tax
                                             ' amount. For example, 119.00 at a rate of 19 gives
                                             ' 19.00.
-                                            LDou_Betrag_1 = LDou_BetragEB * GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + GT_STEUERN(MInt_Steuer_Art).SATZ)
+                                            LDou_Betrag_1 = LDou_BetragEB * FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ)
                                         End If
 
                                         If Kontopruefen(GStr_BuchungsJahr, Journal_DB1.HabenKontoEinzelbuchung_Erstellung) Then
@@ -554,8 +554,8 @@ Partial Public Class Buchen_Eingabe
 
                                                 LStr_Konto2_1 = KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Nummer
 
-                                                LStr_Konto1_1 = GT_STEUERN(MInt_Steuer_Art).Konto
-                                                LDou_Betrag_1 = LDou_BetragEB * GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + GT_STEUERN(MInt_Steuer_Art).SATZ)
+                                                LStr_Konto1_1 = FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).Konto
+                                                LDou_Betrag_1 = LDou_BetragEB * FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ / (100 + FIMANSteuer.GT_STEUERN(MInt_Steuer_Art).SATZ)
 
 
                                             End If
@@ -665,7 +665,7 @@ Partial Public Class Buchen_Eingabe
                             Dim LDateiname$
                             ' Documents are attached under the posting result I_1, so they are
                             ' stored with key 0 when posting returned 0.
-                            Dokumente_speichern(eQuelle.GLDT_Quelle_Buchung, I_1, LStr_Dokumente_Titel, LStr_Dokumente_Beschreibung, LStr_Dokumente_Link)
+                            Dokumente_speichern(eQuelle.Buchung, I_1, LStr_Dokumente_Titel, LStr_Dokumente_Beschreibung, LStr_Dokumente_Link)
 
                             ' Cleared after saving, so the next entry does not store the same
                             ' document again.
@@ -676,7 +676,7 @@ Partial Public Class Buchen_Eingabe
                             ' 627.
                             Dim Index As Integer = Get_Tag(LbVorbuchen)
 
-                            Dokumente_ausVorbuchen_speichern(eQuelle.GLDT_Quelle_Buchung, Index, I_1, MInt_Vorbuchung_gewaehlt)
+                            Dokumente_ausVorbuchen_speichern(eQuelle.Buchung, Index, I_1, MInt_Vorbuchung_gewaehlt)
 
                             ' Kept after every step that reads the form's controls.
                             Loeschen_nach_Click(pagEinzelbuchungen)

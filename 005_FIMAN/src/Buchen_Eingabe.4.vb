@@ -573,7 +573,7 @@ Partial Public Class Buchen_Eingabe
             List5.Items.Clear()
             List5.Items.Add("0-ohne")
             For I = 1 To 12
-                List5.Items.Add(Trim(I.ToString) & "-" & Trim(GT_STEUERN(I).TEXT1))
+                List5.Items.Add(Trim(I.ToString) & "-" & Trim(FIMANSteuer.GT_STEUERN(I).TEXT1))
             Next
             MBoo_AssistentAnzeigen = True
             MBoo_KontenplanAnzeigen = False

@@ -152,6 +152,61 @@ Partial Public Class Buchen_Eingabe
         ComboBox2_SelectedIndexChanged(sender, e)
     End Sub
 
+    ''' <summary>
+    ''' Soll side of ComboBox3_SelectedIndexChanged: name and old balance of the Soll account, and
+    ''' the open-item view for it.
+    ''' </summary>
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboKontoSollErstellung.SelectedIndexChanged
+        Try
+            Dim LStr_Waehrung As String = cboWaehrungEB.Text
+            If Kontopruefen(GStr_BuchungsJahr, CboKontoSollErstellung.Text) Then
+                LblKontoBeschreibungSoll.Text = KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Namen1
+                If SaldenListe_Summen_ermitteln(GStr_BuchungsJahr, GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse) Then
+                    LblKontostandSollAlt.Text = Helper.Zahlformat(T_SaldenListe_Saldo.SUMME_SOLL - T_SaldenListe_Saldo.SUMME_HABEN, ZAHLFORMAT_ART.Wahl, True, LStr_Waehrung, 2)
+                End If
+            Else
+                LblKontoBeschreibungSoll.Text = "?"
+            End If
+            Op_Anzeige_Soll(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse)
+        Catch ex As Exception
+            Anzeige("ERROR", "Buchen_Eingabe:cboSollkonto_SelectedIndexChanged", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Entering a field of the single booking selects its text, as a mouse click does.
+    ''' </summary>
+    Private Sub Einzelbuchung_GotFocus(sender As Object, e As EventArgs) Handles CboKontoHabenErstellung.GotFocus, CboKontoSollErstellung.GotFocus, Text3.GotFocus, txtBeleg.GotFocus, txtBetrag.GotFocus, txtText1.GotFocus, txtText2.GotFocus, txtText3.GotFocus
+        If TypeOf sender Is TextBox Then
+            DirectCast(sender, TextBox).SelectAll()
+        ElseIf TypeOf sender Is ComboBox Then
+            DirectCast(sender, ComboBox).SelectAll()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Leaving a field of the single booking, or picking a tax key, refreshes the preview.
+    ''' </summary>
+    Private Sub Einzelbuchung_LostFocus(sender As Object, e As EventArgs) Handles CboKontoHabenErstellung.LostFocus, CboKontoSollErstellung.LostFocus, Text3.LostFocus, dtpEinzelbuchungen.LostFocus, txtBeleg.LostFocus, txtBetrag.LostFocus, txtText1.LostFocus, txtText2.LostFocus, txtText3.LostFocus, List5.LostFocus, List5.Click
+        Buchung_Anzeigen()
+    End Sub
+
+    ''' <summary>
+    ''' The booking type buttons (Option1) set GInt_Buchungsart_Ist to their index.
+    ''' </summary>
+    Private Sub rbBuchungsart_Click(sender As Object, e As EventArgs) Handles rbBuchungsart0.Click, rbBuchungsart1.Click, rbBuchungsart2.Click, rbBuchungsart3.Click
+        GInt_Buchungsart_Ist = Option1.IndexOf(DirectCast(sender, RadioButton))
+        Buchung_Anzeigen()
+    End Sub
+
+    ''' <summary>
+    ''' The VAT buttons (Option3D1) set MInt_Umsatzsteuer_Art to their index.
+    ''' </summary>
+    Private Sub RadioButton_Click(sender As Object, e As EventArgs) Handles RadioButton1.Click, RadioButton2.Click
+        MInt_Umsatzsteuer_Art = Option3D1.IndexOf(DirectCast(sender, RadioButton))
+        Buchung_Anzeigen()
+    End Sub
+
 
     Private Sub TextBox3_MouseDown(sender As Object, e As MouseEventArgs) Handles txtBetrag.MouseDown
         txtBetrag.SelectAll()

@@ -50,11 +50,11 @@ Partial Public Class DB_Assistent_suchen
             ' Access mode is set from the format. Only the Express, local SQL Server and Compact
             ' formats have a creation branch further down.
             Case DatenbankFormat.SQLServerName_Express, DatenbankFormat.SQLServerName_lokal
-                FIMANDatenbank.GSQLServer.Zugriffsart = FIMANDB_Allgemein.ENUM_DB.SQL
+                FIMANDatenbank.GSQLServer.Zugriffsart = ENUM_DB.SQLSERVER
             Case DatenbankFormat.SQLServerName_Compact
-                FIMANDatenbank.GSQLServer.Zugriffsart = FIMANDB_Allgemein.ENUM_DB.SQLServerCompact
+                FIMANDatenbank.GSQLServer.Zugriffsart = ENUM_DB.SQLCompact
             Case DatenbankFormat.SQLServerName_FirebirdDb
-                FIMANDatenbank.GSQLServer.Zugriffsart = FIMANDB_Allgemein.ENUM_DB.Firebird
+                FIMANDatenbank.GSQLServer.Zugriffsart = ENUM_DB.NICHT_FESTGELEGT
         End Select
         ' ---------------------------------------------------------------------------------------------------------------------------------------
         Dim SQLServer As SQLDatenbank = FIMANDatenbank.GSQLServer

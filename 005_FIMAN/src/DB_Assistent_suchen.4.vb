@@ -12,13 +12,6 @@ Partial Public Class DB_Assistent_suchen
     ''' </summary>
     Private MInt_Seitennummer As Integer = 0
 
-#Region " Aren_Eigenschaften. "
-
-    Public Property anlegen() As Boolean
-    Public Property abbrechen() As Boolean
-
-#End Region
-
     Private Sub Button6_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnServerSuchen.Click
         Einstellungen_SQL_Server.anlegen = True
         Einstellungen_SQL_Server.ShowDialog()

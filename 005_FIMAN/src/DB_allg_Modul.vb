@@ -19,6 +19,12 @@ Module DB_allg_Modul
     Public Const Laenge_Kontoauszug_Text = 40
     Public GBoo_Datenbank_MDB_erstellen As Boolean
     Public GBoo_Datenbank_SQL_erstellen As Boolean
+    Public GBoo_Datenbank_DravenoMDB_erstellen As Boolean
+    Public GBoo_Datenbank_ImmobilienMDB_erstellen As Boolean
+    ''' <summary>The Access (MDB) formats under the names of the old format numbers.</summary>
+    Public Const DatenbankFormat_MDB1997 As DatenbankFormat = DatenbankFormat.Access97
+    Public Const DatenbankFormat_MDB2000 As DatenbankFormat = DatenbankFormat.Access
+    Public Const DatenbankFormat_MDB2003 As DatenbankFormat = DatenbankFormat.Access
     ''' <summary>
     ''' The values are fixed explicitly. VersionsCheckLesen uses the member name as its key, so
     ''' renaming a member changes which stored entry is read.
@@ -222,7 +228,7 @@ Module DB_allg_Modul
         Einstellungen_Datenbanken.Dateiname = GSQLServer.Dateiname
         ' ShowDialog is modal, so the values below are read only after the dialog has closed.
         Einstellungen_Datenbanken.ShowDialog()
-        If Einstellungen_Datenbanken.ButtonEnde = ButtonKlickArt.Button_Ok Then
+        If Einstellungen_Datenbanken.ButtonEnde = ButtonKlickArt.Ok Then
             GSQLServer.SQLDatenbankFormat = Einstellungen_Datenbanken.SQLDatenbankFormat
             GSQLServer.SQLServerDatabaseName = Einstellungen_Datenbanken.SQLServerDatabaseName
             GSQLServer.SQLServerintegrierteSicherheit = Einstellungen_Datenbanken.SQLServerintegrierteSicherheit

@@ -75,7 +75,7 @@ Partial Public Class Dauer_Buchungen
         Dim LngQuerverweis As Long = Get_Tag(LbUeberweisungen)
 
 
-        Call Dokumente_speichern(eQuelle.Überweisungen, LngQuerverweis, StrTitel, StrBeschreibung, StrLink)
+        Call Dokumente_speichern(eQuelle.DauerUeberweisung, LngQuerverweis, StrTitel, StrBeschreibung, StrLink)
 
         ' The title, description and link fields are cleared only after the save call returns. A
         ' second click would save whatever is then in the fields.
@@ -87,7 +87,7 @@ Partial Public Class Dauer_Buchungen
 
         ' The document id comes from the button's Tag, which is assigned outside this handler.
         ' ConvertToInteger turns the Object Tag into the id that is passed on.
-        Call Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehenUeberweisung.Tag), eQuelle.Überweisungen)
+        Call Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehenUeberweisung.Tag), eQuelle.DauerUeberweisung)
 
     End Sub
     '============================================================================================

@@ -23,7 +23,7 @@ Module Dokument_Modul
                     HelperModul.Info_Zeile("INFO", "Die Dokumente aus Vorbuchen wurden in die Buchung übernommen", "", False)
                 End If
             Case 2
-                Dim t_DoppelVorbuchenDokumentenListe As List(Of FIMANDokumente) = FIMANDokumente.ReadListe(LInt_VorbuchenNummer, eQuelle.DoppelVorbuchen, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                Dim t_DoppelVorbuchenDokumentenListe As List(Of FIMANDokumente) = FIMANDokumente.ReadListe(LInt_VorbuchenNummer, eQuelle.DoppelVorbuchung, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
                 If t_DoppelVorbuchenDokumentenListe.Count > 0 Then
                     For Each t_DoppelVorbuchenDokument In t_DoppelVorbuchenDokumentenListe
                         DokumenteLink_speichern(eQuelle.Buchung, LInt_JournalID, t_DoppelVorbuchenDokument.Titel, t_DoppelVorbuchenDokument.Beschreibung, t_DoppelVorbuchenDokument.Link, t_DoppelVorbuchenDokument.Dateiname)
@@ -55,7 +55,7 @@ Module Dokument_Modul
                     For Each t_DauerUeberweisung In t_DauerUeberweisungsListe
                         ' The target source here is Ueberweisungen, not Buchung, because the
                         ' records belong to the transfer.
-                        DokumenteLink_speichern(eQuelle.Ueberweisungen, LInt_UeberweisungsID, t_DauerUeberweisung.Titel, t_DauerUeberweisung.Beschreibung, t_DauerUeberweisung.Link, t_DauerUeberweisung.Dateiname)
+                        DokumenteLink_speichern(eQuelle.Ueberweisung, LInt_UeberweisungsID, t_DauerUeberweisung.Titel, t_DauerUeberweisung.Beschreibung, t_DauerUeberweisung.Link, t_DauerUeberweisung.Dateiname)
                     Next
                     HelperModul.Info_Zeile("INFO", "Die Dokumente aus Vorbuchen wurden in die Buchung übernommen", "", False)
                 End If

@@ -583,7 +583,7 @@ Partial Public Class EinkommensSteuer_Erklärung
                 If Not UcDokumentHinzufuegen.Visible Then
                     ' Source and id are set before the panel becomes visible, so a document added
                     ' from it is filed under this return and not the one shown last time.
-                    UcDokumentHinzufuegen.Quelle = eQuelle.Steuererklaerung
+                    UcDokumentHinzufuegen.Quelle = eQuelle.Einkommenssteuererklaerung
                     UcDokumentHinzufuegen.DokumentenlID = id
                     UcDokumentHinzufuegen.Visible = True
                     ' Brought to the front so the panel is not hidden behind the section panels of
@@ -610,7 +610,7 @@ Partial Public Class EinkommensSteuer_Erklärung
             If id > 0 Then
                 ' The selected return only decides whether this call happens. Which document opens
                 ' depends on the number held in the button's Tag, converted with ConvertToInteger.
-                Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehen.Tag), eQuelle.Steuererklaerung)
+                Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehen.Tag), eQuelle.Einkommenssteuererklaerung)
             Else
                 Info_Zeile("INFO", "Sie müssen erst eine Auswahl treffen.", "", False)
             End If

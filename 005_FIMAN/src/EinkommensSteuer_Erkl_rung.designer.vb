@@ -2446,7 +2446,7 @@ Partial Class EinkommensSteuer_Erklärung
         Me.UcDokumentHinzufuegen.DokumentenlID = CType(0,Long)
         resources.ApplyResources(Me.UcDokumentHinzufuegen, "UcDokumentHinzufuegen")
         Me.UcDokumentHinzufuegen.Name = "UcDokumentHinzufuegen"
-        Me.UcDokumentHinzufuegen.Quelle = FIMAN.eQuelle.KLEINANZEIGE
+        Me.UcDokumentHinzufuegen.Quelle = FIMAN.eQuelle.Einkommenssteuererklaerung
         Me.HelpProvider1.SetShowHelp(Me.UcDokumentHinzufuegen, CType(resources.GetObject("UcDokumentHinzufuegen.ShowHelp"),Boolean))
         '
         'EinkommensSteuer_Erklärung

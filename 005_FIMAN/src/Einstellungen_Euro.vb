@@ -45,6 +45,8 @@ Public Class Einstellungen_Euro
 
     End Sub
 
+    Private Const DEFTypeFormArtSub As FormArt = FormArt.Einstellungsdialog
+
     Sub FarbenFestlegen()
 
         Me.DoubleBuffered = True

@@ -198,13 +198,13 @@ Public Class Einstellungen_Oberfläche
     Private Sub rdtFensterLayout0_Click(sender As Object, e As EventArgs)
         Dim lo_int As Integer
 
-        lo_int = INIFile.Schreiben("Allgemein", "FensterLayout", 0, schreiben)
+        lo_int = INIFile.Schreiben("Allgemein", "FensterLayout", 0, INIFile.ENUM_INIPROFIL.LOKAL_0)
     End Sub
 
     Private Sub rdtFensterLayout1_Click(sender As Object, e As EventArgs)
         Dim lo_int As Integer
 
-        lo_int = INIFile.Schreiben("Allgemein", "FensterLayout", 1, schreiben)
+        lo_int = INIFile.Schreiben("Allgemein", "FensterLayout", 1, INIFile.ENUM_INIPROFIL.LOKAL_0)
     End Sub
 
     Private Sub Panel1_Paint(sender As Object, e As PaintEventArgs) Handles Panel1.Paint

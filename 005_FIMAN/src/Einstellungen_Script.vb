@@ -13,7 +13,7 @@ Public Class Einstellungen_Script
         FIMANFarben.ButtonAnpassung(Me.btnPfadSuche, 1, True)
         FIMANFarben.ButtonAnpassung(Me.btnUebernehmen, 1, True)
 
-        FIMANFarben.TextBoxAnpassung(Me.txtScriptFile, 1)
+        FIMANFarben.TextBoxAnpassung(Me.txtScriptFile, FormArt.Einstellungen)
 
     End Sub
 

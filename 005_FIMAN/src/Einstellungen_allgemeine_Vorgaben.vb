@@ -221,7 +221,7 @@ Public Class Einstellungen_allgemeine_Vorgaben
 
     Sub Offline_Hilfe_anzeigen()
 
-        Onlinehilfe_anzeigen(NameOf(ONLINE_HILFE_allgemeine_vorgaben))
+        Onlinehilfe_anzeigen("ONLINE_HILFE_allgemeine_vorgaben")
 
     End Sub
 #End Region

@@ -70,10 +70,10 @@ Partial Module FIBU_Modul
 
         ' Sets the global Mindestversion as a side effect, and BuchungsJahr_speichern later writes
         ' that value to record 43.
-        Mindestversion = Trim(Lesen_Datensatz_GrunddatenDB(LStr_Buchungsjahr, "KontoauszugVersion", "0", LSQLServer))
+        FIMANProgramm.Mindestversion = Trim(Lesen_Datensatz_GrunddatenDB(LStr_Buchungsjahr, "KontoauszugVersion", "0", LSQLServer))
         ' Only an empty value after trimming leads to a new entry (nurAendern False); any other
         ' value, including the default "0", updates the existing one.
-        If Mindestversion = "" Then
+        If FIMANProgramm.Mindestversion = "" Then
             Speichern_Datensatz_GrunddatenDB(LStr_Buchungsjahr, "MindestVersion", MeineVersion_FIBU, False, LSQLServer)
         Else
             Speichern_Datensatz_GrunddatenDB(LStr_Buchungsjahr, "MindestVersion", MeineVersion_FIBU, True, LSQLServer)
@@ -171,7 +171,7 @@ Partial Module FIBU_Modul
 
             ' This writes whatever the global Mindestversion holds, which is the value last read
             ' in Speichern_Datensatz_GrunddatenDB_Mindestversion, not the running version.
-            Speichern_Datensatz_Grunddaten(43, Mindestversion, GInt_Dateinummer_SpeicherOpen)
+            Speichern_Datensatz_Grunddaten(43, FIMANProgramm.Mindestversion, GInt_Dateinummer_SpeicherOpen)
 
             Unlock(GInt_Dateinummer_SpeicherOpen)
             FileClose(GInt_Dateinummer_SpeicherOpen)

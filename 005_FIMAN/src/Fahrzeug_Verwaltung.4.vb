@@ -86,7 +86,7 @@ Partial Public Class Fahrzeug_Verwaltung
             MBoo_AenderungsModus = True
             ' This has its own Try so that a failure here still lets the mode switch below run.
             Try
-                ' 13 is the document source for vehicles. It must match eQuelle._13_Fuhrpark in
+                ' 13 is the document source for vehicles. It must match eQuelle.Fuhrpark in
                 ' the save handler and the 13 passed when opening a document.
                 HelperModul.Dokument_ButtonAnzeige(BtnDokumentAnsehen, Fahrzeug.NR, 13, GSQLServer, FIMANMandant.GMandant)
             Catch ex As Exception
@@ -441,7 +441,7 @@ Partial Public Class Fahrzeug_Verwaltung
         ' are being edited.
         LLng_Empfänger_Nr = Helper.Get_Tag(LvFahrzeuge)
 
-        Dokumente_speichern(eQuelle._13_Fuhrpark, LLng_Empfänger_Nr, LStr_Titel, LStr_Beschreibung, LStr_Link)
+        Dokumente_speichern(eQuelle.Fuhrpark, LLng_Empfänger_Nr, LStr_Titel, LStr_Beschreibung, LStr_Link)
         Call Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
 
     End Sub

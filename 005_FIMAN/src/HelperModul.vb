@@ -367,6 +367,10 @@ Module HelperModul
         End If
         Return Nothing
     End Function
+    ''' <summary>The .NET runtime the program runs on, for the info box.</summary>
+    Public Function NetFramework() As String
+        Return System.Runtime.InteropServices.RuntimeInformation.FrameworkDescription & " (CLR " & Environment.Version.ToString() & ")"
+    End Function
     Public Sub Boot_Suche()
         Dim LStr_Pfad As String = ""
         Dim IEVersion As Version
@@ -414,6 +418,12 @@ Module HelperModul
     End Sub
     Public Sub Info_Zeile(LStr_ErrorStatus As String, LStr_Text1 As String, Optional LStr_Text2 As String = "", Optional LBoo_ZusatzZeile_anzeigen As Boolean = False)
         Hauptmenue_MDIForm.Info_Zeile(LStr_ErrorStatus, LStr_Text1, LStr_Text2, LBoo_ZusatzZeile_anzeigen)
+    End Sub
+    ''' <summary>
+    ''' Short form: shows LStr_Text1 as an INFO line; without a text it clears the line.
+    ''' </summary>
+    Public Sub Info_Zeile(Optional LStr_Text1 As String = "")
+        Hauptmenue_MDIForm.Info_Zeile("INFO", LStr_Text1)
     End Sub
     ''' <summary>
     ''' OKON() and OKOFF() form a pair that drives the status strip. OKOFF(True) resets only the
@@ -482,7 +492,7 @@ Module HelperModul
     ''' LBoo_Assistenten_unbedingt_anzeigen is True. The status line receives the text in every
     ''' case.
     ''' </summary>
-    Public Sub Agenten_Speak(LStr_Titel As String, LStr_Text As String, LBoo_Weiter_Ansicht As Boolean, LBoo_Assistenten_unbedingt_anzeigen As Boolean, Optional LEnu_Icon_Nummer As AgentenSpeakIcons = AgentenSpeakIcons.NONE)
+    Public Sub Agenten_Speak(LStr_Titel As String, LStr_Text As String, Optional LBoo_Weiter_Ansicht As Boolean = False, Optional LBoo_Assistenten_unbedingt_anzeigen As Boolean = False, Optional LEnu_Icon_Nummer As AgentenSpeakIcons = AgentenSpeakIcons.NONE)
         Try
             Dim LStr_Fehlerart As String = "INFO"
             Dim LInt_Anzeigedauer As Integer = 1000
@@ -602,7 +612,7 @@ Module HelperModul
     ''' reported and also returns "". Empty input becomes today only when LBoo_Korrigieren is True,
     ''' and DateValue parses with the current culture.
     ''' </summary>
-    Public Function Datum_Check(LStr_Datum As String, LInt_Art As Integer, LBoo_Korrigieren As Boolean) As String
+    Public Function Datum_Check(LStr_Datum As String, LInt_Art As Integer, Optional LBoo_Korrigieren As Boolean = False) As String
         Dim LStr_Ergebnis As String = ""
         Try
 
@@ -639,7 +649,7 @@ Module HelperModul
     ''' (Date.MinValue). With LBoo_Korrigieren set, a Nothing date becomes Now, including the time
     ''' of day.
     ''' </summary>
-    Public Function Datum_Check(LDat_Datum As Date, LInt_Art As Integer, LBoo_Korrigieren As Boolean) As Date
+    Public Function Datum_Check(LDat_Datum As Date, LInt_Art As Integer, Optional LBoo_Korrigieren As Boolean = False) As Date
         Dim LDat_Ergebnis As Date = Nothing
         Try
             If LBoo_Korrigieren = True Then

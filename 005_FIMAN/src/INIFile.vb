@@ -139,7 +139,7 @@ Public Class INIFile
         Return False
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LInt_Vorgabe As Integer, LInt_Profil As Integer) As Integer
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LInt_Vorgabe As Integer, Optional LInt_Profil As Integer = 0) As Integer
         Try
             Dim LBoo_INI_Datei = INI_Lesen(LInt_Profil)
             Dim LStr_INI_Datei As String
@@ -191,7 +191,7 @@ Public Class INIFile
         End Try
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LSin_Vorgabe As Single, LInt_Profil As Integer) As Single
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LSin_Vorgabe As Single, Optional LInt_Profil As Integer = 0) As Single
         Try
             Dim LBoo_INI_Datei = INI_Lesen(LInt_Profil)
             Dim LStr_INI_Datei As String
@@ -237,7 +237,7 @@ Public Class INIFile
         End Try
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LStr_Vorgabe As String, LInt_Profil As Integer) As String
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LStr_Vorgabe As String, Optional LInt_Profil As Integer = 0) As String
         ' Preset with the default so that a failure caught by the outer handler still returns it.
         Auslesen = LStr_Vorgabe
 
@@ -287,7 +287,7 @@ Public Class INIFile
 
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LDou_Vorgabe As Double, LInt_Profil As Integer) As Double
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LDou_Vorgabe As Double, Optional LInt_Profil As Integer = 0) As Double
         Try
 
             Dim LBoo_INI_Datei = INI_Lesen(LInt_Profil)
@@ -347,7 +347,7 @@ Public Class INIFile
         End Try
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LLon_Vorgabe As Long, LInt_Profil As Integer) As Long
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LLon_Vorgabe As Long, Optional LInt_Profil As Integer = 0) As Long
         Try
             Dim LBoo_INI_Datei = INI_Lesen(LInt_Profil)
             Dim LStr_INI_Datei As String
@@ -399,7 +399,7 @@ Public Class INIFile
     End Function
 
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LBoo_Vorgabe As Boolean, LInt_Profil As Integer) As Boolean
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LBoo_Vorgabe As Boolean, Optional LInt_Profil As Integer = 0) As Boolean
         Try
 
 

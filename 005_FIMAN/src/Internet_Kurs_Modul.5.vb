@@ -122,7 +122,7 @@ Partial Module Internet_Kurs_Modul
 
             ' Provider options are reloaded here before flag 42 is read. The other routines read
             ' their flags without reloading.
-            Aktien_Modul.OnlineKurs_AnbieterOptionen_laden(False, FIMAN_Import.ImportFenster.AutoUpdate)
+            Aktien_Modul.OnlineKurs_AnbieterOptionen_laden(False, ImportFenster.AutoUpdate)
             If GT_GBoo_InternetOnline_OptionDownload_Anbieter(42) = True Then
                 ' The abort flag is checked once, before the loop. Once the feeds are being read,
                 ' all of them are processed even if an abort is requested meanwhile.
@@ -335,7 +335,7 @@ Partial Module Internet_Kurs_Modul
     ''' All appointment work is done by Termine_pflegen; this routine only applies the demo,
     ''' provider and abort checks and writes the separator.
     ''' </summary>
-    Public Sub Download_Termine(ByVal LInt_ImportFenster As FIMAN_Import.ImportFenster _
+    Public Sub Download_Termine(ByVal LInt_ImportFenster As ImportFenster _
                         , ByVal Protokoll As FIMANProtokoll _
                         , ByVal LvGitter_ImportListe As ListView _
                         , ByVal LSQLServer As SQLDatenbank)
@@ -435,7 +435,7 @@ Partial Module Internet_Kurs_Modul
     ''' Downloads Finanzpartner.de price lists once the download time has passed and the INI setting
     ''' for today's weekday allows it.
     ''' </summary>
-    Public Sub Download_Kurslisten_von_Finanzpartner_de(ByVal LInt_ImportFenster As FIMAN_Import.ImportFenster _
+    Public Sub Download_Kurslisten_von_Finanzpartner_de(ByVal LInt_ImportFenster As ImportFenster _
                                  , ByVal LBoo_Kurse_ueberschreiben As Boolean _
                                  , ByVal Protokoll As FIMANProtokoll _
                         , ByVal LvGitter_ImportListe As ListView _
@@ -487,7 +487,7 @@ Partial Module Internet_Kurs_Modul
     ''' Same flow as Finanzpartner.de, with provider flag 35, the MSCI closing-time parameter and
     ''' the "MsciCom_Update_Wochentag" INI keys.
     ''' </summary>
-    Public Sub Download_Kurslisten_von_Msci_com(ByVal LInt_ImportFenster As FIMAN_Import.ImportFenster _
+    Public Sub Download_Kurslisten_von_Msci_com(ByVal LInt_ImportFenster As ImportFenster _
                                   , ByVal LBoo_Kurse_ueberschreiben As Boolean _
                                   , ByVal Protokoll As FIMANProtokoll _
                         , ByVal LvGitter_ImportListe As ListView _

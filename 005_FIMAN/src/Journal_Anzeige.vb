@@ -384,7 +384,7 @@ Public Class Journal_Anzeige
             ' An empty result leaves the list empty but still blanks the detail labels below.
             If JournalListe.Count > 0 Then
                 WhileCounter = 0
-                For Each Journalzeile In JournalListe
+                For Each Journalzeile As FIMANJournal In JournalListe
 
                     WhileCounter += 1
 
@@ -432,7 +432,7 @@ Public Class Journal_Anzeige
                     ' still added with an empty document cell.
                     Try
 
-                        LStr_Dokument = HelperModul.Dokument_darstellen(Journalzeile.ID, eQuelle.Journal, LSQLServer, FIMANMandant.GMandant)
+                        LStr_Dokument = HelperModul.Dokument_darstellen(Journalzeile.ID, eQuelle.Buchung, LSQLServer, FIMANMandant.GMandant)
                     Catch ex As Exception
                         Fehler.Anzeige("ERROR", "Journal_auflisten_Dokument", ex, ex.Message, True, True)
                     End Try
@@ -800,7 +800,7 @@ Public Class Journal_Anzeige
                     Me.BtnDokumentHinzufuegen.Visible = True
                     Try
 
-                        HelperModul.Dokument_ButtonAnzeige(BtnDokumentAnsehen, LFIMANJournal.ID, eQuelle.Journal, GSQLServer, FIMANMandant.GMandant)
+                        HelperModul.Dokument_ButtonAnzeige(BtnDokumentAnsehen, LFIMANJournal.ID, eQuelle.Buchung, GSQLServer, FIMANMandant.GMandant)
 
                     Catch ex As Exception
                         Fehler.Anzeige("ERROR", "JournalZeile_anzeigen", ex, ex.Message, True, True)
@@ -1037,7 +1037,7 @@ Public Class Journal_Anzeige
     End Sub
 
     Private Sub BtnDokumentAnsehen_Click(sender As Object, e As EventArgs) Handles BtnDokumentAnsehen.Click
-        HelperModul.Dokumentanzeige_Aufrufen(HelperModul.ConvertToInteger(Me.BtnDokumentAnsehen.Tag), eQuelle.Journal)
+        HelperModul.Dokumentanzeige_Aufrufen(HelperModul.ConvertToInteger(Me.BtnDokumentAnsehen.Tag), eQuelle.Buchung)
 
     End Sub
 
@@ -1066,7 +1066,7 @@ Public Class Journal_Anzeige
 
         ' The document is attached to the journal ID of the selected row. Afterwards the fields
         ' are cleared and the panel is hidden.
-        Dokumente_speichern(eQuelle.Journal, ID, LStr_Titel, LStr_Beschreibung, LStr_Quelle)
+        Dokumente_speichern(eQuelle.Buchung, ID, LStr_Titel, LStr_Beschreibung, LStr_Quelle)
         FIMANDokumente.Dokumente_leeren(Me.TxtTitel, Me.TxtBeschreibung, Me.TxtLink)
         Me.TabAdresseDokument.Visible = False
     End Sub

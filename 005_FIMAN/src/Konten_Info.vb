@@ -394,7 +394,7 @@ Public Class Konten_Info
     Public Sub Dokumente_vorhanden_pruefen(ByVal LInt_KontoID As Integer)
 
         Try
-            Dokument_ButtonAnzeige(Me.BtnDokumentAnsehen, LInt_KontoID, eQuelle.FibuKonto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+            Dokument_ButtonAnzeige(Me.BtnDokumentAnsehen, LInt_KontoID, eQuelle.Konto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "JournalZeile_anzeigen", ex, ex.Message, True, True, False)
         End Try
@@ -844,7 +844,7 @@ Public Class Konten_Info
 
     Private Sub BtnDokumentAnsehen_Click(sender As Object, e As EventArgs) Handles BtnDokumentAnsehen.Click
 
-        Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehen.Tag), eQuelle.FibuKonto)
+        Dokumentanzeige_Aufrufen(ConvertToInteger(BtnDokumentAnsehen.Tag), eQuelle.Konto)
 
     End Sub
 
@@ -862,7 +862,7 @@ Public Class Konten_Info
         Dim LLng_Kto_ID As Long = MLon_KontoID
 
         'Offline-Ablage in Tabellen Dokumente und TagsDokumente
-        Dokumente_speichern(eQuelle.FibuKonto, LLng_Kto_ID, LStr_Titel, LStr_Beschreibung, LStr_Text)
+        Dokumente_speichern(eQuelle.Konto, LLng_Kto_ID, LStr_Titel, LStr_Beschreibung, LStr_Text)
 
         'Alle Felder leeren
         FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)

@@ -76,4 +76,9 @@ Public Module Lizenz_Modul
         Fehler.Anzeige("INFO", "Wandeln_ShareWare", "Die Vollversion wird mit einem Lizenzcode freigeschaltet (Lizenz-Assistent).", True, True, False)
     End Sub
 
+    ''' <summary>Ordering the program: the registration, as the ribbon button "FIMAN bestellen" does.</summary>
+    Public Sub FIMAN_bestellen()
+        KI.Chat_Eingabe("registrierung")
+    End Sub
+
 End Module

@@ -1,17 +1,17 @@
 Public Class Mail_Versand
     Private Sub RadioButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbOutlook.Click
         ' Service codes: 1 is Outlook, 2 is Outlook Express and 3 is SMTP. Check_SMTP tests for 3.
-        GInt_eMail_Dienst = 1
+        FIMANMail.GInt_eMail_Dienst = 1
         Check_SMTP()
     End Sub
 
     Private Sub RadioButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbOutlookExpress.Click
-        GInt_eMail_Dienst = 2
+        FIMANMail.GInt_eMail_Dienst = 2
         Check_SMTP()
     End Sub
 
     Private Sub RadioButton3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RbSMTP.Click
-        GInt_eMail_Dienst = 3
+        FIMANMail.GInt_eMail_Dienst = 3
         Check_SMTP()
     End Sub
 
@@ -30,20 +30,20 @@ Public Class Mail_Versand
         Schriftanpassung(RbOutlookExpress, FormArt.Normal)
         Schriftanpassung(RbSMTP, FormArt.Normal)
 
-        TxtAbsender.Text = GStr_eMail_Absender
+        TxtAbsender.Text = FIMANMail.GStr_eMail_Absender
 
-        TxtEmpfaenger.Text = GStr_eMail_Empfaenger
+        TxtEmpfaenger.Text = FIMANMail.GStr_eMail_Empfaenger
 
-        TxtSMTPServer.Text = GStr_eMail_SMTP
-        ChkSSL.Checked = GBoo_eMail_SMTP_SSL
-        TxtSMTPPort.Text = GStr_eMail_SMTP_Port
+        TxtSMTPServer.Text = FIMANMail.GStr_eMail_SMTP
+        ChkSSL.Checked = FIMANMail.GBoo_eMail_SMTP_SSL
+        TxtSMTPPort.Text = FIMANMail.GStr_eMail_SMTP_Port
 
-        TxtBetreff.Text = GStr_eMail_Betreff
+        TxtBetreff.Text = FIMANMail.GStr_eMail_Betreff
 
-        RbInhalt.Text = GStr_eMail_Nachricht
+        RbInhalt.Text = FIMANMail.GStr_eMail_Nachricht
 
 
-        ChkMailDienstAbfragen.Checked = GBoo_eMail_Dienst_abfragen
+        ChkMailDienstAbfragen.Checked = FIMANMail.GBoo_eMail_Dienst_abfragen
 
 
         ' Setting the text boxes above raises TextChanged, which runs Check_SMTP with the previous
@@ -61,18 +61,18 @@ Public Class Mail_Versand
     Private Sub roCommand5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMail.Click
         ' The globals must be set before Parameter_eMail_speichern and Mail_checken, so both use
         ' the values edited in the dialog.
-        GBoo_eMail_Dienst_abfragen = ChkMailDienstAbfragen.Checked
+        FIMANMail.GBoo_eMail_Dienst_abfragen = ChkMailDienstAbfragen.Checked
 
-        GStr_eMail_Absender = TxtAbsender.Text
-        GStr_eMail_Empfaenger = TxtEmpfaenger.Text
-        GBoo_eMail_SMTP_SSL = ChkSSL.Checked
-        GStr_eMail_SMTP = TxtSMTPServer.Text
-        GStr_eMail_Betreff = TxtBetreff.Text
-        GStr_eMail_Nachricht = RbInhalt.Text
+        FIMANMail.GStr_eMail_Absender = TxtAbsender.Text
+        FIMANMail.GStr_eMail_Empfaenger = TxtEmpfaenger.Text
+        FIMANMail.GBoo_eMail_SMTP_SSL = ChkSSL.Checked
+        FIMANMail.GStr_eMail_SMTP = TxtSMTPServer.Text
+        FIMANMail.GStr_eMail_Betreff = TxtBetreff.Text
+        FIMANMail.GStr_eMail_Nachricht = RbInhalt.Text
 
-        Parameter_eMail_speichern(My.Forms.Hauptmenue_MDIForm.NotifyIcon1)
+        FIMANMail.Parameter_eMail_speichern(My.Forms.Hauptmenue_MDIForm.NotifyIcon1)
 
-        Mail_checken(GStr_eMail_Titel, GStr_eMail_SMTP, GStr_eMail_SMTP_Port, GBoo_eMail_SMTP_SSL, GStr_eMail_Absender, GStr_eMail_AbsenderKennwort, GStr_eMail_Empfaenger, GStr_eMail_Betreff, GStr_eMail_Nachricht, True)
+        Mail_checken(FIMANMail.GStr_eMail_Titel, FIMANMail.GStr_eMail_SMTP, FIMANMail.GStr_eMail_SMTP_Port, FIMANMail.GBoo_eMail_SMTP_SSL, FIMANMail.GStr_eMail_Absender, FIMANMail.GStr_eMail_AbsenderKennwort, FIMANMail.GStr_eMail_Empfaenger, FIMANMail.GStr_eMail_Betreff, FIMANMail.GStr_eMail_Nachricht, True)
 
 
         Me.Close()
@@ -81,7 +81,7 @@ Public Class Mail_Versand
 
     Public Sub Check_SMTP()
 
-        If GInt_eMail_Dienst = 3 Then
+        If FIMANMail.GInt_eMail_Dienst = 3 Then
 
             Label8.Visible = False
 

@@ -72,7 +72,7 @@ Partial Public Class Mandanten_Auswahl
     '------------------------------------------------------ Mandant_anzeigen ----------------------------
     Public Sub Mandant_anzeigen(LInt_aendern As Integer, LSQLServer As SQLDatenbank)
         Try
-            Dim LMandant As Mandant_Stamm = Mandant_laden(LInt_aendern)
+            Dim LMandant As Mandant_Stamm = FIMANMandant.Mandant_laden(LInt_aendern)
 
             TxtBenutzer.Text = Trim$(LMandant.MANDANTEN_NAME)
             TxtPfad.Text = Trim$(LMandant.MANDANTEN_PFAD)

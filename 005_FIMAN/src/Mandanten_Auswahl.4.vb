@@ -474,10 +474,10 @@ Partial Public Class Mandanten_Auswahl
             Einstellungen_Datenbanken.DateiPfad = MSQLServer.DateiPfad
             Einstellungen_Datenbanken.ShowDialog()
 
-            ' Only the Weiter result copies the dialog's values back. They land in
+            ' Only the OK result copies the dialog's values back. They land in
             ' MSQLServer_aendern, so MSQLServer stays as it was, and any other ButtonEnde discards
             ' the edits.
-            If Einstellungen_Datenbanken.ButtonEnde = ButtonKlickArt.Weiter Then
+            If Einstellungen_Datenbanken.ButtonEnde = ButtonKlickArt.Ok Then
 
                 'Stringzusammenfügen
                 MSQLServer_aendern.SQLDatenbankFormat = Einstellungen_Datenbanken.SQLDatenbankFormat

@@ -120,4 +120,17 @@ Module Rente
             Case "2023" : Rentenwert_je_Jahr = 37.6
         End Select
     End Function
+
+    ''' <summary>
+    ''' Gives the list row the text, image, font and background of a header row and returns it.
+    ''' </summary>
+    Public Function ListViewItemFont(itmx As ListViewItem, LStr_Text As String, LInt_ImageIndex As Integer, LStr_Font As String,
+                                     LSin_Groesse As Single, LCol_Hintergrund As Color, LFsy_Stil As FontStyle) As ListViewItem
+        itmx.Text = LStr_Text
+        itmx.ImageIndex = LInt_ImageIndex
+        itmx.UseItemStyleForSubItems = True
+        itmx.Font = New Font(LStr_Font, LSin_Groesse, LFsy_Stil)
+        itmx.BackColor = LCol_Hintergrund
+        Return itmx
+    End Function
 End Module

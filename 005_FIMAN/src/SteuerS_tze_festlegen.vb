@@ -132,18 +132,18 @@ Public Class SteuerSätze_festlegen
             ' GT_STEUERN is indexed 1 to 8 while the control lists are indexed 0 to 7, hence I -
             ' 1.
             For I = 1 To 8
-                GT_STEUERN(I).KONTO = Kombo1(I - 1).Text
+                FIMANSteuer.GT_STEUERN(I).KONTO = Kombo1(I - 1).Text
                 ' Each account is checked again here. A row whose account does not exist is stored
                 ' fully blank, with rate 0 and no VAT flag, instead of keeping its old values.
-                If (Kontopruefen(GStr_BuchungsJahr, GT_STEUERN(I).KONTO)) Then
-                    GT_STEUERN(I).SATZ = Convert.ToDouble(Text1(I - 1).Text)
-                    GT_STEUERN(I).TEXT1 = Text2(I - 1).Text
-                    GT_STEUERN(I).MWST = MwSt_Kennung(I - 1).Checked
+                If (Kontopruefen(GStr_BuchungsJahr, FIMANSteuer.GT_STEUERN(I).KONTO)) Then
+                    FIMANSteuer.GT_STEUERN(I).SATZ = Convert.ToDouble(Text1(I - 1).Text)
+                    FIMANSteuer.GT_STEUERN(I).TEXT1 = Text2(I - 1).Text
+                    FIMANSteuer.GT_STEUERN(I).MWST = MwSt_Kennung(I - 1).Checked
                 Else
-                    GT_STEUERN(I).KONTO = ""
-                    GT_STEUERN(I).SATZ = 0
-                    GT_STEUERN(I).TEXT1 = ""
-                    GT_STEUERN(I).MWST = False
+                    FIMANSteuer.GT_STEUERN(I).KONTO = ""
+                    FIMANSteuer.GT_STEUERN(I).SATZ = 0
+                    FIMANSteuer.GT_STEUERN(I).TEXT1 = ""
+                    FIMANSteuer.GT_STEUERN(I).MWST = False
                 End If
             Next I
 
@@ -311,10 +311,10 @@ Public Class SteuerSätze_festlegen
 
         For ix = 1 To 8
             ' RTrim drops the fifteen-character padding the stored account carries.
-            Kombo1(ix - 1).Text = RTrim(GT_STEUERN(ix).KONTO)
-            Text1(ix - 1).Text = Zahlformat(GT_STEUERN(ix).SATZ, ZAHLFORMAT_ART.NORMAL, False, False, 2)
-            Text2(ix - 1).Text = RTrim(GT_STEUERN(ix).TEXT1)
-            MwSt_Kennung(ix - 1).Checked = GT_STEUERN(ix).MWST
+            Kombo1(ix - 1).Text = RTrim(FIMANSteuer.GT_STEUERN(ix).KONTO)
+            Text1(ix - 1).Text = Zahlformat(FIMANSteuer.GT_STEUERN(ix).SATZ, ZAHLFORMAT_ART.NORMAL, False, False, 2)
+            Text2(ix - 1).Text = RTrim(FIMANSteuer.GT_STEUERN(ix).TEXT1)
+            MwSt_Kennung(ix - 1).Checked = FIMANSteuer.GT_STEUERN(ix).MWST
         Next ix
 
 

@@ -851,7 +851,7 @@ Friend Module Ueberweisungs_Modul
                                 Dim LLon_JournalID As Long = LInt_Jo_id
                                 ' Attaches empty document fields to the journal entry just made.
                                 ' The id is widened to Long for this call.
-                                Call Dokumente_speichern(eQuelle.Journal, LLon_JournalID, LStr_Dokument_Bild1, LStr_Dokument_Bild2, LStr_Dokument_Text)
+                                Call Dokumente_speichern(eQuelle.Buchung, LLon_JournalID, LStr_Dokument_Bild1, LStr_Dokument_Bild2, LStr_Dokument_Text)
                                 '***************************************************************************************************
 
 
@@ -1789,9 +1789,21 @@ Friend Module Ueberweisungs_Modul
 
     Public Function IBANOK(ByVal IBAN As String) As Boolean
 
-        'IBAN-Prüfungen  
-
-        Return Helper.IBANOK(IBAN)
+        'IBAN-Prüfungen: country and check digits go to the end, letters become 10 to 35, and the
+        'number taken modulo 97 must leave 1 (ISO 13616).
+        Dim LStr_IBAN As String = Replace(UCase(Trim(IBAN)), " ", "")
+        If Len(LStr_IBAN) < 5 Then Return False
+        Dim LStr_Zahl As String = ""
+        For Each LChr_Zeichen As Char In Mid(LStr_IBAN, 5) & Mid(LStr_IBAN, 1, 4)
+            If LChr_Zeichen >= "0"c And LChr_Zeichen <= "9"c Then
+                LStr_Zahl &= LChr_Zeichen
+            ElseIf LChr_Zeichen >= "A"c And LChr_Zeichen <= "Z"c Then
+                LStr_Zahl &= CStr(Asc(LChr_Zeichen) - 55)
+            Else
+                Return False
+            End If
+        Next
+        Return ModuloBig(LStr_Zahl, 97) = 1
 
     End Function
 

@@ -198,7 +198,7 @@ Partial Public Class Vorbuchungen_Verwalten
             ' Entry 0 is "0-ohne" and entry X is tax key X for 1 to 12, so the list index equals
             ' the tax key. That index is what gets saved, and it is -1 if nothing is selected.
             For X = 1 To 12
-                lbMehrwertsteuerTyp.Items.Add(Trim(X.ToString) & "-" & Trim(GT_STEUERN(X).TEXT1))
+                lbMehrwertsteuerTyp.Items.Add(Trim(X.ToString) & "-" & Trim(FIMANSteuer.GT_STEUERN(X).TEXT1))
             Next
 
             Call FIBU_Modul.Vorbuchen_laden()

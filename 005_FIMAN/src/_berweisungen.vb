@@ -65,11 +65,11 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtIBAN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIBAN.TextChanged
-        Ueberweisungs_Modul.IBAN_pruefen(txtIBAN, Ueberweisungs_Modul.FormArt.Empfaenger)
+        Ueberweisungs_Modul.IBAN_pruefen(txtIBAN, FormArt.Empfaenger)
     End Sub
 
     Private Sub cboAuftraggeber_IBAN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cboAuftraggeber_IBAN.TextChanged
-        Ueberweisungs_Modul.IBAN_pruefen(cboAuftraggeber_IBAN, Ueberweisungs_Modul.FormArt.Auftraggeber)
+        Ueberweisungs_Modul.IBAN_pruefen(cboAuftraggeber_IBAN, FormArt.Auftraggeber)
     End Sub
 
     Private Sub txtEmpfaengerIBAN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerIBAN.LostFocus
@@ -79,7 +79,7 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtEmpfaengerIBAN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEmpfaengerIBAN.TextChanged
-        Ueberweisungs_Modul.IBAN_pruefen(txtEmpfaengerIBAN, Ueberweisungs_Modul.FormArt.Auftraggeber)
+        Ueberweisungs_Modul.IBAN_pruefen(txtEmpfaengerIBAN, FormArt.Auftraggeber)
     End Sub
 
     Private Sub txtEmpfaengerIBAN_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtEmpfaengerIBAN.KeyPress
@@ -303,7 +303,7 @@ Partial Public Class Überweisungen_Formular
             'Namen und Beschreibung in die Datenbank übertragen
             'also automatisch in der Dokumentenliste speichern:
 
-            Call Dokumente_speichern(eQuelle.BankingÜberweisung, tagnummer, titel, beschreibung, link)
+            Call Dokumente_speichern(eQuelle.Ueberweisung, tagnummer, titel, beschreibung, link)
 
             ' The input fields are cleared only after a successful save. If it fails, the title,
             ' description and link stay in place for another attempt.

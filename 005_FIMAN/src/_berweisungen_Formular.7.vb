@@ -35,7 +35,7 @@ Partial Public Class Überweisungen_Formular
 
             ' Items(SelectedIndex) throws when nothing is selected (index -1). The Catch below
             ' then reports it.
-            Dim li_FIBU_HBCI_Konto_Result As ListBoxItem = cboKreditinstitutAuftraggeber.Items(cboKreditinstitutAuftraggeber.SelectedIndex)
+            Dim li_FIBU_HBCI_Konto_Result As ObteNix.ListBoxItem = cboKreditinstitutAuftraggeber.Items(cboKreditinstitutAuftraggeber.SelectedIndex)
 
             ' ItemString holds the chart-of-accounts number. It is matched against
             ' KontoDB(...).Nummer, not against the bank account number.
@@ -382,7 +382,7 @@ Partial Public Class Überweisungen_Formular
                 ' Every item is checked without stopping, so the last item with a matching ID
                 ' wins. With no match, the previous selection stays.
                 For i As Integer = 0 To CbObjekt.Items.Count - 1
-                    Dim Objekt As ListBoxItem = CbObjekt.Items(i)
+                    Dim Objekt As ObteNix.ListBoxItem = CbObjekt.Items(i)
                     If CInt(Objekt.ItemID) = LUeberweisung.Objekt Then
                         CbObjekt.SelectedIndex = i
                     End If

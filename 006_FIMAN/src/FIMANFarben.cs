@@ -44,7 +44,7 @@ namespace FIMAN
         public const int GCInt_Farbe_Assistent_rechts_Hintergrund = 4;
         public static int GInt_SideBar_Theme_Nummer;
 
-        public static void RibbonAnpassung(Ribbon ribbonMenue, bool LBoo_OrbVisible, bool LBoo_QuickAcessToolbar, int LInt_Hoehe)
+        public static void RibbonAnpassung(Ribbon ribbonMenue, bool LBoo_OrbVisible = false, bool LBoo_QuickAcessToolbar = false, int LInt_Hoehe = 200)
         {
             ribbonMenue.OrbVisible = LBoo_OrbVisible;
             ribbonMenue.QuickAcessToolbar.Visible = LBoo_QuickAcessToolbar;
@@ -382,7 +382,7 @@ namespace FIMAN
         /// Control overload: only colours are set. Callers whose argument is statically a Control,
         /// such as the container walks below, always land here, even for a TextBox.
         /// </summary>
-        public static void Tablet_TextBox(Control txt, FormArt frm)
+        public static void Tablet_TextBox(Control txt, FormArt frm = FormArt.Standard)
         {
             Color LCol_Vordergrund = Color.Black;
             Color LCol_Hintergrund = Color.White;
@@ -439,7 +439,7 @@ namespace FIMAN
         /// default branch keeps black on white, which is the same result as in the Control
         /// overload.
         /// </summary>
-        public static void Tablet_TextBox(TextBox txt, FormArt frm, int Laenge = 1000)
+        public static void Tablet_TextBox(TextBox txt, FormArt frm = FormArt.Standard, int Laenge = 1000)
         {
             Color LCol_Vordergrund = Color.Black;
             Color LCol_Hintergrund = Color.White;
@@ -655,7 +655,7 @@ namespace FIMAN
             gp.BackColor = LCol_Hintergrund;
         }
 
-        public static void ListViewAnpassung(DataGridView grv, Boolean LBoo_Schriftanpassen, FormArt frm)
+        public static void ListViewAnpassung(DataGridView grv, Boolean LBoo_Schriftanpassen = true, FormArt frm = FormArt.Standard)
         {
             Color LCol_Vordergrund = Color.Black;
             Color LCol_Vordergrund_Alternativ = Color.Black;
@@ -739,7 +739,7 @@ namespace FIMAN
             return LCol_Color;
         }
 
-        public static void ListViewAnpassung(ListView Lv, Boolean LBoo_Schriftanpassen, FormArt frm, Boolean LBoo_MultiSelect, Boolean LBoo_Checkbox, FormName Liste)
+        public static void ListViewAnpassung(ListView Lv, Boolean LBoo_Schriftanpassen = true, FormArt frm = FormArt.Standard, Boolean LBoo_MultiSelect = false, Boolean LBoo_Checkbox = false, FormName Liste = FormName.Standard)
         {
             // Keeping the selection visible without focus and selecting full rows is applied to
             // every list passed in, overriding designer settings.
@@ -830,7 +830,7 @@ namespace FIMAN
             }
         }
 
-        public static void ListBoxAnpassung(ListBox lst, Boolean LBoo_Schriftanpassen, FormArt frm, BorderStyle LBorderstyle, FormName Liste)
+        public static void ListBoxAnpassung(ListBox lst, Boolean LBoo_Schriftanpassen = true, FormArt frm = FormArt.Standard, BorderStyle LBorderstyle = BorderStyle.None, FormName Liste = FormName.Standard)
         {
             switch (frm)
             {
@@ -1033,7 +1033,7 @@ namespace FIMAN
         /// DateTimePicker backgrounds follow Tablet_Backcolor, so only Assistent windows take the
         /// scheme colour.
         /// </summary>
-        public static void DateTimePickerAnpassung(Control dtp, FormArt frm)
+        public static void DateTimePickerAnpassung(Control dtp, FormArt frm = FormArt.Standard)
         {
             switch (frm)
             {
@@ -1168,7 +1168,7 @@ namespace FIMAN
             Tablet_TextBox(tb, frm);
         }
 
-        public static void TitelAnpassung(Label lblTitel, FormArt frm)
+        public static void TitelAnpassung(Label lblTitel, FormArt frm = FormArt.Standard)
         {
             lblTitel.BackColor = Color.Transparent;
             lblTitel.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(frm);
@@ -1187,7 +1187,7 @@ namespace FIMAN
             lblTitel.Font = FIMANFarben.Tablet_Font_Titel();
         }
 
-        public static void ButtonAnpassung(Button but, FormArt frm, Boolean LBoo_GrafikAnzeigen)
+        public static void ButtonAnpassung(Button but, FormArt frm = FormArt.Standard, Boolean LBoo_GrafikAnzeigen = true)
         {
             switch (frm)
             {
@@ -1235,7 +1235,7 @@ namespace FIMAN
         /// The TextBoxen font setting is used, not a list font, even though a list name is passed.
         /// The corrected size is written back into the shared setting.
         /// </summary>
-        public static void Schriftanpassung(TreeView trv, FormName Liste)
+        public static void Schriftanpassung(TreeView trv, FormName Liste = FormName.Standard)
         {
             FIMANParameter.GStr_SchriftTextboxen.SIZE = SchriftGroessenpruefung(FIMANParameter.GStr_SchriftTextboxen.SIZE);
             Font lFont = new Font(FIMANParameter.GStr_SchriftTextboxen.FONT, FIMANParameter.GStr_SchriftTextboxen.SIZE, FontStyle.Regular);
@@ -1286,7 +1286,7 @@ namespace FIMAN
             return LDou_Groesse;
         }
 
-        public static void Schriftanpassung(ListView lv, FormName Liste)
+        public static void Schriftanpassung(ListView lv, FormName Liste = FormName.Standard)
         {
             Font lFont = Schriftauswertung(Liste);
             lv.Font = lFont;
@@ -1348,7 +1348,7 @@ namespace FIMAN
             return new Font(FIMANParameter_SCHRIFT.FONT, FIMANParameter_SCHRIFT.SIZE, FontStyle.Regular);
         }
 
-        public static void Schriftanpassung(ListBox lb, FormName Liste)
+        public static void Schriftanpassung(ListBox lb, FormName Liste = FormName.Standard)
         {
             Font lFont = Schriftauswertung(Liste);
             lb.Font = lFont;
@@ -1405,7 +1405,7 @@ namespace FIMAN
             Tablet_TextBox(tb, frm);
         }
 
-        public static void TabPageAnpassung(TabPage tab, Boolean LBooDesignerHintergrund, FormArt frm)
+        public static void TabPageAnpassung(TabPage tab, Boolean LBooDesignerHintergrund = false, FormArt frm = FormArt.Standard)
         {
             tab.BackColor = Tablet_Backcolor(frm);
         }
@@ -1415,7 +1415,7 @@ namespace FIMAN
             Page.BackColor = Tablet_Backcolor(frm);
         }
 
-        public static void HintergrundAnpassungForm(Form WindowsForm, FormArt frm)
+        public static void HintergrundAnpassungForm(Form WindowsForm, FormArt frm = FormArt.Standard)
         {
             // DPI scaling and grow-only sizing are applied along with the colour, so every form
             // passed through here gets them, whatever its designer settings.
@@ -1426,12 +1426,12 @@ namespace FIMAN
             FIMANFarben.HintergrundAnpassungControl(WindowsForm, frm);
         }
 
-        public static void HintergrundAnpassungForm(UserControl WindowsForm, FormArt frm)
+        public static void HintergrundAnpassungForm(UserControl WindowsForm, FormArt frm = FormArt.Standard)
         {
             WindowsForm.BackColor = Tablet_Backcolor(frm);
         }
 
-        public static void TabAnpassungen(TabControl tab, FormArt frm)
+        public static void TabAnpassungen(TabControl tab, FormArt frm = FormArt.Standard)
         {
         }
 
@@ -1492,7 +1492,7 @@ namespace FIMAN
         /// <summary>
         /// Farbanpassung für untereliegende Label-, Combo-, Textboxen mit Abstufung
         /// </summary>
-        public static void SchriftanpassungenAlle(Control container, FormArt frm)
+        public static void SchriftanpassungenAlle(Control container, FormArt frm = FormArt.Standard)
         {
             try
             {

@@ -10,14 +10,14 @@ namespace FIMAN
     /// </summary>
     public class FIMANKoordinaten
     {
-        public int X { get; set; }
-        public int Y { get; set; }
-        public int Top { get; set; }
-        public int Left { get; set; }
-        public int Width { get; set; }
-        public int Height { get; set; }
-        public System.Windows.Forms.FormWindowState WindowState { get; set; }
-        public string DisplayName { get; set; }
+        internal int X { get; set; }
+        internal int Y { get; set; }
+        internal int Top { get; set; }
+        internal int Left { get; set; }
+        internal int Width { get; set; }
+        internal int Height { get; set; }
+        internal System.Windows.Forms.FormWindowState WindowState { get; set; }
+        internal string DisplayName { get; set; }
 
 
         #region Fenster - Koordinaten - speichern

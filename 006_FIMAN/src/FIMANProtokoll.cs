@@ -19,7 +19,14 @@ namespace FIMAN
         public enum Art
         {
             Standard,
-            nurInfoZeile
+            nurInfoZeile,
+            Aktien,
+            IMPORTFORMULAR,
+            Import,
+            // the further kinds the screens name
+            ECHT, Eigen_Protokoll, Eingeschraenkt, Einlesen_Aktienkurse, Einzeltitel, ErweitertLog, Fenster,
+            Finanzierungsplanung, Hauptprotokoll, ImportKurse, Kursimport, List, Logging, Manueller_Kursimport,
+            Nur_anzeigen, OnlineKurse, Stammdaten_Bearbeitung, TASK, User, _01_Anwendung, protokoll_lesen, Überschreiben
         }
         public ListView LvProtokoll { get; set; }
         public Help.Verlaufsanzeige PanVerlaufsanzeige { get; set; }

@@ -4,7 +4,12 @@ namespace FIMAN
 {
     public class Farben
     {
-        public enum Farbe { grau1, grau2, gruen, blau, silber };
+        public enum Farbe
+        {
+            grau1, grau2, gruen, blau, silber,
+            // the names of the colour settings screen (same order, same stored numbers)
+            Standard = grau1, schwarz = grau2, Grün = gruen, Jelly = blau, Tabletmode = silber
+        };
 
         public static Color Tablet_ForeColor_Inhalt()
         {

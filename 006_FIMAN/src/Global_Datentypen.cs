@@ -133,48 +133,48 @@ public enum Auswahl
     E13LVJAHRSUEBERSICHT = 13, E14LVMONATSUEBERSICHT = 14, E15LVQUARTALSANZEIGE = 15, E16LVSAHLWERT = 16,
     E17EINSTELLUNGEN = 17, E18HELP = 18, E19DRUCKEN = 19, E20AKTUALISIEREN = 20, E21ASSISTENT = 21,
     E22GRAFIK = 22,
-    // Module names whose number the order of the cases in the Visual Basic evaluations fixes.
+    // Module names whose number the order of the cases in the Visual Basic evaluations and the ribbon texts
+    // of the modules fix. A name shared by several modules has one number, so in some modules it answers
+    // another button than its name says.
     Aktien_Modul_beenden = 0, Close = 0, Programm_Reiter_Beenden = 0, Programmende = 0, Programmstart = 0,
-    Schließen = 0, Verlassen = 0, WikiBeenden = 0, KontenVergleichEditNeu = 1, Neueingabe = 1, NeuO = 1,
-    VorbuchungNeu = 1, Wiki_Neu = 1, Hinzufuegen = 2, HinzufügenO = 2, KontenVergleichEditHinzufügen = 2,
-    Neuanlegen = 2, VorbuchungZufuegen = 2, Wiki_Hinzufügen = 2, Aendern = 3, Editieren = 3,
-    KontenVergleichEditÄndern = 3, VorbuchungAendern = 3, Wiki_Ändern = 3, ÄndernO = 3,
-    KontenVergleichEditLöschen = 4, KontoLoeschen = 4, Loeschen = 4, LöschenO = 4, VorbuchungLoeschen = 4,
-    Wiki_Löschen = 4, KontoAnlegen = 5, KontoInfo = 5, KontoZeigen = 5, Suchen = 5, SaldenSummenZeigen = 6,
-    Vermoegensspiegel = 7, SaldenNeuberechnen = 8, Speichern = 9, Offline_Hilfe = 18, OffLineHilfe = 18,
-    aktualis = 20, Hilfe_Assistent = 21, HilfeAssistent = 21,
+    Schließen = 0, Verlassen = 0, WikiBeenden = 0, Allgemein = 1, EBK_neu = 1, KontenVergleichEditNeu = 1,
+    NeueEingabe = 1, Neueingabe = 1, NeuO = 1, News_auflisten_Abfrage = 1, Reiter_File_Neu = 1,
+    VorbuchungNeu = 1, Wiki_Neu = 1, EBK_nur_Einzelbuchung_durchfühnrem = 2, Hinzufuegen = 2, HinzufügenO = 2,
+    KontenVergleichEditHinzufügen = 2, Neuanlegen = 2, News_neu = 2, Reiter_File_Oeffnen = 2,
+    Rentabilität = 2, Ueberweisung_durchfuehren = 2, VorbuchungZufuegen = 2, Wiki_Hinzufügen = 2, Öffnen = 2,
+    Aendern = 3, CashFlow = 3, Editieren = 3, KontenVergleichEditÄndern = 3, News_wird_abgerufen = 3,
+    Reiter_File_Drucken = 3, VorbuchungAendern = 3, Wiki_Ändern = 3, ÄndernO = 3, BudgetLoeschen = 4,
+    KontenVergleichEditLöschen = 4, KontoLoeschen = 4, Liste_bearbeiten = 4, Loeschen = 4, LöschenO = 4,
+    News_aendern = 4, Reiter_File_Loeschen = 4, VorbuchungLoeschen = 4, Wiki_Löschen = 4,
+    Wirtschaftlichkeit = 4, BudgetPlanungGrafik = 5, EBK_neues_Konto = 5, Favoriten_berechnen = 5,
+    Hilfe_Monat = 5, KontoAnlegen = 5, KontoInfo = 5, KontoZeigen = 5, KursChartsÖffnen = 5,
+    Kurse_aktualisieren = 5, Liquidität = 5, News_loeschen = 5, NewsMelden = 5, ProfiCHarts = 5,
+    Reiter_File_Laden = 5, Suchen = 5, Uebersicht = 5, VorbuchenAusfuehren = 5, Anlagendeckung = 6,
+    AnzeigeGrafik = 6, Berechnen = 6, Berechnen_Alle = 6, BudgetSpeichernLaden = 6, ChartsListe = 6,
+    EBK_abschliessen = 6, Formular = 6, Hilfe_Quartal = 6, KontenPlanStruktur = 6, kontoauszugsgrafik = 6,
+    Laden = 6, News_Einstellungen = 6, Offline_Hilfe_anzeigen = 6, Reiter_File_Speichern = 6,
+    SaldenSummenZeigen = 6, Sortierung = 6, VorbuchungenEinstellungen = 6, Berechnen_Push = 7,
+    BudgetGesamtuebersicht = 7, DTA = 7, EXCEL_vorbereiten_Tab = 7, Hilfe_Halbjahr = 7, Importieren = 7,
+    journal = 7, Kategorien = 7, KontoMarkiert = 7, News_aufrufen = 7, Reiter_File_Suchen_Finden = 7,
+    Vermoegensspiegel = 7, Werteingabe = 7, Zwischenspeichern = 7, Ausdrucken = 8, BudgetVergleichen = 8,
+    GesamtÜbersichtErfolgskonten = 8, Info = 8, Infos = 8, Kontoauszug = 8, KontoSuchen = 8, News_suchen = 8,
+    Reiter_Einstellungen_Programm = 8, SaldenNeuberechnen = 8, Stapelbuchungen = 8, Wachstumswerte = 8,
+    zuruecksetzen = 8, Anmeldung = 9, BudgetGleichsetzen = 9, GrafikErfolgskonten = 9,
+    Hilfe_Assistent_Dialog = 9, KontenplanSortieren = 9, Kurse_einrichten = 9, NewsGemeldet = 9,
+    Reiter_Hilfe_Hilfe = 9, Speichern = 9, StandardBreiten = 9, Anbieter = 10, CopyZwischenablage = 10,
+    Halt = 10, KontoKopieren = 10, Reiter_Info_Ausdruck = 10, Ueberweisungen_ausfuehren = 10,
+    VotumGemeldet = 10, ÜbersichtObersicht = 10, Chart_aufrufen = 11, KontenplanExport = 11,
+    Letzter_Auszug = 11, Reiter_Info_Assistenten = 11, Datenbank = 12, Einstellungen_aufrufen = 12,
+    Depotauszug = 13, Liste_drucken = 14, Berechnen_Workstation = 15, InternetEinstellungen = 17,
+    Hilfe_Inhalt = 18, Offline_Hilfe = 18, OffLineHilfe = 18, aktualis = 20, AktualisierenO = 20,
+    Anzeige_aktualisieren = 20, EBK_Assstent = 21, Hilfe_Assistent = 21, HilfeAssistent = 21,
     // Module names whose number nothing in the code fixes: no ribbon button sends them, so their cases do
     // nothing when clicked.
-    Abbruch = 100, AktualisierenO = 101, Allgemein = 102, Anbieter = 103, Anlagendeckung = 104,
-    Anmeldung = 105, Anzeige_aktualisieren = 106, AnzeigeGrafik = 107, Auflisten = 108, Ausdrucken = 109,
-    Berechnen = 110, Berechnen_Alle = 111, Berechnen_Push = 112, Berechnen_Workstation = 113,
-    BudgetGesamtuebersicht = 114, BudgetGleichsetzen = 115, BudgetLoeschen = 116, BudgetPlanungGrafik = 117,
-    BudgetSpeichernLaden = 118, BudgetVergleichen = 119, CashFlow = 120, Chart_aufrufen = 121,
-    ChartsListe = 122, CopyZwischenablage = 123, DarstellungEntwicklung = 124, Datenbank = 125,
-    Depotauszug = 126, Dividenden = 127, Drucken_Druckansicht = 128, DTA = 129, EBK_abschliessen = 130,
-    EBK_Assstent = 131, EBK_Drucken = 132, EBK_neu = 133, EBK_neues_Konto = 134,
-    EBK_nur_Einzelbuchung_durchfühnrem = 135, Einstellungen_aufrufen = 136, EXCEL_vorbereiten_Tab = 137,
-    Favoriten_berechnen = 138, FIMANAssistent = 139, Formular = 140, GesamtÜbersichtErfolgskonten = 141,
-    GrafikErfolgskonten = 142, Halt = 143, Hilfe_Assistent_Dialog = 144, Hilfe_Halbjahr = 145,
-    Hilfe_Hilfeassistent = 146, Hilfe_Inhalt = 147, Hilfe_Kontext = 148, Hilfe_Monat = 149,
-    Hilfe_neuen_Bericht_Anlegen = 150, Hilfe_Offline = 151, Hilfe_Offline_Hilfe = 152, Hilfe_Online = 153,
-    Hilfe_Quartal = 154, Importieren = 155, Info = 156, Infos = 157, InternetEinstellungen = 158,
-    journal = 159, Kategorien = 160, KaufVerkauf = 161, KIChat = 162, KontenplanExport = 163,
-    KontenplanSortieren = 164, KontenPlanStruktur = 165, Kontoauszug = 166, kontoauszugsgrafik = 167,
-    KontoKopieren = 168, KontoMarkiert = 169, KontoSuchen = 170, KursChartsÖffnen = 171,
-    Kurse_aktualisieren = 172, Kurse_einrichten = 173, Laden = 174, Letzter_Auszug = 175, Liquidität = 176,
-    Liste_bearbeiten = 177, Liste_drucken = 178, Mustereintraege = 179, NeueEingabe = 180, News_aendern = 181,
-    News_auflisten_Abfrage = 182, News_aufrufen = 183, News_Einstellungen = 184, News_loeschen = 185,
-    News_neu = 186, News_suchen = 187, News_wird_abgerufen = 188, NewsGemeldet = 189, NewsMelden = 190,
-    NotizenAendern = 191, Offline_Hilfe_anzeigen = 192, OK = 193, ProfiCHarts = 194, Protokoll = 195,
-    Reiter_Einstellungen_Programm = 196, Reiter_File_Drucken = 197, Reiter_File_Laden = 198,
-    Reiter_File_Loeschen = 199, Reiter_File_Neu = 200, Reiter_File_Oeffnen = 201, Reiter_File_Speichern = 202,
-    Reiter_File_Suchen_Finden = 203, Reiter_Hilfe_Hilfe = 204, Reiter_Info_Assistenten = 205,
-    Reiter_Info_Ausdruck = 206, Rentabilität = 207, Sortierung = 208, Splitting = 209, StandardBreiten = 210,
-    Stapelbuchungen = 211, Uebersicht = 212, Ueberweisung_durchfuehren = 213, Ueberweisungen_ausfuehren = 214,
-    Umsatztext = 215, VorbuchenAusfuehren = 216, VorbuchungenEinstellungen = 217, VotumGemeldet = 218,
-    Wachstumswerte = 219, WebHilfe = 220, Werteingabe = 221, Wirtschaftlichkeit = 222, zuruecksetzen = 223,
-    Zwischenspeichern = 224, Öffnen = 225, ÜbersichtObersicht = 226
+    Abbruch = 100, Auflisten = 101, DarstellungEntwicklung = 102, Dividenden = 103,
+    Drucken_Druckansicht = 104, EBK_Drucken = 105, FIMANAssistent = 106, Hilfe_Hilfeassistent = 107,
+    Hilfe_Kontext = 108, Hilfe_neuen_Bericht_Anlegen = 109, Hilfe_Offline = 110, Hilfe_Offline_Hilfe = 111,
+    Hilfe_Online = 112, KaufVerkauf = 113, KIChat = 114, Mustereintraege = 115, NotizenAendern = 116,
+    OK = 117, Protokoll = 118, Splitting = 119, Umsatztext = 120, WebHilfe = 121
 }
 public enum Suchmuster
 {
@@ -362,7 +362,8 @@ public enum DatenbankFormat
 public enum KontoArt
 {
     Kontoauszug = 0,
-    Monatsabschluss = 1
+    Monatsabschluss = 1,
+    AnzeigeGrafik = 2
 }
 /// <summary>
 /// The numbers differ from DatenbankFormat, e.g. SQLite is 4 here and 6 there, so a cast between
@@ -402,7 +403,15 @@ public enum KURSTYP
 {
     ISIN = 0,
     WKN = 1,
-    TICKER = 2
+    TICKER = 2,
+    // Kinds of price that the price imports pass on (Import_Kurs, AktienStamm_anlegen).
+    Tageskurse = 3,
+    Intradaykurse = 4,
+    FIXKURS = 5,
+    ST = 6,
+    DISAGIO = 7,
+    Forex_Intraday = 8,
+    Tageskurs = 9
 }
 
 

@@ -17,6 +17,25 @@ namespace FIMAN
             public bool sichtbar;
         }
 
+        /// <summary>The progress bar and the two labels a quote download reports into.</summary>
+        public struct Progressbar_OnVista
+        {
+            public ProgressBar Pb_ProgressBar;
+            public Label Lbl_InfoText;
+            public Label Lbl_Pfad_Anzeige;
+        }
+
+        /// <summary>The page markers after which an OnVista page holds name, WKN, ISIN, ticker and time.</summary>
+        public struct Configuration_OnVista
+        {
+            public string Aktienname;
+            public string WKN;
+            public string ISIN;
+            public string ISIN2;
+            public string Ticker;
+            public string Uhrzeit;
+        }
+
         /// <summary>Index of the chosen currency in FIMANWaehrung.GStr_Währung_Name (1 = EURO).</summary>
         public static int Waehrung_Nr = 1;
         public static bool GBoo_Anzeige_Fehler404 = true;
@@ -79,6 +98,18 @@ namespace FIMAN
         public static string HTML_Wandler(string LStr_Text)
         {
             return FENROLORSettings.HTML_Wandler(LStr_Text ?? "");
+        }
+
+        /// <summary>The lines of a text file.</summary>
+        public static System.Collections.Generic.List<string> Getfile(string LStr_Dateiname)
+        {
+            return new System.Collections.Generic.List<string>(System.IO.File.ReadAllLines(LStr_Dateiname));
+        }
+
+        /// <summary>HTML_Wandler for text with markup: tags are dropped first.</summary>
+        public static string HTML_Wandler_schlechteTags(string LStr_Text)
+        {
+            return HTML_Wandler(System.Text.RegularExpressions.Regex.Replace(LStr_Text ?? "", "<[^>]*>", ""));
         }
 
         /// <summary>Text from a web page as it is to be shown: entities decoded, ends trimmed.</summary>

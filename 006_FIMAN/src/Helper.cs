@@ -176,6 +176,28 @@ namespace FIMAN
             return LStr_Text.Substring(LInt_Anfang + 1, LInt_Ende - LInt_Anfang - 1);
         }
 
+        /// <summary>True when a web service answered with content at all.</summary>
+        public static bool DataInService(string LStr_Inhalt)
+        {
+            return !string.IsNullOrWhiteSpace(LStr_Inhalt);
+        }
+
+        /// <summary>Text of the web page at the address, read as UTF-8.</summary>
+        public static string GetHTML(string LStr_Link)
+        {
+            using (System.Net.WebClient LWeb = new System.Net.WebClient())
+            {
+                LWeb.Encoding = System.Text.Encoding.UTF8;
+                return LWeb.DownloadString(LStr_Link);
+            }
+        }
+
+        /// <summary>Text of a price list page; the same read as GetHTML.</summary>
+        public static string HttpGetNtvDe(string LStr_Link)
+        {
+            return GetHTML(LStr_Link);
+        }
+
         /// <summary>Index of the selected row, -1 when none is selected.</summary>
         public static int Get_Zeile(ListView LvListe)
         {
@@ -186,6 +208,12 @@ namespace FIMAN
         public static int Get_Tag(ListView LvListe)
         {
             return LvListe.SelectedItems.Count > 0 ? ConvertToInteger(LvListe.SelectedItems[0].Tag) : 0;
+        }
+
+        /// <summary>The record number of the selected ListBoxItem, 0 when none.</summary>
+        public static int Get_Tag(ListBox LbListe)
+        {
+            return LbListe.SelectedItem is ObteNix.ListBoxItem LItem ? (int)LItem.ItemID : 0;
         }
 
         /// <summary>File chosen in an open dialog that starts in LStr_Pfad; "" when cancelled.</summary>
@@ -251,6 +279,44 @@ namespace FIMAN
         {
             FIMANMandant.GStr_Pfad = QualifyPath(LStr_Ordner);
             Info_Zeile(null, NotifyIcon1, "INFO", "Pfad " + FIMANMandant.GStr_Pfad + " gesetzt", "", false);
+        }
+
+        /// <summary>At start: keeps a client path already set, else takes the FIMAN folder in the user's documents.</summary>
+        public static void Pfade_Setzen(NotifyIcon NotifyIcon1)
+        {
+            Pfade_Setzen(string.IsNullOrEmpty(FIMANMandant.GStr_Pfad) ? FIMANMandant.GMandant.Boot_EigeneDateien : FIMANMandant.GStr_Pfad, NotifyIcon1);
+        }
+
+        /// <summary>Disk_Test under the name the screens use: the file must be in the folder.</summary>
+        public static bool Datei_Test(string LStr_Pfad, string LStr_Datei, bool LBoo_Meldung, NotifyIcon NotifyIcon1)
+        {
+            return Disk_Test(LStr_Pfad, LStr_Datei, LBoo_Meldung, NotifyIcon1);
+        }
+
+        /// <summary>Lets the user pick a folder, starting at the text box's path; the choice goes into the text box.</summary>
+        public static void Pfad_anzeigen_nach_Auswahl(FolderBrowserDialog FolderBrowserDialog1, TextBox TxtVerzeichnis)
+        {
+            FolderBrowserDialog1.SelectedPath = TxtVerzeichnis.Text;
+            if (FolderBrowserDialog1.ShowDialog() == DialogResult.OK)
+                TxtVerzeichnis.Text = QualifyPath(FolderBrowserDialog1.SelectedPath);
+        }
+
+        /// <summary>Last sorted column and order of each list.</summary>
+        private static readonly System.Runtime.CompilerServices.ConditionalWeakTable<ListView, int[]> MSortierung = new System.Runtime.CompilerServices.ConditionalWeakTable<ListView, int[]>();
+
+        /// <summary>
+        /// Sorts the list by the clicked column with ColumnSorter ("Datum", "Zahl" or text);
+        /// a second click on the same column reverses the order.
+        /// </summary>
+        public static void ListviewSorter(ListView Lv, object sender, ColumnClickEventArgs e, string LStr_Format)
+        {
+            SortOrder LOrder = SortOrder.Ascending;
+            if (MSortierung.TryGetValue(Lv, out int[] LLetzte) && LLetzte[0] == e.Column && LLetzte[1] == (int)SortOrder.Ascending)
+                LOrder = SortOrder.Descending;
+            MSortierung.Remove(Lv);
+            MSortierung.Add(Lv, new int[] { e.Column, (int)LOrder });
+            Lv.ListViewItemSorter = new ColumnSorter(e.Column, LOrder, LStr_Format);
+            Lv.Sort();
         }
 
         /// <summary>Left or top edge of a window of that size centred on the primary screen.</summary>

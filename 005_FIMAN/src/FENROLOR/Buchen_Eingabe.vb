@@ -406,6 +406,81 @@ Partial Public Class Buchen_Eingabe
         SteuerrelevanzAktivieren(ChkSteuerrelevanz, CboSteuerrelevanzKategorie)
     End Sub
 
+    ''' <summary>
+    ''' Shows the page chosen in MPag_Ansicht again: the last bookings and the preview of that page.
+    ''' </summary>
+    Private Sub Ansicht_Click(LSQLServer As SQLDatenbank)
+        Try
+            Lastbuchen_List(GStr_BuchungsJahr, LvLetzteBuchungen, LSQLServer)
+            If MPag_Ansicht IsNot Nothing AndAlso MPag_Ansicht.Name = pagDoppelbuchungen.Name Then
+                Doppelbuchung_anzeigen()
+            Else
+                Buchung_Anzeigen()
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:Ansicht_Click", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Preview of the split booking, one row per Soll and Haben pair, with both sums. The warning
+    ''' picture shows while the sums differ.
+    ''' </summary>
+    Public Sub Doppelbuchung_anzeigen()
+        Try
+            Dim LStr_Waehrung As String = cboWaehrungDB.Text
+            Dim LDou_Summe_Soll As Double = 0
+            Dim LDou_Summe_Haben As Double = 0
+            For I As Integer = 0 To Combo_S.Count - 1
+                Dim LDou_Soll As Double = If(IsNumeric(Betrag_S(I).Text), CDbl(Betrag_S(I).Text), 0)
+                Dim LDou_Haben As Double = If(IsNumeric(Betrag_H(I).Text), CDbl(Betrag_H(I).Text), 0)
+                LDou_Summe_Soll += LDou_Soll
+                LDou_Summe_Haben += LDou_Haben
+                List_Buch(I, txtBelegDB.Text.TrimEnd, Format(dtpDoppelbuchungen.Value, "dd.MM"), Combo_S(I).Text.TrimEnd,
+                          Combo_H(I).Text.TrimEnd, LDou_Soll, LDou_Haben, Text_3(I).Text.TrimEnd, LStr_Waehrung)
+            Next
+            LblSummenDarstellenDoppelbuchung.Text = Zahlformat(LDou_Summe_Soll, ZAHLFORMAT_ART.Geldbetrag, False, LStr_Waehrung, 2) &
+                " / " & Zahlformat(LDou_Summe_Haben, ZAHLFORMAT_ART.Geldbetrag, False, LStr_Waehrung, 2)
+            PicSummenFalschDoppelbuchung.Visible = Math.Round(LDou_Summe_Soll, 2) <> Math.Round(LDou_Summe_Haben, 2)
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:Doppelbuchung_anzeigen", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the templates of the chosen page (single or split booking), each with its number,
+    ''' which Vorbuchen_anzeigen reads back with Get_Tag.
+    ''' </summary>
+    Public Sub Vorbuchen_auflisten()
+        Try
+            LbVorbuchen.Items.Clear()
+            If MPag_Ansicht IsNot Nothing AndAlso MPag_Ansicht.Name = pagDoppelbuchungen.Name Then
+                For Each LVorbuchung As FIMANDoppelVorbuchen In FIMANDoppelVorbuchen.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                    LbVorbuchen.Items.Add(New ListBoxItem(LVorbuchung.Bezeichnung, LVorbuchung.NR))
+                Next
+            Else
+                For Each LVorbuchung As FIMANVorbuchen In FIMANVorbuchen.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                    LbVorbuchen.Items.Add(New ListBoxItem(LVorbuchung.Bezeichnung, LVorbuchung.NR))
+                Next
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:Vorbuchen_auflisten", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>Lists the bookings put aside for later, each with its journal number.</summary>
+    Public Sub Zwischengespeichert_auflisten()
+        Try
+            LbZwischengespeichert.Items.Clear()
+            For Each LBuchung As FENROLORJournal In FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                LbZwischengespeichert.Items.Add(New ListBoxItem(LBuchung.Datum.ToShortDateString & " " & LBuchung.Text1, LBuchung.ID))
+            Next
+            BtnZwischenspeichernLoeschen.Visible = False
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:Zwischengespeichert_auflisten", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
     Private Sub LbVorbuchen_Click(sender As Object, e As EventArgs) Handles LbVorbuchen.Click
         Vorbuchen_anzeigen()
     End Sub

@@ -54,7 +54,7 @@ Partial Public Class Einstellungen_Internet
             Text19.Text = GStr_Internet_Kurse_FIMAN_Kennung
             ' Read from the current Mandant object, not from the INI file or a parameter loader
             ' like the fields around it.
-            txtGrundfreigabeKennung.Text = FIMANMandant.GMandant.Internet_Global_FENROLOR_Kennung
+            txtGrundfreigabeKennung.Text = FIMANMandant.GMandant.Internet_Global_FIMAN_Kennung
 
             ' Each download path has its own loader, one per source. The text box name and the
             ' loader name must be kept in pairs when a source is added or removed.

@@ -11,6 +11,14 @@ Partial Module Internet_Kurs_Modul
     Public GStr_Internet_Anbieter_Liste As String = "Anbieterliste.txt"
     Public GStr_Internet_Anbieter_Liste_StatistikDatei As String = "Anbieterliste_"
 
+    ''' <summary>Internet settings that Einstellungen_Internet shows and takes over.</summary>
+    Public GBoo_Internet_ausführliches_Protokoll As Boolean
+    Public GStr_Internet_Standard_Bank_Link As String = ""
+    Public GStr_InternetTV_Link As String = ""
+    Public GStr_Internet_Standard_Nachrichtendienst_Link As String = ""
+    Public GStr_Internet_Termine_nächste_Datei As String = ""
+    Public GStr_Internet_Kurse_FIMAN_Kennung As String = ""
+
     ''' <summary>Deletes a file that Datei_speichern wrote into the folder; a missing file is no error.</summary>
     Public Sub Datei_löschen(ByVal LStr_Pfad As String, ByVal LStr_Dateiname As String)
         Dim LStr_Datei As String = Helper.QualifyPath(LStr_Pfad) & LStr_Dateiname

@@ -287,7 +287,7 @@ Public Class LeewayDownload
                     End Try
 
                     ' Line breaks are removed so each price stays on one line of the file.
-                    Zeile = HTML_Wandler(Zeile).Replace(vbLf, "").Replace(vbCr, "")
+                    Zeile = Help.HTML_Wandler(Zeile).Replace(vbLf, "").Replace(vbCr, "")
                     System.IO.File.AppendAllText(Datei, Zeile & Environment.NewLine)
                 Next
 

@@ -106,7 +106,7 @@ Public Class MaerkteDownload
                         End Try
                         Try
                             ' The name goes through HTML_Wandler before it is stored.
-                            AktienMarkt.Name = HTML_Wandler(k3("NAME").ToString)
+                            AktienMarkt.Name = Help.HTML_Wandler(k3("NAME").ToString)
                         Catch ex As Exception
                             AktienMarkt.Name = ""
                             Call FIMANLogging.Add("SettingsDownload-werte", "Wert (NR) mit Markt-NR:" & AktienMarkt.NrWeb.ToString & " Fehler:" & ex.Message, "24.04.22.2061", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)

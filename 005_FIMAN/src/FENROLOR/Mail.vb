@@ -16,28 +16,28 @@ Module Mail
         ' failure reset it to 0, the sub exits instead of opening the selection dialog again.
         If LBoo_Zweitaufruf = False Then
             'bei einer Mail kann die Einstellung übersteuert werden: dies darf nur wenn noch keine gegangene Mail (Zweitaufruf) gemacht wurde
-            If GBoo_eMail_Dienst_abfragen Then GInt_eMail_Dienst = 0
+            If FIMANMail.GBoo_eMail_Dienst_abfragen Then FIMANMail.GInt_eMail_Dienst = 0
             ' SMTP (3) without a server name cannot send, so it falls back to the selection dialog
             ' (0).
-            If GInt_eMail_Dienst = 3 And LStr_SMTP = "" Then GInt_eMail_Dienst = 0
+            If FIMANMail.GInt_eMail_Dienst = 3 And LStr_SMTP = "" Then FIMANMail.GInt_eMail_Dienst = 0
         Else
-            If GInt_eMail_Dienst = 0 Then Exit Sub
+            If FIMANMail.GInt_eMail_Dienst = 0 Then Exit Sub
         End If
 
         ' Case 0 gets no arguments, so these globals must be set before the Select. They are the
         ' only path by which the mail data reaches the dialog.
-        GStr_eMail_Absender = LStr_EMail_Absender
-        GStr_eMail_AbsenderKennwort = LStr_AbsenderKennwort
-        GStr_eMail_Empfaenger = LStr_Empfaenger
-        GStr_eMail_SMTP = LStr_SMTP
-        GBoo_eMail_SMTP_SSL = LBoo_SMTP_SSL
-        GStr_eMail_SMTP_Port = LStr_SMTP_Port
-        GStr_eMail_Betreff = LStr_Betreff
-        GStr_eMail_Nachricht = LStr_Nachricht
-        GStr_eMail_Titel = LStr_Nachricht_Titel
+        FIMANMail.GStr_eMail_Absender = LStr_EMail_Absender
+        FIMANMail.GStr_eMail_AbsenderKennwort = LStr_AbsenderKennwort
+        FIMANMail.GStr_eMail_Empfaenger = LStr_Empfaenger
+        FIMANMail.GStr_eMail_SMTP = LStr_SMTP
+        FIMANMail.GBoo_eMail_SMTP_SSL = LBoo_SMTP_SSL
+        FIMANMail.GStr_eMail_SMTP_Port = LStr_SMTP_Port
+        FIMANMail.GStr_eMail_Betreff = LStr_Betreff
+        FIMANMail.GStr_eMail_Nachricht = LStr_Nachricht
+        FIMANMail.GStr_eMail_Titel = LStr_Nachricht_Titel
         ' Services: 0 = selection dialog, 1 = Outlook automation, 2 = Outlook Express, 3 = SMTP.
         ' Any other value sends nothing and shows nothing.
-        Select Case GInt_eMail_Dienst
+        Select Case FIMANMail.GInt_eMail_Dienst
             Case 0 'Default aufrufen
                 Mail_Versand.ShowDialog()
             Case 1
@@ -56,11 +56,11 @@ Module Mail
     ''' </summary>
     Public Sub Mail_versenden_allgemein(LStr_Betreff As String, LStr_Mail As String)
         Try
-            Parameter_eMail_laden(Hauptmenue_MDIForm.NotifyIcon1)
+            FIMANMail.Parameter_eMail_laden(Hauptmenue_MDIForm.NotifyIcon1)
             Parameter_MailBenachrichtigung_laden(Hauptmenue_MDIForm.NotifyIcon1)
             If GBoo_BenachrichtigungsMail Then
                 If GStr_BenachtigungsMailadresse <> "" Then
-                    Mail_checken("Datenimport", GStr_eMail_SMTP, GStr_eMail_SMTP_Port, GBoo_eMail_SMTP_SSL, GStr_eMail_Absender, GStr_eMail_AbsenderKennwort, GStr_BenachtigungsMailadresse, LStr_Betreff, LStr_Mail, False)
+                    Mail_checken("Datenimport", FIMANMail.GStr_eMail_SMTP, FIMANMail.GStr_eMail_SMTP_Port, FIMANMail.GBoo_eMail_SMTP_SSL, FIMANMail.GStr_eMail_Absender, FIMANMail.GStr_eMail_AbsenderKennwort, GStr_BenachtigungsMailadresse, LStr_Betreff, LStr_Mail, False)
                 Else
                     Agenten_Speak("Fehler", "Empfänger fehlt", True, True)
                 End If
@@ -103,7 +103,7 @@ Module Mail
             End If
             ' A failed send resets the service to 0. The next first call then opens the dialog,
             ' and a repeated call exits.
-            GInt_eMail_Dienst = 0
+            FIMANMail.GInt_eMail_Dienst = 0
         End Try
 
     End Sub
@@ -140,7 +140,7 @@ Module Mail
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Mail_versenden_SMTP", ex, ex.Message, True, True)
             ' Same reset as in the Outlook path, so a broken SMTP setup is not retried silently.
-            GInt_eMail_Dienst = 0
+            FIMANMail.GInt_eMail_Dienst = 0
         End Try
 
     End Sub
@@ -186,7 +186,7 @@ Module Mail
                 Try
                     ' Server, port and SSL come from the stored settings. Only the sender and
                     ' password come from the parameters, and the title also serves as the subject.
-                    Mail_checken(LStr_Titel, GStr_eMail_SMTP, GStr_eMail_SMTP_Port, GBoo_eMail_SMTP_SSL,
+                    Mail_checken(LStr_Titel, FIMANMail.GStr_eMail_SMTP, FIMANMail.GStr_eMail_SMTP_Port, FIMANMail.GBoo_eMail_SMTP_SSL,
                                  LStr_Absender_eMail, LStr_AbsenderKennwort, "registrierung@hersteller.example", LStr_Titel, LStr_Text, False)
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "REGISTRIERUNG_DURCHFÜHREN2", ex, ex.Message, True, True)

@@ -41,7 +41,7 @@ Partial Public Class Überweisungen_Formular
 
                 If LBoo_Kontofestgestellt Then
                     Dim LMT944 As New DDBACSWIFT.BACSwiftStatementOfHoldings
-                    CType(LDO_Return, BankingApplicationComponents.IBACDataObject).WriteToObject(LMT944)
+                    CType(LDO_Return, BankingApplicationComponents.IBACDataObject2).WriteToObject(LMT944)
 
                     LRet.Append("Depotauszug Nummer " & LMT944.PageNumber & " Konto " & LMT944.SafekeepingAccount & vbNewLine & vbNewLine)
                     LRet.Append("WKN/ISIN     Bezeichnung                    Datum                   Stück                Kurs               Summe    Währung" + vbNewLine + vbNewLine)

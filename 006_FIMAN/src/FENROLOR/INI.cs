@@ -898,6 +898,8 @@ namespace FENROLOR
             INI_ABLAGE_Registry_9 = 9,
             DATENPFADMANDANT_MANDANTENEINSTELLUNGEN_10 = (int)10,
             HOMEPAGE_EINSTELLUNGEN_11 = 11,
+            /// <summary>The client's own settings file (the name the KI settings use).</summary>
+            MANDANT = SERVER_MANDANT_1,
             /// <summary>
             /// Value 0 is listed last but is the enum's default, so an uninitialised INIPROFIL
             /// means the registry profile.

@@ -1,0 +1,134 @@
+Imports System.Drawing.Printing
+
+Namespace UserControls
+
+    ''' <summary>
+    ''' Prints the columns and rows of a ListView through System.Drawing.Printing: title, header row
+    ''' in HeaderColor, optional grid lines, as many pages as needed; Preview shows the print preview.
+    ''' </summary>
+    Public Class PrintListView
+
+        ''' <summary>
+        ''' Column widths on paper: None keeps the widths of the list on screen, AutoSize fits each
+        ''' column to its longest text. The other names are the ones the screens use for these two.
+        ''' </summary>
+        Public Enum SizeColumn
+            None = 0
+            AutoSize = 1
+            No = None
+            [False] = None
+            Original = None
+            Standard = None
+            Automatic = AutoSize
+            Automatisch = AutoSize
+            autom = AutoSize
+            AutoSizeColumns = AutoSize
+            AdjustToText = AutoSize
+            OPTIMAL = AutoSize
+            ColumnToLargestDatum = AutoSize
+            FillHeader = AutoSize
+            Klein = AutoSize
+            Mittel = AutoSize
+            Middle = AutoSize
+            Graph = AutoSize
+            SData = AutoSize
+            highProperty = AutoSize
+        End Enum
+
+        Private ReadOnly MLv As ListView
+        Private MInt_Zeile As Integer
+
+        Public Property AutoSizeColumn As SizeColumn = SizeColumn.AutoSize
+        Public Property Landscape As Boolean
+        Public Property Ueberschrift As String = ""
+        Public Property HeaderColor As Color = Color.LightGray
+        Public Property GitterlinienZeichnen As Boolean
+
+        Public Sub New()
+        End Sub
+
+        Public Sub New(Lv As ListView)
+            MLv = Lv
+        End Sub
+
+        ''' <summary>Shows the print preview; LStr_Drucker names the printer ("" = default printer).</summary>
+        Public Sub Preview(LStr_Drucker As String)
+            If MLv Is Nothing Then Exit Sub
+            Using LDoc As New PrintDocument()
+                If LStr_Drucker <> "" Then LDoc.PrinterSettings.PrinterName = LStr_Drucker
+                LDoc.DefaultPageSettings.Landscape = Landscape
+                AddHandler LDoc.BeginPrint, Sub() MInt_Zeile = 0
+                AddHandler LDoc.PrintPage, AddressOf Seite_drucken
+                Using LDlg As New PrintPreviewDialog()
+                    LDlg.Document = LDoc
+                    LDlg.ShowDialog()
+                End Using
+            End Using
+        End Sub
+
+        Private Function Spaltenbreiten(g As Graphics, LFont As Font, LSin_Seite As Single) As Single()
+            Dim LBreiten(MLv.Columns.Count - 1) As Single
+            For i As Integer = 0 To MLv.Columns.Count - 1
+                If AutoSizeColumn = SizeColumn.None Then
+                    LBreiten(i) = MLv.Columns(i).Width
+                Else
+                    LBreiten(i) = g.MeasureString(MLv.Columns(i).Text, LFont).Width
+                    For Each LItem As ListViewItem In MLv.Items
+                        If i < LItem.SubItems.Count Then LBreiten(i) = Math.Max(LBreiten(i), g.MeasureString(LItem.SubItems(i).Text, LFont).Width)
+                    Next
+                    LBreiten(i) += 6
+                End If
+            Next
+            ' Wider than the page: all columns shrink in proportion.
+            Dim LSin_Summe As Single = LBreiten.Sum()
+            If LSin_Summe > LSin_Seite AndAlso LSin_Summe > 0 Then
+                For i As Integer = 0 To LBreiten.Length - 1
+                    LBreiten(i) = LBreiten(i) * LSin_Seite / LSin_Summe
+                Next
+            End If
+            Return LBreiten
+        End Function
+
+        Private Sub Zeile_drucken(g As Graphics, LFont As Font, LTexte As String(), LBreiten As Single(), x As Single, y As Single, h As Single, LBrush As Brush)
+            For i As Integer = 0 To LBreiten.Length - 1
+                Dim LRect As New RectangleF(x, y, LBreiten(i), h)
+                If LBrush IsNot Nothing Then g.FillRectangle(LBrush, LRect)
+                If i < LTexte.Length Then g.DrawString(LTexte(i), LFont, Brushes.Black, LRect, New StringFormat(StringFormatFlags.NoWrap) With {.Trimming = StringTrimming.EllipsisCharacter})
+                If GitterlinienZeichnen Then g.DrawRectangle(Pens.Gray, LRect.X, LRect.Y, LRect.Width, LRect.Height)
+                x += LBreiten(i)
+            Next
+        End Sub
+
+        Private Sub Seite_drucken(sender As Object, e As PrintPageEventArgs)
+            Dim g As Graphics = e.Graphics
+            Dim LFont As Font = MLv.Font
+            Dim LRand As Rectangle = e.MarginBounds
+            Dim y As Single = LRand.Top
+            Dim h As Single = LFont.GetHeight(g) + 4
+            Dim LBreiten As Single() = Spaltenbreiten(g, LFont, LRand.Width)
+
+            If Ueberschrift <> "" Then
+                Using LTitel As New Font(LFont.FontFamily, LFont.Size + 4, FontStyle.Bold)
+                    g.DrawString(Ueberschrift, LTitel, Brushes.Black, LRand.Left, y)
+                    y += LTitel.GetHeight(g) + 8
+                End Using
+            End If
+
+            Dim LKopf As String() = MLv.Columns.Cast(Of ColumnHeader)().Select(Function(c) c.Text).ToArray()
+            Using LKopfBrush As New SolidBrush(HeaderColor)
+                Zeile_drucken(g, LFont, LKopf, LBreiten, LRand.Left, y, h, LKopfBrush)
+            End Using
+            y += h
+
+            While MInt_Zeile < MLv.Items.Count AndAlso y + h <= LRand.Bottom
+                Dim LTexte As String() = MLv.Items(MInt_Zeile).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text).ToArray()
+                Zeile_drucken(g, LFont, LTexte, LBreiten, LRand.Left, y, h, Nothing)
+                y += h
+                MInt_Zeile += 1
+            End While
+            e.HasMorePages = MInt_Zeile < MLv.Items.Count
+        End Sub
+
+    End Class
+
+End Namespace
