@@ -363,7 +363,7 @@ Public Class Aktien_Depot_Limits
         ReDim VerlustSumme(Waehrungen.Count + 1)
 
         'Sortierung
-        Dim Sortierung As String = FIMAN.Konstanten.DepotSortierung_Standard
+        Dim Sortierung As String = Konstanten.DepotSortierung_Standard
 
         'Liste einlesen
         Dim boo_nurDepot As Boolean = False

@@ -174,10 +174,10 @@ Partial Public Class Aktien_Kurseverwaltung
     End Sub
 
     Public Sub Märkte_auflisten()
-        FIMANHelper.HelperModul.Märkte_auflisten(Me.cboSegment)
-        FIMANHelper.HelperModul.Märkte_auflisten(Me.cboSegment2)
-        FIMANHelper.HelperModul.Märkte_auflisten(Me.cboSegment3)
-        FIMANHelper.HelperModul.Märkte_auflisten(Me.cboFilterMarkt)
+        HelperModul.Märkte_auflisten(Me.cboSegment)
+        HelperModul.Märkte_auflisten(Me.cboSegment2)
+        HelperModul.Märkte_auflisten(Me.cboSegment3)
+        HelperModul.Märkte_auflisten(Me.cboFilterMarkt)
     End Sub
 
 

@@ -39,7 +39,7 @@ Partial Module Aktien_Modul
     'Depot_Korrektur_Pruefung
     Public Sub Depot_Korrektur_Pruefung()
         Dim LBoo_unterdrueckeBerechnung As Boolean = True
-        Dim LStr_sortierung As String = FIMANKonstante.Konstanten.DepotSortierung_Standard
+        Dim LStr_sortierung As String = Konstanten.DepotSortierung_Standard
         Dim LLst_Depot As List(Of FIMANAktienDepot) = FIMANAktienDepot.ReadListe(FIMANDatenbank.GSQLServer, LBoo_unterdrueckeBerechnung, FIMANHelper.Help.Waehrung_Nr, FIMANMandant.GMandant, LStr_sortierung)
         If LLst_Depot.Count > 0 Then
             For Each DepotSatz In LLst_Depot
@@ -255,7 +255,7 @@ Partial Module Aktien_Modul
                                 ' tells the window whether it was opened modally.
                                 If LBoo_Modal = True Then
                                     GBoo_Aktien_Anzeige = True
-                                    FIMANHelper.HelperModul.Vordergrund(FIMAN.Aktien_Kurseverwaltung, FIMANHelper.HelperModul.VordergrundArt.BringToFront)
+                                    HelperModul.Vordergrund(FIMAN.Aktien_Kurseverwaltung, HelperModul.VordergrundArt.BringToFront)
                                     Aktien_Kurseverwaltung.ShowDialog()
                                     GBoo_Modale_Ansicht = False
                                 Else
@@ -363,7 +363,7 @@ Partial Module Aktien_Modul
 
             Dim LLst_Depot As New List(Of FIMANAktienDepot)
             Dim LBoo_unterdrueckeBerechnung As Boolean = False
-            Dim LStr_sortierung As String = FIMANKonstante.Konstanten.DepotSortierung_Standard
+            Dim LStr_sortierung As String = Konstanten.DepotSortierung_Standard
             LLst_Depot = FIMANAktienDepot.ReadListe(LInt_DepotNummer, LBoo_unterdrueckeBerechnung, FIMANDatenbank.GSQLServer, FIMANHelper.Help.Waehrung_Nr, FIMANMandant.GMandant, LStr_sortierung)
 
             If LLst_Depot.Count > 0 Then

@@ -387,7 +387,7 @@ Partial Module Aktien_Modul
 
         Dim LStr_Betreff As String
         ' The subject carries the time to the minute, so repeated warnings are told apart by time.
-        LStr_Betreff = Programmname() & "-Datenimport-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
+        LStr_Betreff = Konstanten.Programmname() & "-Datenimport-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
 
         'Fehlermeldung per E-Mail
         Dim LStr_Mail_Text As String
@@ -405,7 +405,7 @@ Partial Module Aktien_Modul
         Call Hauptprotokoll_anzeigen(LStr_Routine, Protokoll, "Die Spalten-Zahl (" & LStr_Anbieter & ") hat sich geändert: " & LInt_SpaltenLaenge.ToString, AgentenSpeakIcons.Harp)
 
         Dim LStr_Betreff As String
-        LStr_Betreff = Programmname() & "-Datenimport-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
+        LStr_Betreff = Konstanten.Programmname() & "-Datenimport-Fehler " & Format(Now, "dd.MM.yyyy  HH:mm")
 
         'Fehlermeldung per E-Mail
         Dim LStr_Mail_Text As String

@@ -833,7 +833,7 @@ Partial Module Aktien_Modul
             intValue = INIFile.Schreiben(INI.INI_Mandanten_Namen & "Aktien", "Ftp_Start", chkFtpStart.Checked, 0)
 
         Catch ex As Exception
-            FIMANHelper.Fehler.Anzeige("ERROR", "OnlineKurs_Optionen_speichern", ex, ex.Message, True, True, False)
+            Fehler.Anzeige("ERROR", "OnlineKurs_Optionen_speichern", ex, ex.Message, True, True, False)
         End Try
 
 

@@ -327,7 +327,7 @@ Partial Public Class Buchen_Eingabe
             Case Keys.F3
                 BuchenPruefen_Click()
             Case Keys.F4
-                Hilfe()
+                Hilfe_Assistent()
             Case Keys.F5
                 Buchen_Kontenplan()
         End Select

@@ -207,6 +207,40 @@ Partial Public Class Buchen_Eingabe
         Buchung_Anzeigen()
     End Sub
 
+    ''' <summary>
+    ''' Posts the split booking of the page Doppelbuchungen (rows 1 to 8) and clears the preview.
+    ''' </summary>
+    Private Sub Doppelbuchen_nach_Click()
+        Try
+            Dim LDou_Soll(7), LDou_Haben(7) As Double
+            For I As Integer = 0 To 7
+                LDou_Soll(I) = If(IsNumeric(Betrag_S(I).Text), CDbl(Betrag_S(I).Text), 0)
+                LDou_Haben(I) = If(IsNumeric(Betrag_H(I).Text), CDbl(Betrag_H(I).Text), 0)
+            Next
+            If Splittbuchung_buchen(txtBelegDB.Text.Trim, Format(dtpDoppelbuchungen.Value, "dd.MM.yyyy"),
+                                    Combo_S.Select(Function(c) c.Text).ToArray, LDou_Soll, Combo_H.Select(Function(c) c.Text).ToArray, LDou_Haben,
+                                    txtZusatzText1.Text, txtZusatzText2.Text, Text_3(0).Text, cboWaehrungDB.Text,
+                                    Buchungsquelle_ART.Doppelbuchung, LvLetzteBuchungen) > 0 Then
+                For I As Integer = 0 To 7
+                    Betrag_S(I).Text = ""
+                    Betrag_H(I).Text = ""
+                Next
+                List_Buch_Leer()
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_Eingabe:Doppelbuchen_nach_Click", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Clears the eight preview rows of List_Buch.
+    ''' </summary>
+    Private Sub List_Buch_Leer()
+        For LInt_Zeile As Integer = 0 To 7
+            List_Buch(LInt_Zeile, "", "", "", "", 0, 0, "", cboWaehrungEB.Text)
+        Next
+    End Sub
+
 
     Private Sub TextBox3_MouseDown(sender As Object, e As MouseEventArgs) Handles txtBetrag.MouseDown
         txtBetrag.SelectAll()
@@ -266,7 +300,7 @@ Partial Public Class Buchen_Eingabe
     End Sub
 
     Private Sub ToolStripButton3_Click(sender As Object, e As EventArgs)
-        Hilfe()
+        Hilfe_Assistent()
 
     End Sub
 

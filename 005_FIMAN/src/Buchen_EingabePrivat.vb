@@ -365,4 +365,195 @@ Partial Public Class Buchen_EingabePrivat
 		End If
 	End Sub 'Click Liste 2 für Vorbuchung
 
+    ''' <summary>
+    ''' Hides the step panels; the caller then shows the one it needs.
+    ''' </summary>
+    Private Sub Module_ausblenden()
+        Me.panBuchen_Uebersicht.Visible = False
+        Me.panBisherigeBuchungen.Visible = False
+        Me.PanBuchen.Visible = False
+        Me.panBuchungDetails.Visible = False
+        Me.panDoppelbuchung.Visible = False
+    End Sub
+
+    Private Sub op_Ansicht_deaktivieren()
+        Me.OP_Ansicht.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' Fills the Soll and Haben account boxes with the occupied accounts whose type (ART2) is the
+    ''' open-item group chosen in the template (Offene_Posten(Kategorie).TYP). A group without a
+    ''' type lists every account.
+    ''' </summary>
+    Private Sub Konten_auflisten(LInt_Kategorie_Soll As Integer, LInt_Kategorie_Haben As Integer, LSQLServer As SQLDatenbank)
+        cboKontoSoll_Erstellung.Items.Clear()
+        cboKontoHaben_Erstellung.Items.Clear()
+        KontoDB = KontenplanDatenbank_laden(KontoDB, GStr_BuchungsJahr, "", LSQLServer)
+        If IsNothing(KontoDB) Then Exit Sub
+        Dim LStr_Typ_Soll As String = If(LInt_Kategorie_Soll >= 0 And LInt_Kategorie_Soll <= FIMANOp.GCInt_Max_OP, FIMANOp.Offene_Posten(LInt_Kategorie_Soll).TYP, "")
+        Dim LStr_Typ_Haben As String = If(LInt_Kategorie_Haben >= 0 And LInt_Kategorie_Haben <= FIMANOp.GCInt_Max_OP, FIMANOp.Offene_Posten(LInt_Kategorie_Haben).TYP, "")
+        For LInt_Klasse As Integer = 0 To 9
+            For LInt_Zeile As Integer = 0 To 330
+                If Not IsNothing(KontoDB(LInt_Zeile, LInt_Klasse)) AndAlso KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 1 Then
+                    Dim LInt_Art As Integer = If(GInt_Konten_Arten_Gruppe = 0, KontoDB(LInt_Zeile, LInt_Klasse).Kontenart_Gliederung_einfach, KontoDB(LInt_Zeile, LInt_Klasse).Kontenart_Gliederung_komplex)
+                    Dim LStr_Art As String = T_BilanzGliederung_Art(LInt_Art, GInt_Konten_Arten_Gruppe).ART2
+                    If String.IsNullOrEmpty(LStr_Typ_Soll) OrElse LStr_Art = LStr_Typ_Soll Then cboKontoSoll_Erstellung.Items.Add(Kontoanzeige(LInt_Zeile, LInt_Klasse))
+                    If String.IsNullOrEmpty(LStr_Typ_Haben) OrElse LStr_Art = LStr_Typ_Haben Then cboKontoHaben_Erstellung.Items.Add(Kontoanzeige(LInt_Zeile, LInt_Klasse))
+                End If
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Presets of a simple booking: today's date, the next document number and the currency.
+    ''' </summary>
+    Private Sub Vorgaben_Einzel_Buchung()
+        DtpDatum_Buchen.Value = Now
+        Text1.Text = Str(Get_Beleg_Nummer(GStr_BuchungsJahr, True, GSQLServer, FIMANMandant.GMandant))
+        Waehrung_Standard(cboWaehrungEB)
+        Buchung_Anzeigen()
+    End Sub
+
+    Private Sub Vorgaben_Doppel_Buchung(sender As Object, e As EventArgs)
+        dtpDatum.Value = Now
+        txtBeleg.Text = Str(Get_Beleg_Nummer(GStr_BuchungsJahr, True, GSQLServer, FIMANMandant.GMandant))
+        Waehrung_Standard(cboWaehrungDB)
+        Splitt_buchung_anzeigen()
+    End Sub
+
+    ''' <summary>
+    ''' Shows the names of the chosen accounts and the amount of the simple booking.
+    ''' </summary>
+    Private Sub Buchung_Anzeigen()
+        Bezeichnung10.Text = If(Kontopruefen(GStr_BuchungsJahr, cboKontoSoll_Erstellung.Text), KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Namen1, "?")
+        Bezeichnung11.Text = If(Kontopruefen(GStr_BuchungsJahr, cboKontoHaben_Erstellung.Text), KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Namen1, "?")
+        Bezeichnung15.Text = Zahlformat(HelperModul.ConvertToDouble(TxtBuchungsBetrag.Text), ZAHLFORMAT_ART.Standard, True, True, 2)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the soll and haben totals of the split booking; Bezeichnung25 warns when they differ.
+    ''' </summary>
+    Private Sub Splitt_buchung_anzeigen()
+        Dim LDou_Soll As Double = 0
+        Dim LDou_Haben As Double = 0
+        For I As Integer = 0 To 7
+            LDou_Soll += HelperModul.ConvertToDouble(Betrag_S(I).Text)
+            LDou_Haben += HelperModul.ConvertToDouble(Betrag_H(I).Text)
+        Next
+        Bezeichnung25.Text = Zahlformat(LDou_Soll, ZAHLFORMAT_ART.Standard, True, True, 2) & " / " & Zahlformat(LDou_Haben, ZAHLFORMAT_ART.Standard, True, True, 2)
+        Bezeichnung25.ForeColor = If(Math.Round(LDou_Soll - LDou_Haben, 2) = 0, Color.Black, Color.Red)
+    End Sub
+
+    Private Function Betrag_S(I As Integer) As TextBox
+        Return {Betrag_S0, Betrag_S1, Betrag_S2, Betrag_S3, Betrag_S4, Betrag_S5, Betrag_S6, Betrag_S7}(I)
+    End Function
+
+    Private Function Betrag_H(I As Integer) As TextBox
+        Return {Betrag_H0, Betrag_H1, Betrag_H2, Betrag_H3, Betrag_H4, Betrag_H5, Betrag_H6, Betrag_H7}(I)
+    End Function
+
+    ''' <summary>
+    ''' Posts the simple booking (document number Text1, date, Soll/Haben account, amount, texts)
+    ''' and stores a linked document for it.
+    ''' </summary>
+    Private Sub Image2_Click()
+        Try
+            Dim LDou_Betrag As Double = HelperModul.ConvertToDouble(TxtBuchungsBetrag.Text)
+            If Trim(Text1.Text) = "" Or LDou_Betrag <= 0 Then
+                Info_Zeile("WARNING", "Es fehlen Belegnummer oder Betrag. Daher erfolgt keine Buchung.", "", False)
+                Exit Sub
+            End If
+            If Not Kontopruefen(GStr_BuchungsJahr, cboKontoSoll_Erstellung.Text) Then Info_Zeile("ERROR", "Das Sollkonto gibt es nicht.", "", False) : Exit Sub
+            Dim LInt_Zeile1 As Integer = GInt_Konto_Suche_Zeile
+            Dim LInt_Klasse1 As Integer = GInt_Konto_Suche_Klasse
+            If Not Kontopruefen(GStr_BuchungsJahr, cboKontoHaben_Erstellung.Text) Then Info_Zeile("ERROR", "Das Habenkonto gibt es nicht.", "", False) : Exit Sub
+            Dim LStr_Soll As String = Trim(cboKontoSoll_Erstellung.Text)
+            Dim LStr_Haben As String = Trim(cboKontoHaben_Erstellung.Text)
+            Dim LInt_Quelle As Integer = Buchungsquelle_ART.NormalBuchung
+            Dim LJournal As FIMANJournal = JournalZeile(GStr_BuchungsJahr, 0, 0, Trim(Text1.Text), Format(DtpDatum_Buchen.Value, "dd.MM.yyyy"), LStr_Soll, LStr_Haben, Trim(cboKontoSoll_Ausgleich.Text), Trim(cboKontoHaben_Ausgleich.Text), LDou_Betrag, TxtBuchungsText1.Text, TxtBuchungsText2.Text, TxtBuchungsText3.Text, False, False, 0, 0, 0, 0, 0, LInt_Quelle,
+                LStr_Soll, "", "", "", "", "", "", "", LStr_Haben, "", "", "", "", "", "", "", LDou_Betrag, 0, 0, 0, 0, 0, 0, 0, LDou_Betrag, 0, 0, 0, 0, 0, 0, 0,
+                New FIMANJournal, cboWaehrungEB.Text, HelperModul.ConvertToInteger(txtAdresseSchluessel.Tag), False, "")
+            Dim LInt_ID As Integer = BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(GInt_Buchungsart_Ist, GInt_Sprache).Code, 0, LInt_Quelle, True, False, LInt_Klasse1, LInt_Zeile1, GInt_Konto_Suche_Klasse, GInt_Konto_Suche_Zeile, LDou_Betrag, LvLetzteBuchungen, LJournal)
+            If LInt_ID > 0 And Trim(TxtLink.Text) <> "" Then
+                Dokumente_speichern(eQuelle.Buchung, LInt_ID, TxtTitel.Text, TxtBeschreibung.Text, TxtLink.Text)
+                Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Buchen_EingabePrivat:Image2_Click", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Posts the split booking and returns to the template overview.
+    ''' </summary>
+    Private Sub btnBuchen_Click(sender As Object, e As EventArgs) Handles btnBuchen.Click
+        Dim LStr_Soll(7), LStr_Haben(7) As String
+        Dim LDou_Soll(7), LDou_Haben(7) As Double
+        Dim LCbo_S() As ComboBox = {Combo_S0, Combo_S1, Combo_S2, Combo_S3, Combo_S4, Combo_S5, Combo_S6, Combo_S7}
+        Dim LCbo_H() As ComboBox = {Combo_H0, Combo_H1, Combo_H2, Combo_H3, Combo_H4, Combo_H5, Combo_H6, Combo_H7}
+        If Trim(txtBeleg.Text) = "" Then
+            Info_Zeile("WARNING", "Es fehlt die Belegnummer. Daher erfolgt keine Buchung.", "", False)
+            Exit Sub
+        End If
+        For I As Integer = 0 To 7
+            LStr_Soll(I) = LCbo_S(I).Text
+            LStr_Haben(I) = LCbo_H(I).Text
+            LDou_Soll(I) = HelperModul.ConvertToDouble(Betrag_S(I).Text)
+            LDou_Haben(I) = HelperModul.ConvertToDouble(Betrag_H(I).Text)
+        Next
+        MBoo_Berechnung_laeuft = True
+        If Splittbuchung_buchen(Trim(txtBeleg.Text), Format(dtpDatum.Value, "dd.MM.yyyy"), LStr_Soll, LDou_Soll, LStr_Haben, LDou_Haben,
+                                txtText1.Text, txtText2.Text, ZusatzText_30.Text, cboWaehrungDB.Text, Buchungsquelle_ART.Doppelbuchung, LvLetzteBuchungen) > 0 Then
+            btnZurueck_Click(sender, e)
+        End If
+        MBoo_Berechnung_laeuft = False
+    End Sub
+
+    Private Sub btnZurueck_Click(sender As Object, e As EventArgs) Handles btnZurueck.Click
+        Module_ausblenden()
+        Me.panBuchen_Uebersicht.Visible = True
+    End Sub
+
+    Private Sub btnBelegnummer_Click(sender As Object, e As EventArgs) Handles btnBelegnummer.Click
+        txtBeleg.Text = Str(Get_Beleg_Nummer(GStr_BuchungsJahr, True, GSQLServer, FIMANMandant.GMandant))
+    End Sub
+
+    Private Sub btnKalender_Click(sender As Object, e As EventArgs) Handles btnKalender.Click
+        DatumsAbfrage.ShowDialog()
+        If DatumsAbfrage.AbfrageOk = True Then dtpDatum.Value = DatumsAbfrage.Datum
+    End Sub
+
+    Private Sub BtnLink_Click(sender As Object, e As EventArgs) Handles BtnLink.Click
+        Dokument_GetFilename(TxtLink, TxtTitel, LblPfad)
+    End Sub
+
+    ''' <summary>
+    ''' Entering a field selects its text.
+    ''' </summary>
+    Private Sub Feld_GotFocus(sender As Object, e As EventArgs) Handles Betrag_H0.GotFocus, Betrag_H1.GotFocus, Betrag_H2.GotFocus, Betrag_H3.GotFocus, Betrag_S0.GotFocus, Betrag_S1.GotFocus, Betrag_S2.GotFocus, Betrag_S3.GotFocus,
+            Text1.GotFocus, TxtBuchungsBetrag.GotFocus, TxtBuchungsText1.GotFocus, TxtBuchungsText2.GotFocus, TxtBuchungsText3.GotFocus, ZusatzText_30.GotFocus, ZusatzText_31.GotFocus, ZusatzText_32.GotFocus, ZusatzText_33.GotFocus,
+            txtBeleg.GotFocus, txtText1.GotFocus, txtText2.GotFocus
+        DirectCast(sender, TextBox).SelectAll()
+    End Sub
+
+    Private Sub Splittbetrag_Changed(sender As Object, e As EventArgs) Handles Betrag_H0.TextChanged, Betrag_H1.LostFocus, Betrag_H2.LostFocus, Betrag_H3.LostFocus, Betrag_S0.LostFocus, Betrag_S1.LostFocus, Betrag_S2.LostFocus, Betrag_S3.LostFocus
+        Splitt_buchung_anzeigen()
+    End Sub
+
+    Private Sub Einzelbuchung_Changed(sender As Object, e As EventArgs) Handles TxtBuchungsBetrag.TextChanged, cboKontoHaben_Erstellung.TextChanged, cboKontoSoll_Erstellung.TextChanged
+        Buchung_Anzeigen()
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawColumnHeader(sender As Object, e As DrawListViewColumnHeaderEventArgs) Handles LvLetzteBuchungen.DrawColumnHeader
+        e.DrawDefault = True
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawItem(sender As Object, e As DrawListViewItemEventArgs) Handles LvLetzteBuchungen.DrawItem
+        e.DrawDefault = True
+    End Sub
+
+    Private Sub LvLetzteBuchungen_DrawSubItem(sender As Object, e As DrawListViewSubItemEventArgs) Handles LvLetzteBuchungen.DrawSubItem
+        e.DrawDefault = True
+    End Sub
+
 End Class

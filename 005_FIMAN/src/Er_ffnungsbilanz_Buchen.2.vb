@@ -133,7 +133,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
                     ' JournalZeile gets jTemp_Buchung and returns the filled line, which BUCHEN
                     ' then posts. The value 11 is passed the same way to both calls here;
                     ' EBK_abschluss2 uses 13 in both.
-                    jTemp_Buchung = JournalZeile(GStr_BuchungsJahr, 0, 0, LStr_Text2, LStr_Beleg, LStr_Konto3, LStr_Konto4, "", "", LDou_BuchenBetrag, LStr_Text, Text, LStr_Datum, False, False, 0, 0, 0, 0, 0, 11, LStr_Konto3, "", "", "", "", "", "", "", LStr_Konto4, "", "", "", "", "", "", "", LDou_BuchenBetrag, 0, 0, 0, 0, 0, 0, 0, LDou_BuchenBetrag, 0, 0, 0, 0, 0, 0, 0, jTemp_Buchung, LStr_Waehrung)
+                    jTemp_Buchung = JournalZeile(GStr_BuchungsJahr, 0, 0, LStr_Text2, LStr_Beleg, LStr_Konto3, LStr_Konto4, "", "", LDou_BuchenBetrag, LStr_Text, Text, LStr_Datum, False, False, 0, 0, 0, 0, 0, 11, LStr_Konto3, "", "", "", "", "", "", "", LStr_Konto4, "", "", "", "", "", "", "", LDou_BuchenBetrag, 0, 0, 0, 0, 0, 0, 0, LDou_BuchenBetrag, 0, 0, 0, 0, 0, 0, 0, jTemp_Buchung, LStr_Waehrung, 0, False, "")
                     BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(1, GInt_Sprache).Code, 0, 11, True, False, GInt_BuchenKoordinaten_oy1, GInt_BuchenKoordinaten_ox1, GInt_BuchenKoordinaten_oy2, GInt_BuchenKoordinaten_ox2, LDou_BuchenBetrag, LvLetzteBuchungen, jTemp_Buchung)
                 Else
                     Agenten_Speak("Betrag", "Ein Betrag muß schon eingegeben werden.", True, True)

@@ -414,7 +414,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
                 Dim NV_CBool_Sachbuchung As Boolean = False
                 Dim NV_CStr_Kostenstelle As String = ""
 
-                Journalzeile = JournalZeile(FIMANParameter.GStr_BuchungsJahr,
+                Journalzeile = FIBU_Modul.JournalZeile(FIMANParameter.GStr_BuchungsJahr,
                                             0, 0,                               ' automatische Beleg-Nr., Journal.id
                                             LStr_BelegNr,                       ' Belegziffer
                                             LStr_Datum,                         ' Datum
@@ -952,7 +952,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
                     Dim NV_CBool_Sachbuchung As Boolean = False
                     Dim NV_CStr_Kostenstelle As String = ""
 
-                    Journalzeile = JournalZeile(FIMANParameter.GStr_BuchungsJahr,
+                    Journalzeile = FIBU_Modul.JournalZeile(FIMANParameter.GStr_BuchungsJahr,
                                                 0, 0,                      ' automatische Beleg-Nr., Journal.id
                                                 LStr_BelegNr,              ' Belegziffer
                                                 LStr_Datum,                ' Datum

@@ -102,7 +102,7 @@ Partial Module FIBU_Modul
                         ' Only entries with Konto_belegt = 1 open a statement. Other values are
                         ' skipped silently, while an empty entry gets the warning below.
                         If KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Konto_belegt = 1 Then
-                            GEnu_KontoArt = KontoArt.Sachkonto
+                            GEnu_KontoArt = KontoArt.Kontoauszug
                             Kontoauszug_Auflisten.MdiParent = Hauptmenue_MDIForm
                             Kontoauszug_Auflisten.WindowState = FormWindowState.Maximized
                             ' Row and class must be set before Auflisten, which lists the account
@@ -385,7 +385,7 @@ Partial Module FIBU_Modul
             If Not Kontopruefen(GStr_BuchungsJahr, LStr_Konto) Then
                 MsgBox("Dieses Konto gibt es nicht !", MsgBoxStyle.Critical, "Fehler !")
             Else
-                GEnu_KontoArt = KontoArt.Sachkonto
+                GEnu_KontoArt = KontoArt.Kontoauszug
                 Kontoauszug_Auflisten.MdiParent = Hauptmenue_MDIForm
                 Kontoauszug_Auflisten.WindowState = FormWindowState.Maximized
                 Kontoauszug_Auflisten.KontenZeile = GInt_Konto_Suche_Zeile

@@ -684,4 +684,72 @@ Partial Module FIBU_Modul
     End Sub
 #End Region
 
+    ''' <summary>
+    ''' Name of a booking source (Buchungsquelle_ART), e.g. 1 gives "NormalBuchung" and an unknown
+    ''' number gives "".
+    ''' </summary>
+    Public Function Buchungsquelle_Text(ByVal LInt_Buchungsquelle As Integer) As String
+        If [Enum].IsDefined(GetType(Buchungsquelle_ART), LInt_Buchungsquelle) Then
+            Return [Enum].GetName(GetType(Buchungsquelle_ART), LInt_Buchungsquelle)
+        End If
+        Return ""
+    End Function
+
+    ''' <summary>
+    ''' Posts a split booking of up to eight soll and eight haben lines. Lines without an account or
+    ''' amount are left out. The soll and haben totals must agree; the lines are then paired in
+    ''' order, e.g. soll A 100 / haben B 60 and C 40 posts A/B 60 and A/C 40. Returns the number
+    ''' of entries posted, 0 when the totals differ or an account is unknown.
+    ''' </summary>
+    Public Function Splittbuchung_buchen(LStr_Beleg As String, LStr_Datum As String,
+                                         LStr_Soll() As String, LDou_Soll() As Double,
+                                         LStr_Haben() As String, LDou_Haben() As Double,
+                                         LStr_Text1 As String, LStr_Text2 As String, LStr_Text3 As String,
+                                         LStr_Waehrung As String, LInt_Buchungsquelle As Integer,
+                                         LvLetzteBuchungen As ListView) As Integer
+        Dim S(7), H(7) As String
+        Dim BS(7), BH(7) As Double
+        Dim LInt_S, LInt_H As Integer
+        For I As Integer = 0 To Math.Min(7, LStr_Soll.Length - 1)
+            If Trim(LStr_Soll(I)) <> "" And LDou_Soll(I) > 0 Then S(LInt_S) = Trim(LStr_Soll(I)) : BS(LInt_S) = LDou_Soll(I) : LInt_S += 1
+        Next
+        For I As Integer = 0 To Math.Min(7, LStr_Haben.Length - 1)
+            If Trim(LStr_Haben(I)) <> "" And LDou_Haben(I) > 0 Then H(LInt_H) = Trim(LStr_Haben(I)) : BH(LInt_H) = LDou_Haben(I) : LInt_H += 1
+        Next
+        If LInt_S = 0 Or LInt_H = 0 Or Math.Round(BS.Sum() - BH.Sum(), 2) <> 0 Then
+            Info_Zeile("ERROR", "Soll und Haben sind nicht gleich. Daher erfolgt keine Buchung.", "", False)
+            Return 0
+        End If
+        For Each LStr_Konto As String In S.Take(LInt_S).Concat(H.Take(LInt_H))
+            If Not Kontopruefen(GStr_BuchungsJahr, LStr_Konto) Then
+                Info_Zeile("ERROR", "Das Konto " & LStr_Konto & " gibt es nicht. Daher erfolgt keine Buchung.", "", False)
+                Return 0
+            End If
+        Next
+        Dim LInt_Anz As Integer = 0
+        Dim LInt_iS, LInt_iH As Integer
+        Dim LDou_RestS As Double = BS(0)
+        Dim LDou_RestH As Double = BH(0)
+        While LInt_iS < LInt_S And LInt_iH < LInt_H
+            Dim LDou_Betrag As Double = Math.Round(Math.Min(LDou_RestS, LDou_RestH), 2)
+            If LDou_Betrag > 0 Then
+                Kontopruefen(GStr_BuchungsJahr, S(LInt_iS))
+                Dim LInt_Zeile1 As Integer = GInt_Konto_Suche_Zeile
+                Dim LInt_Klasse1 As Integer = GInt_Konto_Suche_Klasse
+                Kontopruefen(GStr_BuchungsJahr, H(LInt_iH))
+                Dim LJournal As FIMANJournal = JournalZeile(GStr_BuchungsJahr, 0, 0, LStr_Beleg, LStr_Datum, S(LInt_iS), H(LInt_iH), "", "", LDou_Betrag, LStr_Text1, LStr_Text2, LStr_Text3, True, False, 0, 0, 0, 0, 0, LInt_Buchungsquelle,
+                    S(0), S(1), S(2), S(3), S(4), S(5), S(6), S(7), H(0), H(1), H(2), H(3), H(4), H(5), H(6), H(7),
+                    BS(0), BS(1), BS(2), BS(3), BS(4), BS(5), BS(6), BS(7), BH(0), BH(1), BH(2), BH(3), BH(4), BH(5), BH(6), BH(7),
+                    New FIMANJournal, LStr_Waehrung, 0, False, "")
+                BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(GInt_Buchungsart_Ist, GInt_Sprache).Code, 0, LInt_Buchungsquelle, True, True, LInt_Klasse1, LInt_Zeile1, GInt_Konto_Suche_Klasse, GInt_Konto_Suche_Zeile, LDou_Betrag, LvLetzteBuchungen, LJournal)
+                LInt_Anz += 1
+            End If
+            LDou_RestS -= LDou_Betrag
+            LDou_RestH -= LDou_Betrag
+            If LDou_RestS < 0.005 Then LInt_iS += 1 : LDou_RestS = BS(Math.Min(LInt_iS, 7))
+            If LDou_RestH < 0.005 Then LInt_iH += 1 : LDou_RestH = BH(Math.Min(LInt_iH, 7))
+        End While
+        Return LInt_Anz
+    End Function
+
 End Module

@@ -143,7 +143,7 @@ Partial Module FIBU_Modul
 
                     ' Every converted booking is marked with the customer booking source, whatever
                     ' it was in the file.
-                    JournalEintrag.Buchungsquelle = CInt(FiBu_Buchungsquellen.KundeBuchungsquelle)
+                    JournalEintrag.Buchungsquelle = CInt(Buchungsquelle_ART.Konvertierung)
 
                     JournalEintrag.SollKonto1Doppelbuchung = Journalbuchen.SOLL1
                     JournalEintrag.SollKonto2Doppelbuchung = Journalbuchen.SOLL2

@@ -519,7 +519,7 @@ Public Module FIMAN_Professional
                 Buchen_Eingabe.Stapelbuchungen("")
 
             Case Auswahl.Hilfe
-                Buchen_Eingabe.Hilfe()
+                Buchen_Eingabe.Offline_Hilfe_anzeigen()
 
             Case Auswahl.Drucken
                 Noch_Nicht("Beim Buchen kann nichts gedruckt werden")
@@ -792,7 +792,7 @@ Public Module FIMAN_Professional
                                                     ' A missing INI entry defaults to False.
                                                     Dim LBoo_FtpStart As Boolean = INIFile.Auslesen("Aktien", "Ftp_Start", False)
                                                     Dim LStr_Debug As String = LDat_Heute.ToLongTimeString + "/GDat_Kurs_Direkt_Update_letztes_Update_DateD:" + GDat_Kurs_Direkt_Update_letztes_Update_Date.ToLongDateString + "/GDat_Kurs_Direkt_Update_letztes_Update_DateT:" + GDat_Kurs_Direkt_Update_letztes_Update_Date.ToLongTimeString + "/LInt_Art:" + LInt_Art.ToString + "/TimeValue:" + TimeValue(Now).ToString + "/Downloadzeit:" + TimeValue(Boersenoeffnungszeit.Downloadzeit).ToString
-                                                    Hauptprotokoll_anzeigen("DEBUG", Protokoll, "DEBUG:" + LStr_Debug)
+                                                    Hauptprotokoll_anzeigen("DEBUG", Protokoll, "DEBUG:" + LStr_Debug, AgentenSpeakIcons.NONE)
 
                                                     Dim LBoo_nurAusgelesene_importieren As Boolean = True
                                                     Dim LBoo_NewsAktualisieren_STA_Start As Boolean = False

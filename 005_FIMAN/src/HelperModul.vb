@@ -367,6 +367,13 @@ Module HelperModul
         End If
         Return Nothing
     End Function
+    ''' <summary>
+    ''' The HTML text conversion under its short name: Help and FENROLORSettings, both imported,
+    ''' name it alike; the program's one conversion is FENROLORSettings.HTML_Wandler.
+    ''' </summary>
+    Public Function HTML_Wandler(LStr_Text As String) As String
+        Return FENROLORSettings.HTML_Wandler(LStr_Text)
+    End Function
     ''' <summary>The .NET runtime the program runs on, for the info box.</summary>
     Public Function NetFramework() As String
         Return System.Runtime.InteropServices.RuntimeInformation.FrameworkDescription & " (CLR " & Environment.Version.ToString() & ")"

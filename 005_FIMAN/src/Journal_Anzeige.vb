@@ -424,7 +424,7 @@ Public Class Journal_Anzeige
                     End If
                     LItem.SubItems.Add(LStr_Adresse)
 
-                    LStr_Quelle = Helper.Buchungsquelle_Text(Journalzeile.Buchungsquelle)
+                    LStr_Quelle = Buchungsquelle_Text(Journalzeile.Buchungsquelle)
                     LItem.SubItems.Add(LStr_Quelle)
 
                     LStr_Dokument = ""

@@ -482,14 +482,14 @@ Public Class Konten_Info
         'Die Adressdaten werden nach Aufruf vom Adresserhaltungsprogramm
         'in die Ini-Datei 'Draveno_Zwischenspeicher.ini' geschrieben
         'ADRESSEN-Daten für FIBUKONTO holen
-        Me.Label16.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Nachname", "", INIFile.IniMode.DravenoZwischenspeicher) & " " & INIFile.Auslesen("Draveno_Zwischenspeicher", "Vorname", "", INIFile.IniMode.DravenoZwischenspeicher)
-        Me.Label17.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Straße", "", INIFile.IniMode.DravenoZwischenspeicher)
-        Me.Label18.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "PLZ1", "", INIFile.IniMode.DravenoZwischenspeicher)
-        Me.Label19.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Ort1", "", INIFile.IniMode.DravenoZwischenspeicher)
+        Me.Label16.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Nachname", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9) & " " & INIFile.Auslesen("Draveno_Zwischenspeicher", "Vorname", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
+        Me.Label17.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Straße", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
+        Me.Label18.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "PLZ1", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
+        Me.Label19.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Ort1", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
-        Me.TxtAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.IniMode.DravenoZwischenspeicher)
+        Me.TxtAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
-        TxtAdresse.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.IniMode.DravenoZwischenspeicher)
+        TxtAdresse.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
     End Sub
 

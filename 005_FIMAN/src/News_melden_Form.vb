@@ -28,7 +28,7 @@ Public Class News_melden_Form
             ' call, so a missing recipient keeps the user's input.
             If CStr_NewsEmpfaenger <> "" Then
                 Mail.Mail_checken("Nachrichten",
-                                  GStr_eMail_SMTP, GStr_eMail_SMTP_Port, GBoo_eMail_SMTP_SSL, GStr_eMail_Absender, GStr_eMail_AbsenderKennwort,
+                                  FIMANMail.GStr_eMail_SMTP, FIMANMail.GStr_eMail_SMTP_Port, FIMANMail.GBoo_eMail_SMTP_SSL, FIMANMail.GStr_eMail_Absender, FIMANMail.GStr_eMail_AbsenderKennwort,
                                   CStr_NewsEmpfaenger, StrTitel, StrText, False)
                 Werte_zuruecksetzen()
             Else

@@ -121,7 +121,7 @@ Module SBK_Modul
         Dim LInt_Klasse2 As Integer = FIMANParameter.GInt_Konto_Suche_Klasse
         Dim LStr_Text As String = "SBK :" & Trim(LStr_Soll) & "/" & Trim(LStr_Haben)
         Dim LInt_Formel_Nr As Integer = 0
-        Dim LInt_Option_nr As Integer = 12
+        Dim LInt_Option_nr As Integer = Buchungsquelle_ART.SBK
         Dim LJou_Dummy As New FIMANJournal
         LJou_Dummy = JournalZeile(LStr_Jahr, 0, 0, "SBK", FIBU_Modul.GStr_Datum, LStr_Soll, LStr_Haben, "", "", LDbl_Betrag, LStr_Text, "", "", False, False, 0, 0, 0, 0, LInt_Formel_Nr, LInt_Option_nr, LStr_Soll, "", "", "", "", "", "", "",
                                   LStr_Haben, "", "", "", "", "", "", "", LDbl_Betrag, 0, 0, 0, 0, 0, 0, 0, LDbl_Betrag, 0, 0, 0, 0, 0, 0, 0, LJou_Dummy, Konstanten.WaehrungListe(Help.Waehrung_Nr), 0, False, "")

@@ -482,7 +482,7 @@ Public Class Saldenliste_Anzeige
             'Prüfen ob es sich um ein belegtes Konto handelt
             If KontoDB(MInt_KontenZeile, MInt_KontenKlasse).Konto_belegt = 1 Then
                 '-> 'Elemente im Kontoauszug auflisten
-                GEnu_KontoArt = KontoArt.Liste
+                GEnu_KontoArt = KontoArt.Kontoauszug
                 Kontoauszug_Auflisten.MdiParent = Hauptmenue_MDIForm
                 Kontoauszug_Auflisten.WindowState = FormWindowState.Maximized
                 ' Row and class are set before Show and Auflisten, because Auflisten lists the

@@ -143,7 +143,7 @@ Public Class Statistik_Grafik
 
         ' When the current global selection is an account, its name and totals are shown without a
         ' list click.
-        If GEnu_KontoArt = KontoArt.Konto Then
+        If GEnu_KontoArt = KontoArt.AnzeigeGrafik Then
             MStr_Grafik_Konto = GStr_Konto
             Grafik_Info()
         End If

@@ -95,7 +95,7 @@ Public Class Summenliste_Konten
                 ' Only an account marked as used (1) opens. Any other value does nothing and shows
                 ' no message.
                 If KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Konto_belegt = 1 Then
-                    GEnu_KontoArt = KontoArt.Bilanzkonto
+                    GEnu_KontoArt = KontoArt.Kontoauszug
                     ' Closing the default instance first makes the following Show start a fresh
                     ' statement window for the newly chosen account.
                     Kontoauszug_Auflisten.Close()

@@ -51,6 +51,24 @@ Module Termine_Modul
     End Sub
 
     ''' <summary>
+    ''' Adds an appointment (Art 0 general, 2 receivable, 3 payable); True when it is stored.
+    ''' </summary>
+    Public Function Termine_hinzufuegen2(LDat_Termin_Datum As Date, LDat_Termin_Uhrzeit As Date, LStr_Termin_Text1 As String, LStr_Termin_Text2 As String,
+                                         LDat_Erinnerungs_Datum As Date, LDat_Erinnerungs_Uhrzeit As Date, LInt_Termin_Art As Integer, LBoo_Erinnerung As Boolean) As Boolean
+        Try
+            Dim LTer_Termin As New FIMANTermin With {
+                .Termin_Datum = LDat_Termin_Datum, .Termin_Uhrzeit = LDat_Termin_Uhrzeit,
+                .Termin_Text1 = LStr_Termin_Text1, .Termin_Text2 = LStr_Termin_Text2,
+                .Erinnerungs_Datum = LDat_Erinnerungs_Datum, .Erinnerungs_Uhrzeit = LDat_Erinnerungs_Uhrzeit,
+                .Termin_Art = LInt_Termin_Art, .BildschirmAnsicht = True, .Termin_Erinnerung = LBoo_Erinnerung}
+            Return LTer_Termin.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Termine_hinzufuegen2", ex, ex.Message, True, True, False)
+        End Try
+        Return False
+    End Function
+
+    ''' <summary>
     ''' Deletes the appointment with this NR; True when it was there and is deleted.
     ''' </summary>
     Public Function Termine_loeschen2(LInt_Nr As Integer) As Boolean

@@ -56,3 +56,21 @@ Public Class WirtschaftsDatenbank_Anzeige
     End Sub
 
 End Class
+
+Module WirtschaftsDatenbank_Modul
+
+    ''' <summary>
+    ''' Opens the Wirtschaftsdatenbank as a maximized MDI child (FIBU_Modul.WirtschaftsDatenbank_aufrufen
+    ''' has checked the right before).
+    ''' </summary>
+    Public Sub WirtschaftsDB_aufrufen(LvFehler As ListView, LBoo_Neuanlage As Boolean)
+        Try
+            WirtschaftsDatenbank_Anzeige.MdiParent = Hauptmenue_MDIForm
+            WirtschaftsDatenbank_Anzeige.WindowState = FormWindowState.Maximized
+            WirtschaftsDatenbank_Anzeige.Show()
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "WirtschaftsDB_aufrufen", ex, ex.Message, True, True, False)
+        End Try
+    End Sub
+
+End Module

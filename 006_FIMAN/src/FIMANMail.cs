@@ -109,7 +109,7 @@ namespace FIMAN
         /// <summary>Prüft welche eMail Versandsart erlaubt ist </summary>
         public static void Mail_checken(string LStr_Nachricht_Titel, string LStr_SMTP, string LStr_SMTP_Port, bool LBoo_SMTP_SSL,
                                         string LStr_EMail_Absender, string LStr_AbsenderKennwort,
-                                        string LStr_Empfaenger, string LStr_Betreff, string LStr_Nachricht, bool LBoo_Zweitaufruf)
+                                        string LStr_Empfaenger, string LStr_Betreff, string LStr_Nachricht, bool LBoo_Zweitaufruf = false)
         {
             // On a second call the service chosen earlier is kept, so a selection made between
             // calls isn't reset.

@@ -118,6 +118,86 @@ namespace FIMAN
             return System.Net.WebUtility.HtmlDecode(LStr_Text ?? "").Trim();
         }
 
+        /// <summary>Text with markup as it is to be shown: tags dropped, entities decoded, ends trimmed.</summary>
+        public static string HTML_darstellen_ohneTags(string LStr_Text)
+        {
+            return HTML_darstellen(System.Text.RegularExpressions.Regex.Replace(LStr_Text ?? "", "<[^>]*>", ""));
+        }
+
+        /// <summary>The page without script and style blocks and without HTML comments.</summary>
+        public static string remoteTags(string LStr_Text)
+        {
+            return System.Text.RegularExpressions.Regex.Replace(LStr_Text ?? "", "<script.*?</script>|<style.*?</style>|<!--.*?-->", "",
+                System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Singleline);
+        }
+
+        /// <summary>The elements &lt;LStr_Tag ...&gt;...&lt;/LStr_Tag&gt; of the text, outermost first, not nested ones.</summary>
+        private static System.Collections.Generic.List<string> HtmlElemente(string LStr_Text, string LStr_Tag)
+        {
+            var LListe = new System.Collections.Generic.List<string>();
+            foreach (System.Text.RegularExpressions.Match LTreffer in System.Text.RegularExpressions.Regex.Matches(LStr_Text ?? "",
+                "<" + LStr_Tag + "\\b.*?</" + LStr_Tag + ">", System.Text.RegularExpressions.RegexOptions.IgnoreCase | System.Text.RegularExpressions.RegexOptions.Singleline))
+                LListe.Add(LTreffer.Value);
+            return LListe;
+        }
+
+        /// <summary>The tables (&lt;table&gt;...&lt;/table&gt;) of a page.</summary>
+        public static System.Collections.Generic.List<string> GetHtmlTabels(string LStr_Text) { return HtmlElemente(LStr_Text, "table"); }
+
+        /// <summary>The table rows (&lt;tr&gt;...&lt;/tr&gt;) of a page or table.</summary>
+        public static System.Collections.Generic.List<string> GetHtmlTabelsTR(string LStr_Text) { return HtmlElemente(LStr_Text, "tr"); }
+
+        /// <summary>The cells (&lt;td&gt;...&lt;/td&gt;) of a table row.</summary>
+        public static System.Collections.Generic.List<string> GetHtmlTabelsTD(string LStr_Text) { return HtmlElemente(LStr_Text, "td"); }
+
+        /// <summary>The text after the first occurrence of LStr_Wert ("" stays ""; the whole text when it is missing).</summary>
+        public static string RemoteTagNachWert(string LStr_Text, string LStr_Wert)
+        {
+            int LInt_Pos = (LStr_Text ?? "").IndexOf(LStr_Wert, StringComparison.Ordinal);
+            return LInt_Pos < 0 ? (LStr_Text ?? "") : LStr_Text.Substring(LInt_Pos + LStr_Wert.Length);
+        }
+
+        /// <summary>German weekday name of a date ("Montag" ... "Sonntag"); "" when it is no date.</summary>
+        public static string GetWochentag(string LStr_Datum)
+        {
+            return DateTime.TryParse(LStr_Datum, out DateTime LDat)
+                ? new System.Globalization.CultureInfo("de-DE").DateTimeFormat.GetDayName(LDat.DayOfWeek) : "";
+        }
+
+        /// <summary>
+        /// The date of a price on a provider page as dd.MM.yyyy. A bare time (hh:mm) is a price of
+        /// today when it is earlier than now, otherwise of yesterday; a date stays as it is.
+        /// </summary>
+        public static string DatumPruefen_Kursdownload(string LStr_Datum)
+        {
+            string LStr = (LStr_Datum ?? "").Trim();
+            if (TimeSpan.TryParse(LStr, out TimeSpan LZeit) && LStr.Contains(":") && !LStr.Contains("."))
+                return (LZeit <= DateTime.Now.TimeOfDay ? DateTime.Today : DateTime.Today.AddDays(-1)).ToString("dd.MM.yyyy");
+            return LStr;
+        }
+
+        /// <summary>
+        /// Runs curl with the link (the arguments curl takes after its name) and writes what it
+        /// fetches into LStr_Datei; false when curl cannot be run or fails.
+        /// </summary>
+        public static bool Download_Curl(string LStr_Datei, string LStr_CurlLink)
+        {
+            try
+            {
+                var LStart = new System.Diagnostics.ProcessStartInfo("curl", "-s -o \"" + LStr_Datei + "\" " + LStr_CurlLink) { UseShellExecute = false, CreateNoWindow = true };
+                using (var LProzess = System.Diagnostics.Process.Start(LStart))
+                {
+                    LProzess.WaitForExit();
+                    return LProzess.ExitCode == 0;
+                }
+            }
+            catch (Exception ex)
+            {
+                FIMANLogging.WriteErrorLog("ERROR", "Help:Download_Curl", ex);
+                return false;
+            }
+        }
+
         /// <summary>True when a screen of that device name is attached.</summary>
         public static bool GetScreen_ok(string LStr_DeviceName)
         {

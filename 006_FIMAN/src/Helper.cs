@@ -176,6 +176,50 @@ namespace FIMAN
             return LStr_Text.Substring(LInt_Anfang + 1, LInt_Ende - LInt_Anfang - 1);
         }
 
+        /// <summary>
+        /// Stores the column widths of a list in the client's settings table, under
+        /// "Spaltenbreite_" and the table name, as one text of widths separated by ";".
+        /// </summary>
+        public static void SpaltenBreite_speichern_Tabelle(string LStr_Tabelle, ListView LvListe)
+        {
+            int[] LInt_Breiten = new int[LvListe.Columns.Count];
+            for (int i = 0; i < LInt_Breiten.Length; i++) LInt_Breiten[i] = LvListe.Columns[i].Width;
+            SpaltenBreiten_schreiben(LStr_Tabelle, LInt_Breiten);
+        }
+
+        public static void SpaltenBreite_speichern_Tabelle(string LStr_Tabelle, DataGridView DgvListe)
+        {
+            int[] LInt_Breiten = new int[DgvListe.Columns.Count];
+            for (int i = 0; i < LInt_Breiten.Length; i++) LInt_Breiten[i] = DgvListe.Columns[i].Width;
+            SpaltenBreiten_schreiben(LStr_Tabelle, LInt_Breiten);
+        }
+
+        /// <summary>Sets the stored column widths again; a column without a stored width keeps its own.</summary>
+        public static void SpaltenBreite_laden_Tabelle(string LStr_Tabelle, ListView LvListe)
+        {
+            string[] LStr_Breiten = SpaltenBreiten_lesen(LStr_Tabelle);
+            for (int i = 0; i < LvListe.Columns.Count && i < LStr_Breiten.Length; i++)
+                if (int.TryParse(LStr_Breiten[i], out int LInt_Breite)) LvListe.Columns[i].Width = LInt_Breite;
+        }
+
+        public static void SpaltenBreite_laden_Tabelle(string LStr_Tabelle, DataGridView DgvListe)
+        {
+            string[] LStr_Breiten = SpaltenBreiten_lesen(LStr_Tabelle);
+            for (int i = 0; i < DgvListe.Columns.Count && i < LStr_Breiten.Length; i++)
+                if (int.TryParse(LStr_Breiten[i], out int LInt_Breite)) DgvListe.Columns[i].Width = LInt_Breite;
+        }
+
+        private static void SpaltenBreiten_schreiben(string LStr_Tabelle, int[] LInt_Breiten)
+        {
+            FIMANParameter.Set_Parameter_Mandant_DB("Spaltenbreite_" + LStr_Tabelle, "Spaltenbreiten " + LStr_Tabelle,
+                string.Join(";", LInt_Breiten), FIMANDatenbank.GSQLServer, FIMANMandant.GMandant);
+        }
+
+        private static string[] SpaltenBreiten_lesen(string LStr_Tabelle)
+        {
+            return FIMANParameter.Get_Parameter_Mandant_DB("Spaltenbreite_" + LStr_Tabelle, "", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Split(';');
+        }
+
         /// <summary>True when a web service answered with content at all.</summary>
         public static bool DataInService(string LStr_Inhalt)
         {
@@ -214,6 +258,12 @@ namespace FIMAN
         public static int Get_Tag(ListBox LbListe)
         {
             return LbListe.SelectedItem is ObteNix.ListBoxItem LItem ? (int)LItem.ItemID : 0;
+        }
+
+        /// <summary>The record number of the selected ListBoxItem of a combo box, 0 when none.</summary>
+        public static int Get_Tag(ComboBox CbListe)
+        {
+            return CbListe.SelectedItem is ObteNix.ListBoxItem LItem ? (int)LItem.ItemID : 0;
         }
 
         /// <summary>File chosen in an open dialog that starts in LStr_Pfad; "" when cancelled.</summary>

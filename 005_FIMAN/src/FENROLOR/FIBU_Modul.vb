@@ -333,6 +333,62 @@ Partial Module FIBU_Modul
         HelperModul.OKOFF()
     End Sub
 
+    ''' <summary>
+    ''' Loads a year that the database holds no version for from the record file fkonten.dat of the
+    ''' older versions: the records that BuchungsJahr_speichern writes, then the accounts through
+    ''' LadenKonten408. Only a file whose first record starts with "FIBU" counts as a year.
+    ''' </summary>
+    Public Sub BuchungsJahr_Laden(ByVal LInt_EBK_aus_SBK As Integer, ByVal LStr_Mandanten_Pfad As String, ByVal LSQLServer As SQLDatenbank, ByVal LvFehler As ListView)
+        If Not DB_allg_Modul.FileExist(FIMANParameter.GStr_Datenpfad_Buchungsjahr & "fkonten.dat") Then Exit Sub
+        HelperModul.Info_Zeile("INFO", "Buchungsjahr aus Datei laden", "", False)
+        Try
+            SpeicherOpen()
+            Dim LInt_Datei As Integer = GInt_Dateinummer_SpeicherOpen
+            If Strings.Left(Lesen_Datensatz_Grunddaten(1, LInt_Datei), 4) = "FIBU" Then
+                GStr_BuchungsJahr = Lesen_Datensatz_Grunddaten(2, LInt_Datei)
+                GBoo_KennwortAbfrage = Lesen_Datensatz_Grunddaten(3, LInt_Datei)
+                GDou_Buchungsjahr_Datum_Beginn = Lesen_Datensatz_Grunddaten(8, LInt_Datei)
+                GDou_Buchungsjahr_Datum_Ende = Lesen_Datensatz_Grunddaten(9, LInt_Datei)
+                GInt_AbSchluss = Lesen_Datensatz_Grunddaten(13, LInt_Datei)
+                GDou_BILANZKENNZAHL_neuer_Gewinn = Lesen_Datensatz_Grunddaten(16, LInt_Datei)
+                GInt_Menues_anzeigen_FIBU_Nutzung = Lesen_Datensatz_Grunddaten(17, LInt_Datei)
+                GDou_BILANZKENNZAHL_neues_Kapital = Lesen_Datensatz_Grunddaten(18, LInt_Datei)
+                GDou_BILANZKENNZAHL_altes_Kapital = Lesen_Datensatz_Grunddaten(19, LInt_Datei)
+                GInt_Journal_Änderungen_gegenüber_HGB = Lesen_Datensatz_Grunddaten(23, LInt_Datei)
+                GStr_Datum_HGB_Verstoss = Lesen_Datensatz_Grunddaten(24, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_Aktiv_Konten = Lesen_Datensatz_Grunddaten(25, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_Passiv_Konten = Lesen_Datensatz_Grunddaten(26, LInt_Datei)
+                GDou_BILANZKENNZAHL_Ertrag = Lesen_Datensatz_Grunddaten(27, LInt_Datei)
+                GDou_BILANZKENNZAHL_Aufwand = Lesen_Datensatz_Grunddaten(28, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_kurzfr_Fremdkapital = Lesen_Datensatz_Grunddaten(29, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_langfr_Fremdkapital = Lesen_Datensatz_Grunddaten(30, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_kurzfr_Forderungen = Lesen_Datensatz_Grunddaten(31, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_langfr_Forderungen = Lesen_Datensatz_Grunddaten(32, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_Bankkonten = Lesen_Datensatz_Grunddaten(33, LInt_Datei)
+                GDou_BILANZKENNZAHL_Summe_Kassenkonten = Lesen_Datensatz_Grunddaten(34, LInt_Datei)
+                T_Code(1).BENUTZERNAME = Lesen_Datensatz_Grunddaten(39, LInt_Datei)
+                T_Code(1).KENNWORT = Lesen_Datensatz_Grunddaten(40, LInt_Datei)
+                GInt_JournalVersion = Val(Lesen_Datensatz_Grunddaten(41, LInt_Datei))
+                GInt_KontoauszugVersion = Val(Lesen_Datensatz_Grunddaten(42, LInt_Datei))
+                FileClose(LInt_Datei)
+                LadenKonten408()
+                GBoo_Exist = True
+            Else
+                FileClose(LInt_Datei)
+            End If
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "FIBU_Modul:BuchungsJahr_Laden", ex, ex.Message, True, True, False)
+        End Try
+        HelperModul.Info_Zeile("", "", "", False)
+    End Sub
+
+    ''' <summary>One record of the year file, as Speichern_Datensatz_Grunddaten wrote it.</summary>
+    Private Function Lesen_Datensatz_Grunddaten(ByVal LLon_DatenSatz As Long, ByVal LInt_FileNummer As Integer) As String
+        Dim LStr_Text As String = ""
+        FileGet(LInt_FileNummer, LStr_Text, LLon_DatenSatz, False)
+        Return Trim(LStr_Text)
+    End Function
+
 #End Region
 
 End Module

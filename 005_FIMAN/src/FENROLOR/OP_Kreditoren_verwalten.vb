@@ -94,8 +94,8 @@ Public Class OP_Kreditoren_verwalten
         ButtonAnpassung(btnTerminverwaltung)
         ButtonAnpassung(btnUeberweisung)
 
-        TabPage1.BackColor = Tablet_Backcolor()
-        TabPage2.BackColor = Tablet_Backcolor()
+        TabPage1.BackColor = Tablet_Backcolor(FormArt.Normal)
+        TabPage2.BackColor = Tablet_Backcolor(FormArt.Normal)
 
 
         TextBoxAnpassung(TxtAdresseSchluessel, FormArt.Normal)

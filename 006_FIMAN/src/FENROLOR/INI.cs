@@ -900,6 +900,8 @@ namespace FENROLOR
             HOMEPAGE_EINSTELLUNGEN_11 = 11,
             /// <summary>The client's own settings file (the name the KI settings use).</summary>
             MANDANT = SERVER_MANDANT_1,
+            /// <summary>The user's part (the name the FTP program's window position uses).</summary>
+            USER = BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4,
             /// <summary>
             /// Value 0 is listed last but is the enum's default, so an uninitialised INIPROFIL
             /// means the registry profile.
