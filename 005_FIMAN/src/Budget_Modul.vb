@@ -409,7 +409,7 @@ Module Budget_Modul
         GT_Budget_Daten.RESERVE1 = 0
         GT_Budget_Daten.RESERVE2 = 0
         ' The currency is reset to the default, not to an empty string.
-        GT_Budget_Daten.Waehrung = Waehrung_Standard()
+        GT_Budget_Daten.Waehrung = Konstanten.Waehrung_Standard()
     End Sub
 
     Public Sub BudgetGesamtÜbersicht_aufrufen()
@@ -474,7 +474,7 @@ Module Budget_Modul
                     GInt_Budget_ART = Nothing
                     GInt_Budget_RESERVE1 = Nothing
                     GDou_Budget_RESERVE2 = Nothing
-                    GStr_Budget_Waehrung = Waehrung_Standard()
+                    GStr_Budget_Waehrung = Konstanten.Waehrung_Standard()
                 Else
                     If LBoo_Datei_gelesen = True Then
 

@@ -181,7 +181,7 @@ Public Class Gesamt_Übersicht_Erfolgskonten
                                 ADat2 = Date.Parse(Trim(GIntF_MonatsLaenge(MonatBis).ToString) & "." & Trim(MonatBis.ToString) & "." & GStr_BuchungsJahr)
 
                                 ' ... die Tageswerte eines Monatsbereiches eines Kontos ausgeben
-                                T_Tageswerte = Kontolesen(GStr_BuchungsJahr, False, KontoDB(i, j).Nummer, i, j, ADat1, ADat2, True, False, GSQLServer)
+                                T_Tageswerte = Kontolesen(GStr_BuchungsJahr, False, KontoDB(i, j).Nummer, i, j, ADat1, ADat2, True, False, GSQLServer, "")
 
                                 li = New ListViewItem(Trim(KontoDB(i, j).Nummer))
 

@@ -439,8 +439,8 @@ Partial Public Class Buchen_Eingabe
                 List_Buch(I, txtBelegDB.Text.TrimEnd, Format(dtpDoppelbuchungen.Value, "dd.MM"), Combo_S(I).Text.TrimEnd,
                           Combo_H(I).Text.TrimEnd, LDou_Soll, LDou_Haben, Text_3(I).Text.TrimEnd, LStr_Waehrung)
             Next
-            LblSummenDarstellenDoppelbuchung.Text = Zahlformat(LDou_Summe_Soll, ZAHLFORMAT_ART.Geldbetrag, False, LStr_Waehrung, 2) &
-                " / " & Zahlformat(LDou_Summe_Haben, ZAHLFORMAT_ART.Geldbetrag, False, LStr_Waehrung, 2)
+            LblSummenDarstellenDoppelbuchung.Text = Zahlformat(LDou_Summe_Soll, ZAHLFORMAT_ART.Geldbetrag, False, False, 2) &
+                " / " & Zahlformat(LDou_Summe_Haben, ZAHLFORMAT_ART.Geldbetrag, False, False, 2) & " " & LStr_Waehrung
             PicSummenFalschDoppelbuchung.Visible = Math.Round(LDou_Summe_Soll, 2) <> Math.Round(LDou_Summe_Haben, 2)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Buchen_Eingabe:Doppelbuchung_anzeigen", ex, ex.Message, True, True, False)
