@@ -46,7 +46,7 @@ Partial Public Class Aktien_Depot_Entwicklung
         Schriftanpassung(cboDepotNummerDatum)
         Schriftanpassung(cboAktienArt)
 
-        ChartsAnpassung(chaWertentwicklung, FormArt.Neutral)
+        ChartsAnpassung(chaWertentwicklung, FormArt.Neutral, False)
 
         RibbonAnpassung(Ribbon1)
     End Sub

@@ -35,10 +35,11 @@ End Module
 
 Partial Module Aktien_Modul
 
-    ''' <summary>The quantity (or split factor) and position typed into Mengen_Eingabe_Modul; MENGE is 0 after cancel.</summary>
+    ''' <summary>The quantity (or split factor), position and short-text option (0 or 1) of Mengen_Eingabe_Modul; MENGE is 0 after cancel.</summary>
     Public Structure TYPE_DEF_EINGABE
         Dim MENGE As Double
         Dim POS_NR As String
+        Dim KURZTEXT_KENNUNG As Integer
     End Structure
 
     Public Eingabe As TYPE_DEF_EINGABE

@@ -54,7 +54,7 @@ Partial Public Class Aktien_Kurseverwaltung
             MBoo_Aktie_suchen = True
 
             Dim LStr_SQL_Text As String
-            Dim L_Text As String = Datenbank_Pfad_pruefen(GSQLServer, True)
+            Dim L_Text As String = Datenbank_Pfad_pruefen(GSQLServer, True, True)
             LStr_SQL_Text = "Select AKTIE,NR from AKTIEN where AKTIE=@Suchbegriff"
             ' NAME is aliased to AKTIE so both halves of the UNION share column names and the
             ' final order by AKTIE sorts the merged list. The favourites fragment follows the

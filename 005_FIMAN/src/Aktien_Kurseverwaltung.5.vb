@@ -127,7 +127,7 @@ Partial Public Class Aktien_Kurseverwaltung
         If AktienKurse_uebernehmen(True, lKursClass) Then
             Dim lKursClassOnline As New FIMANAktienKursOnline
 
-            If lKursClassOnline.addWeb(GSQLServer, lKursClass) Then
+            If lKursClassOnline.addWeb(GSQLServer, lKursClass, FIMANAktienKursOnline.TageskursArt.EOD_0) Then
                 Info_Zeile("INFO", "Kurs wurde ergänzt und wird nun ins Portal übertragen", "")
 
                 ' When no portal address is loaded, the built-in address is used.

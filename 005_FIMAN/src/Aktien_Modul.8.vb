@@ -602,7 +602,7 @@ Partial Module Aktien_Modul
             Case Auswahl.News_aufrufen
                 GBoo_Internet_Updates_Aufruf_Automatik = False
 
-                Hauptprotokoll_anzeigen("DEBUG", Protokoll, "DEBUG-News_Ribbon_Auswertung.")
+                Hauptprotokoll_anzeigen("DEBUG", Protokoll, "DEBUG-News_Ribbon_Auswertung.", AgentenSpeakIcons.Information)
                 Dim LPB As Progressbar_OnVista
                 LPB.Pb_ProgressBar = New ProgressBar
                 LPB.Lbl_InfoText = New Label

@@ -285,7 +285,7 @@ Public Class EBK_Assistent_aufrufen
         GBoo_Modale_Ansicht = tu
         Label11.Text = "Bitte die Systemkonten anwählen ..."
 
-        Eröffnungsbilanz_Konten_festlegen.ShowDialog()
+        Systemkonten_festlegen.ShowDialog()
 
         GBoo_Modale_Ansicht = Nein
 

@@ -525,9 +525,9 @@ Partial Public Class Eröffnungsbilanz_Buchen
         FIMANFarben.TabPageAnpassung(QTabPage5, True)
         FIMANFarben.TabPageAnpassung(QTabPage6, True)
 
-        VSTab1_Fortgeschrittene.BackColor = Tablet_Backcolor()
-        VSTab2_Beginner.BackColor = Tablet_Backcolor()
-        PanProtokol.BackColor = Tablet_Backcolor()
+        VSTab1_Fortgeschrittene.BackColor = Tablet_Backcolor(FormArt.Standard)
+        VSTab2_Beginner.BackColor = Tablet_Backcolor(FormArt.Standard)
+        PanProtokol.BackColor = Tablet_Backcolor(FormArt.Standard)
 
 
         FIMANFarben.ButtonAnpassung(btnKalenderFortgeschrittene)

@@ -75,6 +75,23 @@ Module FIBU_Global
     End Sub
 
     ''' <summary>
+    ''' Basic values of a booking year before its stored values are read: full chart size (rows
+    ''' 0 to 330, classes 0 to 9), nothing closed, no system accounts and no key figures yet.
+    ''' </summary>
+    Public Sub Main_Grundwerte_Festlegung_FIBU()
+        GInt_FIMAN_Anzahl_Konten = 330
+        GInt_FIMAN_Anzahl_Klasse = 9
+        GInt_AbSchluss = 0
+        GStr_SystemKonto_EBK = ""
+        GStr_SystemKonto_GUV = ""
+        GStr_SystemKonto_EigenKapital = ""
+        GStr_SystemKonto_SBK = ""
+        GDou_BILANZKENNZAHL_neuer_Gewinn = 0
+        GDou_BILANZKENNZAHL_neues_Kapital = 0
+        GDou_BILANZKENNZAHL_altes_Kapital = 0
+    End Sub
+
+    ''' <summary>
     ''' Sets the program-wide start values before a client is loaded. If any step throws, the
     ''' remaining assignments are skipped and the globals keep whatever they held before.
     ''' </summary>

@@ -418,7 +418,7 @@ Partial Module FIBU_Modul
 
             ' The update runs without its own window. Output goes to LvProtokoll and
             ' LvImportListe, and BtnAbbrechen is passed on so the update can be cancelled.
-            InternetUpdate_durchfuehren(FIMAN_Professional.AufrufArt.NoFenster, WbBrowser, LProtokoll, LvImportListe, LBoo_M2UEB, False, BtnAbbrechen)
+            InternetUpdate_aufrufen(FIMAN_Professional.AufrufArt.NoFenster, WbBrowser, LProtokoll, LvImportListe, LBoo_M2UEB, False, BtnAbbrechen)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "SchnellUpdate_aufrufen", ex, ex.Message, True, True, False)
         End Try

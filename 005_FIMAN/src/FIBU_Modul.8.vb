@@ -419,7 +419,7 @@ Partial Module FIBU_Modul
 
                 HelperModul.Info_Zeile("INFO", "Eröffnungsbilanz-Konten anlegen", "", False)
 
-                Eröffnungsbilanz_Konten_festlegen.ShowDialog()
+                Systemkonten_festlegen.ShowDialog()
                 FIMANParameter.GBoo_Modale_Ansicht = False
 
                 GInt_AbSchluss = 2 ' egal, nur zur Abklärung

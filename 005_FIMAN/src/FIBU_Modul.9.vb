@@ -708,4 +708,21 @@ Partial Module FIBU_Modul
     End Sub
 
 
+    ''' <summary>
+    ''' The economic data (loans, pensions) live in the client's database. While the bookkeeping
+    ''' database is open its connection is returned; otherwise the client's database settings are
+    ''' loaded and the database is checked (and its tables created or updated), as the budget does.
+    ''' </summary>
+    Public Function WirtschaftsDB_Datenbank_oeffnen(ByVal LBoo_Modal As Boolean, ByVal LvFehler As ListView, ByVal LBoo_Neuanlage As Boolean) As SQLDatenbank
+        If FIMAN_DB.GBoo_Datenbank_geoeffnet AndAlso Not IsNothing(GSQLServer) Then Return GSQLServer
+        Dim LSQLServer As SQLDatenbank = Parameter_Datenbanken_laden(INI_Mandanten_Namen, Hauptmenue_MDIForm.NotifyIcon1)
+        If LSQLServer.SQLServerDatabaseName = "" Then LSQLServer.SQLServerDatabaseName = "FIMAN" & GStr_Mandant_Name
+        If LSQLServer.SQLDatenbankFormat > 0 Then
+            Datenbank_Check(LSQLServer, LBoo_Neuanlage)
+        Else
+            Agenten_Speak("Wirtschaftsdatenbank", "Es kann keine Datenbank gefunden werden. Bitte zuerst den Mandanten laden.", True, True)
+        End If
+        Return LSQLServer
+    End Function
+
 End Module

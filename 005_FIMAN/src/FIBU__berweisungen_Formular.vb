@@ -133,7 +133,7 @@ Partial Public Class Überweisungen_Formular
                             item.BackColor = BlueViolet
                             LDou_Schonueberweisung += LLis_Ueberweisungen(LInt_Loop).BETRAG
                         Else
-                            item.BackColor = Tablet_Backcolor()
+                            item.BackColor = Tablet_Backcolor(FormArt.Standard)
                         End If
                     Else
                         item.BackColor = Red

@@ -225,7 +225,7 @@ Partial Public Class Hauptmenue_MDIForm
         PV_Progressbar.Pb_ProgressBar = New ProgressBar
         PV_Progressbar.Lbl_InfoText = New Label
         PV_Progressbar.Lbl_Pfad_Anzeige = New Label
-        InternetKurse_Update_aufrufen(WebBrowser1, False, LProt_Protokoll, LvImportListe, False, False, BtnAbbrechen, PV_Progressbar)
+        Internet_Updates_aufrufen(AufrufArt.NoFenster, WebBrowser1, False, LProt_Protokoll, LvImportListe, False, FIMANDatenbank.GSQLServer, False, BtnAbbrechen, PV_Progressbar)
 
     End Sub
 

@@ -139,7 +139,7 @@ Public Class INIFile
         Return False
     End Function
 
-    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, LInt_Vorgabe As Integer, Optional LInt_Profil As Integer = 0) As Integer
+    Public Shared Function Auslesen(LStr_Ort As String, LStr_Stelle As String, Optional LInt_Vorgabe As Integer = 0, Optional LInt_Profil As Integer = 0) As Integer
         Try
             Dim LBoo_INI_Datei = INI_Lesen(LInt_Profil)
             Dim LStr_INI_Datei As String

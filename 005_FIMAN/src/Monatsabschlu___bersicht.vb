@@ -49,7 +49,7 @@ Public Class Monatsabschluß_Übersicht
     '  Aktualisiert die Menü- und Toolbarsituationen - aktiviert bzw. deaktiviert einzelne Punkte
     Private Sub Monatsabschluß_Übersicht_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         Monatsabschluß_Übersicht_SetMode()
-        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strMonatsabschluss, Hauptmenue_MDIForm.Modul.Monatsabschluss, True, pForm, tp)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strMonatsabschluss, Modul.FIBU_Monatsabschluß, True, pForm, tp)
     End Sub
 
     ' Anwendungsoberfläche aufbereiten
@@ -97,9 +97,9 @@ Public Class Monatsabschluß_Übersicht
             FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Eingabeform)
             FIMANFarben.TitelAnpassung(Me.lblJahresangabe, FormArt.Eingabeform)
 
-            FIMANFarben.ListViewAnpassung(Me.LvMonatsabschluss, True, FormArt.Eingabeform, False, False, FIMANFarben.FormName.Standart)
+            FIMANFarben.ListViewAnpassung(Me.LvMonatsabschluss, True, FormArt.Eingabeform, False, False, FormName.Standart)
 
-            FIMANFarben.ListBoxAnpassung(Me.LbJahre, False, FormArt.Eingabeform, BorderStyle.None, FIMANFarben.FormName.Standart)
+            FIMANFarben.ListBoxAnpassung(Me.LbJahre, False, FormArt.Eingabeform, BorderStyle.None, FormName.Standart)
 
             '' Grafikanpassungen 
             FIMANFarben.ChartsAnpassung(Me.ChaAufwendungen, FormArt.Eingabeform, True)

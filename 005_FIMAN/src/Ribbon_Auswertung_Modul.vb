@@ -137,6 +137,26 @@ Module Ribbon_Auswertung_Modul
         End Select
     End Sub
 
+    Public Sub Erfolgskonten_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
+        Select Case LAus_Menue_Nummer
+            Case Auswahl.beenden : Grafik_Erfolgskonten.Close()
+            Case Auswahl.Aktualisieren : Grafik_Erfolgskonten.Grafik_anzeigen()
+        End Select
+    End Sub
+
+    Public Sub ExportKontenplan_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
+        Select Case LAus_Menue_Nummer
+            Case Auswahl.beenden : Kontenplan_Export_erstellen.Close()
+        End Select
+    End Sub
+
+    Public Sub InternetUpdates_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
+        Select Case LAus_Menue_Nummer
+            Case Auswahl.beenden : Internet_Updates_MDI.Close()
+            Case Auswahl.Einstellungen : Internet_Updates_MDI.InternetEinstellungen()
+        End Select
+    End Sub
+
     Public Sub Einstellungen_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
         Select Case LAus_Menue_Nummer
             Case Auswahl.beenden : Einstellungen_Allgemein_neu.Modul_beenden()

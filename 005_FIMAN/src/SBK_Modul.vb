@@ -75,8 +75,8 @@ Module SBK_Modul
 
     ''' <summary>
     ''' Closes the year: every profit-and-loss account is closed against LStr_Konto_GuV, every
-    ''' balance account against LStr_Konto_SBK, and finally the GuV account's balance against the
-    ''' SBK. The entries are dated 31.12. of the booking year.
+    ''' balance account against LStr_Konto_SBK, and finally the GuV account's balance through the
+    ''' equity account against the SBK. The entries are dated 31.12. of the booking year.
     ''' </summary>
     Public Sub SBK_Abschluss(ByVal LStr_Konto_GuV As String, ByVal LStr_Konto_SBK As String)
         Dim LDbl_GuV As Double = 0
@@ -97,11 +97,20 @@ Module SBK_Modul
                 End If
             Next
         Next
-        ' Expenses above income leave a soll balance on the GuV account (a loss).
+        ' Expenses above income leave a soll balance on the GuV account (a loss). The balance goes
+        ' to the equity system account (Eigenkapital) and from there to the SBK; without one it
+        ' goes to the SBK directly.
+        Dim LStr_Konto_EK As String = ""
+        If Not IsNothing(FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse)) Then
+            LStr_Konto_EK = Trim(FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Nummer & "")
+        End If
+        If LStr_Konto_EK = "" Then LStr_Konto_EK = LStr_Konto_SBK
         If LDbl_GuV > 0 Then
-            SBK_Buchen(LStr_Konto_SBK, LStr_Konto_GuV, LDbl_GuV)
+            SBK_Buchen(LStr_Konto_EK, LStr_Konto_GuV, LDbl_GuV)
+            If LStr_Konto_EK <> LStr_Konto_SBK Then SBK_Buchen(LStr_Konto_SBK, LStr_Konto_EK, LDbl_GuV)
         ElseIf LDbl_GuV < 0 Then
-            SBK_Buchen(LStr_Konto_GuV, LStr_Konto_SBK, -LDbl_GuV)
+            SBK_Buchen(LStr_Konto_GuV, LStr_Konto_EK, -LDbl_GuV)
+            If LStr_Konto_EK <> LStr_Konto_SBK Then SBK_Buchen(LStr_Konto_EK, LStr_Konto_SBK, -LDbl_GuV)
         End If
     End Sub
 
@@ -125,7 +134,7 @@ Module SBK_Modul
         Dim LJou_Dummy As New FIMANJournal
         LJou_Dummy = JournalZeile(LStr_Jahr, 0, 0, "SBK", FIBU_Modul.GStr_Datum, LStr_Soll, LStr_Haben, "", "", LDbl_Betrag, LStr_Text, "", "", False, False, 0, 0, 0, 0, LInt_Formel_Nr, LInt_Option_nr, LStr_Soll, "", "", "", "", "", "", "",
                                   LStr_Haben, "", "", "", "", "", "", "", LDbl_Betrag, 0, 0, 0, 0, 0, 0, 0, LDbl_Betrag, 0, 0, 0, 0, 0, 0, 0, LJou_Dummy, Konstanten.WaehrungListe(Help.Waehrung_Nr), 0, False, "")
-        BUCHEN(LStr_Jahr, 1, FIBU_Global.GT_BuchungsArt(1, FIMANSprache.GInt_Sprache).Code, LInt_Formel_Nr, LInt_Option_nr, True, False, LInt_Klasse1, LInt_Zeile1, LInt_Klasse2, LInt_Zeile2, LDbl_Betrag, LJou_Dummy)
+        BUCHEN(LStr_Jahr, 1, FIBU_Global.GT_BuchungsArt(2, FIMANSprache.GInt_Sprache).Code, LInt_Formel_Nr, LInt_Option_nr, True, False, LInt_Klasse1, LInt_Zeile1, LInt_Klasse2, LInt_Zeile2, LDbl_Betrag, LJou_Dummy)
     End Sub
 
 End Module

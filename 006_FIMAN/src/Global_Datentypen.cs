@@ -180,7 +180,10 @@ public enum Suchmuster
 {
     Aktienname = 0,
     AktiennameNr = 1,
-    AktiennameNrIsinWknKuerzel = 2
+    AktiennameNrIsinWknKuerzel = 2,
+    EXACT = Aktienname,
+    KURSNUMMER = AktiennameNr,
+    ISIN_WKN_TICKER_AKTIE = AktiennameNrIsinWknKuerzel
 }
 public struct NAMEN_DEF
 {

@@ -198,6 +198,83 @@ namespace FIMAN
             }
         }
 
+        /// <summary>End date a new standing order or transfer gets when none is entered.</summary>
+        public static DateTime GDat_Standard_DauerbuchungsEnde = new DateTime(2099, 12, 31);
+
+        /// <summary>
+        /// Factor by which stored amounts of a currency are divided: the Konstanten.EuroFaktor entry
+        /// at the place of the currency's name in FIMANWaehrung.GStr_Währung_Name (loaded together).
+        /// Any other currency, or before the factors are loaded, has the factor 1.
+        /// </summary>
+        public static double WaehrungsFaktor(string LStr_Waehrung)
+        {
+            int LInt_Nr = Array.IndexOf(FIMANWaehrung.GStr_Währung_Name, Strings.Trim(LStr_Waehrung));
+            if (LStr_Waehrung == null || LInt_Nr < 0 || LInt_Nr >= Konstanten.EuroFaktor.Count) return 1;
+            return Konstanten.EuroFaktor[LInt_Nr];
+        }
+
+        /// <summary>
+        /// Euro factor of an imported price: that of the price's own currency when it is a known one,
+        /// else that of the chosen currency LInt_Waehrung_Nr (1 when the factors are not loaded).
+        /// LEnu_Quelle names the import that asks.
+        /// </summary>
+        public static double EuroFaktor_abhaengig_von_Waehrung(string LStr_Waehrung, int LInt_Waehrung_Nr, WaehrungDB LEnu_Quelle)
+        {
+            if (Array.IndexOf(FIMANWaehrung.GStr_Währung_Name, Strings.Trim(LStr_Waehrung)) >= 0) return WaehrungsFaktor(LStr_Waehrung);
+            if (LInt_Waehrung_Nr < 0 || LInt_Waehrung_Nr >= Konstanten.EuroFaktor.Count) return 1;
+            return Konstanten.EuroFaktor[LInt_Waehrung_Nr];
+        }
+
+        /// <summary>Text a user typed, made ready for a web form: HTML characters encoded, line breaks as &lt;br/&gt;.</summary>
+        public static string HTML_Online_Wandler(string LStr_Text)
+        {
+            return System.Net.WebUtility.HtmlEncode(LStr_Text ?? "").Replace("\r\n", "<br/>").Replace("\n", "<br/>").Replace("\r", "<br/>");
+        }
+
+        /// <summary>Days of the chart periods that Grafik_Zeitraum_auflisten lists, in their order.</summary>
+        private static readonly int[] GInt_Zeitraum_Tage = { 7, 30, 60, 90, 100, 180, 270, 365, 730, 1095, 1825, 3650, 5475, 7300 };
+
+        /// <summary>Fills the list of chart periods (7 days to 20 years) and selects entry LInt_Auswahl.</summary>
+        public static void Grafik_Zeitraum_auflisten(ComboBox CbZeitraum, int LInt_Auswahl = 0)
+        {
+            CbZeitraum.Items.Clear();
+            foreach (int LInt_Tage in GInt_Zeitraum_Tage)
+                CbZeitraum.Items.Add(LInt_Tage < 365 ? LInt_Tage + " Tage" : LInt_Tage == 365 ? "1 Jahr" : (LInt_Tage / 365) + " Jahre");
+            CbZeitraum.SelectedIndex = LInt_Auswahl >= 0 && LInt_Auswahl < GInt_Zeitraum_Tage.Length ? LInt_Auswahl : 0;
+        }
+
+        /// <summary>Start date of the chart period at that place of the list; today when there is none.</summary>
+        public static DateTime Zeit_festlegen(int LInt_Auswahl)
+        {
+            if (LInt_Auswahl < 0 || LInt_Auswahl >= GInt_Zeitraum_Tage.Length) return DateTime.Now;
+            return DateTime.Now.AddDays(-GInt_Zeitraum_Tage[LInt_Auswahl]);
+        }
+
+        /// <summary>Zeit_festlegen as an OLE date number.</summary>
+        public static double Zeitraum_ermitteln(int LInt_Auswahl)
+        {
+            return Zeit_festlegen(LInt_Auswahl).ToOADate();
+        }
+
+        /// <summary>The key kept in the Tag of the selected row as text, "" when none is selected.</summary>
+        public static string Get_TagString(ListView LvListe)
+        {
+            return LvListe.SelectedItems.Count > 0 ? Convert.ToString(LvListe.SelectedItems[0].Tag) ?? "" : "";
+        }
+
+        /// <summary>Stored splitter distance of a window (user settings); LInt_Vorgabe when none or not above 0 is stored.</summary>
+        public static int SplittingCheck(int LInt_Vorgabe, string LStr_Fenster, string LStr_Schluessel)
+        {
+            int LInt_Wert = INI.Read(LStr_Fenster, LStr_Schluessel, LInt_Vorgabe, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, FIMANMandant.GMandant);
+            return LInt_Wert > 0 ? LInt_Wert : LInt_Vorgabe;
+        }
+
+        /// <summary>Stores the splitter distance of a window for SplittingCheck.</summary>
+        public static void SplittingSave(string LStr_Fenster, string LStr_Schluessel, int LInt_Wert)
+        {
+            INI.Write(LStr_Fenster, LStr_Schluessel, LInt_Wert, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, FIMANMandant.GMandant);
+        }
+
         /// <summary>True when a screen of that device name is attached.</summary>
         public static bool GetScreen_ok(string LStr_DeviceName)
         {

@@ -110,18 +110,6 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Factor by which stored amounts of a currency are divided: the Konstanten.EuroFaktor entry
-        /// at the place of the currency's name in FIMANWaehrung.GStr_Währung_Name (loaded together).
-        /// Any other currency, or before the factors are loaded, has the factor 1.
-        /// </summary>
-        public static double WaehrungsFaktor(string LStr_Waehrung)
-        {
-            int LInt_Nr = Array.IndexOf(FIMANWaehrung.GStr_Währung_Name, Trim(LStr_Waehrung));
-            if (LStr_Waehrung == null || LInt_Nr < 0 || LInt_Nr >= Konstanten.EuroFaktor.Count) return 1;
-            return Konstanten.EuroFaktor[LInt_Nr];
-        }
-
-        /// <summary>
         /// A number as text with LInt_Stellen decimals in the current culture; with
         /// LBoo_Tausender grouped in thousands, with LBoo_Waehrung followed by the standard currency.
         /// </summary>
@@ -136,6 +124,19 @@ namespace FIMAN
         {
             DateTime LDat_Grenze = DateTime.Today.AddDays(-LInt_Tage);
             return LDat_Datum < LDat_Grenze ? LDat_Grenze : LDat_Datum;
+        }
+
+        /// <summary>
+        /// Reads the date of a price line: format 1 is "yyyyMMdd", 5 is "yyyy-MM-dd", the others "dd.MM.yyyy";
+        /// other German date text is read as such, empty or unreadable text gives today.
+        /// </summary>
+        public static DateTime DatumsPruefung(int LInt_Format, string LStr_Datum)
+        {
+            string LStr_Format = LInt_Format == 1 ? "yyyyMMdd" : LInt_Format == 5 ? "yyyy-MM-dd" : "dd.MM.yyyy";
+            var LCul_Deutsch = new System.Globalization.CultureInfo("de-DE");
+            string LStr_Text = Trim(LStr_Datum);
+            if (DateTime.TryParseExact(LStr_Text, LStr_Format, LCul_Deutsch, System.Globalization.DateTimeStyles.None, out DateTime LDat_Datum)) return LDat_Datum;
+            return DateTime.TryParse(LStr_Text, LCul_Deutsch, System.Globalization.DateTimeStyles.None, out LDat_Datum) ? LDat_Datum : DateTime.Today;
         }
 
         /// <summary>The folder ends with the platform's separator; "" stays "".</summary>

@@ -29,6 +29,7 @@ namespace FIMAN
         public double KURS_ALT { get; set; }
         public double UMSATZ { get; set; }
         public double SPLITTINGFAKTOR { get; set; }
+        public string Provider { get; set; }
 
         /// <summary>
         /// Takes the newest intraday price of the share into the entry; without one the entry stays as it is.
@@ -47,6 +48,38 @@ namespace FIMAN
                 LKursWert.UMSATZ = kurs.UMSATZ;
             }
             return LKursWert;
+        }
+
+        /// <summary>
+        /// Writes the entry as one intraday price row (table INTRADAY) of share NR_AKTIE.
+        /// </summary>
+        public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
+        {
+            try
+            {
+                string cmdText = "Insert into INTRADAY (NR_AKTIE, AKTIE, WKN, ISIN, DATUM, KURSCLOSE, KURSOPEN, KURSHIGH, KURSLOW, UMSATZ, SPLITTINGFAKTOR)"
+                    + " values (@NR_AKTIE, @AKTIE, @WKN, @ISIN, @DATUM, @KURSCLOSE, @KURSOPEN, @KURSHIGH, @KURSLOW, @UMSATZ, @SPLITTINGFAKTOR)";
+                var p = new List<DbParameter>
+                {
+                    FIMANDatenbank.Parameter("@NR_AKTIE", DbType.Int32, LSQLServer, NR_AKTIE),
+                    FIMANDatenbank.Parameter("@AKTIE", DbType.String, LSQLServer, Help.LaengePruefung(AKTIE, 40)),
+                    FIMANDatenbank.Parameter("@WKN", DbType.String, LSQLServer, Help.LaengePruefung(WKN, 20)),
+                    FIMANDatenbank.Parameter("@ISIN", DbType.String, LSQLServer, Help.LaengePruefung(ISIN, 20)),
+                    FIMANDatenbank.Parameter("@DATUM", DbType.DateTime, LSQLServer, DATUM),
+                    FIMANDatenbank.Parameter("@KURSCLOSE", DbType.Double, LSQLServer, KURSCLOSE),
+                    FIMANDatenbank.Parameter("@KURSOPEN", DbType.Double, LSQLServer, KURSOPEN),
+                    FIMANDatenbank.Parameter("@KURSHIGH", DbType.Double, LSQLServer, KURSHIGH),
+                    FIMANDatenbank.Parameter("@KURSLOW", DbType.Double, LSQLServer, KURSLOW),
+                    FIMANDatenbank.Parameter("@UMSATZ", DbType.Double, LSQLServer, UMSATZ),
+                    FIMANDatenbank.Parameter("@SPLITTINGFAKTOR", DbType.Double, LSQLServer, SPLITTINGFAKTOR)
+                };
+                return FIMANDatenbank.Datenbank_Befehl(cmdText, p, LSQLServer, LMandant);
+            }
+            catch (Exception E)
+            {
+                FIMANLogging.WriteErrorLog("ERROR", "KursWert_Add", E);
+                throw;
+            }
         }
 
         /// <summary>
