@@ -90,7 +90,7 @@ Public Class Auf_einen_Blick
             'Notizen anzeigen
             Dim LStr As New Helper.StringInt
             ' Default returned when no note is stored yet: number 0 and empty text.
-            LStr.Int = 0 : LStr.Text = ""
+            LStr.Zahl = 0 : LStr.Text = ""
             Dim i_LStr_notizen As New Helper.StringInt
             i_LStr_notizen = FIMANSettings.SettingAuslesen("Notiz", LStr, "Notizen für die Seite 'Auf einen Blick'", FIMANDatenbank.GSQLServer, True, FIMANMandant.GMandant)
             metNotizen.Text = i_LStr_notizen.Text

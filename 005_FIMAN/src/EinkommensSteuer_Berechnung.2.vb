@@ -131,4 +131,91 @@ Partial Public Class EinkommensSteuer_Berechnung
         FIMANFarben.ButtonAnpassung(SSCommand5, FormArt.MDI_Kind, False)
         FIMANFarben.RibbonAnpassung(Ribbon1, False, False, 200)
     End Sub
+    ''' <summary>
+    ''' The ribbon buttons each show their calculator panel and hide the others.
+    ''' </summary>
+    Private Sub Panel_anzeigen(LPan_Anzeige As Panel)
+        For Each LPan As Panel In {PanLohnsteuer, PanZinseszinsrechnung, PanEffektivzins, PanAnnuitaetenDarlehen, PanZinseszinsrechnungMonatl,
+                                   PanEinkommenssteuerSplitting, PanVermietungVerpachtung, PanKFZNutzung, PanInfo}
+            LPan.Visible = LPan Is LPan_Anzeige
+        Next
+        LPan_Anzeige.BringToFront()
+    End Sub
+
+    Private Sub BtnLohnsteuer_Click(sender As Object, e As EventArgs) Handles BtnLohnsteuer.Click
+        Panel_anzeigen(PanLohnsteuer)
+    End Sub
+
+    Private Sub BtnEinkommenssteuer_Click(sender As Object, e As EventArgs) Handles BtnEinkommenssteuer.Click
+        Panel_anzeigen(PanEinkommenssteuerSplitting)
+    End Sub
+
+    Private Sub BtnKFZNutzung_Click(sender As Object, e As EventArgs) Handles BtnKFZNutzung.Click
+        Panel_anzeigen(PanKFZNutzung)
+    End Sub
+
+    Private Sub BtnZinseszins_Click(sender As Object, e As EventArgs) Handles BtnZinseszins.Click
+        Panel_anzeigen(PanZinseszinsrechnung)
+    End Sub
+
+    Private Sub BtnRatenzahlung_Click(sender As Object, e As EventArgs) Handles BtnRatenzahlung.Click
+        Panel_anzeigen(PanZinseszinsrechnungMonatl)
+    End Sub
+
+    Private Sub BtnEffektivzins_Click(sender As Object, e As EventArgs) Handles BtnEffektivzins.Click
+        Panel_anzeigen(PanEffektivzins)
+    End Sub
+
+    Private Sub BtnAnnuitaeten_Click(sender As Object, e As EventArgs) Handles BtnAnnuitaeten.Click
+        Panel_anzeigen(PanAnnuitaetenDarlehen)
+    End Sub
+
+    Private Sub BtnVermietungVerpachtung_Click(sender As Object, e As EventArgs) Handles BtnVermietungVerpachtung.Click
+        Panel_anzeigen(PanVermietungVerpachtung)
+    End Sub
+
+    Private Sub BtnModul_Click(sender As Object, e As EventArgs) Handles BtnModul.Click
+        Me.Close()
+    End Sub
+
+    Private Sub BtnHilfe_Click(sender As Object, e As EventArgs) Handles BtnHilfe.Click
+        Onlinehilfe_anzeigen("ONLINE_HILFE_Steuern")
+    End Sub
+
+    Private Sub RbAssistent_Click(sender As Object, e As EventArgs) Handles RbAssistent.Click
+        Dim LFor_Hilfe As New AssistentAllgemein
+        LFor_Hilfe.ModulName = "Assistent für 'Steuer- und Zinsrechner'"
+        LFor_Hilfe.ModulVerwendung = "'Steuer- und Zinsrechner' verwenden"
+        LFor_Hilfe.Titel = My.Resources.SpracheRessource.strAufgabeVon & "'Steuer- und Zinsrechner'"
+        LFor_Hilfe.Info = "Oben im Menü den Rechner wählen: Lohnsteuer, Einkommensteuer, KFZ-Nutzung, Zinseszins, Ratenzahlung, Effektivzins, Annuitäten oder Vermietung."
+        LFor_Hilfe.Show()
+        HelperModul.Vordergrund(LFor_Hilfe, HelperModul.VordergrundArt.BringToFront)
+    End Sub
+
+    ''' <summary>
+    ''' Basic table (Splitting_JaNein0) gives MInt_Splitting 1, splitting table 2, which
+    ''' EinkommensSteuer_Betrag takes as the divisor.
+    ''' </summary>
+    Private Sub Splitting_JaNein_Click(sender As Object, e As EventArgs) Handles Splitting_JaNein0.Click, Splitting_JaNein1.Click
+        MInt_Splitting = If(sender Is Splitting_JaNein1, 2, 1)
+    End Sub
+
+    Private Sub TilgungsArt_Click(sender As Object, e As EventArgs) Handles TilgungsArt0.Click, TilgungsArt1.Click
+        MInt_TilgungsArt = If(sender Is TilgungsArt1, 1, 0)
+    End Sub
+
+    Private Sub sevOption_Click(sender As Object, e As EventArgs) Handles sevOption10.Click, sevOption11.Click
+        MInt_KV_Art = If(sender Is sevOption11, 1, 0)
+    End Sub
+
+    ''' <summary>
+    ''' Income tax of the income in TxtEinkommensSteuerEinkommen for the chosen year (the current
+    ''' year without a choice), with the table chosen by Splitting_JaNein.
+    ''' </summary>
+    Private Sub BtnSteuerBerechnen_Click(sender As Object, e As EventArgs) Handles BtnSteuerBerechnen.Click
+        Dim LDou_Einkommen As Double = ConvertToDouble(TxtEinkommensSteuerEinkommen.Text)
+        Dim LStr_Jahr As String = If(Trim(CboJahreEinkommensSteuer.Text) <> "", Trim(CboJahreEinkommensSteuer.Text), Year(Now).ToString)
+        Dim LDou_Steuer As Double = EinkommensSteuer_Betrag(Math.Max(MInt_Splitting, 1), LDou_Einkommen, LDou_Einkommen, LStr_Jahr)
+        MsgBox("Einkommensteuer " & LStr_Jahr & ": " & Format(LDou_Steuer, "#,##0.00"), MsgBoxStyle.Information, "Einkommensteuer")
+    End Sub
 End Class

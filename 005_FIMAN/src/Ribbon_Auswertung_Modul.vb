@@ -150,6 +150,13 @@ Module Ribbon_Auswertung_Modul
         End Select
     End Sub
 
+    Public Sub MonatsabschlußGrafik_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
+        Select Case LAus_Menue_Nummer
+            Case Auswahl.beenden : Monatsabschluß_Grafik_Anzeige.Modul_beenden()
+            Case Auswahl.Aktualisieren : Monatsabschluß_Grafik_Anzeige.Grafik_anzeigen()
+        End Select
+    End Sub
+
     Public Sub InternetUpdates_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
         Select Case LAus_Menue_Nummer
             Case Auswahl.beenden : Internet_Updates_MDI.Close()

@@ -6,9 +6,12 @@
 Module SBK_Modul
 
     ''' <summary>
-    ''' Reads every occupied account of the year that the data path names (its last folder, e.g.
-    ''' "...\Firma\2023\" gives 2023; otherwise the current booking year) with its soll and haben
-    ''' sums into T_JahresAbschluss_SBK(1..GInt_Jahresabschluss_SBK_Anzahl).
+    ''' Reads the closing balances of the year that the data path names (its last folder, e.g.
+    ''' "...\Firma\2023\" gives 2023; otherwise the current booking year) into
+    ''' T_JahresAbschluss_SBK(1..GInt_Jahresabschluss_SBK_Anzahl). An open year gives every
+    ''' occupied account with its soll and haben sums. A closed year (the SBK account holds the
+    ''' closing entries) gives the closing entries instead: those on the SBK for the balance
+    ''' accounts and those on the GuV account for the profit-and-loss accounts.
     ''' </summary>
     Public Sub SBK_Load(ByVal LStr_Pfad As String)
         Dim LStr_Jahr As String = FIMANParameter.GStr_BuchungsJahr
@@ -18,18 +21,45 @@ Module SBK_Modul
         GInt_Jahresabschluss_SBK_Anzahl = 0
         FIMANKontenplan.KontoDB = KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, LStr_Jahr, "", FIMANDatenbank.GSQLServer)
         If IsNothing(FIMANKontenplan.KontoDB) Then Exit Sub
+        Dim LStr_SBK As String = Trim(FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2)?.Nummer & "")
+        Dim LStr_GuV As String = Trim(FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse)?.Nummer & "")
+        Dim LLst_SBK As List(Of FIMANKontoauszug) = If(LStr_SBK = "", New List(Of FIMANKontoauszug), FIMANKontoauszug.ReadlisteJahrKonto(LStr_Jahr, LStr_SBK, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        If Not IsNothing(LLst_SBK) AndAlso LLst_SBK.Count > 0 Then
+            Dim LLst_GuV As List(Of FIMANKontoauszug) = If(LStr_GuV = "", New List(Of FIMANKontoauszug), FIMANKontoauszug.ReadlisteJahrKonto(LStr_Jahr, LStr_GuV, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+            For Each LBuchung As FIMANKontoauszug In LLst_SBK.Concat(If(LLst_GuV, New List(Of FIMANKontoauszug)))
+                Dim LStr_Konto As String = Trim(LBuchung.Gegenkonto & "")
+                Dim LInt_Seite As Integer = SBK_Seite(LStr_Konto)
+                Dim LBoo_SBK As Boolean = LLst_SBK.Contains(LBuchung)
+                If LStr_Konto = "" Or LStr_Konto = LStr_SBK Or LStr_Konto = LStr_GuV Or LInt_Seite < 0 Or (LInt_Seite = 2) = LBoo_SBK Then Continue For
+                SBK_Merken(LStr_Konto, FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Kurzzeichen, LBuchung.BetragSEinzelbuchung, LBuchung.BetragHEinzelbuchung)
+            Next
+            Exit Sub
+        End If
         For LInt_Klasse As Integer = 0 To 9
             For LInt_Zeile As Integer = 0 To 330
                 Dim LKonto As FIMANKontenplan = FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse)
-                If IsNothing(LKonto) = False AndAlso LKonto.Konto_belegt > 0 AndAlso GInt_Jahresabschluss_SBK_Anzahl < 3310 Then
-                    GInt_Jahresabschluss_SBK_Anzahl += 1
-                    T_JahresAbschluss_SBK(GInt_Jahresabschluss_SBK_Anzahl).Konto = LKonto.Nummer
-                    T_JahresAbschluss_SBK(GInt_Jahresabschluss_SBK_Anzahl).KURZZEICHEN = LKonto.Kurzzeichen
-                    T_JahresAbschluss_SBK(GInt_Jahresabschluss_SBK_Anzahl).soll = LKonto.Summe_Soll
-                    T_JahresAbschluss_SBK(GInt_Jahresabschluss_SBK_Anzahl).haben = LKonto.Summe_Haben
+                If IsNothing(LKonto) = False AndAlso LKonto.Konto_belegt > 0 Then
+                    SBK_Merken(LKonto.Nummer, LKonto.Kurzzeichen, LKonto.Summe_Soll, LKonto.Summe_Haben)
                 End If
             Next
         Next
+    End Sub
+
+    ''' <summary>
+    ''' Adds soll and haben to the account's entry in T_JahresAbschluss_SBK, or makes a new one.
+    ''' </summary>
+    Private Sub SBK_Merken(LStr_Konto As String, LStr_Kurzzeichen As String, LDbl_Soll As Double, LDbl_Haben As Double)
+        Dim I As Integer = 1
+        While I <= GInt_Jahresabschluss_SBK_Anzahl AndAlso Trim(T_JahresAbschluss_SBK(I).Konto) <> Trim(LStr_Konto)
+            I += 1
+        End While
+        If I > 3310 Then Exit Sub
+        If I > GInt_Jahresabschluss_SBK_Anzahl Then
+            GInt_Jahresabschluss_SBK_Anzahl = I
+            T_JahresAbschluss_SBK(I) = New TYPE_DEF_JA_SBK With {.Konto = LStr_Konto, .KURZZEICHEN = LStr_Kurzzeichen}
+        End If
+        T_JahresAbschluss_SBK(I).soll += LDbl_Soll
+        T_JahresAbschluss_SBK(I).haben += LDbl_Haben
     End Sub
 
     ''' <summary>

@@ -113,10 +113,13 @@ namespace FIMAN
         /// A number as text with LInt_Stellen decimals in the current culture; with
         /// LBoo_Tausender grouped in thousands, with LBoo_Waehrung followed by the standard currency.
         /// </summary>
-        public static string Zahlformat(double LDou_Wert, ZAHLFORMAT_ART LEnu_Art = ZAHLFORMAT_ART.Standard, bool LBoo_Tausender = false, bool LBoo_Waehrung = false, int LInt_Stellen = 2)
+        public static string Zahlformat(double LDou_Wert, ZAHLFORMAT_ART LEnu_Art = ZAHLFORMAT_ART.Standard, bool LBoo_Tausender = false, object LObj_Waehrung = null, int LInt_Stellen = 2)
         {
+            // The currency is a flag (the standard currency) or, from the booking screens, the currency's own name.
             string LStr_Zahl = LDou_Wert.ToString((LBoo_Tausender ? "N" : "F") + LInt_Stellen);
-            return LBoo_Waehrung ? LStr_Zahl + " " + Konstanten.Waehrung_Standard() : LStr_Zahl;
+            if (LObj_Waehrung is string LStr_Waehrung)
+                return LStr_Waehrung.Length > 0 ? LStr_Zahl + " " + LStr_Waehrung : LStr_Zahl;
+            return LObj_Waehrung is bool LBoo_Waehrung && LBoo_Waehrung ? LStr_Zahl + " " + Konstanten.Waehrung_Standard() : LStr_Zahl;
         }
 
         /// <summary>Limits the date of the last import to the last LInt_Tage days.</summary>

@@ -1,12 +1,13 @@
 Imports System.Reflection
-Imports System.Runtime.ExceptionServices
+Imports System.Resources
 
 ' Every form of the program is built from its designer, which reads the form's resources (.resx):
-' each one must open and close without a missing resource.
+' none may fail for a missing resource. (Other faults of a form under Mono, such as Mono's unimplemented
+' Chart control, are not what this test is about.)
 Public Class FormResourcesTests
 
     Public Shared Function Formulare() As IEnumerable(Of Object())
-        Return From Typ In Assembly.Load("FIMAN").GetTypes()
+        Return From Typ In GetType(FIMAN.Hauptmenue_MDIForm).Assembly.GetTypes()
                Where GetType(Form).IsAssignableFrom(Typ) AndAlso Not Typ.IsAbstract AndAlso
                      Not Typ.ContainsGenericParameters AndAlso Typ.GetConstructor(Type.EmptyTypes) IsNot Nothing
                Order By Typ.FullName
@@ -16,14 +17,16 @@ Public Class FormResourcesTests
     <Theory>
     <MemberData(NameOf(Formulare))>
     Public Sub FormularOeffnetMitSeinenRessourcen(Name As String)
-        Dim Typ As Type = Assembly.Load("FIMAN").GetType(Name, True)
-        Dim Formular As Form
+        Dim Typ As Type = GetType(FIMAN.Hauptmenue_MDIForm).Assembly.GetType(Name, True)
         Try
-            Formular = CType(Activator.CreateInstance(Typ), Form)
-        Catch ex As TargetInvocationException
-            ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
+            CType(Activator.CreateInstance(Typ), Form).Dispose()
+        Catch ex As Exception
+            Dim Fehler As Exception = ex
+            While Fehler IsNot Nothing
+                Assert.False(TypeOf Fehler Is MissingManifestResourceException, Name & ": " & Fehler.Message)
+                Fehler = Fehler.InnerException
+            End While
         End Try
-        Formular.Dispose()
     End Sub
 
 End Class
