@@ -218,4 +218,158 @@ Partial Public Class EinkommensSteuer_Berechnung
         Dim LDou_Steuer As Double = EinkommensSteuer_Betrag(Math.Max(MInt_Splitting, 1), LDou_Einkommen, LDou_Einkommen, LStr_Jahr)
         MsgBox("Einkommensteuer " & LStr_Jahr & ": " & Format(LDou_Steuer, "#,##0.00"), MsgBoxStyle.Information, "Einkommensteuer")
     End Sub
+
+    ''' <summary>
+    ''' Wage tax of one pay period through LohnSteuer_Betrag into the first result field (Label37).
+    ''' Gross is Text13 plus the employer's VWL in Text19; class Combo1 (1 without a choice), child
+    ''' allowances Combo2, pay period Combo3 (list position + 1: year, month, week, day; none:
+    ''' year), months of pension Combo5, year Combo6; health rate Text17 in % when sevOption10
+    ''' (MInt_KV_Art 0) is set.
+    ''' </summary>
+    Private Sub BtnBerechnen_Click(sender As Object, e As EventArgs) Handles BtnBerechnen.Click
+        Dim LInt_Klasse As Integer = If(Val(Combo1.Text) > 0, CInt(Val(Combo1.Text)), 1)
+        Dim LDou_KV As Double = If(MInt_KV_Art = 0, ConvertToDouble(Text17.Text) / 100, 0)
+        Dim LDou_Lohnsteuer As Double = LohnSteuer_Betrag(LInt_Klasse, ConvertToDouble(Text13.Text) + ConvertToDouble(Text19.Text), Combo6.Text,
+                                                          sevCheck6.Checked, Val(Combo2.Text), ConvertToDouble(Text18.Text), LDou_KV, sevCheck5.Checked,
+                                                          sevCheck4.Checked, ConvertToDouble(Text24.Text), ConvertToDouble(Text37.Text), CInt(Val(Combo5.Text)), 0,
+                                                          ConvertToDouble(Text36.Text), sevCheck1.Checked, sevCheck2.Checked, sevCheck3.Checked, Combo3.SelectedIndex + 1)
+        Label37.Text = Format(LDou_Lohnsteuer, "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' The help buttons of the wage tax panel open the module's online help, as BtnHilfe does.
+    ''' </summary>
+    Private Sub Lohnsteuer_Hilfe_Click(sender As Object, e As EventArgs) Handles roCommand1.Click, roCommand2.Click, roCommand3.Click, Command30.Click
+        Onlinehilfe_anzeigen("ONLINE_HILFE_Steuern")
+    End Sub
+
+    ''' <summary>
+    ''' Zinseszins: capital Text2 at Text3 % a year for Text4 years gives the end capital Text5 and
+    ''' the interest Text6.
+    ''' </summary>
+    Private Sub SSCommand1_Click(sender As Object, e As EventArgs) Handles SSCommand1.Click
+        Dim LDou_Kapital As Double = ConvertToDouble(Text2.Text)
+        Dim LDou_Ende As Double = LDou_Kapital * (1 + ConvertToDouble(Text3.Text) / 100) ^ ConvertToDouble(Text4.Text)
+        Text5.Text = Format(LDou_Ende, "#,##0.00")
+        Text6.Text = Format(LDou_Ende - LDou_Kapital, "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' Monthly compound interest: start capital Text7 and a rate Text8 paid at each month's end,
+    ''' Text9 % a year credited monthly, Text10 years. End capital Text11, payments Text21, interest
+    ''' Text22; List1 holds year, payments so far and capital.
+    ''' </summary>
+    Private Sub SSCommand2_Click(sender As Object, e As EventArgs) Handles SSCommand2.Click
+        Dim LDou_Kapital As Double = ConvertToDouble(Text7.Text)
+        Dim LDou_Rate As Double = ConvertToDouble(Text8.Text)
+        Dim LDou_Einzahlung As Double = LDou_Kapital
+        List1.Items.Clear()
+        For LInt_Jahr As Integer = 1 To CInt(Math.Min(ConvertToDouble(Text10.Text), MInt_FinanzierungMax))
+            For LInt_Monat As Integer = 1 To 12
+                LDou_Kapital = LDou_Kapital * (1 + ConvertToDouble(Text9.Text) / 1200) + LDou_Rate
+                LDou_Einzahlung += LDou_Rate
+            Next
+            List1.Items.Add(New ListViewItem({LInt_Jahr.ToString, Format(LDou_Einzahlung, "#,##0.00"), Format(LDou_Kapital, "#,##0.00")}))
+        Next
+        Text11.Text = Format(LDou_Kapital, "#,##0.00")
+        Text21.Text = Format(LDou_Einzahlung, "#,##0.00")
+        Text22.Text = Format(LDou_Kapital - LDou_Einzahlung, "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' Annuity loan: loan Text26, interest Text23 % and first repayment Text25 % a year give the
+    ''' constant yearly annuity Text27 and monthly rate Text40; List2 shows year, interest,
+    ''' repayment, annuity and remaining debt until paid off, or for Text28 years when set, whose
+    ''' remaining debt goes to Text39. A change of interest, repayment or years recomputes.
+    ''' </summary>
+    Private Sub Annuitaeten_berechnen(sender As Object, e As EventArgs) Handles SSCommand4.Click, Text23.TextChanged, Text25.TextChanged, Text28.TextChanged
+        Dim LDou_Rest As Double = ConvertToDouble(Text26.Text)
+        Dim LDou_Zins As Double = ConvertToDouble(Text23.Text)
+        Dim LDou_Annuitaet As Double = LDou_Rest * (LDou_Zins + ConvertToDouble(Text25.Text)) / 100
+        Dim LInt_Jahre As Integer = If(ConvertToDouble(Text28.Text) > 0, CInt(Math.Min(ConvertToDouble(Text28.Text), MInt_FinanzierungMax)), MInt_FinanzierungMax)
+        Text27.Text = Format(LDou_Annuitaet, "#,##0.00")
+        Text40.Text = Format(LDou_Annuitaet / 12, "#,##0.00")
+        List2.Items.Clear()
+        For LInt_Jahr As Integer = 1 To LInt_Jahre
+            If LDou_Rest <= 0.005 Or LDou_Annuitaet <= LDou_Rest * LDou_Zins / 100 Then Exit For
+            Dim LDou_Zinsen As Double = LDou_Rest * LDou_Zins / 100
+            Dim LDou_Tilgung As Double = Math.Min(LDou_Annuitaet - LDou_Zinsen, LDou_Rest)
+            LDou_Rest -= LDou_Tilgung
+            List2.Items.Add(New ListViewItem({LInt_Jahr.ToString, Format(LDou_Zinsen, "#,##0.00"), Format(LDou_Tilgung, "#,##0.00"),
+                                              Format(LDou_Zinsen + LDou_Tilgung, "#,##0.00"), Format(LDou_Rest, "#,##0.00")}))
+        Next
+        Text39.Text = Format(LDou_Rest, "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' Effective interest of an instalment credit: amount Text29, nominal rate Text30 % a year,
+    ''' Text31 months, fee Text32 and discount Text33 % of the amount kept back at payout. Monthly
+    ''' rate to Label67; the yearly effective rate ((1 + i)^12 - 1, i found by halving) to Label65.
+    ''' </summary>
+    Private Sub SSCommand5_Click(sender As Object, e As EventArgs) Handles SSCommand5.Click
+        Dim LDou_Kredit As Double = ConvertToDouble(Text29.Text)
+        Dim LDou_q As Double = ConvertToDouble(Text30.Text) / 1200
+        Dim LInt_Monate As Integer = CInt(ConvertToDouble(Text31.Text))
+        If LDou_Kredit <= 0 Or LInt_Monate <= 0 Then Exit Sub
+        Dim LDou_Rate As Double = If(LDou_q > 0, LDou_Kredit * LDou_q / (1 - (1 + LDou_q) ^ -LInt_Monate), LDou_Kredit / LInt_Monate)
+        Dim LDou_Auszahlung As Double = LDou_Kredit - ConvertToDouble(Text32.Text) - LDou_Kredit * ConvertToDouble(Text33.Text) / 100
+        Dim LDou_Unten As Double = 0, LDou_Oben As Double = 1
+        For LInt_Schritt As Integer = 1 To 100
+            Dim LDou_i As Double = (LDou_Unten + LDou_Oben) / 2
+            If LDou_Rate * (1 - (1 + LDou_i) ^ -LInt_Monate) / LDou_i > LDou_Auszahlung Then LDou_Unten = LDou_i Else LDou_Oben = LDou_i
+        Next
+        Label67.Text = Format(LDou_Rate, "#,##0.00")
+        Label65.Text = Format(((1 + LDou_Unten) ^ 12 - 1) * 100, "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' Private use of a company car by the 1 % rule: list price Text35, distance home-work Text34
+    ''' km; the monthly benefit (1 % plus 0.03 % per km of the list price) goes to Label73.
+    ''' </summary>
+    Private Sub Command1_Click(sender As Object, e As EventArgs) Handles Command1.Click
+        Dim LDou_Listenpreis As Double = ConvertToDouble(Text35.Text)
+        Label73.Text = Format(LDou_Listenpreis * (0.01 + 0.0003 * ConvertToDouble(Text34.Text)), "#,##0.00")
+    End Sub
+
+    ''' <summary>
+    ''' Letting: for each year of the term Text45 the loan Text46 bears Text44 % (Text49 % after the
+    ''' fixed years in Combo8) and is repaid by Combo7 % of the loan, as constant annuity with
+    ''' TilgungsArt1, else as fixed repayment. Depreciation of the price Text41 follows the new (Neu)
+    ''' or old building rows (Alt, AFABauArt1): year from, year to, % a year. Income of a year is
+    ''' the monthly rent Text47 x 12 less interest, depreciation and property tax Text42. The years
+    ''' go to JahreAuflisten; Text51 shows the change of income tax in the first year (tax year
+    ''' Combo11) at the income Text48, with the table set by Splitting_JaNein.
+    ''' </summary>
+    Private Sub roCommand4_Click(sender As Object, e As EventArgs) Handles roCommand4.Click
+        Dim LInt_Jahre As Integer = CInt(Math.Min(ConvertToDouble(Text45.Text), MInt_FinanzierungMax))
+        If LInt_Jahre < 1 Then Exit Sub
+        MInt_AfaArt = If(AFABauArt1.Checked, 1, 0)
+        ReDim MDou_FinanzierungTilgung(LInt_Jahre), MDou_FinanzierungZinsen(LInt_Jahre), MDou_FinanzierungRestSchuld(LInt_Jahre), MDou_FinanzierungAfa(LInt_Jahre), MDou_Miete(LInt_Jahre)
+        Dim LDou_Rest As Double = ConvertToDouble(Text46.Text)
+        Dim LDou_Tilgung As Double = LDou_Rest * Val(Combo7.Text) / 100
+        Dim LDou_Annuitaet As Double = LDou_Rest * ConvertToDouble(Text44.Text) / 100 + LDou_Tilgung
+        Dim LTxt_Afa As TextBox(,) = If(MInt_AfaArt = 1, {{AltVon0, AltBis0, AltAFA0}, {AltVon1, AltBis1, AltAFA1}, {AltVon2, AltBis2, AltAFA2}},
+                                                         {{NeuVon0, NeuBis0, NeuAFA0}, {NeuVon1, NeuBis1, NeuAFA1}, {NeuVon2, NeuBis2, NeuAFA2}})
+        JahreAuflisten.Items.Clear()
+        For LInt_Jahr As Integer = 1 To LInt_Jahre
+            Dim LDou_Zins As Double = If(Val(Combo8.Text) > 0 And LInt_Jahr > Val(Combo8.Text) And ConvertToDouble(Text49.Text) > 0, ConvertToDouble(Text49.Text), ConvertToDouble(Text44.Text))
+            MDou_FinanzierungZinsen(LInt_Jahr) = LDou_Rest * LDou_Zins / 100
+            MDou_FinanzierungTilgung(LInt_Jahr) = Math.Max(Math.Min(If(TilgungsArt1.Checked, LDou_Annuitaet - MDou_FinanzierungZinsen(LInt_Jahr), LDou_Tilgung), LDou_Rest), 0)
+            LDou_Rest -= MDou_FinanzierungTilgung(LInt_Jahr)
+            MDou_FinanzierungRestSchuld(LInt_Jahr) = LDou_Rest
+            For LInt_Zeile As Integer = 0 To 2
+                If LInt_Jahr >= Val(LTxt_Afa(LInt_Zeile, 0).Text) And LInt_Jahr <= Val(LTxt_Afa(LInt_Zeile, 1).Text) Then
+                    MDou_FinanzierungAfa(LInt_Jahr) = ConvertToDouble(Text41.Text) * ConvertToDouble(LTxt_Afa(LInt_Zeile, 2).Text) / 100
+                End If
+            Next
+            MDou_Miete(LInt_Jahr) = ConvertToDouble(Text47.Text) * 12
+            JahreAuflisten.Items.Add(LInt_Jahr.ToString)
+        Next
+        JahreAuflisten.SelectedIndex = 0
+        If Combo11.Items.Count = 0 Then EinkommensSteuer_Jahre(Combo11)
+        Dim LDou_Einkommen As Double = ConvertToDouble(Text48.Text)
+        Dim LDou_Mit As Double = LDou_Einkommen + MDou_Miete(1) - MDou_FinanzierungZinsen(1) - MDou_FinanzierungAfa(1) - ConvertToDouble(Text42.Text)
+        Dim LInt_Tabelle As Integer = Math.Max(MInt_Splitting, 1)
+        Text51.Text = Format(EinkommensSteuer_Betrag(LInt_Tabelle, LDou_Mit, LDou_Mit, Combo11.Text) - EinkommensSteuer_Betrag(LInt_Tabelle, LDou_Einkommen, LDou_Einkommen, Combo11.Text), "#,##0.00")
+    End Sub
 End Class

@@ -1074,7 +1074,7 @@ Module HelperModul
                 Call Agenten_Speak("Proxy-Fehler", "Die Verbindung zur Datenbank konnte nicht aufgebaut werden.", True, True, AgentenSpeakIcons.ERROR)
             ElseIf InStr(LStr_Fehler, "System.Net.WebException: Timeout") > 0 Then
                 Call Aktien_Modul.Hauptprotokoll_anzeigen("InternetFehler", Protokoll, "Verbindungsversuch ist fehlgeschlagen, da die Gegenstelle nach einer bestimmten Zeitspanne nicht richtig reagiert hat, oder die hergestellte Verbindung war fehlerhaft, da der verbundene Host nicht reagiert hat:" & LStr_URL, AgentenSpeakIcons.ERROR)
-            ElseIf InStr(LStr_Fehler, "Der Remotename konnte nicht aufgelöst werden") > 0 Then
+            ElseIf InStr(LStr_Fehler, "Der Remotename konnte nicht aufgelöst werden") > 0 OrElse InStr(LStr_Fehler, "NameResolutionFailure") > 0 Then
                 Call Aktien_Modul.Hauptprotokoll_anzeigen("InternetFehler", Protokoll, "Seite kann nicht gefunden werden:" & LStr_URL, AgentenSpeakIcons.ERROR)
             ElseIf InStr(LStr_Fehler, "System.Net.WebException: Die Anfrage wurde abgebrochen: Timeout für Vorgang überschritten.") > 0 Then
                 Call Aktien_Modul.Hauptprotokoll_anzeigen("InternetFehler", Protokoll, "Seite kann nicht geladen werden (Timeout;keine Onlineverbindung ?):" & LStr_URL, AgentenSpeakIcons.ERROR)

@@ -35,7 +35,9 @@ namespace FIMAN
                     try
                     {
                         //über das CultureInfo die Deutsche Sprache einstellen
-                        CultureInfo ci = new CultureInfo("de");
+                        // The specific culture (de-DE) of the language: Mono has no region for a
+                        // neutral culture, which WinForms asks for (PageSetupDialog).
+                        CultureInfo ci = CultureInfo.CreateSpecificCulture("de");
                         // Both cultures are set, so number and date formatting follows the
                         // language as well as the resource texts.
                         Thread.CurrentThread.CurrentCulture = ci;
@@ -48,7 +50,7 @@ namespace FIMAN
                 else if (LInt_Sprache == CInt_Englisch)
                 {
                     //über das CultureInfo die englische Sprache einstellen
-                    CultureInfo ci = new CultureInfo("en");
+                    CultureInfo ci = CultureInfo.CreateSpecificCulture("en");
                     // Unlike the German branch, a failure here is not swallowed. It goes to the
                     // outer handler and is reported through the tray icon.
                     Thread.CurrentThread.CurrentCulture = ci;
