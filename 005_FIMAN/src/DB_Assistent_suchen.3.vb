@@ -132,7 +132,7 @@ Partial Public Class DB_Assistent_suchen
             Dim LStr_FiBu_Datei_Pfad As String = FIMANParameter.GStr_FiBu_Pfad
 
             If FIMAN_DB.FiBu_DatenbankAnlegen_Compact(LStr_FiBu_Datei_Pfad, "FIMAN") Then
-                FIMAN_DB.GBoo_Datenbank_FiBuMDB_erstellen = True
+                FIMAN_DB.GBoo_Datenbank_FiBuSQL_erstellen = True
                 FIMANParameter.Parameter_FiBuPfad_speichern(Hauptmenue_MDIForm.NotifyIcon1, LSQLServer)
                 anlegen = True
                 FIMAN_DB.GBoo_Datenbank_geoeffnet = True
@@ -457,11 +457,11 @@ Partial Public Class DB_Assistent_suchen
         Dim LBoo_Erfolgreich As Boolean = False
 
 
-        ' Accepted forms are a drive path, where characters 2 and 3 are ":\" (e.g. C:\Daten), or a
+        ' Accepted forms are a drive path, where characters 2 and 3 are ":\" (e.g. C:\Daten) or an absolute path from "/", or a
         ' network path that starts with \\ and is longer than 6 characters. For example, \\srv\x
         ' (7 characters) passes and \\srv\ (6 characters) fails.
         If Len(txtDateiPfad.Text) >= 3 Then
-            If Mid(txtDateiPfad.Text, 2, 2) = ":\" Then
+            If Mid(txtDateiPfad.Text, 2, 2) = ":\" OrElse LeftS(txtDateiPfad.Text, 1) = "/" Then
                 ' Laufwerk
                 If Len(txtDateiPfad.Text) = 3 Then
                     Agenten_Speak("Pfadlänge", "Es sollte schon ein Laufwerk und Pfad angegeben werden.", True, True, AgentenSpeakIcons.Information)
@@ -539,7 +539,7 @@ Partial Public Class DB_Assistent_suchen
         ' Same path rules as Verzeichnis_Pruefung. Here they decide whether the copy target can be
         ' accepted.
         If Len(txtZielPfad.Text) >= 3 Then
-            If Mid(txtZielPfad.Text, 2, 2) = ":\" Then
+            If Mid(txtZielPfad.Text, 2, 2) = ":\" OrElse LeftS(txtZielPfad.Text, 1) = "/" Then
                 ' Laufwerk
                 If Len(txtZielPfad.Text) = 3 Then
                     Agenten_Speak("Pfadlänge", "Es sollte schon ein Laufwerk und Pfad angegeben werden.", True, True, AgentenSpeakIcons.Information)
@@ -587,7 +587,7 @@ Partial Public Class DB_Assistent_suchen
 
         ' Same path rules. Here they decide whether the folder search can start.
         If Len(TxtVerzeichnis.Text) >= 3 Then
-            If Mid(TxtVerzeichnis.Text, 2, 2) = ":\" Then
+            If Mid(TxtVerzeichnis.Text, 2, 2) = ":\" OrElse LeftS(TxtVerzeichnis.Text, 1) = "/" Then
                 ' Laufwerk
                 If Len(TxtVerzeichnis.Text) = 3 Then
                     Agenten_Speak("Pfadlänge", "Es sollte schon ein Laufwerk und Pfad angegeben werden.", True, True, AgentenSpeakIcons.Information)

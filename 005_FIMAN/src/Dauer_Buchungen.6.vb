@@ -219,15 +219,15 @@ Partial Public Class Dauer_Buchungen
 
     End Sub
 
-    Private Sub Dauer_Buchungen_DpiChangedAfterParent(sender As Object, e As EventArgs) Handles Me.DpiChangedAfterParent
+    Private Sub Dauer_Buchungen_DpiChangedAfterParent(sender As Object, e As EventArgs)
 
     End Sub
 
-    Private Sub Dauer_Buchungen_DpiChangedBeforeParent(sender As Object, e As EventArgs) Handles Me.DpiChangedBeforeParent
+    Private Sub Dauer_Buchungen_DpiChangedBeforeParent(sender As Object, e As EventArgs)
 
     End Sub
 
-    Private Sub Dauer_Buchungen_DpiChanged(sender As Object, e As DpiChangedEventArgs) Handles Me.DpiChanged
+    Private Sub Dauer_Buchungen_DpiChanged(sender As Object, e As DpiChangedEventArgs)
 
     End Sub
 

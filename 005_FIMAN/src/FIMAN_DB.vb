@@ -40,7 +40,7 @@ Module FIMAN_DB
                 ' A format not above zero counts as not found, so the search wizard opens.
                 If FiBu_Datenbank_oeffnen.SQLDatenbankFormat > 0 Then
                     Select Case FiBu_Datenbank_oeffnen.SQLDatenbankFormat
-                        Case DatenbankFormat.SQLCompact, DatenbankFormat.SQLExpress
+                        Case DatenbankFormat.SQLExpress
                             ' An empty server name counts as not found without contacting any
                             ' server.
                             If FiBu_Datenbank_oeffnen.SQLServerName = "" Then
@@ -53,7 +53,7 @@ Module FIMAN_DB
                                     LBoo_Datei_Gefunden = True
                                 End If
                             End If
-                        Case DatenbankFormat.SQLite
+                        Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact
                             'Da kann ich die Datei suchen
                             LStr_Dateiname = Datenbank_Pfad_pruefen(FiBu_Datenbank_oeffnen, True, True)
                             LBoo_Datei_Gefunden = FileExist(LStr_Dateiname)
@@ -179,7 +179,7 @@ Module FIMAN_DB
     End Function
 
     ''' <summary>
-    ''' Builds a file path only for SQLite. Every other format returns "". ".SDF" is appended as is,
+    ''' Builds a file path only for the file formats SQLite and SQL Compact. Every other format returns "". ".SDF" is appended as is,
     ''' so Dateiname must come without an extension, e.g. "FiBu" gives "FiBu.SDF" in the qualified
     ''' folder.
     ''' </summary>
@@ -188,7 +188,7 @@ Module FIMAN_DB
         Try
 
             Select Case LSQLServer.SQLDatenbankFormat
-                Case DatenbankFormat.SQLite
+                Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact
                     Datenbank_Pfad_pruefen = QualifyPath(LSQLServer.DateiPfad) + LSQLServer.Dateiname + ".SDF"
                 Case Else
             End Select

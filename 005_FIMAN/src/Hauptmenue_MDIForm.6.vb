@@ -521,14 +521,15 @@ Partial Public Class Hauptmenue_MDIForm
                 ' GBoo_Info_Zeile_Log set; it still clears the label above.
                 If LStr_Text1 <> "" Then
                     Try
-                        ' A failure here is reported through Agenten_Speak with the same status
-                        ' and text, and the outer Catch is not reached.
+                        ' A failure here shows the same status and text in the tray balloon (not
+                        ' through Agenten_Speak, which writes the status line again), and the outer
+                        ' Catch is not reached.
                         WriteInfoZeile_FIMAN(Konstanten.Programmname, LStr_ErrorStatus, LStr_Text1, LStr_Text2)
                         '24.06.2019 geändert
 
                     Catch ex As Exception
                         'Fehler bei Zugriff auf Protokolldatei
-                        Agenten_Speak(LStr_ErrorStatus, LStr_Text1 & " " & LStr_Text2, True, True, AgentenSpeakIcons.POPUP_VOLUME)
+                        NotifyIcon1.BalloonTipTitle = LStr_ErrorStatus : NotifyIcon1.BalloonTipText = LStr_Text1 & " " & LStr_Text2 : NotifyIcon1.ShowBalloonTip(1000)
                     End Try 'nicht als Fehler anzeigen, keine Dauerschleife bei Fehlern !!!
                 End If
             End If

@@ -38,7 +38,10 @@ Module HelperModul
 
     Public GEnu_Zahlformat_Art As ZAHLFORMAT_ART
 
-    Public Declare Function GetTickCount Lib "kernel32" () As Long
+    ''' <summary>Milliseconds since the system started (the Windows DLL is not to be had here).</summary>
+    Public Function GetTickCount() As Long
+        Return Environment.TickCount
+    End Function
 
     ''' <summary>
     ''' Bounds 0 to 25 give 26 slots. File_Endungen_festlegen fills 0 to 20.

@@ -153,7 +153,7 @@ Partial Module Internet_Kurs_Modul
                 LKurs.DATUM = LKurs.KursDatum.ToOADate
                 LDat_ältestesImportDatum = ImportDatum_checken(LKurs.KursDatum, LDat_ältestesImportDatum)
                 LdataTable = LKurs.UebernahmeKurs(LdataTable)
-                If GBoo_Import_NeuAnlage AndAlso Aktienname_readISIN(LKurs.ISIN, LSQLServer) Is Nothing Then
+                If GBoo_Import_NeuAnlage AndAlso Not New FIMANAktienName().ReadISIN(LKurs.ISIN, LSQLServer, GMandant) Then
                     Dim LAktie As New FIMANAktienName
                     LAktie.AKTIE = LKurs.AKTIENFIRMA
                     LAktie.AKTIENART = Aktienart_Bestimmen(LArr(5))

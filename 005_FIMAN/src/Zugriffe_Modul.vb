@@ -65,7 +65,7 @@ Public Module Zugriffe_Modul
 
     ''' <summary>A slot with every right and no user data.</summary>
     Private Function Alle_Rechte() As T_Code_Rechte
-        Dim LObj As Object = New T_Code_Rechte With {.BENUTZERNAME = "", .VOLLSTAENDIGER_NAME = "", .BESCHREIBUNG = "", .KENNWORT = ""}
+        Dim LObj As ValueType = New T_Code_Rechte With {.BENUTZERNAME = "", .VOLLSTAENDIGER_NAME = "", .BESCHREIBUNG = "", .KENNWORT = ""}
         For Each LFld In Rechte()
             LFld.SetValue(LObj, True)
         Next
@@ -109,7 +109,7 @@ Public Module Zugriffe_Modul
         If LInt_Anzahl < 1 Then Exit Sub
         GInt_User_Anzahl = Math.Min(LInt_Anzahl, GCInt_User_Max)
         For LInt_Nr = 1 To GInt_User_Anzahl
-            Dim LObj As Object = T_Code(LInt_Nr)
+            Dim LObj As ValueType = T_Code(LInt_Nr)
             Dim LStr_Rechte As String = INIFile.Auslesen("Zugriffe", "Rechte_" & LInt_Nr, "", 1)
             Dim LArr_Rechte = Rechte()
             For LInt_Recht = 0 To LArr_Rechte.Length - 1

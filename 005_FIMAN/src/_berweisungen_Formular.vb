@@ -272,9 +272,9 @@ Partial Public Class Überweisungen_Formular
     Dim MBoo_AenderungsModus As Boolean
 
     ''' <summary>
-    ''' Starts as Nothing, not an empty string, until first assigned.
+    ''' Sort column of the transfer list; starts with the standard order, as the depot's does.
     ''' </summary>
-    Dim MStr_Sortierung As String
+    Dim MStr_Sortierung As String = Konstanten.UeberweisungSortierung_Standard
 
     ''' <summary>
     ''' System.Windows.Forms.Timer raises Tick on the UI thread. A plain Boolean without locking is

@@ -271,9 +271,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BRANCHE", DbType.String, LSQLServer, this.BRANCHE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@WAEHRUNG", DbType.String, LSQLServer, this.WAEHRUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DIVIDENDE", DbType.String, LSQLServer, this.DIVIDENDE));
-                // DIVIDENDE_DATUM is a DateTime but declared as String here, so its text form
-                // depends on how FIMANDatenbank.Parameter converts it.
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DIVIDENDE_DATUM", DbType.String, LSQLServer, this.DIVIDENDE_DATUM));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@DIVIDENDE_DATUM", DbType.DateTime, LSQLServer, this.DIVIDENDE_DATUM));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEWINN", DbType.String, LSQLServer, this.GEWINN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@CASHFLOW", DbType.String, LSQLServer, this.CASHFLOW));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@STAMMKAPITAL", DbType.String, LSQLServer, this.STAMMKAPITAL));

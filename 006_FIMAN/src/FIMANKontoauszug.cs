@@ -850,10 +850,7 @@ namespace FIMAN
             }
             else
             {
-                // This join names a fixed server and database, unlike the unqualified
-                // [FiBuJOURNAL] in the other queries. Both forms must point to the same journal
-                // table.
-                LStr_SQL += " inner join[FIMANSQL_SERVER3].[dbo].[FiBuJOURNAL] ";
+                LStr_SQL += " inner join [FiBuJOURNAL] ";
                 LStr_SQL += " on koJournalID                    =    jo_ID ";
             }
 
@@ -1009,7 +1006,7 @@ namespace FIMAN
             }
             else
             {
-                LStr_SQL += " inner join[FIMANSQL_SERVER3].[dbo].[FiBuJOURNAL] ";
+                LStr_SQL += " inner join [FiBuJOURNAL] ";
                 LStr_SQL += " on koJournalID                    =    jo_ID ";
             }
 

@@ -150,17 +150,17 @@ namespace HBCINet
     }
 
     /// <summary>
-    /// Releases the contact and then the dialog. Both must be non-null COM objects, or the release
-    /// throws and the remaining reset is skipped. After a release, the state flags are cleared and
-    /// a new banking object replaces the old one.
+    /// Releases the contact and then the dialog (COM objects are released, others only dropped).
+    /// Both must be non-null, or the release throws and the remaining reset is skipped. After a
+    /// release, the state flags are cleared and a new banking object replaces the old one.
     /// </summary>
     public static void ReleaseDialog()
     {
       try
       {
-        Marshal.ReleaseComObject(m_oContact);
+        if (Marshal.IsComObject(m_oContact)) Marshal.ReleaseComObject(m_oContact);
         m_oContact = null;
-        Marshal.ReleaseComObject(m_oDialog);
+        if (Marshal.IsComObject(m_oDialog)) Marshal.ReleaseComObject(m_oDialog);
         m_oDialog = null;
         m_fOnline = false;
         m_fDialogHasBeenAborted = false;

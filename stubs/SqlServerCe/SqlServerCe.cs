@@ -35,6 +35,9 @@ namespace System.Data.SqlServerCe
             var b = new SqliteConnectionStringBuilder();
             b.DataSource = DataSource(connectionString);
             b.FailIfMissing = true;
+            // FIMAN uses no System.Transactions; Mono's WCF leaves one open on the thread that opens a
+            // ServiceHost, and a connection enlisted in it would hold its lock on the file after Close.
+            b.Enlist = false;
             // As in SQL Server Compact, a reader left open does not lock out writers on other connections.
             return b.ConnectionString + ";Journal Mode=WAL";
         }
@@ -51,7 +54,7 @@ namespace System.Data.SqlServerCe
         {
             if (sql == null || NoOp.IsMatch(sql)) return null;
             sql = Identity.Replace(sql, "INTEGER PRIMARY KEY AUTOINCREMENT");
-            sql = Regex.Replace(sql, "@@IDENTITY", "last_insert_rowid()", RegexOptions.IgnoreCase);
+            sql = Regex.Replace(sql, @"@@IDENTITY|SCOPE_IDENTITY\s*\(\s*\)", "last_insert_rowid()", RegexOptions.IgnoreCase);
             sql = IsNull.Replace(sql, "IFNULL(");
             sql = Concat.Replace(sql, ") || ");
             Match top = Top.Match(sql);

@@ -1,36 +1,140 @@
 Imports System.IO
 Imports FIMAN
+Imports System.Collections.Generic
 
-Public Class BuchungenTests
-    Implements IClassFixture(Of TestMandant)
+' A test client with a small chart of accounts, entered through the program's own routine.
+Public Class BuchungsMandant
+    Inherits TestMandant
 
-    Private ReadOnly M As TestMandant
-
-    Public Sub New(Mandant As TestMandant)
-        M = Mandant
+    Public Sub New()
+        For Zeile = 0 To 330
+            For Klasse = 0 To 9
+                FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = "", .Namen1 = ""}
+            Next
+        Next
+        Konto(0, 1, "1000", "Kasse")
+        Konto(1, 1, "1200", "Bank")
+        Konto(0, 4, "4210", "Miete")
+        Konto(0, 8, "8400", "Erloese")
+        ' as the program's start and the loading of a booking year set them
+        FIBU_Global.Main_Grundwerte_Festlegung_Programm()
+        FIBU_Global.Main_Grundwerte_Festlegung_FIBU()
+        Zugriffe_Modul.User_Grundanlage()
+        FIMANParameter.GBoo_Info_Zeile_Log = True
     End Sub
 
-    Private Function Fehlerlog() As String
-        Dim f = Directory.GetFiles(M.Verzeichnis, "*", SearchOption.AllDirectories)
+    Private Shared Sub Konto(Zeile As Integer, Klasse As Integer, Nummer As String, Name As String)
+        FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = Nummer, .Kurzzeichen = Name, .Namen1 = Name, .Konto_belegt = 1, .Klasse = Klasse}
+        FIMANKontenplan.DBpruefen(Zeile, Klasse)
+        FIBU_Modul.KontenplanDatenbank_hinzufuegen("2024", Zeile, Klasse, FIMANDatenbank.GSQLServer)
+    End Sub
+
+    ' Errors the program reported (its error log in the client folder).
+    Public Function Fehlerlog() As String
         Dim s = ""
-        For Each x In f
-            If x.ToLower.Contains("fehler") Or x.ToLower.EndsWith(".log") Or x.ToLower.EndsWith(".txt") Then s &= x & ":" & File.ReadAllText(x) & vbLf
+        For Each x In Directory.GetFiles(Verzeichnis, "*.*", SearchOption.AllDirectories)
+            If x.EndsWith(".log") Or x.EndsWith(".txt") Or x.Contains("ehler") Then s &= x & ": " & File.ReadAllText(x)
         Next
         Return s
     End Function
+End Class
+
+' Buchungen: the booking screens as their menu items open them, a booking entered on the form and
+' added through the Start-Tab, parking a booking, and the open standing bookings shown at load.
+Public Class BuchungenTests
+    Implements IClassFixture(Of BuchungsMandant), IDisposable
+
+    Private ReadOnly M As BuchungsMandant
+    Private ReadOnly Log As Integer
+    Friend Shared ReadOnly Property F As FIMAN.My.MyProject.MyForms = FIMAN.My.MyProject.Forms
+
+    Public Sub New(Mandant As BuchungsMandant)
+        M = Mandant
+        Log = M.Fehlerlog().Length
+        ' the program reads and writes dates in German
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Threading.Thread.CurrentThread.CurrentCulture = Globalization.CultureInfo.InvariantCulture
+    End Sub
+
+    Friend Function NeueFehler() As String
+        Return M.Fehlerlog().Substring(Log)
+    End Function
+
+    Private Shared Function Journal() As List(Of FENROLOR.FENROLORJournal)
+        Return FENROLOR.FENROLORJournal.ReadListeSuchbegriff("joDatum,joBeleg", "2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, "ASC", 0)
+    End Function
+
+    Private Shared Sub Eingeben(Beleg As String, Betrag As String, Soll As String, Haben As String)
+        Dim B = F.Buchen_Eingabe
+        B.txtBeleg.Text = Beleg : B.txtBetrag.Text = Betrag : B.CboKontoSollErstellung.Text = Soll : B.CboKontoHabenErstellung.Text = Haben
+    End Sub
 
     <Fact>
-    Public Sub Probe()
-        FIMANParameter.GBoo_Info_Zeile_Log = True
-        User_Grundanlage()
-        FIBU_Modul.BuchungsJahr_LadenDB(0, "2024", M.Verzeichnis, M.Server, New ListView, False)
-        Dim n = 0
-        For j = 0 To 9 : For i = 0 To 330
-                If FIMANKontenplan.KontoDB(i, j) IsNot Nothing AndAlso FIMANKontenplan.KontoDB(i, j).Konto_belegt = 1 Then n += 1
-            Next : Next
-        Console.WriteLine("Konten: " & n & " Abschluss " & GInt_AbSchluss)
+    Public Sub Buchen_ohne_Lizenz_oeffnet_nichts_Profi_bucht_ins_Journal()
+        FIBU_Modul.Buchen_aufrufen()
+        Assert.DoesNotContain(F.Hauptmenue_MDIForm.MdiChildren, Function(x) TypeOf x Is Buchen_Eingabe)
         FIBU_Modul.Aufrufen_Buchen_Profi()
-        Console.WriteLine("Combo: " & FIMAN.My.MyProject.Forms.Buchen_Eingabe.CboKontoSollErstellung.Items.Count)
-        Console.WriteLine(Fehlerlog())
+        Assert.Equal(4, F.Buchen_Eingabe.CboKontoSollErstellung.Items.Count)
+        Dim Vorher = Journal().Count
+        Eingeben("7", "50", "4210", "1000")
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim J = Journal()
+        Assert.Equal(Vorher + 1, J.Count)
+        Dim Z = J.Find(Function(x) x.Beleg.Trim = "7")
+        Assert.Equal("4210", Z.SollKontoEinzelbuchung_Erstellung.Trim)
+        Assert.Equal("1000", Z.HabenKontoEinzelbuchung_Erstellung.Trim)
+        Assert.Equal(50.0, Z.BetragEinzelbuchung)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
+
+    <Fact>
+    Public Sub Ohne_Beleg_oder_mit_Betrag_0_wird_nicht_gebucht()
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        Dim Vorher = Journal().Count
+        Eingeben("", "50", "4210", "1000")
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Eingeben("8", "0", "4210", "1000")
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Assert.Equal(Vorher, Journal().Count)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    <Fact>
+    Public Sub Zwischenspeichern_parkt_die_Buchung()
+        FIMANParameter.GBoo_Buchen_BelegText_lassen = False
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        Dim Vorher = FENROLOR.FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Count
+        Eingeben("9", "12,5", "1200", "8400")
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Zwischenspeichern)
+        Dim T = FENROLOR.FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Assert.Equal(Vorher + 1, T.Count)
+        Assert.Equal("", F.Buchen_Eingabe.txtBeleg.Text)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    <Fact>
+    Public Sub Assistent_und_Vorbuchungen_oeffnen()
+        KI.Chat_Eingabe("buchenassistent")
+        Assert.True(F.Buchen_EingabePrivat.Visible)
+        FIBU_Modul.Aufrufen_Vorbuchungen_Verwalten()
+        Assert.True(F.Vorbuchungen_Verwalten.Visible)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    <Fact>
+    Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
+        Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 500, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 1), .FRIST = 1,
+            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(D.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        KI.Chat_Eingabe("dauerauftraege")
+        Assert.True(F.Dauer_Buchungen.Visible)
+        Assert.True(F.Dauer_Buchungen.Modul_offeneBuchen.Visible)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
 End Class

@@ -1,0 +1,146 @@
+Imports System.Linq
+Imports System.Collections.Generic
+Imports System.IO
+Imports FIMAN
+
+' A test client with a small chart of accounts (cash, bank, capital, rent, revenue) and three
+' bookings made through the program's own booking routine.
+Public Class AuswertungMandant
+    Inherits TestMandant
+
+    Public Sub New()
+        Deutsch()
+        ' Rows the chart does not use hold empty accounts, as in a chart saved in full.
+        For Zeile = 0 To 330
+            For Klasse = 0 To 9
+                FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = "", .Namen1 = ""}
+            Next
+        Next
+        Konto(0, 0, "0800", "Eigenkapital")
+        Konto(0, 1, "1000", "Kasse")
+        Konto(1, 1, "1200", "Bank")
+        ' Kind 1 of the balance structure closes to profit and loss; kind 0 (the rest) is a balance account.
+        FIMANKontenplan.T_BilanzGliederung_Art(1, 0).ABSCHLUSS_AUF = 1
+        Konto(0, 4, "4210", "Miete", 1)
+        Konto(0, 8, "8400", "Erlöse", 1)
+        Buchen("1", "15.01.2024", 0, 1, 0, 8, 1000.0)
+        Buchen("2", "20.02.2024", 0, 4, 1, 1, 300.0)
+        Buchen("3", "10.03.2024", 1, 1, 0, 1, 200.0)
+    End Sub
+
+    Private Shared Sub Konto(Zeile As Integer, Klasse As Integer, Nummer As String, Name As String, Optional Art As Integer = 0)
+        FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = Nummer, .Kurzzeichen = Name, .Namen1 = Name, .Konto_belegt = 1, .Klasse = Klasse, .Kontenart_Gliederung_einfach = Art}
+        FIMANKontenplan.DBpruefen(Zeile, Klasse)
+        FIBU_Modul.KontenplanDatenbank_hinzufuegen("2024", Zeile, Klasse, FIMANDatenbank.GSQLServer)
+    End Sub
+
+    ' German on this thread, as the main window sets it at start: the program reads dates such as "15.01.2024" in it.
+    Public Shared Sub Deutsch()
+        FIMANSprache.SpracheUmschalten(FIMANSprache.CInt_Deutsch, Nothing)
+    End Sub
+
+    ' Books Soll (row, class) an Haben (row, class) as the tax booking routine does.
+    Public Shared Sub Buchen(Beleg As String, Datum As String, ZeileS As Integer, KlasseS As Integer, ZeileH As Integer, KlasseH As Integer, Betrag As Double)
+        FIBU_Modul.GInt_BuchenKoordinaten_ox1 = ZeileS : FIBU_Modul.GInt_BuchenKoordinaten_oy1 = KlasseS
+        FIBU_Modul.GInt_BuchenKoordinaten_ox2 = ZeileH : FIBU_Modul.GInt_BuchenKoordinaten_oy2 = KlasseH
+        FIBU_Modul.Buchen_UST2(Beleg, Datum, FIMANKontenplan.KontoDB(ZeileS, KlasseS).Nummer, FIMANKontenplan.KontoDB(ZeileH, KlasseH).Nummer, "", "", Betrag, "Test " & Beleg, "", "", "EUR", 0, 0, 1, False, "")
+    End Sub
+End Class
+
+' Auswertungen: each evaluation opened as its menu item opens it, over the bookings above.
+Public Class AuswertungenTests
+    Implements IClassFixture(Of AuswertungMandant)
+
+    Friend Shared ReadOnly Property F As FIMAN.My.MyProject.MyForms = FIMAN.My.MyProject.Forms
+    Private ReadOnly Fehler As New List(Of Exception)
+
+    Public Sub New(Mandant As AuswertungMandant)
+        AuswertungMandant.Deutsch()
+    End Sub
+
+    ' Shows a form and fails on any error its Load raises (WinForms reports those as thread exceptions).
+    Friend Shared Sub Zeigen(Formular As Form)
+        Dim Fehler As Exception = Nothing
+        Dim H As Threading.ThreadExceptionEventHandler = Sub(o, e) Fehler = e.Exception
+        AddHandler Application.ThreadException, H
+        Try
+            Formular.Show()
+        Finally
+            RemoveHandler Application.ThreadException, H
+        End Try
+        If Fehler IsNot Nothing Then Throw New Exception(Formular.Name, Fehler)
+    End Sub
+
+    Private Shared Function Betrag(Wert As Double) As String
+        Return Format(Wert, "0.00")
+    End Function
+
+    <Fact>
+    Public Sub Saldenliste_berechnet_Summen_und_Salden()
+        Zeigen(F.Saldenliste_Anzeige)
+        F.Saldenliste_Anzeige.Salden_AufListen(1, False, "", FIMANDatenbank.GSQLServer)
+        Dim Kasse = F.Saldenliste_Anzeige.LvSaldenliste.Items(0)
+        Assert.Equal("1000", Kasse.Text)
+        Assert.Equal(Betrag(1000), Kasse.SubItems(2).Text)
+        Assert.Equal(Betrag(200), Kasse.SubItems(3).Text)
+        Assert.Equal(Betrag(800), Kasse.SubItems(4).Text)
+        Assert.Equal(Betrag(100), F.Saldenliste_Anzeige.LvSaldenliste.Items(1).SubItems(5).Text)
+    End Sub
+
+    <Fact>
+    Public Sub SaldenSummen_listen_alle_bebuchten_Konten()
+        Zeigen(F.Salden_Summen)
+        Dim Liste = F.Salden_Summen.Controls.OfType(Of ListView).First(Function(L) L.Items.Count > 0)
+        Dim Kasse = Liste.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "1000")
+        Assert.StartsWith(Betrag(800), Kasse.SubItems(4).Text)
+    End Sub
+
+    <Fact>
+    Public Sub Journal_zeigt_die_Buchungen()
+        Zeigen(F.Journal_Anzeige)
+        Dim Zeilen = F.Journal_Anzeige.LvJournal.Items
+        Assert.Equal(3, Zeilen.Count)
+        Assert.Equal({"4210", "1200", Betrag(300)}, {Zeilen(1).SubItems(4).Text, Zeilen(1).SubItems(5).Text, Zeilen(1).SubItems(6).Text})
+    End Sub
+
+    <Fact>
+    Public Sub Bilanzkennzahlen_zeigen_die_Kasse()
+        Zeigen(F.BilanzKennZahlen_auflisten)
+        Assert.StartsWith(Betrag(800), F.BilanzKennZahlen_auflisten.Controls.Find("bezeichnung8", True)(0).Text)
+    End Sub
+
+    ' The cash book of 15 January lists the receipt booked to the cash account that day.
+    <Fact>
+    Public Sub Kassenbuch_zeigt_den_Tag()
+        Zeigen(F.Kassenbuch_Anzeige)
+        F.Kassenbuch_Anzeige.txtKonto.Text = "1000" : F.Kassenbuch_Anzeige.Text1.Text = "15" : F.Kassenbuch_Anzeige.Text2.Text = "1"
+        F.Kassenbuch_Anzeige.Kassenbuch_berechnen()
+        Assert.Equal({"8400", Betrag(1000)}, {F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(3).Text, F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(4).Text})
+    End Sub
+
+    ' "Neu berechnen" rebuilds the stored sums from the account statements.
+    <Fact>
+    Public Sub Saldenliste_neu_berechnen_liest_die_Kontoauszuege()
+        Zeigen(F.Saldenliste_Anzeige)
+        FIMANKontenplan.KontoDB(0, 1).Summe_Soll = 0
+        FIBU_Modul.KontenplanDatenbank_aendern("2024", 0, 1, FIMANDatenbank.GSQLServer)
+        F.Saldenliste_Anzeige.Saldenliste_neu_berechnen()
+        Assert.Equal(1000.0, FIMANKontenplan.KontoDB(0, 1).Summe_Soll)
+    End Sub
+
+    <Fact>
+    Public Sub Report_nennt_das_Buchungsjahr()
+        Assert.StartsWith("Report Buchungsjahr 2024", New Report_Anzeige().Report_erstellen())
+    End Sub
+
+    ' The other evaluations open over the same data without an error.
+    <Fact>
+    Public Sub Auswertungen_oeffnen_ohne_Fehler()
+        For Each Formular As Form In New Form() {F.Vermoegensspiegel, F.AFA_Verwaltung, F.Budget_Anzeige, F.Kontenvergleich, F.Grafik_Erfolgskonten,
+                                                 F.Monatsabschluß_Übersicht, F.Gesamt_Übersicht_Erfolgskonten, F.Auf_einen_Blick, F.OP_Kreditoren_verwalten, F.OP_Debitoren_verwalten}
+            Zeigen(Formular)
+        Next
+        Assert.Equal(Betrag(410), F.AFA_Verwaltung.txtAFAGrenze.Text)
+    End Sub
+
+End Class

@@ -1,0 +1,149 @@
+Imports System.IO
+Imports FIMAN
+
+' A test client whose chart of accounts holds one bank account (1200) set up for HBCI, as the
+' transfer screen lists the ordering accounts from it.
+' The program's main window, shown once as after a client was loaded (so the openers' MDI children
+' load), its timers stopped: no background price update or reminder in tests. German number and
+' date formats, as the program expects them.
+Public Module Programmfenster
+    Public Sub Zeigen()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        FIMANParameter.GBoo_ProgrammGeStartet = True
+        FIMAN_DB.GBoo_Datenbank_geoeffnet = True
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        If Not H.Visible Then H.Show()
+        H.TimerDemoUndKurse.Enabled = False : H.TimerTermine.Enabled = False : H.TimerHost.Enabled = False
+    End Sub
+
+    ''' <summary>Closes the windows the tests opened, the main window last; logging off again.</summary>
+    Public Sub Schliessen()
+        FIMANParameter.GBoo_Info_Zeile_Log = False
+        For Each F In Application.OpenForms.Cast(Of Form).Reverse().ToList()
+            F.Dispose()
+        Next
+    End Sub
+End Module
+
+Public Class BankMandant
+    Inherits TestMandant
+
+    Public Const HBCI_Konto As String = "4711 Testbank"
+
+    Public Sub New()
+        For Zeile = 0 To 330
+            For Klasse = 0 To 9
+                FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = ""}
+            Next
+        Next
+        FIMANKontenplan.KontoDB(0, 1) = New FIMANKontenplan With {.Nummer = "1200", .Kurzzeichen = "Bank", .Namen1 = "Bank", .Konto_belegt = 1, .Klasse = 1,
+            .Bank = "Testbank", .BLZ = "10020030", .Kontonummer = "4711", .IBAN = "DE02100200300000004711", .BIC = "TESTDEBBXXX", .BankingHBCI = True, .BankingHBCI_Text = HBCI_Konto}
+        FIBU_Modul.KontenplanDatenbank_speichern_komplett_neu("2024", Server)
+        ' One homebanking contact with its account in the banking component, as its contact wizard leaves it.
+        Dim Kontakt = CType(New BankingApplicationComponents.BACBankingClass().NewCustomer(280, "10020030", "kunde1"), BankingApplicationComponents.BACContact)
+        Kontakt.Accounts.Add(New BankingApplicationComponents.BACAccountClass With {.AccountNumber = "4711", .BankCode = "10020030", .CountryCode = "280",
+            .CustomerID = "kunde1", .Currency = "EUR", .IBAN = "DE02100200300000004711", .BIC = "TESTDEBBXXX"})
+        Lizenz_Modul.Lizenz_Laden()                 ' as at program start: demo, no module licence
+        Zugriffe_Modul.User_Grundanlage()
+        FIMANParameter.GBoo_Info_Zeile_Log = True
+        ' The DDBAC assistant switched off, as its own check box leaves it (it would ask modally).
+        INIFile.Schreiben("Assistenten", "DDBAC_Assistent", False, 4)
+        Programmfenster.Zeigen()
+    End Sub
+
+    ''' <summary>The program's error log of this client ("" while nothing went wrong).</summary>
+    Public Function Fehlerlog() As String
+        Dim Datei = Verzeichnis & FENROLOR.Konstanten.Fehler_Log()
+        Return If(File.Exists(Datei), File.ReadAllText(Datei), "")
+    End Function
+End Class
+
+' Überweisungen / Online-Banking: the transfer screen the menu opens, a transfer entered on it and
+' handed through HBCINet.BAC to the banking stand-in, and the licence gates of the openers.
+Public Class BankingJobTests
+    Implements IClassFixture(Of BankMandant), IDisposable
+
+    Private ReadOnly M As BankMandant
+
+    Public Sub New(M As BankMandant)
+        Me.M = M
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    <Fact>
+    Public Sub Ueberweisung_erfassen_und_ueber_HBCI_ausfuehren()
+        ' The menu's opener stops in demo: no banking licence.
+        Ueberweisungs_Modul.Online_Bankung_aufrufen()
+        Assert.False(Ueberweisungs_Modul.GBoo_Überweisungen_Formular_Anzeige)
+
+        ' The screen it opens, as it opens it; the contact comes from the banking component.
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.WindowState = FormWindowState.Maximized
+        F.Show()
+        Assert.True(Ueberweisungs_Modul.GBoo_Überweisungen_Formular_Anzeige)
+        Assert.Equal("4711", F.CbKontonummer.Text)
+        Assert.Equal("kunde1", F.txtCustomerID.Text)
+        Assert.False(F.btnBeginDialog.Enabled)               ' demo: no online dialog
+
+        ' Start-Tab: form, new, fill in, add
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Formular)
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Neu)
+        F.cboKreditinstitutAuftraggeber.SelectedIndex = 0
+        Assert.Equal("HBCI:" & BankMandant.HBCI_Konto, F.cboVerfahren.Text)
+        F.txtEmpfaenger.Text = "Max Muster"
+        F.txtEmpfaengerIBAN.Text = "DE89370400440532013000"
+        F.txtBetrag.Text = "12,50"
+        F.txtVerw1.Text = "Miete"
+        F.Währung.Text = "EUR"
+        F.chkTransaktionDurchfuehren.Checked = True
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single()
+        Assert.Equal(12.5, Auftrag.BETRAG)
+        Assert.True(Auftrag.AUSFUEHREN_HBCI)
+        Assert.Equal(1, F.LvUeberweisungen.Items.Count)
+
+        ' Start-Tab "ausführen" in demo: no dialog is open, the transfer is not sent.
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Ueberweisungen_ausfuehren)
+        F.cboKontoAusfuehren.Text = BankMandant.HBCI_Konto
+        Assert.True(F.Überweisungen_durchführen_HBCI_Einzel(Auftrag, Auftrag.AUFTRAGGEBER_KONTO).AUSFUEHREN_HBCI)
+        Assert.DoesNotContain("TypeLoad", M.Fehlerlog())
+
+        ' With the contact's dialog open, as the login of the full version opens it, the stand-in
+        ' takes the SEPA transfer and it is stored as done.
+        HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
+        HBCINet.BAC.Dialog.BeginDialog(BankingApplicationComponents.BACDialogTypes.bacDialogStandard, HBCINet.BAC.CustomerID, Nothing)
+        F.Überweisungen_durchführen_HBCI_Einzel(Auftrag, Auftrag.AUFTRAGGEBER_KONTO)
+        Assert.Contains("Auftrag entgegengenommen. (0010)", F.lbProtokoll.Items.Cast(Of String))
+        Dim Gesendet = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single()
+        Assert.False(Gesendet.AUSFUEHREN_HBCI)
+        Assert.Equal(1, Gesendet.UEBERWEISUNG_DURCHGEFUEHRT)
+        HBCINet.BAC.ReleaseDialog()
+    End Sub
+
+    <Fact>
+    Public Sub Banking_Oeffner_ohne_Lizenz_und_Homebanking_Kontakte()
+        Dim Offen = Function(Name As String) Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = Name)
+        ' HBCI monitor, DDBAC check and the transfer database need the banking licence.
+        ModulAufrufe.Aufrufen_HBCI_Monitor()
+        ModulAufrufe.Aufrufen_DDBAC_Check()
+        Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(Nothing)
+        Assert.False(Offen("HBCI_Monitor") OrElse Offen("DDBAC_Check") OrElse Offen("Überweisungs_Datenbank"))
+        ' The homebanking contacts go to the component's control panel.
+        Ueberweisungs_Modul.DDBACKontakte_aufrufen()
+        Assert.NotNull(HBCINet.BAC.Banking)
+    End Sub
+
+    <Fact>
+    Public Sub IBAN_Pruefziffer()
+        Assert.True(Ueberweisungs_Modul.IBANOK("DE89 3704 0044 0532 0130 00"))
+        Assert.False(Ueberweisungs_Modul.IBANOK("DE88370400440532013000"))   ' wrong check digits
+        Assert.False(Ueberweisungs_Modul.IBANOK("DE89-3704"))                ' other characters
+        Assert.False(Ueberweisungs_Modul.IBANOK("DE8"))                      ' too short
+    End Sub
+
+End Class

@@ -1,0 +1,67 @@
+Imports System.IO
+Imports FIMAN
+
+' Import / Export: manual price import (the format is recognised from the first line), new
+' securities from an import, and the price export (WKN/ISIN/Ticker list) of the Kursverwaltung.
+Public Class ImportExportTests
+    Implements IClassFixture(Of TestMandant)
+
+    Private ReadOnly M As TestMandant
+    Private Shared Geladen As TestMandant
+
+    Public Sub New(Mandant As TestMandant)
+        M = Mandant
+        If Geladen IsNot M Then
+            ' As the program after the database wizard and on loading a client: settings saved, then loaded.
+            FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
+            Dim Symbol = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1
+            FIMANParameter.Parameter_Datenbanken_speichern(M.Server, Symbol)
+            FIMANParameter.Parameter_Laden(False, M.Verzeichnis, Symbol)
+            Geladen = M
+        End If
+    End Sub
+
+    Private Function Anzahl(Sql As String) As Integer
+        Return FIMANDatenbank.Read(Sql, "N", M.Server, M.Mandant)
+    End Function
+
+    ' The import window hands the chosen file to the format recognition.
+    Private Sub Importieren(Zeilen As String, Optional Neuanlage As Boolean = False)
+        File.WriteAllText(M.Verzeichnis & "import.csv", Zeilen)
+        ' The program's paths use backslashes (Disk_Test2 splits there); MONO_IOMAP maps them.
+        Dim Datei = (M.Verzeichnis & "import.csv").Replace("/", "\")
+        Dim Protokoll As New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Standard}
+        Internet_Kurs_Modul.Automatik_Erkennung("", Datei, False, Protokoll, ImportFenster.Aktienkurse, True, False, New ListView, Neuanlage, M.Server)
+    End Sub
+
+    <Fact>
+    Public Sub KurseManuellImportieren_StockquoteCsv()
+        Importieren("WPK;Datum;Name;Open;High;Low;Last;Volume" & vbCrLf &
+                    "DE0007164600;02.01.2024;SAP;140,1;142,5;139,0;141,2;1000" & vbCrLf &
+                    "DE0007164600;03.01.2024;SAP;141,2;143,0;140,0;kein Kurs;1200" & vbCrLf &
+                    "DE0007164600;04.01.2024;SAP;141,2;143,0;140,0;142,8;1200" & vbCrLf)
+        ' The line without a closing price is dropped.
+        Assert.Equal(2, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE0007164600'"))
+    End Sub
+
+    <Fact>
+    Public Sub Neuanlage_aus_Import_und_KursExport()
+        Importieren("FIMAN_NEUANLAGE_ISIN_V1" & vbCrLf &
+                    "DE0005140008;05.01.2024;Deutsche Bank;DBK;514000;Aktie;Xetra;12,5;EUR" & vbCrLf &
+                    "LU0000000001;05.01.2024;Rentenfonds;RF;A0A0A0;Fonds;Fonds;50;EUR" & vbCrLf, True)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE ISIN='DE0005140008'"))
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE0005140008'"))
+        ' Kurs-Export: only the checked kind (shares) goes into Export.txt.
+        Using Formular As New AktienKurse_Export
+            Formular.Show()
+            Formular.chkAktienArtAktie.Checked = True
+            Formular.chkAktienArtFonds.Checked = False
+            Formular.Command1.PerformClick()
+        End Using
+        Dim Zeilen = File.ReadAllLines(M.Verzeichnis & "Export.txt")
+        Assert.Equal("WKN;Datum;Name;Ticker;ISIN;Markt;Kurs;Split;Umsatz;leer", Zeilen(0))
+        Assert.Contains(Zeilen, Function(z) z.StartsWith("514000;") AndAlso z.Contains(";DE0005140008;"))
+        Assert.DoesNotContain(Zeilen, Function(z) z.Contains("LU0000000001"))
+    End Sub
+
+End Class

@@ -1,0 +1,61 @@
+Imports FIMAN
+
+' Kontenplan: the account list with class choice and search, the short chart, the account check
+' that booking relies on, the system accounts and the account info.
+Public Class KontenplanTests
+    Implements IClassFixture(Of BuchungsMandant)
+
+    Private ReadOnly B As BuchungenTests
+    Private Shared ReadOnly Property F As FIMAN.My.MyProject.MyForms = FIMAN.My.MyProject.Forms
+
+    Public Sub New(Mandant As BuchungsMandant)
+        B = New BuchungenTests(Mandant)
+    End Sub
+
+    <Fact>
+    Public Sub Kontenplan_listet_Klasse_und_sucht()
+        FIBU_Modul.Kontenplan_Komplex_aufrufen()
+        Assert.DoesNotContain(F.Hauptmenue_MDIForm.MdiChildren, Function(x) TypeOf x Is Kontenplan_Komplex_Verwalten)
+        Dim K = F.Kontenplan_Komplex_Verwalten
+        K.Show()
+        K.CboKlasse.SelectedIndex = 1
+        Assert.Equal(2, K.LvKontenplan.Items.Count)
+        K.TxtSuchen.Text = "bank"
+        Assert.Equal("1200", K.LvKontenplan.Items(0).Text)
+        Assert.Single(K.LvKontenplan.Items)
+        K.LvKontenplan.Items(0).Selected = True
+        FIMAN_Professional.Kontenplan_Ribbon_Auswertung(Auswahl.KontoMarkiert)
+        Assert.Equal(1, F.Kontoauszug_Auflisten.KontenZeile)
+        Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    <Fact>
+    Public Sub Kurzkontenplan_zeigt_die_Konten()
+        Assert.Equal("", FIBU_Modul.KurzKontenPlan_Modal_aufrufen(False))
+        F.Kontenplan_Kurz.Show()
+        ' every row of the class is listed, read again from the database
+        Assert.Equal(331, F.Kontenplan_Kurz.LvKontenplan.Items.Count)
+        Assert.Equal("1200", FIMANKontenplan.KontoDB(1, 1).Nummer.Trim)
+        Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    <Fact>
+    Public Sub Kontopruefen_findet_Konto_und_Lage()
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
+        Assert.Equal(0, FIMANParameter.GInt_Konto_Suche_Zeile)
+        Assert.Equal(8, FIMANParameter.GInt_Konto_Suche_Klasse)
+        Assert.False(FIBU_Modul.Kontopruefen("2024", "9999"))
+        Assert.False(FIBU_Modul.KontoSperre("2024", "1000"))
+    End Sub
+
+    <Fact>
+    Public Sub Systemkonten_und_KontenInfo_oeffnen()
+        KI.Chat_Eingabe("systemkonten")
+        Assert.True(F.Systemkonten_festlegen.Visible)
+        F.Konten_Info.KontenZeile = 1
+        F.Konten_Info.KontenKlasse = 1
+        F.Konten_Info.Show()
+        Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+End Class
