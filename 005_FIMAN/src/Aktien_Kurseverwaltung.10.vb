@@ -405,6 +405,14 @@ Partial Public Class Aktien_Kurseverwaltung
         If Asc(e.KeyChar) = 13 Then LbAktienliste_Click(sender, e)
     End Sub
 
+    ' While the list has the focus the search is active, as for the search box.
+    Private Sub LbAktienliste_GotFocus(sender As Object, e As EventArgs) Handles LbAktienliste.GotFocus
+        MBoo_Aktie_suchen = True
+    End Sub
+    Private Sub LbAktienliste_LostFocus(sender As Object, e As EventArgs) Handles LbAktienliste.LostFocus
+        MBoo_Aktie_suchen = False
+    End Sub
+
     ''' <summary>
     ''' Saves the column widths under the keys Load reads them from, and the window position when
     ''' the form is not shown as a tab.

@@ -181,11 +181,11 @@ Partial Module Aktien_Modul
                 End If
 
                 ' LBoo_DBok stays False for KEINE and FIREBIRD, which leads to the creation wizard
-                ' below. A file name is determined only for Access.
+                ' below. A file name is determined only for Access and SQL Server Compact.
                 Select Case LSQLServer_Aktien.SQLDatenbankFormat
                     Case DatenbankFormat.KEINE
                         LBoo_DBok = False
-                    Case DatenbankFormat.ACCESS2007
+                    Case DatenbankFormat.ACCESS2007, DatenbankFormat.SQLCompact
                         LStr_Datenbank_Datei_Name = FIMAN_DB.Datenbank_Pfad_pruefen(LSQLServer_Aktien, True, True)
                         If Not (DB_allg_Modul.FileExist(LStr_Datenbank_Datei_Name)) Then    'Datenbank nicht vorhanden
                             LBoo_DBok = False

@@ -35,7 +35,7 @@ Partial Module FIBU_Modul
         ' Prüfen ob Jahr nicht schon existiert
         If UCase(Dir(LStr_Pfad, vbDirectory)) <> UCase(LStr_Jahr) Then
             Try
-                ChDrive(Helper.QualifyPath(LStr_Laufwerk))
+                If IO.Path.VolumeSeparatorChar = ":"c Then ChDrive(Helper.QualifyPath(LStr_Laufwerk))
                 MkDir(LStr_Pfad)
                 ' The global year and data path change only after MkDir succeeded. On failure they
                 ' keep the previous year.

@@ -371,7 +371,7 @@ Partial Module FIBU_Modul
             ' means the client folder is missing and gets created.
             If UCase(Dir(MStr_Pfad, FileAttribute.Directory)) <> UCase(
                 FIMANMandant.MandantListe(FIMANMandant.GInt_Mandanten_NR).MANDANTEN_NAME) Then
-                ChDrive(QualifyPath(LStr_Laufwerk))
+                If IO.Path.VolumeSeparatorChar = ":"c Then ChDrive(QualifyPath(LStr_Laufwerk))
                 MkDir(MStr_Pfad)
             Else
                 HelperModul.Agenten_Speak("Anlegen", "Diesen Mandanten gibt es bereits !")
