@@ -61,6 +61,11 @@ Namespace UserControls
                 AddHandler LDoc.PrintPage, AddressOf Seite_drucken
                 Using LDlg As New PrintPreviewDialog()
                     LDlg.Document = LDoc
+                    ' Mono's preview dialog does not print on its Print button (its first toolbar
+                    ' button): the document is printed here, to the printer chosen above.
+                    For Each LLeiste As ToolBar In LDlg.Controls.OfType(Of ToolBar)()
+                        AddHandler LLeiste.ButtonClick, Sub(s, a) If a.Button Is LLeiste.Buttons(0) Then LDoc.PrintController = New StandardPrintController() : LDoc.Print()
+                    Next
                     LDlg.ShowDialog()
                 End Using
             End Using
@@ -102,7 +107,11 @@ Namespace UserControls
         Private Sub Seite_drucken(sender As Object, e As PrintPageEventArgs)
             Dim g As Graphics = e.Graphics
             Dim LFont As Font = MLv.Font
-            Dim LRand As Rectangle = e.MarginBounds
+            ' Mono places printed text right only when the page is measured in points (in its
+            ' default unit text lands elsewhere and text in a rectangle is clipped away): the margins
+            ' (1/100 inch) are laid out in points (1/72 inch).
+            g.PageUnit = GraphicsUnit.Point
+            Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim y As Single = LRand.Top
             Dim h As Single = LFont.GetHeight(g) + 4
             Dim LBreiten As Single() = Spaltenbreiten(g, LFont, LRand.Width)
