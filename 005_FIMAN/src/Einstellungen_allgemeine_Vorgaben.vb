@@ -23,7 +23,7 @@ Public Class Einstellungen_allgemeine_Vorgaben
 
         GStr_Steuer_Text = Text4.Text
 
-        Max_Darstellung_Adressen = Val(Text19.Text)
+        Max_Darstellung_Adressen = HelperModul.ConvertToDouble(Text19.Text)
 
         Try
             ' Unparsable or empty time text falls back to 08:00 instead of failing the save.

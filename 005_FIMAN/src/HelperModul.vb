@@ -842,6 +842,7 @@ Module HelperModul
     End Function
     Public Sub Pfadauswahl(txtTextbox As TextBox)
         Try
+            Einstellungen_Pfadauswahl.Pfadname = txtTextbox.Text
             Einstellungen_Pfadauswahl.ShowDialog()
             If Einstellungen_Pfadauswahl.Pfadname <> "" Then
                 ' The text box keeps its value when no path was chosen.

@@ -7,7 +7,7 @@ Module Logging_Modul
         Select Case LAus_Menue_Nummer
             Case Auswahl.Programmende
                 Logging.ModulBeenden()
-            Case Auswahl.Suchen
+            Case Auswahl.Aktualisieren
                 Logging.Suchen()
             Case Auswahl.zuruecksetzen
                 ' Logs are deleted only when the user answers Yes. Any other answer leaves the

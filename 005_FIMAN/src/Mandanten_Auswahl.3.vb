@@ -134,10 +134,9 @@ Partial Public Class Mandanten_Auswahl
                 MBoo_Menue_loeschen_hinzugefuegt = True
             End If
 
-            ' The list position is shifted by one for MandantListe; for example, SelectedIndex 2
-            ' gives slot 3. With nothing selected (-1) this gives 0.
-            MInt_aendern = LbMandantenProfi.SelectedIndex + 1
-            GInt_Mandanten_NR = LbMandantenProfi.SelectedIndex + 1
+            ' The list shows slots 0 to 7, so the list position is the slot in MandantListe.
+            MInt_aendern = LbMandantenProfi.SelectedIndex
+            GInt_Mandanten_NR = LbMandantenProfi.SelectedIndex
             Mandant_List(MInt_aendern)
 
             Dim LStr_MandantName As String = Trim$(MandantListe(MInt_aendern).MANDANTEN_PFAD)
@@ -238,7 +237,7 @@ Partial Public Class Mandanten_Auswahl
             End If
             If LvBenutzer.Items.Count > 0 Then
                 LvBenutzer.Select()
-                MInt_aendern = 1
+                MInt_aendern = 0
                 BenutzerAnzeige_Einsteiger()
             End If
 
@@ -326,16 +325,16 @@ Partial Public Class Mandanten_Auswahl
 
     Private Sub befehl8_Click()
         Try
-            ' The edits are written into the selected slot, the display is refreshed, and only
-            ' then is the list saved.
+            ' The edits are written into the selected slot and saved before the display is
+            ' refreshed, since the refresh reads the list back from the settings.
             MandantListe(MInt_aendern).MANDANTEN_NAME = Trim$(TxtBenutzer.Text)
             MandantListe(MInt_aendern).MANDANTEN_PFAD = Trim$(TxtPfad.Text)
             MandantListe(MInt_aendern).MANDANTEN_ZUSATZINFO = Trim$(TxtAnmerkungen.Text)
             MBoo_Save = False
+            Mandantenliste_speichern()
             'Änderung durchführen
             Mandant_List(MInt_aendern)
             Call Mandanten_auflisten()
-            Mandantenliste_speichern()
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "Mandaten_Auswahl_befehl8_Click", ex, ex.Message, True, True, False)
         End Try

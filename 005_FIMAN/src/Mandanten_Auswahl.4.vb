@@ -118,10 +118,7 @@ Partial Public Class Mandanten_Auswahl
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
 
         Info_Zeile("INFO", "Pfade festlegen", "", False)
-        Einstellungen_Pfadauswahl.ShowDialog()
-
-        ' Pfadname is read after the modal dialog returns.
-        TxtPfad.Text = Einstellungen_Pfadauswahl.Pfadname
+        Pfadauswahl(TxtPfad)
 
     End Sub
     Public Sub Offline_Hilfe_anzeigen()

@@ -142,7 +142,7 @@ public enum Auswahl
     VorbuchungNeu = 1, Wiki_Neu = 1, EBK_nur_Einzelbuchung_durchfühnrem = 2, Hinzufuegen = 2, HinzufügenO = 2,
     KontenVergleichEditHinzufügen = 2, Neuanlegen = 2, News_neu = 2, Reiter_File_Oeffnen = 2,
     Rentabilität = 2, Ueberweisung_durchfuehren = 2, VorbuchungZufuegen = 2, Wiki_Hinzufügen = 2, Öffnen = 2,
-    Aendern = 3, CashFlow = 3, Editieren = 3, KontenVergleichEditÄndern = 3, News_wird_abgerufen = 3,
+    Aendern = 3, CashFlow = 3, Editieren = 3, KontenVergleichEditÄndern = 3, News_wird_abgerufen = 3, NotizenAendern = 3,
     Reiter_File_Drucken = 3, VorbuchungAendern = 3, Wiki_Ändern = 3, ÄndernO = 3, BudgetLoeschen = 4,
     KontenVergleichEditLöschen = 4, KontoLoeschen = 4, Liste_bearbeiten = 4, Loeschen = 4, LöschenO = 4,
     News_aendern = 4, Reiter_File_Loeschen = 4, VorbuchungLoeschen = 4, Wiki_Löschen = 4,
@@ -166,14 +166,14 @@ public enum Auswahl
     VotumGemeldet = 10, ÜbersichtObersicht = 10, Chart_aufrufen = 11, KontenplanExport = 11,
     Letzter_Auszug = 11, Reiter_Info_Assistenten = 11, Datenbank = 12, Einstellungen_aufrufen = 12,
     Depotauszug = 13, Liste_drucken = 14, Berechnen_Workstation = 15, InternetEinstellungen = 17,
-    Hilfe_Inhalt = 18, Offline_Hilfe = 18, OffLineHilfe = 18, aktualis = 20, AktualisierenO = 20,
-    Anzeige_aktualisieren = 20, EBK_Assstent = 21, Hilfe_Assistent = 21, HilfeAssistent = 21,
+    Hilfe_Inhalt = 18, Offline_Hilfe = 18, OffLineHilfe = 18, KIChat = 18, aktualis = 20, AktualisierenO = 20,
+    Anzeige_aktualisieren = 20, EBK_Assstent = 21, FIMANAssistent = 21, Hilfe_Assistent = 21, HilfeAssistent = 21,
     // Module names whose number nothing in the code fixes: no ribbon button sends them, so their cases do
     // nothing when clicked.
     Abbruch = 100, Auflisten = 101, DarstellungEntwicklung = 102, Dividenden = 103,
-    Drucken_Druckansicht = 104, EBK_Drucken = 105, FIMANAssistent = 106, Hilfe_Hilfeassistent = 107,
+    Drucken_Druckansicht = 104, EBK_Drucken = 105, Hilfe_Hilfeassistent = 107,
     Hilfe_Kontext = 108, Hilfe_neuen_Bericht_Anlegen = 109, Hilfe_Offline = 110, Hilfe_Offline_Hilfe = 111,
-    Hilfe_Online = 112, KaufVerkauf = 113, KIChat = 114, Mustereintraege = 115, NotizenAendern = 116,
+    Hilfe_Online = 112, KaufVerkauf = 113, Mustereintraege = 115,
     OK = 117, Protokoll = 118, Splitting = 119, Umsatztext = 120, WebHilfe = 121
 }
 public enum Suchmuster
