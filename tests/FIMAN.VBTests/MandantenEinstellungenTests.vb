@@ -1,0 +1,132 @@
+Imports System.IO
+Imports System.Reflection
+Imports FIMAN
+
+' Clients and settings keep what the user enters: the client list of Mandanten Auswahl, its data
+' path dialog, allgemeine Vorgaben, the access password, the Logging list and Auf einen Blick.
+Public Class MandantenEinstellungenTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Private Shared ReadOnly F As FIMAN.My.MyProject.MyForms = FIMAN.My.MyProject.Forms
+
+    Public Sub New(M As TestMandant)
+        Zugriffe_Modul.User_Grundanlage()
+        ' The licence notice was accepted at the first start (settings reloaded by a test set it again).
+        FIMANParameter.GBoo_Lizenz_Anzeige = False
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    ' Runs Aktion on each modal window that opens while Ablauf runs.
+    Private Shared Sub MitDialog(Aktion As Action(Of Form), Ablauf As Action)
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                     Aktion(Fo)
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Try
+            Ablauf()
+        Finally
+            Uhr.Stop()
+        End Try
+    End Sub
+
+    Private Shared Sub Klick(Ziel As Object, Methode As String)
+        Ziel.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ziel, {Ziel, EventArgs.Empty})
+    End Sub
+
+    ' The clicked client of the profi list is the one shown; its changed remark is kept.
+    <Fact>
+    Public Sub Mandant_aendern_zeigt_und_speichert_den_geklickten_Mandanten()
+        For i = 0 To 7
+            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 2, "Mandant" & i, ""), .MANDANTEN_PFAD = Path.GetTempPath(), .MANDANTEN_ZUSATZINFO = ""}, i)
+        Next
+        Dim A = F.Mandanten_Auswahl
+        A.Show()
+        A.LbMandantenProfi.SelectedIndex = 1
+        Klick(A, "List1_Click")
+        Assert.Equal("Mandant1", A.TxtBenutzer.Text)
+        A.TxtAnmerkungen.Text = "geändert"
+        A.BtnProfiAendern.PerformClick()
+        FIMANMandant.Mandantenliste_laden()
+        Assert.Equal("geändert", FIMANMandant.MandantListe(1).MANDANTEN_ZUSATZINFO)
+        Assert.Equal("", FIMANMandant.MandantListe(0).MANDANTEN_ZUSATZINFO)
+
+        ' Datenpfad wählen starts at the path in the box and takes the folder chosen there.
+        Dim Ordner = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+        Directory.CreateDirectory(Ordner)
+        A.TxtPfad.Text = Path.GetTempPath()
+        MitDialog(Sub(Fo)
+                      Dim P = TryCast(Fo, Einstellungen_Pfadauswahl)
+                      If P Is Nothing Then Exit Sub
+                      P.VerzeichnisseAuflisten1.Verzeichnis = P.VerzeichnisseAuflisten1.Verzeichnis & Path.GetFileName(Ordner)
+                      P.btnUebernehmen.PerformClick()
+                  End Sub, Sub() Klick(A, "Button7_Click"))
+        Assert.Equal(Helper.QualifyPath(Ordner), A.TxtPfad.Text)
+    End Sub
+
+    ' OK on allgemeine Vorgaben keeps the number shown as "10.000".
+    <Fact>
+    Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
+        FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
+        FIMANParameter.Parameter_Datenbanken_speichern(FIMANDatenbank.GSQLServer, Nothing)
+        FIMANAdresse.Max_Darstellung_Adressen = 10000
+        FIMANParameter.Parameter_speichern(Nothing, FIMANDatenbank.GSQLServer)
+        Dim V As New Einstellungen_allgemeine_Vorgaben
+        Dim Fenster As New Form
+        Fenster.Controls.Add(V)
+        Fenster.Show()
+        Assert.Equal("10.000", V.Text19.Text)
+        V.btnOK.PerformClick()
+        Assert.Equal(10000.0, FIMANAdresse.Max_Darstellung_Adressen)
+    End Sub
+
+    ' A password set for the selected user is stored, and the login asks for it.
+    <Fact>
+    Public Sub Zugriffscode_speichert_das_Kennwort_des_gewaehlten_Benutzers()
+        Dim Z = F.Zugriffsberechtigungen_festlegen2
+        Z.Show()
+        Z.TabControl1.SelectedTab = Z.TabPage1
+        Assert.False(Z.roCommand4.Enabled)
+        Z.LbBenutzer.SelectedIndex = 0
+        Klick(Z, "ListBox1_Click")
+        MitDialog(Sub(Fo)
+                      If TypeOf Fo IsNot ZugriffsKennwort_setzen_Form Then Exit Sub
+                      For Each T In Fo.Controls.OfType(Of TextBox)()
+                          T.Text = "geheim"
+                      Next
+                      DirectCast(Fo.AcceptButton, Button).PerformClick()
+                  End Sub, Sub() Z.roCommand4.PerformClick())
+        Z.BtnSichern.PerformClick()
+        Assert.Equal("geheim", INIFile.Auslesen("Zugriffe", "Kennwort_1", "", 1))
+        Assert.True(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, "geheim"))
+        Assert.False(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, ""))
+    End Sub
+
+    ' Aktualisieren on the Logging tab lists the day's log entries.
+    <Fact>
+    Public Sub Logging_listet_die_Eintraege_des_Tages()
+        FIMANParameter.GBoo_Info_Zeile_Log = True
+        HelperModul.Info_Zeile("INFO", "Testeintrag Logging", "", False)
+        ModulAufrufe.Logging_Aufrufen()
+        Logging_Modul.Logging_Auswertung(Auswahl.E20AKTUALISIEREN, "Testeintrag", Now.Date, F.Logging.LvLogging)
+        Assert.NotEmpty(F.Logging.LvLogging.Items)
+    End Sub
+
+    ' Auf einen Blick: Ändern stores the note, Assistent opens the assistant.
+    <Fact>
+    Public Sub Auf_einen_Blick_Notiz_und_Assistent()
+        F.Auf_einen_Blick.Show()
+        F.Auf_einen_Blick.metNotizen.Text = "Notiz vom Test"
+        Auf_einen_Blick_Modul.AufEinenBlick_Ribbon_Auswertung(Auswahl.E3AENDERN)
+        Assert.Equal("Notiz vom Test", FENROLOR.FENROLORSettings.SettingAuslesen("Notiz", New Helper.StringInt With {.Text = ""}, "", FIMANDatenbank.GSQLServer, True, FIMANMandant.GMandant).Text)
+        Auf_einen_Blick_Modul.AufEinenBlick_Ribbon_Auswertung(Auswahl.E21ASSISTENT)
+        Assert.Contains(Application.OpenForms.Cast(Of Form), Function(Fo) TypeOf Fo Is AssistentAllgemein)
+    End Sub
+
+End Class
