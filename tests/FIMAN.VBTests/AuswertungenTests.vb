@@ -133,6 +133,31 @@ Public Class AuswertungenTests
         Assert.StartsWith("Report Buchungsjahr 2024", New Report_Anzeige().Report_erstellen())
     End Sub
 
+    ' Statistik: the cash account picked in the list, its year chart runs the balance day by day.
+    <Fact>
+    Public Sub Statistik_zeichnet_den_Kassenverlauf()
+        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
+        ' the program reads the booking year's dates in German
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        HelperModul.Monate_festlegen()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            FIBU_Modul.Statistik_aufrufen()
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+        Dim S = F.Statistik_Grafik
+        S.LvKontoliste.FocusedItem = S.LvKontoliste.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "1000")
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S.LvKontoliste, {EventArgs.Empty})
+        S.BtnJahresstatistik.PerformClick()
+        Dim Punkte = S.ChChart.Series("Summe").Points
+        ' one point per day slot; the day sums keep 31 slots a month (10 March is slot 72)
+        Assert.Equal(371, Punkte.Count)
+        Assert.Equal({0.0, 1000.0, 1000.0, 800.0, 800.0}, {Punkte(13).YValues(0), Punkte(14).YValues(0), Punkte(70).YValues(0), Punkte(71).YValues(0), Punkte(370).YValues(0)})
+        Assert.Equal("15.01.2024", Punkte(14).AxisLabel)
+    End Sub
+
     ' The other evaluations open over the same data without an error.
     <Fact>
     Public Sub Auswertungen_oeffnen_ohne_Fehler()

@@ -2,8 +2,7 @@ Imports System.Reflection
 Imports System.Resources
 
 ' Every form of the program is built from its designer, which reads the form's resources (.resx):
-' none may fail for a missing resource. (Other faults of a form under Mono, such as Mono's unimplemented
-' Chart control, are not what this test is about.)
+' none may fail for a missing resource.
 Public Class FormResourcesTests
 
     Public Shared Function Formulare() As IEnumerable(Of Object())
