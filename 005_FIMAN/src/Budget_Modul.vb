@@ -215,6 +215,9 @@ Module Budget_Modul
             '
             If Budget_Datenbank_oeffnen.SQLDatenbankFormat > 0 Then
                 Select Case Budget_Datenbank_oeffnen.SQLDatenbankFormat
+                    Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact
+                        LStr_Datei_Name = Datenbank_Pfad_pruefen(Budget_Datenbank_oeffnen, True, True)
+                        LBoo_DB_gefunden = FileExist(LStr_Datei_Name)
                     Case DatenbankFormat.MICROSOFT_TRANSACTION_SERVER
                         ' This only shows a message. LBoo_DB_gefunden stays False, so the wizard
                         ' opens next and the not-found message follows.
@@ -278,7 +281,7 @@ Module Budget_Modul
                 End Select
 
                 DB_Assistent_suchen.Datenbank_DateiSuche_Pfad = GStr_Budget_Pfad
-                ' LStr_Datei_Name is always "" at this point.
+                ' LStr_Datei_Name is the file looked for (SQLite, Compact), else "".
                 DB_Assistent_suchen.Datenbank_Datei_Name = LStr_Datei_Name
                 DB_Assistent_suchen.Datenbank_Datei_Name_Beschriftung = "Budget-Datenbank"
                 DB_Assistent_suchen.ShowDialog()

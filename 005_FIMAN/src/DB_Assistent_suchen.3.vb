@@ -440,7 +440,11 @@ Partial Public Class DB_Assistent_suchen
     End Sub
 
     Private Sub Text1_TextChanged(sender As Object, e As EventArgs) Handles txtDateiPfad.TextChanged
+        ' A path the user types is checked when the box is left (Text1_Leave), not at every key.
+        If Not txtDateiPfad.Focused Then Verzeichnis_Pruefung()
+    End Sub
 
+    Private Sub Text1_Leave(sender As Object, e As EventArgs) Handles txtDateiPfad.Leave
         Verzeichnis_Pruefung()
     End Sub
 
@@ -519,7 +523,7 @@ Partial Public Class DB_Assistent_suchen
             End If
         End If
 
-        ' This check runs on every text change and decides whether Next can be clicked.
+        ' This check runs when the box is left or set and decides whether Next can be clicked.
         BtnWeiterDBDatei.Enabled = LBoo_Erfolgreich
     End Sub
 
@@ -768,9 +772,9 @@ Partial Public Class DB_Assistent_suchen
 
                 Panel_ausblenden()
 
-                ' In Visual Basic a string compared with Nothing also equals "", so the Mandant
-                ' data path is used only when no search path exists.
-                If _MStr_Datenbank_DateiSuche_Pfad = "" Or _MStr_Datenbank_DateiSuche_Pfad = Nothing Then
+                ' The Compact database is the client's one file, so its folder is proposed from the
+                ' client's data path, not from the module's search path (e.g. the program folder).
+                If FIMANMandant.GMandant.Datenpfad <> "" Then
                     _MStr_Datenbank_DateiSuche_Pfad = Helper.QualifyPath(FIMANMandant.GMandant.Datenpfad)
                 End If
                 ' Setting the text raises TextChanged, so Verzeichnis_Pruefung checks the default

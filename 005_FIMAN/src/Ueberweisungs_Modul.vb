@@ -1057,8 +1057,8 @@ Friend Module Ueberweisungs_Modul
             If LSQLServer.SQLDatenbankFormat > 0 Then
 
                 Select Case LSQLServer.SQLDatenbankFormat
-                    ' For SQLite, existence means the file is there.
-                    Case DatenbankFormat.SQLite
+                    ' For SQLite and Compact, existence means the file is there.
+                    Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact
                         LStr_Datenbank_Pfad = Datenbank_Pfad_pruefen(LSQLServer, True, True)
 
                         If FileExist(LStr_Datenbank_Pfad) = True Then
@@ -1108,7 +1108,7 @@ Friend Module Ueberweisungs_Modul
 
                 'wenn die Datenbank nicht existiert !!!
                 Select Case LSQLServer.SQLDatenbankFormat
-                    Case DatenbankFormat.SQLite : DB_Assistent_suchen.Datenbank_DateiSuche_Name = FIMANParameter.GStr_Überweisungen_Datei
+                    Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact : DB_Assistent_suchen.Datenbank_DateiSuche_Name = FIMANParameter.GStr_Überweisungen_Datei
                     Case DatenbankFormat.SQLServer : DB_Assistent_suchen.Datenbank_DateiSuche_Name = FIMANParameter.GStr_Überweisungen_Datei
                     Case DatenbankFormat.SQLServerExpress : DB_Assistent_suchen.Datenbank_DateiSuche_Name = FIMANParameter.GStr_Überweisungen_Datei
                     Case DatenbankFormat.Access : DB_Assistent_suchen.Datenbank_DateiSuche_Name = FIMANParameter.GStr_Überweisungen_Datei
@@ -1129,7 +1129,7 @@ Friend Module Ueberweisungs_Modul
                         ' Even after a confirmed creation, Datenbank_Check does not run in this
                         ' call. LBoo_Datenbank_geprüft stays False and the not-found message below
                         ' is shown.
-                        Case DatenbankFormat.SQLite : If Not GBoo_Datenbank_ÜberweisungenDB_MDB_erstellen Then Exit Function
+                        Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact : If Not GBoo_Datenbank_ÜberweisungenDB_MDB_erstellen Then Exit Function
                         Case DatenbankFormat.SQLServer : If Not GBoo_Datenbank_ÜberweisungenDB_SQL_erstellen Then Exit Function
                         Case DatenbankFormat.SQLServerExpress : If Not GBoo_Datenbank_ÜberweisungenDB_SQL_erstellen Then Exit Function
                     End Select

@@ -1,7 +1,8 @@
 // Stand-in for System.Data.SqlServerCe (Microsoft SQL Server Compact 4.0), which cannot be had on Linux.
 // Every call is handed on to SQLite through Mono's Mono.Data.Sqlite: the .SDF file named in the
 // connection string is an SQLite file at the same place. Only the members FIMAN calls are here; the
-// few T-SQL forms SQLite cannot read are rewritten in SqlCeDialect.
+// few T-SQL forms SQLite cannot read are rewritten in SqlCeDialect, and names are matched regardless
+// of case, umlauts included, as SQL Server Compact matches them.
 using System.Collections;
 using System.Collections.Generic;
 using System.Data.Common;
@@ -60,7 +61,25 @@ namespace System.Data.SqlServerCe
             Match top = Top.Match(sql);
             if (top.Success)
                 sql = top.Groups[1].Value + sql.Substring(top.Length).TrimEnd().TrimEnd(';') + " LIMIT " + top.Groups[2].Value;
-            return sql;
+            return FoldNames(sql);
+        }
+
+        /// <summary>SQL Server Compact compares names without regard to case, umlauts included; SQLite
+        /// folds only A-Z. So the letters beyond ASCII in names (plain, [bracketed], "quoted") are made
+        /// capitals, at CREATE as at every use; text in '...' and @parameter names stay as they are.</summary>
+        internal static string FoldNames(string sql)
+        {
+            var sb = new System.Text.StringBuilder(sql.Length);
+            for (int i = 0; i < sql.Length; i++)
+            {
+                int end = i;
+                if (sql[i] == '\'') { end = sql.IndexOf('\'', i + 1); if (end < 0) end = sql.Length - 1; }
+                else if (sql[i] == '@') while (end + 1 < sql.Length && (char.IsLetterOrDigit(sql[end + 1]) || sql[end + 1] == '_')) end++;
+                else { sb.Append(sql[i] > 127 ? char.ToUpperInvariant(sql[i]) : sql[i]); continue; }
+                sb.Append(sql, i, end - i + 1);
+                i = end;
+            }
+            return sb.ToString();
         }
     }
 

@@ -279,11 +279,11 @@ Public Class Überweisungs_Datenbank
             T_ÜberweisungsDatenbank.AUFTR_NAME = txtAbsenderName.Text
             T_ÜberweisungsDatenbank.AUFTR_KONTO = txtAbsenderKonto.Text
             Dim LStr_Datum As String = txtDatum.Text
-            ' The date text goes through Datum_Check and DateValue and is stored as an OLE
-            ' Automation date. If DateValue throws, the catch below reports it. The fields after
-            ' this line and UeberweisungenDatenbank_pruefen are then skipped, and the record keeps
-            ' their previous values.
-            T_ÜberweisungsDatenbank.DATUM = DateValue(Datum_Check(LStr_Datum, 0, True)).ToOADate()
+            ' The date text goes through Datum_Check (as dd.MM.yyyy, today when empty) and
+            ' DateValue and is stored as an OLE Automation date. If DateValue throws, the catch
+            ' below reports it. The fields after this line and UeberweisungenDatenbank_pruefen are
+            ' then skipped, and the record keeps their previous values.
+            T_ÜberweisungsDatenbank.DATUM = DateValue(Datum_Check(LStr_Datum, 2, True)).ToOADate()
             T_ÜberweisungsDatenbank.AUSFUHREN_BUCHEN = chkGebucht.Checked
             T_ÜberweisungsDatenbank.AUSFUHREN_DTA = chkDTA.Checked
             T_ÜberweisungsDatenbank.AUSFUHREN_SEPA = chkSEPA.Checked
