@@ -133,6 +133,24 @@ Public Class AuswertungenTests
         Assert.StartsWith("Report Buchungsjahr 2024", New Report_Anzeige().Report_erstellen())
     End Sub
 
+    ' Budgetplanung ("budget") opens on the client's SQL Server Compact database, with its
+    ' settings as the database wizard stores them, and keeps a planned amount.
+    <Fact>
+    Public Sub Budget_oeffnet_auf_Compact_und_behaelt_die_Planung()
+        FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
+        FIMANParameter.Parameter_Datenbanken_speichern(FIMANDatenbank.GSQLServer, Nothing)
+        Zugriffe_Modul.User_Grundanlage()
+        Programmfenster.Zeigen()
+        Budget_Modul.Budget_aufrufen(New ListView, False)
+        Assert.True(F.Budget_Anzeige.Visible)
+        F.Budget_Anzeige.LvBudget.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "4210").Selected = True
+        F.Budget_Anzeige.TxtPlanung.Text = "250,00"
+        F.Budget_Anzeige.Budget_aendern(FIMANDatenbank.GSQLServer)
+        F.Budget_Anzeige.Budget_auflisten()
+        Assert.StartsWith(Betrag(250), F.Budget_Anzeige.LvBudget.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "4210").SubItems(2).Text)
+        F.Budget_Anzeige.Close()
+    End Sub
+
     ' The other evaluations open over the same data without an error.
     <Fact>
     Public Sub Auswertungen_oeffnen_ohne_Fehler()

@@ -125,6 +125,29 @@ Public Class BankingJobTests
         HBCINet.BAC.ReleaseDialog()
     End Sub
 
+    ' The transfer database ("datenbank" on the banking tab) opens on the client's SQL Server
+    ' Compact database and keeps a template entered on it.
+    <Fact>
+    Public Sub Ueberweisungs_Datenbank_oeffnet_und_behaelt_eine_Vorlage()
+        Lizenz_Modul.GBoo_Lizenz_Banking = True
+        Try
+            Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(New ListView)
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Banking = False
+        End Try
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
+        Assert.True(F.Visible)
+        F.txtEmpfaengerName.Text = "Vermieter"
+        F.txtBetrag.Text = "750,00"
+        F.txtVerwendungszweck1.Text = "Miete"
+        F.txtDatum.Text = "01.03.2024"
+        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Vorlage = FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single()
+        Assert.Equal({"Vermieter", "Miete", "EUR"}, {Vorlage.EMPF_NAME, Vorlage.VERW1, Vorlage.WAEHRUNG})
+        Assert.Equal(750.0, Vorlage.BETRAG)
+        Assert.Equal(New Date(2024, 3, 1).ToOADate(), Vorlage.DATUM)
+    End Sub
+
     <Fact>
     Public Sub Banking_Oeffner_ohne_Lizenz_und_Homebanking_Kontakte()
         Dim Offen = Function(Name As String) Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = Name)

@@ -1,0 +1,51 @@
+using System;
+using System.IO;
+using FIMAN;
+using Xunit;
+
+namespace FIMAN.Tests
+{
+    // Adressen: an address added, changed and read back on a client's SQL Server Compact database,
+    // whose table DRAVENO names KONTO_ERLÖSE in capitals and FIMANAdresse writes konto_erlöse.
+    public class AdressenTests
+    {
+        [Fact]
+        public void AdresseAnlegenAendernLesen()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
+            Directory.CreateDirectory(dir);
+            try
+            {
+                var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
+                var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
+                Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
+                Assert.True(FIMANCreateDatenbank.Datenbank_Check(server, true, "24.04.22.2061", "Test", mandant, "2024"));
+
+                var adresse = new FIMANAdresse
+                {
+                    SCHLUESSEL = "Müller", ANREDE = "Frau", NACHNAME = "Müller", VORNAME = "Jürgen", TITEL = "", POSTFACH = "", PLZ1 = "10115", ORT1 = "Berlin",
+                    STRAßE = "Hauptstraße 1", PLZ2 = "", ORT2 = "", TELEFON = "", TELEFAX = "", BERUF = "", KUNDENNR = "", ZAHLUNGSZIEL = "", BANK = "", BLZ = "",
+                    KONTO = "", IBAN = "", BIC = "", KONTO_FORD = "1400", KONTO_ERLÖSE = "8400", BRANCHE = "", RESERVE1 = "", RESERVE2 = "", WWW = "", BEMERKUNG = ""
+                };
+                Assert.True(adresse.Add(server, mandant));
+                int nr = FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'Müller'", "NR", server, mandant);
+
+                adresse.NR = nr;
+                adresse.ORT1 = "Köln";
+                adresse.KONTO_ERLÖSE = "8401";
+                Assert.True(adresse.Change(server, mandant));
+
+                var gelesen = new FIMANAdresse();
+                Assert.True(gelesen.Read(nr, server, mandant));
+                Assert.Equal("Müller", gelesen.NACHNAME);
+                Assert.Equal("Hauptstraße 1", gelesen.STRAßE);
+                Assert.Equal("Köln", gelesen.ORT1);
+                Assert.Equal("8401", gelesen.KONTO_ERLÖSE);
+            }
+            finally
+            {
+                Directory.Delete(dir, true);
+            }
+        }
+    }
+}
