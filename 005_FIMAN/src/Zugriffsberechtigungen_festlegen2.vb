@@ -22,7 +22,7 @@ Public Class Zugriffsberechtigungen_festlegen2
     Private Sub Menue_Beenden_Click()
 
         Call Zugriffe_Modul.Code_Save()
-        Call FIBU_Modul.BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, False, FIMANDatenbank.GSQLServer)
+        Call FIBU_Modul.BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, True, FIMANDatenbank.GSQLServer)
 
         Call FIBU_Global.Menue_Update()
 

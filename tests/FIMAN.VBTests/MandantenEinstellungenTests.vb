@@ -103,6 +103,8 @@ Public Class MandantenEinstellungenTests
                       DirectCast(Fo.AcceptButton, Button).PerformClick()
                   End Sub, Sub() Z.roCommand4.PerformClick())
         Z.BtnSichern.PerformClick()
+        ' The booking year keeps the password that its loading asks for.
+        Assert.Equal("geheim", FIMANBuchungsjahr.ReadListe(FIMANParameter.GStr_BuchungsJahr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("KENNWORT"))
         Assert.Equal("geheim", INIFile.Auslesen("Zugriffe", "Kennwort_1", "", 1))
         Assert.True(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, "geheim"))
         Assert.False(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, ""))
