@@ -6,9 +6,40 @@ Public Class Bankkonten_Verwalten_Form
 
     ' The record shown in the fields; NR 0 means a new one.
     Private MCla_Bank As New FIMANEigeneBank
+    Private tp As New TabPage(My.Resources.SpracheRessource.strBankkontenVerwalten)
+    Private pForm As Hauptmenue_MDIForm
 
     Private Sub Bankkonten_Verwalten_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         Banken_auflisten()
+    End Sub
+
+    ''' <summary>Tells the main window that the bank accounts are the active module, with their ribbon.</summary>
+    Private Sub Bankkonten_Verwalten_Form_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Dim LMen_Anzeige As New FIMANAnsicht
+        LMen_Anzeige.Titel = My.Resources.SpracheRessource.strBankkontenVerwalten
+        LMen_Anzeige.TabStart = True
+        LMen_Anzeige.GroupModul = True
+        LMen_Anzeige.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        LMen_Anzeige.GroupEditieren = True
+        LMen_Anzeige.GroupEditierenNeu = True
+        LMen_Anzeige.GroupEditierenHinzufuegen = True
+        LMen_Anzeige.GroupEditierenAendern = True
+        LMen_Anzeige.GroupEditierenLoeschen = True
+        LMen_Anzeige.TextNeu = "neues Bankkonto"
+        LMen_Anzeige.TextHinzufuegen = "Bankkonto hinzufügen"
+        LMen_Anzeige.TextAendern = "Bankkonto ändern"
+        LMen_Anzeige.TextLoeschen = "Bankkonto löschen"
+        LMen_Anzeige.GroupAktionen = True
+        LMen_Anzeige.GroupAktion1 = True
+        LMen_Anzeige.TextAktion1 = "Konten-Info"
+        LMen_Anzeige.Assistent = True
+        Hauptmenue_MDIForm.SetMode(LMen_Anzeige)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strBankkontenVerwalten, Modul.Bankkonten, True, pForm, tp)
+    End Sub
+
+    Private Sub Bankkonten_Verwalten_Form_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
     Public Sub Modul_beenden()

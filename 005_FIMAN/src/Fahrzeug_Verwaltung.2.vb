@@ -449,9 +449,9 @@ Partial Public Class Fahrzeug_Verwaltung
             Case 1
                 Stammdaten_loeschen(GSQLServer)
             Case 2
-                Anschaffungen_aendern()
+                Anschaffungen_loeschen(GSQLServer)
             Case 3
-                Einnahmen_aendern(GSQLServer)
+                Einnahmen_loeschen(GSQLServer)
             Case 4
                 Ausgaben_loeschen(GSQLServer)
             Case 5

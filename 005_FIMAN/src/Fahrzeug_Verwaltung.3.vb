@@ -325,19 +325,16 @@ Partial Public Class Fahrzeug_Verwaltung
         ' through the Rtf property.
         LClsFuhrpark.BESCHREIBUNG = txtBemerkung.Rtf
         LClsFuhrpark.ART_FUHRPARK = txtArtFahrzeug.Text()
-        ' The number comes from the row selected in LvFahrzeuge, so even adding needs a selected
-        ' vehicle. With none, SelectedIndex is -1 and reading the item throws.
+        ' The number comes from the row selected in LvFahrzeuge, 0 when none (a first vehicle).
         LClsFuhrpark.NR = Stammdaten_Nr_lesen()
         LClsFuhrpark.Waehrung = cboWaehrungStammdaten.Text
         Return LClsFuhrpark
     End Function
     Public Function Stammdaten_Nr_lesen() As Integer
         '................................................................
-        Dim LlviKunde As ObteNix.ListBoxItem
         Dim LInt_ID As Integer
         'begin...........................................................
-        LlviKunde = CType(LvFahrzeuge.Items.Item(LvFahrzeuge.SelectedIndex), ObteNix.ListBoxItem)
-        LInt_ID = LlviKunde.ItemID
+        LInt_ID = Helper.Get_Tag(LvFahrzeuge)
         Return LInt_ID
     End Function
     Private Sub Stammdaten_add()
@@ -632,6 +629,30 @@ Partial Public Class Fahrzeug_Verwaltung
             ' the list shows what is still stored.
             Ausgaben_neu()
             Liste_fuellen_Fuhrpark_Ausgaben(LSQLServer, True, MStr_gewaehltes_Jahr)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Deletes the chosen purchase from FuhrparkANSCHAFFUNGEN by NR, after a Yes answer.
+    ''' </summary>
+    Private Sub Anschaffungen_loeschen(ByVal LSQLServer As SQLDatenbank)
+        If MsgBox("Wollen Sie diesen Anschaffungs-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes Then
+            Dim ParameterListe As New List(Of System.Data.Common.DbParameter)
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, CInt(CStr(LvAnschaffungen.FocusedItem.Tag))))
+            FIMANDatenbank.Datenbank_Befehl("Delete From FuhrparkANSCHAFFUNGEN WHERE NR = @Nr", ParameterListe, LSQLServer, GMandant)
+            Anschaffungen_neu()
+            Liste_fuellen_Fuhrpark_Anschaffungen(LSQLServer, True, MStr_gewaehltes_Jahr)
+        End If
+    End Sub
+    ''' <summary>
+    ''' Deletes the chosen income from FuhrparkEINNAHMEN by NR, after a Yes answer.
+    ''' </summary>
+    Private Sub Einnahmen_loeschen(ByVal LSQLServer As SQLDatenbank)
+        If MsgBox("Wollen Sie diesen Einnahmen-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes Then
+            Dim ParameterListe As New List(Of System.Data.Common.DbParameter)
+            ParameterListe.Add(FIMANDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, CInt(CStr(LvEinnahmen.FocusedItem.Tag))))
+            FIMANDatenbank.Datenbank_Befehl("Delete From FuhrparkEINNAHMEN WHERE NR = @Nr", ParameterListe, LSQLServer, GMandant)
+            Einnahmen_neu()
+            Liste_fuellen_Fuhrpark_Einnahmen(LSQLServer, True, MStr_gewaehltes_Jahr)
         End If
     End Sub
 

@@ -188,6 +188,14 @@ Partial Public Class Hauptmenue_MDIForm
     End Sub
 
 
+    ''' <summary>
+    ''' Mono raises Activated only for the first MDI child, so the child activated now gets its own
+    ''' Activated handler run: its ribbon view and MEnu_aktuelles_Modul follow the shown child.
+    ''' </summary>
+    Private Sub Hauptmenue_MDIForm_MdiChildActivate(sender As Object, e As EventArgs) Handles Me.MdiChildActivate
+        If ActiveMdiChild IsNot Nothing Then GetType(Form).GetMethod("OnActivated", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(ActiveMdiChild, {EventArgs.Empty})
+    End Sub
+
     Private Sub TabControl1_Click(sender As Object, e As EventArgs) Handles TabControl1.Click
         ' A click on the tab that is already selected does not raise SelectedIndexChanged, so it
         ' is forwarded here to bring that tab's window back in front.
@@ -216,6 +224,8 @@ Partial Public Class Hauptmenue_MDIForm
                     Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Minimized
                 End If
             Next
+            ' The ribbon follows the child now in front, also where Mono raises no MdiChildActivate.
+            Hauptmenue_MDIForm_MdiChildActivate(sender, e)
         End If
 
     End Sub

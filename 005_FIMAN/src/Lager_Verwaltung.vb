@@ -69,6 +69,10 @@ Public Class Lager_Verwaltung
         LMen_Anzeige.GroupEditierenHinzufuegen = True
         LMen_Anzeige.GroupEditierenAendern = True
         LMen_Anzeige.GroupEditierenLoeschen = True
+        LMen_Anzeige.TextNeu = "neuer Artikel"
+        LMen_Anzeige.TextHinzufuegen = "Artikel hinzufügen"
+        LMen_Anzeige.TextAendern = "Artikel ändern"
+        LMen_Anzeige.TextLoeschen = "Artikel löschen"
         LMen_Anzeige.GroupAktionen = True
         LMen_Anzeige.GroupAktion1 = True
         LMen_Anzeige.TextAktion1 = "Bewegung buchen"

@@ -134,6 +134,10 @@ Module Ribbon_Auswertung_Modul
             Case Auswahl.hinzufügen : Fahrzeug_Verwaltung.Edit_Hinzufuegen()
             Case Auswahl.ändern : Fahrzeug_Verwaltung.Edit_Aendern()
             Case Auswahl.löschen : Fahrzeug_Verwaltung.Edit_Loeschen()
+            Case Auswahl.Aktion1 : Fahrzeug_Verwaltung.Modul_Auswahl(1, GSQLServer)
+            Case Auswahl.Aktion2 : Fahrzeug_Verwaltung.Modul_Auswahl(2, GSQLServer)
+            Case Auswahl.Aktion3 : Fahrzeug_Verwaltung.Modul_Auswahl(3, GSQLServer)
+            Case Auswahl.Aktion4 : Fahrzeug_Verwaltung.Modul_Auswahl(4, GSQLServer)
         End Select
     End Sub
 

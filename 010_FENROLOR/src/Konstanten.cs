@@ -260,8 +260,9 @@ namespace FENROLOR
         {
             // A new list is built on every call, so a caller may change or sort its copy without
             // touching what other callers receive. The order of the entries is part of the
-            // contract; inserting a value shifts the index of every later factor.
-            List<double> returnList = new List<double>() { 1, 1.95583, 3.35385, 7.03553, 85.07181 };
+            // contract (that of FIMANWaehrung.GStr_Währung_Name: 0 DM, 1 EURO); inserting a value
+            // shifts the index of every later factor.
+            List<double> returnList = new List<double>() { 1.95583, 1, 3.35385, 7.03553, 85.07181 };
             return returnList;
         }
 

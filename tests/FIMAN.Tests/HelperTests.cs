@@ -34,8 +34,8 @@ namespace FIMAN.Tests
                 FIMANWaehrung.GStr_Währung_Name[1] = "EURO";
                 Konstanten.EuroFaktor = Konstanten.Euro_Faktor();
                 // A stored amount is divided by the factor when it is read.
-                Assert.Equal(100.0, 195.583 / Helper.WaehrungsFaktor("EURO"), 6);
-                Assert.Equal(1.0, Helper.WaehrungsFaktor("DM"));
+                Assert.Equal(100.0, 195.583 / Helper.WaehrungsFaktor("DM"), 6);
+                Assert.Equal(1.0, Helper.WaehrungsFaktor("EURO"));
                 Assert.Equal(1.0, Helper.WaehrungsFaktor("USD"));
                 Assert.Equal(1.0, Helper.WaehrungsFaktor(null));
             }

@@ -211,9 +211,10 @@ Partial Module FIBU_Modul
                                         End If
                                         ' After a journal conversion the year record is saved and
                                         ' the balance list recalculated. This keeps the stored
-                                        ' state in line with the converted journal.
+                                        ' state in line with the converted journal. The year
+                                        ' exists, so its rows are changed, not added again.
                                         If LBoo_Erweiterung_Versucht = True Then
-                                            BuchungsJahr_speichernDB(GStr_BuchungsJahr, False, LSQLServer)
+                                            BuchungsJahr_speichernDB(GStr_BuchungsJahr, True, LSQLServer)
                                             SaldenListe_berechnen(GStr_BuchungsJahr, LSQLServer)
                                         End If
                                     Else
