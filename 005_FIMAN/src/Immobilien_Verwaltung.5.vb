@@ -819,7 +819,7 @@ Partial Public Class Immobilien_Verwaltung
                 ' Runs only after the five dependent tables are cleared. If an earlier command
                 ' throws, the Try stops there and the IMMOBILIEN row is kept, but the deletions
                 ' already run are not undone.
-                Call Datenbank_Befehl("Delete From IMMOBILIEN WHERE NR_IMMOBILIE = " & Str(MInt_Immobilien_Nummer), LSQLServer, FIMANMandant.GMandant)
+                Call Datenbank_Befehl("Delete From IMMOBILIEN WHERE NR = " & Str(MInt_Immobilien_Nummer), LSQLServer, FIMANMandant.GMandant)
 
             Catch ex As Exception
 
@@ -1124,7 +1124,95 @@ Partial Public Class Immobilien_Verwaltung
         FANS.GroupEditierenAendern = MBoo_AenderungsModus
         FANS.GroupEditierenLoeschen = MBoo_AenderungsModus
         FANS.GroupAnsichtDrucken = False
+        FANS.GroupAktionen = True
+        FANS.GroupAktion1 = True : FANS.TextAktion1 = My.Resources.SpracheRessource.strStammdaten
+        FANS.GroupAktion2 = True : FANS.TextAktion2 = My.Resources.SpracheRessource.strZaehlerablesung
+        FANS.GroupAktion3 = True : FANS.TextAktion3 = My.Resources.SpracheRessource.strAbrechnungen
+        FANS.GroupAktion4 = True : FANS.TextAktion4 = My.Resources.SpracheRessource.strAnschaffungskosten
+        FANS.GroupAktion5 = True : FANS.TextAktion5 = My.Resources.SpracheRessource.strEinnahmen
+        FANS.GroupAktion6 = True : FANS.TextAktion6 = My.Resources.SpracheRessource.strAusgaben
+        FANS.GroupAktion7 = True : FANS.TextAktion7 = "Dokumente"
         Hauptmenue_MDIForm.SetMode(FANS)
+    End Sub
+
+    Private Sub Immobilien_Verwaltung_Load(sender As Object, e As EventArgs) Handles Me.Load
+        tp = New TabPage("Immobilien")
+        pForm = TabSteuerung(pForm, Me, tp)
+        ZaehlerArten_auflisten()
+        AbrechnungsArten_auflisten()
+        Modul_Auswahl(1)
+    End Sub
+
+    ''' <summary>Tells the main window that the properties are the active module, with their ribbon.</summary>
+    Private Sub Immobilien_Verwaltung_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Immobilien_Verwaltung_SetMode()
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige("Immobilien", Modul.Immobilien_Modul, True, pForm, tp)
+    End Sub
+
+    Private Sub Immobilien_Verwaltung_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        TabSteuerungRemove(pForm, tp)
+    End Sub
+
+    ''' <summary>
+    ''' Shows one section (Aktion 1 to 7 of the ribbon): 1 Stammdaten, 2 Zähler, 3 Abrechnungen,
+    ''' 4 Anschaffungen, 5 Einnahmen, 6 Ausgaben, 7 Dokumente. The edit buttons act on the section shown.
+    ''' </summary>
+    Public Sub Modul_Auswahl(ByVal LInt_ModulNummer As Integer)
+        MInt_ModulNummer = LInt_ModulNummer
+        Ansichten_abblenden()
+        Dim LPan As Panel = {PanStammdaten, PanZaehler, PanAbrechnungen, PanAnschaffung, PanEinnahmen, PanAusgabe, PanDokumente}(LInt_ModulNummer - 1)
+        LPan.Visible = True
+        LPan.BringToFront()
+        MBoo_AenderungsModus = False
+        Immobilien_Verwaltung_SetMode()
+    End Sub
+
+    Public Sub Edit_Neu()
+        Select Case MInt_ModulNummer
+            Case 1 : Stammdaten_neu()
+            Case 2 : Zaehler_neu()
+            Case 3 : Abrechnungen_neu()
+            Case 4 : Anschaffungen_neu()
+            Case 5 : Einnahmen_neu()
+            Case 6 : Ausgaben_neu()
+            Case 7 : Dokument_neu()
+        End Select
+    End Sub
+
+    Public Sub Edit_Hinzufuegen()
+        Select Case MInt_ModulNummer
+            Case 1 : Stammdaten_hinzufuegen()
+            Case 2 : Zaehler_hinzufuegen()
+            Case 3 : Abrechnungen_hinzufuegen()
+            Case 4 : Anschaffungen_hinzufuegen()
+            Case 5 : Einnahmen_hinzufuegen(GSQLServer)
+            Case 6 : Ausgaben_hinzufuegen(GSQLServer)
+            Case 7 : Dokument_hinzufuegen()
+        End Select
+    End Sub
+
+    Public Sub Edit_Aendern()
+        Select Case MInt_ModulNummer
+            Case 1 : Stammdaten_aendern()
+            Case 2 : Zaehler_aendern()
+            Case 3 : Abrechnungen_aendern()
+            Case 4 : Anschaffungen_aendern()
+            Case 5 : Einnahmen_aendern(GSQLServer)
+            Case 6 : Ausgaben_aendern(GSQLServer)
+            Case 7 : Dokument_aendern()
+        End Select
+    End Sub
+
+    Public Sub Edit_Loeschen()
+        Select Case MInt_ModulNummer
+            Case 1 : Stammdaten_loeschen(GSQLServer)
+            Case 2 : Zaehler_loeschen(GSQLServer)
+            Case 3 : Abrechnungen_loeschen(GSQLServer, GMandant)
+            Case 4 : Anschaffungen_loeschen(GSQLServer)
+            Case 5 : Einnahmen_loeschen(GSQLServer)
+            Case 6 : Ausgaben_loeschen(GSQLServer)
+            Case 7 : Dokument_loeschen(GSQLServer)
+        End Select
     End Sub
 
     ''' <summary>

@@ -124,6 +124,11 @@ Module Ribbon_Auswertung_Modul
         Select Case LAus_Menue_Nummer
             Case Auswahl.beenden : Immobilien_Verwaltung.Modul_beenden()
             Case Auswahl.Assistent : Immobilien_Verwaltung.Hilfe_Assistent()
+            Case Auswahl.neu : Immobilien_Verwaltung.Edit_Neu()
+            Case Auswahl.hinzufügen : Immobilien_Verwaltung.Edit_Hinzufuegen()
+            Case Auswahl.ändern : Immobilien_Verwaltung.Edit_Aendern()
+            Case Auswahl.löschen : Immobilien_Verwaltung.Edit_Loeschen()
+            Case Auswahl.Aktion1 To Auswahl.Aktion7 : Immobilien_Verwaltung.Modul_Auswahl(LAus_Menue_Nummer - Auswahl.Aktion1 + 1)
         End Select
     End Sub
 

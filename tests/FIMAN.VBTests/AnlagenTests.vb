@@ -41,3 +41,75 @@ Public Class AnlagenTests
     End Sub
 
 End Class
+
+' Immobilien, Fuhrpark and Lager behind the licence (as a licence code sets the flag), worked through
+' the ribbon of the main window: the active module takes the clicks.
+Public Class AnlagenJobTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Private ReadOnly M As TestMandant
+    Private ReadOnly H As Hauptmenue_MDIForm = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+
+    Public Sub New(M As TestMandant)
+        Me.M = M
+        Lizenz_Modul.Lizenz_Laden()
+        Lizenz_Modul.GBoo_Lizenz_Anlagen = True
+        Zugriffe_Modul.User_Grundanlage()
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    Private Sub Ribbon(ParamArray Klicks As Auswahl())
+        For Each Klick In Klicks
+            H.editModul_Name_Ribbon_Click(Klick)
+        Next
+    End Sub
+
+    ''' <summary>Runs Aktion and answers its "really delete?" question with Yes.</summary>
+    Private Shared Sub MitJa(Aktion As Action)
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
+            T.Start()
+            Aktion()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        For Each Name In {"Haus A", "Haus B"}
+            Ribbon(Auswahl.neu)
+            I.TxtStammdatenNameImmobilie.Text = Name
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        Assert.Equal(2, I.LbImmobilienobjekte.Items.Count)
+        I.LbImmobilienobjekte.SelectedIndex = 0
+        Ribbon(Auswahl.Aktion2, Auswahl.neu)                 ' Zähler
+        I.TxtZaehlerBeschreibung.Text = "Strom"
+        Ribbon(Auswahl.hinzufügen)
+        Assert.Equal(1, I.LvZaehler.Items.Count)
+        Ribbon(Auswahl.Aktion3, Auswahl.neu)                 ' Abrechnungen
+        I.TxtAbrechnungLieferant.Text = "Stadtwerke"
+        I.TxtAbrechnungGesamtkosten.Text = "120"
+        Ribbon(Auswahl.hinzufügen)
+        I.LvAbrechnungen.Items(0).Selected = True
+        I.TxtAbrechnungGesamtkosten.Text = "130"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(130.0, FIMANImmobilienAbrechnungen.ReadListeNrImmobilie(Helper.Get_Tag(I.LbImmobilienobjekte), M.Server, M.Mandant).Single().KostenGesamt)
+        I.LbImmobilienobjekte.SelectedIndex = 1
+        Ribbon(Auswahl.Aktion1)
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        I.Close()
+
+        ' Next start: the property that is left, with its meter.
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Assert.Equal({"Haus A"}, I.LbImmobilienobjekte.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+        Assert.Single(FIMANImmobilienZaehler.ReadListeNrImmobilie(CInt(CType(I.LbImmobilienobjekte.Items(0), ObteNix.ListBoxItem).ItemID), 0, M.Server, M.Mandant))
+    End Sub
+
+End Class

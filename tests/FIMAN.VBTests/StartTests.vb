@@ -76,3 +76,47 @@ Public Class StartTests
     End Sub
 
 End Class
+
+' A year stored with JournalVersion 0 (a record before the journal database) is converted once on
+' loading and its record saved again; the client must load again on every later start.
+Public Class JahrWiederOeffnenTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Private ReadOnly M As TestMandant
+
+    Public Sub New(M As TestMandant)
+        Me.M = M
+        Lizenz_Modul.Lizenz_Laden()
+        Zugriffe_Modul.User_Grundanlage()
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    <Fact>
+    Public Sub Jahr_laedt_beim_dritten_Start_ohne_doppelte_Saetze()
+        For Zeile = 0 To 330
+            For Klasse = 0 To 9
+                FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = ""}
+            Next
+        Next
+        FIBU_Modul.BuchungsJahr_speichernDB("2024", False, M.Server)
+        FIBU_Modul.Speichern_Datensatz_GrunddatenDB("2024", "JournalVersion", "0", True, M.Server)
+        FIMANKontenplan.GInt_Kontenplan_Format = 2
+        FIMANParameter.Parameter_speichern_Kontenplan_Format("2024", M.Server)
+        FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
+        FIMANParameter.Parameter_Datenbanken_speichern(M.Server, Nothing)
+        Dim Anzahl = FIMANBuchungsjahr.ReadListe("2024", M.Server, M.Mandant).Count
+
+        For Start = 1 To 3
+            FIBU_Modul.GBoo_Exist = False
+            FIBU_Modul.BuchungsJahr_LadenDB(0, "2024", M.Verzeichnis, M.Server, Nothing, False)
+            Dim Jahr = FIMANBuchungsjahr.ReadListe("2024", M.Server, M.Mandant)
+            Assert.Equal(Anzahl, Jahr.Count)
+            Assert.Equal("1", Jahr("JournalVersion"))
+        Next
+    End Sub
+
+End Class
