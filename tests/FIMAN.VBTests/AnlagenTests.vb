@@ -112,4 +112,58 @@ Public Class AnlagenJobTests
         Assert.Single(FIMANImmobilienZaehler.ReadListeNrImmobilie(CInt(CType(I.LbImmobilienobjekte.Items(0), ObteNix.ListBoxItem).ItemID), 0, M.Server, M.Mandant))
     End Sub
 
+    <Fact>
+    Public Sub Fuhrpark_Fahrzeuge_mit_Anschaffung_und_Ausgabe()
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        For Each Name In {"Golf", "Transporter"}                ' the first one into an empty list
+            Ribbon(Auswahl.neu)
+            F.txtNameFahrzeug.Text = Name
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        Assert.Equal(2, F.LvFahrzeuge.Items.Count)
+        F.LvFahrzeuge.SelectedIndex = 0
+        Dim Nr = Helper.Get_Tag(F.LvFahrzeuge)
+        F.Fuhrpark_auslesen()
+        Ribbon(Auswahl.Aktion2, Auswahl.neu)                    ' Anschaffungen
+        F.TxtAnschaffungAdresse.Text = "Autohaus"
+        F.TxtAnschaffungVerbindlichkeit.Text = "20000"
+        Ribbon(Auswahl.hinzufügen)
+        F.LvAnschaffungen.Items(0).Focused = True
+        F.Darstellen_Fuhrpark_Anschaffungen()
+        F.TxtAnschaffungVerbindlichkeit.Text = "19500"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(19500.0, FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(Nr, M.Server, M.Mandant).Single().VERBINDLICHKEIT)
+        Ribbon(Auswahl.Aktion4, Auswahl.neu)                    ' Ausgaben
+        F.TxtAusgabeAdresse.Text = "Werkstatt"
+        F.TxtAusgabeVerbindlichkeit.Text = "300"
+        Ribbon(Auswahl.hinzufügen)
+        Assert.Equal(1, F.LvAusgaben.Items.Count)
+        Ribbon(Auswahl.Aktion2)
+        F.LvAnschaffungen.Items(0).Focused = True
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(Nr, M.Server, M.Mandant))
+        F.Close()
+
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Assert.Equal(2, FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung.LvFahrzeuge.Items.Count)
+        Assert.Single(FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
+    End Sub
+
+    <Fact>
+    Public Sub Lager_Bewegung_zu_5_Cent_mit_eigenen_Ribbontexten()
+        FIMANParameter.Parameter_Währung_Laden("", M.Server)
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Lager_Modul.Lager_Verwaltung_aufrufen(Nothing, False)
+        Assert.Equal("Artikel hinzufügen", H.rbHinzufuegen.Text)
+        Dim L = FIMAN.My.MyProject.Forms.Lager_Verwaltung
+        L.txtBezeichnung.Text = "Schrauben"
+        Ribbon(Auswahl.hinzufügen)
+        L.LvBestand.Items(0).Selected = True
+        L.txtMenge.Text = "100"
+        L.txtPreis.Text = "0,05"
+        Ribbon(Auswahl.Aktion1)
+        Assert.Equal("0,05", L.LvBewegungen.Items(0).SubItems(2).Text)
+    End Sub
+
 End Class

@@ -47,4 +47,24 @@ Public Class ExtrasTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub Bankkonto_ueber_den_Ribbon_speichern_und_nach_Neustart_listen()
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        FIMAN.My.MyProject.Forms.StartBildschirm.Close()         ' as on loading a client: tab i is child i
+        Stammdat_Modul.StammDaten_aufrufen()
+        Stammdat_Modul.BankkontenVerwalten_aufrufen()
+        Dim B = FIMAN.My.MyProject.Forms.Bankkonten_Verwalten_Form
+        H.editModul_Name_Ribbon_Click(Auswahl.neu)
+        B.txtBezeichnung.Text = "Girokonto"
+        B.txtIBAN.Text = "DE02 1002 0030 0000 0047 11"
+        H.editModul_Name_Ribbon_Click(Auswahl.hinzufügen)
+        Assert.Equal("DE02100200300000004711", FIMANEigeneBank.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single().IBAN)
+        ' The tab of the other screen gives the ribbon back to its module.
+        H.TabControl1.SelectedIndex = 0
+        Assert.Equal(Modul.Stammdaten, H.MEnu_aktuelles_Modul)
+        B.Close()
+        Stammdat_Modul.BankkontenVerwalten_aufrufen()
+        Assert.Equal("Girokonto", FIMAN.My.MyProject.Forms.Bankkonten_Verwalten_Form.LvBanken.Items(0).Text)
+    End Sub
+
 End Class
