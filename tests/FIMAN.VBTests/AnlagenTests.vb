@@ -41,3 +41,129 @@ Public Class AnlagenTests
     End Sub
 
 End Class
+
+' Immobilien, Fuhrpark and Lager behind the licence (as a licence code sets the flag), worked through
+' the ribbon of the main window: the active module takes the clicks.
+Public Class AnlagenJobTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Private ReadOnly M As TestMandant
+    Private ReadOnly H As Hauptmenue_MDIForm = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+
+    Public Sub New(M As TestMandant)
+        Me.M = M
+        Lizenz_Modul.Lizenz_Laden()
+        Lizenz_Modul.GBoo_Lizenz_Anlagen = True
+        Zugriffe_Modul.User_Grundanlage()
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    Private Sub Ribbon(ParamArray Klicks As Auswahl())
+        For Each Klick In Klicks
+            H.editModul_Name_Ribbon_Click(Klick)
+        Next
+    End Sub
+
+    ''' <summary>Runs Aktion and answers its "really delete?" question with Yes.</summary>
+    Private Shared Sub MitJa(Aktion As Action)
+        Using T As New Timer With {.Interval = 100}
+            AddHandler T.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
+            T.Start()
+            Aktion()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        For Each Name In {"Haus A", "Haus B"}
+            Ribbon(Auswahl.neu)
+            I.TxtStammdatenNameImmobilie.Text = Name
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        Assert.Equal(2, I.LbImmobilienobjekte.Items.Count)
+        I.LbImmobilienobjekte.SelectedIndex = 0
+        Ribbon(Auswahl.Aktion2, Auswahl.neu)                 ' Zähler
+        I.TxtZaehlerBeschreibung.Text = "Strom"
+        Ribbon(Auswahl.hinzufügen)
+        Assert.Equal(1, I.LvZaehler.Items.Count)
+        Ribbon(Auswahl.Aktion3, Auswahl.neu)                 ' Abrechnungen
+        I.TxtAbrechnungLieferant.Text = "Stadtwerke"
+        I.TxtAbrechnungGesamtkosten.Text = "120"
+        Ribbon(Auswahl.hinzufügen)
+        I.LvAbrechnungen.Items(0).Selected = True
+        I.TxtAbrechnungGesamtkosten.Text = "130"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(130.0, FIMANImmobilienAbrechnungen.ReadListeNrImmobilie(Helper.Get_Tag(I.LbImmobilienobjekte), M.Server, M.Mandant).Single().KostenGesamt)
+        I.LbImmobilienobjekte.SelectedIndex = 1
+        Ribbon(Auswahl.Aktion1)
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        I.Close()
+
+        ' Next start: the property that is left, with its meter.
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Assert.Equal({"Haus A"}, I.LbImmobilienobjekte.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+        Assert.Single(FIMANImmobilienZaehler.ReadListeNrImmobilie(CInt(CType(I.LbImmobilienobjekte.Items(0), ObteNix.ListBoxItem).ItemID), 0, M.Server, M.Mandant))
+    End Sub
+
+    <Fact>
+    Public Sub Fuhrpark_Fahrzeuge_mit_Anschaffung_und_Ausgabe()
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        For Each Name In {"Golf", "Transporter"}                ' the first one into an empty list
+            Ribbon(Auswahl.neu)
+            F.txtNameFahrzeug.Text = Name
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        Assert.Equal(2, F.LvFahrzeuge.Items.Count)
+        F.LvFahrzeuge.SelectedIndex = 0
+        Dim Nr = Helper.Get_Tag(F.LvFahrzeuge)
+        F.Fuhrpark_auslesen()
+        Ribbon(Auswahl.Aktion2, Auswahl.neu)                    ' Anschaffungen
+        F.TxtAnschaffungAdresse.Text = "Autohaus"
+        F.TxtAnschaffungVerbindlichkeit.Text = "20000"
+        Ribbon(Auswahl.hinzufügen)
+        F.LvAnschaffungen.Items(0).Focused = True
+        F.Darstellen_Fuhrpark_Anschaffungen()
+        F.TxtAnschaffungVerbindlichkeit.Text = "19500"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(19500.0, FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(Nr, M.Server, M.Mandant).Single().VERBINDLICHKEIT)
+        Ribbon(Auswahl.Aktion4, Auswahl.neu)                    ' Ausgaben
+        F.TxtAusgabeAdresse.Text = "Werkstatt"
+        F.TxtAusgabeVerbindlichkeit.Text = "300"
+        Ribbon(Auswahl.hinzufügen)
+        Assert.Equal(1, F.LvAusgaben.Items.Count)
+        Ribbon(Auswahl.Aktion2)
+        F.LvAnschaffungen.Items(0).Focused = True
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(Nr, M.Server, M.Mandant))
+        F.Close()
+
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Assert.Equal(2, FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung.LvFahrzeuge.Items.Count)
+        Assert.Single(FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
+    End Sub
+
+    <Fact>
+    Public Sub Lager_Bewegung_zu_5_Cent_mit_eigenen_Ribbontexten()
+        FIMANParameter.Parameter_Währung_Laden("", M.Server)
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Lager_Modul.Lager_Verwaltung_aufrufen(Nothing, False)
+        Assert.Equal("Artikel hinzufügen", H.rbHinzufuegen.Text)
+        Dim L = FIMAN.My.MyProject.Forms.Lager_Verwaltung
+        L.txtBezeichnung.Text = "Schrauben"
+        Ribbon(Auswahl.hinzufügen)
+        L.LvBestand.Items(0).Selected = True
+        L.txtMenge.Text = "100"
+        L.txtPreis.Text = "0,05"
+        Ribbon(Auswahl.Aktion1)
+        Assert.Equal("0,05", L.LvBewegungen.Items(0).SubItems(2).Text)
+    End Sub
+
+End Class
