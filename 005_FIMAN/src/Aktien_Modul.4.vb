@@ -436,9 +436,9 @@ Partial Module Aktien_Modul
         Return lclsAktienstamm
     End Function
     ''' <summary>
-    ''' Unlike the lookups by name, these lookups write no info line when nothing is found. Nothing
-    ''' is returned only when AKTIE is read back as a blank string. If AKTIE is Nothing, the object
-    ''' is returned as it is.
+    ''' Unlike the lookups by name, these lookups write no info line when nothing is found. The
+    ''' search text returns Nothing when no security was read (AKTIE Nothing) or its name is blank,
+    ''' as its callers test.
     ''' </summary>
     Public Function Aktienname_readSuchtext(ByVal LStr_Suchname As String,
                                 ByVal LSQLServer As SQLDatenbank) As FIMANAktienName
@@ -457,6 +457,7 @@ Partial Module Aktien_Modul
         If IsNothing(lclsAktienstamm) = True Then
         Else
             If IsNothing(lclsAktienstamm.AKTIE) Then
+                lclsAktienstamm = Nothing
             Else
                 If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
                     lclsAktienstamm = Nothing

@@ -589,25 +589,15 @@ Module HelperModul
     End Function
     Public Function Disk_Test2(LStr_Pfad As String, LBoo_Pfadfehler_Meldung As Boolean) As Boolean
         Dim LStr_Datei As String
-        Dim LInt_Index As Integer, LInt_Ergebnis As Integer
         Dim LStr_Voll_Pfad As String
         Dim LBoo_Ergebnis As Boolean = False
 
         LStr_Voll_Pfad = LStr_Pfad
-        LInt_Index = 1
-        LInt_Ergebnis = 2
 
-        ' Finds the last backslash and splits the path there. "C:\Daten\x.SBK" has its last "\" at
-        ' position 9, which gives the path "C:\Daten" and the file "x.SBK". The input must contain
-        ' a backslash.
-        Do While LInt_Index <= Len(LStr_Pfad)
-            If Mid(LStr_Pfad, LInt_Index, 1) = "\" Then
-                LInt_Ergebnis = LInt_Index
-            End If
-            LInt_Index = LInt_Index + 1
-        Loop
-        LStr_Pfad = Microsoft.VisualBasic.Left(LStr_Pfad, LInt_Ergebnis - 1)
-        LStr_Datei = Mid(LStr_Voll_Pfad, LInt_Ergebnis + 1, Len(LStr_Voll_Pfad) - LInt_Ergebnis)
+        ' Splits the path at its last separator as the file dialog gives it: "C:\Daten\x.SBK" gives
+        ' the path "C:\Daten" and the file "x.SBK", "/daten/kurse.csv" the path "/daten" and "kurse.csv".
+        LStr_Pfad = System.IO.Path.GetDirectoryName(LStr_Voll_Pfad)
+        LStr_Datei = System.IO.Path.GetFileName(LStr_Voll_Pfad)
         Dim ErgPfad As Boolean = Pfad_Test(LStr_Pfad, LBoo_Pfadfehler_Meldung)
         Dim ErgDatei As Boolean = Helper.Datei_Test(LStr_Pfad, LStr_Datei, LBoo_Pfadfehler_Meldung, Hauptmenue_MDIForm.NotifyIcon1)
         If ErgPfad And ErgDatei Then

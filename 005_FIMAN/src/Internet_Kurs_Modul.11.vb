@@ -776,15 +776,15 @@ Partial Module Internet_Kurs_Modul
                                     If Aktien_Modul.GBoo_Import_NeuAnlage Then
                                         Dim LAktienName_Suche As New FIMANAktienName
                                         Try
-                                            ' Only format 3 looks for an existing security by
-                                            ' name, WKN and ISIN; all other formats call
-                                            ' Aktienname_readSuchtext with an empty search text.
+                                            ' Format 3 looks for an existing security by name,
+                                            ' WKN and ISIN; all other formats search the line's
+                                            ' WKN with Aktienname_readSuchtext.
                                             ' A new security is created only when the lookup
                                             ' returns Nothing. If the lookup throws,
                                             ' LAktienName_Suche keeps the instance made with
                                             ' New, so nothing is created.
                                             If MInt_Format < 3 Or MInt_Format >= 4 Then
-                                                LAktienName_Suche = Aktien_Modul.Aktienname_readSuchtext("", LSQLServer)
+                                                LAktienName_Suche = Aktien_Modul.Aktienname_readSuchtext(LAktienKurs.WKN, LSQLServer)
                                             ElseIf MInt_Format = 3 Then
                                                 LAktienName_Suche = Aktien_Modul.Aktienname_readAktie(LAktienKurs.AKTIENFIRMA, LAktienKurs.WKN, LAktienKurs.ISIN, LSQLServer)
                                             End If

@@ -20,13 +20,13 @@ namespace FIMAN
         {
             Standard,
             nurInfoZeile,
-            Aktien,
-            IMPORTFORMULAR,
-            Import,
             // the further kinds the screens name
-            ECHT, Eigen_Protokoll, Eingeschraenkt, Einlesen_Aktienkurse, Einzeltitel, ErweitertLog, Fenster,
-            Finanzierungsplanung, Hauptprotokoll, ImportKurse, Kursimport, List, Logging, Manueller_Kursimport,
-            Nur_anzeigen, OnlineKurse, Stammdaten_Bearbeitung, TASK, User, _01_Anwendung, protokoll_lesen, Überschreiben
+            ECHT, Eigen_Protokoll, Eingeschraenkt, Einzeltitel, ErweitertLog, Fenster,
+            Finanzierungsplanung, Hauptprotokoll, List, Logging,
+            Nur_anzeigen, OnlineKurse, Stammdaten_Bearbeitung, TASK, User, _01_Anwendung, protokoll_lesen, Überschreiben,
+            // the manual price import of the menu (Aktien_Import): the importers read it as 0 or under these names
+            Manueller_Kursimport = Standard, Aktien = Standard, IMPORTFORMULAR = Standard, Import = Standard,
+            ImportKurse = Standard, Kursimport = Standard, Einlesen_Aktienkurse = Standard
         }
         public ListView LvProtokoll { get; set; }
         public Help.Verlaufsanzeige PanVerlaufsanzeige { get; set; }

@@ -28,9 +28,9 @@ Public Class ImportExportTests
     ' The import window hands the chosen file to the format recognition.
     Private Sub Importieren(Zeilen As String, Optional Neuanlage As Boolean = False)
         File.WriteAllText(M.Verzeichnis & "import.csv", Zeilen)
-        ' The program's paths use backslashes (Disk_Test2 splits there); MONO_IOMAP maps them.
-        Dim Datei = (M.Verzeichnis & "import.csv").Replace("/", "\")
-        Dim Protokoll As New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Standard}
+        ' The path as the file dialog gives it here.
+        Dim Datei = M.Verzeichnis & "import.csv"
+        Dim Protokoll As New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Manueller_Kursimport}
         Internet_Kurs_Modul.Automatik_Erkennung("", Datei, False, Protokoll, ImportFenster.Aktienkurse, True, False, New ListView, Neuanlage, M.Server)
     End Sub
 
@@ -62,6 +62,17 @@ Public Class ImportExportTests
         Assert.Equal("WKN;Datum;Name;Ticker;ISIN;Markt;Kurs;Split;Umsatz;leer", Zeilen(0))
         Assert.Contains(Zeilen, Function(z) z.StartsWith("514000;") AndAlso z.Contains(";DE0005140008;"))
         Assert.DoesNotContain(Zeilen, Function(z) z.Contains("LU0000000001"))
+    End Sub
+
+    <Fact>
+    Public Sub Neuanlage_aus_Import_zweier_unbekannter_Werte()
+        ' "Übernahme in Stammdaten" ticked: both unknown securities are created, their prices stored.
+        Importieren("FIMAN_STAMMDATENPFLEGE" & vbCrLf &
+                    "A1B2C3;02.01.2024;Erste Test AG;ETA;DE000A1B2C35;Xetra;10,2;1;100" & vbCrLf &
+                    "D4E5F6;02.01.2024;Zweite Test AG;ZTA;DE000D4E5F67;Xetra;20,2;1;200" & vbCrLf, True)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE KENNNR='A1B2C3' AND ISIN='DE000A1B2C35'"))
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE KENNNR='D4E5F6' AND ISIN='DE000D4E5F67'"))
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000D4E5F67' AND KURS=20.2"))
     End Sub
 
 End Class
