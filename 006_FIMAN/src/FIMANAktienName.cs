@@ -939,8 +939,7 @@ namespace FIMAN
 
 
         /// <summary>
-        /// Loads the record with the given number. The query runs only when the format is not
-        /// msSQLce; otherwise nothing is read and false is returned.
+        /// Loads the record with the given number, in every database format.
         /// </summary>
         public Boolean ReadNr(long LLon_ID, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
@@ -950,7 +949,6 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();
@@ -973,8 +971,7 @@ namespace FIMAN
 
 
         /// <summary>
-        /// Looks up by WKN, stored in column KENNNR. Like ReadNr, it reads only when the format is
-        /// not msSQLce.
+        /// Looks up by WKN, stored in column KENNNR, in every database format like ReadNr.
         /// </summary>
         public Boolean ReadKENNNR(string LStr_WKN, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
@@ -984,7 +981,6 @@ namespace FIMAN
 
             try
             {
-                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.msSQLce)
                 {
                     DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                     List<DbParameter> ParameterListe = new List<DbParameter>();

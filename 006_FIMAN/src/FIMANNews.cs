@@ -164,9 +164,9 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Adds the item unless a row with the same link already exists. A duplicate link still
-        /// returns true, so callers can feed the same item repeatedly without creating duplicate
-        /// rows or seeing a failure.
+        /// Adds the item unless a row with the same link already exists; an item without a link
+        /// (entered by hand) is always added. A duplicate link still returns true, so callers can
+        /// feed the same item repeatedly without creating duplicate rows or seeing a failure.
         /// </summary>
         public bool Add(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
@@ -177,7 +177,7 @@ namespace FIMAN
                 // The duplicate check truncates Link to 255 characters, the same length Pruefen
                 // cuts it to before saving. A long link therefore matches its stored, truncated
                 // form.
-                if (LinkInDB(LSQLServer, LMandant) == false)
+                if (string.IsNullOrEmpty(Link) || LinkInDB(LSQLServer, LMandant) == false)
                 {
                     // Truncation happens after the duplicate check and before the insert. This
                     // changes the properties of this object, not only the values written.

@@ -30,3 +30,63 @@ Public Class AktienTests
     End Sub
 
 End Class
+
+' Aktien / Börse on a client: news entered by hand, the security picker, the Kursliste of an index.
+Public Class AktienDatenTests
+    Implements IClassFixture(Of TestMandant)
+
+    Private ReadOnly M As TestMandant
+
+    Public Sub New(Mandant As TestMandant)
+        M = Mandant
+        ' As the program runs here (LANG=de_DE): the news list reads today's date in German form.
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Zugriffe_Modul.User_Grundanlage()
+        GBoo_Datenbank_geoeffnet = True
+    End Sub
+
+    Private Function Anzahl(Sql As String) As Integer
+        Return FIMANDatenbank.Read(Sql, "N", M.Server, M.Mandant)
+    End Function
+
+    ' News melden: every item entered by hand is stored (none has a link) and listed in News verwalten.
+    <Fact>
+    Public Sub Zwei_News_von_Hand_gespeichert_und_gelistet()
+        Using Formular As New News_melden_Form
+            Formular.Show()
+            For Each Inhalt In {"Erste Nachricht", "Zweite Nachricht"}
+                Formular.txtKennung.Text = "A1B2C3"
+                Formular.RtbInhalt.Text = Inhalt
+                Formular.btnSpeichern.PerformClick()
+            Next
+        End Using
+        Assert.Equal(2, Anzahl("SELECT COUNT(*) AS N FROM NEWS"))
+        Using Verwalten As New AktienNews_verwalten
+            Verwalten.Show()
+            Assert.Equal(2, Verwalten.Controls.OfType(Of ListView)().First().Items.Count)
+        End Using
+    End Sub
+
+    ' Wertpapier auswählen (Depot): a list click and Übernehmen hand on name, WKN and ISIN.
+    <Fact>
+    Public Sub Aktien_Auswahl_gibt_Name_WKN_ISIN()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Auswahl AG", .WKN = "AUS123", .ISIN = "DE000AUS1234", .TICKER = "AUS", .SPLITTINGFAKTOR = 1}
+        Assert.True(Aktie.Add(M.Server, M.Mandant))
+        Dim Takt As New Timer With {.Interval = 500}
+        AddHandler Takt.Tick, Sub()
+                                  Takt.Stop()
+                                  Dim Auswahl = FIMAN.My.MyProject.Forms.Aktien_Auswahl
+                                  Auswahl.LbAktien.SelectedIndex = Auswahl.LbAktien.FindStringExact("Auswahl AG")
+                                  Auswahl.Anzeigen()
+                                  Auswahl.Uebernehmen()
+                              End Sub
+        Takt.Start()
+        ' What the Depot's button takes over, and the identifiers its name box then looks up.
+        Dim Gewaehlt = Aktien_Modul.Aktien_Auswahl_Show()
+        Assert.Equal("Auswahl AG", Gewaehlt.AKTIE)
+        Dim Kennungen = Aktien_Modul.AktienKennungen_ermitteln(Gewaehlt.AKTIE)
+        Assert.Equal("AUS123", Kennungen.WKN)
+        Assert.Equal("DE000AUS1234", Kennungen.ISIN)
+    End Sub
+
+End Class
