@@ -31,7 +31,7 @@ Public Class AktienTests
 
 End Class
 
-' Aktien / Börse on a client: news entered by hand, the security picker, the Kursliste of an index.
+' Aktien / Börse on a client: news entered by hand, the security picker.
 Public Class AktienDatenTests
     Implements IClassFixture(Of TestMandant)
 
