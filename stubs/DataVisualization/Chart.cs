@@ -232,9 +232,10 @@ namespace System.Windows.Forms.DataVisualization.Charting
                 if (title.Docking == Docking.Bottom) rest.Height -= h; else { rest.Y += h; rest.Height -= h; }
             }
 
+            // A legend docked inside a chart area is written over that area once it is drawn.
             foreach (Legend legend in Legends)
             {
-                if (!legend.Enabled) continue;
+                if (!legend.Enabled || InsideArea(legend)) continue;
                 var entries = LegendEntries(legend);
                 if (entries.Count == 0) continue;
                 rest = PaintLegend(g, legend, entries, rest);
@@ -252,8 +253,16 @@ namespace System.Windows.Forms.DataVisualization.Charting
                                         (int)(rest.Width * area.Position.Width / 100), (int)(rest.Height * area.Position.Height / 100));
                 if (box.Width < 20 || box.Height < 20) continue;
                 PaintArea(g, area, box, SeriesOf(area));
+                foreach (Legend legend in Legends)
+                {
+                    if (!legend.Enabled || !InsideArea(legend) || legend.DockedToChartArea != area.Name) continue;
+                    var entries = LegendEntries(legend);
+                    if (entries.Count > 0) PaintLegend(g, legend, entries, box);
+                }
             }
         }
+
+        private bool InsideArea(Legend legend) => legend.IsDockedInsideChartArea && ChartAreas.FindByName(legend.DockedToChartArea) != null;
 
         private List<Series> SeriesOf(ChartArea area)
         {
