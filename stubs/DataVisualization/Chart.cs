@@ -205,6 +205,8 @@ namespace System.Windows.Forms.DataVisualization.Charting
         public BorderSkin BorderSkin { get; } = new BorderSkin();
         public bool IsSoftShadows { get; set; } = true;
 
+        protected override System.Drawing.Size DefaultSize => new System.Drawing.Size(300, 300);
+
         public void BeginInit() { }
 
         public void EndInit() => Invalidate();
