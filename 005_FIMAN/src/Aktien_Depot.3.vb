@@ -93,9 +93,9 @@ Partial Public Class Aktien_Depot
 #Enable Warning BC40000 ' Typ oder Element ist veraltet
 
     ''' <summary>
-    ''' Clears only the name, price, quantity, fee, target, stop and currency fields. Buy limit,
-    ''' sale price, identifiers, dates, combos and checkboxes keep their values. Then the input area
-    ''' is shown in add mode.
+    ''' Clears the name, price, quantity, fee, target, stop, currency and sale fields (sale price,
+    ''' sold mark). Buy limit, identifiers, dates, combos and the other checkboxes keep their values.
+    ''' Then the input area is shown in add mode.
     ''' </summary>
     Public Sub Depot_Neu()
 
@@ -115,6 +115,8 @@ Partial Public Class Aktien_Depot
         txtVerkaufsziel.Text = ""
         txtStopLimit.Text = ""
         txtWaehrung.Text = ""
+        Text2.Text = ""
+        chkWertIstVerkauft.Checked = False
 
         Tabelle_darstellen(True, True, False)
     End Sub

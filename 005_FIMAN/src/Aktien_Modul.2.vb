@@ -365,14 +365,14 @@ Partial Module Aktien_Modul
             Case Auswahl.Einstellungen
                 Aktien_Depot.Einstellungen_aufrufen()
 
-            Case Auswahl.KaufVerkauf
+            Case Auswahl.KaufVerkauf, Auswahl.Aktion1
                 ' The handler is called directly as a method, so it runs without any click event
                 ' being raised.
                 Aktien_Depot.Command2_Click()
 
-            ' Splitting has no statements, so only Dividenden calls Command6_Click.
+            ' Splitting has no statements, so only Dividenden and Aktion3 call Command6_Click.
             Case Auswahl.Splitting
-            Case Auswahl.Dividenden
+            Case Auswahl.Dividenden, Auswahl.Aktion3
                 Aktien_Depot.Command6_Click()
 
             Case Auswahl.Umsatztext

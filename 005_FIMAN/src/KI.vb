@@ -160,7 +160,7 @@ Module KI
                 Aktien_Modul.Boerse_heute_aufrufen(GSQLServer, LLvAktivitaeten, False)
             Case "hilfe"
                 Chat_Hilfe()
-            Case "immobilienerwaltung", "immobilien", "zaehler", "zähler", "abrechnungen"
+            Case "immobilienverwaltung", "immobilien", "zaehler", "zähler", "abrechnungen"
                 Immobilien_Modul.Immobilien_Verwaltung_aufrufen(LLvAktivitaeten, False)
             Case "import"
                 Aktien_Modul.Kursverwaltung_Import_aufrufen(LLvAktivitaeten, False)
@@ -354,7 +354,7 @@ Module KI
         LDic_Liste.Add("hbcimonitor", "HBCI-Monitor aufrufen")
         LDic_Liste.Add("heute", "Börse-heute aufrufen")
         LDic_Liste.Add("hilfe", "Hilfe aufrufen")
-        LDic_Liste.Add("immobilienerwaltung", "Immobilienverwaltung aufrufen")
+        LDic_Liste.Add("immobilienverwaltung", "Immobilienverwaltung aufrufen")
 
         LDic_Liste.Add("import", "Kurse importieren")
         LDic_Liste.Add("internet", "Browser aufrufen")

@@ -86,6 +86,11 @@ Module Ribbon_Auswertung_Modul
     Public Sub Wirtschaftsdatenbank_Ribbon_Auswertung(ByVal LAus_Menue_Nummer As Auswahl)
         Select Case LAus_Menue_Nummer
             Case Auswahl.beenden : WirtschaftsDatenbank_Anzeige.Modul_beenden()
+            Case Auswahl.Neu : WirtschaftsDatenbank_Anzeige.UcRatenzahlungen.Ratenzahlung_Neu()
+            Case Auswahl.Hinzufuegen : WirtschaftsDatenbank_Anzeige.UcRatenzahlungen.Ratenzahlungen_Hinzufügen()
+            Case Auswahl.Aendern : WirtschaftsDatenbank_Anzeige.UcRatenzahlungen.Ratenzahlungen_Aendern()
+            Case Auswahl.Loeschen : WirtschaftsDatenbank_Anzeige.UcRatenzahlungen.Ratenzahlung_Loeschen()
+            Case Auswahl.Aktualisieren : WirtschaftsDatenbank_Anzeige.UcRatenzahlungen.Auflisten()
         End Select
     End Sub
 

@@ -147,6 +147,7 @@ Public Class TerminAnzeige
             Fehler.Anzeige("Fehler beim Speichern", "Command1_Click", "Daten können nicht gespeichert werden.", True, False, False)
         End If
         TermineListen()
+        Me.Close()
     End Sub
 
     Private Sub Command2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnErinnern.Click
@@ -161,9 +162,10 @@ Public Class TerminAnzeige
         Select Case Combo1.SelectedIndex
 
             Case 0 '10 Minuten
-                ' Only the reminder time is set for 10 minutes. The day options set only the
-                ' reminder date.
+                ' Date and time both come from the same moment, so the reminder is due in 10
+                ' minutes also past midnight. The day options set only the reminder date.
                 terminneu.Erinnerungs_Uhrzeit = Now.AddMinutes(10)
+                terminneu.Erinnerungs_Datum = terminneu.Erinnerungs_Uhrzeit
 
             Case 1 '1 Tag
                 terminneu.Erinnerungs_Datum = Now.AddDays(1)
@@ -180,7 +182,7 @@ Public Class TerminAnzeige
         If (terminneu.TerminAendern(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = False) Then
             Fehler.Anzeige("Fehler beim Speichern", "Command2_Click", "Daten können nicht gespeichert werden.", True, False, False)
         End If
-
+        Me.Close()
 
     End Sub
     Public Sub FarbenFestlegen()

@@ -17,7 +17,7 @@ Module Wiki_Modul
                 FIBU_Global.Noch_Nicht("Hier gibt es keinen Ausdruck")
             Case Auswahl.Hilfe_Assistent
                 Wiki.Hilfe_Assistent()
-            Case Auswahl.Auflisten
+            Case Auswahl.Aktualisieren
                 Wiki.Auflisten()
             Case Auswahl.Wiki_Neu
                 Wiki.Neu()
@@ -51,9 +51,9 @@ Module Wiki_Modul
             'zu bearbeitende Seite aufrufen 
             webBrowser1.Navigate(New System.Uri(FIMANMandant.GHomepage.WikiAendern))
             'Seite bis zur Navigation höher priorisieren 
-            While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
-                ' The loop only ends at Complete and has no time limit; Application_DoEvents runs
-                ' on each pass while the thread sleeps.
+            While webBrowser1.ReadyState <> WebBrowserReadyState.Complete AndAlso webBrowser1.ReadyState <> WebBrowserReadyState.Uninitialized
+                ' The loop ends at Complete, or at once where no browser engine loads the page (it
+                ' stays Uninitialized); Application_DoEvents runs on each pass while the thread sleeps.
                 System.Threading.Thread.Sleep(1000)
                 Application_DoEvents()
             End While
@@ -95,7 +95,7 @@ Module Wiki_Modul
                 'zu bearbeitende Seite aufrufen 
                 webBrowser1.Navigate(New System.Uri(FIMANMandant.GHomepage.WikiMelden))
                 'Seite bis zur Navigation höher priorisieren 
-                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete
+                While webBrowser1.ReadyState <> WebBrowserReadyState.Complete AndAlso webBrowser1.ReadyState <> WebBrowserReadyState.Uninitialized
                     System.Threading.Thread.Sleep(500)
                     Application_DoEvents()
                 End While

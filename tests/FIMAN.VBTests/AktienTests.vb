@@ -30,3 +30,59 @@ Public Class AktienTests
     End Sub
 
 End Class
+
+' Depotverwaltung behind the stock licence: a buy after a sale, and the ribbon's three action buttons.
+Public Class DepotTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Public Sub New(M As TestMandant)
+        Lizenz_Modul.Lizenz_Laden()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Börse = True
+        ' The client's database settings as the database wizard saves them (the depot opens the database from them).
+        FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
+        FIMANParameter.Parameter_Datenbanken_speichern(M.Server, FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1)
+        Programmfenster.Zeigen()
+        Aktien_Modul.AktienDepot_Datenbank_aufrufen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Lizenz_Modul.GBoo_Lizenz_Börse = False
+        Programmfenster.Schliessen()
+    End Sub
+
+    ' The depot's holdings that are not sold, by company.
+    Private Shared Function Bestand() As Dictionary(Of String, FIMANAktienDepot)
+        Return FIMANAktienDepot.ReadListe(FIMANDatenbank.GSQLServer, False, 0, FIMANMandant.GMandant, "").ToDictionary(Function(A) A.Aktienfirma)
+    End Function
+
+    Private Shared Sub Eintragen(D As Aktien_Depot, Name As String)
+        D.TxtGesellschaft.Text = Name : D.txtWaehrung.Text = "EUR" : D.txtAnzahl.Text = "10" : D.txtKaufkurs.Text = "50"
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E2HINZUFUEGEN)
+    End Sub
+
+    ' A holding entered as sold (sold mark and sale price), then "neuen Kauf beginnen" and a new buy.
+    <Fact>
+    Public Sub Kauf_nach_Verkauf_ist_nicht_verkauft()
+        Dim D = FIMAN.My.MyProject.Forms.Aktien_Depot
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        D.chkWertIstVerkauft.Checked = True : D.Text2.Text = "60"
+        Eintragen(D, "Erste AG")
+        Assert.False(Bestand().ContainsKey("Erste AG"))
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        Eintragen(D, "Zweite AG")
+        Assert.Equal(0.0, Bestand()("Zweite AG").Verkaufspreis)
+    End Sub
+
+    <Fact>
+    Public Sub Export_Wertentwicklung_Uebersicht_oeffnen()
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E5LVSOFORTANZEIGE)
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E7LVABSCHLUSSANZEIGE)
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E10LVOHNESALDENANZEIGE)
+        Dim Offen = Application.OpenForms.Cast(Of Form).Where(Function(F) F.Visible).Select(Function(F) F.Name).ToList()
+        Assert.Contains("Export_Dateien_Assistent", Offen)
+        Assert.Contains("Aktien_Depot_Entwicklung", Offen)
+        Assert.Contains("Aktien_Depot_Limits", Offen)
+    End Sub
+
+End Class

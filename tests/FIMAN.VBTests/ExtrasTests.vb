@@ -35,6 +35,89 @@ Public Class ExtrasTests
         Assert.True(Offen("TerminVerwaltung"))
     End Sub
 
+    ' Wirtschaftsdatenbank: an instalment added, changed and deleted through the module's ribbon evaluation.
+    <Fact>
+    Public Sub Ratenzahlung_hinzufuegen_aendern_loeschen()
+        FIBU_Modul.WirtschaftsDatenbank_aufrufen(Nothing)
+        Dim W = FIMAN.My.MyProject.Forms.WirtschaftsDatenbank_Anzeige.UcRatenzahlungen
+        Dim Raten = Function() FIMANRatenzahlung.ReadListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        W.txtRatenzahlungObjekt.Text = "Auto" : W.txtRatenzahlungBetrag.Text = "250,00"
+        Wirtschaftsdatenbank_Ribbon_Auswertung(Auswahl.E2HINZUFUEGEN)
+        Assert.Equal(250.0, Raten().Single().Betrag)
+        W.LvRatenzahlungen.Items(0).Selected = True : W.Ratenzahlung_anzeigen()
+        W.txtRatenzahlungBetrag.Text = "300,00"
+        Wirtschaftsdatenbank_Ribbon_Auswertung(Auswahl.E3AENDERN)
+        Assert.Equal(300.0, Raten().Single().Betrag)
+        W.LvRatenzahlungen.Items(0).Selected = True : W.Ratenzahlung_anzeigen()
+        Using Meldung.Antworten(DialogResult.Yes)
+            Wirtschaftsdatenbank_Ribbon_Auswertung(Auswahl.E4LOESCHEN)
+        End Using
+        Assert.Empty(Raten())
+    End Sub
+
+    ' Wiki: an entry added, listed, changed and deleted; the online copy (no browser engine, no portal) holds up none of them.
+    <Fact>
+    Public Sub Wiki_Eintrag_hinzufuegen_auflisten_aendern_loeschen()
+        FIBU_Modul.Wiki_aufrufen(Nothing)
+        Dim W = FIMAN.My.MyProject.Forms.Wiki
+        W.TxtBezeichnung.Text = "Rendite" : W.TxtKategorie.Text = "Begriffe" : W.RtbInfo.Text = "Ertrag"
+        Using Meldung.Antworten(DialogResult.OK)                  ' "falsche Url.": the portal is not reached
+            Wiki_Ribbon_Auswertung(Auswahl.E2HINZUFUEGEN)
+        End Using
+        Assert.Equal("", W.TxtBezeichnung.Text)
+        W.cboKategorien.Text = "Begriffe"                         ' the list shows one category
+        W.LvWiki.Items.Clear()
+        Wiki_Ribbon_Auswertung(Auswahl.E20AKTUALISIEREN)
+        Assert.Equal("Rendite", W.LvWiki.Items.Cast(Of ListViewItem).Single().Text)
+        W.LvWiki.Items(0).Selected = True
+        W.TxtBezeichnung.Text = "Rendite" : W.TxtKategorie.Text = "Begriffe" : W.RtbInfo.Text = "Ertrag durch Kapital"
+        Wiki_Ribbon_Auswertung(Auswahl.E3AENDERN)
+        Dim Eintraege = Function() FIMANWiki.ReadListeSuchbegriff("", "Begriffe", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Assert.Equal("Ertrag durch Kapital", Eintraege().Single().Info)
+        W.LvWiki.Items(0).Selected = True
+        Wiki_Ribbon_Auswertung(Auswahl.E4LOESCHEN)
+        Assert.Empty(Eintraege())
+        Assert.Empty(W.LvWiki.Items)
+    End Sub
+
+    ' A reminder snoozed for ten minutes closes its window and is not due again before then.
+    <Fact>
+    Public Sub Termin_zehn_Minuten_spaeter_erinnern()
+        Assert.True(Termine_Modul.Termine_hinzufuegen2(Now.AddHours(2), Now, "Zahnarzt", "", Now.AddMinutes(-1), Now.AddMinutes(-1), 0, True))
+        Termine_Modul.Termine_pruefen()
+        Dim A = Application.OpenForms.OfType(Of TerminAnzeige)().Single()
+        A.Combo1.SelectedIndex = 0
+        A.btnErinnern.PerformClick()
+        Assert.Empty(Application.OpenForms.OfType(Of TerminAnzeige)())
+        Dim T = FIMANTermin.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single()
+        Assert.InRange(T.Erinnerungs_Datum.Date + T.Erinnerungs_Uhrzeit.TimeOfDay, Now.AddMinutes(9), Now.AddMinutes(11))
+        Termine_Modul.Termine_pruefen()
+        Assert.Empty(Application.OpenForms.OfType(Of TerminAnzeige)())
+    End Sub
+
+    ' Darlehensentwicklung: 10.000 at 5 % with 500 a month, two years as by hand.
+    <Fact>
+    Public Sub Darlehen_zwei_Jahre()
+        FIBU_Modul.DarlehensEntwicklung_aufrufen()
+        Dim F = FIMAN.My.MyProject.Forms.DarlehensEntwicklung
+        F.TxtDarlehen.Text = "10000" : F.TxtZins.Text = "5" : F.TxtRate.Text = "500"
+        F.BtnBerechnen.PerformClick()
+        Assert.Equal({"1", "372,20", "5.627,80", "4.372,20"}, F.LvEntwicklung.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(S) S.Text))
+        Assert.Equal({"2", "90,99", "4.372,20", "0,00"}, F.LvEntwicklung.Items(1).SubItems.Cast(Of ListViewItem.ListViewSubItem).Select(Function(S) S.Text))
+    End Sub
+
+    ' The Script Editor's line "show modIMMOBILIENVerwaltung" opens the property screen (behind the Anlagen licence).
+    <Fact>
+    Public Sub Script_show_Immobilienverwaltung()
+        Lizenz_Modul.GBoo_Lizenz_Anlagen = True
+        Try
+            ScriptEditorModul.ScriptRUN_Ausfuehren("show modIMMOBILIENVerwaltung", Nothing, Nothing, Nothing, Nothing, False, Nothing)
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Anlagen = False
+        End Try
+        Assert.True(Offen("Immobilien_Verwaltung"))
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
@@ -48,3 +131,17 @@ Public Class ExtrasTests
     End Sub
 
 End Class
+
+' Answers the program's next modal message box (MsgBox, MessageBox) with the given result, as a user would.
+Public Module Meldung
+    Public Function Antworten(Ergebnis As DialogResult) As Timer
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                     If Fo.Modal Then Fo.DialogResult = Ergebnis
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Return Uhr
+    End Function
+End Module
