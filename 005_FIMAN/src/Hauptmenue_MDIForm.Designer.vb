@@ -1077,6 +1077,7 @@ Partial Class Hauptmenue_MDIForm
         '
         Me.rbHomebankingKontakte.Image = Global.FIMAN.My.Resources.Resources.windows_systemsteuerung_homebanking_kontakte_ddbac
         Me.rbHomebankingKontakte.SmallImage = CType(resources.GetObject("rbHomebankingKontakte.SmallImage"), System.Drawing.Image)
+        resources.ApplyResources(Me.rbHomebankingKontakte, "rbHomebankingKontakte")
         '
         'rtAnlagenverwaltung
         '

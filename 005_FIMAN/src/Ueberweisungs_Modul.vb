@@ -1467,10 +1467,9 @@ Friend Module Ueberweisungs_Modul
 
                         FileClose(LInt_Datei)
 
-                        ' Only the first two characters of the drive setting are used, e.g. "A:"
-                        ' from "A:\". The file DTAUS0 is created there. OpenMode.Output empties
-                        ' any existing file.
-                        FileOpen(LInt_Datei, Helper.QualifyPath(LeftS(GStr_DTA_LW, 2)) & MCStr_Überweisungs_Datei, OpenMode.Output, OpenAccess.Write)
+                        ' The drive setting is a drive ("A:\") or a folder path. The file DTAUS0 is
+                        ' created there. OpenMode.Output empties any existing file.
+                        FileOpen(LInt_Datei, Helper.QualifyPath(GStr_DTA_LW) & MCStr_Überweisungs_Datei, OpenMode.Output, OpenAccess.Write)
 
                         Lock(LInt_Datei)
 

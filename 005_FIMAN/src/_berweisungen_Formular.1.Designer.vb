@@ -9,7 +9,9 @@ Partial Class Überweisungen_Formular
     ''' placed them is not in the tree; written from those parts). Each declared control still
     ''' Nothing is made through its WithEvents property, so its Handles clauses are joined. The tab
     ''' pages go into TabAdresseDokument and the module panels onto the form, where Load docks them
-    ''' and the menu switches between them. Where the other controls sat is not known.
+    ''' and the menu switches between them. Each other control sits in rows in the panel that its
+    ''' declaration follows (panBBAN and panIBAN share one place: SEPA_anzeigen shows one of them);
+    ''' buttons, check boxes and panel titles bear texts made from their names.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -24,6 +26,267 @@ Partial Class Überweisungen_Formular
 
         Me.SuspendLayout()
         Me.TabAdresseDokument.TabPages.AddRange(New TabPage() {Me.PagDokument, Me.PagKostenverteilung, Me.PagSteuern})
+        Me.PanUebersicht.Controls.AddRange(New Control() {Me.Label13, Me.Label17, Me.Label16, Me.Label1b, Me.FensterAusgabe2, Me.SplitContainer1})
+        Me.Label13.Location = New Point(10, 8) : Me.Label13.Size = New Size(100, 20)
+        Me.Label17.Location = New Point(116, 8) : Me.Label17.Size = New Size(100, 20)
+        Me.Label16.Location = New Point(222, 8) : Me.Label16.Size = New Size(100, 20)
+        Me.Label1b.Location = New Point(328, 8) : Me.Label1b.Size = New Size(100, 20)
+        Me.FensterAusgabe2.Location = New Point(10, 34) : Me.FensterAusgabe2.Size = New Size(120, 38)
+        Me.SplitContainer1.Location = New Point(10, 78) : Me.SplitContainer1.Size = New Size(960, 520)
+        Me.PanVerbindungAufbauen.Controls.AddRange(New Control() {Me.lblTitelBankverbindungAufbauen, Me.CbBankverbindung, Me.CbKontonummer, Me.txtBankCode, Me.txtUserID, Me.txtCustomerID, Me.txtTAN, Me.lblSepa, Me.lblIBAN, Me.txtIBAN, Me.lblBIC, Me.txtBIC, Me.Image12, Me.ProgressBar1, Me.lbProtokollBankverbindungAufbauen, Me.Label40, Me.Label25, Me.Label20, Me.Label22, Me.Label24, Me.Label12, Me.Labellalal, Me.Label30})
+        Me.lblTitelBankverbindungAufbauen.Location = New Point(10, 8) : Me.lblTitelBankverbindungAufbauen.Size = New Size(960, 24) : Me.lblTitelBankverbindungAufbauen.Text = "Bankverbindung Aufbauen"
+        Me.CbBankverbindung.Location = New Point(10, 38) : Me.CbBankverbindung.Size = New Size(200, 21)
+        Me.CbKontonummer.Location = New Point(216, 38) : Me.CbKontonummer.Size = New Size(200, 21)
+        Me.txtBankCode.Location = New Point(10, 65) : Me.txtBankCode.Size = New Size(200, 20)
+        Me.txtUserID.Location = New Point(216, 65) : Me.txtUserID.Size = New Size(200, 20)
+        Me.txtCustomerID.Location = New Point(422, 65) : Me.txtCustomerID.Size = New Size(200, 20)
+        Me.txtTAN.Location = New Point(628, 65) : Me.txtTAN.Size = New Size(200, 20)
+        Me.lblSepa.Location = New Point(10, 91) : Me.lblSepa.Size = New Size(100, 20)
+        Me.lblIBAN.Location = New Point(116, 91) : Me.lblIBAN.Size = New Size(100, 20)
+        Me.txtIBAN.Location = New Point(222, 91) : Me.txtIBAN.Size = New Size(200, 20)
+        Me.lblBIC.Location = New Point(428, 91) : Me.lblBIC.Size = New Size(100, 20)
+        Me.txtBIC.Location = New Point(534, 91) : Me.txtBIC.Size = New Size(200, 20)
+        Me.Image12.Location = New Point(10, 117) : Me.Image12.Size = New Size(32, 32)
+        Me.ProgressBar1.Location = New Point(48, 117) : Me.ProgressBar1.Size = New Size(300, 20)
+        Me.lbProtokollBankverbindungAufbauen.Location = New Point(10, 155) : Me.lbProtokollBankverbindungAufbauen.Size = New Size(960, 200)
+        Me.Label40.Location = New Point(10, 361) : Me.Label40.Size = New Size(100, 20)
+        Me.Label25.Location = New Point(116, 361) : Me.Label25.Size = New Size(100, 20)
+        Me.Label20.Location = New Point(222, 361) : Me.Label20.Size = New Size(100, 20)
+        Me.Label22.Location = New Point(328, 361) : Me.Label22.Size = New Size(100, 20)
+        Me.Label24.Location = New Point(434, 361) : Me.Label24.Size = New Size(100, 20)
+        Me.Label12.Location = New Point(540, 361) : Me.Label12.Size = New Size(100, 20)
+        Me.Labellalal.Location = New Point(646, 361) : Me.Labellalal.Size = New Size(100, 20)
+        Me.Label30.Location = New Point(752, 361) : Me.Label30.Size = New Size(100, 20)
+        Me.PanUeberweisung.Controls.AddRange(New Control() {Me.lblTitelUeberweisungen, Me.cboKreditinstitutAuftraggeber, Me.cboVerfahren, Me.chkTransaktionDurchfuehren, Me.chkSEPA, Me.panBBAN, Me.panIBAN, Me.panEmpfaenger, Me.txtBetrag, Me.Währung, Me.DTPTerminDatum, Me.txtBeleg, Me.txtVerw1, Me.txtVerw2, Me.chkSepaSammelueberweisung, Me.txtVerw3, Me.txtVerw4, Me.chkBuchungBeiUeberweisungDurchfuehren, Me.lbBuchung, Me.CboKontoSoll_Erstellung, Me.btnKontoSoll, Me.CboKontoHaben_Erstellung, Me.btnKontoHaben, Me.CbTerminBuchen, Me.DtpOPTermin, Me.CboKontoSoll_Ausgleich, Me.CboKontoHaben_Ausgleich, Me.Label18, Me.cboSortierung, Me.FensterAusgabe1, Me.Picture2, Me.TabAdresseDokument, Me.LvUeberweisungen, Me.LvAusstehendeUeberweisungen, Me.Label2a, Me.Label55, Me.Label59, Me.Label54, Me.Label53, Me.Label1, Me.Label4, Me.Label3, Me.Label2, Me.Label60, Me.Label61, Me.Label58, Me.Label56})
+        Me.lblTitelUeberweisungen.Location = New Point(10, 8) : Me.lblTitelUeberweisungen.Size = New Size(960, 24) : Me.lblTitelUeberweisungen.Text = "Überweisungen"
+        Me.cboKreditinstitutAuftraggeber.Location = New Point(10, 38) : Me.cboKreditinstitutAuftraggeber.Size = New Size(200, 21)
+        Me.cboVerfahren.Location = New Point(216, 38) : Me.cboVerfahren.Size = New Size(200, 21)
+        Me.chkTransaktionDurchfuehren.Location = New Point(422, 38) : Me.chkTransaktionDurchfuehren.Size = New Size(200, 20) : Me.chkTransaktionDurchfuehren.Text = "Transaktion Durchführen"
+        Me.chkSEPA.Location = New Point(628, 38) : Me.chkSEPA.Size = New Size(200, 20) : Me.chkSEPA.Text = "SEPA"
+        Me.panBBAN.Location = New Point(10, 65) : Me.panBBAN.Size = New Size(426, 65)
+        Me.panIBAN.Location = New Point(10, 65) : Me.panIBAN.Size = New Size(764, 102)
+        Me.panEmpfaenger.Location = New Point(10, 173) : Me.panEmpfaenger.Size = New Size(678, 70)
+        Me.txtBetrag.Location = New Point(10, 249) : Me.txtBetrag.Size = New Size(200, 20)
+        Me.Währung.Location = New Point(216, 249) : Me.Währung.Size = New Size(200, 21)
+        Me.DTPTerminDatum.Location = New Point(422, 249) : Me.DTPTerminDatum.Size = New Size(200, 20)
+        Me.txtBeleg.Location = New Point(628, 249) : Me.txtBeleg.Size = New Size(200, 20)
+        Me.txtVerw1.Location = New Point(10, 276) : Me.txtVerw1.Size = New Size(200, 20)
+        Me.txtVerw2.Location = New Point(216, 276) : Me.txtVerw2.Size = New Size(200, 20)
+        Me.chkSepaSammelueberweisung.Location = New Point(422, 276) : Me.chkSepaSammelueberweisung.Size = New Size(200, 20) : Me.chkSepaSammelueberweisung.Text = "Sepa Sammelüberweisung"
+        Me.txtVerw3.Location = New Point(10, 302) : Me.txtVerw3.Size = New Size(200, 20)
+        Me.txtVerw4.Location = New Point(216, 302) : Me.txtVerw4.Size = New Size(200, 20)
+        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 328) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(200, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung Bei Überweisung Durchführen"
+        Me.lbBuchung.Location = New Point(216, 328) : Me.lbBuchung.Size = New Size(100, 20)
+        Me.CboKontoSoll_Erstellung.Location = New Point(322, 328) : Me.CboKontoSoll_Erstellung.Size = New Size(200, 21)
+        Me.btnKontoSoll.Location = New Point(528, 328) : Me.btnKontoSoll.Size = New Size(120, 26) : Me.btnKontoSoll.Text = "Konto Soll"
+        Me.CboKontoHaben_Erstellung.Location = New Point(10, 360) : Me.CboKontoHaben_Erstellung.Size = New Size(200, 21)
+        Me.btnKontoHaben.Location = New Point(216, 360) : Me.btnKontoHaben.Size = New Size(120, 26) : Me.btnKontoHaben.Text = "Konto Haben"
+        Me.CbTerminBuchen.Location = New Point(10, 392) : Me.CbTerminBuchen.Size = New Size(200, 20) : Me.CbTerminBuchen.Text = "Termin Buchen"
+        Me.DtpOPTermin.Location = New Point(216, 392) : Me.DtpOPTermin.Size = New Size(200, 20)
+        Me.CboKontoSoll_Ausgleich.Location = New Point(422, 392) : Me.CboKontoSoll_Ausgleich.Size = New Size(200, 21)
+        Me.CboKontoHaben_Ausgleich.Location = New Point(628, 392) : Me.CboKontoHaben_Ausgleich.Size = New Size(200, 21)
+        Me.Label18.Location = New Point(834, 392) : Me.Label18.Size = New Size(100, 20)
+        Me.cboSortierung.Location = New Point(10, 419) : Me.cboSortierung.Size = New Size(200, 21)
+        Me.FensterAusgabe1.Location = New Point(216, 419) : Me.FensterAusgabe1.Size = New Size(120, 24)
+        Me.Picture2.Location = New Point(342, 419) : Me.Picture2.Size = New Size(120, 24)
+        Me.TabAdresseDokument.Location = New Point(10, 449) : Me.TabAdresseDokument.Size = New Size(320, 220)
+        Me.LvUeberweisungen.Location = New Point(336, 449) : Me.LvUeberweisungen.Size = New Size(316, 220)
+        Me.LvAusstehendeUeberweisungen.Location = New Point(658, 449) : Me.LvAusstehendeUeberweisungen.Size = New Size(316, 220)
+        Me.Label2a.Location = New Point(10, 675) : Me.Label2a.Size = New Size(100, 20)
+        Me.Label55.Location = New Point(116, 675) : Me.Label55.Size = New Size(100, 20)
+        Me.Label59.Location = New Point(222, 675) : Me.Label59.Size = New Size(100, 20)
+        Me.Label54.Location = New Point(328, 675) : Me.Label54.Size = New Size(100, 20)
+        Me.Label53.Location = New Point(434, 675) : Me.Label53.Size = New Size(100, 20)
+        Me.Label1.Location = New Point(540, 675) : Me.Label1.Size = New Size(100, 20)
+        Me.Label4.Location = New Point(646, 675) : Me.Label4.Size = New Size(100, 20)
+        Me.Label3.Location = New Point(10, 701) : Me.Label3.Size = New Size(100, 20)
+        Me.Label2.Location = New Point(116, 701) : Me.Label2.Size = New Size(100, 20)
+        Me.Label60.Location = New Point(222, 701) : Me.Label60.Size = New Size(100, 20)
+        Me.Label61.Location = New Point(328, 701) : Me.Label61.Size = New Size(100, 20)
+        Me.Label58.Location = New Point(434, 701) : Me.Label58.Size = New Size(100, 20)
+        Me.Label56.Location = New Point(540, 701) : Me.Label56.Size = New Size(100, 20)
+        Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a})
+        Me.lblTitelOnlineUeberweisungen.Location = New Point(10, 8) : Me.lblTitelOnlineUeberweisungen.Size = New Size(960, 24) : Me.lblTitelOnlineUeberweisungen.Text = "Online Überweisungen"
+        Me.cboKontoAusfuehren.Location = New Point(10, 38) : Me.cboKontoAusfuehren.Size = New Size(200, 21)
+        Me.DTPicker2.Location = New Point(216, 38) : Me.DTPicker2.Size = New Size(200, 20)
+        Me.TxtBelegDurchfuehrung.Location = New Point(422, 38) : Me.TxtBelegDurchfuehrung.Size = New Size(200, 20)
+        Me.btnAnmeldenAusfuehren.Location = New Point(10, 65) : Me.btnAnmeldenAusfuehren.Size = New Size(120, 26) : Me.btnAnmeldenAusfuehren.Text = "Anmelden Ausführen"
+        Me.btnAusfuehren.Location = New Point(136, 65) : Me.btnAusfuehren.Size = New Size(120, 26) : Me.btnAusfuehren.Text = "Ausführen"
+        Me.LvDurchzufuehrendeUeberweisungen.Location = New Point(10, 97) : Me.LvDurchzufuehrendeUeberweisungen.Size = New Size(960, 260)
+        Me.LbDurchgefuehrteUeberweisungen.Location = New Point(10, 363) : Me.LbDurchgefuehrteUeberweisungen.Size = New Size(960, 120)
+        Me.Label35.Location = New Point(10, 489) : Me.Label35.Size = New Size(100, 20)
+        Me.Label5.Location = New Point(116, 489) : Me.Label5.Size = New Size(100, 20)
+        Me.Label6a.Location = New Point(222, 489) : Me.Label6a.Size = New Size(100, 20)
+        Me.PanKontoauszug.Controls.AddRange(New Control() {Me.lblTitelKontoauszug, Me.cboKonto, Me.lblKontoNummer, Me.cboKontoNummer, Me.cboMonat, Me.LvKontoauszug, Me.LbBeleg, Me.LblKontoauszugSummeSoll, Me.LblKontoauszugSummeHaben, Me.LblKontoauszugSaldoSoll, Me.LblKontoauszugSaldoHaben, Me.Label38, Me.Label37})
+        Me.lblTitelKontoauszug.Location = New Point(10, 8) : Me.lblTitelKontoauszug.Size = New Size(960, 24) : Me.lblTitelKontoauszug.Text = "Kontoauszug"
+        Me.cboKonto.Location = New Point(10, 38) : Me.cboKonto.Size = New Size(200, 21)
+        Me.lblKontoNummer.Location = New Point(216, 38) : Me.lblKontoNummer.Size = New Size(100, 20)
+        Me.cboKontoNummer.Location = New Point(322, 38) : Me.cboKontoNummer.Size = New Size(200, 21)
+        Me.cboMonat.Location = New Point(528, 38) : Me.cboMonat.Size = New Size(200, 21)
+        Me.LvKontoauszug.Location = New Point(10, 65) : Me.LvKontoauszug.Size = New Size(960, 300)
+        Me.LbBeleg.Location = New Point(10, 371) : Me.LbBeleg.Size = New Size(960, 100)
+        Me.LblKontoauszugSummeSoll.Location = New Point(10, 477) : Me.LblKontoauszugSummeSoll.Size = New Size(100, 20)
+        Me.LblKontoauszugSummeHaben.Location = New Point(116, 477) : Me.LblKontoauszugSummeHaben.Size = New Size(100, 20)
+        Me.LblKontoauszugSaldoSoll.Location = New Point(222, 477) : Me.LblKontoauszugSaldoSoll.Size = New Size(100, 20)
+        Me.LblKontoauszugSaldoHaben.Location = New Point(328, 477) : Me.LblKontoauszugSaldoHaben.Size = New Size(100, 20)
+        Me.Label38.Location = New Point(10, 503) : Me.Label38.Size = New Size(100, 20)
+        Me.Label37.Location = New Point(116, 503) : Me.Label37.Size = New Size(100, 20)
+        Me.PanLetzterKontoauszug.Controls.AddRange(New Control() {Me.lblTitelLetzterKontoauszug, Me.CbBankverbindung_letzterKontoauszug, Me.CbKontoNummer_letzterKontoauszug, Me.LblKontonummerLetzterAuszug, Me.CboDatumslisteKontoauszug, Me.btnLetztenKontoauszugAnzeigen, Me.TxtKontostand, Me.TxtKontoauszug, Me.Label49})
+        Me.lblTitelLetzterKontoauszug.Location = New Point(10, 8) : Me.lblTitelLetzterKontoauszug.Size = New Size(960, 24) : Me.lblTitelLetzterKontoauszug.Text = "Letzter Kontoauszug"
+        Me.CbBankverbindung_letzterKontoauszug.Location = New Point(10, 38) : Me.CbBankverbindung_letzterKontoauszug.Size = New Size(200, 21)
+        Me.CbKontoNummer_letzterKontoauszug.Location = New Point(216, 38) : Me.CbKontoNummer_letzterKontoauszug.Size = New Size(200, 21)
+        Me.LblKontonummerLetzterAuszug.Location = New Point(422, 38) : Me.LblKontonummerLetzterAuszug.Size = New Size(100, 20)
+        Me.CboDatumslisteKontoauszug.Location = New Point(10, 65) : Me.CboDatumslisteKontoauszug.Size = New Size(200, 21)
+        Me.btnLetztenKontoauszugAnzeigen.Location = New Point(216, 65) : Me.btnLetztenKontoauszugAnzeigen.Size = New Size(120, 26) : Me.btnLetztenKontoauszugAnzeigen.Text = "Letzten Kontoauszug Anzeigen"
+        Me.TxtKontostand.Location = New Point(342, 65) : Me.TxtKontostand.Size = New Size(200, 20)
+        Me.TxtKontoauszug.Location = New Point(10, 97) : Me.TxtKontoauszug.Size = New Size(960, 20)
+        Me.Label49.Location = New Point(10, 123) : Me.Label49.Size = New Size(100, 20)
+        Me.PanDepotauszug.Controls.AddRange(New Control() {Me.lblTitelDepotauszug, Me.CboBankkonten, Me.CbDatumDepotauszug, Me.BtnDepotauszugAnzeigen, Me.BtnDepotauszugAusfuehren, Me.sevCheck1, Me.txtDepotauszug})
+        Me.lblTitelDepotauszug.Location = New Point(10, 8) : Me.lblTitelDepotauszug.Size = New Size(960, 24) : Me.lblTitelDepotauszug.Text = "Depotauszug"
+        Me.CboBankkonten.Location = New Point(10, 38) : Me.CboBankkonten.Size = New Size(200, 21)
+        Me.CbDatumDepotauszug.Location = New Point(216, 38) : Me.CbDatumDepotauszug.Size = New Size(200, 21)
+        Me.BtnDepotauszugAnzeigen.Location = New Point(422, 38) : Me.BtnDepotauszugAnzeigen.Size = New Size(120, 26) : Me.BtnDepotauszugAnzeigen.Text = "Depotauszug Anzeigen"
+        Me.BtnDepotauszugAusfuehren.Location = New Point(10, 70) : Me.BtnDepotauszugAusfuehren.Size = New Size(120, 26) : Me.BtnDepotauszugAusfuehren.Text = "Depotauszug Ausführen"
+        Me.sevCheck1.Location = New Point(136, 70) : Me.sevCheck1.Size = New Size(200, 20) : Me.sevCheck1.Text = "Check 1"
+        Me.txtDepotauszug.Location = New Point(10, 102) : Me.txtDepotauszug.Size = New Size(960, 20)
+        Me.PanAssistent.Controls.AddRange(New Control() {Me.Label15, Me.Panel3})
+        Me.Label15.Location = New Point(10, 8) : Me.Label15.Size = New Size(100, 20)
+        Me.Panel3.Location = New Point(10, 34) : Me.Panel3.Size = New Size(140, 44)
+        Me.Modul_Anzeige7_DTA.Controls.AddRange(New Control() {Me.lblTitelDTA, Me.PanDTA, Me.PanDrucken, Me.LvProtokoll, Me.Label47, Me.Label43})
+        Me.lblTitelDTA.Location = New Point(10, 8) : Me.lblTitelDTA.Size = New Size(960, 24) : Me.lblTitelDTA.Text = "DTA"
+        Me.PanDTA.Location = New Point(10, 38) : Me.PanDTA.Size = New Size(480, 68)
+        Me.PanDrucken.Location = New Point(496, 38) : Me.PanDrucken.Size = New Size(480, 68)
+        Me.LvProtokoll.Location = New Point(10, 112) : Me.LvProtokoll.Size = New Size(960, 300)
+        Me.Label47.Location = New Point(10, 418) : Me.Label47.Size = New Size(100, 20)
+        Me.Label43.Location = New Point(116, 418) : Me.Label43.Size = New Size(100, 20)
+        Me.PanServiceDienste.Controls.AddRange(New Control() {Me.lblTitelServiceDienste, Me.GroupBox2, Me.Picture4, Me.GroupBox1, Me.btnHBCIVersion, Me.btnDiensteAktualisieren, Me.sevMonitor, Me.dtVon, Me.dtBis, Me.chkZeitraum, Me.chkAlleKonten, Me.cmdHKKAZ, Me.cmdHKSAL, Me.TxtKontoauszugNeueUmsaetze, Me.txtOut})
+        Me.lblTitelServiceDienste.Location = New Point(10, 8) : Me.lblTitelServiceDienste.Size = New Size(960, 24) : Me.lblTitelServiceDienste.Text = "Service Dienste"
+        Me.GroupBox2.Location = New Point(10, 38) : Me.GroupBox2.Size = New Size(178, 180)
+        Me.Picture4.Location = New Point(194, 38) : Me.Picture4.Size = New Size(178, 128)
+        Me.GroupBox1.Location = New Point(378, 38) : Me.GroupBox1.Size = New Size(218, 180)
+        Me.btnHBCIVersion.Location = New Point(10, 224) : Me.btnHBCIVersion.Size = New Size(120, 26) : Me.btnHBCIVersion.Text = "HBCI Version"
+        Me.btnDiensteAktualisieren.Location = New Point(136, 224) : Me.btnDiensteAktualisieren.Size = New Size(120, 26) : Me.btnDiensteAktualisieren.Text = "Dienste Aktualisieren"
+        Me.sevMonitor.Location = New Point(262, 224) : Me.sevMonitor.Size = New Size(200, 20) : Me.sevMonitor.Text = "Monitor"
+        Me.dtVon.Location = New Point(10, 256) : Me.dtVon.Size = New Size(200, 20)
+        Me.dtBis.Location = New Point(216, 256) : Me.dtBis.Size = New Size(200, 20)
+        Me.chkZeitraum.Location = New Point(422, 256) : Me.chkZeitraum.Size = New Size(200, 20) : Me.chkZeitraum.Text = "Zeitraum"
+        Me.chkAlleKonten.Location = New Point(628, 256) : Me.chkAlleKonten.Size = New Size(200, 20) : Me.chkAlleKonten.Text = "Alle Konten"
+        Me.cmdHKKAZ.Location = New Point(10, 282) : Me.cmdHKKAZ.Size = New Size(120, 26) : Me.cmdHKKAZ.Text = "HKKAZ"
+        Me.cmdHKSAL.Location = New Point(136, 282) : Me.cmdHKSAL.Size = New Size(120, 26) : Me.cmdHKSAL.Text = "HKSAL"
+        Me.TxtKontoauszugNeueUmsaetze.Location = New Point(10, 314) : Me.TxtKontoauszugNeueUmsaetze.Size = New Size(960, 20)
+        Me.txtOut.Location = New Point(10, 340) : Me.txtOut.Size = New Size(960, 20)
+        Me.PanDatenbank.Controls.AddRange(New Control() {Me.lblTitelDatenbank, Me.Label48})
+        Me.lblTitelDatenbank.Location = New Point(10, 8) : Me.lblTitelDatenbank.Size = New Size(960, 24) : Me.lblTitelDatenbank.Text = "Datenbank"
+        Me.Label48.Location = New Point(10, 38) : Me.Label48.Size = New Size(100, 20)
+        Me.PanUebersichtstabelle.Controls.AddRange(New Control() {Me.lblTitelUebersichtstabelle})
+        Me.lblTitelUebersichtstabelle.Location = New Point(10, 8) : Me.lblTitelUebersichtstabelle.Size = New Size(960, 24) : Me.lblTitelUebersichtstabelle.Text = "Übersichtstabelle"
+        Me.PanDauerauftrag.Controls.AddRange(New Control() {Me.lblTitelDauerauftrag})
+        Me.lblTitelDauerauftrag.Location = New Point(10, 8) : Me.lblTitelDauerauftrag.Size = New Size(960, 24) : Me.lblTitelDauerauftrag.Text = "Dauerauftrag"
+        Me.PanOnline.Controls.AddRange(New Control() {Me.lblTitelOnline, Me.lblTitelKontoEinrichten})
+        Me.lblTitelOnline.Location = New Point(10, 8) : Me.lblTitelOnline.Size = New Size(960, 24) : Me.lblTitelOnline.Text = "Online"
+        Me.lblTitelKontoEinrichten.Location = New Point(10, 38) : Me.lblTitelKontoEinrichten.Size = New Size(960, 24) : Me.lblTitelKontoEinrichten.Text = "Konto Einrichten"
+        Me.FensterAusgabe2.Controls.AddRange(New Control() {Me.Label14})
+        Me.Label14.Location = New Point(10, 8) : Me.Label14.Size = New Size(100, 20)
+        Me.SplitContainer1.Panel1.Controls.AddRange(New Control() {Me.Panel1})
+        Me.Panel1.Location = New Point(10, 8) : Me.Panel1.Size = New Size(150, 500)
+        Me.Panel1.Controls.AddRange(New Control() {Me.btnService, Me.btnEndDialog, Me.btnOnlineAktualisieren, Me.btnBeginDialog, Me.btnNeuerKontakt, Me.btnDiensteHBCIMonitor, Me.btnDiensteDruckereinrichtung, Me.btnDiensteDrucken, Me.btnDiensteDatenbank, Me.btnDiensteNeuerKontakt, Me.btnDiensteVerwaltung, Me.btnDiensteBankkontenVerwalten})
+        Me.btnService.Location = New Point(10, 8) : Me.btnService.Size = New Size(140, 26) : Me.btnService.Text = "Service"
+        Me.btnEndDialog.Location = New Point(10, 40) : Me.btnEndDialog.Size = New Size(140, 26) : Me.btnEndDialog.Text = "End Dialog"
+        Me.btnOnlineAktualisieren.Location = New Point(10, 72) : Me.btnOnlineAktualisieren.Size = New Size(140, 26) : Me.btnOnlineAktualisieren.Text = "Online Aktualisieren"
+        Me.btnBeginDialog.Location = New Point(10, 104) : Me.btnBeginDialog.Size = New Size(140, 26) : Me.btnBeginDialog.Text = "Begin Dialog"
+        Me.btnNeuerKontakt.Location = New Point(10, 136) : Me.btnNeuerKontakt.Size = New Size(140, 26) : Me.btnNeuerKontakt.Text = "Neuer Kontakt"
+        Me.btnDiensteHBCIMonitor.Location = New Point(10, 168) : Me.btnDiensteHBCIMonitor.Size = New Size(140, 26) : Me.btnDiensteHBCIMonitor.Text = "Dienste HBCI Monitor"
+        Me.btnDiensteDruckereinrichtung.Location = New Point(10, 200) : Me.btnDiensteDruckereinrichtung.Size = New Size(140, 26) : Me.btnDiensteDruckereinrichtung.Text = "Dienste Druckereinrichtung"
+        Me.btnDiensteDrucken.Location = New Point(10, 232) : Me.btnDiensteDrucken.Size = New Size(140, 26) : Me.btnDiensteDrucken.Text = "Dienste Drucken"
+        Me.btnDiensteDatenbank.Location = New Point(10, 264) : Me.btnDiensteDatenbank.Size = New Size(140, 26) : Me.btnDiensteDatenbank.Text = "Dienste Datenbank"
+        Me.btnDiensteNeuerKontakt.Location = New Point(10, 296) : Me.btnDiensteNeuerKontakt.Size = New Size(140, 26) : Me.btnDiensteNeuerKontakt.Text = "Dienste Neuer Kontakt"
+        Me.btnDiensteVerwaltung.Location = New Point(10, 328) : Me.btnDiensteVerwaltung.Size = New Size(140, 26) : Me.btnDiensteVerwaltung.Text = "Dienste Verwaltung"
+        Me.btnDiensteBankkontenVerwalten.Location = New Point(10, 360) : Me.btnDiensteBankkontenVerwalten.Size = New Size(140, 26) : Me.btnDiensteBankkontenVerwalten.Text = "Dienste Bankkonten Verwalten"
+        Me.SplitContainer1.Panel2.Controls.AddRange(New Control() {Me.Panel2})
+        Me.Panel2.Location = New Point(10, 8) : Me.Panel2.Size = New Size(770, 500)
+        Me.Panel2.Controls.AddRange(New Control() {Me.LvKontouebersicht, Me.LwAusstehendeUeberweisungen, Me.lbProtokoll})
+        Me.LvKontouebersicht.Location = New Point(10, 8) : Me.LvKontouebersicht.Size = New Size(750, 160)
+        Me.LwAusstehendeUeberweisungen.Location = New Point(10, 174) : Me.LwAusstehendeUeberweisungen.Size = New Size(750, 160)
+        Me.lbProtokoll.Location = New Point(10, 340) : Me.lbProtokoll.Size = New Size(750, 140)
+        Me.panBBAN.Controls.AddRange(New Control() {Me.txtBLZAuftraggeber, Me.cboKontoAuftraggeber, Me.txtEmpfaengerKontoNr, Me.txtEmpfaengerBLZ})
+        Me.txtBLZAuftraggeber.Location = New Point(10, 8) : Me.txtBLZAuftraggeber.Size = New Size(200, 20)
+        Me.cboKontoAuftraggeber.Location = New Point(216, 8) : Me.cboKontoAuftraggeber.Size = New Size(200, 21)
+        Me.txtEmpfaengerKontoNr.Location = New Point(10, 35) : Me.txtEmpfaengerKontoNr.Size = New Size(200, 20)
+        Me.txtEmpfaengerBLZ.Location = New Point(216, 35) : Me.txtEmpfaengerBLZ.Size = New Size(200, 20)
+        Me.panIBAN.Controls.AddRange(New Control() {Me.cboAuftraggeber_IBAN, Me.btnAuftraggeber_IBAN, Me.cboAuftraggeber_BIC, Me.Label21, Me.Label23, Me.cboEmpfaengerZielland, Me.txtEmpfaengerIBAN, Me.txtEmpfaengerBIC, Me.btnBICEmpfaenger, Me.Label9, Me.Label7, Me.Label6})
+        Me.cboAuftraggeber_IBAN.Location = New Point(10, 8) : Me.cboAuftraggeber_IBAN.Size = New Size(200, 21)
+        Me.btnAuftraggeber_IBAN.Location = New Point(216, 8) : Me.btnAuftraggeber_IBAN.Size = New Size(120, 26) : Me.btnAuftraggeber_IBAN.Text = "Auftraggeber IBAN"
+        Me.cboAuftraggeber_BIC.Location = New Point(342, 8) : Me.cboAuftraggeber_BIC.Size = New Size(200, 21)
+        Me.Label21.Location = New Point(548, 8) : Me.Label21.Size = New Size(100, 20)
+        Me.Label23.Location = New Point(654, 8) : Me.Label23.Size = New Size(100, 20)
+        Me.cboEmpfaengerZielland.Location = New Point(10, 40) : Me.cboEmpfaengerZielland.Size = New Size(200, 21)
+        Me.txtEmpfaengerIBAN.Location = New Point(216, 40) : Me.txtEmpfaengerIBAN.Size = New Size(200, 20)
+        Me.txtEmpfaengerBIC.Location = New Point(422, 40) : Me.txtEmpfaengerBIC.Size = New Size(200, 20)
+        Me.btnBICEmpfaenger.Location = New Point(628, 40) : Me.btnBICEmpfaenger.Size = New Size(120, 26) : Me.btnBICEmpfaenger.Text = "BIC Empfänger"
+        Me.Label9.Location = New Point(10, 72) : Me.Label9.Size = New Size(100, 20)
+        Me.Label7.Location = New Point(116, 72) : Me.Label7.Size = New Size(100, 20)
+        Me.Label6.Location = New Point(222, 72) : Me.Label6.Size = New Size(100, 20)
+        Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse})
+        Me.txtEmpfaenger.Location = New Point(10, 8) : Me.txtEmpfaenger.Size = New Size(200, 20)
+        Me.txtEmpfaengerKreditInstitut.Location = New Point(216, 8) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
+        Me.befehl8.Location = New Point(422, 8) : Me.befehl8.Size = New Size(120, 26) : Me.befehl8.Text = "Befehl 8"
+        Me.Command2.Location = New Point(548, 8) : Me.Command2.Size = New Size(120, 26) : Me.Command2.Text = "Command 2"
+        Me.LbLAdresse.Location = New Point(10, 40) : Me.LbLAdresse.Size = New Size(400, 20)
+        Me.PagDokument.Controls.AddRange(New Control() {Me.TxtTitel, Me.TxtLink, Me.BtnLink, Me.TxtBeschreibung, Me.BtnDokumentHinzufuegen, Me.BtnDokumentSave, Me.BtnDokumentAnsehen, Me.LblPfad, Me.Label8, Me.Label10, Me.Label11})
+        Me.TxtTitel.Location = New Point(6, 6) : Me.TxtTitel.Size = New Size(200, 20)
+        Me.TxtLink.Location = New Point(6, 32) : Me.TxtLink.Size = New Size(200, 20)
+        Me.BtnLink.Location = New Point(212, 32) : Me.BtnLink.Size = New Size(90, 23) : Me.BtnLink.Text = "Link"
+        Me.TxtBeschreibung.Location = New Point(6, 61) : Me.TxtBeschreibung.Size = New Size(200, 20)
+        Me.BtnDokumentHinzufuegen.Location = New Point(6, 87) : Me.BtnDokumentHinzufuegen.Size = New Size(120, 26) : Me.BtnDokumentHinzufuegen.Text = "Dokument Hinzufügen"
+        Me.BtnDokumentSave.Location = New Point(132, 87) : Me.BtnDokumentSave.Size = New Size(120, 26) : Me.BtnDokumentSave.Text = "Dokument Save"
+        Me.BtnDokumentAnsehen.Location = New Point(6, 119) : Me.BtnDokumentAnsehen.Size = New Size(120, 26) : Me.BtnDokumentAnsehen.Text = "Dokument Ansehen"
+        Me.LblPfad.Location = New Point(132, 119) : Me.LblPfad.Size = New Size(100, 20)
+        Me.Label8.Location = New Point(6, 151) : Me.Label8.Size = New Size(100, 20)
+        Me.Label10.Location = New Point(112, 151) : Me.Label10.Size = New Size(100, 20)
+        Me.Label11.Location = New Point(218, 151) : Me.Label11.Size = New Size(100, 20)
+        Me.PagKostenverteilung.Controls.AddRange(New Control() {Me.CbKostenart, Me.CbAusgabeArt, Me.CbObjekt, Me.Label19, Me.Label26, Me.Label27})
+        Me.CbKostenart.Location = New Point(6, 6) : Me.CbKostenart.Size = New Size(200, 21)
+        Me.CbAusgabeArt.Location = New Point(6, 33) : Me.CbAusgabeArt.Size = New Size(200, 21)
+        Me.CbObjekt.Location = New Point(6, 60) : Me.CbObjekt.Size = New Size(200, 21)
+        Me.Label19.Location = New Point(6, 87) : Me.Label19.Size = New Size(100, 20)
+        Me.Label26.Location = New Point(112, 87) : Me.Label26.Size = New Size(100, 20)
+        Me.Label27.Location = New Point(218, 87) : Me.Label27.Size = New Size(100, 20)
+        Me.PagSteuern.Controls.AddRange(New Control() {Me.ChkSteuerrelevanz, Me.CboSteuerrelevanzKategorie})
+        Me.ChkSteuerrelevanz.Location = New Point(6, 6) : Me.ChkSteuerrelevanz.Size = New Size(200, 20) : Me.ChkSteuerrelevanz.Text = "Steuerrelevanz"
+        Me.CboSteuerrelevanzKategorie.Location = New Point(6, 32) : Me.CboSteuerrelevanzKategorie.Size = New Size(200, 21)
+        Me.GroupBox2.Controls.AddRange(New Control() {Me.HBCI_Version5, Me.HBCI_Version4, Me.HBCI_Version0, Me.HBCI_Version1, Me.HBCI_Version3, Me.HBCI_Version2})
+        Me.HBCI_Version5.Location = New Point(8, 20) : Me.HBCI_Version5.Size = New Size(160, 20) : Me.HBCI_Version5.Text = "HBCI Version 5"
+        Me.HBCI_Version4.Location = New Point(8, 46) : Me.HBCI_Version4.Size = New Size(160, 20) : Me.HBCI_Version4.Text = "HBCI Version 4"
+        Me.HBCI_Version0.Location = New Point(8, 72) : Me.HBCI_Version0.Size = New Size(160, 20) : Me.HBCI_Version0.Text = "HBCI Version 0"
+        Me.HBCI_Version1.Location = New Point(8, 98) : Me.HBCI_Version1.Size = New Size(160, 20) : Me.HBCI_Version1.Text = "HBCI Version 1"
+        Me.HBCI_Version3.Location = New Point(8, 124) : Me.HBCI_Version3.Size = New Size(160, 20) : Me.HBCI_Version3.Text = "HBCI Version 3"
+        Me.HBCI_Version2.Location = New Point(8, 150) : Me.HBCI_Version2.Size = New Size(160, 20) : Me.HBCI_Version2.Text = "HBCI Version 2"
+        Me.Picture4.Controls.AddRange(New Control() {Me.HBCI_Sprache0, Me.HBCI_Sprache1, Me.HBCI_Sprache3, Me.HBCI_Sprache2})
+        Me.HBCI_Sprache0.Location = New Point(8, 20) : Me.HBCI_Sprache0.Size = New Size(160, 20) : Me.HBCI_Sprache0.Text = "HBCI Sprache 0"
+        Me.HBCI_Sprache1.Location = New Point(8, 46) : Me.HBCI_Sprache1.Size = New Size(160, 20) : Me.HBCI_Sprache1.Text = "HBCI Sprache 1"
+        Me.HBCI_Sprache3.Location = New Point(8, 72) : Me.HBCI_Sprache3.Size = New Size(160, 20) : Me.HBCI_Sprache3.Text = "HBCI Sprache 3"
+        Me.HBCI_Sprache2.Location = New Point(8, 98) : Me.HBCI_Sprache2.Size = New Size(160, 20) : Me.HBCI_Sprache2.Text = "HBCI Sprache 2"
+        Me.GroupBox1.Controls.AddRange(New Control() {Me.ChkHBCI_HKKAZ, Me.ChkHBCI_HKWPD, Me.ChkHBCI_HKCCM, Me.ChkHBCI_HKSAL, Me.ChkHBCI_HKCAN, Me.ChkHBCI_HKKAN})
+        Me.ChkHBCI_HKKAZ.Location = New Point(8, 20) : Me.ChkHBCI_HKKAZ.Size = New Size(200, 20) : Me.ChkHBCI_HKKAZ.Text = "HBCI HKKAZ"
+        Me.ChkHBCI_HKWPD.Location = New Point(8, 46) : Me.ChkHBCI_HKWPD.Size = New Size(200, 20) : Me.ChkHBCI_HKWPD.Text = "HBCI HKWPD"
+        Me.ChkHBCI_HKCCM.Location = New Point(8, 72) : Me.ChkHBCI_HKCCM.Size = New Size(200, 20) : Me.ChkHBCI_HKCCM.Text = "HBCI HKCCM"
+        Me.ChkHBCI_HKSAL.Location = New Point(8, 98) : Me.ChkHBCI_HKSAL.Size = New Size(200, 20) : Me.ChkHBCI_HKSAL.Text = "HBCI HKSAL"
+        Me.ChkHBCI_HKCAN.Location = New Point(8, 124) : Me.ChkHBCI_HKCAN.Size = New Size(200, 20) : Me.ChkHBCI_HKCAN.Text = "HBCI HKCAN"
+        Me.ChkHBCI_HKKAN.Location = New Point(8, 150) : Me.ChkHBCI_HKKAN.Size = New Size(200, 20) : Me.ChkHBCI_HKKAN.Text = "HBCI HKKAN"
+        Me.PanDTA.Controls.AddRange(New Control() {Me.lblTitelDTA2, Me.Label44})
+        Me.lblTitelDTA2.Location = New Point(10, 8) : Me.lblTitelDTA2.Size = New Size(460, 24) : Me.lblTitelDTA2.Text = "DTA2"
+        Me.Label44.Location = New Point(10, 38) : Me.Label44.Size = New Size(100, 20)
+        Me.PanDrucken.Controls.AddRange(New Control() {Me.lblTitelDrucken, Me.Label45})
+        Me.lblTitelDrucken.Location = New Point(10, 8) : Me.lblTitelDrucken.Size = New Size(460, 24) : Me.lblTitelDrucken.Text = "Drucken"
+        Me.Label45.Location = New Point(10, 38) : Me.Label45.Size = New Size(100, 20)
+        Me.Panel3.Controls.AddRange(New Control() {Me.Button2})
+        Me.Button2.Location = New Point(10, 8) : Me.Button2.Size = New Size(120, 26) : Me.Button2.Text = "Button 2"
+        Me.LvUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15}) : Me.LvUeberweisungen.View = View.Details
+        Me.LvDurchzufuehrendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20, Me.ColumnHeader21, Me.ColumnHeader22, Me.ColumnHeader23, Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36}) : Me.LvDurchzufuehrendeUeberweisungen.View = View.Details
+        Me.LvKontouebersicht.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42}) : Me.LvKontouebersicht.View = View.Details
+        Me.LwAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45}) : Me.LwAusstehendeUeberweisungen.View = View.Details
+        Me.LvAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader46, Me.ColumnHeader47}) : Me.LvAusstehendeUeberweisungen.View = View.Details
+        Me.LvProtokoll.Columns.AddRange(New ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll}) : Me.LvProtokoll.View = View.Details
         Me.Controls.AddRange(New Control() {Me.PanUeberweisung, Me.PanUebersichtstabelle, Me.PanDauerauftrag, Me.PanLetzterKontoauszug,
                                             Me.PanDurchzufUeberweisungen, Me.Modul_Anzeige7_DTA, Me.PanOnline, Me.PanDatenbank,
                                             Me.PanVerbindungAufbauen, Me.PanKontoauszug, Me.PanUebersicht, Me.PanDepotauszug,

@@ -31,8 +31,33 @@ namespace BankingApplicationComponents
             set { m_Options[sOptionName] = value; }
         }
 
-        // No control panel here: the contacts are managed through the wizard.
-        public void RunContactsCPL() { }
+        /// <summary>The contacts' control panel: lists the contacts of the run with their accounts;
+        /// "Neuer Kontakt" creates one through the contact wizard.</summary>
+        public void RunContactsCPL()
+        {
+            using (var form = new System.Windows.Forms.Form { Text = "Homebanking-Kontakte", ClientSize = new System.Drawing.Size(460, 300) })
+            {
+                var list = new System.Windows.Forms.ListBox { Location = new System.Drawing.Point(10, 10), Size = new System.Drawing.Size(440, 240) };
+                var create = new System.Windows.Forms.Button { Text = "Neuer Kontakt", Location = new System.Drawing.Point(10, 262), Size = new System.Drawing.Size(120, 26) };
+                var close = new System.Windows.Forms.Button { Text = "Schließen", Location = new System.Drawing.Point(330, 262), Size = new System.Drawing.Size(120, 26), DialogResult = System.Windows.Forms.DialogResult.Cancel };
+                Action fill = () =>
+                {
+                    list.Items.Clear();
+                    lock (Contacts)
+                        foreach (BACContactStandIn contact in Contacts)
+                        {
+                            list.Items.Add(contact.BankCode + " / " + contact.UserID);
+                            foreach (BACAccountClass account in contact.Accounts)
+                                list.Items.Add("    Konto " + account.AccountNumber + " " + account.IBAN);
+                        }
+                };
+                create.Click += (sender, e) => { RunNewContactWizardEx(""); fill(); };
+                fill();
+                form.Controls.AddRange(new System.Windows.Forms.Control[] { list, create, close });
+                form.CancelButton = close;
+                form.ShowDialog();
+            }
+        }
         public IBACCustomer RunNewContactWizard() => RunNewContactWizardEx("");
 
         /// <summary>Asks for bank code, user ID and one account; an empty answer cancels.</summary>
