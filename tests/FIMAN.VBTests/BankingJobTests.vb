@@ -90,20 +90,45 @@ Public Class BankingJobTests
         Assert.Equal("kunde1", F.txtCustomerID.Text)
         Assert.False(F.btnBeginDialog.Enabled)               ' demo: no online dialog
 
-        ' Start-Tab: form, new, fill in, add
+        ' Start-Tab: form (its fields shown), new, fill in, add; twice
         Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Formular)
-        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Neu)
-        F.cboKreditinstitutAuftraggeber.SelectedIndex = 0
-        Assert.Equal("HBCI:" & BankMandant.HBCI_Konto, F.cboVerfahren.Text)
-        F.txtEmpfaenger.Text = "Max Muster"
-        F.txtEmpfaengerIBAN.Text = "DE89370400440532013000"
-        F.txtBetrag.Text = "12,50"
-        F.txtVerw1.Text = "Miete"
-        F.Währung.Text = "EUR"
-        F.chkTransaktionDurchfuehren.Checked = True
-        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Assert.True(F.txtBetrag.Visible AndAlso F.txtBetrag.FindForm() Is F)
+        For Each Betrag In {"12,50", "10,00"}
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Neu)
+            F.cboKreditinstitutAuftraggeber.SelectedIndex = 0
+            Assert.Equal("HBCI:" & BankMandant.HBCI_Konto, F.cboVerfahren.Text)
+            F.txtEmpfaenger.Text = "Max Muster"
+            F.txtEmpfaengerIBAN.Text = "DE89370400440532013000"
+            F.txtBetrag.Text = Betrag
+            F.txtVerw1.Text = "Miete"
+            F.Währung.Text = "EUR"
+            F.chkTransaktionDurchfuehren.Checked = True
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Next
+        Assert.Equal(2, F.LvUeberweisungen.Items.Count)
+
+        ' The second one picked in the list and deleted (its question answered "Ja"), the first
+        ' picked and changed.
+        Dim Waehlen = Sub(Nr As Integer)
+                          F.LvUeberweisungen.Items.Cast(Of ListViewItem).First(Function(i) CInt(i.Tag) = Nr).Selected = True
+                          GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.LvUeberweisungen, {EventArgs.Empty})
+                      End Sub
+        Dim Ja As New Timer With {.Interval = 200}
+        AddHandler Ja.Tick, Sub()
+                                For Each Fo As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                    Fo.Controls.OfType(Of Button).First(Function(b) b.Text.Contains("Ja") OrElse b.Text.Contains("Yes")).PerformClick()
+                                Next
+                            End Sub
+        Waehlen(FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Last().NR)
+        Ja.Start()
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Loeschen)
+        Ja.Stop()
+        Waehlen(FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single().NR)
+        Assert.Equal("12,50", F.txtBetrag.Text)
+        F.txtBetrag.Text = "15,00"
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Aendern)
         Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single()
-        Assert.Equal(12.5, Auftrag.BETRAG)
+        Assert.Equal(15.0, Auftrag.BETRAG)
         Assert.True(Auftrag.AUSFUEHREN_HBCI)
         Assert.Equal(1, F.LvUeberweisungen.Items.Count)
 
@@ -133,9 +158,19 @@ Public Class BankingJobTests
         ModulAufrufe.Aufrufen_DDBAC_Check()
         Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(Nothing)
         Assert.False(Offen("HBCI_Monitor") OrElse Offen("DDBAC_Check") OrElse Offen("Überweisungs_Datenbank"))
-        ' The homebanking contacts go to the component's control panel.
+        ' The homebanking contacts go to the component's contacts panel, which lists the contact.
+        Dim Gelistet As String = ""
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fo As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Text = "Homebanking-Kontakte").ToList()
+                                     Gelistet = String.Join("|", Fo.Controls.OfType(Of ListBox).Single().Items.Cast(Of String))
+                                     Fo.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
         Ueberweisungs_Modul.DDBACKontakte_aufrufen()
-        Assert.NotNull(HBCINet.BAC.Banking)
+        Uhr.Stop()
+        Assert.Contains("10020030 / kunde1", Gelistet)
     End Sub
 
     <Fact>
