@@ -1502,7 +1502,7 @@ Friend Module Ueberweisungs_Modul
                         PrintLine(LInt_Datei, "00000000")
 
                         PrintLine(LInt_Datei, Check_Zeichen(LeftS(T_STAMMDATEN.name1 & Space(27), 27)))
-                        PrintLine(LInt_Datei, Format(Now, "DDMMYY"))
+                        PrintLine(LInt_Datei, Format(Now, "ddMMyy"))
                         PrintLine(LInt_Datei, "    ")
 
                         ' The account number is padded with zeros to 10 characters in the same
