@@ -1467,10 +1467,9 @@ Friend Module Ueberweisungs_Modul
 
                         FileClose(LInt_Datei)
 
-                        ' Only the first two characters of the drive setting are used, e.g. "A:"
-                        ' from "A:\". The file DTAUS0 is created there. OpenMode.Output empties
-                        ' any existing file.
-                        FileOpen(LInt_Datei, Helper.QualifyPath(LeftS(GStr_DTA_LW, 2)) & MCStr_Überweisungs_Datei, OpenMode.Output, OpenAccess.Write)
+                        ' The drive setting is a drive ("A:\") or a folder path. The file DTAUS0 is
+                        ' created there. OpenMode.Output empties any existing file.
+                        FileOpen(LInt_Datei, Helper.QualifyPath(GStr_DTA_LW) & MCStr_Überweisungs_Datei, OpenMode.Output, OpenAccess.Write)
 
                         Lock(LInt_Datei)
 
@@ -1503,7 +1502,7 @@ Friend Module Ueberweisungs_Modul
                         PrintLine(LInt_Datei, "00000000")
 
                         PrintLine(LInt_Datei, Check_Zeichen(LeftS(T_STAMMDATEN.name1 & Space(27), 27)))
-                        PrintLine(LInt_Datei, Format(Now, "DDMMYY"))
+                        PrintLine(LInt_Datei, Format(Now, "ddMMyy"))
                         PrintLine(LInt_Datei, "    ")
 
                         ' The account number is padded with zeros to 10 characters in the same
