@@ -1,3 +1,4 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()>
 Partial Class Buchen_EingabePrivat
     Inherits System.Windows.Forms.Form
 

@@ -415,6 +415,11 @@ Partial Module FIBU_Modul
                 ElseIf FIMANParameter.GInt_Menues_anzeigen_FIBU_Nutzung = 1 Then
                     KontenArten_Gewerblich()
                 End If
+                Kontenarten_speichern(FIMANParameter.GStr_BuchungsJahr)
+                For LInt_Klasse As Integer = 0 To 9
+                    FIMANKontenplan.KontoDB = KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, FIMANParameter.GStr_BuchungsJahr, LInt_Klasse, FIMANDatenbank.GSQLServer)
+                Next
+                KontenplanDatenbank_speichern_komplett_neu(FIMANParameter.GStr_BuchungsJahr, FIMANDatenbank.GSQLServer)
                 ' ------------------------------------------------------
 
                 HelperModul.Info_Zeile("INFO", "Eröffnungsbilanz-Konten anlegen", "", False)
@@ -424,7 +429,7 @@ Partial Module FIBU_Modul
 
                 GInt_AbSchluss = 2 ' egal, nur zur Abklärung
                 ' Saves the year with the server opened above, before the access codes are saved.
-                BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, False, FIMANDatenbank.GSQLServer)
+                BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, True, FIMANDatenbank.GSQLServer)
 
                 Zugriffe_Modul.Code_Save()
 

@@ -544,7 +544,7 @@ Partial Public Class Mandanten_Auswahl
     End Sub
     Private Sub Buchungsjahre_Click()
 
-        If LbBuchungsjahre.SelectedIndex > 0 Then
+        If LbBuchungsjahre.SelectedIndex >= 0 Then
 
             Try
                 ' The list text is converted to a number on assignment. A non-numeric entry ends

@@ -231,7 +231,7 @@ namespace FIMAN
             GStr_Bankleitzahlen_Pfad,
             GStr_Bankleitzahlen_Datei;
         public static string
-            GStr_Standard_Datei;
+            GStr_Standard_Datei = "FIMAN";
 
 
         public static bool

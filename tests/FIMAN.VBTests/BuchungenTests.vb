@@ -2,31 +2,28 @@ Imports System.IO
 Imports FIMAN
 Imports System.Collections.Generic
 
-' A test client with a small chart of accounts, entered through the program's own routine.
+' A test client with a small chart of accounts, entered through the program's own screen (Neues Konto,
+' the assistant Neues_Konto_Ass as the Haushaltsbuch opens it).
 Public Class BuchungsMandant
     Inherits TestMandant
 
     Public Sub New()
-        For Zeile = 0 To 330
-            For Klasse = 0 To 9
-                FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = "", .Namen1 = ""}
-            Next
-        Next
-        Konto(0, 1, "1000", "Kasse")
-        Konto(1, 1, "1200", "Bank")
-        Konto(0, 4, "4210", "Miete")
-        Konto(0, 8, "8400", "Erloese")
-        ' as the program's start and the loading of a booking year set them
-        FIBU_Global.Main_Grundwerte_Festlegung_Programm()
-        FIBU_Global.Main_Grundwerte_Festlegung_FIBU()
-        Zugriffe_Modul.User_Grundanlage()
+        Konto(1, "1000", "Kasse")
+        Konto(1, "1200", "Bank")
+        Konto(4, "4210", "Miete")
+        Konto(8, "8400", "Erloese")
         FIMANParameter.GBoo_Info_Zeile_Log = True
     End Sub
 
-    Private Shared Sub Konto(Zeile As Integer, Klasse As Integer, Nummer As String, Name As String)
-        FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = Nummer, .Kurzzeichen = Name, .Namen1 = Name, .Konto_belegt = 1, .Klasse = Klasse}
-        FIMANKontenplan.DBpruefen(Zeile, Klasse)
-        FIBU_Modul.KontenplanDatenbank_hinzufuegen("2024", Zeile, Klasse, FIMANDatenbank.GSQLServer)
+    Friend Shared Sub Konto(Klasse As Integer, Nummer As String, Name As String)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
+        FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim N = FIMAN.My.MyProject.Forms.Neues_Konto_Ass
+        N.txtKontoNummer.Text = Nummer : N.txtKurzzeichen.Text = Name : N.Text3.Text = Name : N.cboKontenklasse.SelectedIndex = Klasse
+        ' its button "Konto anlegen"
+        GetType(Neues_Konto_Ass).GetMethod("Command5_Click", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(N, {N.Command5, EventArgs.Empty})
     End Sub
 
     ' Errors the program reported (its error log in the client folder).

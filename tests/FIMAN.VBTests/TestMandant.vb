@@ -1,12 +1,15 @@
 Imports System.IO
+Imports System.Windows.Forms
 Imports FIMAN
 
 ' The program keeps its current client and database in shared fields: test classes run one after another.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' A new client (Mandant) in a temporary folder, with its SQL Server Compact database created as the
-' database wizard creates it, and set as the program's current client and database. Test classes
-' share one per class (IClassFixture).
+' A new client (Mandant) in a temporary folder, made through the program's own routines: registered
+' and created as the client assistant does it, its SQL Server Compact database created and stored as
+' the database wizard does it, its booking year 2024 created by Jahr_Anlegen2 as Mandanten Auswahl's
+' Anlegen does it (profile kept, system accounts entered) and its opening balance closed on the
+' opening balance screen. Test classes share one per class (IClassFixture).
 Public Class TestMandant
     Implements IDisposable
 
@@ -17,13 +20,54 @@ Public Class TestMandant
     Public Sub New()
         Verzeichnis = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
         Directory.CreateDirectory(Verzeichnis)
-        Server = New SQLDatenbank With {.SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, .Zugriffsart = ENUM_DB.SQLCompact, .DateiPfad = Verzeichnis, .Dateiname = "FIMAN"}
         Mandant = New FIMANMandant With {.Name = "Test", .Datenpfad = Verzeichnis, .Boot_EigeneDateien = Verzeichnis, .ProgrammName = "FIMANTest", .ProgrammNameZusatz = ""}
-        FIMANDatenbank.Create_DB_SQLCompact(Verzeichnis, "FIMAN", Server)
-        FIMANCreateDatenbank.Datenbank_Check(Server, True, "24.04.22.2061", "Test", Mandant, "2024")
-        FIMANDatenbank.GSQLServer = Server
         FIMANMandant.GMandant = Mandant
-        FIMANParameter.GStr_BuchungsJahr = "2024"
+        ' as the program's start sets them
+        FIBU_Global.Main_Grundwerte_Festlegung_Programm()
+        Zugriffe_Modul.User_Grundanlage()
+
+        FIMANMandant.GInt_Mandanten_NR = 1
+        FIMANMandant.MandantListe(1) = New Mandant_Stamm With {.MANDANTEN_NAME = "Test", .MANDANTEN_PFAD = Verzeichnis}
+        FIMANMandant.Mandant_speichern(FIMANMandant.MandantListe(1), 1)
+        FIMANMandant.Mandant_Anlegen(1)
+        FIMANMandant.GStr_Mandant_Name = "Test"
+
+        Server = New SQLDatenbank With {.SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, .Zugriffsart = ENUM_DB.SQLCompact, .DateiPfad = Verzeichnis & "Test/", .Dateiname = "FIMAN"}
+        FIMANDatenbank.GSQLServer = Server
+        FIMAN_DB.FiBu_DatenbankAnlegen_Compact(Server.DateiPfad, "FIMAN")
+        FIMANParameter.Parameter_Datenbanken_speichern(Server, Nothing)
+
+        FIMANMandant.GStr_Mandanten_Anlegen_Jahr = "2024"
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, AddressOf Dialog_beantworten
+        Uhr.Start()
+        FIBU_Modul.Jahr_Anlegen2("2024", True, New ListView, True)
+        FIMAN.My.MyProject.Forms.Eröffnungsbilanz_Buchen.EBK_abschließen_Ribbon()
+        Uhr.Stop()
+    End Sub
+
+    ' Answers the dialogs of a new year as a user does: the profile is kept, the system accounts are
+    ' entered and saved (OK, then "Ja"), and every question is answered "Ja".
+    Private Shared Sub Dialog_beantworten(sender As Object, e As EventArgs)
+        For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not Fo.Modal Then Continue For
+            If Fo.GetType().Name = "MessageBoxForm" Then
+                Fo.DialogResult = DialogResult.Yes
+            ElseIf TypeOf Fo Is Systemkonten_festlegen AndAlso Fo.Tag Is Nothing Then
+                Fo.Tag = "eingetragen"
+                Dim S = CType(Fo, Systemkonten_festlegen)
+                S.Text4.Text = "9000" : S.Text5.Text = "EBK" : S.Text20.Text = "0" : S.Text16.Text = "9"
+                S.Text3.Text = "9100" : S.Text6.Text = "GuV" : S.Text19.Text = "1" : S.Text15.Text = "9"
+                S.Text2.Text = "0800" : S.Text7.Text = "Eigenkapital" : S.Text18.Text = "0" : S.Text14.Text = "0"
+                S.Text1.Text = "9800" : S.Text8.Text = "SBK" : S.Text17.Text = "2" : S.Text13.Text = "9"
+                S.BeginInvoke(Sub()
+                                  S.btnOK.PerformClick()
+                                  S.Close()
+                              End Sub)
+            ElseIf TypeOf Fo IsNot Systemkonten_festlegen Then
+                Fo.Close()
+            End If
+        Next
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
