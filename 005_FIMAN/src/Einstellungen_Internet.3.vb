@@ -352,6 +352,7 @@ Partial Public Class Einstellungen_Internet
         PanNtvDe.Visible = False
         PanWaehrungsanbieterECB.Visible = False
         PanLeeway.Visible = False
+        PanDownloadYahooDe.Visible = False
 
     End Sub
 #End Region

@@ -67,6 +67,7 @@ Public Class Mail_Versand
         FIMANMail.GStr_eMail_Empfaenger = TxtEmpfaenger.Text
         FIMANMail.GBoo_eMail_SMTP_SSL = ChkSSL.Checked
         FIMANMail.GStr_eMail_SMTP = TxtSMTPServer.Text
+        FIMANMail.GStr_eMail_SMTP_Port = TxtSMTPPort.Text
         FIMANMail.GStr_eMail_Betreff = TxtBetreff.Text
         FIMANMail.GStr_eMail_Nachricht = RbInhalt.Text
 

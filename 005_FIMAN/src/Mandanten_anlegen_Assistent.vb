@@ -146,12 +146,9 @@ Public Class Mandanten_anlegen_Assistent
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
         PanBenutzerInformationen.Visible = False
-        PanAnlegenFertig.Visible = True
+        ' The booking-year step follows; its Button10 registers the client with the year in Text5.
+        PanBuchungsjahr.Visible = True
         Stammdaten_uebernehmen()
-        ' Calling Button10 directly registers the client as soon as the contact step is done. The
-        ' booking year is whatever Text5 holds at that moment, which is the designer value unless
-        ' changed.
-        Call Button10_Click(sender, e)
     End Sub
 
     Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click

@@ -8,7 +8,7 @@ Imports System.IO
 Public Class VerzeichnisseAuflisten
     Inherits UserControl
 
-    Private ReadOnly MTxt_Pfad As New TextBox With {.Dock = DockStyle.Top, .ReadOnly = True}
+    Private ReadOnly MTxt_Pfad As New TextBox With {.Dock = DockStyle.Top}
     Private ReadOnly MLst_Ordner As New ListBox With {.Dock = DockStyle.Fill, .IntegralHeight = False}
     Private MStr_Verzeichnis As String = ""
     Private MFor_FormArt As FormArt = FormArt.Standard
@@ -18,6 +18,8 @@ Public Class VerzeichnisseAuflisten
         Controls.Add(MTxt_Pfad)
         AddHandler MLst_Ordner.DoubleClick, AddressOf Ordner_oeffnen
         AddHandler MLst_Ordner.Click, Sub(s, e) OnClick(e)
+        ' A typed folder is taken when the box is left (e.g. by clicking Weiter).
+        AddHandler MTxt_Pfad.Leave, Sub(s, e) If MTxt_Pfad.Text <> MStr_Verzeichnis Then Verzeichnis = MTxt_Pfad.Text
     End Sub
 
     Public Property FormArt As FormArt
