@@ -55,7 +55,10 @@ Public Class Einstellungen_Währungen
     Inherits UserControl
 
     Public Sub New()
-        Dim LCtl As New Einstellungen_Euro With {.Dock = DockStyle.Fill}
+        Dim LCtl As New Einstellungen_Euro
+        ' Starts at the page's own size, so its anchored controls keep their places when the page is fitted.
+        Size = LCtl.Size
+        LCtl.Dock = DockStyle.Fill
         Controls.Add(LCtl)
     End Sub
 

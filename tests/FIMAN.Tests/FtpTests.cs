@@ -29,6 +29,14 @@ namespace FIMAN.Tests
             Assert.True(FIMANCreateDatenbank.Datenbank_Check(db, true, "24.04.22.2061", "Test", mandant, "2024"));
         }
 
+        // Without arguments the FTP program lets the user choose or create the client in the library's dialogs.
+        [Fact]
+        public void MandantenDialogeEntstehenAusIhrenRessourcen()
+        {
+            foreach (var typ in new[] { typeof(FIMANMandantenAuswaehlen), typeof(FIMANMandantenAnlegen), typeof(FIMANEinstellungDatenbank), typeof(FIMANEinstellungSQLServer) })
+                using ((System.Windows.Forms.Form)Activator.CreateInstance(typ)) { }
+        }
+
         [Fact]
         public void EinstellungenSpeichernUndAendern()
         {

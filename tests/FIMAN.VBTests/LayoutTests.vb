@@ -1,0 +1,62 @@
+Imports System.Reflection
+Imports FIMAN
+
+' Jobs that only the forms' layouts (.resx) make reachable: the command box in the main window's
+' status strip, the calculator's keys, the settings page area and the client assistant's steps.
+Public Class LayoutTests
+    Implements IClassFixture(Of TestMandant), IDisposable
+
+    Public Sub New(M As TestMandant)
+        Zugriffe_Modul.User_Grundanlage()
+        Programmfenster.Zeigen()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Programmfenster.Schliessen()
+    End Sub
+
+    <Fact>
+    Public Sub Befehlsfeld_oeffnet_Taschenrechner_der_ueber_seine_Tasten_12_plus_30_rechnet()
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        H.StatusStrip1.PerformLayout()
+        Assert.True(H.tssTextbox.Width >= 100, "Befehlsfeld " & H.tssTextbox.Width & " px breit")
+        H.tssTextbox.Text = "taschenrechner"
+        GetType(Hauptmenue_MDIForm).GetMethod("tssTextbox_KeyPress", BindingFlags.NonPublic Or BindingFlags.Instance).
+            Invoke(H, {H.tssTextbox, New KeyPressEventArgs(ChrW(13))})
+        Dim Rechner = Application.OpenForms.OfType(Of TaschenRechner)().Single()
+        For Each Taste In {"1", "2", "+", "3", "0", "="}
+            Rechner.Panel1.Controls.OfType(Of Button)().Single(Function(b) b.Text = Taste).PerformClick()
+        Next
+        Assert.Equal("42", Rechner.txtDisplay.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Einstellungen_Seite_Mail_passt_in_ihren_Bereich_und_speichert_den_SMTP_Port()
+        FIBU_Modul.Einstellungen_Allgemein_aufrufen()
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Mail", True).Single()
+        Dim Seite = E.conEinstellungen.Controls.OfType(Of Einstellungen_Mail)().Single()
+        Dim Speichern = Seite.Controls.OfType(Of Button)().Single()
+        Assert.True(Speichern.Bottom <= E.conEinstellungen.ClientSize.Height AndAlso Speichern.Right <= E.conEinstellungen.ClientSize.Width)
+        Seite.Controls.OfType(Of TextBox)().Last().Text = "2525"
+        Speichern.PerformClick()
+        FIMANMail.GStr_eMail_SMTP_Port = ""
+        FIMANMail.Parameter_eMail_laden(Nothing)
+        Assert.Equal("2525", FIMANMail.GStr_eMail_SMTP_Port)
+    End Sub
+
+    <Fact>
+    Public Sub Mandanten_Assistent_Weiter_erst_ab_4_Zeichen_und_Buchungsjahr_Schritt_vor_dem_Anlegen()
+        Dim A As New Mandanten_anlegen_Assistent
+        Assert.False(A.Button2.Enabled)
+        A.TextBox1.Text = "Muster"
+        Assert.True(A.Button2.Enabled)
+        A.Show()
+        A.Fenster_unsichtbar()
+        A.PanBenutzerInformationen.Visible = True
+        A.Button8.PerformClick()
+        Assert.True(A.PanBuchungsjahr.Visible)
+        A.Dispose()
+    End Sub
+
+End Class
