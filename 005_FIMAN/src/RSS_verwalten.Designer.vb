@@ -172,7 +172,7 @@ Partial Class RSS_verwalten
         '
         'TxtLink
         '
-        Me.TxtLink.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+        Me.TxtLink.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.TxtLink.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.TxtLink.Location = New System.Drawing.Point(118, 590)
@@ -184,6 +184,7 @@ Partial Class RSS_verwalten
         'TxtAnbieter
         '
         Me.TxtAnbieter.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TxtAnbieter.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.TxtAnbieter.Location = New System.Drawing.Point(118, 538)
         Me.TxtAnbieter.MaxLength = 40
         Me.TxtAnbieter.Name = "TxtAnbieter"
@@ -193,6 +194,7 @@ Partial Class RSS_verwalten
         'Label2
         '
         Me.Label2.AutoSize = True
+        Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label2.Location = New System.Drawing.Point(15, 600)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(38, 20)
@@ -202,6 +204,7 @@ Partial Class RSS_verwalten
         'Label1
         '
         Me.Label1.AutoSize = True
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label1.Location = New System.Drawing.Point(15, 548)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(69, 20)
