@@ -55,7 +55,29 @@ Public Class Grafik_Bilanzverhältnisse
         ' on.
         pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         Call HelperModul.Info_Zeile("DEBUG", "--- Bilanz-Verhältnisse wurde aufgerufen ---", "", False)
+        Call Bilanz_ermitteln()
         Call Grafik_Anzeige_Bilanz()
+    End Sub
+
+    ''' <summary>
+    ''' Fills what the charts read from the balances of the booking year (SBK_Modul): T_Bilanz(1..n,
+    ''' 0/1/2) with the asset, liability and profit-and-loss accounts and their counts, the asset
+    ''' total (soll balance), the liability total (haben balance), expenses (soll) and income (haben).
+    ''' </summary>
+    Private Sub Bilanz_ermitteln()
+        GDou_Bilanz_Aktiv = 0 : GDou_Bilanz_Passiv = 0 : GDou_Bilanz_Aufwand = 0 : GDou_Bilanz_Ertrag = 0
+        SBK_Modul.SBK_Load(GStr_Datenpfad_Buchungsjahr)
+        GInt_Sbk_AK_Anz = SBK_Modul.SBK_ermitteln(0)
+        GInt_Sbk_PA_Anz = SBK_Modul.SBK_ermitteln(1)
+        GInt_Guv_Anz = SBK_Modul.SBK_ermitteln(2)
+        For LInt_Seite As Integer = 0 To 2
+            For i As Integer = 1 To {GInt_Sbk_AK_Anz, GInt_Sbk_PA_Anz, GInt_Guv_Anz}(LInt_Seite)
+                T_Bilanz(i, LInt_Seite) = T_SBK_BILANZ(i, LInt_Seite)
+                If LInt_Seite = 0 Then GDou_Bilanz_Aktiv += T_Bilanz(i, 0).summe
+                If LInt_Seite = 1 Then GDou_Bilanz_Passiv -= T_Bilanz(i, 1).summe
+                If LInt_Seite = 2 Then GDou_Bilanz_Aufwand += T_Bilanz(i, 2).soll : GDou_Bilanz_Ertrag += T_Bilanz(i, 2).haben
+            Next
+        Next
     End Sub
 
     Public Sub Hilfe_Assistent()

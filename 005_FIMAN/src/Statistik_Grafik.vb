@@ -343,8 +343,8 @@ Public Class Statistik_Grafik
             ' -------------------------------------------------------------------------------------
 
             If MDou_Max > 0 Then
-                ' Index a is plotted at the OA date aa + (a - 1), so index 1 is 1 January and
-                ' index 32 is 1 February.
+                ' Index a is the slot (month-1)*31+day of Kontolesen, so index 1 is 1 January and
+                ' index 32 is 1 February; its label is that day and month.
                 aa = DateValue("01.01." & GStr_BuchungsJahr).ToOADate
 
 
@@ -380,7 +380,7 @@ Public Class Statistik_Grafik
 
                     ' The x value is a formatted date string, so the axis shows dd.MM.yyyy labels
                     ' and points follow loop order.
-                    ChChart.Series("Summe").Points.AddXY(Format(Date.FromOADate(aa + (a - 1)), "dd.MM.yyyy"), GT_Tageswerte(a).SUMME)
+                    ChChart.Series("Summe").Points.AddXY(Format((a - 1) Mod 31 + 1, "00") & "." & Format((a - 1) \ 31 + 1, "00") & "." & Format(Date.FromOADate(aa), "yyyy"), GT_Tageswerte(a).SUMME)
                     LInt_Aa = LInt_Aa + 1
                 Next
             Else

@@ -155,7 +155,27 @@ Public Class AuswertungenTests
         ' one point per day slot; the day sums keep 31 slots a month (10 March is slot 72)
         Assert.Equal(371, Punkte.Count)
         Assert.Equal({0.0, 1000.0, 1000.0, 800.0, 800.0}, {Punkte(13).YValues(0), Punkte(14).YValues(0), Punkte(70).YValues(0), Punkte(71).YValues(0), Punkte(370).YValues(0)})
-        Assert.Equal("15.01.2024", Punkte(14).AxisLabel)
+        Assert.Equal({"15.01.2024", "10.03.2024"}, {Punkte(14).AxisLabel, Punkte(71).AxisLabel})
+    End Sub
+
+    ' Bilanzverhältnisse ("bilanzverhaeltnisse"): expenses 300 (4210) and income 1000 (8400); the
+    ' balance accounts hold the profit of 700 (cash 800, bank -100), assets less liabilities.
+    <Fact>
+    Public Sub Bilanzverhaeltnisse_zeigen_Bilanz_und_GuV()
+        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            ModulAufrufe.Aufrufen_Grafik_Bilanzverhältnisse()
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+        ' the GuV tab draws its chart when clicked
+        F.Grafik_Bilanzverhältnisse.TabControl1.SelectedIndex = 1
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Grafik_Bilanzverhältnisse.TabControl1, {EventArgs.Empty})
+        Dim Bilanz = F.Grafik_Bilanzverhältnisse.ChBilanz.Series("Bilanz").Points
+        Dim GuV = F.Grafik_Bilanzverhältnisse.ChGuV.Series("Bilanz").Points
+        Assert.Equal({300.0, 1000.0}, {GuV(0).YValues(0), GuV(1).YValues(0)})
+        Assert.Equal(700.0, Bilanz(0).YValues(0) - Bilanz(1).YValues(0))
     End Sub
 
     ' Budgetplanung ("budget") opens on the client's SQL Server Compact database, with its
