@@ -368,7 +368,7 @@ Public Class Statistik_Grafik
                 LInt_Aa = 0
 
                 'geht quasi jeden Tag durch Gibt es gleich Werte dürfte es zu Problemen kommen
-                For a = 1 To 371
+                For a = 1 To 372
                     ' The plotted value is SUMME from the first pass, which already includes index
                     ' 0. MDou_Summe is only recomputed here.
                     MDou_Summe = MDou_Summe + GT_Tageswerte(a).SOLL - GT_Tageswerte(a).HABEN

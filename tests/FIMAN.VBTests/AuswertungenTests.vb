@@ -153,7 +153,7 @@ Public Class AuswertungenTests
         S.BtnJahresstatistik.PerformClick()
         Dim Punkte = S.ChChart.Series("Summe").Points
         ' one point per day slot; the day sums keep 31 slots a month (10 March is slot 72)
-        Assert.Equal(371, Punkte.Count)
+        Assert.Equal(372, Punkte.Count)
         Assert.Equal({0.0, 1000.0, 1000.0, 800.0, 800.0}, {Punkte(13).YValues(0), Punkte(14).YValues(0), Punkte(70).YValues(0), Punkte(71).YValues(0), Punkte(370).YValues(0)})
         Assert.Equal({"15.01.2024", "10.03.2024"}, {Punkte(14).AxisLabel, Punkte(71).AxisLabel})
     End Sub
