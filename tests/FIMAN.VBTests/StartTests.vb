@@ -102,7 +102,7 @@ Public Class JahrWiederOeffnenTests
                 FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = ""}
             Next
         Next
-        FIBU_Modul.BuchungsJahr_speichernDB("2024", False, M.Server)
+        FIBU_Modul.BuchungsJahr_speichernDB("2024", True, M.Server)
         FIBU_Modul.Speichern_Datensatz_GrunddatenDB("2024", "JournalVersion", "0", True, M.Server)
         FIMANKontenplan.GInt_Kontenplan_Format = 2
         FIMANParameter.Parameter_speichern_Kontenplan_Format("2024", M.Server)
