@@ -70,6 +70,23 @@ Public Class BuchungenTests
         B.txtBeleg.Text = Beleg : B.txtBetrag.Text = Betrag : B.CboKontoSollErstellung.Text = Soll : B.CboKontoHabenErstellung.Text = Haben
     End Sub
 
+    ' The new client's year as Jahr_Anlegen2 made it: balance outline file, the whole chart (empty rows
+    ' included) read back as the program loads it, the year's settings readable, the system accounts
+    ' screen filled from it, and the accounts from Neues Konto at the first free row of their class.
+    <Fact>
+    Public Sub Neues_Jahr_hat_Kontenplan_und_Konten_aus_Neues_Konto()
+        Assert.True(File.Exists(M.Verzeichnis & "Test/2024/KONTEN.ART"))
+        FIMANKontenplan.KontoDB = FIBU_Modul.KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, "2024", "", FIMANDatenbank.GSQLServer)
+        Assert.DoesNotContain(Nothing, FIMANKontenplan.KontoDB.Cast(Of FIMANKontenplan))
+        Assert.Equal("0", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
+        Assert.Equal("1200", FIMANKontenplan.KontoDB(1, 1).Nummer.Trim)
+        Assert.Equal(1, FIMANKontenplan.KontoDB(1, 1).Konto_belegt)
+        F.Systemkonten_festlegen.Show()
+        Assert.Equal("9000", F.Systemkonten_festlegen.Text4.Text.Trim)
+        F.Systemkonten_festlegen.Close()
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Buchen_ohne_Lizenz_oeffnet_nichts_Profi_bucht_ins_Journal()
         FIBU_Modul.Buchen_aufrufen()
