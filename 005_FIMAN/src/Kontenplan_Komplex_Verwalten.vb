@@ -12,6 +12,8 @@ Public Class Kontenplan_Komplex_Verwalten
     Friend WithEvents lblKontenZeile As New Label
     Friend WithEvents lblKontenKlasse As New Label
     Dim PrintListView As New PrintListView()
+    Private tp As New TabPage(My.Resources.SpracheRessource.strKontenplan)
+    Private pForm As Hauptmenue_MDIForm
 
     Public Sub New()
         Text = "Kontenplan"
@@ -37,7 +39,34 @@ Public Class Kontenplan_Komplex_Verwalten
     End Sub
 
     Private Sub Kontenplan_Komplex_Verwalten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         CboKlasse.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Tells the main window that the chart of accounts is the active module, with the
+    ''' Start tab's actions in the order of Kontenplan_Ribbon_Auswertung.</summary>
+    Private Sub Kontenplan_Komplex_Verwalten_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Dim LAnsicht As New FIMANAnsicht
+        LAnsicht.Titel = My.Resources.SpracheRessource.strKontenplan
+        LAnsicht.TabStart = True
+        LAnsicht.GroupModul = True
+        LAnsicht.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        LAnsicht.GroupAnsichtDrucken = True
+        LAnsicht.GroupEditieren = True
+        LAnsicht.GroupEditierenLoeschen = True
+        LAnsicht.TextLoeschen = "Konto löschen"
+        LAnsicht.GroupAktionen = True
+        LAnsicht.GroupAktion1 = True : LAnsicht.TextAktion1 = "Konto anlegen"
+        LAnsicht.GroupAktion2 = True : LAnsicht.TextAktion2 = "Konten-Info"
+        LAnsicht.GroupAktion3 = True : LAnsicht.TextAktion3 = "Konto ansehen"
+        LAnsicht.GroupAktion4 = True : LAnsicht.TextAktion4 = "Konto suchen"
+        LAnsicht.Assistent = True
+        Hauptmenue_MDIForm.SetMode(LAnsicht)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strKontenplan, Modul.KONTENPLAN_Modul, True, pForm, tp)
+    End Sub
+
+    Private Sub Kontenplan_Komplex_Verwalten_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
     ''' <summary>
