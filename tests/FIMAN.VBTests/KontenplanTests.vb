@@ -17,6 +17,7 @@ Public Class KontenplanTests
         FIBU_Modul.Kontenplan_Komplex_aufrufen()
         Assert.DoesNotContain(F.Hauptmenue_MDIForm.MdiChildren, Function(x) TypeOf x Is Kontenplan_Komplex_Verwalten)
         Dim K = F.Kontenplan_Komplex_Verwalten
+        K.MdiParent = F.Hauptmenue_MDIForm
         K.Show()
         K.CboKlasse.SelectedIndex = 1
         Assert.Equal(2, K.LvKontenplan.Items.Count)
