@@ -12,14 +12,10 @@ namespace FIMAN.Tests
         [Fact]
         public void AdresseAnlegenAendernLesen()
         {
-            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
-            Directory.CreateDirectory(dir);
-            try
+            using (var m = new CompactMandant())
             {
-                var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
-                var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
-                Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
-                Assert.True(FIMANCreateDatenbank.Datenbank_Check(server, true, "24.04.22.2061", "Test", mandant, "2024"));
+                var server = m.Server;
+                var mandant = m.Mandant;
 
                 var adresse = new FIMANAdresse
                 {
@@ -41,10 +37,6 @@ namespace FIMAN.Tests
                 Assert.Equal("Hauptstraße 1", gelesen.STRAßE);
                 Assert.Equal("Köln", gelesen.ORT1);
                 Assert.Equal("8401", gelesen.KONTO_ERLÖSE);
-            }
-            finally
-            {
-                Directory.Delete(dir, true);
             }
         }
     }

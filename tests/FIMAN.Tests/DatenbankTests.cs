@@ -13,14 +13,11 @@ namespace FIMAN.Tests
         [Fact]
         public void NeuerMandantNimmtBuchungUndEinstellung()
         {
-            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
-            Directory.CreateDirectory(dir);
-            try
+            using (var m = new CompactMandant())
             {
-                var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
-                var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
-                Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
-                Assert.True(FIMANCreateDatenbank.Datenbank_Check(server, true, "24.04.22.2061", "Test", mandant, "2024"));
+                var server = m.Server;
+                var mandant = m.Mandant;
+                string dir = m.Verzeichnis;
                 Assert.True(FIMANDatenbank.TabelleExist("FiBuJOURNAL", server));
 
                 var buchung = new FENROLORJournal { BUCHUNGSJAHR = "2024", Beleg = "7", Datum = new DateTime(2024, 3, 1), Text1 = "Miete", BetragEinzelbuchung = 750.5, Waehrung = "EUR" };
@@ -39,10 +36,25 @@ namespace FIMAN.Tests
 
                 Assert.False(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
             }
-            finally
-            {
-                Directory.Delete(dir, true);
-            }
         }
+    }
+    // A new client in a temporary folder with its SQL Server Compact file and every table, as the
+    // database wizard creates them; the folder goes again on Dispose.
+    public sealed class CompactMandant : IDisposable
+    {
+        public readonly string Verzeichnis = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
+        public readonly SQLDatenbank Server;
+        public readonly FIMANMandant Mandant;
+
+        public CompactMandant()
+        {
+            Directory.CreateDirectory(Verzeichnis);
+            Server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = Verzeichnis, Dateiname = "FIMAN" };
+            Mandant = new FIMANMandant { Name = "Test", Datenpfad = Verzeichnis, Boot_EigeneDateien = Verzeichnis, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
+            Assert.True(FIMANDatenbank.Create_DB_SQLCompact(Verzeichnis, "FIMAN", Server));
+            Assert.True(FIMANCreateDatenbank.Datenbank_Check(Server, true, "24.04.22.2061", "Test", Mandant, "2024"));
+        }
+
+        public void Dispose() => Directory.Delete(Verzeichnis, true);
     }
 }

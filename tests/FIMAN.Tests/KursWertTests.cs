@@ -11,14 +11,10 @@ namespace FIMAN.Tests
         [Fact]
         public void FavoritenSpeichernZaehlenUndLaden()
         {
-            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
-            Directory.CreateDirectory(dir);
-            try
+            using (var m = new CompactMandant())
             {
-                var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
-                var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
-                Assert.True(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
-                Assert.True(FIMANCreateDatenbank.Datenbank_Check(server, true, "24.04.22.2061", "Test", mandant, "2024"));
+                var server = m.Server;
+                var mandant = m.Mandant;
 
                 var listen = new KursWert[101, 6];
                 listen[1, 2] = new KursWert { AKTIE = "Allianz", WKN = "840400", WAEHRUNG = "EUR", KURSCLOSE = 250.5 };
@@ -36,10 +32,6 @@ namespace FIMAN.Tests
                 listen[2, 2] = null;
                 Assert.True(KursWert.SaveAs(listen, server, mandant));
                 Assert.Equal(1, KursWert.Intraday_Listen_MengenAbfrage(2, server, mandant));
-            }
-            finally
-            {
-                Directory.Delete(dir, true);
             }
         }
     }

@@ -22,19 +22,12 @@ Public Class DruckenTests
         Dim Ordner = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim Vorher = If(Directory.Exists(Ordner), Directory.GetFiles(Ordner, "*.pdf"), New String() {})
         Dim Gesehen As New List(Of String)
-        Dim Uhr As New Timer With {.Interval = 300}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                     If Not Fo.Modal Then Continue For
-                                     Gesehen.Add(Fo.GetType().Name)
-                                     If TypeOf Fo Is Einstellungen_Drucker Then DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
-                                     If TypeOf Fo Is PrintPreviewDialog Then Drucken_klicken(Fo) : Fo.Close()
-                                 Next
-                             End Sub
         AuswertungenTests.Zeigen(AuswertungenTests.F.Journal_Anzeige)
-        Uhr.Start()
-        AuswertungenTests.F.Journal_Anzeige.Journal_drucken()
-        Uhr.Stop()
+        Meldung.MitDialog(Sub(Fo)
+                              Gesehen.Add(Fo.GetType().Name)
+                              If TypeOf Fo Is Einstellungen_Drucker Then DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
+                              If TypeOf Fo Is PrintPreviewDialog Then Drucken_klicken(Fo) : Fo.Close()
+                          End Sub, Sub() AuswertungenTests.F.Journal_Anzeige.Journal_drucken())
         Assert.Equal({"Einstellungen_Drucker", "PrintPreviewDialog"}, Gesehen.Distinct())
 
         Dim Neu As String = Nothing

@@ -164,4 +164,20 @@ Public Module Meldung
         Uhr.Start()
         Return Uhr
     End Function
+
+    ' Runs Aktion on each modal window that opens while Ablauf runs.
+    Public Sub MitDialog(Aktion As Action(Of Form), Ablauf As Action)
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                     Aktion(Fo)
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Try
+            Ablauf()
+        Finally
+            Uhr.Stop()
+        End Try
+    End Sub
 End Module

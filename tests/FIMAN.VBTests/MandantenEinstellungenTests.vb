@@ -20,22 +20,6 @@ Public Class MandantenEinstellungenTests
         Programmfenster.Schliessen()
     End Sub
 
-    ' Runs Aktion on each modal window that opens while Ablauf runs.
-    Private Shared Sub MitDialog(Aktion As Action(Of Form), Ablauf As Action)
-        Dim Uhr As New Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                     Aktion(Fo)
-                                 Next
-                             End Sub
-        Uhr.Start()
-        Try
-            Ablauf()
-        Finally
-            Uhr.Stop()
-        End Try
-    End Sub
-
     Private Shared Sub Klick(Ziel As Object, Methode As String)
         Ziel.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ziel, {Ziel, EventArgs.Empty})
     End Sub
@@ -61,7 +45,7 @@ Public Class MandantenEinstellungenTests
         Dim Ordner = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(Ordner)
         A.TxtPfad.Text = Path.GetTempPath()
-        MitDialog(Sub(Fo)
+        Meldung.MitDialog(Sub(Fo)
                       Dim P = TryCast(Fo, Einstellungen_Pfadauswahl)
                       If P Is Nothing Then Exit Sub
                       P.VerzeichnisseAuflisten1.Verzeichnis = P.VerzeichnisseAuflisten1.Verzeichnis & Path.GetFileName(Ordner)
@@ -95,7 +79,7 @@ Public Class MandantenEinstellungenTests
         Assert.False(Z.roCommand4.Enabled)
         Z.LbBenutzer.SelectedIndex = 0
         Klick(Z, "ListBox1_Click")
-        MitDialog(Sub(Fo)
+        Meldung.MitDialog(Sub(Fo)
                       If TypeOf Fo IsNot ZugriffsKennwort_setzen_Form Then Exit Sub
                       For Each T In Fo.Controls.OfType(Of TextBox)()
                           T.Text = "geheim"
