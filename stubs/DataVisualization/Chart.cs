@@ -51,7 +51,7 @@ namespace System.Windows.Forms.DataVisualization.Charting
     }
 
     /// <summary>The chart's named collections: they keep what is added, find it by name and tell the chart to repaint.</summary>
-    public class ChartNamedElementCollection<T> : Collection<T> where T : ChartNamedElement
+    public class ChartNamedElementCollection<T> : Collection<T> where T : ChartNamedElement, new()
     {
         private readonly Chart _chart;
         private readonly string _prefix;
@@ -75,6 +75,13 @@ namespace System.Windows.Forms.DataVisualization.Charting
         }
 
         public T FindByName(string name) => this.FirstOrDefault(e => e.Name == name);
+
+        public T Add(string name)
+        {
+            var element = new T { Name = name };
+            Add(element);
+            return element;
+        }
 
         public int IndexOf(string name)
         {
@@ -121,49 +128,21 @@ namespace System.Windows.Forms.DataVisualization.Charting
     public class SeriesCollection : ChartNamedElementCollection<Series>
     {
         internal SeriesCollection(Chart chart) : base(chart, "Series") { }
-
-        public Series Add(string name)
-        {
-            var series = new Series(name);
-            Add(series);
-            return series;
-        }
     }
 
     public class ChartAreaCollection : ChartNamedElementCollection<ChartArea>
     {
         internal ChartAreaCollection(Chart chart) : base(chart, "ChartArea") { }
-
-        public ChartArea Add(string name)
-        {
-            var area = new ChartArea(name);
-            Add(area);
-            return area;
-        }
     }
 
     public class LegendCollection : ChartNamedElementCollection<Legend>
     {
         internal LegendCollection(Chart chart) : base(chart, "Legend") { }
-
-        public Legend Add(string name)
-        {
-            var legend = new Legend(name);
-            Add(legend);
-            return legend;
-        }
     }
 
     public class TitleCollection : ChartNamedElementCollection<Title>
     {
         internal TitleCollection(Chart chart) : base(chart, "Title") { }
-
-        public Title Add(string name)
-        {
-            var title = new Title { Name = name };
-            Add(title);
-            return title;
-        }
     }
 
     /// <summary>The frame drawn around the chart (kept, not drawn).</summary>
