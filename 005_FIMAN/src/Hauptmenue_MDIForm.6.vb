@@ -304,7 +304,7 @@ Partial Public Class Hauptmenue_MDIForm
 
     '06.10.2018 NEW()
     Private Sub rbImmobilienVerwalten_Click(sender As Object, e As EventArgs) Handles rbImmobilienVerwalten.Click
-        KI.Chat_Eingabe("immobilienerwaltung")
+        KI.Chat_Eingabe("immobilienverwaltung")
     End Sub
 
 

@@ -79,7 +79,7 @@ Public Class AnlagenJobTests
 
     <Fact>
     Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
-        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        H.rbImmobilienVerwalten.PerformClick()                 ' Rt Anlagenverwaltung → Immobilien verwalten
         Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
         For Each Name In {"Haus A", "Haus B"}
             Ribbon(Auswahl.neu)
