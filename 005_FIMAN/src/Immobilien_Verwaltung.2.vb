@@ -168,7 +168,7 @@ Partial Public Class Immobilien_Verwaltung
 
     End Sub
 
-    Private Sub Zaehler_Grafik_anzeigen(LSQLServer As SQLDatenbank)
+    Public Sub Zaehler_Grafik_anzeigen(LSQLServer As SQLDatenbank)
 
         ' Both controls are hidden first, so every early exit below leaves no chart from the
         ' previously selected meter.

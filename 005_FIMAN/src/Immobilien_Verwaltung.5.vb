@@ -1124,6 +1124,7 @@ Partial Public Class Immobilien_Verwaltung
         FANS.GroupEditierenAendern = MBoo_AenderungsModus
         FANS.GroupEditierenLoeschen = MBoo_AenderungsModus
         FANS.GroupAnsichtDrucken = False
+        FANS.GroupAnsichtGrafik = True : FANS.TextGrafik = My.Resources.SpracheRessource.strGrafik
         FANS.GroupAktionen = True
         FANS.GroupAktion1 = True : FANS.TextAktion1 = My.Resources.SpracheRessource.strStammdaten
         FANS.GroupAktion2 = True : FANS.TextAktion2 = My.Resources.SpracheRessource.strZaehlerablesung

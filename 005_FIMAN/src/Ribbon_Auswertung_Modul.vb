@@ -134,6 +134,7 @@ Module Ribbon_Auswertung_Modul
             Case Auswahl.ändern : Immobilien_Verwaltung.Edit_Aendern()
             Case Auswahl.löschen : Immobilien_Verwaltung.Edit_Loeschen()
             Case Auswahl.Aktion1 To Auswahl.Aktion7 : Immobilien_Verwaltung.Modul_Auswahl(LAus_Menue_Nummer - Auswahl.Aktion1 + 1)
+            Case Auswahl.Grafik : Immobilien_Verwaltung.Zaehler_Grafik_anzeigen(GSQLServer)
         End Select
     End Sub
 

@@ -113,6 +113,30 @@ Public Class AnlagenJobTests
     End Sub
 
     <Fact>
+    Public Sub Zaehlergrafik_zeichnet_die_Ablesungen_eines_Zaehlers()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = "Haus Z"
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus Z")
+        Ribbon(Auswahl.Aktion2)
+        For Each Stand In {100, 150, 220}
+            Ribbon(Auswahl.neu)
+            I.TxtZaehlerBeschreibung.Text = "Strom" : I.TxtZaehlerNummer.Text = "Z1" : I.TxtZaehlerStandNeu.Text = CStr(Stand)
+            I.DtpZaehlerDatumAblesung.Value = New Date(2024, 1, Stand \ 10)
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        I.LvZaehler.Items(0).Selected = True : I.LvZaehler.Items(0).Focused = True
+        I.Darstellen_Immobilien_Zaehler()                      ' as a click on the reading does
+        Ribbon(Auswahl.Grafik)
+        Assert.True(I.ChZaehler.Visible)
+        Assert.Equal({150.0, 220.0}, I.ChZaehler.Series("Zaehlerstand").Points.Select(Function(p) p.YValues(0)))
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+    End Sub
+
+    <Fact>
     Public Sub Fuhrpark_Fahrzeuge_mit_Anschaffung_und_Ausgabe()
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
         Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
