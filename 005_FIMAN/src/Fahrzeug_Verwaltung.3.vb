@@ -325,7 +325,7 @@ Partial Public Class Fahrzeug_Verwaltung
         ' through the Rtf property.
         LClsFuhrpark.BESCHREIBUNG = txtBemerkung.Rtf
         LClsFuhrpark.ART_FUHRPARK = txtArtFahrzeug.Text()
-        ' The number comes from the row selected in LvFahrzeuge, 0 when none (a first vehicle).
+        ' The number of the vehicle chosen last in LvFahrzeuge, 0 when none (a first vehicle).
         LClsFuhrpark.NR = Stammdaten_Nr_lesen()
         LClsFuhrpark.Waehrung = cboWaehrungStammdaten.Text
         Return LClsFuhrpark
@@ -334,7 +334,7 @@ Partial Public Class Fahrzeug_Verwaltung
         '................................................................
         Dim LInt_ID As Integer
         'begin...........................................................
-        LInt_ID = Helper.Get_Tag(LvFahrzeuge)
+        LInt_ID = MInt_Fuhrpark_Nummer
         Return LInt_ID
     End Function
     Private Sub Stammdaten_add()
@@ -401,7 +401,7 @@ Partial Public Class Fahrzeug_Verwaltung
         Dim LBoo_Check As Boolean
         'Begin..................................................
         LClsFuhrpark = Stammdaten_uebernehmen()
-        ' This changes the record whose number comes from the current selection in LvFahrzeuge.
+        ' This changes the record of the vehicle chosen last in LvFahrzeuge.
         LBoo_Check = LClsFuhrpark.Change(LClsFuhrpark.NR, GSQLServer, GMandant)
         If LBoo_Check Then
             txtNameFahrzeug.Refresh()
@@ -577,7 +577,7 @@ Partial Public Class Fahrzeug_Verwaltung
         End If
     End Sub
     ''' <summary>
-    ''' Deletes the vehicle selected in LvFahrzeuge, but only after a Yes answer.
+    ''' Deletes the vehicle chosen last in LvFahrzeuge, but only after a Yes answer.
     ''' </summary>
     Private Sub Stammdaten_loeschen(ByVal LSQLServer As SQLDatenbank)
         '........................................................

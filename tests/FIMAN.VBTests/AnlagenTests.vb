@@ -175,6 +175,25 @@ Public Class AnlagenJobTests
     End Sub
 
     <Fact>
+    Public Sub Fahrzeug_aendern_und_loeschen_nach_Klick_in_die_Liste()
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        Assert.True(F.LvFahrzeuge.Height >= 2 * F.LvFahrzeuge.ItemHeight, "Liste " & F.LvFahrzeuge.Height & " px hoch")
+        Ribbon(Auswahl.neu)
+        F.txtNameFahrzeug.Text = "Roller"
+        Ribbon(Auswahl.hinzufügen)
+        F.LvFahrzeuge.SelectedIndex = F.LvFahrzeuge.FindStringExact("Roller")
+        F.Fuhrpark_auslesen()                                   ' the list's Click
+        F.txtKaufsumme.Text = "25000,99"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(25000.99, FIMANFuhrpark.Liste(M.Server, "Roller", M.Mandant).Single().KAUFSUMME)
+        F.LvFahrzeuge.SelectedIndex = F.LvFahrzeuge.FindStringExact("Roller")
+        F.Fuhrpark_auslesen()
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(FIMANFuhrpark.Liste(M.Server, "Roller", M.Mandant))
+    End Sub
+
+    <Fact>
     Public Sub Lager_Bewegung_zu_5_Cent_mit_eigenen_Ribbontexten()
         FIMANParameter.Parameter_Währung_Laden("", M.Server)
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
