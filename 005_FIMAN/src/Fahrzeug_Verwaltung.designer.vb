@@ -317,7 +317,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.LvFahrzeuge.Location = New System.Drawing.Point(0, 69)
         Me.LvFahrzeuge.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.LvFahrzeuge.Name = "LvFahrzeuge"
-        Me.LvFahrzeuge.Size = New System.Drawing.Size(1554, 0)
+        Me.LvFahrzeuge.Size = New System.Drawing.Size(1554, 73)
         Me.LvFahrzeuge.TabIndex = 2
         '
         'PanStammdaten
