@@ -79,7 +79,7 @@ Public Class AnlagenJobTests
 
     <Fact>
     Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
-        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        H.rbImmobilienVerwalten.PerformClick()                 ' Rt Anlagenverwaltung → Immobilien verwalten
         Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
         For Each Name In {"Haus A", "Haus B"}
             Ribbon(Auswahl.neu)
@@ -110,6 +110,30 @@ Public Class AnlagenJobTests
         I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
         Assert.Equal({"Haus A"}, I.LbImmobilienobjekte.Items.Cast(Of Object).Select(Function(o) o.ToString()))
         Assert.Single(FIMANImmobilienZaehler.ReadListeNrImmobilie(CInt(CType(I.LbImmobilienobjekte.Items(0), ObteNix.ListBoxItem).ItemID), 0, M.Server, M.Mandant))
+    End Sub
+
+    <Fact>
+    Public Sub Zaehlergrafik_zeichnet_die_Ablesungen_eines_Zaehlers()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = "Haus Z"
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus Z")
+        Ribbon(Auswahl.Aktion2)
+        For Each Stand In {100, 150, 220}
+            Ribbon(Auswahl.neu)
+            I.TxtZaehlerBeschreibung.Text = "Strom" : I.TxtZaehlerNummer.Text = "Z1" : I.TxtZaehlerStandNeu.Text = CStr(Stand)
+            I.DtpZaehlerDatumAblesung.Value = New Date(2024, 1, Stand \ 10)
+            Ribbon(Auswahl.hinzufügen)
+        Next
+        I.LvZaehler.Items(0).Selected = True : I.LvZaehler.Items(0).Focused = True
+        I.Darstellen_Immobilien_Zaehler()                      ' as a click on the reading does
+        Ribbon(Auswahl.Grafik)
+        Assert.True(I.ChZaehler.Visible)
+        Assert.Equal({150.0, 220.0}, I.ChZaehler.Series("Zaehlerstand").Points.Select(Function(p) p.YValues(0)))
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
     End Sub
 
     <Fact>
@@ -148,6 +172,25 @@ Public Class AnlagenJobTests
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
         Assert.Equal(2, FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung.LvFahrzeuge.Items.Count)
         Assert.Single(FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
+    End Sub
+
+    <Fact>
+    Public Sub Fahrzeug_aendern_und_loeschen_nach_Klick_in_die_Liste()
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        Assert.True(F.LvFahrzeuge.Height >= 2 * F.LvFahrzeuge.ItemHeight, "Liste " & F.LvFahrzeuge.Height & " px hoch")
+        Ribbon(Auswahl.neu)
+        F.txtNameFahrzeug.Text = "Roller"
+        Ribbon(Auswahl.hinzufügen)
+        F.LvFahrzeuge.SelectedIndex = F.LvFahrzeuge.FindStringExact("Roller")
+        F.Fuhrpark_auslesen()                                   ' the list's Click
+        F.txtKaufsumme.Text = "25000,99"
+        Ribbon(Auswahl.ändern)
+        Assert.Equal(25000.99, FIMANFuhrpark.Liste(M.Server, "Roller", M.Mandant).Single().KAUFSUMME)
+        F.LvFahrzeuge.SelectedIndex = F.LvFahrzeuge.FindStringExact("Roller")
+        F.Fuhrpark_auslesen()
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(FIMANFuhrpark.Liste(M.Server, "Roller", M.Mandant))
     End Sub
 
     <Fact>
