@@ -354,7 +354,7 @@ Partial Public Class Mandanten_Auswahl
                                                           Helper.Trim(MandantListe(MInt_aendern).MANDANTEN_NAME))
 
                     Try
-                        System.IO.File.Delete(LStr_Pfad)
+                        System.IO.Directory.Delete(LStr_Pfad, True)
                         Mandanten_aus_Liste_loeschen()
                     Catch ex As Exception
                         ' If the files cannot be removed, the user decides whether the entry still
@@ -367,6 +367,8 @@ Partial Public Class Mandanten_Auswahl
                         End If
                     End Try
 
+                Else
+                    Mandanten_aus_Liste_loeschen()
                 End If
             End If
 

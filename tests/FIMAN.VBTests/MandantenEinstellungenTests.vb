@@ -54,6 +54,28 @@ Public Class MandantenEinstellungenTests
         Assert.Equal(Helper.QualifyPath(Ordner), A.TxtPfad.Text)
     End Sub
 
+    ' Löschen takes the client off the list; with its files ("Ja") its folder goes too, without ("Nein") it stays.
+    <Fact>
+    Public Sub Mandant_loeschen_mit_und_ohne_Dateien()
+        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        For i = 0 To 7
+            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 3, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
+            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
+        Next
+        Dim A = F.Mandanten_Auswahl
+        A.Show()
+        For Each Antwort In {DialogResult.Yes, DialogResult.No}
+            A.LbMandantenProfi.SelectedIndex = 1
+            Klick(A, "List1_Click")
+            Dim Name = FIMANMandant.MandantListe(1).MANDANTEN_NAME
+            Dim Antworten As New Queue(Of DialogResult)({DialogResult.Yes, Antwort})
+            Meldung.MitDialog(Sub(Fo) If Fo.Tag Is Nothing Then Fo.Tag = 1 : Fo.DialogResult = Antworten.Dequeue(), Sub() A.BtnProfiLoeschen.PerformClick())
+            FIMANMandant.Mandantenliste_laden()
+            Assert.DoesNotContain(Name, FIMANMandant.MandantListe.Select(Function(M) M.MANDANTEN_NAME))
+            Assert.Equal(Antwort = DialogResult.No, Directory.Exists(Pfad & Name))
+        Next
+    End Sub
+
     ' OK on allgemeine Vorgaben keeps the number shown as "10.000".
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
