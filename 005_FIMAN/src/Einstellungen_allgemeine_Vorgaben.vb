@@ -15,10 +15,8 @@ Public Class Einstellungen_allgemeine_Vorgaben
 
         LocSQLDatenbank = GSQLServer
 
-        ' Val reads only up to the first character it can't parse and takes only "." as the
-        ' decimal point. "19.5" gives 19.5, but "7,5" gives 7.
-        GDou_MWST_1 = Val(TxtMwStSatzNormal.Text)
-        GDou_MWST_2 = Val(TxtMwStSatzErmaessigt.Text)
+        GDou_MWST_1 = HelperModul.ConvertToDouble(TxtMwStSatzNormal.Text)
+        GDou_MWST_2 = HelperModul.ConvertToDouble(TxtMwStSatzErmaessigt.Text)
         GDou_BetragSicherheitsabfrageBanking = HelperModul.ConvertToDouble(TxtSicherheitsSummeBanking.Text)
 
         GStr_Steuer_Text = Text4.Text

@@ -76,7 +76,7 @@ Public Class MandantenEinstellungenTests
         Next
     End Sub
 
-    ' OK on allgemeine Vorgaben keeps the number shown as "10.000".
+    ' OK on allgemeine Vorgaben keeps the number shown as "10.000" and a VAT rate typed as "7,50".
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
         FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
@@ -88,8 +88,10 @@ Public Class MandantenEinstellungenTests
         Fenster.Controls.Add(V)
         Fenster.Show()
         Assert.Equal("10.000", V.Text19.Text)
+        V.TxtMwStSatzErmaessigt.Text = "7,50"
         V.btnOK.PerformClick()
         Assert.Equal(10000.0, FIMANAdresse.Max_Darstellung_Adressen)
+        Assert.Equal(7.5, FIMANParameter.Get_Parameter_Mandant_DB("MWST_2", 0.0, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
     End Sub
 
     ' A password set for the selected user is stored, and the login asks for it.
