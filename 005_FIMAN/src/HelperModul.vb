@@ -767,10 +767,11 @@ Module HelperModul
             Call Agenten_Speak("Programmende", "Es laufen noch Berechnungen. Programm wird ansonsten nochmals gestartet.", True, True)
         Else
             FIMAN_DB.GBoo_Datenbank_geoeffnet = False
-            ' Close runs the main form's closing logic first, and End then stops the process
-            ' immediately.
-            Hauptmenue_MDIForm.Close()
-            End
+            ' Close runs the main form's closing logic first; only when the window really closed
+            ' (not Abbrechen) does End stop the process immediately.
+            Dim LFrm_Hauptmenue As Form = Hauptmenue_MDIForm
+            LFrm_Hauptmenue.Close()
+            If Not LFrm_Hauptmenue.Visible Then End
         End If
     End Sub
     Public Sub Tip_des_Tages_aufrufen(LInt_Aufruf As Integer, LStr_Message As String)

@@ -1,7 +1,7 @@
 Imports FIMAN
 
 ' Hilfe: help pages go to the program's browser window at the configured help address; its browser
-' control loads nothing from the help host.
+' control loads nothing from the help host. Programm → Ende, Abbrechen: the program stays open.
 Public Class EinstellungenTests
     Implements IDisposable
 
@@ -18,6 +18,12 @@ Public Class EinstellungenTests
     Public Sub Onlinehilfe_laedt_nichts_vom_Hilfe_Host()
         HelperModul.Onlinehilfe_anzeigen("ONLINE_HILFE_Index")
         Assert.EndsWith("ONLINE_HILFE_Index.htm", FIMAN.My.MyProject.Forms.InternetBrowser_WebView.WvBrowser.Source.ToString())
+    End Sub
+
+    <Fact>
+    Public Sub Programmende_Abbrechen_laesst_das_Programm_offen()
+        Meldung.MitDialog(Sub(Fo) If TypeOf Fo Is ProgrammEnde_Form Then CType(Fo, ProgrammEnde_Form).BtnAbbrechen.PerformClick(), Sub() KI.Chat_Eingabe("programmende"))
+        Assert.True(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.Visible)
     End Sub
 
 End Class
