@@ -54,7 +54,29 @@ Public Class MandantenEinstellungenTests
         Assert.Equal(Helper.QualifyPath(Ordner), A.TxtPfad.Text)
     End Sub
 
-    ' OK on allgemeine Vorgaben keeps the number shown as "10.000".
+    ' Löschen takes the client off the list; with its files ("Ja") its folder goes too, without ("Nein") it stays.
+    <Fact>
+    Public Sub Mandant_loeschen_mit_und_ohne_Dateien()
+        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        For i = 0 To 7
+            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 3, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
+            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
+        Next
+        Dim A = F.Mandanten_Auswahl
+        A.Show()
+        For Each Antwort In {DialogResult.Yes, DialogResult.No}
+            A.LbMandantenProfi.SelectedIndex = 1
+            Klick(A, "List1_Click")
+            Dim Name = FIMANMandant.MandantListe(1).MANDANTEN_NAME
+            Dim Antworten As New Queue(Of DialogResult)({DialogResult.Yes, Antwort})
+            Meldung.MitDialog(Sub(Fo) If Fo.Tag Is Nothing Then Fo.Tag = 1 : Fo.DialogResult = Antworten.Dequeue(), Sub() A.BtnProfiLoeschen.PerformClick())
+            FIMANMandant.Mandantenliste_laden()
+            Assert.DoesNotContain(Name, FIMANMandant.MandantListe.Select(Function(M) M.MANDANTEN_NAME))
+            Assert.Equal(Antwort = DialogResult.No, Directory.Exists(Pfad & Name))
+        Next
+    End Sub
+
+    ' OK on allgemeine Vorgaben keeps the number shown as "10.000" and a VAT rate typed as "7,50".
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
         FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
@@ -66,8 +88,10 @@ Public Class MandantenEinstellungenTests
         Fenster.Controls.Add(V)
         Fenster.Show()
         Assert.Equal("10.000", V.Text19.Text)
+        V.TxtMwStSatzErmaessigt.Text = "7,50"
         V.btnOK.PerformClick()
         Assert.Equal(10000.0, FIMANAdresse.Max_Darstellung_Adressen)
+        Assert.Equal(7.5, FIMANParameter.Get_Parameter_Mandant_DB("MWST_2", 0.0, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
     End Sub
 
     ' A password set for the selected user is stored, and the login asks for it.
