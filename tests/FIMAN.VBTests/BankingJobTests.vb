@@ -173,6 +173,34 @@ Public Class BankingJobTests
         Assert.Equal(New Date(2024, 3, 1).ToOADate(), Vorlage.DATUM)
     End Sub
 
+    ' DTA on the banking tab: the file for the own bank picked in its assistant, and the transfer
+    ' archived with that bank's name, BLZ, IBAN and BIC in their columns. Questions answered "Nein".
+    <Fact>
+    Public Sub DTA_archiviert_die_Bank_des_Auftraggebers()
+        Dim Bank As New FIMANEigeneBank With {.Bezeichnung = "Giro", .Bank = "Sparkasse", .BLZ = "20050550", .Konto = "1234", .IBAN = "DE12200505500000001234", .BIC = "SPKADEXXXXX", .Nummer = "1200"}
+        Bank.Add(M.Server, M.Mandant)
+        Dim Auftrag As New FIMANUeberweisung With {.AUFTRAGGEBER_BANK = "Sparkasse", .EMPFAENGER_NAME = "DTA-Empfänger", .BETRAG = 12.5, .WAEHRUNG = "EUR"}
+        Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        Ueberweisungs_Modul.GStr_DTA_LW = M.Verzeichnis
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is überweisungen_DTA_Assistent Then
+                                  Fo.Controls.OfType(Of Button).First(Function(b) b.Text = "Durchführen").PerformClick()
+                              Else
+                                  Fo.DialogResult = If(Fo.Controls.OfType(Of Button).Count() > 1, DialogResult.No, DialogResult.OK)
+                              End If
+                          End Sub, Sub() Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.DTA))
+        Assert.True(File.Exists(M.Verzeichnis & "DTAUS0"))
+        Dim Archiv = FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "DTA-Empfänger")
+        Assert.Equal({"Sparkasse", "20050550", "DE12200505500000001234", "SPKADEXXXXX", "1234"},
+                     {Archiv.AUFTR_BANK, Archiv.AUFTR_BLZ, Archiv.AUFTR_IBAN, Archiv.AUFTR_BIC, Archiv.AUFTR_KONTO})
+        ' The other tests of this class count the transfers and the archive.
+        FIMANÜberweisungen.Delete(Archiv.NR, M.Server, M.Mandant)
+        Auftrag.EinzelLoeschen(M.Server, M.Mandant)
+    End Sub
+
     <Fact>
     Public Sub Banking_Oeffner_ohne_Lizenz_und_Homebanking_Kontakte()
         Dim Offen = Function(Name As String) Application.OpenForms.Cast(Of Form).Any(Function(f) f.Name = Name)
