@@ -76,7 +76,7 @@ public class FIMANMandant
         return functionReturnValue;
     }
     /// <summary>
-    /// Splits the upper-cased start parameter "path,client,year" into GStr_Pfad, GStr_Mandant_Name
+    /// Splits the start parameter "path,client,year" into GStr_Pfad, GStr_Mandant_Name
     /// and the booking year, then derives the data paths. It returns true only if the parameter
     /// holds a comma. Errors are shown and then rethrown.
     /// </summary>
@@ -95,7 +95,6 @@ public class FIMANMandant
             // Cleared first so that a failure further down does not leave the previous year's path
             // in place.
             FIMANParameter.GStr_Datenpfad_Buchungsjahr = "";
-            LStr_Command = LStr_Command.ToUpper();
             Datenbank = 1;
             //Ermitteln die Position des ersten "," 
             Index1 = LStr_Command.IndexOf(",", Datenbank - 1) + 1;

@@ -7,6 +7,12 @@ namespace FIMAN.Tests
 {
     // FIMANFTP: the client's FTP account and folder list in a fresh database, and upload and listing
     // against the local FTP server of .ci/run (127.0.0.1:2121, user fiman, password fiman).
+    // The client chosen at the start sets the program's shared client and database: alone, not
+    // beside the other classes.
+    [CollectionDefinition("FIMANFTP", DisableParallelization = true)]
+    public class FtpSammlung { }
+
+    [Collection("FIMANFTP")]
     public class FtpTests : IDisposable
     {
         const string Server = "127.0.0.1:2121", Benutzer = "fiman", Kennwort = "fiman";
@@ -35,6 +41,31 @@ namespace FIMAN.Tests
         {
             foreach (var typ in new[] { typeof(FIMANMandantenAuswaehlen), typeof(FIMANMandantenAnlegen), typeof(FIMANEinstellungDatenbank), typeof(FIMANEinstellungSQLServer) })
                 using ((System.Windows.Forms.Form)Activator.CreateInstance(typ)) { }
+        }
+
+        // Without arguments the FTP program loads the chosen client as its selection does, from
+        // "path,client,year": the client's database is found under the path as typed, and the FTP
+        // account is saved in it.
+        [Fact]
+        public void GewaehlterMandantSpeichertSeinFtpKonto()
+        {
+            NeueDatenbank();
+            string name = Path.GetFileName(dir.TrimEnd('/')), pfad = Path.GetDirectoryName(dir.TrimEnd('/')) + "/";
+            var (altMandant, altServer) = (FIMANMandant.GMandant, FIMANDatenbank.GSQLServer);
+            try
+            {
+                FIMANMandant.GMandant = mandant;
+                mandant.Name = FIMANMandant.GStr_Mandant_Name = name;
+                FIMANParameter.Parameter_Datenbanken_speichern(db, null);   // as the database wizard leaves it
+                Assert.True(FIMANMandant.Datenpfad_ermitteln(pfad + "," + name + ",2024", false, null, null));
+                FIMANParameter.Parameter_Laden(true, pfad + name, null);
+                Assert.True(new FIMANFtpServer(Server, Benutzer, Kennwort) { Mandant = FIMANMandant.GStr_Mandant_Name }.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant));
+                Assert.True(new FIMANFtpServer().ReadMandant(name, db, mandant));
+            }
+            finally
+            {
+                (FIMANMandant.GMandant, FIMANDatenbank.GSQLServer) = (altMandant, altServer);
+            }
         }
 
         [Fact]
