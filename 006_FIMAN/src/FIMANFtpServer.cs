@@ -400,11 +400,10 @@ namespace FIMAN
                 reqFTP.Method = WebRequestMethods.Ftp.UploadFile;
                 reqFTP.Credentials = new NetworkCredential(LStr_Benutzer, LStr_Kennwort);
                 reqFTP.EnableSsl = false;
-                using (StreamReader lStreamReader = new StreamReader(LStr_Quelle))
+                using (FileStream lStreamReader = File.OpenRead(LStr_Quelle))
                 {
-                    // The file is read as text and sent as UTF-8 bytes. The bytes on the server
-                    // are this re-encoding, not a byte copy of the source file.
-                    Byte[] notifyBytes = System.Text.Encoding.UTF8.GetBytes(lStreamReader.ReadToEnd());
+                    // The file's bytes are sent unchanged, so binary files arrive as they are.
+                    Byte[] notifyBytes = new BinaryReader(lStreamReader).ReadBytes((int)lStreamReader.Length);
                     reqFTP.ContentLength = notifyBytes.Length;
                     using (Stream lStream = reqFTP.GetRequestStream())
                     {

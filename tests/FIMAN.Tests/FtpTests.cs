@@ -96,12 +96,15 @@ namespace FIMAN.Tests
         [Fact]
         public void DateiHochladenUndAuflisten()
         {
-            string name = Path.GetRandomFileName() + ".txt";
-            File.WriteAllText(dir + name, "Umsatz");
+            // A file that is no UTF-8 text (as the client's database or its ANSI INI) arrives byte for byte.
+            string name = Path.GetRandomFileName() + ".dat";
+            byte[] inhalt = { 0, 1, 0xFF, 0xFE, 0x80, 0xDF, (byte)'S', (byte)'t', (byte)'r', 0xE4, 0x0D, 0x0A, 0x1A };
+            File.WriteAllBytes(dir + name, inhalt);
             var ftp = new FIMANFtpServer(Server, Benutzer, Kennwort);
             try
             {
                 Assert.Contains("226", FIMANFtpServer.FTPUploadFile(Server, Benutzer, Kennwort, dir, name, ""));
+                Assert.Equal(inhalt, new System.Net.WebClient { Credentials = new System.Net.NetworkCredential(Benutzer, Kennwort) }.DownloadData("ftp://" + Server + "/" + name));
                 var liste = ftp.GetDirectoryDetailList("");
                 var datei = liste.Single(c => c.Name == name);
                 Assert.False(datei.IsDirectory);
