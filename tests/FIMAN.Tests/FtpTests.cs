@@ -7,6 +7,12 @@ namespace FIMAN.Tests
 {
     // FIMANFTP: the client's FTP account and folder list in a fresh database, and upload and listing
     // against the local FTP server of .ci/run (127.0.0.1:2121, user fiman, password fiman).
+    // The client chosen at the start sets the program's shared client and database: alone, not
+    // beside the other classes.
+    [CollectionDefinition("FIMANFTP", DisableParallelization = true)]
+    public class FtpSammlung { }
+
+    [Collection("FIMANFTP")]
     public class FtpTests : IDisposable
     {
         const string Server = "127.0.0.1:2121", Benutzer = "fiman", Kennwort = "fiman";
@@ -37,6 +43,31 @@ namespace FIMAN.Tests
                 using ((System.Windows.Forms.Form)Activator.CreateInstance(typ)) { }
         }
 
+        // Without arguments the FTP program loads the chosen client as its selection does, from
+        // "path,client,year": the client's database is found under the path as typed, and the FTP
+        // account is saved in it.
+        [Fact]
+        public void GewaehlterMandantSpeichertSeinFtpKonto()
+        {
+            NeueDatenbank();
+            string name = Path.GetFileName(dir.TrimEnd('/')), pfad = Path.GetDirectoryName(dir.TrimEnd('/')) + "/";
+            var (altMandant, altServer) = (FIMANMandant.GMandant, FIMANDatenbank.GSQLServer);
+            try
+            {
+                FIMANMandant.GMandant = mandant;
+                mandant.Name = FIMANMandant.GStr_Mandant_Name = name;
+                FIMANParameter.Parameter_Datenbanken_speichern(db, null);   // as the database wizard leaves it
+                Assert.True(FIMANMandant.Datenpfad_ermitteln(pfad + "," + name + ",2024", false, null, null));
+                FIMANParameter.Parameter_Laden(true, pfad + name, null);
+                Assert.True(new FIMANFtpServer(Server, Benutzer, Kennwort) { Mandant = FIMANMandant.GStr_Mandant_Name }.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant));
+                Assert.True(new FIMANFtpServer().ReadMandant(name, db, mandant));
+            }
+            finally
+            {
+                (FIMANMandant.GMandant, FIMANDatenbank.GSQLServer) = (altMandant, altServer);
+            }
+        }
+
         [Fact]
         public void EinstellungenSpeichernUndAendern()
         {
@@ -65,12 +96,15 @@ namespace FIMAN.Tests
         [Fact]
         public void DateiHochladenUndAuflisten()
         {
-            string name = Path.GetRandomFileName() + ".txt";
-            File.WriteAllText(dir + name, "Umsatz");
+            // A file that is no UTF-8 text (as the client's database or its ANSI INI) arrives byte for byte.
+            string name = Path.GetRandomFileName() + ".dat";
+            byte[] inhalt = { 0, 1, 0xFF, 0xFE, 0x80, 0xDF, (byte)'S', (byte)'t', (byte)'r', 0xE4, 0x0D, 0x0A, 0x1A };
+            File.WriteAllBytes(dir + name, inhalt);
             var ftp = new FIMANFtpServer(Server, Benutzer, Kennwort);
             try
             {
                 Assert.Contains("226", FIMANFtpServer.FTPUploadFile(Server, Benutzer, Kennwort, dir, name, ""));
+                Assert.Equal(inhalt, new System.Net.WebClient { Credentials = new System.Net.NetworkCredential(Benutzer, Kennwort) }.DownloadData("ftp://" + Server + "/" + name));
                 var liste = ftp.GetDirectoryDetailList("");
                 var datei = liste.Single(c => c.Name == name);
                 Assert.False(datei.IsDirectory);
