@@ -129,15 +129,14 @@ namespace FIMAN
                         IS.Top = Helper.KoordinatenCheck(LForm, Registrierung.Read("Fenster", LStr_Modulname + "Einstellungen_Top", Helper.ScreenkoordinatenHeight(LForm.Height)), -1);
                         IS.Left = Helper.KoordinatenCheck(LForm, Registrierung.Read("Fenster", LStr_Modulname + "Einstellungen_Left", Helper.ScreenkoordinatenWidth(LForm.Width)), -1);
 
-                        // Top is computed from the form's current height before the size changes,
-                        // so placement uses the old size, not the default size set next.
-                        LForm.Top = Helper.ScreenkoordinatenHeight(LForm.Height);
-                        LForm.Left = Helper.ScreenkoordinatenWidth(LForm.Width);
                         Size LSize = new Size(LInt_Vorgabe_Width, LInt_Vorgabe_Height);
                         LForm.Size = LSize;
                         // Setting ClientSize after Size makes the default describe the inner area,
                         // so the outer window ends up larger by the border and title bar.
                         LForm.ClientSize = LSize;
+                        // The window is centred with the default size it has now.
+                        LForm.Top = Helper.ScreenkoordinatenHeight(LForm.Height);
+                        LForm.Left = Helper.ScreenkoordinatenWidth(LForm.Width);
                     }
                     catch (Exception ex)
                     {

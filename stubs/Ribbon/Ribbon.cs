@@ -1,8 +1,10 @@
 // Stand-in for the Office-style ribbon control library (namespace System.Windows.Forms: Ribbon, RibbonTab,
 // RibbonPanel, RibbonButton, RibbonSeparator, RibbonOrbMenuItem, RibbonOrbOptionButton, RibbonForm, Theme ...),
 // which no package source here serves. Only the members the FIMAN screens call. The Ribbon is a plain control
-// docked at the top: a row of tab captions, the active tab's panels with their buttons (image and text), and a
-// click on a button raises its Click event. The orb (when visible) opens a menu of the orb's items.
+// docked at the top: the tab captions, the active tab's panels with their buttons (image and text), and a
+// click on a button raises its Click event. Captions and panels wrap into further rows at the control's right
+// edge (the control grows to hold them), so every button stays within the window. The orb (when visible)
+// opens a menu of the orb's items.
 using System.Collections.Generic;
 using System.Collections.ObjectModel;
 using System.ComponentModel;
@@ -151,8 +153,10 @@ namespace System.Windows.Forms
 
     public class Ribbon : Control
     {
-        private const int TabRowHeight = 24, PanelTextHeight = 18, ImageSize = 32;
+        private const int TabRowHeight = 24, PanelTextHeight = 18, ImageSize = 32, ItemLineHeight = 84;
         private RibbonTab _activeTab;
+        private int _givenHeight = 130;
+        private bool _growing;
         private readonly List<KeyValuePair<Rectangle, object>> _hits = new List<KeyValuePair<Rectangle, object>>();
         private readonly ToolTip _toolTip = new ToolTip();
         private object _toolTipFor;
@@ -162,6 +166,7 @@ namespace System.Windows.Forms
             Dock = DockStyle.Top;
             Height = 130;
             DoubleBuffered = true;
+            ResizeRedraw = true;
             Tabs = new RibbonCollection<RibbonTab>(this);
             OrbDropDown = new RibbonOrbDropDown(this);
             QuickAcessToolbar = new RibbonQuickAccessToolbar(this);
@@ -199,45 +204,108 @@ namespace System.Windows.Forms
             _hits.Clear();
             g.FillRectangle(SystemBrushes.Control, ClientRectangle);
             Font tabFont = RibbonTabFont ?? Font;
-            int x = 4;
+            var at = new Point(4, 0);
             if (OrbVisible)
-                x = DrawCaption(g, OrbText ?? "", OrbDropDown, x, true, tabFont);
+                DrawCaption(g, OrbText ?? "", OrbDropDown, ref at, true, tabFont);
             RibbonTab active = ActiveTab;
             foreach (RibbonTab tab in Tabs)
-                if (tab.Visible) x = DrawCaption(g, tab.Text, tab, x, tab == active, tabFont);
+                if (tab.Visible) DrawCaption(g, tab.Text, tab, ref at, tab == active, tabFont);
             if (QuickAcessToolbar.Visible)
                 foreach (RibbonItem item in QuickAcessToolbar.Items)
-                    if (item.Visible) x = DrawCaption(g, item.Text, item, x + 8, false, Font);
-            g.DrawLine(SystemPens.ControlDark, 0, TabRowHeight, Width, TabRowHeight);
-            if (active == null || Minimized) return;
-            int top = TabRowHeight + 2, bottom = Height - 2;
-            x = 2;
+                    if (item.Visible) { at.X += 8; DrawCaption(g, item.Text, item, ref at, false, Font); }
+            int top = at.Y + TabRowHeight;
+            g.DrawLine(SystemPens.ControlDark, 0, top, Width, top);
+            top += 2;
+            if (active == null || Minimized) { SetHeight(top); return; }
+            // Each panel's items go in lines no wider than the control, the panels in rows that wrap at its right edge.
+            var panels = new List<Laid>();
+            var rowLines = new List<int> { 0 };
+            int x = 2;
             foreach (RibbonPanel panel in active.Panels)
             {
                 if (!panel.Visible) continue;
-                int start = x;
-                x += 3;
+                var laid = new Laid { Panel = panel };
+                int lineWidth = 0;
                 foreach (RibbonItem item in panel.Items)
-                    if (item.Visible) x = DrawItem(g, item, panel.Enabled, x, top, bottom - PanelTextHeight);
-                int width = Math.Max(x - start, TextWidth(g, panel.Text, Font) + 8);
-                var box = new Rectangle(start, top, width, bottom - top);
-                _hits.Add(new KeyValuePair<Rectangle, object>(box, panel));
-                TextRenderer.DrawText(g, panel.Text, Font, new Rectangle(start, bottom - PanelTextHeight, width, PanelTextHeight),
+                {
+                    if (!item.Visible) continue;
+                    int w = ItemWidth(g, item);
+                    if (lineWidth > 0 && lineWidth + w > Width - 12) { laid.Lines.Add(new List<RibbonItem>()); lineWidth = 0; }
+                    laid.Lines[laid.Lines.Count - 1].Add(item);
+                    lineWidth += w;
+                    laid.Width = Math.Max(laid.Width, lineWidth + 3);
+                }
+                laid.Width = Math.Max(laid.Width, TextWidth(g, panel.Text, Font) + 8);
+                if (x > 2 && x + laid.Width > Width - 2) { rowLines.Add(0); x = 2; }
+                laid.Row = rowLines.Count - 1;
+                rowLines[laid.Row] = Math.Max(rowLines[laid.Row], laid.Lines.Count);
+                panels.Add(laid);
+                x += laid.Width + 4;
+            }
+            int lines = 0;
+            foreach (int n in rowLines) lines += n;
+            SetHeight(top + lines * ItemLineHeight + rowLines.Count * (PanelTextHeight + 2));
+            // a ribbon set taller than it needs shares the height out among its lines
+            int lineHeight = Math.Max(ItemLineHeight, (Height - top - rowLines.Count * (PanelTextHeight + 2)) / Math.Max(1, lines));
+            int row = 0;
+            x = 2;
+            foreach (Laid laid in panels)
+            {
+                if (laid.Row != row) { top += rowLines[row] * lineHeight + PanelTextHeight + 2; row = laid.Row; x = 2; }
+                int lineTop = top;
+                foreach (List<RibbonItem> line in laid.Lines)
+                {
+                    int ix = x + 3;
+                    foreach (RibbonItem item in line) ix = DrawItem(g, item, laid.Panel.Enabled, ix, lineTop, lineTop + lineHeight);
+                    lineTop += lineHeight;
+                }
+                int bottom = top + rowLines[row] * lineHeight + PanelTextHeight;
+                var box = new Rectangle(x, top, laid.Width, bottom - top);
+                _hits.Add(new KeyValuePair<Rectangle, object>(box, laid.Panel));
+                TextRenderer.DrawText(g, laid.Panel.Text, Font, new Rectangle(x, bottom - PanelTextHeight, laid.Width, PanelTextHeight),
                     SystemColors.GrayText, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
                 g.DrawRectangle(SystemPens.ControlDark, box);
-                x = start + width + 4;
+                x += laid.Width + 4;
             }
         }
 
-        private int DrawCaption(Graphics g, string text, object owner, int x, bool active, Font font)
+        /// <summary>A panel as laid out: its items in lines, its width and the row it stands in.</summary>
+        private class Laid
+        {
+            public RibbonPanel Panel;
+            public readonly List<List<RibbonItem>> Lines = new List<List<RibbonItem>> { new List<RibbonItem>() };
+            public int Width, Row;
+        }
+
+        /// <summary>Grows the control to the height its rows need, or back to the height it was given.</summary>
+        private void SetHeight(int needed)
+        {
+            int height = Math.Max(_givenHeight, needed);
+            if (height == Height) return;
+            _growing = true;
+            Height = height;
+            _growing = false;
+        }
+
+        protected override void OnSizeChanged(EventArgs e)
+        {
+            if (!_growing) _givenHeight = Height;
+            base.OnSizeChanged(e);
+        }
+
+        private void DrawCaption(Graphics g, string text, object owner, ref Point at, bool active, Font font)
         {
             int width = TextWidth(g, text, font) + 16;
-            var r = new Rectangle(x, 2, width, TabRowHeight - 2);
+            if (at.X > 4 && at.X + width > Width) at = new Point(4, at.Y + TabRowHeight);
+            var r = new Rectangle(at.X, at.Y + 2, width, TabRowHeight - 2);
             if (active) g.FillRectangle(SystemBrushes.Window, r);
             TextRenderer.DrawText(g, text, font, r, SystemColors.ControlText, TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter);
             _hits.Add(new KeyValuePair<Rectangle, object>(r, owner));
-            return x + width;
+            at.X += width;
         }
+
+        private int ItemWidth(Graphics g, RibbonItem item) =>
+            item is RibbonSeparator ? 6 : Math.Max(ImageSize + 8, TextWidth(g, item.Text, Font) + 8) + 2;
 
         private int DrawItem(Graphics g, RibbonItem item, bool panelEnabled, int x, int top, int bottom)
         {
@@ -246,7 +314,7 @@ namespace System.Windows.Forms
                 g.DrawLine(SystemPens.ControlDark, x + 2, top + 4, x + 2, bottom - 4);
                 return x + 6;
             }
-            int width = Math.Max(ImageSize + 8, TextWidth(g, item.Text, Font) + 8);
+            int width = ItemWidth(g, item) - 2;
             var r = new Rectangle(x, top + 2, width, bottom - top - 4);
             Image image = item.Image ?? item.SmallImage;
             if (image != null) g.DrawImage(image, x + (width - ImageSize) / 2, top + 4, ImageSize, ImageSize);

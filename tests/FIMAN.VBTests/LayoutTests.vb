@@ -30,6 +30,29 @@ Public Class LayoutTests
         Assert.Equal("42", Rechner.txtDisplay.Text)
     End Sub
 
+    ' The main window lies on the screen, and every button of every ribbon tab within it.
+    <Fact>
+    Public Sub Jede_Schaltflaeche_jedes_Bands_liegt_im_Hauptfenster()
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Assert.True(H.Left >= 0 AndAlso H.Right <= Screen.PrimaryScreen.WorkingArea.Right, H.Bounds.ToString())
+        Dim R = H.rtExtras.Owner
+        Dim Treffer = GetType(Ribbon).GetMethod("HitTest", BindingFlags.NonPublic Or BindingFlags.Instance)
+        For Each Band In R.Tabs.ToList()
+            Band.Visible = True
+            R.ActiveTab = Band
+            R.Refresh()
+            Dim Erreicht As New HashSet(Of Object)
+            For X = 0 To R.Width - 1 Step 4
+                For Y = 0 To R.Height - 1 Step 4
+                    Erreicht.Add(Treffer.Invoke(R, {New Point(X, Y)}))
+                Next
+            Next
+            For Each Knopf In Band.Panels.Where(Function(P) P.Visible AndAlso P.Enabled).SelectMany(Function(P) P.Items).OfType(Of RibbonButton)().Where(Function(K) K.Visible AndAlso K.Enabled)
+                Assert.True(Erreicht.Contains(Knopf), Band.Text & ": " & Knopf.Text)
+            Next
+        Next
+    End Sub
+
     <Fact>
     Public Sub Einstellungen_Seite_Mail_passt_in_ihren_Bereich_und_speichert_den_SMTP_Port()
         FIBU_Modul.Einstellungen_Allgemein_aufrufen()
