@@ -213,13 +213,12 @@ Partial Public Class Hauptmenue_MDIForm
         If TabControl1.TabPages.Count > 0 Then
             Dim lint_anzahl As Integer
 
-            ' Tab index i is matched to MdiChildren(i), so tabs must be added and removed in the
-            ' same order as the child forms. The selected child is maximized and every other child
-            ' is minimized. If there are more children than tabs, the extra children are always
-            ' minimized.
+            ' The selected tab is named "tp" & its window's name (TabSteuerung): that child is
+            ' maximized and brought in front, every other child is minimized.
             For lint_anzahl = 0 To Me.MdiChildren.Length - 1
-                If lint_anzahl = TabControl1.SelectedIndex Then
+                If "tp" & Me.MdiChildren(lint_anzahl).Name = TabControl1.SelectedTab.Name Then
                     Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Maximized
+                    Me.MdiChildren(lint_anzahl).Activate()
                 Else
                     Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Minimized
                 End If
@@ -240,9 +239,8 @@ Partial Public Class Hauptmenue_MDIForm
             tp.ForeColor = Color.White
 
             TabControl1.TabPages.Add(tp)
-            ' Changing SelectedTab raises SelectedIndexChanged, which maximizes the child at the
-            ' new index. That child form must already be in MdiChildren at the same position as
-            ' the tab.
+            ' Changing SelectedTab raises SelectedIndexChanged, which maximizes the child of this
+            ' tab. That child form must already be in MdiChildren.
             TabControl1.SelectedTab = tp
 
 
@@ -269,8 +267,6 @@ Partial Public Class Hauptmenue_MDIForm
 
     Friend Sub RemoveTabPage(ByVal tp As TabPage)
 
-        ' Removing a tab moves every later tab down one index. The matching child form has to go
-        ' as well, or later tabs will open the wrong window.
         TabControl1.TabPages.Remove(tp)
 
     End Sub

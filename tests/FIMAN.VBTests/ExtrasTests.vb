@@ -133,7 +133,6 @@ Public Class ExtrasTests
     <Fact>
     Public Sub Bankkonto_ueber_den_Ribbon_speichern_und_nach_Neustart_listen()
         Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
-        FIMAN.My.MyProject.Forms.StartBildschirm.Close()         ' as on loading a client: tab i is child i
         Stammdat_Modul.StammDaten_aufrufen()
         Stammdat_Modul.BankkontenVerwalten_aufrufen()
         Dim B = FIMAN.My.MyProject.Forms.Bankkonten_Verwalten_Form
@@ -142,8 +141,9 @@ Public Class ExtrasTests
         B.txtIBAN.Text = "DE02 1002 0030 0000 0047 11"
         H.editModul_Name_Ribbon_Click(Auswahl.hinzufügen)
         Assert.Equal("DE02100200300000004711", FIMANEigeneBank.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single().IBAN)
-        ' The tab of the other screen gives the ribbon back to its module.
+        ' The tab of the other screen brings it in front and gives the ribbon back to its module (the start screen, without a tab, open as after a start).
         H.TabControl1.SelectedIndex = 0
+        Assert.Same(FIMAN.My.MyProject.Forms.Stammdaten_Verwaltung, H.ActiveMdiChild)
         Assert.Equal(Modul.Stammdaten, H.MEnu_aktuelles_Modul)
         B.Close()
         Stammdat_Modul.BankkontenVerwalten_aufrufen()
