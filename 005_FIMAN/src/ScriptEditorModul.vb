@@ -161,9 +161,9 @@ Module ScriptEditorModul
                     LStr_ZeilenText = ""
                     While Not EOF(Datei)
                         LStr_Zeile = LineInput(Datei)
-                        ' Lines are joined with vbCr. ScriptSave writes them as one PrintLine, and
-                        ' LineInput splits them again at each vbCr when the file is read back.
-                        LStr_ZeilenText &= LStr_Zeile & vbCr
+                        ' Lines are joined with vbLf, the editor's line break. ScriptSave writes them
+                        ' as one PrintLine, and LineInput splits them again when the file is read back.
+                        LStr_ZeilenText &= LStr_Zeile & vbLf
                     End While
                     ' An empty body leaves GStr_ScriptText unchanged.
                     If Len(LStr_ZeilenText) > 0 Then
@@ -209,7 +209,7 @@ Module ScriptEditorModul
             ' This header must start with "FIMAN-SCRIPT, V" and end in "001" or lower to pass the
             ' checks in ScriptLoad and ScriptRUN.
             PrintLine(Datei, "FIMAN-SCRIPT, V0001")
-            ' The whole text goes out in one PrintLine; its vbCr separators become the line
+            ' The whole text goes out in one PrintLine; its vbLf separators become the line
             ' breaks.
             PrintLine(Datei, GStr_ScriptText)
             Info_Zeile("INFO", "aktuelles Script ist gespeichert.", "", False)

@@ -118,6 +118,22 @@ Public Class ExtrasTests
         Assert.True(Offen("Immobilien_Verwaltung"))
     End Sub
 
+    ' Script Editor: opened in front, a script of two lines saved and loaded back line by line.
+    <Fact>
+    Public Sub Script_zwei_Zeilen_speichern_und_laden()
+        ScriptEditorModul.ScriptEditor_aufrufen()
+        Dim S = FIMAN.My.MyProject.Forms.ScriptEditor
+        Assert.Same(S, FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.ActiveMdiChild)
+        S.rtfScriptText.Text = "show modAdressen" & vbLf & "show modTermine"
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        ScriptEditorModul.GStr_ScriptText = S.rtfScriptText.Text          ' as Script_speichern
+        ScriptEditorModul.ScriptSave(Datei)
+        S.Script_neu()
+        ScriptEditorModul.ScriptLoad(Datei & ".FIS")
+        S.Script_Anzeige()
+        Assert.Equal({"show modAdressen", "show modTermine"}, S.rtfScriptText.Lines.Take(2))
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
