@@ -64,9 +64,9 @@ Public Class AssistentAllgemein
     Public Sub FarbenFestlegen()
         Me.DoubleBuffered = True
         Me.Opacity = FIMANFarben.Opacity_auslesen
-        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Transparent)
+        FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Assistent)
         lblInfo.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung
-        FIMANFarben.TitelAnpassung(txtModulName, FormArt.Transparent)
+        FIMANFarben.TitelAnpassung(txtModulName, FormArt.Assistent)
         FIMANFarben.ButtonAnpassung(btnVerwenden, FormArt.Transparent, True)
     End Sub
 

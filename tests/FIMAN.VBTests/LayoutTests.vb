@@ -53,6 +53,17 @@ Public Class LayoutTests
         Next
     End Sub
 
+    ' The help assistant (Assistent on Auf einen Blick): its texts stand out from its background, its title fits its label.
+    <Fact>
+    Public Sub Assistent_Texte_lesbar()
+        FIMAN.My.MyProject.Forms.Auf_einen_Blick.Hilfe_Assistent()
+        Dim A = Application.OpenForms.OfType(Of AssistentAllgemein)().Single()
+        For Each Text As Label In {A.lblInfo, A.lbAufgabe, A.txtModulName}
+            Assert.NotEqual(A.BackColor.ToArgb(), Text.ForeColor.ToArgb())
+        Next
+        Assert.True(A.txtModulName.PreferredHeight <= A.txtModulName.Height)
+    End Sub
+
     <Fact>
     Public Sub Einstellungen_Seite_Mail_passt_in_ihren_Bereich_und_speichert_den_SMTP_Port()
         FIBU_Modul.Einstellungen_Allgemein_aufrufen()
