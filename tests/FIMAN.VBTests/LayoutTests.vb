@@ -64,6 +64,17 @@ Public Class LayoutTests
         Assert.True(A.txtModulName.PreferredHeight <= A.txtModulName.Height)
     End Sub
 
+    ' Tax calculator (Extras, Steuer Zinsen): its ribbon tabs and page buttons carry captions.
+    <Fact>
+    Public Sub Steuerrechner_Baender_und_Seitenknoepfe_beschriftet()
+        Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
+        Dim E = FIMAN.My.MyProject.Forms.EinkommensSteuer_Berechnung
+        For Each Element As RibbonElement In E.BtnLohnsteuer.Owner.Tabs.Cast(Of RibbonElement).Concat({E.BtnLohnsteuer, E.BtnEinkommenssteuer, E.BtnKFZNutzung,
+                E.BtnZinseszins, E.BtnRatenzahlung, E.BtnEffektivzins, E.BtnAnnuitaeten, E.BtnVermietungVerpachtung})
+            Assert.NotEqual("", Element.Text)
+        Next
+    End Sub
+
     <Fact>
     Public Sub Einstellungen_Seite_Mail_passt_in_ihren_Bereich_und_speichert_den_SMTP_Port()
         FIBU_Modul.Einstellungen_Allgemein_aufrufen()
