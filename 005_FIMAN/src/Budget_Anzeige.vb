@@ -10,7 +10,10 @@ Public Class Budget_Anzeige
     Friend WithEvents TxtPlanung As New TextBox
     Friend WithEvents LvBudget As New ListView
     Friend WithEvents LvProtokoll As New ListView
+    Friend WithEvents ChBudget As New DataVisualization.Charting.Chart With {.Dock = DockStyle.Right, .Width = 500, .Visible = False}
     Dim PrintListView As New PrintListView()
+    Private tp As New TabPage("Budgetplanung")
+    Private pForm As Hauptmenue_MDIForm
 
     Public Sub New()
         Text = "Budgetplanung"
@@ -34,6 +37,7 @@ Public Class Budget_Anzeige
         LvProtokoll.Height = 80
         LvProtokoll.View = View.List
         Controls.Add(LvBudget)
+        Controls.Add(ChBudget)
         Controls.Add(LvProtokoll)
         Controls.Add(LPanel)
     End Sub
@@ -45,7 +49,35 @@ Public Class Budget_Anzeige
     End Property
 
     Private Sub Budget_Anzeige_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         CboMonat.SelectedIndex = Math.Max(0, Now.Month - 1)
+    End Sub
+
+    ''' <summary>Tells the main window that the budget plan is the active module, with the Start
+    ''' tab's actions in the order of BudgetPlanung_Ribbon_Auswertung.</summary>
+    Private Sub Budget_Anzeige_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Dim LAnsicht As New FIMANAnsicht
+        LAnsicht.Titel = "Budgetplanung"
+        LAnsicht.TabStart = True
+        LAnsicht.GroupModul = True
+        LAnsicht.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        LAnsicht.GroupAnsichtDrucken = True
+        LAnsicht.GroupEditieren = True
+        LAnsicht.GroupEditierenAendern = True : LAnsicht.TextAendern = "Ändern"
+        LAnsicht.GroupEditierenLoeschen = True : LAnsicht.TextLoeschen = "Löschen"
+        LAnsicht.GroupAktionen = True
+        LAnsicht.GroupAktion1 = True : LAnsicht.TextAktion1 = "Grafik"
+        LAnsicht.GroupAktion2 = True : LAnsicht.TextAktion2 = "Speichern/Laden"
+        LAnsicht.GroupAktion3 = True : LAnsicht.TextAktion3 = "Gesamtübersicht"
+        LAnsicht.GroupAktion4 = True : LAnsicht.TextAktion4 = "Vergleichen"
+        LAnsicht.GroupAktion5 = True : LAnsicht.TextAktion5 = "Gleichsetzen"
+        LAnsicht.Assistent = True
+        Hauptmenue_MDIForm.SetMode(LAnsicht)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige("Budgetplanung", Modul.BUDGETPLANUNG, True, pForm, tp)
+    End Sub
+
+    Private Sub Budget_Anzeige_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
     Private Sub CboMonat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CboMonat.SelectedIndexChanged
@@ -53,7 +85,7 @@ Public Class Budget_Anzeige
     End Sub
 
     Private Sub LvBudget_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LvBudget.SelectedIndexChanged
-        If LvBudget.SelectedItems.Count > 0 Then TxtPlanung.Text = LvBudget.SelectedItems(0).SubItems(2).Text
+        If LvBudget.SelectedItems.Count > 0 Then TxtPlanung.Text = Zahlformat(T_BudgetPlanung(CInt(LvBudget.SelectedItems(0).Tag)).BETRAG_SOLL)
     End Sub
 
     ''' <summary>
@@ -167,8 +199,20 @@ Public Class Budget_Anzeige
         BudgetGesamtÜbersicht_aufrufen()
     End Sub
 
+    ''' <summary>Draws the plan and the actual amount of every account of the month as columns.</summary>
     Public Sub Budget_Grafik()
-        Noch_Nicht()
+        ChBudget.ChartAreas.Clear() : ChBudget.Series.Clear() : ChBudget.Titles.Clear() : ChBudget.Legends.Clear()
+        ChBudget.ChartAreas.Add("Budget")
+        ChBudget.Legends.Add("Budget")
+        ChBudget.Titles.Add("Budget").Text = "Budget " & CboMonat.Text & " " & GStr_BuchungsJahr
+        For Each LStr_Reihe As String In {"Planung", "Ist"}
+            ChBudget.Series.Add(LStr_Reihe).ChartType = DataVisualization.Charting.SeriesChartType.Column
+        Next
+        For I As Integer = 1 To GInt_Budget_Anzahl
+            ChBudget.Series("Planung").Points.AddXY(T_BudgetPlanung(I).Konto, T_BudgetPlanung(I).BETRAG_SOLL)
+            ChBudget.Series("Ist").Points.AddXY(T_BudgetPlanung(I).Konto, T_BudgetPlanung(I).BETRAG_IST)
+        Next
+        ChBudget.Visible = True
     End Sub
 
     Public Sub Modul_beenden()
