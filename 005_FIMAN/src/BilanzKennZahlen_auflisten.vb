@@ -1,76 +1,76 @@
 Public Class BilanzKennZahlen_auflisten
 
 
-    Private Sub SSCommand10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat1.Click
 
         Call Kennzahlen_auflisten(1, FIMANDatenbank.GSQLServer)
     End Sub
 
-    Private Sub SSCommand11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat2.Click
 
         Call Kennzahlen_auflisten(2, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat3.Click
 
         Call Kennzahlen_auflisten(3, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat4.Click
 
         Call Kennzahlen_auflisten(4, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat5.Click
 
         Call Kennzahlen_auflisten(5, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat6.Click
 
         Call Kennzahlen_auflisten(6, FIMANDatenbank.GSQLServer)
     End Sub
 
-    Private Sub SSCommand16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat7.Click
 
         Call Kennzahlen_auflisten(7, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat8.Click
 
         Call Kennzahlen_auflisten(8, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat9.Click
 
         Call Kennzahlen_auflisten(9, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand19_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat10.Click
 
         Call Kennzahlen_auflisten(10, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand110_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat11.Click
 
         Call Kennzahlen_auflisten(11, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand111_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand111_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMonat12.Click
         Call Kennzahlen_auflisten(12, FIMANDatenbank.GSQLServer)
     End Sub
 
 
-    Private Sub SSCommand17a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SSCommand17a_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnJahr.Click
 
         Call Kennzahlen_auflisten(0, FIMANDatenbank.GSQLServer)
     End Sub

@@ -526,6 +526,8 @@ Partial Module FIBU_Modul
                                                                       FIMANDatenbank.GSQLServer,
                                                                       "",
                                                                       "")
+                                    T_SaldenListe_Saldo.SUMME_SOLL = T_Summen_von_Soll_Haben.SOLL
+                                    T_SaldenListe_Saldo.SUMME_HABEN = T_Summen_von_Soll_Haben.HABEN
                                 Else
                                     T_SaldenListe_Saldo.SUMME_SOLL = 0
                                     T_SaldenListe_Saldo.SUMME_HABEN = 0
