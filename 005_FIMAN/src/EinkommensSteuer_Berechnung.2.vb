@@ -208,6 +208,11 @@ Partial Public Class EinkommensSteuer_Berechnung
         MInt_KV_Art = If(sender Is sevOption11, 1, 0)
     End Sub
 
+    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's.</summary>
+    Private Sub EinkommensSteuer_Berechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        EinkommensSteuer_Jahre(CboJahreEinkommensSteuer)
+    End Sub
+
     ''' <summary>
     ''' Income tax of the income in TxtEinkommensSteuerEinkommen for the chosen year (the current
     ''' year without a choice), with the table chosen by Splitting_JaNein.
