@@ -25,6 +25,9 @@ Public Class Vermoegensspiegel
     ''' Konto_aufrufen indexes this as (category, position), with bounds 0..250 and 0..150.
     ''' </summary>
     Private GT_SUMMENLISTE_MOG_Konten(250, 150) As TYPE_DEF_SALDEN_MONATSSUMMEN_KONTEN
+    ' The category and the last position the account listing filled in GT_SUMMENLISTE_MOG_Konten.
+    Private MInt_Summenliste_Kontenart As Integer
+    Private MInt_Summenliste_Anzahl As Integer
 
     Private MInt_Update_Zaehler As Integer
 
@@ -303,6 +306,7 @@ Public Class Vermoegensspiegel
             LvVermoegensspiegel.Items.Clear()
         ElseIf LInt_Art = 1 Then
             LvKonten.Items.Clear()
+            MInt_Summenliste_Anzahl = -1
         End If
 
         Try
@@ -366,6 +370,9 @@ Public Class Vermoegensspiegel
                             LvVermoegensspiegel.Items.Add(ItemX)
                         ElseIf LInt_Art = 1 Then
                             LvKonten.Items.Add(ItemX)
+                            MInt_Summenliste_Anzahl += 1
+                            MInt_Summenliste_Kontenart = VermoegensspiegelDaten.ZeileBilanzgliederung
+                            GT_SUMMENLISTE_MOG_Konten(MInt_Summenliste_Kontenart, MInt_Summenliste_Anzahl) = New TYPE_DEF_SALDEN_MONATSSUMMEN_KONTEN With {.Str_KONTO_NUMMER = sKontoNummer, .Str_KONTO_NAMEN = VermoegensspiegelDaten.Bezeichnung, .Str_KONTO_SOLL = VermoegensspiegelDaten.SummeSoll, .Str_KONTO_HABEN = VermoegensspiegelDaten.SummeHaben}
                         End If
 
                         'Summenvariablen für Auflistung
@@ -607,6 +614,8 @@ Public Class Vermoegensspiegel
         ' This reads the run last set in MStr_Berechnungszeit by Aktualisieren or by the load
         ' list, filtered to the clicked category.
         Call Vermögensspiegel_auflisten(MStr_Berechnungszeit, LInt_Art, LStr_Kontenart)
+        ' The chosen category's accounts also open in the Summenliste.
+        If MInt_Summenliste_Anzahl >= 0 Then Konto_aufrufen(MInt_Summenliste_Anzahl, MInt_Summenliste_Kontenart)
 
     End Sub
     Sub Laden()
