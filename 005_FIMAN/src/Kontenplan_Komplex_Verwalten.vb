@@ -60,6 +60,7 @@ Public Class Kontenplan_Komplex_Verwalten
         LAnsicht.GroupAktion2 = True : LAnsicht.TextAktion2 = "Konten-Info"
         LAnsicht.GroupAktion3 = True : LAnsicht.TextAktion3 = "Konto ansehen"
         LAnsicht.GroupAktion4 = True : LAnsicht.TextAktion4 = "Konto suchen"
+        LAnsicht.GroupAktion6 = True : LAnsicht.TextAktion6 = "Konto kopieren"
         LAnsicht.Assistent = True
         Hauptmenue_MDIForm.SetMode(LAnsicht)
         Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strKontenplan, Modul.KONTENPLAN_Modul, True, pForm, tp)
@@ -135,6 +136,7 @@ Public Class Kontenplan_Komplex_Verwalten
     End Sub
 
     Public Sub Konto_ansehen(ByVal LInt_Zeile As Integer, ByVal LInt_Klasse As Integer)
+        GEnu_KontoArt = KontoArt.Kontoauszug
         Kontoauszug_Auflisten.MdiParent = Hauptmenue_MDIForm
         Kontoauszug_Auflisten.WindowState = FormWindowState.Maximized
         Kontoauszug_Auflisten.KontenZeile = LInt_Zeile
@@ -152,8 +154,34 @@ Public Class Kontenplan_Komplex_Verwalten
         LvKontenplan.Sort()
     End Sub
 
+    ''' <summary>
+    ''' Copies the marked account with its settings, without its sums, to a new number typed by the
+    ''' user, into the first free row of its class, and stores it as Neues_Konto_Ass stores a new one.
+    ''' </summary>
     Public Sub Konto_kopieren()
-        Noch_Nicht()
+        If lblKontenZeile.Text = "" Then Exit Sub
+        Dim LInt_Klasse As Integer = CInt(lblKontenKlasse.Text)
+        Dim LStr_Alt As String = KontoDB(CInt(lblKontenZeile.Text), LInt_Klasse).Nummer
+        Dim LStr_Nummer As String = Trim(InputBox("Nummer des neuen Kontos", "Konto " & LStr_Alt & " kopieren"))
+        If LStr_Nummer = "" Then Exit Sub
+        If FIBU_Modul.Kontopruefen(GStr_BuchungsJahr, LeftS(LStr_Nummer & Space(200), 15)) Then
+            Agenten_Speak("Konto", "Das Konto " & LStr_Nummer & " gibt es schon.", True, True, AgentenSpeakIcons.Keine)
+            Exit Sub
+        End If
+        For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
+            If KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 0 Then
+                KontoDB(LInt_Zeile, LInt_Klasse) = FIMANKontenplan.Read(LStr_Alt, GStr_BuchungsJahr, GSQLServer, GMandant)
+                With KontoDB(LInt_Zeile, LInt_Klasse)
+                    .Nummer = LStr_Nummer : .Kurzzeichen = LStr_Nummer : .Summe_Soll = 0 : .Summe_Haben = 0 : .Anlegen = Now
+                End With
+                If FIBU_Modul.KontenplanDatenbank_speichern(GStr_BuchungsJahr, LInt_Zeile, LInt_Klasse, GSQLServer) Then
+                    FIBU_Modul.Buchenanlegen(GStr_BuchungsJahr, LStr_Nummer, Format(Now, "dd.MM.yyyy"))
+                End If
+                KontenPlanListen(LInt_Klasse, TxtSuchen.Text)
+                Exit Sub
+            End If
+        Next
+        Agenten_Speak("Konto", "Konnte dieses Konto nicht anlegen !", True, True, AgentenSpeakIcons.Keine)
     End Sub
 
     Public Sub Kontenplan_drucken()

@@ -10,6 +10,8 @@ Public Class Kontoauszug_Auflisten
     Friend WithEvents TxtSuchen As New TextBox
     Friend WithEvents LblKonto As New Label
     Dim PrintListView As New PrintListView()
+    Private tp As New TabPage(My.Resources.SpracheRessource.strKontoauszug)
+    Private pForm As Hauptmenue_MDIForm
 
     Public Property KontenZeile As Integer
     Public Property KontenKlasse As Integer
@@ -31,7 +33,37 @@ Public Class Kontoauszug_Auflisten
         Standard_Breiten()
     End Sub
 
+    Private Sub Kontoauszug_Auflisten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
+    End Sub
+
+    ''' <summary>Tells the main window that the account sheet is the active module, with the Start
+    ''' tab's actions in the order of Kontoauszug_Ribbon_Auswertung.</summary>
+    Private Sub Kontoauszug_Auflisten_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Dim LAnsicht As New FIMANAnsicht
+        LAnsicht.Titel = My.Resources.SpracheRessource.strKontoauszug
+        LAnsicht.TabStart = True
+        LAnsicht.GroupModul = True
+        LAnsicht.TextExit = My.Resources.SpracheRessource.strModulBeenden
+        LAnsicht.GroupAnsichtDrucken = True
+        LAnsicht.GroupAktualisieren = True
+        LAnsicht.GroupEditieren = True
+        LAnsicht.GroupEditierenAendern = True : LAnsicht.TextAendern = "Buchung ändern"
+        LAnsicht.GroupAktionen = True
+        LAnsicht.GroupAktion1 = True : LAnsicht.TextAktion1 = "Suchen"
+        LAnsicht.GroupAktion2 = True : LAnsicht.TextAktion2 = "Grafik"
+        LAnsicht.GroupAktion3 = True : LAnsicht.TextAktion3 = "Journal"
+        LAnsicht.GroupAktion4 = True : LAnsicht.TextAktion4 = "Info"
+        LAnsicht.Assistent = True
+        Hauptmenue_MDIForm.SetMode(LAnsicht)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strKontoauszug, Modul.KONTOAUSZUG_Modul, True, pForm, tp)
+    End Sub
+
     Public Sub Auflisten()
+        If GEnu_KontoArt = KontoArt.Monatsabschluss Then
+            Monatsabschluss_Auflisten()
+            Exit Sub
+        End If
         Dim LStr_Konto As String = KontoDB(KontenZeile, KontenKlasse).Nummer
         Dim LDou_Saldo As Double = 0
         OKON()
@@ -43,15 +75,7 @@ Public Class Kontoauszug_Auflisten
                 Dim LStr_Text As String = Trim(LKo.Text1 & " " & LKo.Text2 & " " & LKo.Text3)
                 If TxtSuchen.Text = "" OrElse InStr(LStr_Text & " " & LKo.Beleg, TxtSuchen.Text, CompareMethod.Text) > 0 Then
                     LDou_Saldo = LDou_Saldo + LKo.BetragSEinzelbuchung - LKo.BetragHEinzelbuchung
-                    Dim LItem As New ListViewItem(LKo.Datum.ToString("dd.MM.yyyy"))
-                    LItem.Tag = LKo.JournalID
-                    LItem.SubItems.Add(LKo.Beleg)
-                    LItem.SubItems.Add(LKo.Gegenkonto)
-                    LItem.SubItems.Add(LStr_Text)
-                    LItem.SubItems.Add(Zahlformat(LKo.BetragSEinzelbuchung, ZAHLFORMAT_ART.Standard, False, True, 2))
-                    LItem.SubItems.Add(Zahlformat(LKo.BetragHEinzelbuchung, ZAHLFORMAT_ART.Standard, False, True, 2))
-                    LItem.SubItems.Add(Zahlformat(LDou_Saldo, ZAHLFORMAT_ART.Standard, False, True, 2))
-                    LvKontoauszug.Items.Add(LItem)
+                    Zeile_hinzufuegen(LKo.Datum, LKo.JournalID, LKo.Beleg, LKo.Gegenkonto, LStr_Text, LKo.BetragSEinzelbuchung, LKo.BetragHEinzelbuchung, LDou_Saldo)
                 End If
             Next
         Catch ex As Exception
@@ -60,6 +84,49 @@ Public Class Kontoauszug_Auflisten
             LvKontoauszug.EndUpdate()
             OKOFF()
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Lists the stored closing that Monatsabschluss_laden hands over in GStr_Konto: a month's name,
+    ''' a quarter's name or "GuV" for the year, one row per account type.
+    ''' </summary>
+    Private Sub Monatsabschluss_Auflisten()
+        Dim LLst_Summen As List(Of FIMANMonatsabschlussSummen)
+        OKON()
+        Try
+            LblKonto.Text = GStr_Konto & " (" & GStr_BuchungsJahr & ")"
+            If Array.IndexOf(GStrF_Quartal, GStr_Konto) > 0 Then
+                LLst_Summen = FIMANMonatsabschlussSummen.ReadListeQuartal(GStr_BuchungsJahr, Array.IndexOf(GStrF_Quartal, GStr_Konto), FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+            ElseIf GStr_Konto = "GuV" Then
+                LLst_Summen = FIMANMonatsabschlussSummen.ReadListeGuV(GStr_BuchungsJahr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).FindAll(Function(LSu) LSu.GuV = 1)
+            Else
+                LLst_Summen = FIMANMonatsabschlussSummen.ReadListeMonat(GStr_BuchungsJahr, Array.IndexOf(GStrF_Monate, GStr_Konto), FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+            End If
+            LvKontoauszug.BeginUpdate()
+            LvKontoauszug.Items.Clear()
+            For Each LSu As FIMANMonatsabschlussSummen In LLst_Summen
+                If TxtSuchen.Text = "" OrElse InStr(LSu.Kontenart, TxtSuchen.Text, CompareMethod.Text) > 0 Then
+                    Zeile_hinzufuegen(LSu.Datum, 0, "", LSu.Nummer, LSu.Kontenart, LSu.SummeSoll, LSu.SummeHaben, LSu.SaldoSoll - LSu.SaldoHaben)
+                End If
+            Next
+        Catch ex As Exception
+            Fehler.Anzeige("ERROR", "Kontoauszug_Auflisten:Monatsabschluss_Auflisten", ex, ex.Message, True, True, False)
+        Finally
+            LvKontoauszug.EndUpdate()
+            OKOFF()
+        End Try
+    End Sub
+
+    Private Sub Zeile_hinzufuegen(LDat_Datum As Date, LInt_JournalID As Integer, LStr_Beleg As String, LStr_Gegenkonto As String, LStr_Text As String, LDou_Soll As Double, LDou_Haben As Double, LDou_Saldo As Double)
+        Dim LItem As New ListViewItem(LDat_Datum.ToString("dd.MM.yyyy"))
+        LItem.Tag = LInt_JournalID
+        LItem.SubItems.Add(LStr_Beleg)
+        LItem.SubItems.Add(LStr_Gegenkonto)
+        LItem.SubItems.Add(LStr_Text)
+        For Each LDou_Betrag As Double In {LDou_Soll, LDou_Haben, LDou_Saldo}
+            LItem.SubItems.Add(Zahlformat(LDou_Betrag, ZAHLFORMAT_ART.Standard, False, True, 2))
+        Next
+        LvKontoauszug.Items.Add(LItem)
     End Sub
 
     Public Sub Kontoauszug_Close()
@@ -88,8 +155,13 @@ Public Class Kontoauszug_Auflisten
         TxtSuchen.Focus()
     End Sub
 
+    ''' <summary>Opens the Statistik charts on this account, as the bank accounts' Grafik does; an
+    ''' open Statistik is closed first, as it reads the account only when it loads.</summary>
     Public Sub Grafik_anzeigen()
-        Noch_Nicht()
+        GStr_Konto = KontoDB(KontenZeile, KontenKlasse).Nummer
+        GEnu_KontoArt = KontoArt.AnzeigeGrafik
+        Statistik_Grafik.Close()
+        FIBU_Modul.Statistik_aufrufen()
     End Sub
 
     Public Sub ShowInfo()
@@ -146,6 +218,7 @@ Public Class Kontoauszug_Auflisten
 
     Private Sub Kontoauszug_Auflisten_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         FIBU_Modul.GBoo_Offen_Kontoauszug_Auflisten = False
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
 End Class
