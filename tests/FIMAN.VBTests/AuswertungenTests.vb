@@ -107,6 +107,10 @@ Public Class AuswertungenTests
     Public Sub Bilanzkennzahlen_zeigen_die_Kasse()
         Zeigen(F.BilanzKennZahlen_auflisten)
         Assert.StartsWith(Betrag(800), F.BilanzKennZahlen_auflisten.Controls.Find("bezeichnung8", True)(0).Text)
+        ' January's button: the cash holds the 1000 received that month, the bank nothing yet
+        HelperModul.Monate_festlegen()
+        F.BilanzKennZahlen_auflisten.btnMonat1.PerformClick()
+        Assert.StartsWith(Format(1000.0, "#,##0.00"), F.BilanzKennZahlen_auflisten.Controls.Find("bezeichnung8", True)(0).Text)
     End Sub
 
     ' The cash book of 15 January lists the receipt booked to the cash account that day.
@@ -190,10 +194,56 @@ Public Class AuswertungenTests
         Assert.True(F.Budget_Anzeige.Visible)
         F.Budget_Anzeige.LvBudget.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "4210").Selected = True
         F.Budget_Anzeige.TxtPlanung.Text = "250,00"
-        F.Budget_Anzeige.Budget_aendern(FIMANDatenbank.GSQLServer)
+        ' the form is the active module: the Start tab's Ändern and Grafik reach it
+        F.Hauptmenue_MDIForm.editModul_Name_Ribbon_Click(Auswahl.E3AENDERN)
         F.Budget_Anzeige.Budget_auflisten()
         Assert.StartsWith(Betrag(250), F.Budget_Anzeige.LvBudget.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "4210").SubItems(2).Text)
-        F.Budget_Anzeige.Close()
+        F.Hauptmenue_MDIForm.editModul_Name_Ribbon_Click(Auswahl.E5LVSOFORTANZEIGE)
+        Assert.Contains(F.Budget_Anzeige.ChBudget.Series("Planung").Points, Function(P) P.AxisLabel = "4210" AndAlso P.YValues(0) = 250.0)
+    End Sub
+
+    ' Monatsabschluss → Laden, January chosen: the account sheet lists January's stored closing
+    ' (revenue 1000 in Haben).
+    <Fact>
+    Public Sub Monatsabschluss_laden_zeigt_den_Monat()
+        Programmfenster.Zeigen()
+        HelperModul.Monate_festlegen()
+        FIBU_Modul.MonatsAbschluss_berechnen_Monat("Januar", "2024", 1, 1, 0, 0, FIMANDatenbank.GSQLServer)
+        Meldung.MitDialog(Sub(Fo)
+                              CType(Fo, Monatwahl_Anzeige).RadioButton1.Checked = True
+                              CType(Fo, Monatwahl_Anzeige).btnWeiter.PerformClick()
+                          End Sub, Sub() F.Monatsabschluß_Übersicht.Monatsabschluss_laden())
+        Assert.StartsWith("Januar", F.Kontoauszug_Auflisten.LblKonto.Text)
+        Assert.Contains(F.Kontoauszug_Auflisten.LvKontoauszug.Items.Cast(Of ListViewItem), Function(I) I.SubItems(5).Text.StartsWith(Betrag(1000)))
+    End Sub
+
+    ' Vermögensspiegel: choosing the category row (double-click) opens its accounts' Summenliste.
+    <Fact>
+    Public Sub Vermoegensspiegel_Zeile_oeffnet_die_Summenliste()
+        Programmfenster.Zeigen()
+        Zeigen(F.Vermoegensspiegel)
+        F.Vermoegensspiegel.Aktualisieren()
+        Dim L = F.Vermoegensspiegel.LvVermoegensspiegel
+        L.Items.Cast(Of ListViewItem).First(Function(I) I.Text = Konten_List_Nummer(1)).Selected = True
+        GetType(Control).GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(L, {EventArgs.Empty})
+        Dim Erloese = F.Summenliste_Konten.LvKontendetails.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "8400")
+        Assert.Equal(Betrag(1000), Erloese.SubItems(3).Text)
+    End Sub
+
+    ' Kontoauszug → Grafik opens the Statistik on the account shown.
+    <Fact>
+    Public Sub Kontoauszug_Grafik_oeffnet_die_Statistik_des_Kontos()
+        Programmfenster.Zeigen()
+        Zugriffe_Modul.User_Grundanlage()
+        FIMANParameter.GEnu_KontoArt = KontoArt.Kontoauszug
+        F.Kontoauszug_Auflisten.KontenZeile = 1 : F.Kontoauszug_Auflisten.KontenKlasse = 1
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            FIMAN_Professional.Kontoauszug_Ribbon_Auswertung(Auswahl.kontoauszugsgrafik)
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+        Assert.Equal("Bank", F.Statistik_Grafik.bezeichnung7.Text)
     End Sub
 
     ' The other evaluations open over the same data without an error.

@@ -30,4 +30,14 @@ Public Class EinkommensSteuerTests
         End Using
     End Sub
 
+    ' The income tax page's year box offers the tariff years from the start: 40,000 in 2024's table.
+    <Fact>
+    Public Sub EinkommensteuerJahrVorbelegt()
+        Using Formular As New FIMAN.EinkommensSteuer_Berechnung
+            Formular.Show()
+            Assert.Equal("2024", Formular.CboJahreEinkommensSteuer.Text)
+            Assert.Equal(7495.0, Math.Floor(Steuern_Modul.EinkommensSteuer_Betrag(1, 40000, 40000, Formular.CboJahreEinkommensSteuer.Text)))
+        End Using
+    End Sub
+
 End Class

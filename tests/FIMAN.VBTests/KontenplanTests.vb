@@ -27,6 +27,13 @@ Public Class KontenplanTests
         K.LvKontenplan.Items(0).Selected = True
         FIMAN_Professional.Kontenplan_Ribbon_Auswertung(Auswahl.KontoMarkiert)
         Assert.Equal(1, F.Kontoauszug_Auflisten.KontenZeile)
+        ' Konto kopieren: the bank account again under the number typed, stored in the chart
+        Meldung.MitDialog(Sub(Fo)
+                              Fo.Controls.OfType(Of TextBox).First().Text = "1210"
+                              Fo.DialogResult = DialogResult.OK
+                          End Sub, Sub() FIMAN_Professional.Kontenplan_Ribbon_Auswertung(Auswahl.KontoKopieren))
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "1210"))
+        Assert.Equal({"Bank", "1"}, {FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, 1).Namen1, CStr(FIMANParameter.GInt_Konto_Suche_Klasse)})
         Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
