@@ -95,6 +95,7 @@ Public Class BilanzKennZahlen_auflisten
         LJa.TextAktion4 = "Wirtschaftlichkeit"
         LJa.TextAktion5 = "Liquidität"
         LJa.TextAktion6 = "Anlagendeckung"
+        LJa.GroupAktionen = True
         LJa.GroupAktion1 = True
         LJa.GroupAktion2 = True
         LJa.GroupAktion3 = True
@@ -192,6 +193,7 @@ Public Class BilanzKennZahlen_auflisten
         Kennzahlen_auflisten(0, FIMANDatenbank.GSQLServer)
         Call rent_list(0)
         Call liqu_list(0)
+        Call Allgemein()
 
         HelpProvider1.SetHelpKeyword(Me, "OFFLINE_HILFE_BilanzKennzahlen")
     End Sub

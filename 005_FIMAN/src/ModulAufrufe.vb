@@ -22,22 +22,22 @@ Module ModulAufrufe
             Case Auswahl.Beenden
                 BilanzKennZahlen_auflisten.Modul_beenden()
 
-            Case Auswahl.Allgemein
+            Case Auswahl.Aktion1
                 BilanzKennZahlen_auflisten.Allgemein()
 
-            Case Auswahl.Rentabilität
+            Case Auswahl.Aktion2
                 BilanzKennZahlen_auflisten.Rentabilität()
 
-            Case Auswahl.CashFlow
+            Case Auswahl.Aktion3
                 BilanzKennZahlen_auflisten.CashFlow()
 
-            Case Auswahl.Wirtschaftlichkeit
+            Case Auswahl.Aktion4
                 BilanzKennZahlen_auflisten.Wirtschaftlichkeit()
 
-            Case Auswahl.Liquidität
+            Case Auswahl.Aktion5
                 BilanzKennZahlen_auflisten.Liquidität()
 
-            Case Auswahl.Anlagendeckung
+            Case Auswahl.Aktion6
                 BilanzKennZahlen_auflisten.Anlagendeckung()
 
             Case Auswahl.Drucken

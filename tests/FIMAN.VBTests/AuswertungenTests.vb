@@ -105,12 +105,20 @@ Public Class AuswertungenTests
 
     <Fact>
     Public Sub Bilanzkennzahlen_zeigen_die_Kasse()
-        Zeigen(F.BilanzKennZahlen_auflisten)
+        Programmfenster.Zeigen()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIBU_Modul.BilanzkennZahlen_aufrufen()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
         Assert.StartsWith(Betrag(800), F.BilanzKennZahlen_auflisten.Controls.Find("bezeichnung8", True)(0).Text)
         ' January's button: the cash holds the 1000 received that month, the bank nothing yet
         HelperModul.Monate_festlegen()
         F.BilanzKennZahlen_auflisten.btnMonat1.PerformClick()
         Assert.StartsWith(Format(1000.0, "#,##0.00"), F.BilanzKennZahlen_auflisten.Controls.Find("bezeichnung8", True)(0).Text)
+        ' ... on the panel in front; the ribbon's fifth action ("Liquidität") brings its own panel forward
+        Assert.True(F.BilanzKennZahlen_auflisten.Picture1.Visible And Not F.BilanzKennZahlen_auflisten.Picture6.Visible And F.Hauptmenue_MDIForm.rpAktionen.Visible)
+        F.Hauptmenue_MDIForm.editModul_Name_Ribbon_Click(Auswahl.Aktion5)
+        Assert.True(F.BilanzKennZahlen_auflisten.Picture6.Visible And Not F.BilanzKennZahlen_auflisten.Picture1.Visible)
     End Sub
 
     ' The cash book of 15 January lists the receipt booked to the cash account that day.
