@@ -225,7 +225,7 @@ Partial Module FIBU_Modul
             If LInt_Quartal = 0 And LInt_GuV = 0 Then
                 LBoo_Löschen = FIMANMonatsabschlussSummen.DeleteMonat(LStr_aktuelles_Jahr, LInt_Von_Monat, LSQLServer, FIMANMandant.GMandant)
             ElseIf LInt_Quartal > 0 Then
-                LBoo_Löschen = FIMANMonatsabschlussSummen.DeleteQuartal(LStr_aktuelles_Jahr, LInt_Von_Monat, LSQLServer, FIMANMandant.GMandant)
+                LBoo_Löschen = FIMANMonatsabschlussSummen.DeleteQuartal(LStr_aktuelles_Jahr, LInt_Quartal, LSQLServer, FIMANMandant.GMandant)
             ElseIf LInt_GuV = 1 Then
                 LBoo_Löschen = FIMANMonatsabschlussSummen.DeleteGuV(LStr_aktuelles_Jahr, LSQLServer, FIMANMandant.GMandant)
             End If

@@ -225,6 +225,18 @@ Public Class AuswertungenTests
         Assert.Contains(F.Kontoauszug_Auflisten.LvKontoauszug.Items.Cast(Of ListViewItem), Function(I) I.SubItems(5).Text.StartsWith(Betrag(1000)))
     End Sub
 
+    ' Recalculating a quarter replaces its stored rows instead of adding a second set.
+    <Fact>
+    Public Sub Monatsabschluss_Quartal_zweimal_berechnet_bleibt_einfach()
+        HelperModul.Monate_festlegen()
+        Dim Anzahl As New List(Of Integer)
+        For i = 1 To 2
+            FIBU_Modul.MonatsAbschluss_berechnen_Monat("2. Quartal", "2024", 4, 6, 2, 0, FIMANDatenbank.GSQLServer)
+            Anzahl.Add(FENROLOR.FENROLORMonatsabschlussSummen.ReadListeQuartal("2024", 2, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Count)
+        Next
+        Assert.True(Anzahl(0) > 0 And Anzahl(1) = Anzahl(0))
+    End Sub
+
     ' Vermögensspiegel: choosing the category row (double-click) opens its accounts' Summenliste.
     <Fact>
     Public Sub Vermoegensspiegel_Zeile_oeffnet_die_Summenliste()
