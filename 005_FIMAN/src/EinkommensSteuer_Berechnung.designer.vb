@@ -2236,6 +2236,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         Me.RbAssistent.Image = My.Resources.Resources.i_Assistent48
         Me.RbAssistent.SmallImage = My.Resources.Resources.i_Assistent32
+        resources.ApplyResources(Me.RbAssistent, "RbAssistent")
         '
         'EinkommensSteuer_Berechnung
         '

@@ -70,7 +70,7 @@ Public Class LayoutTests
         Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
         Dim E = FIMAN.My.MyProject.Forms.EinkommensSteuer_Berechnung
         For Each Element As RibbonElement In E.BtnLohnsteuer.Owner.Tabs.Cast(Of RibbonElement).Concat({E.BtnLohnsteuer, E.BtnEinkommenssteuer, E.BtnKFZNutzung,
-                E.BtnZinseszins, E.BtnRatenzahlung, E.BtnEffektivzins, E.BtnAnnuitaeten, E.BtnVermietungVerpachtung})
+                E.BtnZinseszins, E.BtnRatenzahlung, E.BtnEffektivzins, E.BtnAnnuitaeten, E.BtnVermietungVerpachtung, E.RbAssistent})
             Assert.NotEqual("", Element.Text)
         Next
     End Sub
