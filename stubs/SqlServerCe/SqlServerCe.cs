@@ -48,12 +48,16 @@ namespace System.Data.SqlServerCe
         static readonly Regex IsNull = new Regex(@"\bISNULL\s*\(", RegexOptions.IgnoreCase);
         static readonly Regex Concat = new Regex(@"\)\s*\+\s*(?=(COALESCE|IFNULL)\s*\()", RegexOptions.IgnoreCase);
         static readonly Regex NoOp = new Regex(@"^\s*(ALTER\s+TABLE\s+\S+\s+ALTER\s+COLUMN\b|DBCC\s+SHRINKFILE\b)", RegexOptions.IgnoreCase);
+        static readonly Regex TableDdl = new Regex(@"^\s*(CREATE|ALTER)\s+TABLE\b", RegexOptions.IgnoreCase);
+        static readonly Regex TextType = new Regex(@"\b(N?VARCHAR|N?CHAR|NTEXT)\b(\s*\(\s*(\d+|MAX)\s*\))?", RegexOptions.IgnoreCase);
 
         /// <summary>The SQLite text of a T-SQL statement; null where SQLite has nothing to do (ALTER COLUMN,
-        /// DBCC SHRINKFILE). ISNULL(a, b) is IFNULL, and "+" between such calls joins text.</summary>
+        /// DBCC SHRINKFILE). ISNULL(a, b) is IFNULL, and "+" between such calls joins text. Text columns
+        /// compare without regard to trailing blanks, as SQL Server Compact compares them ('1200' = '1200  ').</summary>
         internal static string Rewrite(string sql)
         {
             if (sql == null || NoOp.IsMatch(sql)) return null;
+            if (TableDdl.IsMatch(sql)) sql = TextType.Replace(sql, "$0 COLLATE RTRIM");
             sql = Identity.Replace(sql, "INTEGER PRIMARY KEY AUTOINCREMENT");
             sql = Regex.Replace(sql, @"@@IDENTITY|SCOPE_IDENTITY\s*\(\s*\)", "last_insert_rowid()", RegexOptions.IgnoreCase);
             sql = IsNull.Replace(sql, "IFNULL(");

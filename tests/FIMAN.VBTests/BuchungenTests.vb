@@ -139,6 +139,24 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' The opening balance booked on the EBK screen (its account numbers padded to 15 places) stays in
+    ' the account's sums when the EBK is closed and the sums are recomputed from the statements.
+    <Fact>
+    Public Sub EBK_Abschluss_behaelt_den_Anfangsbestand()
+        HelperModul.Monate_festlegen()
+        Dim E = F.Eröffnungsbilanz_Buchen
+        E.Show()
+        E.txtDatum.Text = "01.01" : E.txtBetrag.Text = "1000" : E.cboKontoSoll.Text = "1200" : E.cboKontoHaben.Text = "0800"
+        Dim Uhr = Meldung.Antworten(DialogResult.Yes)
+        FIBU_Modul.EBK_Ribbon_Auswertung(Auswahl.EBK_nur_Einzelbuchung_durchfühnrem)
+        Dim Vorher = FIBU_Modul.KontenplanDatenbank_laden("2024", 1, 1, FIMANDatenbank.GSQLServer, False).Summe_Soll
+        FIBU_Modul.EBK_Ribbon_Auswertung(Auswahl.EBK_abschliessen)
+        Uhr.Stop()
+        Assert.True(Vorher >= 1000)
+        Assert.Equal(Vorher, FIBU_Modul.KontenplanDatenbank_laden("2024", 1, 1, FIMANDatenbank.GSQLServer, False).Summe_Soll)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
