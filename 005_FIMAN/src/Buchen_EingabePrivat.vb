@@ -272,7 +272,7 @@ Partial Public Class Buchen_EingabePrivat
                 Me.cboKontoHaben_Ausgleich.Text = RTrim(MVBuch.Konto_Haben_Ausgleich)
                 ' A zero or negative template amount leaves the amount field as it was.
                 If MVBuch.Betrag > 0 Then
-                    Me.TxtBuchungsBetrag.Text = Zahlformat(MVBuch.Betrag, ZAHLFORMAT_ART.Standard, True, True, 2)
+                    Me.TxtBuchungsBetrag.Text = Zahlformat(MVBuch.Betrag, ZAHLFORMAT_ART.Standard, True, False, 2)
                 End If
 
                 Me.TxtBuchungsText1.Text = RTrim(MVBuch.Text1)
@@ -325,23 +325,23 @@ Partial Public Class Buchen_EingabePrivat
 
 				' An amount shows only when above 0, so a zero or negative stored amount keeps the
 				' field's current text.
-				If MVBuch.Betrag_Soll1 > 0 Then Me.Betrag_S0.Text = Zahlformat(MVBuch.Betrag_Soll1, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll2 > 0 Then Me.Betrag_S1.Text = Zahlformat(MVBuch.Betrag_Soll2, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll3 > 0 Then Me.Betrag_S2.Text = Zahlformat(MVBuch.Betrag_Soll3, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll4 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll4, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll5 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll5, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll6 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll6, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll7 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll7, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Soll8 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll8, ZAHLFORMAT_ART.Standard, False, True, 2)
+				If MVBuch.Betrag_Soll1 > 0 Then Me.Betrag_S0.Text = Zahlformat(MVBuch.Betrag_Soll1, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll2 > 0 Then Me.Betrag_S1.Text = Zahlformat(MVBuch.Betrag_Soll2, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll3 > 0 Then Me.Betrag_S2.Text = Zahlformat(MVBuch.Betrag_Soll3, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll4 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll4, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll5 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll5, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll6 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll6, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll7 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll7, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll8 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll8, ZAHLFORMAT_ART.Standard, False, False, 2)
 
-				If MVBuch.Betrag_Haben1 > 0 Then Me.Betrag_H0.Text = Zahlformat(MVBuch.Betrag_Haben1, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben2 > 0 Then Me.Betrag_H1.Text = Zahlformat(MVBuch.Betrag_Haben2, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben3 > 0 Then Me.Betrag_H2.Text = Zahlformat(MVBuch.Betrag_Haben3, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben4 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben4, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben5 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben5, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben6 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben6, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben7 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben7, ZAHLFORMAT_ART.Standard, False, True, 2)
-				If MVBuch.Betrag_Haben8 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben8, ZAHLFORMAT_ART.Standard, False, True, 2)
+				If MVBuch.Betrag_Haben1 > 0 Then Me.Betrag_H0.Text = Zahlformat(MVBuch.Betrag_Haben1, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben2 > 0 Then Me.Betrag_H1.Text = Zahlformat(MVBuch.Betrag_Haben2, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben3 > 0 Then Me.Betrag_H2.Text = Zahlformat(MVBuch.Betrag_Haben3, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben4 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben4, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben5 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben5, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben6 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben6, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben7 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben7, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben8 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben8, ZAHLFORMAT_ART.Standard, False, False, 2)
 
 				Me.txtText1.Text = RTrim(MVBuch.Text1)
 				Me.txtText2.Text = RTrim(MVBuch.Text2)
@@ -364,6 +364,25 @@ Partial Public Class Buchen_EingabePrivat
 			End If
 		End If
 	End Sub 'Click Liste 2 für Vorbuchung
+
+    Private Sub Buchen_EingabePrivat_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Vorbuchungen_auflisten()
+    End Sub
+
+    ''' <summary>
+    ''' Lists the planned bookings in List1 and the planned split bookings in List2, each with the
+    ''' number that List1_Click and List2_Click read back.
+    ''' </summary>
+    Private Sub Vorbuchungen_auflisten()
+        List1.Items.Clear()
+        List2.Items.Clear()
+        For Each LVorbuchung As FIMANVorbuchen In FIMANVorbuchen.Liste(GSQLServer, FIMANMandant.GMandant)
+            List1.Items.Add(New ListBoxItem(LVorbuchung.Bezeichnung, LVorbuchung.NR))
+        Next
+        For Each LVorbuchung As FIMANDoppelVorbuchen In FIMANDoppelVorbuchen.Liste(GSQLServer, FIMANMandant.GMandant)
+            List2.Items.Add(New ListBoxItem(LVorbuchung.Bezeichnung, LVorbuchung.NR))
+        Next
+    End Sub
 
     ''' <summary>
     ''' Hides the step panels; the caller then shows the one it needs.

@@ -157,6 +157,33 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    Private Shared Sub Klicken(Formular As Object, Methode As String)
+        Formular.GetType().GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(Object), GetType(EventArgs)}, Nothing).Invoke(Formular, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' Beginner form: the planned bookings are listed, and choosing one books it, also a second time
+    ' after a booking (Weiter is enabled again by the choice).
+    <Fact>
+    Public Sub Einsteiger_bucht_Vorbuchung_zweimal()
+        Dim V As New FIMANVorbuchen With {.Bezeichnung = "Miete", .Datum = Now, .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200", .Konto_Soll_Ausgleich = "",
+            .Konto_Haben_Ausgleich = "", .Betrag = 1234.5, .Text1 = "Miete", .Text2 = "", .Text3 = "", .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(V.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        KI.Chat_Eingabe("buchenassistent")
+        Dim P = F.Buchen_EingabePrivat
+        Dim Vorher = Journal().Count
+        For I = 1 To 2
+            P.List1.SelectedIndex = P.List1.FindStringExact("Miete")
+            Klicken(P, "List1_Click")
+            Assert.True(P.BtnWeiterAuswahl.Enabled)
+            P.BtnWeiterAuswahl.PerformClick()
+            P.Command12.PerformClick()
+        Next
+        Dim J = Journal()
+        Assert.Equal(Vorher + 2, J.Count)
+        Assert.Equal(1234.5, J.Last.BetragEinzelbuchung)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
