@@ -999,6 +999,9 @@ Partial Class Buchen_Eingabe
         Me.dtpEinzelbuchungen.CalendarMonthBackground = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         resources.ApplyResources(Me.dtpEinzelbuchungen, "dtpEinzelbuchungen")
         Me.dtpEinzelbuchungen.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpEinzelbuchungen.CustomFormat = "dd.MM"
+        Me.dtpEinzelbuchungen.CalendarForeColor = System.Drawing.Color.White
+        Me.dtpEinzelbuchungen.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.dtpEinzelbuchungen.Name = "dtpEinzelbuchungen"
         Me.HelpProvider1.SetShowHelp(Me.dtpEinzelbuchungen, CType(resources.GetObject("dtpEinzelbuchungen.ShowHelp"), Boolean))
         '
@@ -1610,6 +1613,8 @@ Partial Class Buchen_Eingabe
         '
         resources.ApplyResources(Me.dtpDoppelbuchungen, "dtpDoppelbuchungen")
         Me.dtpDoppelbuchungen.Format = System.Windows.Forms.DateTimePickerFormat.Custom
+        Me.dtpDoppelbuchungen.CustomFormat = "dd.MM"
+        Me.dtpDoppelbuchungen.CalendarFont = New System.Drawing.Font("Arial", 8.25!)
         Me.dtpDoppelbuchungen.Name = "dtpDoppelbuchungen"
         Me.HelpProvider1.SetShowHelp(Me.dtpDoppelbuchungen, CType(resources.GetObject("dtpDoppelbuchungen.ShowHelp"), Boolean))
         '

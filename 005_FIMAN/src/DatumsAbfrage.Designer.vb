@@ -35,6 +35,7 @@ Partial Class DatumsAbfrage
         'MonthView1
         '
         resources.ApplyResources(Me.MonthView1, "MonthView1")
+        Me.MonthView1.Font = New System.Drawing.Font("Arial", 8.25!)
         Me.MonthView1.MaxSelectionCount = 1
         Me.MonthView1.Name = "MonthView1"
         Me.MonthView1.TodayDate = New Date(2008, 8, 22, 0, 0, 0, 0)

@@ -184,6 +184,14 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' The expert form's date field shows its date (day and month).
+    <Fact>
+    Public Sub Buchen_Profi_zeigt_das_Datum()
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        Dim D = F.Buchen_Eingabe.dtpEinzelbuchungen
+        Assert.Equal(Format(D.Value, "dd.MM"), D.Text)
+    End Sub
+
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
