@@ -178,6 +178,7 @@ Partial Public Class Dauer_Buchungen
         ' Hiding all modules first leaves only the maintenance module visible.
         Module_ausblenden()
         Modul_DauerbuchungPflegen.Visible = True
+        IBAN_anzeigen(chkAusfuehrenAuslandsueberweisungDB.Checked)
         Kostenarten_auflisten(CbKostenartDB, CbAusgabeArtDB, CbObjektDB)
         Kostenarten_auflisten(CbKostenartUeberweisung, CbAusgabeArtUeberweisung, CbObjektUeberweisung)
 

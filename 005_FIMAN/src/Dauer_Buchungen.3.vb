@@ -294,10 +294,8 @@ Partial Public Class Dauer_Buchungen
     End Sub
 
     Private Sub DauerUeberweisungen_aendern()
-        ' Name, account number and BLZ must all be filled before a change is attempted.
-        If txtEmpfaengerName.Text <> "" And txtKontoNrEmpfaenger.Text <> "" And txtBLZ.Text <> "" Then
-            DauerUeberweisungen_aendern(MInt_aendernUW)
-        End If
+        ' The overload checks the entries and names missing ones.
+        DauerUeberweisungen_aendern(MInt_aendernUW)
     End Sub
 
     Private Sub DauerUeberweisungen_loeschen()
@@ -571,7 +569,8 @@ Partial Public Class Dauer_Buchungen
 
     Public Sub DauerUeberweisungen_aendern(ByVal LInt_aendern As Integer)
         '  Felder überprüfen , ob was eingegeben wurde
-        If txtEmpfaengerName.Text <> "" And txtKontoNrEmpfaenger.Text <> "" And txtBLZ.Text <> "" Then
+        ' As in DauerUeberweisungen_hinzufuegen: IBAN and BIC for a SEPA transfer, otherwise account and BLZ.
+        If txtEmpfaengerName.Text <> "" And If(chkAusfuehrenAuslandsueberweisungDB.Checked, txtEmpfaengerIBANDB.Text <> "" And txtEmpfaengerBICDB.Text <> "", txtKontoNrEmpfaenger.Text <> "" And txtBLZ.Text <> "") Then
             Try
                 Dim l_DauerUeberweisung As New FIMANUeberweisung
                 ' NR is set before copying because DauerUeberweisungen_uebernehmen never touches

@@ -44,7 +44,7 @@ Partial Public Class Dauer_Buchungen
                     txtKontoNrEmpfaenger.Text = Überweisung.EMPFAENGER_KONTO
                     txtBLZ.Text = Überweisung.EMPFAENGER_BLZ
                     txtKreditinstitut.Text = Überweisung.EMPFAENGER_BANK
-                    txtBetrag.Text = Zahlformat(Überweisung.BETRAG, ZAHLFORMAT_ART.Standard, False, True, 2)
+                    txtBetrag.Text = Zahlformat(Überweisung.BETRAG, ZAHLFORMAT_ART.Standard, False, False, 2)
                     txtVerwendungszweck1.Text = Überweisung.VERWENDUNGSZWECK1
                     txtVerwendungszweck2.Text = Überweisung.VERWENDUNGSZWECK2
                     txtVerwendungszweck3.Text = Überweisung.VERWENDUNGSZWECK3

@@ -192,6 +192,29 @@ Public Class BuchungenTests
         Assert.Equal(Format(D.Value, "dd.MM"), D.Text)
     End Sub
 
+    ' Standing transfers: at load the BLZ fields show (not SEPA); a SEPA transfer (IBAN and BIC, no
+    ' BLZ) is added, chosen in the list and changed, its amount kept.
+    <Fact>
+    Public Sub Dauerueberweisung_SEPA_aendern()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("dauerbuchen")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim D = F.Dauer_Buchungen
+        D.GetType().GetMethod("DauerUeberweisungen_pflegen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, Nothing)
+        Assert.True(D.panBLZ.Visible And Not D.panBIC.Visible)
+        D.chkAusfuehrenAuslandsueberweisungDB.Checked = True
+        D.txtEmpfaengerName.Text = "Vermieter" : D.txtEmpfaengerIBANDB.Text = "DE02120300000000202051" : D.txtEmpfaengerBICDB.Text = "BYLADEM1001" : D.txtBetrag.Text = "500"
+        D.DauerUeberweisungen_hinzufuegen()
+        D.LbUeberweisungen.SelectedIndex = D.LbUeberweisungen.FindString("Vermieter")
+        Klicken(D, "List5_Click")
+        D.txtEmpfaengerName.Text = "Hausverwaltung"
+        Klicken(D, "BtnAendern_Click")
+        Dim U = FIMANUeberweisung.DauerListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, FENROLOR.Konstanten.UeberweisungSortierung_Standard()).Single()
+        Assert.Equal("Hausverwaltung", U.EMPFAENGER_NAME.Trim)
+        Assert.Equal(500.0, U.BETRAG)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
