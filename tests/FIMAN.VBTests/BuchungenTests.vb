@@ -184,6 +184,24 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Vorbuchungen: a click on a planned booking shows it and offers Ändern, which stores the change.
+    <Fact>
+    Public Sub Vorbuchung_anklicken_und_aendern()
+        Dim V As New FIMANVorbuchen With {.Bezeichnung = "Strom", .Datum = Now, .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200", .Konto_Soll_Ausgleich = "",
+            .Konto_Haben_Ausgleich = "", .Betrag = 80, .Text1 = "Strom", .Text2 = "", .Text3 = "", .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(V.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        FIBU_Modul.Aufrufen_Vorbuchungen_Verwalten()
+        Dim W = F.Vorbuchungen_Verwalten
+        W.LvVorbuchen.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "Strom").Selected = True
+        Klicken(W, "LvVorbuchen_Click")
+        Assert.Equal("4210", W.CboKontoSollErstellung.Text)
+        Assert.True(F.Hauptmenue_MDIForm.rbAendern.Visible)
+        W.txtBetrag.Text = "85"
+        FIMAN_Professional.Vorbuchungen_Ribbon_Auswertung(Auswahl.VorbuchungAendern)
+        Assert.Equal(85.0, FIMANVorbuchen.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(x) x.Bezeichnung.Trim = "Strom").Betrag)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     ' The expert form's date field shows its date (day and month).
     <Fact>
     Public Sub Buchen_Profi_zeigt_das_Datum()
