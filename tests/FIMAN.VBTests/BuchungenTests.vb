@@ -139,6 +139,100 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' The opening balance booked on the EBK screen (its account numbers padded to 15 places) stays in
+    ' the account's sums when the EBK is closed and the sums are recomputed from the statements.
+    <Fact>
+    Public Sub EBK_Abschluss_behaelt_den_Anfangsbestand()
+        HelperModul.Monate_festlegen()
+        Dim E = F.Eröffnungsbilanz_Buchen
+        E.Show()
+        E.txtDatum.Text = "01.01" : E.txtBetrag.Text = "1000" : E.cboKontoSoll.Text = "1200" : E.cboKontoHaben.Text = "0800"
+        Dim Uhr = Meldung.Antworten(DialogResult.Yes)
+        FIBU_Modul.EBK_Ribbon_Auswertung(Auswahl.EBK_nur_Einzelbuchung_durchfühnrem)
+        Dim Vorher = FIBU_Modul.KontenplanDatenbank_laden("2024", 1, 1, FIMANDatenbank.GSQLServer, False).Summe_Soll
+        FIBU_Modul.EBK_Ribbon_Auswertung(Auswahl.EBK_abschliessen)
+        Uhr.Stop()
+        Assert.True(Vorher >= 1000)
+        Assert.Equal(Vorher, FIBU_Modul.KontenplanDatenbank_laden("2024", 1, 1, FIMANDatenbank.GSQLServer, False).Summe_Soll)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    Private Shared Sub Klicken(Formular As Object, Methode As String)
+        Formular.GetType().GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(Object), GetType(EventArgs)}, Nothing).Invoke(Formular, {Nothing, EventArgs.Empty})
+    End Sub
+
+    ' Beginner form: the planned bookings are listed, and choosing one books it, also a second time
+    ' after a booking (Weiter is enabled again by the choice).
+    <Fact>
+    Public Sub Einsteiger_bucht_Vorbuchung_zweimal()
+        Dim V As New FIMANVorbuchen With {.Bezeichnung = "Miete", .Datum = Now, .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200", .Konto_Soll_Ausgleich = "",
+            .Konto_Haben_Ausgleich = "", .Betrag = 1234.5, .Text1 = "Miete", .Text2 = "", .Text3 = "", .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(V.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        KI.Chat_Eingabe("buchenassistent")
+        Dim P = F.Buchen_EingabePrivat
+        Dim Vorher = Journal().Count
+        For I = 1 To 2
+            P.List1.SelectedIndex = P.List1.FindStringExact("Miete")
+            Klicken(P, "List1_Click")
+            Assert.True(P.BtnWeiterAuswahl.Enabled)
+            P.BtnWeiterAuswahl.PerformClick()
+            P.Command12.PerformClick()
+        Next
+        Dim J = Journal()
+        Assert.Equal(Vorher + 2, J.Count)
+        Assert.Equal(1234.5, J.Last.BetragEinzelbuchung)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    ' Vorbuchungen: a click on a planned booking shows it and offers Ändern, which stores the change.
+    <Fact>
+    Public Sub Vorbuchung_anklicken_und_aendern()
+        Dim V As New FIMANVorbuchen With {.Bezeichnung = "Strom", .Datum = Now, .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200", .Konto_Soll_Ausgleich = "",
+            .Konto_Haben_Ausgleich = "", .Betrag = 80, .Text1 = "Strom", .Text2 = "", .Text3 = "", .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(V.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        FIBU_Modul.Aufrufen_Vorbuchungen_Verwalten()
+        Dim W = F.Vorbuchungen_Verwalten
+        W.LvVorbuchen.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "Strom").Selected = True
+        Klicken(W, "LvVorbuchen_Click")
+        Assert.Equal("4210", W.CboKontoSollErstellung.Text)
+        Assert.True(F.Hauptmenue_MDIForm.rbAendern.Visible)
+        W.txtBetrag.Text = "85"
+        FIMAN_Professional.Vorbuchungen_Ribbon_Auswertung(Auswahl.VorbuchungAendern)
+        Assert.Equal(85.0, FIMANVorbuchen.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(x) x.Bezeichnung.Trim = "Strom").Betrag)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    ' The expert form's date field shows its date (day and month).
+    <Fact>
+    Public Sub Buchen_Profi_zeigt_das_Datum()
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        Dim D = F.Buchen_Eingabe.dtpEinzelbuchungen
+        Assert.Equal(Format(D.Value, "dd.MM"), D.Text)
+    End Sub
+
+    ' Standing transfers: at load the BLZ fields show (not SEPA); a SEPA transfer (IBAN and BIC, no
+    ' BLZ) is added, chosen in the list and changed, its amount kept.
+    <Fact>
+    Public Sub Dauerueberweisung_SEPA_aendern()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("dauerbuchen")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim D = F.Dauer_Buchungen
+        D.GetType().GetMethod("DauerUeberweisungen_pflegen", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(D, Nothing)
+        Assert.True(D.panBLZ.Visible And Not D.panBIC.Visible)
+        D.chkAusfuehrenAuslandsueberweisungDB.Checked = True
+        D.txtEmpfaengerName.Text = "Vermieter" : D.txtEmpfaengerIBANDB.Text = "DE02120300000000202051" : D.txtEmpfaengerBICDB.Text = "BYLADEM1001" : D.txtBetrag.Text = "500"
+        D.DauerUeberweisungen_hinzufuegen()
+        D.LbUeberweisungen.SelectedIndex = D.LbUeberweisungen.FindString("Vermieter")
+        Klicken(D, "List5_Click")
+        D.txtEmpfaengerName.Text = "Hausverwaltung"
+        Klicken(D, "BtnAendern_Click")
+        Dim U = FIMANUeberweisung.DauerListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, FENROLOR.Konstanten.UeberweisungSortierung_Standard()).Single()
+        Assert.Equal("Hausverwaltung", U.EMPFAENGER_NAME.Trim)
+        Assert.Equal(500.0, U.BETRAG)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
