@@ -145,10 +145,11 @@ Partial Public Class Aktien_Kurseverwaltung
                     Try
                         ' Navigate loads asynchronously on the UI thread, so the loop polls
                         ' ReadyState every 500 ms and pumps messages in between. Without
-                        ' Application_DoEvents the page could never finish loading and the loop
-                        ' would not end.
+                        ' Application_DoEvents the page could never finish loading. The loop ends
+                        ' at Complete, or at once where no browser engine loads the page (it stays
+                        ' Uninitialized).
                         webBrowser1.Navigate(New System.Uri(GHomepage.AktienKursMelden))
-                        Do Until webBrowser1.ReadyState = WebBrowserReadyState.Complete
+                        Do Until webBrowser1.ReadyState = WebBrowserReadyState.Complete OrElse webBrowser1.ReadyState = WebBrowserReadyState.Uninitialized
                             Thread.Sleep(500)
                             Application_DoEvents()
                         Loop

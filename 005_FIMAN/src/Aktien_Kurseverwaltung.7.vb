@@ -263,15 +263,15 @@ Partial Public Class Aktien_Kurseverwaltung
         Fenster_ausschalten()
     End Sub
     ''' <summary>
-    ''' Unlike the other searches, no % is added here, so LIKE matches the whole field unless the
-    ''' user types wildcards. The UNION merges securities with category names under the column name
-    ''' AKTIE and drops duplicate AKTIE/NR pairs. The final ORDER BY sorts the combined result. The
-    ''' favourites fragment applies only to the first SELECT.
+    ''' As in the other searches, the text is wrapped in %, so an empty search box lists every value.
+    ''' The UNION merges securities with category names under the column name AKTIE and drops
+    ''' duplicate AKTIE/NR pairs. The final ORDER BY sorts the combined result. The favourites
+    ''' fragment applies only to the first SELECT.
     ''' </summary>
     Private Sub Suchen_alle_auflisten()
         Dim LStr_SQL As String
         Dim llit_WhereText As String
-        llit_WhereText = TxtSuchen.Text
+        llit_WhereText = "%" & TxtSuchen.Text & "%"
         LStr_SQL = "Select AKTIE,NR from AKTIEN where AKTIE like @Suchbegriff" & Favoriten_auflisten(MInt_Auflisten)
         LStr_SQL = LStr_SQL & " UNION"
         LStr_SQL = LStr_SQL & " Select NAME AKTIE,NR from AKTIEN_KATEGORIEN where NAME like @Suchbegriff order by AKTIE"

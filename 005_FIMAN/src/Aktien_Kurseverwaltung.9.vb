@@ -131,7 +131,13 @@ Partial Public Class Aktien_Kurseverwaltung
         NeueAnsicht.TextExit = My.Resources.SpracheRessource.strModulBeenden
         NeueAnsicht.GroupEditieren = True
         NeueAnsicht.GroupEditierenNeu = True
+        NeueAnsicht.GroupEditierenHinzufuegen = True
         NeueAnsicht.GroupEditierenAendern = True
+        NeueAnsicht.GroupEditierenLoeschen = True
+        NeueAnsicht.TextNeu = "neuen Wert beginnen"
+        NeueAnsicht.TextHinzufuegen = "Wert hinzufügen"
+        NeueAnsicht.TextAendern = "Wert ändern"
+        NeueAnsicht.TextLoeschen = "Wert löschen"
         NeueAnsicht.GroupAktionen = True
         NeueAnsicht.GroupAnsichtDrucken = True
         NeueAnsicht.GroupHilfe = True

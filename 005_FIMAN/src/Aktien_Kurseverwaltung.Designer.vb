@@ -270,6 +270,19 @@ Partial Class Aktien_Kurseverwaltung
         Me.TxtHomepage.Name = "TxtHomepage"
         Me.HelpProvider1.SetShowHelp(Me.TxtHomepage, CType(resources.GetObject("TxtHomepage.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.TxtHomepage, resources.GetString("TxtHomepage.ToolTip"))
+        ' The master data's name, identifier, search and filter fields and the list had no lines here
+        ' and sat unseen at the top left corner of their pages.
+        resources.ApplyResources(Me.TxtAktie, "TxtAktie")
+        resources.ApplyResources(Me.lblGesellschaft, "lblGesellschaft")
+        resources.ApplyResources(Me.LblKategorie, "LblKategorie")
+        resources.ApplyResources(Me.TxtSuchen, "TxtSuchen")
+        resources.ApplyResources(Me.LbAktienliste, "LbAktienliste")
+        resources.ApplyResources(Me.txtWKN, "txtWKN")
+        resources.ApplyResources(Me.txtISIN, "txtISIN")
+        resources.ApplyResources(Me.txtTicker, "txtTicker")
+        resources.ApplyResources(Me.cboArt, "cboArt")
+        resources.ApplyResources(Me.cboFilterArt, "cboFilterArt")
+        resources.ApplyResources(Me.cboFilterMarkt, "cboFilterMarkt")
         Me.btnTagesEntwicklung.BackColor = System.Drawing.Color.Transparent
         Me.btnTagesEntwicklung.Image = My.Resources.Resources.grKursFavoriten
         resources.ApplyResources(Me.btnTagesEntwicklung, "btnTagesEntwicklung")
