@@ -754,6 +754,9 @@ Partial Module Internet_Kurs_Modul
                                         ' The factor depends only on Help.Waehrung_Nr, so
                                         ' every line of one run gets the same value.
                                         LAktienKurs.Eurofaktor = Konstanten.EuroFaktor(Help.Waehrung_Nr)
+                                        ' A format whose file names no currency gives the quote
+                                        ' its security's, which the price lookups ask for.
+                                        If LAktienKurs.Waehrung = "" Then LAktienKurs.Waehrung = Waehrung_Wertpapier(LAktienKurs.WKN, LSQLServer)
 
                                         ' These come from LAktienName, which is built from
                                         ' this line alone, not read from the database.

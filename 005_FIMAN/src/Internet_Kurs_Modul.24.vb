@@ -153,18 +153,7 @@ Partial Module Internet_Kurs_Modul
                 LKurs.DATUM = LKurs.KursDatum.ToOADate
                 LDat_ältestesImportDatum = ImportDatum_checken(LKurs.KursDatum, LDat_ältestesImportDatum)
                 LdataTable = LKurs.UebernahmeKurs(LdataTable)
-                If GBoo_Import_NeuAnlage AndAlso Not New FIMANAktienName().ReadISIN(LKurs.ISIN, LSQLServer, GMandant) Then
-                    Dim LAktie As New FIMANAktienName
-                    LAktie.AKTIE = LKurs.AKTIENFIRMA
-                    LAktie.AKTIENART = Aktienart_Bestimmen(LArr(5))
-                    LAktie.ISIN = LKurs.ISIN
-                    LAktie.WKN = LKurs.WKN
-                    LAktie.TICKER = LKurs.TICKER
-                    LAktie.SEGMENT = LArr(6)
-                    LAktie.WAEHRUNG = LKurs.Waehrung
-                    LAktie.SPLITTINGFAKTOR = 1
-                    AktienStamm_NeuAnlageISIN(LAktie, LKurs, LArr(6), LAktie.AKTIENART, Protokoll, LSQLServer)
-                End If
+                Wertpapier_anlegenISIN(LKurs, LArr(6), Aktienart_Bestimmen(LArr(5)), Protokoll, LSQLServer)
             Next
             Prozent_Anzeige(LInt_ImportFenster, "Werte eingelesen", 20, Protokoll)
             Import_KurseDataTable(FIMANAktienKurs.SQLCommandISIN, True, LInt_ImportFenster, Protokoll, LdataTable, LvGitter_ImportListe, LInt_Gelesen, LStr_File_Name, LStr_Anbieter, LDat_ältestesImportDatum, LSQLServer)
@@ -172,6 +161,36 @@ Partial Module Internet_Kurs_Modul
             Fehler.Anzeige("ERROR", "Import_FIMAN_ISIN", ex, ex.Message, True, True, False)
         End Try
     End Sub
+
+    ''' <summary>
+    ''' With GBoo_Import_NeuAnlage ("Übernahme in Stammdaten"), creates the security of an imported
+    ''' quote whose ISIN is not stored yet, in the quote's currency.
+    ''' </summary>
+    Public Sub Wertpapier_anlegenISIN(LKurs As FIMANAktienKurs, LStr_Segment As String, LInt_Aktienart As Integer, Protokoll As FIMANProtokoll, LSQLServer As SQLDatenbank)
+        If GBoo_Import_NeuAnlage AndAlso Not New FIMANAktienName().ReadISIN(LKurs.ISIN, LSQLServer, GMandant) Then
+            Dim LAktie As New FIMANAktienName
+            LAktie.AKTIE = LKurs.AKTIENFIRMA
+            LAktie.AKTIENART = LInt_Aktienart
+            LAktie.ISIN = LKurs.ISIN
+            LAktie.WKN = LKurs.WKN
+            LAktie.TICKER = LKurs.TICKER
+            LAktie.SEGMENT = LStr_Segment
+            LAktie.WAEHRUNG = LKurs.Waehrung
+            LAktie.SPLITTINGFAKTOR = 1
+            AktienStamm_NeuAnlageISIN(LAktie, LKurs, LStr_Segment, LAktie.AKTIENART, Protokoll, LSQLServer)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The currency of the stored security that LStr_Kennung (WKN, ISIN, ticker or name) names, in
+    ''' which the price lookups of Depot, limits and charts look for its quotes. A security not
+    ''' stored yet is created with the master data's default EUR (AktienStamm_pruefen).
+    ''' </summary>
+    Public Function Waehrung_Wertpapier(LStr_Kennung As String, LSQLServer As SQLDatenbank) As String
+        Dim LAktie As FIMANAktienName = Aktienname_readSuchtext(LStr_Kennung, LSQLServer)
+        If LAktie Is Nothing OrElse Helper.Trim(LAktie.WAEHRUNG) = "" Then Return "EUR"
+        Return LAktie.WAEHRUNG
+    End Function
 
     ''' <summary>
     ''' FIMAN_SEGMENTPFLEGE: lines ISIN;Segment[;Segment2[;Segment3]] set the market segments of the

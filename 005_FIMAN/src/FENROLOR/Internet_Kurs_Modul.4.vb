@@ -108,6 +108,7 @@ Partial Module Internet_Kurs_Modul
                     LCls_AktienKurs.Eurofaktor = Help.EuroFaktor_abhaengig_von_Waehrung(LCls_AktienKurs.Waehrung, Help.Waehrung_Nr, WaehrungDB.Einlesen)
                     LCls_AktienKurs.PROVIDER = "Stockquote-CSV+WAEHRUNG"
                     If LBoo_Datensatz_ok = True Then
+                        Wertpapier_anlegenISIN(LCls_AktienKurs, "geregelter Markt", 0, Protokoll, LSQLServer)
                         ' DATUM holds the price date as an OLE Automation date number, the same
                         ' form used for the start time.
                         LCls_AktienKurs.DATUM = LCls_AktienKurs.KursDatum.ToOADate
@@ -238,6 +239,10 @@ Partial Module Internet_Kurs_Modul
                     LCls_AktienKurs.Eurofaktor = Konstanten.EuroFaktor(Help.Waehrung_Nr)
                     LCls_AktienKurs.PROVIDER = "Stockquote-CSV"
                     If LBoo_Datensatz_ok = True Then
+                        ' The file names no currency: the quote gets its security's, which the price
+                        ' lookups ask for.
+                        LCls_AktienKurs.Waehrung = Waehrung_Wertpapier(LCls_AktienKurs.ISIN, LSQLServer)
+                        Wertpapier_anlegenISIN(LCls_AktienKurs, "geregelter Markt", 0, Protokoll, LSQLServer)
                         LCls_AktienKurs.DATUM = LCls_AktienKurs.KursDatum.ToOADate
                         If LCls_AktienKurs.KursDatum > LDat_ImportDatum Then
                             LDat_ImportDatum = LCls_AktienKurs.KursDatum
