@@ -137,9 +137,9 @@ Public Class Aktien_Import
     Private Sub AktienKurse_Import_Load(sender As Object, e As EventArgs) Handles Me.Load
         Info_Zeile("DEBUG", "--- Kursimport wurde aufgerufen ---", "", False)
         Try
-            ' Falls back to 760 x 514 if no position is stored. A failure is reported, and loading
-            ' continues.
-            Fenster_Koordinaten_laden("KursImport", Me, 760, 514)
+            ' Falls back to 760 x 680, tall enough for the options panel at the bottom, if no
+            ' position is stored. A failure is reported, and loading continues.
+            Fenster_Koordinaten_laden("KursImport", Me, 760, 680)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "KOORD_AktienKurseImport", ex.Message, True, True, False)
         End Try
