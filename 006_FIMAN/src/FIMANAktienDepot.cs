@@ -821,8 +821,8 @@ namespace FIMAN
 
     /// <summary>
     /// Writes the unsold holdings of one depot to a dated .csv file, replacing any file with the
-    /// same name from the same day. The method always returns false, and it writes no file when the
-    /// depot has no unsold holdings.
+    /// same name from the same day. Returns true when the file was written; it writes no file and
+    /// returns false when the depot has no unsold holdings.
     /// </summary>
     public static bool Export(int LInt_DepotNummer, string Pfadname, SQLDatenbank LSQLServer, FIMANMandant LMandant, string LStr_Sortierung)
     {
@@ -855,6 +855,7 @@ namespace FIMAN
             string path = str4 + str5;
             System.IO.File.AppendAllText(str1, path);
           }
+          flag = true;
         }
       }
       catch (System.Exception ex)
