@@ -53,8 +53,10 @@ Partial Public Class Aktien_Depot_Entwicklung
 
     Private Sub AktienDepot_Entwicklung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Try
-            ' A failure to restore the window position only shows an error; loading continues.
-            Fenster_Koordinaten_laden("DepotEntwicklung", Me, 569, 444)
+            ' Without a stored position the window opens 740 x 980, wide and tall enough for its
+            ' steps' panels. A failure to restore the window position only shows an error; loading
+            ' continues.
+            Fenster_Koordinaten_laden("DepotEntwicklung", Me, 740, 980)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "KOORD_AktienKurseImport", ex, ex.Message, True, True, False)
         End Try

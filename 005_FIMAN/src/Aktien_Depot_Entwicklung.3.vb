@@ -170,7 +170,9 @@ Partial Public Class Aktien_Depot_Entwicklung
                                         Dim LRec_AktienStamm As New FIMANAktienName
                                         LRec_AktienStamm = AktienStamm_Auswahl(LRec_Aktien_Suchdaten, LSQLServer)
 
-                                        If LRec_AktienStamm Is Nothing = False Then
+                                        ' A security typed into the depot and missing from the master data comes
+                                        ' back without a name (AKTIE Nothing) and gets no prices.
+                                        If LRec_AktienStamm Is Nothing = False AndAlso LRec_AktienStamm.AKTIE IsNot Nothing Then
                                             LRec_Aktien_Suchdaten.AKTIENFIRMA = LRec_AktienStamm.AKTIE
                                             LRec_Aktien_Suchdaten.WKN = LRec_AktienStamm.WKN
                                             LRec_Aktien_Suchdaten.ISIN = LRec_AktienStamm.ISIN
