@@ -245,9 +245,8 @@ Partial Public Class Aktien_Depot
                 ' Stored as an OLE Automation date, the same form Kaufdatum is read back with
                 ' FromOADate.
                 zAktie.Verkaufsdatum = DateTimePicker1.Value.ToOADate
-                ' Val reads digits up to the first character it cannot parse and takes only a
-                ' period as decimal separator. An empty box gives 0.
-                zAktie.Verkaufspreis = Val(Text2.Text)
+                ' Read with the German decimal comma, as the form's other amounts are.
+                zAktie.Verkaufspreis = ConvertToDouble(Text2.Text)
 
                 If zAktie.Change(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
                     ' The form is reset first, then the list is rebuilt with the current sort, so
