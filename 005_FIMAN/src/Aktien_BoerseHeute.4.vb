@@ -45,12 +45,48 @@ Partial Public Class Aktien_BoerseHeute
     ''' </summary>
     Private Sub RbChartsGestern_Click(sender As Object, e As EventArgs) Handles RbChartsGestern.Click
         MDat_Datum_Abfrage = Today.AddDays(-1)
+        MiniCharts_anlegen()
         MiniCharts_zeichnen(INI.INI_Mandanten_Namen(FIMANMandant.GMandant), MDat_Datum_Abfrage, 1)
     End Sub
 
     Private Sub RbChartsVorgestern_Click(sender As Object, e As EventArgs) Handles RbChartsVorgestern.Click
         MDat_Datum_Abfrage = Today.AddDays(-2)
+        MiniCharts_anlegen()
         MiniCharts_zeichnen(INI.INI_Mandanten_Namen(FIMANMandant.GMandant), MDat_Datum_Abfrage, 2)
+    End Sub
+
+    ''' <summary>
+    ''' Creates the mini-chart slots 1 to 20 that MiniCharts_zeichnen and Chart_zeichnen_ausDB fill,
+    ''' once: a hidden panel each, four to a row on PanBoerseHeute, with the title, the chart (areas,
+    ''' placed as in the price administration's chart, and series as Chart_darstellen names them)
+    ''' and the labels of price, difference, percent, date and time.
+    ''' </summary>
+    Private Sub MiniCharts_anlegen()
+        If MiniChart_Fenster IsNot Nothing Then Exit Sub
+        MInt_MiniChart_Standard_Width = 240
+        ReDim MiniChart_Fenster(20), MiniChart_Label(20), MiniChart_Grafik(20), MiniChart_Wert(20), MiniChart_Differenz(20),
+              MiniChart_Prozent(20), MiniChart_Datum(20), MiniChart_Zeit(20)
+        For LInt_Nr As Integer = 1 To 20
+            MiniChart_Fenster(LInt_Nr) = New Panel With {.Visible = False, .BorderStyle = BorderStyle.FixedSingle,
+                .Size = New Size(MInt_MiniChart_Standard_Width, MiniChart_Standard_Height),
+                .Location = New Point(10 + ((LInt_Nr - 1) Mod 4) * (MInt_MiniChart_Standard_Width + 10), 10 + ((LInt_Nr - 1) \ 4) * (MiniChart_Standard_Height + 10))}
+            MiniChart_Grafik(LInt_Nr) = New DataVisualization.Charting.Chart With {.Dock = DockStyle.Fill}
+            For Each LStr_Bereich In {"Kurs", "Umsatz"}
+                With MiniChart_Grafik(LInt_Nr).ChartAreas.Add(LStr_Bereich).Position
+                    .X = 1 : .Width = 92 : .Y = If(LStr_Bereich = "Kurs", 10, 71) : .Height = If(LStr_Bereich = "Kurs", 62, 25)
+                End With
+            Next
+            For Each LStr_Reihe In {"Kurs", "30Tage", "Umsatz"}
+                MiniChart_Grafik(LInt_Nr).Series.Add(LStr_Reihe).ChartArea = If(LStr_Reihe = "Umsatz", "Umsatz", "Kurs")
+            Next
+            MiniChart_Fenster(LInt_Nr).Controls.Add(MiniChart_Grafik(LInt_Nr))
+            For Each LLbl_Feld In {MiniChart_Zeit, MiniChart_Datum, MiniChart_Prozent, MiniChart_Differenz, MiniChart_Wert, MiniChart_Label}
+                LLbl_Feld(LInt_Nr) = New Label With {.Dock = DockStyle.Top, .AutoSize = False, .Height = 18}
+                MiniChart_Fenster(LInt_Nr).Controls.Add(LLbl_Feld(LInt_Nr))
+            Next
+            PanBoerseHeute.Controls.Add(MiniChart_Fenster(LInt_Nr))
+            MiniChart_Fenster(LInt_Nr).BringToFront()
+        Next
     End Sub
 
     ''' <summary>
