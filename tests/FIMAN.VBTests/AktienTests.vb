@@ -1,4 +1,5 @@
 Imports System.Linq
+Imports System.Reflection
 Imports FIMAN
 
 ' Aktien / Börse: the licence and demo checks in front of the openers and the internet update
@@ -91,7 +92,8 @@ Public Class AktienDatenTests
 
 End Class
 
-' Depotverwaltung behind the stock licence: a buy after a sale, and the ribbon's three action buttons.
+' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
+' the ribbon's three action buttons), Kursverwaltung, the Kurs-Import window and Börse heute.
 Public Class DepotTests
     Implements IClassFixture(Of TestMandant), IDisposable
 
@@ -102,6 +104,8 @@ Public Class DepotTests
         ' The client's database settings as the database wizard saves them (the depot opens the database from them).
         FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
         FIMANParameter.Parameter_Datenbanken_speichern(M.Server, FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1)
+        ' The currency names and factors, as loading a client reads them.
+        FIMANParameter.Parameter_Währung_Laden(FENROLOR.INI.INI_Mandanten_Namen(FIMANMandant.GMandant), M.Server)
         Programmfenster.Zeigen()
         Aktien_Modul.AktienDepot_Datenbank_aufrufen()
     End Sub
@@ -132,6 +136,113 @@ Public Class DepotTests
         DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
         Eintragen(D, "Zweite AG")
         Assert.Equal(0.0, Bestand()("Zweite AG").Verkaufspreis)
+    End Sub
+
+    Private Shared Function Anzahl(Sql As String) As Integer
+        Return FIMANDatenbank.Read("SELECT COUNT(*) AS N FROM " & Sql, "N", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+    End Function
+
+    ' Verkaufen with the price typed the German way: 13,50 is stored as 13.5.
+    <Fact>
+    Public Sub Verkauf_zu_13_50_speichert_13_5()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Dim D = FIMAN.My.MyProject.Forms.Aktien_Depot
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        Eintragen(D, "Verkauf AG")
+        D.LvAktien.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Verkauf AG").Selected = True
+        GetType(Aktien_Depot).GetMethod("LvAktien_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(D, {D.LvAktien, EventArgs.Empty})
+        D.TcPreise.SelectedTab = D.TpVerkaufspreise
+        D.Text2.Text = "13,50"
+        D.btnVerkaufen.PerformClick()
+        Assert.Equal(1, Anzahl("AKTIEN_DEPOT WHERE AKTIENFIRMA='Verkauf AG' AND VERKAUFSPREIS=13.5"))
+    End Sub
+
+    ' Export speichern → Aktiendepot writes the file and reports success.
+    <Fact>
+    Public Sub Export_Aktiendepot_meldet_Erfolg()
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        Eintragen(FIMAN.My.MyProject.Forms.Aktien_Depot, "Export AG")
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E5LVSOFORTANZEIGE)
+        Dim A = Application.OpenForms.OfType(Of Export_Dateien_Assistent)().Single()
+        Dim Ordner = IO.Path.GetTempPath() & IO.Path.GetRandomFileName() & "/"
+        IO.Directory.CreateDirectory(Ordner)
+        A.Command1.PerformClick()
+        A.chkAktiendepot.Checked = True : A.txtPfad.Text = Ordner
+        A.btnWeiter.PerformClick()
+        Assert.EndsWith("Depotverwaltung wurde exportiert", FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.tssInfo.Text)
+        Assert.Contains("Export AG;", IO.File.ReadAllText(IO.Directory.GetFiles(Ordner).Single()))
+    End Sub
+
+    ' Depot-Entwicklung lists a holding whose security was typed in and is not in the master data.
+    <Fact>
+    Public Sub Entwicklung_mit_getipptem_Wertpapier()
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        Eintragen(FIMAN.My.MyProject.Forms.Aktien_Depot, "Getippt AG")
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E7LVABSCHLUSSANZEIGE)
+        Dim E = FIMAN.My.MyProject.Forms.Aktien_Depot_Entwicklung
+        E.btnWertentwicklungDatum.PerformClick()
+        E.btnWertentwicklungDatumAbfrageWeiter.PerformClick()
+        Assert.Contains(E.LvAktien.Items.Cast(Of ListViewItem)(), Function(i) i.Text = "Getippt AG")
+    End Sub
+
+    ' A security made with the Start tab's Neu and Hinzufügen, listed by 'Alle Werte suchen' with an
+    ' empty search, a quote added and deleted on Historische Kurse, then the security deleted.
+    <Fact>
+    Public Sub Kursverwaltung_Wert_und_Kurs_anlegen_listen_loeschen()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        Assert.True(H.rbHinzufuegen.Visible AndAlso H.rbLoeschen.Visible)
+        K.TxtAktie.Text = "Kurs AG" : K.txtISIN.Text = "DE000KURS001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
+        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Kurs AG")
+        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        K.TcKursverwaltung.SelectedTab = K.TpHistorischeKurse
+        K.txtClose.Text = "12,34"
+        ' The portal copy can't load here ("falsche Url."); the quote is stored all the same.
+        Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen))
+        Assert.Equal(1, Anzahl("AKTIENKURSE WHERE ISIN='DE000KURS001' AND KURS=12.34"))
+        K.LvKursliste.Items(0).Selected = True
+        Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() Kursverwaltung_Ribbon_Auswertung(Auswahl.Löschen))
+        Assert.Equal(0, Anzahl("AKTIENKURSE WHERE ISIN='DE000KURS001'"))
+        K.TcKursverwaltung.SelectedTab = K.TpStammdaten
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Löschen)
+        Assert.Equal(0, Anzahl("AKTIEN WHERE ISIN='DE000KURS001'"))
+    End Sub
+
+    ' The import window opens tall enough to reach 'Übernahme in Stammdaten'.
+    <Fact>
+    Public Sub Kursimport_zeigt_Uebernahme_in_Stammdaten()
+        Aktien_Modul.Kursverwaltung_Import_aufrufen(New ListView, False)
+        Dim I = Application.OpenForms.OfType(Of Aktien_Import)().Single()
+        Assert.True(I.chkUebernahmeInStammdaten.Parent.Bottom <= I.ClientSize.Height)
+    End Sub
+
+    ' Charts Gestern draws the mini-chart list's security with yesterday's intraday prices.
+    <Fact>
+    Public Sub Boerse_heute_zeichnet_Charts_von_gestern()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Chart AG", .WKN = "CHRT01", .ISIN = "DE000CHRT001", .SPLITTINGFAKTOR = 1}
+        Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Aktie.ReadISIN("DE000CHRT001", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        For Each Stunde In {9, 12, 15}
+            Dim Kurs As New KursWert With {.NR_AKTIE = Aktie.NR, .AKTIE = "Chart AG", .WKN = "", .ISIN = "", .DATUM = Today.AddDays(-1).AddHours(Stunde), .KURSCLOSE = 10 + Stunde / 10, .SPLITTINGFAKTOR = 1}
+            Kurs.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Next
+        Using E As New Aktien_BoerseHeute_Einstellungen
+            E.Show()
+            E.Favoriten_hinzufuegen(3, 20, 2, Aktie)
+            E.Close()
+        End Using
+        Aktien_Modul.Boerse_heute_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim B = FIMAN.My.MyProject.Forms.Aktien_BoerseHeute
+        B.Aktualisieren()
+        B.RbChartsGestern.PerformClick()
+        Dim Grafik = B.PanBoerseHeute.Controls.OfType(Of Panel)().SelectMany(Function(P) P.Controls.OfType(Of DataVisualization.Charting.Chart)())
+        Assert.Equal(3, Grafik.Single(Function(C) C.Series("Kurs").Points.Count > 0).Series("Kurs").Points.Count)
     End Sub
 
     <Fact>

@@ -75,4 +75,28 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000D4E5F67' AND KURS=20.2"))
     End Sub
 
+    ' Stockquote ';' with "Übernahme in Stammdaten": the unknown security is created, and its quotes
+    ' carry its currency, so the Depot's lookup by ISIN and currency finds the last one.
+    <Fact>
+    Public Sub Stockquote_Csv_legt_Wertpapier_an_und_Kurs_wird_gefunden()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("WPK;Datum;Name;Open;High;Low;Last;Volume" & vbCrLf &
+                    "DE000SQCV001;02.01.2024;Semikolon AG;10,0;11,0;9,5;10,5;1000" & vbCrLf &
+                    "DE000SQCV001;03.01.2024;Semikolon AG;10,5;11,5;10,0;11,25;1200" & vbCrLf, True)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE ISIN='DE000SQCV001' AND WAEHRUNG='EUR'"))
+        Dim Kurs As New FIMANAktienKurs
+        Assert.True(Kurs.ReadIsinWknKuerzelDatum("DE000SQCV001", "", "", "EUR", Now, 1, M.Server, 1, 0, M.Mandant))
+        Assert.Equal(11.25, Kurs.KursClose)
+    End Sub
+
+    ' TAB format for a stored security in USD: its quotes get USD, the security's currency.
+    <Fact>
+    Public Sub Stockquote_Tab_Kurse_in_der_Waehrung_des_Wertpapiers()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Dollar Inc", .WKN = "USDW01", .ISIN = "US0000USDW01", .WAEHRUNG = "USD", .SPLITTINGFAKTOR = 1}
+        Assert.True(Aktie.Add(M.Server, M.Mandant))
+        Importieren("WPK" & vbTab & "Datum" & vbTab & "Name" & vbTab & "Open" & vbTab & "High" & vbTab & "Low" & vbTab & "Last" & vbTab & "Volume" & vbCrLf &
+                    "USDW01" & vbTab & "02.01.2024" & vbTab & "Dollar Inc" & vbTab & "20,0" & vbTab & "21,0" & vbTab & "19,5" & vbTab & "20,5" & vbTab & "500" & vbCrLf)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='USDW01' AND WAEHRUNG='USD'"))
+    End Sub
+
 End Class
