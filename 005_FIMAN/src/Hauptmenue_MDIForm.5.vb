@@ -267,7 +267,14 @@ Partial Public Class Hauptmenue_MDIForm
 
     Friend Sub RemoveTabPage(ByVal tp As TabPage)
 
-        TabControl1.TabPages.Remove(tp)
+        ' Closing the main window raises each window's FormClosing before the Beenden/Abbrechen
+        ' question: the tab goes only once its window (kept in Tag by TabSteuerung) has really closed.
+        Dim Fenster As Form = TryCast(tp.Tag, Form)
+        If Fenster Is Nothing Then
+            TabControl1.TabPages.Remove(tp)
+        Else
+            AddHandler Fenster.FormClosed, Sub() TabControl1.TabPages.Remove(tp)
+        End If
 
     End Sub
 

@@ -22,8 +22,17 @@ Public Class EinstellungenTests
 
     <Fact>
     Public Sub Programmende_Abbrechen_laesst_das_Programm_offen()
+        ScriptEditorModul.ScriptEditor_aufrufen()
+        HelperModul.Onlinehilfe_anzeigen("ONLINE_HILFE_Index")
         Meldung.MitDialog(Sub(Fo) If TypeOf Fo Is ProgrammEnde_Form Then CType(Fo, ProgrammEnde_Form).BtnAbbrechen.PerformClick(), Sub() KI.Chat_Eingabe("programmende"))
-        Assert.True(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.Visible)
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Assert.True(H.Visible)
+        ' The open screens keep their tabs: each brings its window in front; a screen closed later takes its tab along.
+        Assert.Equal(2, H.TabControl1.TabPages.Count)
+        H.TabControl1.SelectedIndex = 0
+        Assert.Same(FIMAN.My.MyProject.Forms.ScriptEditor, H.ActiveMdiChild)
+        FIMAN.My.MyProject.Forms.ScriptEditor.Close()
+        Assert.Equal("tpInternetBrowser_WebView", H.TabControl1.TabPages.Cast(Of TabPage).Single().Name)
     End Sub
 
 End Class

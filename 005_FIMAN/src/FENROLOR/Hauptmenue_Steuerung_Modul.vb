@@ -23,6 +23,7 @@ Module Hauptmenue_Steuerung_Modul
             ' The tab takes its name from the window name, so two windows with the same Name get
             ' tabs with the same name.
             tp.Name = "tp" & Fenster.Name
+            tp.Tag = Fenster
             pForm.AddTabPage(tp)
             Return pForm
         Catch ex As Exception
