@@ -213,10 +213,10 @@ Partial Public Class Hauptmenue_MDIForm
         If TabControl1.TabPages.Count > 0 Then
             Dim lint_anzahl As Integer
 
-            ' The selected tab is named "tp" & its window's name (TabSteuerung): that child is
-            ' maximized and brought in front, every other child is minimized.
+            ' The selected tab holds its window in Tag (TabSteuerung): that child is maximized and
+            ' brought in front, every other child is minimized.
             For lint_anzahl = 0 To Me.MdiChildren.Length - 1
-                If "tp" & Me.MdiChildren(lint_anzahl).Name = TabControl1.SelectedTab.Name Then
+                If Me.MdiChildren(lint_anzahl) Is TabControl1.SelectedTab.Tag Then
                     Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Maximized
                     Me.MdiChildren(lint_anzahl).Activate()
                 Else

@@ -435,6 +435,7 @@ Public Class Neues_Konto_Ass
 
         cboUmsatzsteuerkennung.SelectedIndex = 0
 
+        cboKontenklasse.Items.Clear()
         For MInt_Index = 0 To 9
             cboKontenklasse.Items.Add(Helper.Trim(MInt_Index.ToString))
         Next

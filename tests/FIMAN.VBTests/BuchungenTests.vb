@@ -87,6 +87,18 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Neues Konto as a dialog: closed, it is shown once more (Vordergrund) and its Load runs again;
+    ' it offers the ten classes once, so a class chosen there exists.
+    <Fact>
+    Public Sub Neues_Konto_nach_dem_Dialog_bietet_die_Klassen_einmal()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
+        Meldung.MitDialog(Sub(Fo) If TypeOf Fo Is Neues_Konto_Ass Then Fo.Close(), Sub() FIMAN_Professional.Neues_Konto_anlegen_aufrufen(True))
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Assert.Equal(10, F.Neues_Konto_Ass.cboKontenklasse.Items.Count)
+        F.Neues_Konto_Ass.Close()
+    End Sub
+
     <Fact>
     Public Sub Buchen_ohne_Lizenz_oeffnet_nichts_Profi_bucht_ins_Journal()
         FIBU_Modul.Buchen_aufrufen()

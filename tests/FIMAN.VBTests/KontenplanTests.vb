@@ -27,6 +27,11 @@ Public Class KontenplanTests
         K.LvKontenplan.Items(0).Selected = True
         FIMAN_Professional.Kontenplan_Ribbon_Auswertung(Auswahl.KontoMarkiert)
         Assert.Equal(1, F.Kontoauszug_Auflisten.KontenZeile)
+        ' its document tab, captioned, brings it back in front of the account sheet (the form has no Name)
+        Dim T = F.Hauptmenue_MDIForm.TabControl1.TabPages.Cast(Of TabPage).Single(Function(x) x.Tag Is K)
+        Assert.Equal("Kontenplan", T.Text)
+        F.Hauptmenue_MDIForm.TabControl1.SelectedTab = T
+        Assert.Same(K, F.Hauptmenue_MDIForm.ActiveMdiChild)
         ' Konto kopieren: the bank account again under the number typed, stored in the chart
         Meldung.MitDialog(Sub(Fo)
                               Fo.Controls.OfType(Of TextBox).First().Text = "1210"
