@@ -213,14 +213,18 @@ Partial Public Class Hauptmenue_MDIForm
         If TabControl1.TabPages.Count > 0 Then
             Dim lint_anzahl As Integer
 
-            ' The selected tab holds its window in Tag (TabSteuerung): that child is maximized and
-            ' brought in front, every other child is minimized.
+            ' The selected tab holds its window in Tag (TabSteuerung): every other child is minimized,
+            ' then that child is brought in front and maximized (Mono resizes a maximized child only
+            ' once it is the active one; else it kept its minimized size behind the state Maximized).
+            For lint_anzahl = 0 To Me.MdiChildren.Length - 1
+                If Me.MdiChildren(lint_anzahl) IsNot TabControl1.SelectedTab.Tag Then
+                    Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Minimized
+                End If
+            Next
             For lint_anzahl = 0 To Me.MdiChildren.Length - 1
                 If Me.MdiChildren(lint_anzahl) Is TabControl1.SelectedTab.Tag Then
-                    Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Maximized
                     Me.MdiChildren(lint_anzahl).Activate()
-                Else
-                    Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Minimized
+                    Me.MdiChildren(lint_anzahl).WindowState = FormWindowState.Maximized
                 End If
             Next
             ' The ribbon follows the child now in front, also where Mono raises no MdiChildActivate.

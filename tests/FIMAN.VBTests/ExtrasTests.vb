@@ -160,6 +160,7 @@ Public Class ExtrasTests
         ' The tab of the other screen brings it in front and gives the ribbon back to its module (the start screen, without a tab, open as after a start).
         H.TabControl1.SelectedIndex = 0
         Assert.Same(FIMAN.My.MyProject.Forms.Stammdaten_Verwaltung, H.ActiveMdiChild)
+        Assert.True(H.ActiveMdiChild.Width >= H.Controls.OfType(Of MdiClient).Single().ClientSize.Width)
         Assert.Equal(Modul.Stammdaten, H.MEnu_aktuelles_Modul)
         B.Close()
         Stammdat_Modul.BankkontenVerwalten_aufrufen()
