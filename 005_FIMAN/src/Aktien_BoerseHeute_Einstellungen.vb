@@ -88,9 +88,10 @@ Public Class Aktien_BoerseHeute_Einstellungen
         Dim Realexpre As Exception   'für die Fehlerausgabe
 
         Try
-            ' Falls back to 776 x 532 when no stored coordinates exist. A failure here is only
-            ' reported, and loading goes on.
-            Fenster_Koordinaten_laden("BoerseHeuteEinstellungen", Me, 776, 532)
+            ' Falls back to 776 x 810, tall enough for the list buttons (Mini Charts hinzufügen) at
+            ' the bottom, when no stored coordinates exist. A failure here is only reported, and
+            ' loading goes on.
+            Fenster_Koordinaten_laden("BoerseHeuteEinstellungen", Me, 776, 810)
             Opacity = Opacity_auslesen()
         Catch Realexpre
             Fehler.Anzeige("ERROR", "KOORD_AktienKurse_EinzelEinstellungen", Realexpre, Realexpre.Message, True, True, False)

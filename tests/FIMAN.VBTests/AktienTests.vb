@@ -222,6 +222,15 @@ Public Class DepotTests
         Assert.True(I.chkUebernahmeInStammdaten.Parent.Bottom <= I.ClientSize.Height)
     End Sub
 
+    ' Börse heute's list editor opens tall enough to reach 'Mini Charts hinzufügen'.
+    <Fact>
+    Public Sub Boerse_heute_Einstellungen_zeigt_Mini_Charts_hinzufuegen()
+        Using E As New Aktien_BoerseHeute_Einstellungen
+            E.Show()
+            Assert.True(E.btnMiniChartsHinzufuegen.Parent.Top + E.btnMiniChartsHinzufuegen.Bottom <= E.ClientSize.Height)
+        End Using
+    End Sub
+
     ' Charts Gestern draws the mini-chart list's security with yesterday's intraday prices.
     <Fact>
     Public Sub Boerse_heute_zeichnet_Charts_von_gestern()
