@@ -246,7 +246,10 @@ Partial Public Class Hauptmenue_MDIForm
             ' Changing SelectedTab raises SelectedIndexChanged, which maximizes the child of this
             ' tab. That child form must already be in MdiChildren.
             TabControl1.SelectedTab = tp
-
+            ' Mono lays a window out only in part when the program shows it again (its WindowState set
+            ' while another one is in front) and leaves its tab as it was: once idle, the tab of the
+            ' active window brings that window in front at full size.
+            AddHandler CType(tp.Tag, Form).Activated, Sub() If Not FensterNachziehen Then FensterNachziehen = True : BeginInvoke(New MethodInvoker(AddressOf AktivesFensterZeigen))
 
         Catch ex As Exception
 
@@ -254,6 +257,20 @@ Partial Public Class Hauptmenue_MDIForm
 
         End Try
 
+    End Sub
+
+    Private FensterNachziehen As Boolean
+
+    Private Sub AktivesFensterZeigen()
+        For Each Seite As TabPage In TabControl1.TabPages
+            If Seite.Tag Is ActiveMdiChild AndAlso Seite IsNot TabControl1.SelectedTab Then
+                TabControl1.SelectedTab = Seite
+            ElseIf Seite.Tag Is ActiveMdiChild AndAlso ActiveMdiChild.Width < Controls.OfType(Of MdiClient).Single().ClientSize.Width Then
+                ActiveMdiChild.WindowState = FormWindowState.Normal
+                TabControl1_SelectedIndexChanged(TabControl1, EventArgs.Empty)
+            End If
+        Next
+        FensterNachziehen = False
     End Sub
 
     Friend Sub RefreshTabPage(ByVal tp As TabPage)
