@@ -63,7 +63,7 @@ Public Class AnlagenJobTests
     End Sub
 
     Private Sub Ribbon(ParamArray Klicks As Auswahl())
-        For Each Klick In Klicks
+        For Each Klick As Auswahl In Klicks
             H.editModul_Name_Ribbon_Click(Klick)
         Next
     End Sub

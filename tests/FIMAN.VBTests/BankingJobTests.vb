@@ -16,6 +16,11 @@ Public Module Programmfenster
         H.TimerDemoUndKurse.Enabled = False : H.TimerTermine.Enabled = False : H.TimerHost.Enabled = False
     End Sub
 
+    ''' <summary>Runs a form's private event handler (e.g. "List1_Click") as a click on it does.</summary>
+    Public Sub Klick(Ziel As Object, Methode As String)
+        Ziel.GetType().GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Ziel, {Ziel, EventArgs.Empty})
+    End Sub
+
     ''' <summary>Closes the windows the tests opened, the main window last; logging off again.</summary>
     Public Sub Schliessen()
         FIMANParameter.GBoo_Info_Zeile_Log = False

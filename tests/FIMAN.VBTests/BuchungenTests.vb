@@ -169,10 +169,6 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
-    Private Shared Sub Klicken(Formular As Object, Methode As String)
-        Formular.GetType().GetMethod(Methode, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance, Nothing, {GetType(Object), GetType(EventArgs)}, Nothing).Invoke(Formular, {Nothing, EventArgs.Empty})
-    End Sub
-
     ' Beginner form: the planned bookings are listed, and choosing one books it, also a second time
     ' after a booking (Weiter is enabled again by the choice).
     <Fact>
@@ -185,7 +181,7 @@ Public Class BuchungenTests
         Dim Vorher = Journal().Count
         For I = 1 To 2
             P.List1.SelectedIndex = P.List1.FindStringExact("Miete")
-            Klicken(P, "List1_Click")
+            Klick(P, "List1_Click")
             Assert.True(P.BtnWeiterAuswahl.Enabled)
             P.BtnWeiterAuswahl.PerformClick()
             P.Command12.PerformClick()
@@ -205,7 +201,7 @@ Public Class BuchungenTests
         FIBU_Modul.Aufrufen_Vorbuchungen_Verwalten()
         Dim W = F.Vorbuchungen_Verwalten
         W.LvVorbuchen.Items.Cast(Of ListViewItem).First(Function(x) x.Text = "Strom").Selected = True
-        Klicken(W, "LvVorbuchen_Click")
+        Klick(W, "LvVorbuchen_Click")
         Assert.Equal("4210", W.CboKontoSollErstellung.Text)
         Assert.True(F.Hauptmenue_MDIForm.rbAendern.Visible)
         W.txtBetrag.Text = "85"
@@ -236,9 +232,9 @@ Public Class BuchungenTests
         D.txtEmpfaengerName.Text = "Vermieter" : D.txtEmpfaengerIBANDB.Text = "DE02120300000000202051" : D.txtEmpfaengerBICDB.Text = "BYLADEM1001" : D.txtBetrag.Text = "500"
         D.DauerUeberweisungen_hinzufuegen()
         D.LbUeberweisungen.SelectedIndex = D.LbUeberweisungen.FindString("Vermieter")
-        Klicken(D, "List5_Click")
+        Klick(D, "List5_Click")
         D.txtEmpfaengerName.Text = "Hausverwaltung"
-        Klicken(D, "BtnAendern_Click")
+        Klick(D, "BtnAendern_Click")
         Dim U = FIMANUeberweisung.DauerListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, FENROLOR.Konstanten.UeberweisungSortierung_Standard()).Single()
         Assert.Equal("Hausverwaltung", U.EMPFAENGER_NAME.Trim)
         Assert.Equal(500.0, U.BETRAG)

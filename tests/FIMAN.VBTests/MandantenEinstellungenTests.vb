@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Reflection
 Imports FIMAN
 
 ' Clients and settings keep what the user enters: the client list of Mandanten Auswahl, its data
@@ -18,10 +17,6 @@ Public Class MandantenEinstellungenTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Programmfenster.Schliessen()
-    End Sub
-
-    Private Shared Sub Klick(Ziel As Object, Methode As String)
-        Ziel.GetType().GetMethod(Methode, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Ziel, {Ziel, EventArgs.Empty})
     End Sub
 
     ' The clicked client of the profi list is the one shown; its changed remark is kept.
