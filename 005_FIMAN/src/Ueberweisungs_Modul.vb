@@ -910,7 +910,7 @@ Friend Module Ueberweisungs_Modul
         T_ÜberweisungsDatenbank.VERW3 = LeftS(LStr_Verw3, 27)
         T_ÜberweisungsDatenbank.VERW4 = LeftS(LStr_Verw4, 27)
         T_ÜberweisungsDatenbank.AUFTR_NAME = LeftS(LStr_Auftr_Name, 27)
-        T_ÜberweisungsDatenbank.AUFTR_KONTO = LeftS(LStr_Konto, 8)
+        T_ÜberweisungsDatenbank.AUFTR_KONTO = LeftS(LStr_Konto, 10)
         T_ÜberweisungsDatenbank.BELEG = LeftS(LStr_Beleg, 9)
 
         T_ÜberweisungsDatenbank.Konto_Soll_Erstellung = LeftS(LStr_Soll_Erstellung, 15)

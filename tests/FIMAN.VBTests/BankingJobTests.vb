@@ -167,6 +167,7 @@ Public Class BankingJobTests
         End Try
         Dim F = FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
         Assert.True(F.Visible)
+        Assert.NotEqual(F.trvUeberweisungen.BackColor, F.trvUeberweisungen.ForeColor)   ' its nodes readable
         F.txtEmpfaengerName.Text = "Vermieter"
         F.txtBetrag.Text = "750,00"
         F.txtVerwendungszweck1.Text = "Miete"
@@ -182,7 +183,7 @@ Public Class BankingJobTests
     ' archived with that bank's name, BLZ, IBAN and BIC in their columns. Questions answered "Nein".
     <Fact>
     Public Sub DTA_archiviert_die_Bank_des_Auftraggebers()
-        Dim Bank As New FIMANEigeneBank With {.Bezeichnung = "Giro", .Bank = "Sparkasse", .BLZ = "20050550", .Konto = "1234", .IBAN = "DE12200505500000001234", .BIC = "SPKADEXXXXX", .Nummer = "1200"}
+        Dim Bank As New FIMANEigeneBank With {.Bezeichnung = "Giro", .Bank = "Sparkasse", .BLZ = "20050550", .Konto = "1234567890", .IBAN = "DE12200505501234567890", .BIC = "SPKADEXXXXX", .Nummer = "1200"}
         Bank.Add(M.Server, M.Mandant)
         Dim Auftrag As New FIMANUeberweisung With {.AUFTRAGGEBER_BANK = "Sparkasse", .EMPFAENGER_NAME = "DTA-Empfänger", .BETRAG = 12.5, .WAEHRUNG = "EUR"}
         Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
@@ -199,7 +200,7 @@ Public Class BankingJobTests
                           End Sub, Sub() Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.DTA))
         Assert.True(File.Exists(M.Verzeichnis & "DTAUS0"))
         Dim Archiv = FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "DTA-Empfänger")
-        Assert.Equal({"Sparkasse", "20050550", "DE12200505500000001234", "SPKADEXXXXX", "1234"},
+        Assert.Equal({"Sparkasse", "20050550", "DE12200505501234567890", "SPKADEXXXXX", "1234567890"},
                      {Archiv.AUFTR_BANK, Archiv.AUFTR_BLZ, Archiv.AUFTR_IBAN, Archiv.AUFTR_BIC, Archiv.AUFTR_KONTO})
         ' The other tests of this class count the transfers and the archive.
         FIMANÜberweisungen.Delete(Archiv.NR, M.Server, M.Mandant)

@@ -192,7 +192,7 @@ Public Class Überweisungs_Datenbank
         ' Assigned after the form-wide adjustments, so these colours are the ones left on the
         ' tree.
         trvUeberweisungen.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.FENROLOR_Normal)
-        trvUeberweisungen.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
+        trvUeberweisungen.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.FENROLOR_Normal)
     End Sub
 
     Private Sub Überweisungs_Datenbank_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
