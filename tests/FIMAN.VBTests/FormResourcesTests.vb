@@ -28,4 +28,28 @@ Public Class FormResourcesTests
         End Try
     End Sub
 
+    ' Tab pages named for what they hold show that as their caption (without one Mono drew their
+    ' headers 6 px high and blank), and Monatwahl's options the month, quarter or year they choose.
+    <Fact>
+    Public Sub SeitenUndMonatswahlZeigenIhreBeschriftung()
+        For Each Formular As Form In {New Aktien_Kurseverwaltung, New Buchen_Eingabe, New Monatsabschluß_Übersicht}
+            Dim Offen As New Stack(Of Control)({Formular})
+            While Offen.Count > 0
+                Dim C = Offen.Pop()
+                If TypeOf C Is TabPage Then Assert.False(C.Text = "" OrElse C.Text.StartsWith("Pag "), Formular.Name & "." & C.Name & ": " & C.Text)
+                For Each K As Control In C.Controls : Offen.Push(K) : Next
+            End While
+            Formular.Dispose()
+        Next
+        HelperModul.Monate_festlegen()
+        Using Wahl As New Monatwahl_Anzeige
+            For Monat = 1 To 12
+                Dim Knopf = CType(Wahl.Controls.Find("RadioButton" & Monat, True)(0), RadioButton)
+                Knopf.Checked = True
+                Assert.Equal(FIMANParameter.GStrF_Monate(FIBU_Modul.GInt_Monat), Knopf.Text)
+            Next
+            Assert.Equal({"Jahr", "1. Quartal", "4. Quartal"}, {Wahl.RadioButton0.Text, Wahl.RadioButton13.Text, Wahl.RadioButton16.Text})
+        End Using
+    End Sub
+
 End Class
