@@ -344,8 +344,8 @@ Partial Public Class Mandanten_Auswahl
         Try
 
             Dim LInt_MsgBox As Integer = MsgBox("Wollen Sie wirklich diesen Mandanten löschen?", MsgBoxStyle.YesNo, "Benuterverwaltung")
-            ' Without a valid client number nothing is deleted, even after the user has confirmed.
-            If GInt_Mandanten_NR < 0 Then
+            ' Without a valid client number or a client in the slot nothing is deleted, even after the user has confirmed.
+            If GInt_Mandanten_NR < 0 OrElse Helper.Trim(MandantListe(MInt_aendern).MANDANTEN_NAME) = "" Then
 
             ElseIf LInt_MsgBox = vbYes Then
                 LInt_MsgBox = MsgBox("Sollen die Dateien für diesen Mandanten auch gelöscht werden?", MsgBoxStyle.YesNo, "Benuterverwaltung")

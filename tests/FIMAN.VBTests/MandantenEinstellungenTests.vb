@@ -69,9 +69,14 @@ Public Class MandantenEinstellungenTests
             Assert.DoesNotContain(Name, FIMANMandant.MandantListe.Select(Function(M) M.MANDANTEN_NAME))
             Assert.Equal(Antwort = DialogResult.No, Directory.Exists(Pfad & Name))
         Next
+        ' An empty slot (now slot 1) has no folder of its own: deleting it with its files removes none.
+        A.LbMandantenProfi.SelectedIndex = 1
+        Klick(A, "List1_Click")
+        Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() A.BtnProfiLoeschen.PerformClick())
+        Assert.True(Directory.Exists(Pfad & "Mandant0"))
     End Sub
 
-    ' OK on allgemeine Vorgaben keeps the number shown as "10.000" and a VAT rate typed as "7,50".
+    ' OK on allgemeine Vorgaben keeps the number shown as "10.000", a VAT rate typed as "7,50" and the standard time, shown again on reopening.
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
         FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
