@@ -275,6 +275,7 @@ Public Class Zugriffsberechtigungen_festlegen2
         Else
             Call HelperModul.Agenten_Speak("Kennwort", "Das Kennwort wurde nicht korrekt bestätigt.", True, True, AgentenSpeakIcons.Information)
         End If
+        panStart.Visible = True
 
     End Sub
     Private Sub roCommand2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles roCommand2.Click

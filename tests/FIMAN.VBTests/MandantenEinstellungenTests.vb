@@ -118,6 +118,22 @@ Public Class MandantenEinstellungenTests
         Assert.False(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, ""))
     End Sub
 
+    ' A new user with a password: Weiter shows the start page again, and Sichern stores the user.
+    <Fact>
+    Public Sub Neuer_Benutzer_mit_Kennwort_wird_gesichert()
+        Dim Z = F.Zugriffsberechtigungen_festlegen2
+        Z.Show()
+        Z.TabControl1.SelectedTab = Z.TabPage1
+        Z.roCommand2.PerformClick()
+        Z.Text6.Text = "Neuling"
+        Z.Text4.Text = "geheim"
+        Z.Text5.Text = "geheim"
+        Z.BtnWeiter.PerformClick()
+        Assert.True(Z.panStart.Visible)
+        Z.BtnSichern.PerformClick()
+        Assert.Equal("Neuling", INIFile.Auslesen("Zugriffe", "Benutzer_" & Zugriffe_Modul.GInt_User_Anzahl, "", 1))
+    End Sub
+
     ' Aktualisieren on the Logging tab lists the day's log entries.
     <Fact>
     Public Sub Logging_listet_die_Eintraege_des_Tages()
