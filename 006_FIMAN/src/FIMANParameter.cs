@@ -449,9 +449,8 @@ namespace FIMAN
                 GStr_Hauptmenue_HinterGrundBild_Datei = INI.Read("Allgemein", "Hauptmenue_HinterGrundBild_Datei", "backgr", INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 GBoo_Saldenliste_nachBuchung_korrigieren = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "BS_Saldenliste", false, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
                 GBoo_ZwischenBilanz_im_ErweitertemModus = INI.Read(INI.INI_Mandanten_Namen() + "Allgemein", "Zwi_Bi_erweitert", true, INI.INIPROFIL.LOKAL_IM_MANDANT_Registry_2, LFIM_Mandant);
-                // The standard time is stored as an OLE automation date number. A default of 0
-                // gives the OADate base day at midnight, so only the time part carries meaning.
-                GDat_Standard_Uhrzeit = DateTime.FromOADate(Get_Parameter_Mandant_DB("Standard_Uhrzeit", (double)0, LSQLServer, LFIM_Mandant));
+                // The standard time is stored as short time text and read back as such; without a row it is midnight.
+                GDat_Standard_Uhrzeit = DateTime.Parse(Get_Parameter_Mandant_DB("Standard_Uhrzeit", "00:00", LSQLServer, LFIM_Mandant));
                 // Must run after the flags above. It also loads host and client settings through
                 // Parameter_laden_WCF, and that call rethrows on failure.
                 Parameter_laden_Standard(NotifyIcon1);
@@ -1189,9 +1188,7 @@ namespace FIMAN
                 INI.Write("Allgemein", "Host_Name", GStr_Host, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 INI.Write("Allgemein", "Info_Zeile_Log", GBoo_Info_Zeile_Log, INI.INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS__Registry_4, LFIM_Mandant);
                 Parameter_Assistent_Speichern(NotifyIcon1);
-                // The time is stored as short time text. The loader passes a double default and
-                // parses the stored row with ConvertToDouble before FromOADate, so the stored
-                // format decides what comes back.
+                // The time is stored as short time text, which Parameter_Laden parses back.
                 Set_Parameter_Mandant_DB("Standard_Uhrzeit", "Standard-Uhrzeit", GDat_Standard_Uhrzeit.ToShortTimeString(), LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("max_Darstellung_Adressen", "max. Darstellung von Adressen", FIMANAdresse.Max_Darstellung_Adressen, LSQLServer, LFIM_Mandant);
                 Parameter_Aktien_speichern(NotifyIcon1);

@@ -89,7 +89,11 @@ Public Class MandantenEinstellungenTests
         Fenster.Show()
         Assert.Equal("10.000", V.Text19.Text)
         V.TxtMwStSatzErmaessigt.Text = "7,50"
+        V.Text1.Text = "09:30"
         V.btnOK.PerformClick()
+        Dim Wieder As New Einstellungen_allgemeine_Vorgaben
+        Fenster.Controls.Add(Wieder)
+        Assert.Equal("09:30", Wieder.Text1.Text)
         Assert.Equal(10000.0, FIMANAdresse.Max_Darstellung_Adressen)
         Assert.Equal(7.5, FIMANParameter.Get_Parameter_Mandant_DB("MWST_2", 0.0, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
     End Sub
