@@ -69,9 +69,14 @@ Public Class MandantenEinstellungenTests
             Assert.DoesNotContain(Name, FIMANMandant.MandantListe.Select(Function(M) M.MANDANTEN_NAME))
             Assert.Equal(Antwort = DialogResult.No, Directory.Exists(Pfad & Name))
         Next
+        ' An empty slot (now slot 1) has no folder of its own: deleting it with its files removes none.
+        A.LbMandantenProfi.SelectedIndex = 1
+        Klick(A, "List1_Click")
+        Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() A.BtnProfiLoeschen.PerformClick())
+        Assert.True(Directory.Exists(Pfad & "Mandant0"))
     End Sub
 
-    ' OK on allgemeine Vorgaben keeps the number shown as "10.000" and a VAT rate typed as "7,50".
+    ' OK on allgemeine Vorgaben keeps the number shown as "10.000", a VAT rate typed as "7,50" and the standard time, shown again on reopening.
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
         FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
@@ -84,7 +89,11 @@ Public Class MandantenEinstellungenTests
         Fenster.Show()
         Assert.Equal("10.000", V.Text19.Text)
         V.TxtMwStSatzErmaessigt.Text = "7,50"
+        V.Text1.Text = "09:30"
         V.btnOK.PerformClick()
+        Dim Wieder As New Einstellungen_allgemeine_Vorgaben
+        Fenster.Controls.Add(Wieder)
+        Assert.Equal("09:30", Wieder.Text1.Text)
         Assert.Equal(10000.0, FIMANAdresse.Max_Darstellung_Adressen)
         Assert.Equal(7.5, FIMANParameter.Get_Parameter_Mandant_DB("MWST_2", 0.0, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
     End Sub
@@ -111,6 +120,22 @@ Public Class MandantenEinstellungenTests
         Assert.Equal("geheim", INIFile.Auslesen("Zugriffe", "Kennwort_1", "", 1))
         Assert.True(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, "geheim"))
         Assert.False(Zugriffe_Modul.KennwortCheck(Zugriffe_Modul.T_Code(1).BENUTZERNAME, ""))
+    End Sub
+
+    ' A new user with a password: Weiter shows the start page again, and Sichern stores the user.
+    <Fact>
+    Public Sub Neuer_Benutzer_mit_Kennwort_wird_gesichert()
+        Dim Z = F.Zugriffsberechtigungen_festlegen2
+        Z.Show()
+        Z.TabControl1.SelectedTab = Z.TabPage1
+        Z.roCommand2.PerformClick()
+        Z.Text6.Text = "Neuling"
+        Z.Text4.Text = "geheim"
+        Z.Text5.Text = "geheim"
+        Z.BtnWeiter.PerformClick()
+        Assert.True(Z.panStart.Visible)
+        Z.BtnSichern.PerformClick()
+        Assert.Equal("Neuling", INIFile.Auslesen("Zugriffe", "Benutzer_" & Zugriffe_Modul.GInt_User_Anzahl, "", 1))
     End Sub
 
     ' Aktualisieren on the Logging tab lists the day's log entries.
