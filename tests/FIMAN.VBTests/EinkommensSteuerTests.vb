@@ -1,6 +1,11 @@
 ' Steuer- und Zinsrechner (EinkommensSteuer_Berechnung): the calculators' buttons and the annuity
-' fields reach their routines, which write the result into the panel's output fields.
+' fields reach their routines, which write the result into the panel's output fields; the tax return
+' (EinkommensSteuer_Erklärung) opens within a client as it does in the program.
 Public Class EinkommensSteuerTests
+    Implements IClassFixture(Of TestMandant)
+
+    Public Sub New(M As TestMandant)
+    End Sub
 
     <Fact>
     Public Sub RechnerSchreibenIhreErgebnisse()
@@ -38,6 +43,30 @@ Public Class EinkommensSteuerTests
             Assert.Equal("2024", Formular.CboJahreEinkommensSteuer.Text)
             Assert.Equal(7495.0, Math.Floor(Steuern_Modul.EinkommensSteuer_Betrag(1, 40000, 40000, Formular.CboJahreEinkommensSteuer.Text)))
         End Using
+    End Sub
+
+    ' Einkommensteuer-Erklärung (Extras, Einkommenssteuer): its ribbon carries captions, the wage field is found
+    ' by the caption beside it, and 40,000 typed there gives 2024's tax on Refresh.
+    <Fact>
+    Public Sub Erklaerung_Band_und_Lohnfeld_beschriftet_berechnet_Steuer()
+        Zugriffe_Modul.User_Grundanlage()
+        ModulAufrufe.Aufrufen_MiniEinkommenssteuererklärung(Nothing, False)
+        Dim E = FIMAN.My.MyProject.Forms.EinkommensSteuer_Erklärung
+        Try
+            For Each Element As RibbonElement In E.RbNeu.Owner.Tabs.Cast(Of RibbonElement).Concat({E.BtnModul, E.RbNeu, E.RbEinleitung, E.RbPersoenlicheDaten, E.RbEinkuenfte, E.RbRefresh})
+                Assert.NotEqual("", Element.Text)
+            Next
+            Programmfenster.Klick(E, "RbEinkuenfte_Click")
+            Dim Lohn = E.TxtEinkuenfteNichtSelbstaendigeArbeit_Stpf
+            Dim Beschriftung = Lohn.Parent.Controls.OfType(Of Label).Single(Function(L) L.Top = Lohn.Top AndAlso L.Right < Lohn.Left)
+            Assert.Equal("Einkünfte nicht selbständige Arbeit (Stpf. | Gatte)", Beschriftung.Text)
+            Assert.True(Beschriftung.PreferredWidth <= Beschriftung.Width)
+            Lohn.Text = "40000"
+            Programmfenster.Klick(E, "RbRefresh_Click")
+            Assert.StartsWith(Format(7495.36, "0.00"), E.TxtZuversteuern.Text)
+        Finally
+            E.Dispose()
+        End Try
     End Sub
 
 End Class
