@@ -111,12 +111,14 @@ namespace FIMAN
 
         /// <summary>
         /// A number as text with LInt_Stellen decimals in the current culture; with
-        /// LBoo_Tausender grouped in thousands, with LBoo_Waehrung followed by the standard currency.
+        /// LBoo_Tausender grouped in thousands, with LBoo_Waehrung followed by the standard currency
+        /// (never with ohne_Währung, which shows the plain number).
         /// </summary>
         public static string Zahlformat(double LDou_Wert, ZAHLFORMAT_ART LEnu_Art = ZAHLFORMAT_ART.Standard, bool LBoo_Tausender = false, object LObj_Waehrung = null, int LInt_Stellen = 2)
         {
             // The currency is a flag (the standard currency) or, from the booking screens, the currency's own name.
             string LStr_Zahl = LDou_Wert.ToString((LBoo_Tausender ? "N" : "F") + LInt_Stellen);
+            if (LEnu_Art == ZAHLFORMAT_ART.ohne_Währung) return LStr_Zahl;
             if (LObj_Waehrung is string LStr_Waehrung)
                 return LStr_Waehrung.Length > 0 ? LStr_Zahl + " " + LStr_Waehrung : LStr_Zahl;
             return LObj_Waehrung is bool LBoo_Waehrung && LBoo_Waehrung ? LStr_Zahl + " " + Konstanten.Waehrung_Standard() : LStr_Zahl;

@@ -46,7 +46,7 @@ Public Class EinkommensSteuerTests
     End Sub
 
     ' Einkommensteuer-Erklärung (Extras, Einkommenssteuer): its ribbon carries captions, the wage field is found
-    ' by the caption beside it, and 40,000 typed there gives 2024's tax on Refresh.
+    ' by the caption beside it, and 40,000 typed there gives 2024's tax on Refresh, again on a second Refresh.
     <Fact>
     Public Sub Erklaerung_Band_und_Lohnfeld_beschriftet_berechnet_Steuer()
         Zugriffe_Modul.User_Grundanlage()
@@ -64,6 +64,9 @@ Public Class EinkommensSteuerTests
             Lohn.Text = "40000"
             Programmfenster.Klick(E, "RbRefresh_Click")
             Assert.StartsWith(Format(7495.36, "0.00"), E.TxtZuversteuern.Text)
+            ' The amounts are shown without currency, so a second calculation reads them back.
+            Programmfenster.Klick(E, "RbRefresh_Click")
+            Assert.Equal(Format(7495.36, "0.00"), E.TxtZuversteuern.Text)
         Finally
             E.Dispose()
         End Try
