@@ -30,7 +30,7 @@ Public Class InternetBrowser
         InternetBrowser_SetMode()
         ' Runs on every activation, so switching back to this window restores its own menu and tab
         ' assignment.
-        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strInternet, Modul.Internet, True, pForm, tp)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strInternet, Modul.INTERNETAPP, True, pForm, tp)
 
     End Sub
 

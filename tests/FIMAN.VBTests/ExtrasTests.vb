@@ -35,6 +35,16 @@ Public Class ExtrasTests
         Assert.True(Offen("TerminVerwaltung"))
     End Sub
 
+    ' Rt Extras → Internet: the browser's ribbon (Modul beenden) closes the browser.
+    <Fact>
+    Public Sub Internet_schliesst_mit_Modul_beenden()
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Programmfenster.Klick(H, "rbInternet_Click")
+        Assert.True(Offen("InternetBrowser"))
+        H.editModul_Name_Ribbon_Click(Auswahl.E0EXIT)
+        Assert.False(Offen("InternetBrowser"))
+    End Sub
+
     ' Wirtschaftsdatenbank: an instalment added, changed and deleted through the module's ribbon evaluation.
     <Fact>
     Public Sub Ratenzahlung_hinzufuegen_aendern_loeschen()
