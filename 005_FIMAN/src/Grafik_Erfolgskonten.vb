@@ -10,6 +10,8 @@ Public Class Grafik_Erfolgskonten
     Private MLst_Namen As New List(Of String)
     Private MLst_Soll As New List(Of Double)
     Private MLst_Haben As New List(Of Double)
+    Private tp As New TabPage(My.Resources.SpracheRessource.strErfolgskonten)
+    Private pForm As Hauptmenue_MDIForm
 
     Public Sub New()
         Text = "Grafik Erfolgskonten"
@@ -19,7 +21,18 @@ Public Class Grafik_Erfolgskonten
     End Sub
 
     Private Sub Grafik_Erfolgskonten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         Grafik_anzeigen()
+    End Sub
+
+    ' Its tab and ribbon (Modul beenden, Aktualisieren: Erfolgskonten_Ribbon_Auswertung) follow the window.
+    Private Sub Grafik_Erfolgskonten_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Hauptmenue_MDIForm.SetMode(New FIMANAnsicht With {.Titel = Text, .TabStart = True, .GroupModul = True, .GroupAktualisieren = True, .TextExit = My.Resources.SpracheRessource.strModulBeenden})
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(Text, Modul.ERFOLGSKONTEN_MODUL, True, pForm, tp)
+    End Sub
+
+    Private Sub Grafik_Erfolgskonten_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
     Public Sub Grafik_anzeigen()

@@ -57,6 +57,8 @@ Partial Public Class Hauptmenue_MDIForm
                     Kontenvergleich_Ribbon_Auswertung(Index)
                 Case Modul.VERMÖGENSSPIEGEL_MODUL
                     Vermögensspiegel_Ribbon_Auswertung(Index)
+                Case Modul.FIBU_ZwischenbilanzErstellen ' einfache Zwischenbilanz (13)
+                    If Index = Auswahl.beenden Then Zwischen_Bilanz_einfach.Close()
 
                 Case Modul.OPK_Modul 'OPK-Modul  (14)
                     OPK_Ribbon_Auswertung(Index)

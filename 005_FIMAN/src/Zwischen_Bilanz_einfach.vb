@@ -9,6 +9,8 @@ Public Class Zwischen_Bilanz_einfach
     Friend WithEvents LvAktiv As New ListView
     Friend WithEvents LvPassiv As New ListView
     Friend WithEvents LblErgebnis As New Label
+    Private tp As New TabPage("Zwischenbilanz")
+    Private pForm As Hauptmenue_MDIForm
 
     Public Sub New()
         Text = "Zwischenbilanz"
@@ -31,7 +33,18 @@ Public Class Zwischen_Bilanz_einfach
     End Sub
 
     Private Sub Zwischen_Bilanz_einfach_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        pForm = Hauptmenue_Steuerung_Modul.TabSteuerung(pForm, Me, tp)
         Auflisten()
+    End Sub
+
+    ' Its tab and ribbon (Modul beenden) follow the window.
+    Private Sub Zwischen_Bilanz_einfach_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        Hauptmenue_MDIForm.SetMode(New FIMANAnsicht With {.Titel = Text, .TabStart = True, .GroupModul = True, .TextExit = My.Resources.SpracheRessource.strModulBeenden})
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(Text, Modul.FIBU_ZwischenbilanzErstellen, True, pForm, tp)
+    End Sub
+
+    Private Sub Zwischen_Bilanz_einfach_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub
 
     ''' <summary>

@@ -2,7 +2,8 @@ Imports System.Reflection
 Imports FIMAN
 
 ' Jobs that only the forms' layouts (.resx) make reachable: the command box in the main window's
-' status strip, the calculator's keys, the settings page area and the client assistant's steps.
+' status strip, the calculator's keys, the settings page area and the client assistant's steps;
+' and the document tabs of the main window.
 Public Class LayoutTests
     Implements IClassFixture(Of TestMandant), IDisposable
 
@@ -50,6 +51,28 @@ Public Class LayoutTests
             For Each Knopf In Band.Panels.Where(Function(P) P.Visible AndAlso P.Enabled).SelectMany(Function(P) P.Items).OfType(Of RibbonButton)().Where(Function(K) K.Visible AndAlso K.Enabled)
                 Assert.True(Erreicht.Contains(Knopf), Band.Text & ": " & Knopf.Text)
             Next
+        Next
+    End Sub
+
+    ' Haushaltsbuch → Erfolgskonten and → Zwischenbilanz: each has its own tab that brings it back with its ribbon, whose Modul beenden closes it.
+    <Fact>
+    Public Sub Erfolgskonten_und_Zwischenbilanz_mit_Reiter_und_Modul_beenden()
+        Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            Programmfenster.Klick(H, "rbErfolgskonten_Click")
+            Programmfenster.Klick(H, "rbZwischenbilanz_Click")
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+        For Each Art In {GetType(Grafik_Erfolgskonten), GetType(Zwischen_Bilanz_einfach)}
+            Dim Reiter = H.TabControl1.TabPages.Cast(Of TabPage).Single(Function(T) T.Tag.GetType() Is Art)
+            H.TabControl1.SelectedTab = Reiter
+            Programmfenster.Klick(H, "TabControl1_Click")
+            Assert.Same(Reiter.Tag, H.ActiveMdiChild)
+            H.editModul_Name_Ribbon_Click(Auswahl.E0EXIT)
+            Assert.DoesNotContain(Reiter, H.TabControl1.TabPages.Cast(Of TabPage))
+            Assert.DoesNotContain(H.MdiChildren, Function(F) F.GetType() Is Art)
         Next
     End Sub
 
