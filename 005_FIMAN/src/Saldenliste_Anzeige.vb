@@ -729,7 +729,7 @@ Public Class Saldenliste_Anzeige
                     Label5.Text = KontoDB(LInt_Zeile, MInt_KontenKlasse).Namen2
                     Label6.Text = KontoDB(LInt_Zeile, MInt_KontenKlasse).Namen3
 
-                    MInt_KontenZeile = Get_Zeile(LvSaldenliste) + 1
+                    MInt_KontenZeile = LInt_Zeile
 
                     MBoo_Konto_ausgewaehlt = True
                 Else

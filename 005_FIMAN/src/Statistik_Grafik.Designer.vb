@@ -320,7 +320,7 @@ Partial Class Statistik_Grafik
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.TlpChart.ColumnCount = 2
         Me.TlpChart.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
-        Me.TlpChart.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.TlpChart.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TlpChart.Controls.Add(Me.PanKonten, 0, 0)
         Me.TlpChart.Controls.Add(Me.PanChart, 1, 0)
         Me.TlpChart.Location = New System.Drawing.Point(1, 163)

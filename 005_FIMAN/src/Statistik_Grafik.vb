@@ -141,11 +141,14 @@ Public Class Statistik_Grafik
             ' nichts eingetragen
         End If
 
-        ' When the current global selection is an account, its name and totals are shown without a
-        ' list click.
+        ' When the current global selection is an account (Grafik of a Kontoauszug), it is picked as a
+        ' list click picks it, and its year chart is drawn.
         If GEnu_KontoArt = KontoArt.AnzeigeGrafik Then
             MStr_Grafik_Konto = GStr_Konto
             Grafik_Info()
+            BtnJahresstatistik.Enabled = True
+            BtnMonatsstatistik.Enabled = True
+            Befehl5_Click(BtnJahresstatistik, EventArgs.Empty)
         End If
 
     End Sub

@@ -130,6 +130,18 @@ Public Class AuswertungenTests
         Assert.Equal({"8400", Betrag(1000)}, {F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(3).Text, F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(4).Text})
     End Sub
 
+    ' Saldenliste: a row picked (1000, the first of class 1), the ribbon's Kontoauszug shows that account.
+    <Fact>
+    Public Sub Saldenliste_Kontoauszug_zeigt_das_gewaehlte_Konto()
+        Programmfenster.Zeigen()
+        Zeigen(F.Saldenliste_Anzeige)
+        Programmfenster.Klick(F.Saldenliste_Anzeige, "btnKlasse1Metro_Click")
+        F.Saldenliste_Anzeige.LvSaldenliste.Items(0).Selected = True
+        Programmfenster.Klick(F.Saldenliste_Anzeige, "LvSaldenliste_Click")
+        FIMAN_Professional.Saldenliste_Ribbon_Auswertung(Auswahl.KontoZeigen)
+        Assert.StartsWith("1000 Kasse", F.Kontoauszug_Auflisten.LblKonto.Text)
+    End Sub
+
     ' "Neu berechnen" rebuilds the stored sums from the account statements.
     <Fact>
     Public Sub Saldenliste_neu_berechnen_liest_die_Kontoauszuege()
@@ -254,6 +266,7 @@ Public Class AuswertungenTests
     <Fact>
     Public Sub Kontoauszug_Grafik_oeffnet_die_Statistik_des_Kontos()
         Programmfenster.Zeigen()
+        HelperModul.Monate_festlegen()
         Zugriffe_Modul.User_Grundanlage()
         FIMANParameter.GEnu_KontoArt = KontoArt.Kontoauszug
         F.Kontoauszug_Auflisten.KontenZeile = 1 : F.Kontoauszug_Auflisten.KontenKlasse = 1
@@ -264,6 +277,8 @@ Public Class AuswertungenTests
             Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
         End Try
         Assert.Equal("Bank", F.Statistik_Grafik.bezeichnung7.Text)
+        ' ... with its year chart drawn: the bank's balance after 10 March is -100
+        Assert.Equal(-100.0, F.Statistik_Grafik.ChChart.Series("Summe").Points(71).YValues(0))
     End Sub
 
     ' The other evaluations open over the same data without an error.
