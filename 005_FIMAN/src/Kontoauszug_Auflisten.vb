@@ -216,7 +216,7 @@ Public Class Kontoauszug_Auflisten
         Auflisten()
     End Sub
 
-    Private Sub Kontoauszug_Auflisten_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Kontoauszug_Auflisten_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         FIBU_Modul.GBoo_Offen_Kontoauszug_Auflisten = False
         Hauptmenue_Steuerung_Modul.TabSteuerungRemove(pForm, tp)
     End Sub

@@ -140,6 +140,10 @@ Public Class AuswertungenTests
         Programmfenster.Klick(F.Saldenliste_Anzeige, "LvSaldenliste_Click")
         FIMAN_Professional.Saldenliste_Ribbon_Auswertung(Auswahl.KontoZeigen)
         Assert.StartsWith("1000 Kasse", F.Kontoauszug_Auflisten.LblKonto.Text)
+        ' Modul beenden closes it and takes its tab away
+        Dim K = F.Kontoauszug_Auflisten
+        FIMAN_Professional.Kontoauszug_Ribbon_Auswertung(Auswahl.Verlassen)
+        Assert.DoesNotContain(F.Hauptmenue_MDIForm.TabControl1.TabPages.Cast(Of TabPage), Function(T) T.Tag Is K)
     End Sub
 
     ' "Neu berechnen" rebuilds the stored sums from the account statements.
