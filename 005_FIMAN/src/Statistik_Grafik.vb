@@ -144,10 +144,7 @@ Public Class Statistik_Grafik
         ' When the current global selection is an account (Grafik of a Kontoauszug), it is picked as a
         ' list click picks it, and its year chart is drawn.
         If GEnu_KontoArt = KontoArt.AnzeigeGrafik Then
-            MStr_Grafik_Konto = GStr_Konto
-            Grafik_Info()
-            BtnJahresstatistik.Enabled = True
-            BtnMonatsstatistik.Enabled = True
+            Konto_waehlen(GStr_Konto)
             Befehl5_Click(BtnJahresstatistik, EventArgs.Empty)
         End If
 
@@ -491,16 +488,20 @@ Public Class Statistik_Grafik
         Try
             ' A click with no focused item falls into the Catch, and the buttons keep their
             ' previous state.
-            MStr_Grafik_Konto = LvKontoliste.FocusedItem.Tag
-            Grafik_Info()
-
-            ' The designer creates both buttons disabled, and only this click enables them.
-            BtnJahresstatistik.Enabled = True
-            BtnMonatsstatistik.Enabled = True
+            Konto_waehlen(LvKontoliste.FocusedItem.Tag)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Statistik_Grafik/Kombo1_Click", ex, ex.Message, True, True, False)
         End Try
 
+    End Sub
+
+    ' The account picked (by this click, or as the Kontoauszug's Grafik at load) shows its name and sums;
+    ' the designer creates both chart buttons disabled, and picking an account enables them.
+    Private Sub Konto_waehlen(LStr_Konto As String)
+        MStr_Grafik_Konto = LStr_Konto
+        Grafik_Info()
+        BtnJahresstatistik.Enabled = True
+        BtnMonatsstatistik.Enabled = True
     End Sub
 #End Region
 
