@@ -121,6 +121,35 @@ Public Class BankingmaskenBeschriftetTests
         ' Überweisungsauftrag, Überweisungs-Datenbank, Support, DDBAC-Check
 
         ' Stammdaten, Adressen, Export, Depot-Entwicklung
+        Dim Server = FIMANDatenbank.GSQLServer
+        Stammdat_Modul.StammDaten_aufrufen()
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.Stammdaten_Verwaltung))
+        Adressen_Modul.Draveno_Datenbank_oeffnen(False, True)
+        Maengel.AddRange(Beschriftung.Maengel(Application.OpenForms.OfType(Of FENROLOR.DravenoMANager_Form)().Single()))
+        FIMANDatenbank.GSQLServer = Server
+        ' The depot behind the stock licence, opened as DepotTests open it; its export and its development.
+        Lizenz_Modul.GBoo_Lizenz_Börse = True
+        FIMANMandant.GStr_Mandant_Name = FIMANMandant.GMandant.Name
+        FIMANParameter.Parameter_Datenbanken_speichern(Server, FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1)
+        FIMANParameter.Parameter_Währung_Laden(FENROLOR.INI.INI_Mandanten_Namen(FIMANMandant.GMandant), Server)
+        Aktien_Modul.AktienDepot_Datenbank_aufrufen()
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E5LVSOFORTANZEIGE)
+        Dim Export = Application.OpenForms.OfType(Of Export_Dateien_Assistent)().Single()
+        Maengel.AddRange(Beschriftung.Maengel(Export))
+        Export.Command1.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Export))
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E7LVABSCHLUSSANZEIGE)
+        Dim Entwicklung = FIMAN.My.MyProject.Forms.Aktien_Depot_Entwicklung
+        Maengel.AddRange(Beschriftung.Maengel(Entwicklung))
+        Entwicklung.btnGrafischeWertentwicklung.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Entwicklung))
+        Entwicklung.roCommand1.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Entwicklung))
+        Entwicklung.roCommand5.PerformClick()
+        Entwicklung.roCommand2.PerformClick()
+        Entwicklung.btnWertentwicklungDatum.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Entwicklung))
+        Lizenz_Modul.GBoo_Lizenz_Börse = False
 
         ' Kursverwaltung, Depotverwaltung, Einstellungen der Börse, Kursvergleich
 

@@ -359,7 +359,6 @@ Partial Class DravenoMANager_Form
         Me.TabPage1.Controls.Add(Me.TxtBeruf)
         Me.TabPage1.Controls.Add(Me.Label17)
         Me.TabPage1.Controls.Add(Me.Label16)
-        Me.TabPage1.Controls.Add(Me.Label15)
         resources.ApplyResources(Me.TabPage1, "TabPage1")
         Me.TabPage1.Name = "TabPage1"
         Me.HelpProvider1.SetShowHelp(Me.TabPage1, CType(resources.GetObject("TabPage1.ShowHelp"), Boolean))
@@ -667,6 +666,7 @@ Partial Class DravenoMANager_Form
         '
         Me.TabPage4.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.TabPage4.Controls.Add(Me.txtBemerkung)
+        Me.TabPage4.Controls.Add(Me.Label15)
         resources.ApplyResources(Me.TabPage4, "TabPage4")
         Me.TabPage4.Name = "TabPage4"
         Me.HelpProvider1.SetShowHelp(Me.TabPage4, CType(resources.GetObject("TabPage4.ShowHelp"), Boolean))
@@ -756,6 +756,8 @@ Partial Class DravenoMANager_Form
         resources.ApplyResources(Me.Panel1, "Panel1")
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
         Me.Panel1.Controls.Add(Me.SuchenTextbox)
+        Me.Panel1.Controls.Add(Me.Label7)
+        Me.Panel1.Controls.Add(Me.Label6)
         Me.Panel1.Controls.Add(Me.List1)
         Me.Panel1.Controls.Add(Me.Panel2)
         Me.Panel1.ForeColor = System.Drawing.Color.White
@@ -776,11 +778,9 @@ Partial Class DravenoMANager_Form
         Me.Panel2.Controls.Add(Me.TabControl1)
         Me.Panel2.Controls.Add(Me.txtOrt1)
         Me.Panel2.Controls.Add(Me.Label3)
-        Me.Panel2.Controls.Add(Me.Label6)
         Me.Panel2.Controls.Add(Me.Label14)
         Me.Panel2.Controls.Add(Me.txtPLZ1)
         Me.Panel2.Controls.Add(Me.Label4)
-        Me.Panel2.Controls.Add(Me.Label7)
         Me.Panel2.Controls.Add(Me.Label13)
         Me.Panel2.Controls.Add(Me.txtStrasse)
         Me.Panel2.Controls.Add(Me.txtSchluessel)
