@@ -11,7 +11,9 @@ Partial Class Überweisungen_Formular
     ''' pages go into TabAdresseDokument and the module panels onto the form, where Load docks them
     ''' and the menu switches between them. Each other control sits in rows in the panel that its
     ''' declaration follows (panBBAN and panIBAN share one place: SEPA_anzeigen shows one of them);
-    ''' buttons, check boxes and panel titles bear texts made from their names.
+    ''' buttons, check boxes and panel titles bear texts made from their names. On the transfer
+    ''' panel each box has a caption beside it or a heading above its column (sender and recipient
+    ''' rows under IBAN/BIC or Kontonummer/BLZ); the panel scrolls to its lists.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -26,9 +28,7 @@ Partial Class Überweisungen_Formular
 
         Me.SuspendLayout()
         Me.TabAdresseDokument.TabPages.AddRange(New TabPage() {Me.PagDokument, Me.PagKostenverteilung, Me.PagSteuern})
-        Me.PanUebersicht.Controls.AddRange(New Control() {Me.Label13, Me.Label17, Me.Label16, Me.Label1b, Me.FensterAusgabe2, Me.SplitContainer1})
-        Me.Label13.Location = New Point(10, 8) : Me.Label13.Size = New Size(100, 20)
-        Me.Label17.Location = New Point(116, 8) : Me.Label17.Size = New Size(100, 20)
+        Me.PanUebersicht.Controls.AddRange(New Control() {Me.Label16, Me.Label1b, Me.FensterAusgabe2, Me.SplitContainer1})
         Me.Label16.Location = New Point(222, 8) : Me.Label16.Size = New Size(100, 20)
         Me.Label1b.Location = New Point(328, 8) : Me.Label1b.Size = New Size(100, 20)
         Me.FensterAusgabe2.Location = New Point(10, 34) : Me.FensterAusgabe2.Size = New Size(120, 38)
@@ -57,54 +57,52 @@ Partial Class Überweisungen_Formular
         Me.Label12.Location = New Point(540, 361) : Me.Label12.Size = New Size(100, 20)
         Me.Labellalal.Location = New Point(646, 361) : Me.Labellalal.Size = New Size(100, 20)
         Me.Label30.Location = New Point(752, 361) : Me.Label30.Size = New Size(100, 20)
-        Me.PanUeberweisung.Controls.AddRange(New Control() {Me.lblTitelUeberweisungen, Me.cboKreditinstitutAuftraggeber, Me.cboVerfahren, Me.chkTransaktionDurchfuehren, Me.chkSEPA, Me.panBBAN, Me.panIBAN, Me.panEmpfaenger, Me.txtBetrag, Me.Währung, Me.DTPTerminDatum, Me.txtBeleg, Me.txtVerw1, Me.txtVerw2, Me.chkSepaSammelueberweisung, Me.txtVerw3, Me.txtVerw4, Me.chkBuchungBeiUeberweisungDurchfuehren, Me.lbBuchung, Me.CboKontoSoll_Erstellung, Me.btnKontoSoll, Me.CboKontoHaben_Erstellung, Me.btnKontoHaben, Me.CbTerminBuchen, Me.DtpOPTermin, Me.CboKontoSoll_Ausgleich, Me.CboKontoHaben_Ausgleich, Me.Label18, Me.cboSortierung, Me.FensterAusgabe1, Me.Picture2, Me.TabAdresseDokument, Me.LvUeberweisungen, Me.LvAusstehendeUeberweisungen, Me.Label2a, Me.Label55, Me.Label59, Me.Label54, Me.Label53, Me.Label1, Me.Label4, Me.Label3, Me.Label2, Me.Label60, Me.Label61, Me.Label58, Me.Label56})
+        Me.PanUeberweisung.Controls.AddRange(New Control() {Me.lblTitelUeberweisungen, Me.cboKreditinstitutAuftraggeber, Me.cboVerfahren, Me.chkTransaktionDurchfuehren, Me.chkSEPA, Me.panBBAN, Me.panIBAN, Me.panEmpfaenger, Me.txtBetrag, Me.Währung, Me.DTPTerminDatum, Me.txtBeleg, Me.txtVerw1, Me.txtVerw2, Me.chkSepaSammelueberweisung, Me.txtVerw3, Me.txtVerw4, Me.chkBuchungBeiUeberweisungDurchfuehren, Me.lbBuchung, Me.CboKontoSoll_Erstellung, Me.btnKontoSoll, Me.CboKontoHaben_Erstellung, Me.btnKontoHaben, Me.CbTerminBuchen, Me.DtpOPTermin, Me.CboKontoSoll_Ausgleich, Me.CboKontoHaben_Ausgleich, Me.Label18, Me.cboSortierung, Me.FensterAusgabe1, Me.Picture2, Me.TabAdresseDokument, Me.LvUeberweisungen, Me.LvAusstehendeUeberweisungen, Me.Label4, Me.Label3, Me.Label2, Me.Label60, Me.Label61, Me.Label58, Me.Label56, Me.Label44, Me.Label45, Me.Label13})
+        Me.PanUeberweisung.AutoScroll = True
         Me.lblTitelUeberweisungen.Location = New Point(10, 8) : Me.lblTitelUeberweisungen.Size = New Size(960, 24) : Me.lblTitelUeberweisungen.Text = "Überweisungen"
-        Me.cboKreditinstitutAuftraggeber.Location = New Point(10, 38) : Me.cboKreditinstitutAuftraggeber.Size = New Size(200, 21)
-        Me.cboVerfahren.Location = New Point(216, 38) : Me.cboVerfahren.Size = New Size(200, 21)
-        Me.chkTransaktionDurchfuehren.Location = New Point(422, 38) : Me.chkTransaktionDurchfuehren.Size = New Size(200, 20) : Me.chkTransaktionDurchfuehren.Text = "Transaktion Durchführen"
-        Me.chkSEPA.Location = New Point(628, 38) : Me.chkSEPA.Size = New Size(200, 20) : Me.chkSEPA.Text = "SEPA"
-        Me.panBBAN.Location = New Point(10, 65) : Me.panBBAN.Size = New Size(426, 65)
-        Me.panIBAN.Location = New Point(10, 65) : Me.panIBAN.Size = New Size(764, 102)
-        Me.panEmpfaenger.Location = New Point(10, 173) : Me.panEmpfaenger.Size = New Size(678, 70)
-        Me.txtBetrag.Location = New Point(10, 249) : Me.txtBetrag.Size = New Size(200, 20)
-        Me.Währung.Location = New Point(216, 249) : Me.Währung.Size = New Size(200, 21)
-        Me.DTPTerminDatum.Location = New Point(422, 249) : Me.DTPTerminDatum.Size = New Size(200, 20)
-        Me.txtBeleg.Location = New Point(628, 249) : Me.txtBeleg.Size = New Size(200, 20)
-        Me.txtVerw1.Location = New Point(10, 276) : Me.txtVerw1.Size = New Size(200, 20)
-        Me.txtVerw2.Location = New Point(216, 276) : Me.txtVerw2.Size = New Size(200, 20)
-        Me.chkSepaSammelueberweisung.Location = New Point(422, 276) : Me.chkSepaSammelueberweisung.Size = New Size(200, 20) : Me.chkSepaSammelueberweisung.Text = "Sepa Sammelüberweisung"
-        Me.txtVerw3.Location = New Point(10, 302) : Me.txtVerw3.Size = New Size(200, 20)
-        Me.txtVerw4.Location = New Point(216, 302) : Me.txtVerw4.Size = New Size(200, 20)
-        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 328) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(200, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung Bei Überweisung Durchführen"
-        Me.lbBuchung.Location = New Point(216, 328) : Me.lbBuchung.Size = New Size(100, 20)
-        Me.CboKontoSoll_Erstellung.Location = New Point(322, 328) : Me.CboKontoSoll_Erstellung.Size = New Size(200, 21)
-        Me.btnKontoSoll.Location = New Point(528, 328) : Me.btnKontoSoll.Size = New Size(120, 26) : Me.btnKontoSoll.Text = "Konto Soll"
-        Me.CboKontoHaben_Erstellung.Location = New Point(10, 360) : Me.CboKontoHaben_Erstellung.Size = New Size(200, 21)
-        Me.btnKontoHaben.Location = New Point(216, 360) : Me.btnKontoHaben.Size = New Size(120, 26) : Me.btnKontoHaben.Text = "Konto Haben"
-        Me.CbTerminBuchen.Location = New Point(10, 392) : Me.CbTerminBuchen.Size = New Size(200, 20) : Me.CbTerminBuchen.Text = "Termin Buchen"
-        Me.DtpOPTermin.Location = New Point(216, 392) : Me.DtpOPTermin.Size = New Size(200, 20)
-        Me.CboKontoSoll_Ausgleich.Location = New Point(422, 392) : Me.CboKontoSoll_Ausgleich.Size = New Size(200, 21)
-        Me.CboKontoHaben_Ausgleich.Location = New Point(628, 392) : Me.CboKontoHaben_Ausgleich.Size = New Size(200, 21)
-        Me.Label18.Location = New Point(834, 392) : Me.Label18.Size = New Size(100, 20)
-        Me.cboSortierung.Location = New Point(10, 419) : Me.cboSortierung.Size = New Size(200, 21)
-        Me.FensterAusgabe1.Location = New Point(216, 419) : Me.FensterAusgabe1.Size = New Size(120, 24)
-        Me.Picture2.Location = New Point(342, 419) : Me.Picture2.Size = New Size(120, 24)
-        Me.TabAdresseDokument.Location = New Point(10, 449) : Me.TabAdresseDokument.Size = New Size(320, 220)
-        Me.LvUeberweisungen.Location = New Point(336, 449) : Me.LvUeberweisungen.Size = New Size(316, 220)
-        Me.LvAusstehendeUeberweisungen.Location = New Point(658, 449) : Me.LvAusstehendeUeberweisungen.Size = New Size(316, 220)
-        Me.Label2a.Location = New Point(10, 675) : Me.Label2a.Size = New Size(100, 20)
-        Me.Label55.Location = New Point(116, 675) : Me.Label55.Size = New Size(100, 20)
-        Me.Label59.Location = New Point(222, 675) : Me.Label59.Size = New Size(100, 20)
-        Me.Label54.Location = New Point(328, 675) : Me.Label54.Size = New Size(100, 20)
-        Me.Label53.Location = New Point(434, 675) : Me.Label53.Size = New Size(100, 20)
-        Me.Label1.Location = New Point(540, 675) : Me.Label1.Size = New Size(100, 20)
-        Me.Label4.Location = New Point(646, 675) : Me.Label4.Size = New Size(100, 20)
-        Me.Label3.Location = New Point(10, 701) : Me.Label3.Size = New Size(100, 20)
-        Me.Label2.Location = New Point(116, 701) : Me.Label2.Size = New Size(100, 20)
-        Me.Label60.Location = New Point(222, 701) : Me.Label60.Size = New Size(100, 20)
-        Me.Label61.Location = New Point(328, 701) : Me.Label61.Size = New Size(100, 20)
-        Me.Label58.Location = New Point(434, 701) : Me.Label58.Size = New Size(100, 20)
-        Me.Label56.Location = New Point(540, 701) : Me.Label56.Size = New Size(100, 20)
+        Me.cboKreditinstitutAuftraggeber.Location = New Point(124, 38) : Me.cboKreditinstitutAuftraggeber.Size = New Size(200, 21)
+        Me.cboVerfahren.Location = New Point(400, 38) : Me.cboVerfahren.Size = New Size(200, 21)
+        Me.chkTransaktionDurchfuehren.Location = New Point(612, 38) : Me.chkTransaktionDurchfuehren.Size = New Size(190, 20) : Me.chkTransaktionDurchfuehren.Text = "Transaktion durchführen"
+        Me.chkSEPA.Location = New Point(808, 38) : Me.chkSEPA.Size = New Size(80, 20) : Me.chkSEPA.Text = "SEPA"
+        Me.panBBAN.Location = New Point(10, 64) : Me.panBBAN.Size = New Size(560, 70)
+        Me.panIBAN.Location = New Point(10, 64) : Me.panIBAN.Size = New Size(560, 70)
+        Me.panEmpfaenger.Location = New Point(10, 136) : Me.panEmpfaenger.Size = New Size(960, 28)
+        Me.txtBetrag.Location = New Point(64, 168) : Me.txtBetrag.Size = New Size(110, 20)
+        Me.Währung.Location = New Point(246, 168) : Me.Währung.Size = New Size(80, 21)
+        Me.DTPTerminDatum.Location = New Point(392, 168) : Me.DTPTerminDatum.Size = New Size(150, 20)
+        Me.txtBeleg.Location = New Point(601, 168) : Me.txtBeleg.Size = New Size(150, 20)
+        Me.txtVerw1.Location = New Point(10, 212) : Me.txtVerw1.Size = New Size(270, 20)
+        Me.txtVerw2.Location = New Point(290, 212) : Me.txtVerw2.Size = New Size(270, 20)
+        Me.chkSepaSammelueberweisung.Location = New Point(580, 212) : Me.chkSepaSammelueberweisung.Size = New Size(200, 20) : Me.chkSepaSammelueberweisung.Text = "SEPA-Sammelüberweisung"
+        Me.txtVerw3.Location = New Point(10, 238) : Me.txtVerw3.Size = New Size(270, 20)
+        Me.txtVerw4.Location = New Point(290, 238) : Me.txtVerw4.Size = New Size(270, 20)
+        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 284) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(250, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung bei Überweisung durchführen"
+        Me.lbBuchung.Location = New Point(10, 266) : Me.lbBuchung.Size = New Size(250, 16) : Me.lbBuchung.Text = "Buchung"
+        Me.CboKontoSoll_Erstellung.Location = New Point(402, 284) : Me.CboKontoSoll_Erstellung.Size = New Size(200, 21)
+        Me.btnKontoSoll.Location = New Point(814, 282) : Me.btnKontoSoll.Size = New Size(90, 24) : Me.btnKontoSoll.Text = "Konto Soll"
+        Me.CboKontoHaben_Erstellung.Location = New Point(608, 284) : Me.CboKontoHaben_Erstellung.Size = New Size(200, 21)
+        Me.btnKontoHaben.Location = New Point(908, 282) : Me.btnKontoHaben.Size = New Size(90, 24) : Me.btnKontoHaben.Text = "Konto Haben"
+        Me.CbTerminBuchen.Location = New Point(10, 310) : Me.CbTerminBuchen.Size = New Size(250, 20) : Me.CbTerminBuchen.Text = "Termin buchen"
+        Me.DtpOPTermin.Location = New Point(266, 310) : Me.DtpOPTermin.Size = New Size(130, 20)
+        Me.CboKontoSoll_Ausgleich.Location = New Point(402, 310) : Me.CboKontoSoll_Ausgleich.Size = New Size(200, 21)
+        Me.CboKontoHaben_Ausgleich.Location = New Point(608, 310) : Me.CboKontoHaben_Ausgleich.Size = New Size(200, 21)
+        Me.Label18.Location = New Point(402, 266) : Me.Label18.Size = New Size(200, 16) : Me.Label18.Text = "Soll-Konto"
+        Me.Label44.Location = New Point(608, 266) : Me.Label44.Size = New Size(200, 16) : Me.Label44.Text = "Haben-Konto"
+        Me.Label45.Location = New Point(266, 266) : Me.Label45.Size = New Size(130, 16) : Me.Label45.Text = "Ausgleich am"
+        Me.Label13.Location = New Point(10, 341) : Me.Label13.Size = New Size(70, 16) : Me.Label13.Text = "Sortierung:"
+        Me.cboSortierung.Location = New Point(84, 338) : Me.cboSortierung.Size = New Size(200, 21)
+        Me.FensterAusgabe1.Location = New Point(296, 338) : Me.FensterAusgabe1.Size = New Size(120, 24)
+        Me.Picture2.Location = New Point(422, 338) : Me.Picture2.Size = New Size(120, 24)
+        Me.TabAdresseDokument.Location = New Point(10, 368) : Me.TabAdresseDokument.Size = New Size(320, 180)
+        Me.LvUeberweisungen.Location = New Point(336, 368) : Me.LvUeberweisungen.Size = New Size(316, 180)
+        Me.LvAusstehendeUeberweisungen.Location = New Point(658, 368) : Me.LvAusstehendeUeberweisungen.Size = New Size(316, 180)
+        Me.Label4.Location = New Point(10, 41) : Me.Label4.Size = New Size(110, 16) : Me.Label4.Text = "Auftraggeber-Bank:"
+        Me.Label3.Location = New Point(334, 41) : Me.Label3.Size = New Size(62, 16) : Me.Label3.Text = "Verfahren:"
+        Me.Label2.Location = New Point(10, 171) : Me.Label2.Size = New Size(50, 16) : Me.Label2.Text = "Betrag:"
+        Me.Label60.Location = New Point(184, 171) : Me.Label60.Size = New Size(58, 16) : Me.Label60.Text = "Währung:"
+        Me.Label61.Location = New Point(336, 171) : Me.Label61.Size = New Size(52, 16) : Me.Label61.Text = "Termin:"
+        Me.Label58.Location = New Point(552, 171) : Me.Label58.Size = New Size(45, 16) : Me.Label58.Text = "Beleg:"
+        Me.Label56.Location = New Point(10, 194) : Me.Label56.Size = New Size(550, 16) : Me.Label56.Text = "Verwendungszweck (Zeilen 1–4):"
         Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a})
         Me.lblTitelOnlineUeberweisungen.Location = New Point(10, 8) : Me.lblTitelOnlineUeberweisungen.Size = New Size(960, 24) : Me.lblTitelOnlineUeberweisungen.Text = "Online Überweisungen"
         Me.cboKontoAusfuehren.Location = New Point(10, 38) : Me.cboKontoAusfuehren.Size = New Size(200, 21)
@@ -208,52 +206,59 @@ Partial Class Überweisungen_Formular
         Me.LvKontouebersicht.Location = New Point(10, 8) : Me.LvKontouebersicht.Size = New Size(750, 160)
         Me.LwAusstehendeUeberweisungen.Location = New Point(10, 174) : Me.LwAusstehendeUeberweisungen.Size = New Size(750, 160)
         Me.lbProtokoll.Location = New Point(10, 340) : Me.lbProtokoll.Size = New Size(750, 140)
-        Me.panBBAN.Controls.AddRange(New Control() {Me.txtBLZAuftraggeber, Me.cboKontoAuftraggeber, Me.txtEmpfaengerKontoNr, Me.txtEmpfaengerBLZ})
-        Me.txtBLZAuftraggeber.Location = New Point(10, 8) : Me.txtBLZAuftraggeber.Size = New Size(200, 20)
-        Me.cboKontoAuftraggeber.Location = New Point(216, 8) : Me.cboKontoAuftraggeber.Size = New Size(200, 21)
-        Me.txtEmpfaengerKontoNr.Location = New Point(10, 35) : Me.txtEmpfaengerKontoNr.Size = New Size(200, 20)
-        Me.txtEmpfaengerBLZ.Location = New Point(216, 35) : Me.txtEmpfaengerBLZ.Size = New Size(200, 20)
+        Me.panBBAN.Controls.AddRange(New Control() {Me.txtBLZAuftraggeber, Me.cboKontoAuftraggeber, Me.txtEmpfaengerKontoNr, Me.txtEmpfaengerBLZ, Me.Label2a, Me.Label55, Me.Label59, Me.Label54})
+        Me.txtBLZAuftraggeber.Location = New Point(308, 18) : Me.txtBLZAuftraggeber.Size = New Size(150, 20)
+        Me.cboKontoAuftraggeber.Location = New Point(104, 18) : Me.cboKontoAuftraggeber.Size = New Size(200, 21)
+        Me.txtEmpfaengerKontoNr.Location = New Point(104, 44) : Me.txtEmpfaengerKontoNr.Size = New Size(200, 20)
+        Me.txtEmpfaengerBLZ.Location = New Point(308, 44) : Me.txtEmpfaengerBLZ.Size = New Size(150, 20)
+        Me.Label2a.Location = New Point(10, 21) : Me.Label2a.Size = New Size(90, 16) : Me.Label2a.Text = "Auftraggeber:"
+        Me.Label55.Location = New Point(10, 47) : Me.Label55.Size = New Size(90, 16) : Me.Label55.Text = "Empfänger:"
+        Me.Label59.Location = New Point(104, 2) : Me.Label59.Size = New Size(200, 16) : Me.Label59.Text = "Kontonummer"
+        Me.Label54.Location = New Point(308, 2) : Me.Label54.Size = New Size(150, 16) : Me.Label54.Text = "BLZ"
         Me.panIBAN.Controls.AddRange(New Control() {Me.cboAuftraggeber_IBAN, Me.btnAuftraggeber_IBAN, Me.cboAuftraggeber_BIC, Me.Label21, Me.Label23, Me.cboEmpfaengerZielland, Me.txtEmpfaengerIBAN, Me.txtEmpfaengerBIC, Me.btnBICEmpfaenger, Me.Label9, Me.Label7, Me.Label6})
-        Me.cboAuftraggeber_IBAN.Location = New Point(10, 8) : Me.cboAuftraggeber_IBAN.Size = New Size(200, 21)
-        Me.btnAuftraggeber_IBAN.Location = New Point(216, 8) : Me.btnAuftraggeber_IBAN.Size = New Size(120, 26) : Me.btnAuftraggeber_IBAN.Text = "Auftraggeber IBAN"
-        Me.cboAuftraggeber_BIC.Location = New Point(342, 8) : Me.cboAuftraggeber_BIC.Size = New Size(200, 21)
-        Me.Label21.Location = New Point(548, 8) : Me.Label21.Size = New Size(100, 20)
-        Me.Label23.Location = New Point(654, 8) : Me.Label23.Size = New Size(100, 20)
-        Me.cboEmpfaengerZielland.Location = New Point(10, 40) : Me.cboEmpfaengerZielland.Size = New Size(200, 21)
-        Me.txtEmpfaengerIBAN.Location = New Point(216, 40) : Me.txtEmpfaengerIBAN.Size = New Size(200, 20)
-        Me.txtEmpfaengerBIC.Location = New Point(422, 40) : Me.txtEmpfaengerBIC.Size = New Size(200, 20)
-        Me.btnBICEmpfaenger.Location = New Point(628, 40) : Me.btnBICEmpfaenger.Size = New Size(120, 26) : Me.btnBICEmpfaenger.Text = "BIC Empfänger"
-        Me.Label9.Location = New Point(10, 72) : Me.Label9.Size = New Size(100, 20)
-        Me.Label7.Location = New Point(116, 72) : Me.Label7.Size = New Size(100, 20)
-        Me.Label6.Location = New Point(222, 72) : Me.Label6.Size = New Size(100, 20)
-        Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse})
-        Me.txtEmpfaenger.Location = New Point(10, 8) : Me.txtEmpfaenger.Size = New Size(200, 20)
-        Me.txtEmpfaengerKreditInstitut.Location = New Point(216, 8) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
-        Me.befehl8.Location = New Point(422, 8) : Me.befehl8.Size = New Size(120, 26) : Me.befehl8.Text = "Befehl 8"
-        Me.Command2.Location = New Point(548, 8) : Me.Command2.Size = New Size(120, 26) : Me.Command2.Text = "Command 2"
-        Me.LbLAdresse.Location = New Point(10, 40) : Me.LbLAdresse.Size = New Size(400, 20)
+        Me.cboAuftraggeber_IBAN.Location = New Point(168, 18) : Me.cboAuftraggeber_IBAN.Size = New Size(190, 21)
+        Me.btnAuftraggeber_IBAN.Location = New Point(466, 17) : Me.btnAuftraggeber_IBAN.Size = New Size(90, 23) : Me.btnAuftraggeber_IBAN.Text = "BIC suchen"
+        Me.cboAuftraggeber_BIC.Location = New Point(362, 18) : Me.cboAuftraggeber_BIC.Size = New Size(100, 21)
+        Me.Label21.Location = New Point(10, 21) : Me.Label21.Size = New Size(90, 16) : Me.Label21.Text = "Auftraggeber:"
+        Me.Label23.Location = New Point(10, 47) : Me.Label23.Size = New Size(90, 16) : Me.Label23.Text = "Empfänger:"
+        Me.cboEmpfaengerZielland.Location = New Point(104, 44) : Me.cboEmpfaengerZielland.Size = New Size(60, 21)
+        Me.txtEmpfaengerIBAN.Location = New Point(168, 44) : Me.txtEmpfaengerIBAN.Size = New Size(190, 20)
+        Me.txtEmpfaengerBIC.Location = New Point(362, 44) : Me.txtEmpfaengerBIC.Size = New Size(100, 20)
+        Me.btnBICEmpfaenger.Location = New Point(466, 43) : Me.btnBICEmpfaenger.Size = New Size(90, 23) : Me.btnBICEmpfaenger.Text = "BIC suchen"
+        Me.Label9.Location = New Point(104, 2) : Me.Label9.Size = New Size(60, 16) : Me.Label9.Text = "Zielland"
+        Me.Label7.Location = New Point(168, 2) : Me.Label7.Size = New Size(190, 16) : Me.Label7.Text = "IBAN"
+        Me.Label6.Location = New Point(362, 2) : Me.Label6.Size = New Size(100, 16) : Me.Label6.Text = "BIC"
+        Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse, Me.Label53, Me.Label1})
+        Me.txtEmpfaenger.Location = New Point(114, 2) : Me.txtEmpfaenger.Size = New Size(200, 20)
+        Me.txtEmpfaengerKreditInstitut.Location = New Point(428, 2) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
+        Me.befehl8.Location = New Point(422, 8) : Me.befehl8.Size = New Size(120, 26) : Me.befehl8.Text = "Befehl 8" : Me.befehl8.Visible = False
+        Me.Command2.Location = New Point(548, 8) : Me.Command2.Size = New Size(120, 26) : Me.Command2.Text = "Command 2" : Me.Command2.Visible = False
+        Me.LbLAdresse.Location = New Point(640, 5) : Me.LbLAdresse.Size = New Size(300, 16)
+        Me.Label53.Location = New Point(10, 5) : Me.Label53.Size = New Size(100, 16) : Me.Label53.Text = "Empfänger-Name:"
+        Me.Label1.Location = New Point(324, 5) : Me.Label1.Size = New Size(100, 16) : Me.Label1.Text = "Empfänger-Bank:"
         Me.PagDokument.Controls.AddRange(New Control() {Me.TxtTitel, Me.TxtLink, Me.BtnLink, Me.TxtBeschreibung, Me.BtnDokumentHinzufuegen, Me.BtnDokumentSave, Me.BtnDokumentAnsehen, Me.LblPfad, Me.Label8, Me.Label10, Me.Label11})
-        Me.TxtTitel.Location = New Point(6, 6) : Me.TxtTitel.Size = New Size(200, 20)
-        Me.TxtLink.Location = New Point(6, 32) : Me.TxtLink.Size = New Size(200, 20)
-        Me.BtnLink.Location = New Point(212, 32) : Me.BtnLink.Size = New Size(90, 23) : Me.BtnLink.Text = "Link"
-        Me.TxtBeschreibung.Location = New Point(6, 61) : Me.TxtBeschreibung.Size = New Size(200, 20)
-        Me.BtnDokumentHinzufuegen.Location = New Point(6, 87) : Me.BtnDokumentHinzufuegen.Size = New Size(120, 26) : Me.BtnDokumentHinzufuegen.Text = "Dokument Hinzufügen"
-        Me.BtnDokumentSave.Location = New Point(132, 87) : Me.BtnDokumentSave.Size = New Size(120, 26) : Me.BtnDokumentSave.Text = "Dokument Save"
-        Me.BtnDokumentAnsehen.Location = New Point(6, 119) : Me.BtnDokumentAnsehen.Size = New Size(120, 26) : Me.BtnDokumentAnsehen.Text = "Dokument Ansehen"
-        Me.LblPfad.Location = New Point(132, 119) : Me.LblPfad.Size = New Size(100, 20)
-        Me.Label8.Location = New Point(6, 151) : Me.Label8.Size = New Size(100, 20)
-        Me.Label10.Location = New Point(112, 151) : Me.Label10.Size = New Size(100, 20)
-        Me.Label11.Location = New Point(218, 151) : Me.Label11.Size = New Size(100, 20)
+        Me.TxtTitel.Location = New Point(90, 6) : Me.TxtTitel.Size = New Size(220, 20)
+        Me.TxtLink.Location = New Point(90, 32) : Me.TxtLink.Size = New Size(176, 20)
+        Me.BtnLink.Location = New Point(270, 31) : Me.BtnLink.Size = New Size(40, 23) : Me.BtnLink.Text = "Link"
+        Me.TxtBeschreibung.Location = New Point(90, 58) : Me.TxtBeschreibung.Size = New Size(220, 20)
+        Me.BtnDokumentHinzufuegen.Location = New Point(6, 84) : Me.BtnDokumentHinzufuegen.Size = New Size(150, 26) : Me.BtnDokumentHinzufuegen.Text = "Dokument hinzufügen"
+        Me.BtnDokumentSave.Location = New Point(160, 84) : Me.BtnDokumentSave.Size = New Size(150, 26) : Me.BtnDokumentSave.Text = "Dokument speichern"
+        Me.BtnDokumentAnsehen.Location = New Point(6, 114) : Me.BtnDokumentAnsehen.Size = New Size(150, 26) : Me.BtnDokumentAnsehen.Text = "Dokument ansehen"
+        Me.LblPfad.Location = New Point(160, 118) : Me.LblPfad.Size = New Size(150, 16)
+        Me.Label8.Location = New Point(6, 9) : Me.Label8.Size = New Size(80, 16) : Me.Label8.Text = "Titel:"
+        Me.Label10.Location = New Point(6, 35) : Me.Label10.Size = New Size(80, 16) : Me.Label10.Text = "Link:"
+        Me.Label11.Location = New Point(6, 61) : Me.Label11.Size = New Size(80, 16) : Me.Label11.Text = "Beschreibung:"
         Me.PagKostenverteilung.Controls.AddRange(New Control() {Me.CbKostenart, Me.CbAusgabeArt, Me.CbObjekt, Me.Label19, Me.Label26, Me.Label27})
-        Me.CbKostenart.Location = New Point(6, 6) : Me.CbKostenart.Size = New Size(200, 21)
-        Me.CbAusgabeArt.Location = New Point(6, 33) : Me.CbAusgabeArt.Size = New Size(200, 21)
-        Me.CbObjekt.Location = New Point(6, 60) : Me.CbObjekt.Size = New Size(200, 21)
-        Me.Label19.Location = New Point(6, 87) : Me.Label19.Size = New Size(100, 20)
-        Me.Label26.Location = New Point(112, 87) : Me.Label26.Size = New Size(100, 20)
-        Me.Label27.Location = New Point(218, 87) : Me.Label27.Size = New Size(100, 20)
-        Me.PagSteuern.Controls.AddRange(New Control() {Me.ChkSteuerrelevanz, Me.CboSteuerrelevanzKategorie})
+        Me.CbKostenart.Location = New Point(90, 6) : Me.CbKostenart.Size = New Size(200, 21)
+        Me.CbAusgabeArt.Location = New Point(90, 33) : Me.CbAusgabeArt.Size = New Size(200, 21)
+        Me.CbObjekt.Location = New Point(90, 60) : Me.CbObjekt.Size = New Size(200, 21)
+        Me.Label19.Location = New Point(6, 9) : Me.Label19.Size = New Size(80, 16) : Me.Label19.Text = "Kostenart:"
+        Me.Label26.Location = New Point(6, 36) : Me.Label26.Size = New Size(80, 16) : Me.Label26.Text = "Ausgabeart:"
+        Me.Label27.Location = New Point(6, 63) : Me.Label27.Size = New Size(80, 16) : Me.Label27.Text = "Objekt:"
+        Me.PagSteuern.Controls.AddRange(New Control() {Me.ChkSteuerrelevanz, Me.CboSteuerrelevanzKategorie, Me.Label17})
         Me.ChkSteuerrelevanz.Location = New Point(6, 6) : Me.ChkSteuerrelevanz.Size = New Size(200, 20) : Me.ChkSteuerrelevanz.Text = "Steuerrelevanz"
-        Me.CboSteuerrelevanzKategorie.Location = New Point(6, 32) : Me.CboSteuerrelevanzKategorie.Size = New Size(200, 21)
+        Me.CboSteuerrelevanzKategorie.Location = New Point(80, 32) : Me.CboSteuerrelevanzKategorie.Size = New Size(200, 21)
+        Me.Label17.Location = New Point(6, 35) : Me.Label17.Size = New Size(70, 16) : Me.Label17.Text = "Kategorie:"
         Me.GroupBox2.Controls.AddRange(New Control() {Me.HBCI_Version5, Me.HBCI_Version4, Me.HBCI_Version0, Me.HBCI_Version1, Me.HBCI_Version3, Me.HBCI_Version2})
         Me.HBCI_Version5.Location = New Point(8, 20) : Me.HBCI_Version5.Size = New Size(160, 20) : Me.HBCI_Version5.Text = "HBCI Version 5"
         Me.HBCI_Version4.Location = New Point(8, 46) : Me.HBCI_Version4.Size = New Size(160, 20) : Me.HBCI_Version4.Text = "HBCI Version 4"
@@ -273,12 +278,10 @@ Partial Class Überweisungen_Formular
         Me.ChkHBCI_HKSAL.Location = New Point(8, 98) : Me.ChkHBCI_HKSAL.Size = New Size(200, 20) : Me.ChkHBCI_HKSAL.Text = "HBCI HKSAL"
         Me.ChkHBCI_HKCAN.Location = New Point(8, 124) : Me.ChkHBCI_HKCAN.Size = New Size(200, 20) : Me.ChkHBCI_HKCAN.Text = "HBCI HKCAN"
         Me.ChkHBCI_HKKAN.Location = New Point(8, 150) : Me.ChkHBCI_HKKAN.Size = New Size(200, 20) : Me.ChkHBCI_HKKAN.Text = "HBCI HKKAN"
-        Me.PanDTA.Controls.AddRange(New Control() {Me.lblTitelDTA2, Me.Label44})
+        Me.PanDTA.Controls.AddRange(New Control() {Me.lblTitelDTA2})
         Me.lblTitelDTA2.Location = New Point(10, 8) : Me.lblTitelDTA2.Size = New Size(460, 24) : Me.lblTitelDTA2.Text = "DTA2"
-        Me.Label44.Location = New Point(10, 38) : Me.Label44.Size = New Size(100, 20)
-        Me.PanDrucken.Controls.AddRange(New Control() {Me.lblTitelDrucken, Me.Label45})
+        Me.PanDrucken.Controls.AddRange(New Control() {Me.lblTitelDrucken})
         Me.lblTitelDrucken.Location = New Point(10, 8) : Me.lblTitelDrucken.Size = New Size(460, 24) : Me.lblTitelDrucken.Text = "Drucken"
-        Me.Label45.Location = New Point(10, 38) : Me.Label45.Size = New Size(100, 20)
         Me.Panel3.Controls.AddRange(New Control() {Me.Button2})
         Me.Button2.Location = New Point(10, 8) : Me.Button2.Size = New Size(120, 26) : Me.Button2.Text = "Button 2"
         Me.LvUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15}) : Me.LvUeberweisungen.View = View.Details

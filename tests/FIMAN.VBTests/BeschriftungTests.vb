@@ -119,6 +119,28 @@ Public Class BankingmaskenBeschriftetTests
     Public Sub Eingabefelder_haben_Beschriftungen()
         Dim Maengel As New List(Of String)
         ' Überweisungsauftrag, Überweisungs-Datenbank, Support, DDBAC-Check
+        Dim Auftrag = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        Auftrag.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Auftrag.WindowState = FormWindowState.Maximized
+        Auftrag.Show()
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Formular)
+        For Each SEPA In {True, False}
+            Auftrag.chkSEPA.Checked = SEPA
+            Application.DoEvents()
+            Maengel.AddRange(Beschriftung.Maengel(Auftrag.PanUeberweisung))
+        Next
+        Ueberweisungs_Modul.Überweisungen_Datenbanken_öffnen(False, True, FIMANDatenbank.GSQLServer, New ListView, False)
+        Application.DoEvents()
+        Maengel.AddRange(Beschriftung.Maengel(Application.OpenForms.OfType(Of FENROLOR.Überweisungs_Datenbank).Single()))
+        ModulAufrufe.Support_Aufrufen()
+        Application.DoEvents()
+        Maengel.AddRange(Beschriftung.Maengel(Application.OpenForms.OfType(Of FENROLOR.Support_Fenster).Single()))
+        Dim Check As New DDBAC_Check
+        Check.Show()
+        Application.DoEvents()
+        Maengel.AddRange(Beschriftung.Maengel(Check))
+        Check.SSCommand3.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Check))
 
         ' Stammdaten, Adressen, Export, Depot-Entwicklung
 

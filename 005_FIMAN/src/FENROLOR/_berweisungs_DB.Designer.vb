@@ -722,7 +722,6 @@ Partial Class Überweisungs_Datenbank
         Me.Panel2.Controls.Add(Me.txtEmpfaengerBLZ)
         Me.Panel2.Controls.Add(Me.Label17)
         Me.Panel2.Controls.Add(Me.Label16)
-        Me.Panel2.Controls.Add(Me.Label15)
         resources.ApplyResources(Me.Panel2, "Panel2")
         Me.Panel2.Name = "Panel2"
         '
@@ -745,6 +744,7 @@ Partial Class Überweisungs_Datenbank
         Me.Controls.Add(Me.SuchenButton)
         Me.Controls.Add(Me.SuchenZurueck)
         Me.Controls.Add(Me.SuchenTextbox)
+        Me.Controls.Add(Me.Label15)
         Me.Controls.Add(Me.Panel1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
