@@ -28,6 +28,7 @@ Partial Class Überweisungen_Formular
 
         Me.SuspendLayout()
         Me.TabAdresseDokument.TabPages.AddRange(New TabPage() {Me.PagDokument, Me.PagKostenverteilung, Me.PagSteuern})
+        Me.PagDokument.Text = "Dokument" : Me.PagKostenverteilung.Text = "Kostenverteilung" : Me.PagSteuern.Text = "Steuern"
         Me.PanUebersicht.Controls.AddRange(New Control() {Me.Label16, Me.Label1b, Me.FensterAusgabe2, Me.SplitContainer1})
         Me.Label16.Location = New Point(222, 8) : Me.Label16.Size = New Size(100, 20)
         Me.Label1b.Location = New Point(328, 8) : Me.Label1b.Size = New Size(100, 20)
@@ -69,26 +70,26 @@ Partial Class Überweisungen_Formular
         Me.panEmpfaenger.Location = New Point(10, 136) : Me.panEmpfaenger.Size = New Size(960, 28)
         Me.txtBetrag.Location = New Point(64, 168) : Me.txtBetrag.Size = New Size(110, 20)
         Me.Währung.Location = New Point(246, 168) : Me.Währung.Size = New Size(80, 21)
-        Me.DTPTerminDatum.Location = New Point(392, 168) : Me.DTPTerminDatum.Size = New Size(150, 20)
-        Me.txtBeleg.Location = New Point(601, 168) : Me.txtBeleg.Size = New Size(150, 20)
+        Me.DTPTerminDatum.Location = New Point(392, 168) : Me.DTPTerminDatum.Size = New Size(200, 20)
+        Me.txtBeleg.Location = New Point(651, 168) : Me.txtBeleg.Size = New Size(150, 20)
         Me.txtVerw1.Location = New Point(10, 212) : Me.txtVerw1.Size = New Size(270, 20)
         Me.txtVerw2.Location = New Point(290, 212) : Me.txtVerw2.Size = New Size(270, 20)
         Me.chkSepaSammelueberweisung.Location = New Point(580, 212) : Me.chkSepaSammelueberweisung.Size = New Size(200, 20) : Me.chkSepaSammelueberweisung.Text = "SEPA-Sammelüberweisung"
         Me.txtVerw3.Location = New Point(10, 238) : Me.txtVerw3.Size = New Size(270, 20)
         Me.txtVerw4.Location = New Point(290, 238) : Me.txtVerw4.Size = New Size(270, 20)
-        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 284) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(250, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung bei Überweisung durchführen"
-        Me.lbBuchung.Location = New Point(10, 266) : Me.lbBuchung.Size = New Size(250, 16) : Me.lbBuchung.Text = "Buchung"
-        Me.CboKontoSoll_Erstellung.Location = New Point(402, 284) : Me.CboKontoSoll_Erstellung.Size = New Size(200, 21)
-        Me.btnKontoSoll.Location = New Point(814, 282) : Me.btnKontoSoll.Size = New Size(90, 24) : Me.btnKontoSoll.Text = "Konto Soll"
-        Me.CboKontoHaben_Erstellung.Location = New Point(608, 284) : Me.CboKontoHaben_Erstellung.Size = New Size(200, 21)
-        Me.btnKontoHaben.Location = New Point(908, 282) : Me.btnKontoHaben.Size = New Size(90, 24) : Me.btnKontoHaben.Text = "Konto Haben"
-        Me.CbTerminBuchen.Location = New Point(10, 310) : Me.CbTerminBuchen.Size = New Size(250, 20) : Me.CbTerminBuchen.Text = "Termin buchen"
-        Me.DtpOPTermin.Location = New Point(266, 310) : Me.DtpOPTermin.Size = New Size(130, 20)
-        Me.CboKontoSoll_Ausgleich.Location = New Point(402, 310) : Me.CboKontoSoll_Ausgleich.Size = New Size(200, 21)
-        Me.CboKontoHaben_Ausgleich.Location = New Point(608, 310) : Me.CboKontoHaben_Ausgleich.Size = New Size(200, 21)
-        Me.Label18.Location = New Point(402, 266) : Me.Label18.Size = New Size(200, 16) : Me.Label18.Text = "Soll-Konto"
-        Me.Label44.Location = New Point(608, 266) : Me.Label44.Size = New Size(200, 16) : Me.Label44.Text = "Haben-Konto"
-        Me.Label45.Location = New Point(266, 266) : Me.Label45.Size = New Size(130, 16) : Me.Label45.Text = "Ausgleich am"
+        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 284) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(236, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung bei Überweisung durchführen"
+        Me.lbBuchung.Location = New Point(10, 266) : Me.lbBuchung.Size = New Size(236, 16) : Me.lbBuchung.Text = "Buchung"
+        Me.CboKontoSoll_Erstellung.Location = New Point(446, 284) : Me.CboKontoSoll_Erstellung.Size = New Size(190, 21)
+        Me.btnKontoSoll.Location = New Point(838, 282) : Me.btnKontoSoll.Size = New Size(85, 24) : Me.btnKontoSoll.Text = "Konto Soll"
+        Me.CboKontoHaben_Erstellung.Location = New Point(642, 284) : Me.CboKontoHaben_Erstellung.Size = New Size(190, 21)
+        Me.btnKontoHaben.Location = New Point(926, 282) : Me.btnKontoHaben.Size = New Size(85, 24) : Me.btnKontoHaben.Text = "Konto Haben"
+        Me.CbTerminBuchen.Location = New Point(10, 310) : Me.CbTerminBuchen.Size = New Size(236, 20) : Me.CbTerminBuchen.Text = "Termin buchen"
+        Me.DtpOPTermin.Location = New Point(250, 310) : Me.DtpOPTermin.Size = New Size(190, 20)
+        Me.CboKontoSoll_Ausgleich.Location = New Point(446, 310) : Me.CboKontoSoll_Ausgleich.Size = New Size(190, 21)
+        Me.CboKontoHaben_Ausgleich.Location = New Point(642, 310) : Me.CboKontoHaben_Ausgleich.Size = New Size(190, 21)
+        Me.Label18.Location = New Point(446, 266) : Me.Label18.Size = New Size(190, 16) : Me.Label18.Text = "Soll-Konto"
+        Me.Label44.Location = New Point(642, 266) : Me.Label44.Size = New Size(190, 16) : Me.Label44.Text = "Haben-Konto"
+        Me.Label45.Location = New Point(250, 266) : Me.Label45.Size = New Size(190, 16) : Me.Label45.Text = "Ausgleich am"
         Me.Label13.Location = New Point(10, 341) : Me.Label13.Size = New Size(70, 16) : Me.Label13.Text = "Sortierung:"
         Me.cboSortierung.Location = New Point(84, 338) : Me.cboSortierung.Size = New Size(200, 21)
         Me.FensterAusgabe1.Location = New Point(296, 338) : Me.FensterAusgabe1.Size = New Size(120, 24)
@@ -101,7 +102,7 @@ Partial Class Überweisungen_Formular
         Me.Label2.Location = New Point(10, 171) : Me.Label2.Size = New Size(50, 16) : Me.Label2.Text = "Betrag:"
         Me.Label60.Location = New Point(184, 171) : Me.Label60.Size = New Size(58, 16) : Me.Label60.Text = "Währung:"
         Me.Label61.Location = New Point(336, 171) : Me.Label61.Size = New Size(52, 16) : Me.Label61.Text = "Termin:"
-        Me.Label58.Location = New Point(552, 171) : Me.Label58.Size = New Size(45, 16) : Me.Label58.Text = "Beleg:"
+        Me.Label58.Location = New Point(602, 171) : Me.Label58.Size = New Size(45, 16) : Me.Label58.Text = "Beleg:"
         Me.Label56.Location = New Point(10, 194) : Me.Label56.Size = New Size(550, 16) : Me.Label56.Text = "Verwendungszweck (Zeilen 1–4):"
         Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a})
         Me.lblTitelOnlineUeberweisungen.Location = New Point(10, 8) : Me.lblTitelOnlineUeberweisungen.Size = New Size(960, 24) : Me.lblTitelOnlineUeberweisungen.Text = "Online Überweisungen"
@@ -229,13 +230,13 @@ Partial Class Überweisungen_Formular
         Me.Label7.Location = New Point(168, 2) : Me.Label7.Size = New Size(190, 16) : Me.Label7.Text = "IBAN"
         Me.Label6.Location = New Point(362, 2) : Me.Label6.Size = New Size(100, 16) : Me.Label6.Text = "BIC"
         Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse, Me.Label53, Me.Label1})
-        Me.txtEmpfaenger.Location = New Point(114, 2) : Me.txtEmpfaenger.Size = New Size(200, 20)
-        Me.txtEmpfaengerKreditInstitut.Location = New Point(428, 2) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
+        Me.txtEmpfaenger.Location = New Point(124, 2) : Me.txtEmpfaenger.Size = New Size(200, 20)
+        Me.txtEmpfaengerKreditInstitut.Location = New Point(438, 2) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
         Me.befehl8.Location = New Point(422, 8) : Me.befehl8.Size = New Size(120, 26) : Me.befehl8.Text = "Befehl 8" : Me.befehl8.Visible = False
         Me.Command2.Location = New Point(548, 8) : Me.Command2.Size = New Size(120, 26) : Me.Command2.Text = "Command 2" : Me.Command2.Visible = False
-        Me.LbLAdresse.Location = New Point(640, 5) : Me.LbLAdresse.Size = New Size(300, 16)
-        Me.Label53.Location = New Point(10, 5) : Me.Label53.Size = New Size(100, 16) : Me.Label53.Text = "Empfänger-Name:"
-        Me.Label1.Location = New Point(324, 5) : Me.Label1.Size = New Size(100, 16) : Me.Label1.Text = "Empfänger-Bank:"
+        Me.LbLAdresse.Location = New Point(650, 5) : Me.LbLAdresse.Size = New Size(300, 16)
+        Me.Label53.Location = New Point(10, 5) : Me.Label53.Size = New Size(110, 16) : Me.Label53.Text = "Empfänger-Name:"
+        Me.Label1.Location = New Point(334, 5) : Me.Label1.Size = New Size(100, 16) : Me.Label1.Text = "Empfänger-Bank:"
         Me.PagDokument.Controls.AddRange(New Control() {Me.TxtTitel, Me.TxtLink, Me.BtnLink, Me.TxtBeschreibung, Me.BtnDokumentHinzufuegen, Me.BtnDokumentSave, Me.BtnDokumentAnsehen, Me.LblPfad, Me.Label8, Me.Label10, Me.Label11})
         Me.TxtTitel.Location = New Point(90, 6) : Me.TxtTitel.Size = New Size(220, 20)
         Me.TxtLink.Location = New Point(90, 32) : Me.TxtLink.Size = New Size(176, 20)
