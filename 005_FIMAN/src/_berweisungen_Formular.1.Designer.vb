@@ -65,8 +65,8 @@ Partial Class Überweisungen_Formular
         Me.cboVerfahren.Location = New Point(400, 38) : Me.cboVerfahren.Size = New Size(200, 21)
         Me.chkTransaktionDurchfuehren.Location = New Point(612, 38) : Me.chkTransaktionDurchfuehren.Size = New Size(190, 20) : Me.chkTransaktionDurchfuehren.Text = "Transaktion durchführen"
         Me.chkSEPA.Location = New Point(808, 38) : Me.chkSEPA.Size = New Size(80, 20) : Me.chkSEPA.Text = "SEPA"
-        Me.panBBAN.Location = New Point(10, 64) : Me.panBBAN.Size = New Size(560, 70)
-        Me.panIBAN.Location = New Point(10, 64) : Me.panIBAN.Size = New Size(560, 70)
+        Me.panBBAN.Location = New Point(10, 64) : Me.panBBAN.Size = New Size(590, 70)
+        Me.panIBAN.Location = New Point(10, 64) : Me.panIBAN.Size = New Size(590, 70)
         Me.panEmpfaenger.Location = New Point(10, 136) : Me.panEmpfaenger.Size = New Size(960, 28)
         Me.txtBetrag.Location = New Point(64, 168) : Me.txtBetrag.Size = New Size(110, 20)
         Me.Währung.Location = New Point(246, 168) : Me.Währung.Size = New Size(80, 21)
@@ -77,19 +77,19 @@ Partial Class Überweisungen_Formular
         Me.chkSepaSammelueberweisung.Location = New Point(580, 212) : Me.chkSepaSammelueberweisung.Size = New Size(200, 20) : Me.chkSepaSammelueberweisung.Text = "SEPA-Sammelüberweisung"
         Me.txtVerw3.Location = New Point(10, 238) : Me.txtVerw3.Size = New Size(270, 20)
         Me.txtVerw4.Location = New Point(290, 238) : Me.txtVerw4.Size = New Size(270, 20)
-        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 284) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(236, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung bei Überweisung durchführen"
-        Me.lbBuchung.Location = New Point(10, 266) : Me.lbBuchung.Size = New Size(236, 16) : Me.lbBuchung.Text = "Buchung"
-        Me.CboKontoSoll_Erstellung.Location = New Point(446, 284) : Me.CboKontoSoll_Erstellung.Size = New Size(190, 21)
-        Me.btnKontoSoll.Location = New Point(838, 282) : Me.btnKontoSoll.Size = New Size(85, 24) : Me.btnKontoSoll.Text = "Konto Soll"
-        Me.CboKontoHaben_Erstellung.Location = New Point(642, 284) : Me.CboKontoHaben_Erstellung.Size = New Size(190, 21)
-        Me.btnKontoHaben.Location = New Point(926, 282) : Me.btnKontoHaben.Size = New Size(85, 24) : Me.btnKontoHaben.Text = "Konto Haben"
-        Me.CbTerminBuchen.Location = New Point(10, 310) : Me.CbTerminBuchen.Size = New Size(236, 20) : Me.CbTerminBuchen.Text = "Termin buchen"
-        Me.DtpOPTermin.Location = New Point(250, 310) : Me.DtpOPTermin.Size = New Size(190, 20)
-        Me.CboKontoSoll_Ausgleich.Location = New Point(446, 310) : Me.CboKontoSoll_Ausgleich.Size = New Size(190, 21)
-        Me.CboKontoHaben_Ausgleich.Location = New Point(642, 310) : Me.CboKontoHaben_Ausgleich.Size = New Size(190, 21)
-        Me.Label18.Location = New Point(446, 266) : Me.Label18.Size = New Size(190, 16) : Me.Label18.Text = "Soll-Konto"
-        Me.Label44.Location = New Point(642, 266) : Me.Label44.Size = New Size(190, 16) : Me.Label44.Text = "Haben-Konto"
-        Me.Label45.Location = New Point(250, 266) : Me.Label45.Size = New Size(190, 16) : Me.Label45.Text = "Ausgleich am"
+        Me.chkBuchungBeiUeberweisungDurchfuehren.Location = New Point(10, 284) : Me.chkBuchungBeiUeberweisungDurchfuehren.Size = New Size(270, 20) : Me.chkBuchungBeiUeberweisungDurchfuehren.Text = "Buchung bei Überweisung durchführen"
+        Me.lbBuchung.Location = New Point(10, 266) : Me.lbBuchung.Size = New Size(270, 16) : Me.lbBuchung.Text = "Buchung"
+        Me.CboKontoSoll_Erstellung.Location = New Point(482, 284) : Me.CboKontoSoll_Erstellung.Size = New Size(160, 21)
+        Me.btnKontoSoll.Location = New Point(814, 282) : Me.btnKontoSoll.Size = New Size(85, 24) : Me.btnKontoSoll.Text = "Konto Soll"
+        Me.CboKontoHaben_Erstellung.Location = New Point(648, 284) : Me.CboKontoHaben_Erstellung.Size = New Size(160, 21)
+        Me.btnKontoHaben.Location = New Point(903, 282) : Me.btnKontoHaben.Size = New Size(85, 24) : Me.btnKontoHaben.Text = "Konto Haben"
+        Me.CbTerminBuchen.Location = New Point(10, 310) : Me.CbTerminBuchen.Size = New Size(270, 20) : Me.CbTerminBuchen.Text = "Termin buchen"
+        Me.DtpOPTermin.Location = New Point(286, 310) : Me.DtpOPTermin.Size = New Size(190, 20)
+        Me.CboKontoSoll_Ausgleich.Location = New Point(482, 310) : Me.CboKontoSoll_Ausgleich.Size = New Size(160, 21)
+        Me.CboKontoHaben_Ausgleich.Location = New Point(648, 310) : Me.CboKontoHaben_Ausgleich.Size = New Size(160, 21)
+        Me.Label18.Location = New Point(482, 266) : Me.Label18.Size = New Size(160, 16) : Me.Label18.Text = "Soll-Konto"
+        Me.Label44.Location = New Point(648, 266) : Me.Label44.Size = New Size(160, 16) : Me.Label44.Text = "Haben-Konto"
+        Me.Label45.Location = New Point(286, 266) : Me.Label45.Size = New Size(190, 16) : Me.Label45.Text = "Ausgleich am"
         Me.Label13.Location = New Point(10, 341) : Me.Label13.Size = New Size(70, 16) : Me.Label13.Text = "Sortierung:"
         Me.cboSortierung.Location = New Point(84, 338) : Me.cboSortierung.Size = New Size(200, 21)
         Me.FensterAusgabe1.Location = New Point(296, 338) : Me.FensterAusgabe1.Size = New Size(120, 24)
@@ -218,17 +218,17 @@ Partial Class Überweisungen_Formular
         Me.Label54.Location = New Point(308, 2) : Me.Label54.Size = New Size(150, 16) : Me.Label54.Text = "BLZ"
         Me.panIBAN.Controls.AddRange(New Control() {Me.cboAuftraggeber_IBAN, Me.btnAuftraggeber_IBAN, Me.cboAuftraggeber_BIC, Me.Label21, Me.Label23, Me.cboEmpfaengerZielland, Me.txtEmpfaengerIBAN, Me.txtEmpfaengerBIC, Me.btnBICEmpfaenger, Me.Label9, Me.Label7, Me.Label6})
         Me.cboAuftraggeber_IBAN.Location = New Point(168, 18) : Me.cboAuftraggeber_IBAN.Size = New Size(190, 21)
-        Me.btnAuftraggeber_IBAN.Location = New Point(466, 17) : Me.btnAuftraggeber_IBAN.Size = New Size(90, 23) : Me.btnAuftraggeber_IBAN.Text = "BIC suchen"
-        Me.cboAuftraggeber_BIC.Location = New Point(362, 18) : Me.cboAuftraggeber_BIC.Size = New Size(100, 21)
+        Me.btnAuftraggeber_IBAN.Location = New Point(486, 17) : Me.btnAuftraggeber_IBAN.Size = New Size(90, 23) : Me.btnAuftraggeber_IBAN.Text = "BIC suchen"
+        Me.cboAuftraggeber_BIC.Location = New Point(362, 18) : Me.cboAuftraggeber_BIC.Size = New Size(120, 21)
         Me.Label21.Location = New Point(10, 21) : Me.Label21.Size = New Size(90, 16) : Me.Label21.Text = "Auftraggeber:"
         Me.Label23.Location = New Point(10, 47) : Me.Label23.Size = New Size(90, 16) : Me.Label23.Text = "Empfänger:"
         Me.cboEmpfaengerZielland.Location = New Point(104, 44) : Me.cboEmpfaengerZielland.Size = New Size(60, 21)
         Me.txtEmpfaengerIBAN.Location = New Point(168, 44) : Me.txtEmpfaengerIBAN.Size = New Size(190, 20)
-        Me.txtEmpfaengerBIC.Location = New Point(362, 44) : Me.txtEmpfaengerBIC.Size = New Size(100, 20)
-        Me.btnBICEmpfaenger.Location = New Point(466, 43) : Me.btnBICEmpfaenger.Size = New Size(90, 23) : Me.btnBICEmpfaenger.Text = "BIC suchen"
+        Me.txtEmpfaengerBIC.Location = New Point(362, 44) : Me.txtEmpfaengerBIC.Size = New Size(120, 20)
+        Me.btnBICEmpfaenger.Location = New Point(486, 43) : Me.btnBICEmpfaenger.Size = New Size(90, 23) : Me.btnBICEmpfaenger.Text = "BIC suchen"
         Me.Label9.Location = New Point(104, 2) : Me.Label9.Size = New Size(60, 16) : Me.Label9.Text = "Zielland"
         Me.Label7.Location = New Point(168, 2) : Me.Label7.Size = New Size(190, 16) : Me.Label7.Text = "IBAN"
-        Me.Label6.Location = New Point(362, 2) : Me.Label6.Size = New Size(100, 16) : Me.Label6.Text = "BIC"
+        Me.Label6.Location = New Point(362, 2) : Me.Label6.Size = New Size(120, 16) : Me.Label6.Text = "BIC"
         Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse, Me.Label53, Me.Label1})
         Me.txtEmpfaenger.Location = New Point(124, 2) : Me.txtEmpfaenger.Size = New Size(200, 20)
         Me.txtEmpfaengerKreditInstitut.Location = New Point(438, 2) : Me.txtEmpfaengerKreditInstitut.Size = New Size(200, 20)
