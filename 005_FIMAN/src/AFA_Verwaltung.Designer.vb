@@ -304,7 +304,7 @@ Partial Class AFA_Verwaltung
         Me.Picture4.Controls.Add(Me.roCommand1)
         Me.Picture4.Controls.Add(Me.roCommand2)
         Me.Picture4.Controls.Add(Me.ListView2)
-        Me.Picture4.Controls.Add(Me.Label15)
+        Me.PanForm.Controls.Add(Me.Label15)
         resources.ApplyResources(Me.Picture4, "Picture4")
         Me.Picture4.Name = "Picture4"
         Me.HelpProvider1.SetShowHelp(Me.Picture4, CType(resources.GetObject("Picture4.ShowHelp"), Boolean))
