@@ -125,6 +125,19 @@ Public Class BankingmaskenBeschriftetTests
         ' Kursverwaltung, Depotverwaltung, Einstellungen der Börse, Kursvergleich
 
         ' Immobilien, AfA
+        Lizenz_Modul.GBoo_Lizenz_Anlagen = True : Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim Immobilien = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        For Bereich = 1 To 6                                   ' Stammdaten, Zähler, Abrechnungen, Anschaffungen, Einnahmen, Ausgaben
+            Immobilien.Modul_Auswahl(Bereich)
+            Maengel.AddRange(Beschriftung.Maengel(Immobilien).Select(Function(m) "Immobilien " & Bereich & ": " & m))
+        Next
+        Immobilien.Modul_Auswahl(7)                            ' Dokumente: the new document's page
+        Maengel.AddRange(Beschriftung.Maengel(Immobilien.TabDokument).Select(Function(m) "Immobilien 7: " & m))
+        Immobilien.Close()
+        FIBU_Modul.AFA_aufrufen(Nothing, False)
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.AFA_Verwaltung).Select(Function(m) "AfA: " & m))
+        Lizenz_Modul.Lizenz_Laden()
 
         Programmfenster.Schliessen()
         Assert.Equal("", String.Join(vbLf, Maengel))
