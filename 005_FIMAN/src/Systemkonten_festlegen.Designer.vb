@@ -122,11 +122,11 @@ Partial Class Systemkonten_festlegen
         '
         'GroupBox1
         '
-        Me.GroupBox1.Controls.Add(Me.Text20)
-        Me.GroupBox1.Controls.Add(Me.Text16)
-        Me.GroupBox1.Controls.Add(Me.Text5)
-        Me.GroupBox1.Controls.Add(Me.Text12)
-        Me.GroupBox1.Controls.Add(Me.Text21)
+        Me.Panel1.Controls.Add(Me.Text20)
+        Me.Panel1.Controls.Add(Me.Text16)
+        Me.Panel1.Controls.Add(Me.Text5)
+        Me.Panel1.Controls.Add(Me.Text12)
+        Me.Panel1.Controls.Add(Me.Text21)
         Me.GroupBox1.Controls.Add(Me.Text4)
         Me.GroupBox1.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.GroupBox1, "GroupBox1")
@@ -190,11 +190,11 @@ Partial Class Systemkonten_festlegen
         '
         'GroupBox2
         '
-        Me.GroupBox2.Controls.Add(Me.Text15)
-        Me.GroupBox2.Controls.Add(Me.Text19)
-        Me.GroupBox2.Controls.Add(Me.Text6)
-        Me.GroupBox2.Controls.Add(Me.Text11)
-        Me.GroupBox2.Controls.Add(Me.Text22)
+        Me.Panel1.Controls.Add(Me.Text15)
+        Me.Panel1.Controls.Add(Me.Text19)
+        Me.Panel1.Controls.Add(Me.Text6)
+        Me.Panel1.Controls.Add(Me.Text11)
+        Me.Panel1.Controls.Add(Me.Text22)
         Me.GroupBox2.Controls.Add(Me.Text3)
         Me.GroupBox2.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.GroupBox2, "GroupBox2")
@@ -258,11 +258,11 @@ Partial Class Systemkonten_festlegen
         '
         'GroupBox3
         '
-        Me.GroupBox3.Controls.Add(Me.Text14)
-        Me.GroupBox3.Controls.Add(Me.Text18)
-        Me.GroupBox3.Controls.Add(Me.Text10)
-        Me.GroupBox3.Controls.Add(Me.Text7)
-        Me.GroupBox3.Controls.Add(Me.Text23)
+        Me.Panel1.Controls.Add(Me.Text14)
+        Me.Panel1.Controls.Add(Me.Text18)
+        Me.Panel1.Controls.Add(Me.Text10)
+        Me.Panel1.Controls.Add(Me.Text7)
+        Me.Panel1.Controls.Add(Me.Text23)
         Me.GroupBox3.Controls.Add(Me.Text2)
         Me.GroupBox3.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.GroupBox3, "GroupBox3")
@@ -326,11 +326,11 @@ Partial Class Systemkonten_festlegen
         '
         'GroupBox4
         '
-        Me.GroupBox4.Controls.Add(Me.Text13)
-        Me.GroupBox4.Controls.Add(Me.Text17)
-        Me.GroupBox4.Controls.Add(Me.Text8)
-        Me.GroupBox4.Controls.Add(Me.Text9)
-        Me.GroupBox4.Controls.Add(Me.Text24)
+        Me.Panel1.Controls.Add(Me.Text13)
+        Me.Panel1.Controls.Add(Me.Text17)
+        Me.Panel1.Controls.Add(Me.Text8)
+        Me.Panel1.Controls.Add(Me.Text9)
+        Me.Panel1.Controls.Add(Me.Text24)
         Me.GroupBox4.Controls.Add(Me.Text1)
         Me.GroupBox4.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.GroupBox4, "GroupBox4")

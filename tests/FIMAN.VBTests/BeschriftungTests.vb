@@ -97,6 +97,69 @@ Public Class BuchhaltungsmaskenBeschriftetTests
     Public Sub Eingabefelder_haben_Beschriftungen()
         Dim Maengel As New List(Of String)
         ' Mandanten, Systemkonten, Zugriffe, Einstellungen, Neues Konto
+        Dim F = FIMAN.My.MyProject.Forms
+        ' Systemkonten festlegen, as Kontenplan -> Systemkonten opens it
+        F.Systemkonten_festlegen.Show()
+        Maengel.AddRange(Beschriftung.Maengel(F.Systemkonten_festlegen))
+        F.Systemkonten_festlegen.Close()
+        ' Mandanten-Profil: the choice of use, then the address page
+        Dim Profil As New Mandanten_Profil
+        Profil.Show()
+        Maengel.AddRange(Beschriftung.Maengel(Profil))
+        Profil.Option10.Checked = True
+        Profil.btnWeiter.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Profil))
+        Profil.Close()
+        ' Mandanten Auswahl in its Profi view: the client, then the year
+        Dim Auswahl = F.Mandanten_Auswahl
+        Auswahl.Show()
+        Klick(Auswahl, "CheckBox10_Click")
+        Maengel.AddRange(Beschriftung.Maengel(Auswahl))
+        FIMANParameter.GBoo_Menues_anzeigen_FIBU = True
+        Auswahl.btnWeiterAssistent.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Auswahl))
+        Auswahl.Close()
+        ' the client assistant, each page in turn
+        Dim Assistent As New Mandanten_anlegen_Assistent
+        Assistent.Show()
+        Dim Schritte = {Assistent.PanAssistentStart, Assistent.PanBenutzerFestlegen, Assistent.PanPfad, Assistent.PanBenutzerInformationen, Assistent.PanBuchungsjahr, Assistent.PanAnlegenFertig}
+        For Each Schritt In Schritte
+            For Each P In Schritte
+                P.Visible = P Is Schritt
+            Next
+            Maengel.AddRange(Beschriftung.Maengel(Assistent))
+        Next
+        Assistent.Close()
+        ' Zugriffsberechtigungen: a new user
+        Dim Zugriffe = F.Zugriffsberechtigungen_festlegen2
+        Zugriffe.Show()
+        Maengel.AddRange(Beschriftung.Maengel(Zugriffe))
+        Zugriffe.TabControl1.SelectedTab = Zugriffe.TabPage1
+        Zugriffe.roCommand2.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Zugriffe))
+        Zugriffe.Close()
+        ' Einstellungen -> allgemeine Vorgaben
+        Dim Vorgaben As New Einstellungen_allgemeine_Vorgaben
+        Dim Fenster As New Form With {.ClientSize = Vorgaben.Size}
+        Fenster.Controls.Add(Vorgaben)
+        Fenster.Show()
+        Maengel.AddRange(Beschriftung.Maengel(Vorgaben))
+        Fenster.Close()
+        ' Neues Konto, as the Haushaltsbuch opens it
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
+        FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim Konto = F.Neues_Konto_Ass
+        ' each page of the assistant in turn, in the order its Weiter buttons show them
+        Dim Seiten = {Konto.Picture1, Konto.Picture2, Konto.Picture3, Konto.Picture9, Konto.Picture5, Konto.Picture7, Konto.Picture8, Konto.Picture6, Konto.Picture4}
+        For Each Seite In Seiten
+            For Each P In Seiten
+                P.Visible = P Is Seite
+            Next
+            Maengel.AddRange(Beschriftung.Maengel(Konto))
+        Next
+        Konto.Close()
 
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
 
