@@ -528,7 +528,6 @@ Public Class Journal_Anzeige
     End Sub
 
     Public Sub Text_leer()
-        Bezeichnung8.Text = ""
         lblSollKonto1.Text = ""
         lblSollBetrag1.Text = ""
         lblHabenKonto1.Text = ""

@@ -86,6 +86,7 @@ Public Class OP_Debitoren_verwalten
         Call ButtonAnpassung(btnKalender, FormArt.Beschriftung, True)
         Call ButtonAnpassung(btnTerminverwaltung, FormArt.Beschriftung, True)
         Call ButtonAnpassung(btnZahlungseingang, FormArt.Beschriftung, False)
+        Call ButtonAnpassung(BtnAdresse, FormArt.Beschriftung, True)
 
     End Sub
 
