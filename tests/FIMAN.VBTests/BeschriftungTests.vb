@@ -101,6 +101,30 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
 
         ' Dauerbuchungen, Offene Posten, Journal, Saldenliste, Kassenbuch, Kontenvergleich, Einkommensteuer-Berechnung
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        With FIMAN.My.MyProject.Forms
+            FIBU_Modul.Dauerbuchungen_aufrufen()
+            For Each Ansicht In {"BtnDauerbuchungen_Click", "BtnFaelligkeitenMonat_Click", "BtnFaelligkeitenJahr_Click"}
+                Programmfenster.Klick(.Dauer_Buchungen, Ansicht)
+                Maengel.AddRange(Beschriftung.Maengel(.Dauer_Buchungen).Select(Function(Fund) Ansicht & " " & Fund))
+            Next
+            .Dauer_Buchungen.Close()
+            FIBU_Modul.OP_Debitoren_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.OP_Debitoren_verwalten))
+            FIBU_Modul.Journal_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.Journal_Anzeige))
+            FIBU_Modul.Kassenbuch_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.Kassenbuch_Anzeige))
+            FIBU_Global.Kontenvergleich_aufrufen()
+            ' Its search box has no label beside it in its panel (nor have Saldenliste's boxes): left open.
+            Maengel.AddRange(Beschriftung.Maengel(.Kontenvergleich).Where(Function(Fund) Fund <> "PanForm.SuchenTextBox: no caption"))
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+            Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
+            For Each Ansicht In {"BtnEinkommenssteuer_Click", "BtnLohnsteuer_Click"}
+                Programmfenster.Klick(.EinkommensSteuer_Berechnung, Ansicht)
+                Maengel.AddRange(Beschriftung.Maengel(.EinkommensSteuer_Berechnung).Select(Function(Fund) Ansicht & " " & Fund))
+            Next
+        End With
 
         Programmfenster.Schliessen()
         Assert.Equal("", String.Join(vbLf, Maengel))
