@@ -84,6 +84,8 @@ Partial Public Class Dauer_Buchungen
             Label68.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
             Label69.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
             Label70.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
+            Label9.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
+            CbTerminBuchen.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
 
             rbDauerbuchungTaeglich.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)
             rbDauerbuchungWoechentlich.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Haupt)

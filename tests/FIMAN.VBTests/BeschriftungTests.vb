@@ -101,6 +101,11 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
 
         ' Dauerbuchungen, Offene Posten, Journal, Saldenliste, Kassenbuch, Kontenvergleich, Einkommensteuer-Berechnung
+        ' One standing booking due, so that Offene buchen shows its booking.
+        Dim FaelligeDauerbuchung As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 500, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 1), .FRIST = 3,
+            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        FaelligeDauerbuchung.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
         With FIMAN.My.MyProject.Forms
             FIBU_Modul.Dauerbuchungen_aufrufen()
@@ -108,6 +113,12 @@ Public Class BuchhaltungsmaskenBeschriftetTests
                 Programmfenster.Klick(.Dauer_Buchungen, Ansicht)
                 Maengel.AddRange(Beschriftung.Maengel(.Dauer_Buchungen).Select(Function(Fund) Ansicht & " " & Fund))
             Next
+            Programmfenster.Klick(.Dauer_Buchungen, "BtnOffeneBuchen_Click")
+            .Dauer_Buchungen.LvDauerbuchungen.Items(0).Selected = True
+            .Dauer_Buchungen.Dauerbuchung_faellig()
+            Maengel.AddRange(Beschriftung.Maengel(.Dauer_Buchungen).Select(Function(Fund) "BtnOffeneBuchen_Click " & Fund))
+            FaelligeDauerbuchung.NR = CInt(Val(Mid(CStr(.Dauer_Buchungen.LvDauerbuchungen.Items(0).Tag), 2)))
+            FaelligeDauerbuchung.Delete(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
             .Dauer_Buchungen.Close()
             FIBU_Modul.OP_Debitoren_aufrufen()
             Maengel.AddRange(Beschriftung.Maengel(.OP_Debitoren_verwalten))
