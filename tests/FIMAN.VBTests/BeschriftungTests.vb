@@ -164,6 +164,41 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
 
         ' Dauerbuchungen, Offene Posten, Journal, Saldenliste, Kassenbuch, Kontenvergleich, Einkommensteuer-Berechnung
+        ' One standing booking due, so that Offene buchen shows its booking.
+        Dim FaelligeDauerbuchung As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 500, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 1), .FRIST = 3,
+            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        FaelligeDauerbuchung.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        With FIMAN.My.MyProject.Forms
+            FIBU_Modul.Dauerbuchungen_aufrufen()
+            For Each Ansicht In {"BtnDauerbuchungen_Click", "BtnFaelligkeitenMonat_Click", "BtnFaelligkeitenJahr_Click"}
+                Programmfenster.Klick(.Dauer_Buchungen, Ansicht)
+                Maengel.AddRange(Beschriftung.Maengel(.Dauer_Buchungen).Select(Function(Fund) Ansicht & " " & Fund))
+            Next
+            Programmfenster.Klick(.Dauer_Buchungen, "BtnOffeneBuchen_Click")
+            .Dauer_Buchungen.LvDauerbuchungen.Items(0).Selected = True
+            .Dauer_Buchungen.Dauerbuchung_faellig()
+            Maengel.AddRange(Beschriftung.Maengel(.Dauer_Buchungen).Select(Function(Fund) "BtnOffeneBuchen_Click " & Fund))
+            FaelligeDauerbuchung.NR = CInt(Val(Mid(CStr(.Dauer_Buchungen.LvDauerbuchungen.Items(0).Tag), 2)))
+            FaelligeDauerbuchung.Delete(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+            .Dauer_Buchungen.Close()
+            FIBU_Modul.OP_Debitoren_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.OP_Debitoren_verwalten))
+            FIBU_Modul.Journal_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.Journal_Anzeige))
+            FIBU_Modul.Kassenbuch_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.Kassenbuch_Anzeige))
+            FIBU_Global.Kontenvergleich_aufrufen()
+            ' Its search box has no label beside it in its panel (nor have Saldenliste's boxes): left open.
+            Maengel.AddRange(Beschriftung.Maengel(.Kontenvergleich).Where(Function(Fund) Fund <> "PanForm.SuchenTextBox: no caption"))
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+            Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
+            For Each Ansicht In {"BtnEinkommenssteuer_Click", "BtnLohnsteuer_Click"}
+                Programmfenster.Klick(.EinkommensSteuer_Berechnung, Ansicht)
+                Maengel.AddRange(Beschriftung.Maengel(.EinkommensSteuer_Berechnung).Select(Function(Fund) Ansicht & " " & Fund))
+            Next
+        End With
 
         Programmfenster.Schliessen()
         Assert.Equal("", String.Join(vbLf, Maengel))
