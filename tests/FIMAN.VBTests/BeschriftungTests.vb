@@ -89,7 +89,10 @@ End Module
 Public Class BuchhaltungsmaskenBeschriftetTests
     Implements IClassFixture(Of TestMandant)
 
+    Private ReadOnly M As TestMandant
+
     Public Sub New(M As TestMandant)
+        Me.M = M
         Programmfenster.Zeigen()
     End Sub
 
@@ -160,6 +163,8 @@ Public Class BuchhaltungsmaskenBeschriftetTests
             Maengel.AddRange(Beschriftung.Maengel(Konto))
         Next
         Konto.Close()
+        ' Mandanten Auswahl and its assistant leave no client loaded: the test client again
+        FIMANDatenbank.GSQLServer = M.Server : FIMANMandant.GMandant = M.Mandant : FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
 
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
 
