@@ -170,7 +170,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
         Bezeichnung1.Text = "Konto Soll"
         Bezeichnung2.Text = "Konto Haben"
         Bezeichnung3.Text = "Betrag"
-        Bezeichnung4.Text = "Text"
+        Bezeichnung4.Text = "Buchungstext"
         Label11a.Text = "Bitte beachten Sie, daß Sie AKTIV an EBK buchen, bzw. EBK an PASSIV (die Konten können Sie hier ersehen) !!"
         Label12a.Text = "Anmerkung: Hier wird nur die Eröffnungsbilanz gebucht !"
 

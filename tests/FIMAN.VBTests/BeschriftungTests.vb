@@ -99,6 +99,30 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         ' Mandanten, Systemkonten, Zugriffe, Einstellungen, Neues Konto
 
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
+        Dim F = FIMAN.My.MyProject.Forms
+        ' Eröffnungsbilanz as "ebk" opens it, its panel for advanced users
+        FIBU_Modul.EBK_Buchen_zeigen()
+        F.Eröffnungsbilanz_Buchen.btnEBKFuerFortgeschritteneVerwenden.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(F.Eröffnungsbilanz_Buchen.VSTab1_Fortgeschrittene))
+        F.Eröffnungsbilanz_Buchen.Close()
+        ' Buchen: the beginner form's overview with its switch to the expert form, then the expert form
+        FIBU_Modul.Aufrufen_Buchen_Einsteiger()
+        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_EingabePrivat.panBuchen_Uebersicht).Where(Function(x) x.Contains(".Check1:")))
+        F.Buchen_EingabePrivat.Close()
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        F.Buchen_Eingabe.QTCBuchungen.SelectedTab = F.Buchen_Eingabe.pagEinzelbuchungen
+        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.pagEinzelbuchungen))
+        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.panBuchung))
+        ' its transfer panel, as Buchen_prüfen shows it for a VAT account
+        F.Buchen_Eingabe.panUeberweisung.Visible = True
+        F.Buchen_Eingabe.panUeberweisung.BringToFront()
+        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.panUeberweisung))
+        F.Buchen_Eingabe.Close()
+        ' Vorbuchungen
+        FIBU_Modul.Aufrufen_Vorbuchungen_Verwalten()
+        F.Vorbuchungen_Verwalten.TcVorbuchungen.SelectedTab = F.Vorbuchungen_Verwalten.TpEinzelbuchungen
+        Maengel.AddRange(Beschriftung.Maengel(F.Vorbuchungen_Verwalten.TpEinzelbuchungen))
+        F.Vorbuchungen_Verwalten.Close()
 
         ' Dauerbuchungen, Offene Posten, Journal, Saldenliste, Kassenbuch, Kontenvergleich, Einkommensteuer-Berechnung
 
