@@ -110,8 +110,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(F.Buchen_EingabePrivat.panBuchen_Uebersicht).Where(Function(x) x.Contains(".Check1:")))
         F.Buchen_EingabePrivat.Close()
         FIBU_Modul.Aufrufen_Buchen_Profi()
-        F.Buchen_Eingabe.QTCBuchungen.SelectedTab = F.Buchen_Eingabe.pagEinzelbuchungen
-        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.pagEinzelbuchungen))
+        Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.QTCBuchungen))
         Maengel.AddRange(Beschriftung.Maengel(F.Buchen_Eingabe.panBuchung))
         ' its transfer panel, as Buchen_prüfen shows it for a VAT account
         F.Buchen_Eingabe.panUeberweisung.Visible = True
