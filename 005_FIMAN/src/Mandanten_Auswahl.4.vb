@@ -410,6 +410,9 @@ Partial Public Class Mandanten_Auswahl
                 PanEinsteigerBenutzeranzeige.Visible = True
                 LblMandantenAuswahlInfo.Visible = False
             Else
+                ' As in the profi list, the selection is the clicked slot, so Löschen finds no client there.
+                MInt_aendern = LvBenutzer.SelectedIndices(0)
+                GInt_Mandanten_NR = MInt_aendern
                 PanEinsteigerBenutzeranzeige.Visible = False
                 btnWeiter.Enabled = False
                 LblMandantenAuswahlInfo.Visible = True

@@ -265,7 +265,7 @@ Public Class Überweisungs_Datenbank
             T_ÜberweisungsDatenbank.EMPF_BANK = txtEmpfaengerBank.Text
             T_ÜberweisungsDatenbank.EMPF_IBAN = txtEmpfaengerIBAN.Text
             T_ÜberweisungsDatenbank.EMPF_BIC = txtEmpfaengerBIC.Text
-            T_ÜberweisungsDatenbank.BETRAG = HelperModul.ConvertToDouble(txtBetrag.Text)
+            T_ÜberweisungsDatenbank.BETRAG = HelperModul.ConvertToDouble(Replace(txtBetrag.Text, Konstanten.Waehrung_Standard(), ""))
             ' Only the sender bank name is passed through LeftS with 27. All other fields are
             ' copied as typed.
             T_ÜberweisungsDatenbank.AUFTR_BANK = HelperModul.LeftS(txtAbsenderBank.Text, 27)
@@ -635,7 +635,7 @@ Public Class Überweisungs_Datenbank
                 .EMPFAENGER_KONTO = txtEmpfaengerKonto.Text
                 .EMPFAENGER_BLZ = txtEmpfaengerBLZ.Text
                 .EMPFAENGER_BANK = txtEmpfaengerBank.Text
-                .BETRAG = HelperModul.ConvertToDouble(txtBetrag.Text)
+                .BETRAG = HelperModul.ConvertToDouble(Replace(txtBetrag.Text, Konstanten.Waehrung_Standard(), ""))
                 .VERWENDUNGSZWECK1 = txtVerwendungszweck1.Text
                 .VERWENDUNGSZWECK2 = txtVerwendungszweck2.Text
                 .VERWENDUNGSZWECK3 = txtVerwendungszweck3.Text
