@@ -1199,11 +1199,11 @@ Module Steuern_Modul
 
         Try
             Dim SR As System.IO.StreamReader = Nothing
-            Dim LStr_datei As String = "Steuer\Steuerarten.csv"
+            Dim LStr_datei As String = System.IO.Path.Combine("Steuer", "Steuerarten.csv")
 
             If My.Computer.FileSystem.FileExists(LStr_datei) Then
-                ' On .NET Framework, Encoding.Default is the system ANSI code page, so the file
-                ' must be saved in that encoding for umlauts to survive.
+                ' Encoding.Default is the system ANSI code page on .NET Framework and the locale's
+                ' (UTF-8) under Mono; the file is UTF-8, whose umlauts HTML_Wandler mends when read as ANSI.
                 SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.Default)
 
                 Dim LStr_Zeile As String = String.Empty

@@ -179,6 +179,44 @@ Public Class BankingJobTests
         Assert.Equal(New Date(2024, 3, 1).ToOADate(), Vorlage.DATUM)
     End Sub
 
+    ' An archived transfer picked in the transfer database shows its amount with the currency;
+    ' Überweisung ändern keeps it, and Überweisung durchführen (the ribbon's first action) queues
+    ' the transfer with it.
+    <Fact>
+    Public Sub Ueberweisungs_Datenbank_aendern_und_durchfuehren_behalten_den_Betrag()
+        Lizenz_Modul.GBoo_Lizenz_Banking = True
+        Try
+            Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(New ListView)
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Banking = False
+        End Try
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
+        F.txtEmpfaengerName.Text = "Stadtwerke"
+        F.txtBetrag.Text = "95,50"
+        F.txtVerwendungszweck1.Text = "Strom"
+        F.txtDatum.Text = "01.04.2024"
+        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Archiv = Function() FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "Stadtwerke")
+        Dim Waehlen = Sub()
+                          Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single()
+                          F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
+                      End Sub
+        Waehlen()
+        Assert.Equal("95,50 EUR", F.txtBetrag.Text)
+        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
+        Assert.Equal(95.5, Archiv().BETRAG)
+
+        Waehlen()
+        Klick(F, "Überweisungs_Datenbank_Activated")
+        Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
+        Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.EMPFAENGER_NAME = "Stadtwerke")
+        Assert.Equal(95.5, Auftrag.BETRAG)
+        Assert.Equal("Strom", Auftrag.VERWENDUNGSZWECK1)
+        ' The other tests of this class count the transfers and the archive.
+        Auftrag.EinzelLoeschen(M.Server, M.Mandant)
+        FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
+    End Sub
+
     ' DTA on the banking tab: the file for the own bank picked in its assistant, and the transfer
     ' archived with that bank's name, BLZ, IBAN and BIC in their columns. Questions answered "Nein".
     <Fact>

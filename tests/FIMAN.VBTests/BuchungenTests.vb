@@ -142,6 +142,31 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Steuerrelevanz, with the program's folder as the working folder (as the program starts there):
+    ' the list offers the kinds of income of Steuer/Steuerarten.csv, and a booking marked steuerrelevant
+    ' keeps the one chosen.
+    <Fact>
+    Public Sub Steuerrelevante_Buchung_behaelt_die_Kategorie()
+        Dim Ordner = Environment.CurrentDirectory
+        Environment.CurrentDirectory = Path.GetDirectoryName(GetType(Buchen_Eingabe).Assembly.Location)
+        Try
+            F.Buchen_Eingabe.Dispose()
+            FIBU_Modul.Aufrufen_Buchen_Profi()
+        Finally
+            Environment.CurrentDirectory = Ordner
+        End Try
+        Dim B = F.Buchen_Eingabe
+        Assert.Equal(8, B.CboSteuerrelevanzKategorie.Items.Count)
+        Eingeben("10", "20", "1200", "8400")
+        B.ChkSteuerrelevanz.Checked = True
+        B.CboSteuerrelevanzKategorie.SelectedItem = "Sonstige Einnahmen"
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Z = Journal().Find(Function(x) x.Beleg.Trim = "10")
+        Assert.True(Z.Steuerrelevanz)
+        Assert.Equal("Sonstige Einnahmen", Z.SteuerrelevanzKategorie)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     <Fact>
     Public Sub Assistent_und_Vorbuchungen_oeffnen()
         KI.Chat_Eingabe("buchenassistent")

@@ -76,6 +76,34 @@ Public Class MandantenEinstellungenTests
         Assert.True(Directory.Exists(Pfad & "Mandant0"))
     End Sub
 
+    ' The beginner list (Fortsetzen): its empty row after a picked client deletes nothing, Ja to both
+    ' questions; a client picked there goes with its folder, the other stays.
+    <Fact>
+    Public Sub Einsteiger_Loeschen_leere_Zeile_loescht_keinen_Mandanten()
+        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        For i = 0 To 7
+            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 2, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
+            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
+        Next
+        Dim A = F.Mandanten_Auswahl
+        A.Show()
+        Klick(A, "CommandLink2_Click")
+        Dim Waehlen = Sub(Zeile As Integer)
+                          A.LvBenutzer.SelectedItems.Clear()
+                          A.LvBenutzer.Items(Zeile).Selected = True
+                          Klick(A, "LvBenutzer_Click")
+                      End Sub
+        Waehlen(1)
+        For Each Zeile In {2, 1}
+            Waehlen(Zeile)
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() Klick(A, "Button11_Click"))
+            FIMANMandant.Mandantenliste_laden()
+            Assert.Equal(Zeile = 2, FIMANMandant.MandantListe.Any(Function(M) M.MANDANTEN_NAME = "Mandant1"))
+            Assert.Equal(Zeile = 2, Directory.Exists(Pfad & "Mandant1"))
+            Assert.True(Directory.Exists(Pfad & "Mandant0"))
+        Next
+    End Sub
+
     ' OK on allgemeine Vorgaben keeps the number shown as "10.000", a VAT rate typed as "7,50" and the standard time, shown again on reopening.
     <Fact>
     Public Sub Allgemeine_Vorgaben_behalten_die_Adressenzahl()
