@@ -201,20 +201,23 @@ Public Class BankingJobTests
                           Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single()
                           F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
                       End Sub
-        Waehlen()
-        Assert.Equal("95,50 EUR", F.txtBetrag.Text)
-        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
-        Assert.Equal(95.5, Archiv().BETRAG)
+        Try
+            Waehlen()
+            Assert.Equal("95,50 EUR", F.txtBetrag.Text)
+            Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
+            Assert.Equal(95.5, Archiv().BETRAG)
 
-        Waehlen()
-        Klick(F, "Überweisungs_Datenbank_Activated")
-        Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
-        Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.EMPFAENGER_NAME = "Stadtwerke")
-        Assert.Equal(95.5, Auftrag.BETRAG)
-        Assert.Equal("Strom", Auftrag.VERWENDUNGSZWECK1)
-        ' The other tests of this class count the transfers and the archive.
-        Auftrag.EinzelLoeschen(M.Server, M.Mandant)
-        FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
+            Waehlen()
+            Klick(F, "Überweisungs_Datenbank_Activated")
+            Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
+            Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.EMPFAENGER_NAME = "Stadtwerke")
+            Assert.Equal(95.5, Auftrag.BETRAG)
+            Assert.Equal("Strom", Auftrag.VERWENDUNGSZWECK1)
+        Finally
+            ' The other tests of this class count the transfers and the archive.
+            FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Where(Function(u) u.EMPFAENGER_NAME = "Stadtwerke").ToList().ForEach(Sub(u) u.EinzelLoeschen(M.Server, M.Mandant))
+            FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
+        End Try
     End Sub
 
     ' DTA on the banking tab: the file for the own bank picked in its assistant, and the transfer
