@@ -1203,7 +1203,8 @@ Module Steuern_Modul
 
             If My.Computer.FileSystem.FileExists(LStr_datei) Then
                 ' Encoding.Default is the system ANSI code page on .NET Framework and the locale's
-                ' (UTF-8) under Mono; the file is UTF-8, whose umlauts HTML_Wandler mends when read as ANSI.
+                ' under Mono, so the shipped file is ASCII with its umlauts as HTML entities (&uuml;),
+                ' which HTML_Wandler turns back.
                 SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.Default)
 
                 Dim LStr_Zeile As String = String.Empty

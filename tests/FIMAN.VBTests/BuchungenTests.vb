@@ -157,6 +157,7 @@ Public Class BuchungenTests
         End Try
         Dim B = F.Buchen_Eingabe
         Assert.Equal(8, B.CboSteuerrelevanzKategorie.Items.Count)
+        Assert.Contains("Einkünfte Kapitalvermögen", B.CboSteuerrelevanzKategorie.Items.Cast(Of String))
         Eingeben("10", "20", "1200", "8400")
         B.ChkSteuerrelevanz.Checked = True
         B.CboSteuerrelevanzKategorie.SelectedItem = "Sonstige Einnahmen"
