@@ -1202,10 +1202,8 @@ Module Steuern_Modul
             Dim LStr_datei As String = System.IO.Path.Combine("Steuer", "Steuerarten.csv")
 
             If My.Computer.FileSystem.FileExists(LStr_datei) Then
-                ' Encoding.Default is the system ANSI code page on .NET Framework and the locale's
-                ' under Mono, so the shipped file is ASCII with its umlauts as HTML entities (&uuml;),
-                ' which HTML_Wandler turns back.
-                SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.Default)
+                ' The shipped file is UTF-8, read as such whatever the system's code page or locale.
+                SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.UTF8)
 
                 Dim LStr_Zeile As String = String.Empty
 
