@@ -1199,12 +1199,11 @@ Module Steuern_Modul
 
         Try
             Dim SR As System.IO.StreamReader = Nothing
-            Dim LStr_datei As String = "Steuer\Steuerarten.csv"
+            Dim LStr_datei As String = System.IO.Path.Combine("Steuer", "Steuerarten.csv")
 
             If My.Computer.FileSystem.FileExists(LStr_datei) Then
-                ' On .NET Framework, Encoding.Default is the system ANSI code page, so the file
-                ' must be saved in that encoding for umlauts to survive.
-                SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.Default)
+                ' The shipped file is UTF-8, read as such whatever the system's code page or locale.
+                SR = New System.IO.StreamReader(LStr_datei, System.Text.Encoding.UTF8)
 
                 Dim LStr_Zeile As String = String.Empty
 
