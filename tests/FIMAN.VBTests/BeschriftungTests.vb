@@ -167,7 +167,6 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         FIMANDatenbank.GSQLServer = M.Server : FIMANMandant.GMandant = M.Mandant : FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
 
         ' Eröffnungsbilanz, Buchen, Vorbuchungen
-        Dim F = FIMAN.My.MyProject.Forms
         ' Eröffnungsbilanz as "ebk" opens it, its panel for advanced users
         FIBU_Modul.EBK_Buchen_zeigen()
         F.Eröffnungsbilanz_Buchen.btnEBKFuerFortgeschritteneVerwenden.PerformClick()
