@@ -45,6 +45,14 @@ Partial Class AktienKurse_Doppel_Charts
         Me.chkIndexvergleich = New System.Windows.Forms.CheckBox()
         Me.Label2 = New System.Windows.Forms.Label()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.LblSuche = New System.Windows.Forms.Label()
+        Me.LblVerfuegbareAktien = New System.Windows.Forms.Label()
+        Me.LblAusgewaehlteAktien = New System.Windows.Forms.Label()
+        Me.LblFehler = New System.Windows.Forms.Label()
+        Me.LblGrafikmoeglichkeit = New System.Windows.Forms.Label()
+        Me.LblZeitraum = New System.Windows.Forms.Label()
+        Me.LblDatum = New System.Windows.Forms.Label()
+        Me.LblWaehrung = New System.Windows.Forms.Label()
         Me.cboZeitraum = New System.Windows.Forms.ComboBox()
         Me.cboGrafikmoeglichkeit = New System.Windows.Forms.ComboBox()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
@@ -85,6 +93,10 @@ Partial Class AktienKurse_Doppel_Charts
         Me.SplitContainer1.Panel1.Controls.Add(Me.TxtSuche)
         Me.SplitContainer1.Panel1.Controls.Add(Me.Command6)
         Me.SplitContainer1.Panel1.Controls.Add(Me.lbVerfuegbareAktien)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.LblFehler)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.LblAusgewaehlteAktien)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.LblVerfuegbareAktien)
+        Me.SplitContainer1.Panel1.Controls.Add(Me.LblSuche)
         Me.HelpProvider1.SetShowHelp(Me.SplitContainer1.Panel1, CType(resources.GetObject("SplitContainer1.Panel1.ShowHelp"), Boolean))
         '
         'SplitContainer1.Panel2
@@ -98,6 +110,10 @@ Partial Class AktienKurse_Doppel_Charts
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label1)
         Me.SplitContainer1.Panel2.Controls.Add(Me.cboZeitraum)
         Me.SplitContainer1.Panel2.Controls.Add(Me.cboGrafikmoeglichkeit)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.LblWaehrung)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.LblDatum)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.LblZeitraum)
+        Me.SplitContainer1.Panel2.Controls.Add(Me.LblGrafikmoeglichkeit)
         Me.HelpProvider1.SetShowHelp(Me.SplitContainer1.Panel2, CType(resources.GetObject("SplitContainer1.Panel2.ShowHelp"), Boolean))
         Me.HelpProvider1.SetShowHelp(Me.SplitContainer1, CType(resources.GetObject("SplitContainer1.ShowHelp"), Boolean))
         '
@@ -240,6 +256,38 @@ Partial Class AktienKurse_Doppel_Charts
         Me.Label2.Name = "Label2"
         Me.HelpProvider1.SetShowHelp(Me.Label2, CType(resources.GetObject("Label2.ShowHelp"), Boolean))
         '
+        'LblSuche
+        '
+        resources.ApplyResources(Me.LblSuche, "LblSuche")
+        Me.LblSuche.Name = "LblSuche"
+        'LblVerfuegbareAktien
+        '
+        resources.ApplyResources(Me.LblVerfuegbareAktien, "LblVerfuegbareAktien")
+        Me.LblVerfuegbareAktien.Name = "LblVerfuegbareAktien"
+        'LblAusgewaehlteAktien
+        '
+        resources.ApplyResources(Me.LblAusgewaehlteAktien, "LblAusgewaehlteAktien")
+        Me.LblAusgewaehlteAktien.Name = "LblAusgewaehlteAktien"
+        'LblFehler
+        '
+        resources.ApplyResources(Me.LblFehler, "LblFehler")
+        Me.LblFehler.Name = "LblFehler"
+        'LblGrafikmoeglichkeit
+        '
+        resources.ApplyResources(Me.LblGrafikmoeglichkeit, "LblGrafikmoeglichkeit")
+        Me.LblGrafikmoeglichkeit.Name = "LblGrafikmoeglichkeit"
+        'LblZeitraum
+        '
+        resources.ApplyResources(Me.LblZeitraum, "LblZeitraum")
+        Me.LblZeitraum.Name = "LblZeitraum"
+        'LblDatum
+        '
+        resources.ApplyResources(Me.LblDatum, "LblDatum")
+        Me.LblDatum.Name = "LblDatum"
+        'LblWaehrung
+        '
+        resources.ApplyResources(Me.LblWaehrung, "LblWaehrung")
+        Me.LblWaehrung.Name = "LblWaehrung"
         'Label1
         '
         Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(128, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(128, Byte), Integer))
@@ -454,6 +502,14 @@ Partial Class AktienKurse_Doppel_Charts
     Friend WithEvents chkIndexvergleich As System.Windows.Forms.CheckBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents LblSuche As System.Windows.Forms.Label
+    Friend WithEvents LblVerfuegbareAktien As System.Windows.Forms.Label
+    Friend WithEvents LblAusgewaehlteAktien As System.Windows.Forms.Label
+    Friend WithEvents LblFehler As System.Windows.Forms.Label
+    Friend WithEvents LblGrafikmoeglichkeit As System.Windows.Forms.Label
+    Friend WithEvents LblZeitraum As System.Windows.Forms.Label
+    Friend WithEvents LblDatum As System.Windows.Forms.Label
+    Friend WithEvents LblWaehrung As System.Windows.Forms.Label
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
     Friend WithEvents SplitContainer1 As System.Windows.Forms.SplitContainer
     Friend WithEvents btnLaden As System.Windows.Forms.Button
