@@ -285,8 +285,8 @@ Partial Public Class Aktien_Kurseverwaltung
         Me.TpBeteiligungen.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.TpBeteiligungen.Controls.Add(Me.LvAnteilseigner)
         Me.TpBeteiligungen.Controls.Add(Me.LvBeteiligungen)
-        Me.TpBeteiligungen.Controls.Add(Me.Label4)
-        Me.TpBeteiligungen.Controls.Add(Me.Label69)
+        Me.PanListeZumLoeschen.Controls.Add(Me.Label4)
+        Me.TpStammdaten.Controls.Add(Me.Label69)
         resources.ApplyResources(Me.TpBeteiligungen, "TpBeteiligungen")
         Me.TpBeteiligungen.Name = "TpBeteiligungen"
         Me.HelpProvider1.SetShowHelp(Me.TpBeteiligungen, CType(resources.GetObject("TpBeteiligungen.ShowHelp"), Boolean))
@@ -735,7 +735,7 @@ Partial Public Class Aktien_Kurseverwaltung
         Me.TpVerknuepfungen.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.TpVerknuepfungen.Controls.Add(Me.BtnVerknuepfungenChartvergleich)
         Me.TpVerknuepfungen.Controls.Add(Me.LvVerknuepfungenIn)
-        Me.TpVerknuepfungen.Controls.Add(Me.Label90)
+        Me.TpStatistik.Controls.Add(Me.Label90)
         Me.TpVerknuepfungen.Controls.Add(Me.BtnVerknuepfungenKursverwaltung)
         Me.TpVerknuepfungen.Controls.Add(Me.LbLVerknuepfungUID)
         Me.TpVerknuepfungen.Controls.Add(Me.LbLVerknuepfungTicker)
@@ -749,7 +749,7 @@ Partial Public Class Aktien_Kurseverwaltung
         Me.TpVerknuepfungen.Controls.Add(Me.TxtVerknuepfungBemerkung)
         Me.TpVerknuepfungen.Controls.Add(Me.Label88)
         Me.TpVerknuepfungen.Controls.Add(Me.LvVerknuepfungenZu)
-        Me.TpVerknuepfungen.Controls.Add(Me.Label86)
+        Me.TpAktuell.Controls.Add(Me.Label86)
         resources.ApplyResources(Me.TpVerknuepfungen, "TpVerknuepfungen")
         Me.TpVerknuepfungen.Name = "TpVerknuepfungen"
         '
