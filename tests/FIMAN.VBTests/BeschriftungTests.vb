@@ -123,6 +123,22 @@ Public Class BankingmaskenBeschriftetTests
         ' Stammdaten, Adressen, Export, Depot-Entwicklung
 
         ' Kursverwaltung, Depotverwaltung, Einstellungen der Börse, Kursvergleich
+        Lizenz_Modul.GBoo_Lizenz_Börse = True
+        ' The client's database settings as the database wizard saves them (the stock screens open the database from them).
+        FIMANParameter.Parameter_Datenbanken_speichern(FIMANDatenbank.GSQLServer, FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1)
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung))
+        Aktien_Modul.AktienDepot_Datenbank_aufrufen()
+        DepotVerwaltung_Ribbon_Auswertung(Auswahl.E1NEU)
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.Aktien_Depot))
+        FIBU_Modul.Einstellungen_Allgemein_aufrufen()
+        Dim Einstellungen = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        Einstellungen.TvMenue.SelectedNode = Einstellungen.TvMenue.Nodes.Find("Kurse", True).Single()
+        Maengel.AddRange(Beschriftung.Maengel(Einstellungen.conEinstellungen.Controls.OfType(Of FENROLOR.Einstellungen_Aktienverwaltung)().Single()))
+        Aktien_Modul.ChartVergleich_aufrufen()
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.AktienKurse_Doppel_Charts))
+        Lizenz_Modul.GBoo_Lizenz_Börse = False
 
         ' Immobilien, AfA
 
