@@ -111,9 +111,8 @@ Partial Public Class Dauer_Buchungen
             LFiba_Dauerbuchung.DATUM = Now
             LFiba_Dauerbuchung.Konto_Soll_Erstellung = CboDauerbuchungSollErstellung.Text
             LFiba_Dauerbuchung.Konto_Haben_Erstellung = CboDauerbuchungHabenErstellung.Text
-            ' The clearing accounts are taken from the labels, not from the clearing combo boxes.
-            LFiba_Dauerbuchung.Konto_Soll_Ausgleich = LblKontoSollAusgleich.Text
-            LFiba_Dauerbuchung.Konto_Haben_Ausgleich = LblKontoHabenAusgleich.Text
+            LFiba_Dauerbuchung.Konto_Soll_Ausgleich = CboDauerbuchungSollAusgleich.Text
+            LFiba_Dauerbuchung.Konto_Haben_Ausgleich = CboDauerbuchungHabenAusgleich.Text
             If Not IsNumeric(txtDauerbuchungBetrag.Text) Then
                 LFiba_Dauerbuchung.BETRAG = 0
             Else

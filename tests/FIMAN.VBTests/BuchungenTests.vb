@@ -253,4 +253,25 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' A standing booking added on its form (monatlich) keeps the clearing accounts typed in its
+    ' Ausgleich boxes.
+    <Fact>
+    Public Sub Dauerbuchung_hinzufuegen_speichert_die_Ausgleichskonten()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("dauerbuchen")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim D = F.Dauer_Buchungen
+        Klick(D, "BtnDauerbuchungen_Click")
+        D.txtDauerbuchungBetreff.Text = "Strom" : D.txtDauerbuchungBetrag.Text = "80"
+        D.CboDauerbuchungSollErstellung.Text = "4210" : D.CboDauerbuchungHabenErstellung.Text = "1200"
+        D.CboDauerbuchungSollAusgleich.Text = "1200" : D.CboDauerbuchungHabenAusgleich.Text = "1000"
+        D.rbDauerbuchungMonatlich.PerformClick()
+        Klick(D, "BtnHinzufuegen_Click")
+        Dim B = FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Strom")
+        Assert.Equal("1200", B.Konto_Soll_Ausgleich.Trim)
+        Assert.Equal("1000", B.Konto_Haben_Ausgleich.Trim)
+        Assert.Equal(3, B.FRIST)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
 End Class
