@@ -208,9 +208,10 @@ Partial Public Class EinkommensSteuer_Berechnung
         MInt_KV_Art = If(sender Is sevOption11, 1, 0)
     End Sub
 
-    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's.</summary>
+    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's; the introduction shows alone until a calculator is chosen.</summary>
     Private Sub EinkommensSteuer_Berechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         EinkommensSteuer_Jahre(CboJahreEinkommensSteuer)
+        Panel_anzeigen(PanInfo)
     End Sub
 
     ''' <summary>

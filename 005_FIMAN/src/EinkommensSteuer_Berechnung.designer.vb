@@ -943,7 +943,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.BtnBerechnen, "BtnBerechnen")
         Me.BtnBerechnen.BackColor = System.Drawing.Color.Transparent
-        Me.BtnBerechnen.ForeColor = System.Drawing.Color.Black
+        Me.BtnBerechnen.ForeColor = System.Drawing.Color.White
         Me.BtnBerechnen.Image = My.Resources.Resources.i_berech
         Me.BtnBerechnen.Name = "BtnBerechnen"
         Me.HelpProvider1.SetShowHelp(Me.BtnBerechnen, CType(resources.GetObject("BtnBerechnen.ShowHelp"),Boolean))
@@ -1671,7 +1671,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.BtnSteuerBerechnen, "BtnSteuerBerechnen")
         Me.BtnSteuerBerechnen.BackColor = System.Drawing.Color.Transparent
-        Me.BtnSteuerBerechnen.ForeColor = System.Drawing.Color.Black
+        Me.BtnSteuerBerechnen.ForeColor = System.Drawing.Color.White
         Me.BtnSteuerBerechnen.Image = My.Resources.Resources.i_berech
         Me.BtnSteuerBerechnen.Name = "BtnSteuerBerechnen"
         Me.HelpProvider1.SetShowHelp(Me.BtnSteuerBerechnen, CType(resources.GetObject("BtnSteuerBerechnen.ShowHelp"),Boolean))

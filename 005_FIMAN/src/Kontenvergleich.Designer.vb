@@ -81,6 +81,7 @@ Partial Class Kontenvergleich
         '
         Me.PanForm.Controls.Add(Me.btnSuchenLoeschen)
         Me.PanForm.Controls.Add(Me.SuchenTextBox)
+        Me.PanForm.Controls.Add(Me.Label10)
         Me.PanForm.Controls.Add(Me.SplitContainer1)
         Me.PanForm.Controls.Add(Me.prnListview)
         resources.ApplyResources(Me.PanForm, "PanForm")
@@ -120,7 +121,6 @@ Partial Class Kontenvergleich
         Me.SplitContainer1.Panel2.Controls.Add(Me.LvKontenvergleich)
         Me.SplitContainer1.Panel2.Controls.Add(Me.Label3)
         Me.SplitContainer1.Panel2.Controls.Add(Me.TabControl1)
-        Me.SplitContainer1.Panel2.Controls.Add(Me.Label10)
         Me.SplitContainer1.Panel2.Controls.Add(Me.lbFehler)
         Me.SplitContainer1.Panel2.Controls.Add(Me.txtName)
         Me.SplitContainer1.Panel2.ForeColor = System.Drawing.Color.White
@@ -302,6 +302,7 @@ Partial Class Kontenvergleich
         'Label10
         '
         resources.ApplyResources(Me.Label10, "Label10")
+        Me.Label10.ForeColor = System.Drawing.Color.White
         Me.Label10.Name = "Label10"
         '
         'lbFehler

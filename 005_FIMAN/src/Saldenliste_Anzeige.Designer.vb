@@ -28,6 +28,9 @@ Partial Class Saldenliste_Anzeige
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.Label8 = New System.Windows.Forms.Label()
         Me.PrintDocument1 = New System.Drawing.Printing.PrintDocument()
         Me.PageSetupDialog1 = New System.Windows.Forms.PageSetupDialog()
         Me.PrintDialog1 = New System.Windows.Forms.PrintDialog()
@@ -110,6 +113,24 @@ Partial Class Saldenliste_Anzeige
         Me.Label5.ForeColor = System.Drawing.Color.Yellow
         Me.Label5.Name = "Label5"
         Me.HelpProvider1.SetShowHelp(Me.Label5, CType(resources.GetObject("Label5.ShowHelp"), Boolean))
+        '
+        'Label1
+        '
+        Me.Label1.ForeColor = System.Drawing.Color.White
+        resources.ApplyResources(Me.Label1, "Label1")
+        Me.Label1.Name = "Label1"
+        '
+        'Label7
+        '
+        Me.Label7.ForeColor = System.Drawing.Color.White
+        resources.ApplyResources(Me.Label7, "Label7")
+        Me.Label7.Name = "Label7"
+        '
+        'Label8
+        '
+        Me.Label8.ForeColor = System.Drawing.Color.White
+        resources.ApplyResources(Me.Label8, "Label8")
+        Me.Label8.Name = "Label8"
         '
         'PrintDialog1
         '
@@ -318,6 +339,9 @@ Partial Class Saldenliste_Anzeige
         Me.Controls.Add(Me.Panel2)
         Me.Controls.Add(Me.cboBuchungsJahre)
         Me.Controls.Add(Me.SuchenTextBox)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.Label8)
         Me.Controls.Add(Me.Panel1)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -337,6 +361,9 @@ Partial Class Saldenliste_Anzeige
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents PrintDocument1 As System.Drawing.Printing.PrintDocument
     Friend WithEvents PageSetupDialog1 As System.Windows.Forms.PageSetupDialog
     Friend WithEvents PrintDialog1 As System.Windows.Forms.PrintDialog

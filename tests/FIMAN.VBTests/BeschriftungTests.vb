@@ -194,9 +194,10 @@ Public Class BuchhaltungsmaskenBeschriftetTests
             Maengel.AddRange(Beschriftung.Maengel(.Journal_Anzeige))
             FIBU_Modul.Kassenbuch_aufrufen()
             Maengel.AddRange(Beschriftung.Maengel(.Kassenbuch_Anzeige))
+            FIBU_Modul.SaldenListe_aufrufen()
+            Maengel.AddRange(Beschriftung.Maengel(.Saldenliste_Anzeige))
             FIBU_Global.Kontenvergleich_aufrufen()
-            ' Its search box has no label beside it in its panel (nor have Saldenliste's boxes): left open.
-            Maengel.AddRange(Beschriftung.Maengel(.Kontenvergleich).Where(Function(Fund) Fund <> "PanForm.SuchenTextBox: no caption"))
+            Maengel.AddRange(Beschriftung.Maengel(.Kontenvergleich))
             Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
             Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
             For Each Ansicht In {"BtnEinkommenssteuer_Click", "BtnLohnsteuer_Click"}
