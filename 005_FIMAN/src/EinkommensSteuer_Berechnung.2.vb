@@ -134,7 +134,7 @@ Partial Public Class EinkommensSteuer_Berechnung
     ''' <summary>
     ''' The ribbon buttons each show their calculator panel and hide the others.
     ''' </summary>
-    Private Sub Panel_anzeigen(LPan_Anzeige As Panel)
+    Friend Sub Panel_anzeigen(LPan_Anzeige As Panel)
         For Each LPan As Panel In {PanLohnsteuer, PanZinseszinsrechnung, PanEffektivzins, PanAnnuitaetenDarlehen, PanZinseszinsrechnungMonatl,
                                    PanEinkommenssteuerSplitting, PanVermietungVerpachtung, PanKFZNutzung, PanInfo}
             LPan.Visible = LPan Is LPan_Anzeige
@@ -208,10 +208,9 @@ Partial Public Class EinkommensSteuer_Berechnung
         MInt_KV_Art = If(sender Is sevOption11, 1, 0)
     End Sub
 
-    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's; the introduction shows alone until a calculator is chosen.</summary>
+    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's.</summary>
     Private Sub EinkommensSteuer_Berechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         EinkommensSteuer_Jahre(CboJahreEinkommensSteuer)
-        Panel_anzeigen(PanInfo)
     End Sub
 
     ''' <summary>
