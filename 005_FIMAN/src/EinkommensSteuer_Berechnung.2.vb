@@ -134,7 +134,7 @@ Partial Public Class EinkommensSteuer_Berechnung
     ''' <summary>
     ''' The ribbon buttons each show their calculator panel and hide the others.
     ''' </summary>
-    Private Sub Panel_anzeigen(LPan_Anzeige As Panel)
+    Friend Sub Panel_anzeigen(LPan_Anzeige As Panel)
         For Each LPan As Panel In {PanLohnsteuer, PanZinseszinsrechnung, PanEffektivzins, PanAnnuitaetenDarlehen, PanZinseszinsrechnungMonatl,
                                    PanEinkommenssteuerSplitting, PanVermietungVerpachtung, PanKFZNutzung, PanInfo}
             LPan.Visible = LPan Is LPan_Anzeige
