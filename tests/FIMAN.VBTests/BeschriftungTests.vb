@@ -229,7 +229,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         End With
 
         Programmfenster.Schliessen()
-        Assert.Equal("", String.Join(vbLf, Maengel))
+        Assert.True(Maengel.Count = 0, String.Join(vbLf, Maengel))
     End Sub
 End Class
 
@@ -297,6 +297,7 @@ Public Class BankingmaskenBeschriftetTests
         Entwicklung.roCommand2.PerformClick()
         Entwicklung.btnWertentwicklungDatum.PerformClick()
         Maengel.AddRange(Beschriftung.Maengel(Entwicklung))
+        Entwicklung.Close() : Export.Close() : FIMAN.My.MyProject.Forms.Aktien_Depot.Close()
         Lizenz_Modul.GBoo_Lizenz_Börse = False
 
         ' Kursverwaltung, Depotverwaltung, Einstellungen der Börse, Kursvergleich
@@ -333,6 +334,6 @@ Public Class BankingmaskenBeschriftetTests
         Lizenz_Modul.Lizenz_Laden()
 
         Programmfenster.Schliessen()
-        Assert.Equal("", String.Join(vbLf, Maengel))
+        Assert.True(Maengel.Count = 0, String.Join(vbLf, Maengel))
     End Sub
 End Class
