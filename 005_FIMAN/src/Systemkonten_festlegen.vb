@@ -5,8 +5,9 @@ Partial Public Class Systemkonten_festlegen
         Me.Opacity = FIMANFarben.Opacity_auslesen
         FIMANFarben.HintergrundAnpassungForm(Me, FormArt.FreieForm)
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.FreieForm)
-        ' This replaces the red set for Label1 in the designer.
-        Me.Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Hervorheben
+        ' This replaces the red set for Label1 in the designer, in the colour the scheme pairs with
+        ' this window type's white background (the highlight colour, khaki, is faint on white).
+        Me.Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.FreieForm)
 
         FIMANFarben.ButtonAnpassung(btnAbbrechen, FormArt.FreieForm, True)
         FIMANFarben.ButtonAnpassung(btnOK, FormArt.FreieForm, True)

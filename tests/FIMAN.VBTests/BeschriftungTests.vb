@@ -93,6 +93,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
 
     Public Sub New(M As TestMandant)
         Me.M = M
+        FIMANFarben.XPFarbe_laden()                            ' the colour scheme, as the program's start loads it
         Programmfenster.Zeigen()
     End Sub
 
@@ -113,9 +114,20 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         Profil.btnWeiter.PerformClick()
         Maengel.AddRange(Beschriftung.Maengel(Profil))
         Profil.Close()
-        ' Mandanten Auswahl in its Profi view: the client, then the year
+        ' Mandanten Auswahl in its Einsteiger view, as a new user meets it: the tiles, Fortsetzen's client list
+        ' with the client picked, then the year
         Dim Auswahl = F.Mandanten_Auswahl
         Auswahl.Show()
+        Klick(Auswahl, "CheckBox5_Click")
+        Maengel.AddRange(Beschriftung.Maengel(Auswahl))
+        Klick(Auswahl, "CommandLink2_Click")
+        Auswahl.LvBenutzer.Items(1).Selected = True                ' the test client, in slot 1
+        Klick(Auswahl, "LvBenutzer_Click")
+        Maengel.AddRange(Beschriftung.Maengel(Auswahl))
+        FIMANParameter.GBoo_Menues_anzeigen_FIBU = True
+        Auswahl.btnWeiter.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(Auswahl))
+        ' Mandanten Auswahl in its Profi view: the client, then the year
         Klick(Auswahl, "CheckBox10_Click")
         Maengel.AddRange(Beschriftung.Maengel(Auswahl))
         FIMANParameter.GBoo_Menues_anzeigen_FIBU = True

@@ -55,28 +55,29 @@ Partial Public Class Mandanten_Auswahl
         Call FIMANFarben.ButtonAnpassung(Button8, FormArt.Standard, False)
         Call FIMANFarben.ButtonAnpassung(btnWeiter, FormArt.Standard, True)
         Call FIMANFarben.ButtonAnpassung(btnServer, FormArt.Standard, True)
-        ' These labels take the caption colour individually. They are set after the form-wide font
-        ' pass, so these values are the ones that remain unless something later changes them.
-        Label5.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        CbBenutzerAssistentFortgeschrittene.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        Label12.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        lblBenutzername.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        Label7.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        lblPfad.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        Label17.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        lblAnmerkungen.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        LbLAktivitaetenInfo.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        Label22.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
-        Label21.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
+        ' These labels take the colour the scheme pairs with this window type's background
+        ' (Tablet_Backcolor(Standard), white), not the caption colour of the dark assistant
+        ' windows, which is white. They are set after the form-wide font pass, so these values are
+        ' the ones that remain unless something later changes them.
+        Label5.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        CbBenutzerAssistentFortgeschrittene.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        Label12.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        lblBenutzername.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        Label7.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        lblPfad.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        Label17.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        lblAnmerkungen.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        LbLAktivitaetenInfo.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        Label22.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+        Label21.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
-        ' Label1 is the only label here that gets the highlight colour instead of the caption
-        ' colour.
-        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Hervorheben()
+        ' Label1, the client list's heading, too: the highlight colour (khaki) is faint on white.
+        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
         ' The year field is coloured directly rather than through a helper, so its back and fore
         ' colours must be kept in step with the list helpers by hand.
         Me.nudJahr.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.Standard)
-        Me.nudJahr.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
+        Me.nudJahr.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
         Call FIMANFarben.ListBoxAnpassung(LbBuchungsjahre, False, FormArt.Standard, BorderStyle.None, FormName.Standard)
         Call FIMANFarben.ListViewAnpassung(LvBenutzer, False, FormArt.Standard, False, False, FormName.Standard)
