@@ -134,7 +134,7 @@ Partial Public Class EinkommensSteuer_Berechnung
     ''' <summary>
     ''' The ribbon buttons each show their calculator panel and hide the others.
     ''' </summary>
-    Friend Sub Panel_anzeigen(LPan_Anzeige As Panel)
+    Private Sub Panel_anzeigen(LPan_Anzeige As Panel)
         For Each LPan As Panel In {PanLohnsteuer, PanZinseszinsrechnung, PanEffektivzins, PanAnnuitaetenDarlehen, PanZinseszinsrechnungMonatl,
                                    PanEinkommenssteuerSplitting, PanVermietungVerpachtung, PanKFZNutzung, PanInfo}
             LPan.Visible = LPan Is LPan_Anzeige
@@ -208,9 +208,13 @@ Partial Public Class EinkommensSteuer_Berechnung
         MInt_KV_Art = If(sender Is sevOption11, 1, 0)
     End Sub
 
-    ''' <summary>The income tax page's year box offers the years with a tariff, as the Vermietung page's.</summary>
+    ''' <summary>
+    ''' The income tax page's year box offers the years with a tariff, as the Vermietung page's.
+    ''' The calculators' panels lie on top of each other: the introduction shows alone until one is chosen.
+    ''' </summary>
     Private Sub EinkommensSteuer_Berechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         EinkommensSteuer_Jahre(CboJahreEinkommensSteuer)
+        Panel_anzeigen(PanInfo)
     End Sub
 
     ''' <summary>

@@ -1180,7 +1180,6 @@ Module Steuern_Modul
 #Region "Programmteil Berechnung"
     Public Sub EinkommensSteuerBerechnung_aufrufen()
         EinkommensSteuer_Berechnung.Show()
-        EinkommensSteuer_Berechnung.Panel_anzeigen(EinkommensSteuer_Berechnung.PanInfo)     ' the introduction alone until a calculator is chosen
         Vordergrund(EinkommensSteuer_Berechnung, HelperModul.VordergrundArt.BringToFront)       ' Anzeige im Vordergrund
         Hauptmenue_MDIForm_Refresh()
     End Sub

@@ -13,22 +13,27 @@ Public Class EinkommensSteuerTests
             Formular.Show()
             Dim Feld = Function(Name As String) Formular.Controls.Find(Name, True)(0)
             ' KFZ-Nutzung: 1 % of 40,000 plus 0.03 % per km for 10 km
+            Klick(Formular, "BtnKFZNutzung_Click")
             Feld("Text35").Text = "40000" : Feld("Text34").Text = "10"
             CType(Feld("Command1"), Button).PerformClick()
             Assert.Equal(Format(520.0, "#,##0.00"), Feld("Label73").Text)
             ' Zinseszins: 1,000 at 5 % for 2 years
+            Klick(Formular, "BtnZinseszins_Click")
             Feld("Text2").Text = "1000" : Feld("Text3").Text = "5" : Feld("Text4").Text = "2"
             CType(Feld("SSCommand1"), Button).PerformClick()
             Assert.Equal(Format(1102.5, "#,##0.00"), Feld("Text5").Text)
             ' Effektivzins: 6 % nominal credited monthly is 6.17 % a year without costs
+            Klick(Formular, "BtnEffektivzins_Click")
             Feld("Text29").Text = "10000" : Feld("Text30").Text = "6" : Feld("Text31").Text = "12"
             CType(Feld("SSCommand5"), Button).PerformClick()
             Assert.Equal(Format(6.17, "#,##0.00"), Feld("Label65").Text)
             ' Annuitäten: typing the interest recomputes the annuity of 100,000 at 3 % + 2 %
+            Klick(Formular, "BtnAnnuitaeten_Click")
             Feld("Text26").Text = "100000" : Feld("Text25").Text = "2" : Feld("Text23").Text = "3"
             Assert.Equal(Format(5000.0, "#,##0.00"), Feld("Text27").Text)
             Assert.Equal(Format(98000.0, "#,##0.00"), CType(Feld("List2"), ListView).Items(0).SubItems(4).Text)
             ' Lohnsteuer: class 1, 36,000 a year (no pay period chosen) pays wage tax
+            Klick(Formular, "BtnLohnsteuer_Click")
             Feld("Text13").Text = "36000"
             CType(Feld("BtnBerechnen"), Button).PerformClick()
             Assert.True(CDbl(Feld("Label37").Text) > 0)
