@@ -155,17 +155,22 @@ Public Class BankingJobTests
         HBCINet.BAC.ReleaseDialog()
     End Sub
 
-    ' The transfer database ("datenbank" on the banking tab) opens on the client's SQL Server
-    ' Compact database and keeps a template entered on it.
-    <Fact>
-    Public Sub Ueberweisungs_Datenbank_oeffnet_und_behaelt_eine_Vorlage()
+    ''' <summary>The transfer database as "datenbank" on the banking tab opens it, behind the banking licence.</summary>
+    Private Shared Function Datenbank_oeffnen() As FENROLOR.Überweisungs_Datenbank
         Lizenz_Modul.GBoo_Lizenz_Banking = True
         Try
             Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(New ListView)
         Finally
             Lizenz_Modul.GBoo_Lizenz_Banking = False
         End Try
-        Dim F = FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
+        Return FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
+    End Function
+
+    ' The transfer database ("datenbank" on the banking tab) opens on the client's SQL Server
+    ' Compact database and keeps a template entered on it.
+    <Fact>
+    Public Sub Ueberweisungs_Datenbank_oeffnet_und_behaelt_eine_Vorlage()
+        Dim F = Datenbank_oeffnen()
         Assert.True(F.Visible)
         Assert.NotEqual(F.trvUeberweisungen.BackColor, F.trvUeberweisungen.ForeColor)   ' its nodes readable
         F.txtEmpfaengerName.Text = "Vermieter"
@@ -184,13 +189,7 @@ Public Class BankingJobTests
     ' the transfer with it.
     <Fact>
     Public Sub Ueberweisungs_Datenbank_aendern_und_durchfuehren_behalten_den_Betrag()
-        Lizenz_Modul.GBoo_Lizenz_Banking = True
-        Try
-            Ueberweisungs_Modul.Überweisung_Datenbank_aufrufen(New ListView)
-        Finally
-            Lizenz_Modul.GBoo_Lizenz_Banking = False
-        End Try
-        Dim F = FIMAN.My.MyProject.Forms.Überweisungs_Datenbank
+        Dim F = Datenbank_oeffnen()
         F.txtEmpfaengerName.Text = "Stadtwerke"
         F.txtBetrag.Text = "95,50"
         F.txtVerwendungszweck1.Text = "Strom"

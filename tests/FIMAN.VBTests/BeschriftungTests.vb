@@ -15,6 +15,18 @@ Public Module Beschriftung
         Return Liste
     End Function
 
+    ''' <summary>Maengel of Formular with each of its pages shown alone in turn, as a wizard's Weiter buttons show them.</summary>
+    Public Function MaengelSeitenweise(Formular As Control, Seiten As Control()) As List(Of String)
+        Dim Liste As New List(Of String)
+        For Each Seite In Seiten
+            For Each P In Seiten
+                P.Visible = P Is Seite
+            Next
+            Pruefen(Formular, Liste)
+        Next
+        Return Liste
+    End Function
+
     Private Function Lesbar(Text As String) As Boolean
         Return Text IsNot Nothing AndAlso Text.Trim() <> "" AndAlso Not Steuerelementname.IsMatch(Text.Trim())
     End Function
@@ -137,13 +149,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         ' the client assistant, each page in turn
         Dim Assistent As New Mandanten_anlegen_Assistent
         Assistent.Show()
-        Dim Schritte = {Assistent.PanAssistentStart, Assistent.PanBenutzerFestlegen, Assistent.PanPfad, Assistent.PanBenutzerInformationen, Assistent.PanBuchungsjahr, Assistent.PanAnlegenFertig}
-        For Each Schritt In Schritte
-            For Each P In Schritte
-                P.Visible = P Is Schritt
-            Next
-            Maengel.AddRange(Beschriftung.Maengel(Assistent))
-        Next
+        Maengel.AddRange(Beschriftung.MaengelSeitenweise(Assistent, {Assistent.PanAssistentStart, Assistent.PanBenutzerFestlegen, Assistent.PanPfad, Assistent.PanBenutzerInformationen, Assistent.PanBuchungsjahr, Assistent.PanAnlegenFertig}))
         Assistent.Close()
         ' Zugriffsberechtigungen: a new user
         Dim Zugriffe = F.Zugriffsberechtigungen_festlegen2
@@ -167,13 +173,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
         Dim Konto = F.Neues_Konto_Ass
         ' each page of the assistant in turn, in the order its Weiter buttons show them
-        Dim Seiten = {Konto.Picture1, Konto.Picture2, Konto.Picture3, Konto.Picture9, Konto.Picture5, Konto.Picture7, Konto.Picture8, Konto.Picture6, Konto.Picture4}
-        For Each Seite In Seiten
-            For Each P In Seiten
-                P.Visible = P Is Seite
-            Next
-            Maengel.AddRange(Beschriftung.Maengel(Konto))
-        Next
+        Maengel.AddRange(Beschriftung.MaengelSeitenweise(Konto, {Konto.Picture1, Konto.Picture2, Konto.Picture3, Konto.Picture9, Konto.Picture5, Konto.Picture7, Konto.Picture8, Konto.Picture6, Konto.Picture4}))
         Konto.Close()
         ' Mandanten Auswahl and its assistant leave no client loaded: the test client again
         FIMANDatenbank.GSQLServer = M.Server : FIMANMandant.GMandant = M.Mandant : FIMANMandant.GStr_Mandant_Name = M.Mandant.Name

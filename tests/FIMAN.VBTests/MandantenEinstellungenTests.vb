@@ -49,14 +49,20 @@ Public Class MandantenEinstellungenTests
         Assert.Equal(Helper.QualifyPath(Ordner), A.TxtPfad.Text)
     End Sub
 
+    ''' <summary>The eight client slots in a new folder: Anzahl named "Mandant0" …, the rest empty; each slot's folder holds a database file.</summary>
+    Private Shared Function Mandanten_mit_Ordnern(Anzahl As Integer) As String
+        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        For i = 0 To 7
+            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < Anzahl, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
+            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
+        Next
+        Return Pfad
+    End Function
+
     ' Löschen takes the client off the list; with its files ("Ja") its folder goes too, without ("Nein") it stays.
     <Fact>
     Public Sub Mandant_loeschen_mit_und_ohne_Dateien()
-        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
-        For i = 0 To 7
-            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 3, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
-            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
-        Next
+        Dim Pfad = Mandanten_mit_Ordnern(3)
         Dim A = F.Mandanten_Auswahl
         A.Show()
         For Each Antwort In {DialogResult.Yes, DialogResult.No}
@@ -80,11 +86,7 @@ Public Class MandantenEinstellungenTests
     ' questions; a client picked there goes with its folder, the other stays.
     <Fact>
     Public Sub Einsteiger_Loeschen_leere_Zeile_loescht_keinen_Mandanten()
-        Dim Pfad = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
-        For i = 0 To 7
-            FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 2, "Mandant" & i, ""), .MANDANTEN_PFAD = Pfad, .MANDANTEN_ZUSATZINFO = ""}, i)
-            File.WriteAllText(Directory.CreateDirectory(Pfad & "Mandant" & i).FullName & "/FIMAN.SDF", "")
-        Next
+        Dim Pfad = Mandanten_mit_Ordnern(2)
         Dim A = F.Mandanten_Auswahl
         A.Show()
         Klick(A, "CommandLink2_Click")
