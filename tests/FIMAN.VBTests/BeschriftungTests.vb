@@ -3,10 +3,12 @@ Imports FIMAN
 
 ' What a new user reads on a screen: each box to fill has a caption beside it (left of it in its row, above
 ' it in its column, or its group's caption when the group holds only it), each button and choice a text
-' that says what it does, and no text in the colour of its background.
+' that says what it does, each figure a caption, each list column a heading, and no text too faint on its background or cut.
 Public Module Beschriftung
     ' Texts made from the controls' names: "Option", "Command 1", "Check 1", "Label 3 a", "Schaltfläche 2" …
-    Private ReadOnly Steuerelementname As New Regex("^(SS |Sev )?(Label|Bezeichnung|Option|Command|Check|Schaltfläche|Image|Spalte|Text|Combo|Frame|Gruppe|Pag)( ?\d+)?( ?[a-z]x?)?$")
+    Private ReadOnly Steuerelementname As New Regex("^(SS |Sev )?(Label|Bezeichnung|Option|Command|Check|Schaltfläche|Image|Spalte|Column( ?Header)?|Text|Combo|Frame|Gruppe|Pag|Seite|Titel)( ?\d+)?( ?[a-z]x?)?$")
+    ' A figure shown to the user ("0,00", "35,50 %", "1.200,00 EUR"): it needs a caption as a box does, and is none.
+    Private ReadOnly Zahl As New Regex("^-?[\d.]*\d(,\d+)? ?(%|€|EUR)?$")
 
     ''' <summary>What a user can't read on the visible part of Wurzel (each tab page is shown in turn): "" each.</summary>
     Public Function Maengel(Wurzel As Control) As List(Of String)
@@ -27,8 +29,47 @@ Public Module Beschriftung
         Return Liste
     End Function
 
-    Private Function Lesbar(Text As String) As Boolean
-        Return Text IsNot Nothing AndAlso Text.Trim() <> "" AndAlso Not Steuerelementname.IsMatch(Text.Trim())
+    Private Function Lesbar(Text As String, Optional C As Control = Nothing) As Boolean
+        Return Text IsNot Nothing AndAlso Text.Trim() <> "" AndAlso Not Steuerelementname.IsMatch(Text.Trim()) AndAlso Not (C IsNot Nothing AndAlso Namenstext(C.Name) = Text.Trim())
+    End Function
+
+    ' The text a designer makes from a control's name of two words or more: "MwStKennung_0" -> "Mw St Kennung 0".
+    Private Function Namenstext(Name As String) As String
+        Dim Woerter = Regex.Replace(Regex.Replace(Name, "([a-zäöü])([A-ZÄÖÜ\d])|(\d)([A-Za-z])", "$1$3 $2$4"), "_+", " ").Trim()
+        Return If(Woerter.Contains(" "), Woerter, Nothing)
+    End Function
+
+    ' WCAG's contrast ratio of two colours: 1 (same) to 21 (black on white); under 3 a text is too faint to read.
+    Private Function Kontrast(A As Color, B As Color) As Double
+        Dim Helligkeit = Function(F As Color) {F.R, F.G, F.B}.Select(Function(K) If(K / 255.0 <= 0.03928, K / 255.0 / 12.92, ((K / 255.0 + 0.055) / 1.055) ^ 2.4)).Zip({0.2126, 0.7152, 0.0722}, Function(K, G) K * G).Sum()
+        Dim H1 = Helligkeit(A), H2 = Helligkeit(B)
+        Return (Math.Max(H1, H2) + 0.05) / (Math.Min(H1, H2) + 0.05)
+    End Function
+
+    ' A text wider or higher than the control that shows it is cut.
+    Private Function Abgeschnitten(C As Control) As Boolean
+        If TypeOf C Is Label AndAlso CType(C, Label).AutoSize OrElse TypeOf C Is ButtonBase AndAlso (CType(C, ButtonBase).Image IsNot Nothing OrElse C.AutoSize) Then Return False
+        Dim Platz = C.ClientSize.Width - C.Padding.Horizontal - If(TypeOf C Is CheckBox OrElse TypeOf C Is RadioButton, 18, If(TypeOf C Is ButtonBase, 6, 0))
+        If Platz <= 0 OrElse C.Text.Trim() = "" Then Return False
+        Dim Noetig = TextRenderer.MeasureText(C.Text.Trim(), C.Font, New Size(Platz, Integer.MaxValue), TextFormatFlags.WordBreak)
+        Return Noetig.Width > Platz + 4 OrElse Noetig.Height > C.ClientSize.Height + 4
+    End Function
+
+    ' A control that shows its text in ForeColor on BackColor: labels, buttons, boxes and lists.
+    Private Function Beschrieben(C As Control) As Boolean
+        Return (TypeOf C Is Label OrElse TypeOf C Is ButtonBase) AndAlso C.Text <> "" OrElse TypeOf C Is TextBoxBase OrElse TypeOf C Is ComboBox OrElse TypeOf C Is ListBox OrElse TypeOf C Is ListView
+    End Function
+
+    ' A figure in a label or a read-only box.
+    Private Function Anzeige(C As Control) As Boolean
+        Return (TypeOf C Is Label OrElse TypeOf C Is TextBoxBase AndAlso Not Eingabe(C)) AndAlso Zahl.IsMatch(C.Text.Trim())
+    End Function
+
+    ' Column headings that name the column's control, not what the code fills in.
+    Private Function Spaltenkoepfe(C As Control) As IEnumerable(Of String)
+        If TypeOf C Is ListView AndAlso CType(C, ListView).View = View.Details AndAlso CType(C, ListView).HeaderStyle <> ColumnHeaderStyle.None Then Return CType(C, ListView).Columns.Cast(Of ColumnHeader).Where(Function(S) S.Width > 0).Select(Function(S) S.Text)
+        If TypeOf C Is DataGridView AndAlso CType(C, DataGridView).ColumnHeadersVisible Then Return CType(C, DataGridView).Columns.Cast(Of DataGridViewColumn).Where(Function(S) S.Visible).Select(Function(S) S.HeaderText)
+        Return {}
     End Function
 
     Private Function Sichtbar(C As Control) As Boolean
@@ -54,7 +95,7 @@ Public Module Beschriftung
     End Function
 
     Private Function Beschriftet(C As Control) As Boolean
-        Dim Beschriftungen = C.Parent.Controls.OfType(Of Label).Where(Function(L) Sichtbar(L) AndAlso Lesbar(L.Text)).ToList()
+        Dim Beschriftungen = C.Parent.Controls.OfType(Of Label).Where(Function(L) L IsNot C AndAlso Sichtbar(L) AndAlso Lesbar(L.Text, L) AndAlso Not Zahl.IsMatch(L.Text.Trim())).ToList()
         ' left of it in its row, nothing between
         If Beschriftungen.Any(Function(L) L.Top < C.Bottom AndAlso L.Bottom > C.Top AndAlso L.Right <= C.Left + 2 AndAlso C.Left - L.Right <= 40 AndAlso
                                   Not Zwischen(C, L.Right, C.Left, Math.Max(L.Top, C.Top), Math.Min(L.Bottom, C.Bottom), L)) Then Return True
@@ -63,7 +104,7 @@ Public Module Beschriftung
         If Oben IsNot Nothing AndAlso (C.Top - Oben.Bottom <= 30 OrElse Not C.Parent.Controls.Cast(Of Control).Any(Function(X) Sichtbar(X) AndAlso Not Eingabe(X) AndAlso X IsNot Oben AndAlso
                                            X.Left < C.Right AndAlso X.Right > C.Left AndAlso X.Top >= Oben.Bottom AndAlso X.Bottom <= C.Top)) Then Return True
         ' the only box of a group with a caption
-        Return TypeOf C.Parent Is GroupBox AndAlso Lesbar(C.Parent.Text) AndAlso C.Parent.Controls.Cast(Of Control).Count(Function(X) Sichtbar(X) AndAlso Eingabe(X)) = 1
+        Return TypeOf C.Parent Is GroupBox AndAlso Lesbar(C.Parent.Text) AndAlso C.Parent.Controls.Cast(Of Control).Count(Function(X) Sichtbar(X) AndAlso (Eingabe(X) OrElse Anzeige(X))) = 1
     End Function
 
     Private Sub Pruefen(Behaelter As Control, Liste As List(Of String))
@@ -81,15 +122,20 @@ Public Module Beschriftung
             If Not Sichtbar(C) Then Continue For
             Dim Name = Behaelter.Name & "." & C.Name
             If Not Rollen AndAlso Not TypeOf Behaelter Is Form AndAlso (C.Right > Behaelter.ClientSize.Width + 2 OrElse C.Bottom > Behaelter.ClientSize.Height + 2) Then Liste.Add(Name & ": outside the visible part")
-            If (TypeOf C Is Label OrElse TypeOf C Is ButtonBase) AndAlso C.Text <> "" AndAlso C.ForeColor.ToArgb() = Hintergrund(C).ToArgb() Then Liste.Add(Name & ": text in its background's colour")
+            If Beschrieben(C) AndAlso Kontrast(C.ForeColor, Hintergrund(C)) < 3 Then Liste.Add(Name & ": text too faint on its background (" & Kontrast(C.ForeColor, Hintergrund(C)).ToString("0.0") & ":1)")
+            If (TypeOf C Is Label OrElse TypeOf C Is ButtonBase) AndAlso Abgeschnitten(C) Then Liste.Add(Name & ": text """ & C.Text & """ cut")
+            For Each Kopf In Spaltenkoepfe(C)
+                If Not Lesbar(Kopf) Then Liste.Add(Name & ": column heading """ & Kopf & """")
+            Next
+            If Anzeige(C) AndAlso Not Beschriftet(C) Then Liste.Add(Name & ": figure """ & C.Text & """ without caption")
             If Eingabe(C) Then
                 If C.Height < 10 Then Liste.Add(Name & ": " & C.Height & " px high")
                 If Not Beschriftet(C) Then Liste.Add(Name & ": no caption")
                 ' a control in front of it covers it
                 If Behaelter.Controls.Cast(Of Control).Any(Function(X) Sichtbar(X) AndAlso Behaelter.Controls.GetChildIndex(X) < Behaelter.Controls.GetChildIndex(C) AndAlso X.Bounds.IntersectsWith(C.Bounds)) Then Liste.Add(Name & ": covered")
-            ElseIf TypeOf C Is ButtonBase AndAlso Not Lesbar(C.Text) AndAlso C.Enabled AndAlso (C.Text <> "" OrElse (CType(C, ButtonBase).Image Is Nothing AndAlso C.BackgroundImage Is Nothing)) Then
+            ElseIf TypeOf C Is ButtonBase AndAlso Not Lesbar(C.Text, C) AndAlso C.Enabled AndAlso (C.Text <> "" OrElse (CType(C, ButtonBase).Image Is Nothing AndAlso C.BackgroundImage Is Nothing)) Then
                 Liste.Add(Name & ": reads """ & C.Text & """")
-            ElseIf TypeOf C Is Label AndAlso C.Text <> "" AndAlso Not Lesbar(C.Text) Then
+            ElseIf TypeOf C Is Label AndAlso C.Text <> "" AndAlso Not Lesbar(C.Text, C) AndAlso Not Zahl.IsMatch(C.Text.Trim()) Then
                 Liste.Add(Name & ": reads """ & C.Text & """")
             End If
             If C.HasChildren AndAlso Not Eingabe(C) AndAlso Not TypeOf C Is UserControl Then Pruefen(C, Liste)
