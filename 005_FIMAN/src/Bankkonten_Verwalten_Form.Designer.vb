@@ -35,7 +35,7 @@ Partial Class Bankkonten_Verwalten_Form
         Me.LvBanken.Name = "LvBanken"
         Me.LvBanken.Size = New System.Drawing.Size(760, 250)
         Me.LvBanken.View = System.Windows.Forms.View.Details
-        Me.LvBanken.Columns.Add("Bezeichnung", 160)
+        Me.LvBanken.Columns.Add("Kontobezeichnung", 160)
         Me.LvBanken.Columns.Add("Bank", 160)
         Me.LvBanken.Columns.Add("BLZ", 80)
         Me.LvBanken.Columns.Add("Konto", 100)
@@ -47,15 +47,15 @@ Partial Class Bankkonten_Verwalten_Form
         'Eingabefelder, je mit Beschriftung links
         '
         Dim LTxt_Felder() As System.Windows.Forms.TextBox = {Me.txtBezeichnung, Me.txtBank, Me.txtBLZ, Me.txtKonto, Me.txtIBAN, Me.txtBIC, Me.txtNummer}
-        Dim LStr_Texte() As String = {"Bezeichnung", "Bank", "BLZ", "Konto", "IBAN", "BIC", "Sachkonto"}
+        Dim LStr_Texte() As String = {"Kontobezeichnung", "Bank", "BLZ", "Konto", "IBAN", "BIC", "Sachkonto"}
         For i As Integer = 0 To LTxt_Felder.Length - 1
             Dim LLbl As New System.Windows.Forms.Label()
             LLbl.Text = LStr_Texte(i)
             LLbl.Location = New System.Drawing.Point(12, 275 + i * 28)
-            LLbl.Size = New System.Drawing.Size(110, 20)
+            LLbl.Size = New System.Drawing.Size(126, 20)
             Me.Controls.Add(LLbl)
             LTxt_Felder(i).Name = "txt" & LStr_Texte(i)
-            LTxt_Felder(i).Location = New System.Drawing.Point(130, 272 + i * 28)
+            LTxt_Felder(i).Location = New System.Drawing.Point(140, 272 + i * 28)
             LTxt_Felder(i).Size = New System.Drawing.Size(300, 20)
             Me.Controls.Add(LTxt_Felder(i))
         Next

@@ -43,6 +43,7 @@ Partial Class Mail_Versand
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
+        Me.LblSMTPPort = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.ChkSSL = New System.Windows.Forms.CheckBox()
         Me.TxtSMTPPort = New System.Windows.Forms.TextBox()
@@ -81,21 +82,21 @@ Partial Class Mail_Versand
         '
         'Label4
         '
-        Me.Label4.AutoSize = True
+        Me.Label4.AutoSize = False
         Me.Label4.Location = New System.Drawing.Point(9, 192)
         Me.Label4.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label4.Name = "Label4"
-        Me.Label4.Size = New System.Drawing.Size(58, 20)
+        Me.Label4.Size = New System.Drawing.Size(165, 20)
         Me.Label4.TabIndex = 3
         Me.Label4.Text = "Betreff"
         '
         'Label5
         '
-        Me.Label5.AutoSize = True
+        Me.Label5.AutoSize = False
         Me.Label5.Location = New System.Drawing.Point(9, 242)
         Me.Label5.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label5.Name = "Label5"
-        Me.Label5.Size = New System.Drawing.Size(49, 20)
+        Me.Label5.Size = New System.Drawing.Size(165, 20)
         Me.Label5.TabIndex = 4
         Me.Label5.Text = "Inhalt"
         '
@@ -144,7 +145,7 @@ Partial Class Mail_Versand
         Me.TxtSMTPServer.Location = New System.Drawing.Point(184, 143)
         Me.TxtSMTPServer.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TxtSMTPServer.Name = "TxtSMTPServer"
-        Me.TxtSMTPServer.Size = New System.Drawing.Size(468, 35)
+        Me.TxtSMTPServer.Size = New System.Drawing.Size(420, 35)
         Me.TxtSMTPServer.TabIndex = 8
         '
         'TxtBetreff
@@ -210,7 +211,7 @@ Partial Class Mail_Versand
         Me.BtnMail.Image = My.Resources.Resources.btnMail48
         Me.BtnMail.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.BtnMail.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.BtnMail.Location = New System.Drawing.Point(616, 668)
+        Me.BtnMail.Location = New System.Drawing.Point(520, 668)
         Me.BtnMail.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnMail.Name = "BtnMail"
         Me.BtnMail.Size = New System.Drawing.Size(184, 74)
@@ -226,10 +227,12 @@ Partial Class Mail_Versand
         Me.BtnAbbrechen.ForeColor = System.Drawing.Color.White
         Me.BtnAbbrechen.Image = My.Resources.Resources.btnAbbrechen48
         Me.BtnAbbrechen.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.BtnAbbrechen.Location = New System.Drawing.Point(810, 668)
+        Me.BtnAbbrechen.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.BtnAbbrechen.Location = New System.Drawing.Point(712, 668)
         Me.BtnAbbrechen.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnAbbrechen.Name = "BtnAbbrechen"
-        Me.BtnAbbrechen.Size = New System.Drawing.Size(60, 74)
+        Me.BtnAbbrechen.Size = New System.Drawing.Size(156, 74)
+        Me.BtnAbbrechen.Text = "Abbrechen"
         Me.BtnAbbrechen.TabIndex = 23
         Me.BtnAbbrechen.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.BtnAbbrechen.UseVisualStyleBackColor = False
@@ -303,6 +306,7 @@ Partial Class Mail_Versand
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
         Me.Panel1.Controls.Add(Me.ChkSSL)
         Me.Panel1.Controls.Add(Me.TxtSMTPPort)
+        Me.Panel1.Controls.Add(Me.LblSMTPPort)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.Label9)
         Me.Panel1.Controls.Add(Me.Label2)
@@ -329,6 +333,14 @@ Partial Class Mail_Versand
         Me.Panel1.Name = "Panel1"
         Me.Panel1.Size = New System.Drawing.Size(888, 759)
         Me.Panel1.TabIndex = 30
+        '
+        'LblSMTPPort
+        '
+        Me.LblSMTPPort.AutoSize = True
+        Me.LblSMTPPort.Location = New System.Drawing.Point(628, 148)
+        Me.LblSMTPPort.Name = "LblSMTPPort"
+        Me.LblSMTPPort.Size = New System.Drawing.Size(38, 20)
+        Me.LblSMTPPort.Text = "Port"
         '
         'ChkSSL
         '
@@ -395,5 +407,6 @@ Partial Class Mail_Versand
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents TxtSMTPPort As System.Windows.Forms.TextBox
+    Friend WithEvents LblSMTPPort As System.Windows.Forms.Label
     Friend WithEvents ChkSSL As System.Windows.Forms.CheckBox
 End Class

@@ -52,6 +52,7 @@ Partial Class Überweisungs_Datenbank_Assistent
         'txtModulName
         '
         resources.ApplyResources(Me.txtModulName, "txtModulName")
+        Me.txtModulName.ReadOnly = True
         Me.txtModulName.Name = "txtModulName"
         '
         'plnMenue

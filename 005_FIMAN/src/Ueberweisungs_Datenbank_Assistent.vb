@@ -17,6 +17,10 @@ Public Class Überweisungs_Datenbank_Assistent
         '______________________________________ Label
         Me.lblInfo.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
         Me.lblTitel.ForeColor = FIMANFarben.Tablet_ForeColor_Beschriftung()
+        ' The check box and the two links stand on the window's own background.
+        FIMANFarben.LabelAnpassung(Me.CHKAssistentUnterdruecken, FormArt.Standard)
+        FIMANFarben.LinkLabelAnpassung(Me.lilAufgabe, FormArt.Standard)
+        FIMANFarben.LinkLabelAnpassung(Me.lilHilfe, FormArt.Standard)
 
         '____________________________________________________________________ Button
         FIMANFarben.ButtonAnpassung(Me.btnModulVerwenden, FormArt.Standard, True)

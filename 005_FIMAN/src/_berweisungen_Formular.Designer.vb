@@ -70,4 +70,8 @@ Partial Class Überweisungen_Formular
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents cboAuftraggeber_BIC As System.Windows.Forms.ComboBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
+    ' Captions: Summe Haben on Kontoauszug, the statement boxes on letzter Auszug and Depotauszug
+    Friend WithEvents lblSummeHaben As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugText As System.Windows.Forms.Label
+    Friend WithEvents lblDepotauszugText As System.Windows.Forms.Label
 End Class

@@ -210,7 +210,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// This content colour is also used by StatusleisteAnpassung for the status bar text.
+        /// This content colour is also used by StatusleisteAnpassung for the status bar text of
+        /// Assistent windows.
         /// </summary>
         public static Color Tablet_ForeColor_Inhalt()
         {
@@ -1577,10 +1578,11 @@ namespace FIMAN
         {
             try
             {
-                // The status bar text uses the content colour (Tablet_ForeColor_Inhalt) on the
-                // window background.
+                // The status bar takes the window background. On an Assistent window (the scheme's
+                // colour) its text has the content colour (Tablet_ForeColor_Inhalt); every other
+                // window is white, where it is black, as LabelAnpassung colours their labels.
                 Color LCol_statusStrip_Backcolor = FIMANFarben.Tablet_Backcolor(frm);
-                Color LCol_ForeColor = FIMANFarben.Tablet_ForeColor_Inhalt();
+                Color LCol_ForeColor = frm == FormArt.Assistent ? FIMANFarben.Tablet_ForeColor_Inhalt() : Color.Black;
                 statusStrip.BackColor = LCol_statusStrip_Backcolor;
                 tssInfo.BackColor = LCol_statusStrip_Backcolor;
                 tssInfo.ForeColor = LCol_ForeColor;

@@ -37,7 +37,8 @@ namespace BankingApplicationComponents
         {
             using (var form = new System.Windows.Forms.Form { Text = "Homebanking-Kontakte", ClientSize = new System.Drawing.Size(460, 300) })
             {
-                var list = new System.Windows.Forms.ListBox { Location = new System.Drawing.Point(10, 10), Size = new System.Drawing.Size(440, 240) };
+                var caption = new System.Windows.Forms.Label { Text = "Kontakte (Bankleitzahl / Benutzerkennung) und ihre Konten:", Location = new System.Drawing.Point(10, 8), Size = new System.Drawing.Size(440, 18) };
+                var list = new System.Windows.Forms.ListBox { Location = new System.Drawing.Point(10, 28), Size = new System.Drawing.Size(440, 222) };
                 var create = new System.Windows.Forms.Button { Text = "Neuer Kontakt", Location = new System.Drawing.Point(10, 262), Size = new System.Drawing.Size(120, 26) };
                 var close = new System.Windows.Forms.Button { Text = "Schließen", Location = new System.Drawing.Point(330, 262), Size = new System.Drawing.Size(120, 26), DialogResult = System.Windows.Forms.DialogResult.Cancel };
                 Action fill = () =>
@@ -53,7 +54,7 @@ namespace BankingApplicationComponents
                 };
                 create.Click += (sender, e) => { RunNewContactWizardEx(""); fill(); };
                 fill();
-                form.Controls.AddRange(new System.Windows.Forms.Control[] { list, create, close });
+                form.Controls.AddRange(new System.Windows.Forms.Control[] { caption, list, create, close });
                 form.CancelButton = close;
                 form.ShowDialog();
             }

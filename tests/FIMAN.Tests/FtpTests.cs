@@ -117,5 +117,21 @@ namespace FIMAN.Tests
             }
             Assert.DoesNotContain(name, ftp.GetDirectoryList(""));
         }
+
+        // The FTP program's status line ("Info", "Das Verzeichnis … wurde gespeichert.", its errors),
+        // coloured as both its windows colour it: readable on its background (contrast at least 3:1).
+        [Fact]
+        public void StatuszeileIstLesbar()
+        {
+            Func<System.Drawing.Color, double> helligkeit = f => new[] { f.R, f.G, f.B }.Select(k => k / 255.0).Select(k => k <= 0.03928 ? k / 12.92 : Math.Pow((k + 0.055) / 1.055, 2.4)).Zip(new[] { 0.2126, 0.7152, 0.0722 }, (k, g) => k * g).Sum();
+            using (var leiste = new System.Windows.Forms.StatusStrip())
+            {
+                var info = new System.Windows.Forms.ToolStripStatusLabel("Info");
+                leiste.Items.Add(info);
+                FIMANFarben.StatusleisteAnpassung(leiste, info, FormArt.Gross);
+                double h1 = helligkeit(info.ForeColor), h2 = helligkeit(info.BackColor);
+                Assert.True((Math.Max(h1, h2) + 0.05) / (Math.Min(h1, h2) + 0.05) >= 3, info.ForeColor + " auf " + info.BackColor);
+            }
+        }
     }
 }

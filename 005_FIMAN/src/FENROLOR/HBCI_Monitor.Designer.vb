@@ -32,6 +32,7 @@ Partial Class HBCI_Monitor
         Me.txtTrace.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtTrace.ForeColor = System.Drawing.Color.White
         Me.txtTrace.Name = "txtTrace"
+        Me.txtTrace.ReadOnly = True
         '
         'HBCI_Monitor
         '
