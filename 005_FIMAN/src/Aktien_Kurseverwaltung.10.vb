@@ -102,11 +102,6 @@ Partial Public Class Aktien_Kurseverwaltung
                 LblDifferenzProzent.Text = ""
             End If
 
-            lbl52WochenHoch.Text = Helper.Zahlformat(AktienName.MAX52, ZAHLFORMAT_ART.KURSE)
-            lbl52WochenTief.Text = Helper.Zahlformat(AktienName.MIN52, ZAHLFORMAT_ART.KURSE)
-            lbl52WochenHochDatum.Text = If(AktienName.DATUM_MAX > 0, Format(Date.FromOADate(AktienName.DATUM_MAX), "dd.MM.yyyy"), "")
-            lbl52WochenTiefDatum.Text = If(AktienName.DATUM_MIN > 0, Format(Date.FromOADate(AktienName.DATUM_MIN), "dd.MM.yyyy"), "")
-
             LblKursAktuell.Visible = True
             LblKursAktuellWaehrung.Visible = True
             PanAktuellUnsichtbar.Visible = False
@@ -119,6 +114,11 @@ Partial Public Class Aktien_Kurseverwaltung
             PanAktuellUnsichtbar.BringToFront()
             PanAktuellUnsichtbar.Visible = True
         End If
+
+        lblHoch52.Text = Helper.Zahlformat(AktienName.MAX52, ZAHLFORMAT_ART.KURSE)
+        lblTief52.Text = Helper.Zahlformat(AktienName.MIN52, ZAHLFORMAT_ART.KURSE)
+        lblHoch52Datum.Text = If(AktienName.DATUM_MAX > 0, Format(Date.FromOADate(AktienName.DATUM_MAX), "dd.MM.yyyy"), "")
+        lblTief52Datum.Text = If(AktienName.DATUM_MIN > 0, Format(Date.FromOADate(AktienName.DATUM_MIN), "dd.MM.yyyy"), "")
 
     End Sub
 

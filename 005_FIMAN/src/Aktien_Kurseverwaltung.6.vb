@@ -56,12 +56,12 @@ Partial Public Class Aktien_Kurseverwaltung
         End If
         If MInt_Aktien_Art <> 8 Then
             AktienName.KURSWERT = HelperModul.ConvertToDouble(LblKursAktuell.Text)
-            AktienName.MAX52 = HelperModul.ConvertToDouble(lbl52WochenHoch.Text)
-            AktienName.MIN52 = HelperModul.ConvertToDouble(lbl52WochenTief.Text)
+            AktienName.MAX52 = HelperModul.ConvertToDouble(lblHoch52.Text)
+            AktienName.MIN52 = HelperModul.ConvertToDouble(lblTief52.Text)
         Else
             AktienName.KURSWERT = HelperModul.ConvertToDouble(LblKursAktuell.Text)
-            AktienName.MAX52 = HelperModul.ConvertToDouble(lbl52WochenHoch.Text)
-            AktienName.MIN52 = HelperModul.ConvertToDouble(lbl52WochenTief.Text)
+            AktienName.MAX52 = HelperModul.ConvertToDouble(lblHoch52.Text)
+            AktienName.MIN52 = HelperModul.ConvertToDouble(lblTief52.Text)
         End If
 
         AktienName.AKTIENART = cboArt.SelectedIndex

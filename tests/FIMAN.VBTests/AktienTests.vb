@@ -214,6 +214,33 @@ Public Class DepotTests
         Assert.Equal(0, Anzahl("AKTIEN WHERE ISIN='DE000KURS001'"))
     End Sub
 
+    ' A security whose AKTIEN row holds a 52-week high and low with their dates shows them under
+    ' "52 Wochen" on Historische Kurse, and saving the security (Ändern) keeps them.
+    <Fact>
+    Public Sub Kursverwaltung_zeigt_und_behaelt_52_Wochen()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        K.TxtAktie.Text = "Hoch Tief AG" : K.txtISIN.Text = "DE000HOCH001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        Dim Wert = Aktien_Modul.Aktienname_readAktie("Hoch Tief AG", FIMANDatenbank.GSQLServer)
+        Wert.MAX52 = 120.5 : Wert.DATUM_MAX = New Date(2026, 3, 2).ToOADate()
+        Wert.MIN52 = 80.25 : Wert.DATUM_MIN = New Date(2025, 11, 3).ToOADate()
+        Assert.True(Wert.ChangeAktie(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
+        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Hoch Tief AG")
+        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        K.TcKursverwaltung.SelectedTab = K.TpHistorischeKurse
+        Assert.Equal({Helper.Zahlformat(120.5, ZAHLFORMAT_ART.KURSE), "02.03.2026", Helper.Zahlformat(80.25, ZAHLFORMAT_ART.KURSE), "03.11.2025"},
+                     {K.lblHoch52.Text, K.lblHoch52Datum.Text, K.lblTief52.Text, K.lblTief52Datum.Text})
+        K.TcKursverwaltung.SelectedTab = K.TpStammdaten
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Ändern)
+        Wert = Aktien_Modul.Aktienname_readAktie("Hoch Tief AG", FIMANDatenbank.GSQLServer)
+        Assert.Equal({120.5, New Date(2026, 3, 2).ToOADate(), 80.25, New Date(2025, 11, 3).ToOADate()}, {Wert.MAX52, Wert.DATUM_MAX, Wert.MIN52, Wert.DATUM_MIN})
+    End Sub
+
     ' The import window opens tall enough to reach 'Übernahme in Stammdaten'.
     <Fact>
     Public Sub Kursimport_zeigt_Uebernahme_in_Stammdaten()
