@@ -136,6 +136,10 @@ Public Class AktienKurse_Doppel_Charts
         FIMANFarben.ListBoxAnpassung(Me.lbVerfuegbareAktien, True, FormArt.Standard, BorderStyle.None, FormName.Standard)
 
         Me.SplitContainer1.Panel1.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.Standard)
+        ' The chart's side as well: its captions get the window's dim grey above, which can't be read on
+        ' the black that shows through it, and so does the index check box beside them.
+        Me.SplitContainer1.Panel2.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.Standard)
+        FIMANFarben.LabelAnpassung(Me.chkIndexvergleich, FormArt.Standard)
 
         FIMANFarben.ButtonAnpassung(Me.btnHinzufuegen, FormArt.Standard, True)
         FIMANFarben.ButtonAnpassung(Me.btnLaden, FormArt.Standard, True)

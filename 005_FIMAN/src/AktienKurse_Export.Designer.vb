@@ -110,6 +110,7 @@ Partial Class AktienKurse_Export
         Me.CheckBox9.BackColor = System.Drawing.Color.Transparent
         Me.CheckBox9.ForeColor = System.Drawing.Color.White
         Me.CheckBox9.Name = "CheckBox9"
+        Me.CheckBox9.Visible = False
         Me.CheckBox9.UseVisualStyleBackColor = False
         '
         'chkAktienArtSonstige

@@ -214,6 +214,12 @@ Public Class AktienKurse_Export
 
 
         HintergrundAnpassungForm(Me, FormArt.Meldung_Speziell)
+        ' The captions and the type choices take the window's text colour: white as designed, they can't be
+        ' read on its white.
+        SchriftanpassungenLabel(Me, FormArt.Meldung_Speziell)
+        For Each Wahl In {chkAktienArtAktie, chkAktienArtAnleihen, chkAktienArtDevisen, chkAktienArtFonds, chkAktienArtMetalle, chkAktienArtMuenzen, chkAktienArtOptionen, chkAktienArtSonstige, chkAktienArtStatistik}
+            LabelAnpassung(Wahl, FormArt.Meldung_Speziell)
+        Next
 
         TitelAnpassung(lblTitel, FormArt.Meldung_Speziell)
 

@@ -72,6 +72,7 @@ Partial Class Aktien_Kurse_Charts_Einzel
         Me.DTPicker3.Location = New System.Drawing.Point(276, 12)
         Me.DTPicker3.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.DTPicker3.Name = "DTPicker3"
+        Me.DTPicker3.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.DTPicker3, True)
         Me.DTPicker3.Size = New System.Drawing.Size(130, 26)
         Me.DTPicker3.TabIndex = 45
@@ -82,6 +83,7 @@ Partial Class Aktien_Kurse_Charts_Einzel
         Me.DTPicker4.Location = New System.Drawing.Point(276, 49)
         Me.DTPicker4.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.DTPicker4.Name = "DTPicker4"
+        Me.DTPicker4.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.DTPicker4, True)
         Me.DTPicker4.Size = New System.Drawing.Size(130, 26)
         Me.DTPicker4.TabIndex = 46
@@ -93,6 +95,7 @@ Partial Class Aktien_Kurse_Charts_Einzel
         Me.Label64.Location = New System.Drawing.Point(228, 15)
         Me.Label64.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label64.Name = "Label64"
+        Me.Label64.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Label64, True)
         Me.Label64.Size = New System.Drawing.Size(34, 20)
         Me.Label64.TabIndex = 47
@@ -105,6 +108,7 @@ Partial Class Aktien_Kurse_Charts_Einzel
         Me.Label65.Location = New System.Drawing.Point(228, 49)
         Me.Label65.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label65.Name = "Label65"
+        Me.Label65.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Label65, True)
         Me.Label65.Size = New System.Drawing.Size(29, 20)
         Me.Label65.TabIndex = 48
@@ -387,7 +391,7 @@ Partial Class Aktien_Kurse_Charts_Einzel
         Me.Label3.BackColor = System.Drawing.Color.Transparent
         Me.Label3.ForeColor = System.Drawing.Color.White
         Me.Label3.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Label3.Location = New System.Drawing.Point(220, 198)
+        Me.Label3.Location = New System.Drawing.Point(270, 198)
         Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label3.Name = "Label3"
         Me.HelpProvider1.SetShowHelp(Me.Label3, True)

@@ -28,6 +28,7 @@ Partial Class Aktien_Kurseverwaltung
         Me.Label6 = New Label()
         Me.Label5 = New Label()
         Me.lblAktienNummer = New Label()
+        Me.LblAktienNummerTitel = New Label()
         Me.TxtHomepage = New TextBox()
         Me.TxtAktie = New TextBox()
         Me.Label14 = New Label()

@@ -336,6 +336,12 @@ Partial Public Class Aktien_Kurseverwaltung
         Me.DoubleBuffered = True
         FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Standard)
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Standard)
+        ' The pages take the window's colour as well: the pass above gives their captions, check boxes
+        ' and buttons the window's dim grey, which can't be read on the dark grey the pages had.
+        For Each Seite As TabPage In TcKursverwaltung.TabPages.Cast(Of TabPage).Concat(TcStammdaten.TabPages.Cast(Of TabPage))
+            FIMANFarben.TabPageAnpassung(Seite, False, FormArt.Standard)
+        Next
+        FIMANFarben.HintergrundAnpassungControl(PanHistorischeKurse, FormArt.Standard)
     End Sub
 
     ''' <summary>

@@ -304,6 +304,7 @@ Partial Class Aktien_Kurseverwaltung
         HelpProvider1.SetShowHelp(TxtPubDate, CType(resources.GetObject("TxtPubDate.ShowHelp"), Boolean))
         resources.ApplyResources(LvNews, "LvNews")
         LvNews.BackColor = System.Drawing.Color.Black
+        LvNews.ForeColor = System.Drawing.Color.White
         LvNews.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader35})
         LvNews.HideSelection = False
         LvNews.Name = "LvNews"
@@ -389,6 +390,7 @@ Partial Class Aktien_Kurseverwaltung
         HelpProvider1.SetShowHelp(Label76, CType(resources.GetObject("Label76.ShowHelp"), Boolean))
         resources.ApplyResources(LvKursliste, "LvKursliste")
         LvKursliste.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
+        LvKursliste.ForeColor = System.Drawing.Color.Yellow
         LvKursliste.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9})
         LvKursliste.HideSelection = False
         LvKursliste.Name = "LvKursliste"
@@ -415,6 +417,7 @@ Partial Class Aktien_Kurseverwaltung
         TpStammdaten.Controls.Add(Me.TxtHomepage)
         TpStammdaten.Controls.Add(Me.lblGesellschaft)
         TpStammdaten.Controls.Add(Me.lblAktienNummer)
+        TpStammdaten.Controls.Add(Me.LblAktienNummerTitel)
         TpStammdaten.Controls.Add(Me.Label5)
         TpStammdaten.Controls.Add(Me.txtInfo)
         TpStammdaten.Controls.Add(Me.Währung)
@@ -424,6 +427,7 @@ Partial Class Aktien_Kurseverwaltung
         HelpProvider1.SetShowHelp(TpStammdaten, CType(resources.GetObject("TpStammdaten.ShowHelp"), Boolean))
         resources.ApplyResources(LvProtokoll, "LvProtokoll")
         LvProtokoll.BackColor = System.Drawing.Color.Black
+        LvProtokoll.ForeColor = System.Drawing.Color.White
         LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         LvProtokoll.HideSelection = False
         LvProtokoll.Name = "LvProtokoll"
@@ -447,6 +451,7 @@ Partial Class Aktien_Kurseverwaltung
         resources.ApplyResources(TpAktuell, "TpAktuell")
         TpAktuell.Controls.Add(Me.rtbLogo)
         TpAktuell.Controls.Add(Me.LblDifferenz)
+        TpAktuell.Controls.Add(Me.Label52)
         TpAktuell.Controls.Add(Me.LblDatumAktuell)
         TpAktuell.Controls.Add(Me.LblDatumVortag)
         TpAktuell.Controls.Add(Me.LblKursAktuellWaehrung)
@@ -588,6 +593,7 @@ Partial Class Aktien_Kurseverwaltung
         PanSchnellNews.Name = "PanSchnellNews"
         resources.ApplyResources(LvSchnellNews, "LvSchnellNews")
         LvSchnellNews.BackColor = System.Drawing.Color.Black
+        LvSchnellNews.ForeColor = System.Drawing.Color.White
         LvSchnellNews.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader34})
         LvSchnellNews.HideSelection = False
         LvSchnellNews.Name = "LvSchnellNews"

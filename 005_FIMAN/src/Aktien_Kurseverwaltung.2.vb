@@ -516,6 +516,7 @@ Partial Public Class Aktien_Kurseverwaltung
         '
         resources.ApplyResources(Me.LvEntwicklungen, "LvEntwicklungen")
         Me.LvEntwicklungen.BackColor = System.Drawing.Color.Black
+        Me.LvEntwicklungen.ForeColor = System.Drawing.Color.White
         Me.LvEntwicklungen.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15, Me.ColumnHeader16})
         Me.LvEntwicklungen.HideSelection = False
         Me.LvEntwicklungen.Name = "LvEntwicklungen"
@@ -703,6 +704,7 @@ Partial Public Class Aktien_Kurseverwaltung
         '
         resources.ApplyResources(Me.LvDividende, "LvDividende")
         Me.LvDividende.BackColor = System.Drawing.Color.Black
+        Me.LvDividende.ForeColor = System.Drawing.Color.White
         Me.LvDividende.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader36, Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40})
         Me.LvDividende.HideSelection = False
         Me.LvDividende.Name = "LvDividende"

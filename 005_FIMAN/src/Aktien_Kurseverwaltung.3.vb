@@ -491,7 +491,7 @@ Partial Public Class Aktien_Kurseverwaltung
         LblKursVortag.Text = ""
         ChartAktuell.Visible = False
         txtSplittingfaktor.Text = ""
-        lbSplittingfaktorKurs.Text = ""
+        txtSplittingfaktorKurs.Text = ""
         txtTicker2.Text = ""
         txtSuchname.Text = ""
         ' Setting SelectedIndex to 0 throws on an empty combo box, so the segment lists must
@@ -636,7 +636,7 @@ Partial Public Class Aktien_Kurseverwaltung
                 ' A factor of zero or below is shown as 1.
                 If LDbl_Import_Splittingfaktor > 0 Then
                     txtSplittingfaktor.Text = Zahlformat(LDbl_Import_Splittingfaktor, 0, False, , 4)
-                    lbSplittingfaktorKurs.Text = Zahlformat(LDbl_Import_Splittingfaktor, 0, False, , 4)
+                    txtSplittingfaktorKurs.Text = Zahlformat(LDbl_Import_Splittingfaktor, 0, False, , 4)
                 Else
                     txtSplittingfaktor.Text = Zahlformat(1, 0, False, , 4)
                 End If

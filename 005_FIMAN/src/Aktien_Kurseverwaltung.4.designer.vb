@@ -10,6 +10,7 @@ Partial Class Aktien_Kurseverwaltung
     Friend WithEvents Label6 As Label
     Friend WithEvents Label5 As Label
     Friend WithEvents lblAktienNummer As Label
+    Friend WithEvents LblAktienNummerTitel As Label
     Friend WithEvents TxtHomepage As TextBox
     Friend WithEvents TxtAktie As TextBox
     Friend WithEvents Label14 As Label

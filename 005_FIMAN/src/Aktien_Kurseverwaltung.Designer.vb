@@ -263,6 +263,9 @@ Partial Class Aktien_Kurseverwaltung
         Me.lblAktienNummer.ForeColor = System.Drawing.Color.White
         Me.lblAktienNummer.Name = "lblAktienNummer"
         Me.HelpProvider1.SetShowHelp(Me.lblAktienNummer, CType(resources.GetObject("lblAktienNummer.ShowHelp"), Boolean))
+        resources.ApplyResources(Me.LblAktienNummerTitel, "LblAktienNummerTitel")
+        Me.LblAktienNummerTitel.BackColor = System.Drawing.Color.Transparent
+        Me.LblAktienNummerTitel.Name = "LblAktienNummerTitel"
         resources.ApplyResources(Me.TxtHomepage, "TxtHomepage")
         Me.TxtHomepage.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.TxtHomepage.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -292,6 +295,8 @@ Partial Class Aktien_Kurseverwaltung
         resources.ApplyResources(Me.Combo9, "Combo9")
         resources.ApplyResources(Me.PanAktuellUnsichtbar, "PanAktuellUnsichtbar")
         resources.ApplyResources(Me.rtbLogo, "rtbLogo")
+        resources.ApplyResources(Me.Label52, "Label52")
+        Me.Label52.Name = "Label52"
         resources.ApplyResources(Me.LblDifferenz, "LblDifferenz")
         resources.ApplyResources(Me.LblDatumAktuell, "LblDatumAktuell")
         resources.ApplyResources(Me.LblDatumVortag, "LblDatumVortag")

@@ -29,6 +29,8 @@ Partial Class Aktien_Kursliste
         Me.CbNullwerte = New System.Windows.Forms.CheckBox()
         Me.LbMarkt = New System.Windows.Forms.ListBox()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.LblMarkt = New System.Windows.Forms.Label()
+        Me.LblFavoritenKategorien = New System.Windows.Forms.Label()
         Me.CbZeitraum = New System.Windows.Forms.ComboBox()
         Me.LvEntwicklungen = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -89,6 +91,12 @@ Partial Class Aktien_Kursliste
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(255, Byte), Integer))
         Me.Label1.Name = "Label1"
+        resources.ApplyResources(Me.LblMarkt, "LblMarkt")
+        Me.LblMarkt.BackColor = System.Drawing.Color.Transparent
+        Me.LblMarkt.Name = "LblMarkt"
+        resources.ApplyResources(Me.LblFavoritenKategorien, "LblFavoritenKategorien")
+        Me.LblFavoritenKategorien.BackColor = System.Drawing.Color.Transparent
+        Me.LblFavoritenKategorien.Name = "LblFavoritenKategorien"
         '
         'CbZeitraum
         '
@@ -155,6 +163,8 @@ Partial Class Aktien_Kursliste
         Me.Controls.Add(Me.LbFavoritenKategorien)
         Me.Controls.Add(Me.CbZeitraum)
         Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.LblMarkt)
+        Me.Controls.Add(Me.LblFavoritenKategorien)
         Me.Controls.Add(Me.LbMarkt)
         Me.Name = "Aktien_Kursliste"
         Me.HelpProvider1.SetShowHelp(Me, CType(resources.GetObject("$this.ShowHelp"), Boolean))
@@ -166,6 +176,8 @@ Partial Class Aktien_Kursliste
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
     Friend WithEvents LbMarkt As System.Windows.Forms.ListBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LblMarkt As System.Windows.Forms.Label
+    Friend WithEvents LblFavoritenKategorien As System.Windows.Forms.Label
     Friend WithEvents CbZeitraum As System.Windows.Forms.ComboBox
     Friend WithEvents LbFavoritenKategorien As System.Windows.Forms.ListBox
     Friend WithEvents CbInaktiveAusblenden As System.Windows.Forms.CheckBox

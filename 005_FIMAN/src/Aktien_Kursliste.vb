@@ -51,6 +51,10 @@ Public Class Aktien_Kursliste
         FIMANFarben.ListViewAnpassung(LvEntwicklungen, True, FormArt.Fenster, False, False, FormName.Keine)
         FIMANFarben.ListBoxAnpassung(LbMarkt, True, FormArt.Fenster, BorderStyle.None, FormName.Aktien_Kursliste)
         FIMANFarben.ListBoxAnpassung(LbFavoritenKategorien, True, FormArt.Fenster, BorderStyle.None, FormName.Aktien_Kursliste)
+        ' The captions and choices take the window's colours too: their light designer colours can't be read on its white.
+        FIMANFarben.SchriftanpassungenLabel(Me, FormArt.Fenster)
+        FIMANFarben.LabelAnpassung(CbNullwerte, FormArt.Fenster)
+        FIMANFarben.LabelAnpassung(CbInaktiveAusblenden, FormArt.Fenster)
     End Sub
 
     Sub Zeitraum_festlegen()

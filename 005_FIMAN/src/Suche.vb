@@ -37,6 +37,8 @@ Public Class Suche
         Call ButtonAnpassung(btnSuchen, FormArt.Standard, True)
         Call ButtonAnpassung(btnAbbrechen, FormArt.Standard, True)
         Call TextBoxAnpassung(TxtSuchbegriff, FormArt.Standard)
+        ' The caption of the search box: white as designed, it can't be read on the panel's window colour.
+        Call LabelAnpassung(Label1, FormArt.Standard)
 
     End Sub
 
