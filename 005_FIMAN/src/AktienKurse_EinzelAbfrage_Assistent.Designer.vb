@@ -61,6 +61,7 @@ Partial Class AktienKurse_EinzelAbfrage_Assistent
         '
         resources.ApplyResources(Me.txtModulName, "txtModulName")
         Me.txtModulName.Name = "txtModulName"
+        Me.txtModulName.ReadOnly = True
         '
         'plnMenue
         '

@@ -71,6 +71,8 @@ Partial Class Aktien_Auswahl
         Me.PanAktien.Controls.Add(Me.LbAktien)
         Me.PanAktien.Controls.Add(Me.btnSuchenLoeschen)
         Me.PanAktien.Controls.Add(Me.SuchenTextBox)
+        Me.PanAktien.Controls.Add(Me.Label3)
+        Me.PanAktien.Controls.Add(Me.Label4)
         Me.PanAktien.Name = "PanAktien"
         '
         'Panel2
@@ -109,9 +111,7 @@ Partial Class Aktien_Auswahl
         Me.Panel1.Controls.Add(Me.Label2)
         Me.Panel1.Controls.Add(Me.Label1)
         Me.Panel1.Controls.Add(Me.LblAktienart)
-        Me.Panel1.Controls.Add(Me.Label3)
         Me.Panel1.Controls.Add(Me.LblKuerzel)
-        Me.Panel1.Controls.Add(Me.Label4)
         Me.Panel1.Controls.Add(Me.LblISIN)
         Me.Panel1.Controls.Add(Me.LblWKN)
         Me.Panel1.Name = "Panel1"
@@ -193,7 +193,7 @@ Partial Class Aktien_Auswahl
         resources.ApplyResources(Me.SuchenTextBox, "SuchenTextBox")
         Me.SuchenTextBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.SuchenTextBox.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.SuchenTextBox.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.SuchenTextBox.ForeColor = System.Drawing.Color.Black
         Me.SuchenTextBox.Name = "SuchenTextBox"
         Me.HelpProvider1.SetShowHelp(Me.SuchenTextBox, CType(resources.GetObject("SuchenTextBox.ShowHelp"), Boolean))
         '

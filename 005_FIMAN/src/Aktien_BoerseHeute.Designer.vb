@@ -215,6 +215,7 @@ Partial Class Aktien_BoerseHeute
         'FensterAusgabe_Button13
         '
         Me.FensterAusgabe_Button13.BackColor = System.Drawing.Color.Transparent
+        Me.FensterAusgabe_Button13.ForeColor = System.Drawing.Color.White
         Me.FensterAusgabe_Button13.Image = My.Resources.Resources.btnFensterKleiner
         resources.ApplyResources(Me.FensterAusgabe_Button13, "FensterAusgabe_Button13")
         Me.FensterAusgabe_Button13.Name = "FensterAusgabe_Button13"
@@ -293,6 +294,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.btnInternet, "btnInternet")
         Me.btnInternet.BackColor = System.Drawing.Color.Transparent
+        Me.btnInternet.ForeColor = System.Drawing.Color.White
         Me.btnInternet.Image = My.Resources.Resources._16web_link
         Me.btnInternet.Name = "btnInternet"
         Me.HelpProvider1.SetShowHelp(Me.btnInternet, CType(resources.GetObject("btnInternet.ShowHelp"), Boolean))
@@ -302,6 +304,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.btnKomplettansicht, "btnKomplettansicht")
         Me.btnKomplettansicht.BackColor = System.Drawing.Color.Transparent
+        Me.btnKomplettansicht.ForeColor = System.Drawing.Color.White
         Me.btnKomplettansicht.Image = My.Resources.Resources._16find_dc2
         Me.btnKomplettansicht.Name = "btnKomplettansicht"
         Me.HelpProvider1.SetShowHelp(Me.btnKomplettansicht, CType(resources.GetObject("btnKomplettansicht.ShowHelp"), Boolean))
@@ -318,6 +321,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.News_Button, "News_Button")
         Me.News_Button.BackColor = System.Drawing.Color.Transparent
+        Me.News_Button.ForeColor = System.Drawing.Color.White
         Me.News_Button.Image = My.Resources.Resources.btnFensterKleiner
         Me.News_Button.Name = "News_Button"
         Me.HelpProvider1.SetShowHelp(Me.News_Button, CType(resources.GetObject("News_Button.ShowHelp"), Boolean))
@@ -410,6 +414,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"
@@ -432,6 +437,7 @@ Partial Class Aktien_BoerseHeute
         'lbProtokoll
         '
         Me.lbProtokoll.FormattingEnabled = True
+        Me.lbProtokoll.ForeColor = System.Drawing.Color.Black
         resources.ApplyResources(Me.lbProtokoll, "lbProtokoll")
         Me.lbProtokoll.Name = "lbProtokoll"
         '
@@ -439,7 +445,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.BtnAbbrechen, "BtnAbbrechen")
         Me.BtnAbbrechen.BackColor = System.Drawing.Color.Transparent
-        Me.BtnAbbrechen.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.BtnAbbrechen.ForeColor = System.Drawing.Color.White
         Me.BtnAbbrechen.Image = My.Resources.Resources.btnAbbrechen48
         Me.BtnAbbrechen.Name = "BtnAbbrechen"
         Me.HelpProvider1.SetShowHelp(Me.BtnAbbrechen, CType(resources.GetObject("BtnAbbrechen.ShowHelp"), Boolean))
@@ -668,6 +674,7 @@ Partial Class Aktien_BoerseHeute
         'Button1
         '
         Me.Button1.BackColor = System.Drawing.Color.Transparent
+        Me.Button1.ForeColor = System.Drawing.Color.White
         Me.Button1.Image = My.Resources.Resources.btnFensterSchliessen
         resources.ApplyResources(Me.Button1, "Button1")
         Me.Button1.Name = "Button1"
@@ -684,6 +691,7 @@ Partial Class Aktien_BoerseHeute
         'btnEnde
         '
         Me.btnEnde.BackColor = System.Drawing.Color.Transparent
+        Me.btnEnde.ForeColor = System.Drawing.Color.White
         Me.btnEnde.Image = My.Resources.Resources._16exit
         resources.ApplyResources(Me.btnEnde, "btnEnde")
         Me.btnEnde.Name = "btnEnde"
@@ -693,6 +701,7 @@ Partial Class Aktien_BoerseHeute
         'btnAktualisieren
         '
         Me.btnAktualisieren.BackColor = System.Drawing.Color.Transparent
+        Me.btnAktualisieren.ForeColor = System.Drawing.Color.White
         Me.btnAktualisieren.Image = My.Resources.Resources._16refresh
         resources.ApplyResources(Me.btnAktualisieren, "btnAktualisieren")
         Me.btnAktualisieren.Name = "btnAktualisieren"
@@ -702,6 +711,7 @@ Partial Class Aktien_BoerseHeute
         'btnEinstellungen
         '
         Me.btnEinstellungen.BackColor = System.Drawing.Color.Transparent
+        Me.btnEinstellungen.ForeColor = System.Drawing.Color.White
         Me.btnEinstellungen.Image = My.Resources.Resources._16optionen
         resources.ApplyResources(Me.btnEinstellungen, "btnEinstellungen")
         Me.btnEinstellungen.Name = "btnEinstellungen"
@@ -800,7 +810,7 @@ Partial Class Aktien_BoerseHeute
         '
         resources.ApplyResources(Me.btnKursverwaltung, "btnKursverwaltung")
         Me.btnKursverwaltung.BackColor = System.Drawing.Color.Transparent
-        Me.btnKursverwaltung.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnKursverwaltung.ForeColor = System.Drawing.Color.White
         Me.btnKursverwaltung.Image = My.Resources.Resources.Vista_rechts
         Me.btnKursverwaltung.Name = "btnKursverwaltung"
         Me.HelpProvider1.SetShowHelp(Me.btnKursverwaltung, CType(resources.GetObject("btnKursverwaltung.ShowHelp"), Boolean))
@@ -1019,6 +1029,7 @@ Partial Class Aktien_BoerseHeute
         'FensterAusgabe_Button_Aktie
         '
         Me.FensterAusgabe_Button_Aktie.BackColor = System.Drawing.Color.Transparent
+        Me.FensterAusgabe_Button_Aktie.ForeColor = System.Drawing.Color.White
         Me.FensterAusgabe_Button_Aktie.Image = My.Resources.Resources.btnFensterSchliessen
         resources.ApplyResources(Me.FensterAusgabe_Button_Aktie, "FensterAusgabe_Button_Aktie")
         Me.FensterAusgabe_Button_Aktie.Name = "FensterAusgabe_Button_Aktie"
@@ -1277,6 +1288,7 @@ Partial Class Aktien_BoerseHeute
         'LvGitter_ImportListe
         '
         Me.LvGitter_ImportListe.BackColor = System.Drawing.Color.Black
+        Me.LvGitter_ImportListe.ForeColor = System.Drawing.Color.White
         Me.LvGitter_ImportListe.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader8, Me.ColumnHeader9})
         Me.LvGitter_ImportListe.HideSelection = False
         resources.ApplyResources(Me.LvGitter_ImportListe, "LvGitter_ImportListe")

@@ -560,7 +560,7 @@ Partial Public Class Aktien_Depot
         Onlinehilfe_anzeigen("ONLINE_HILFE_Depotverwaltung")
     End Sub
 
-    Private Sub Button19_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub Button19_Click(sender As System.Object, e As System.EventArgs) Handles Button19.Click
 
         KI.Chat_Eingabe("taschenrechner")
     End Sub

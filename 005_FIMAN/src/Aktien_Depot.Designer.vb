@@ -1379,6 +1379,7 @@ Partial Class Aktien_Depot
         'LvProtokoll
         '
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")

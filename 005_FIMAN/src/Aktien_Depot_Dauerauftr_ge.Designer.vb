@@ -345,9 +345,7 @@ Partial Class Aktien_Depot_Daueraufträge
         Me.Panel1.Controls.Add(Me.Label8)
         Me.Panel1.Controls.Add(Me.TxtCourtage)
         Me.Panel1.Controls.Add(Me.Label9)
-        Me.Panel1.Controls.Add(Me.Label14)
         Me.Panel1.Controls.Add(Me.Label10)
-        Me.Panel1.Controls.Add(Me.Label13)
         Me.Panel1.Controls.Add(Me.Label11)
         Me.Panel1.Controls.Add(Me.TxtGebuehren)
         Me.Panel1.Controls.Add(Me.Label12)
@@ -363,6 +361,7 @@ Partial Class Aktien_Depot_Daueraufträge
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"
@@ -495,6 +494,8 @@ Partial Class Aktien_Depot_Daueraufträge
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.Controls.Add(Me.Ribbon1)
+        Me.Controls.Add(Me.Label13)
+        Me.Controls.Add(Me.Label14)
         Me.Controls.Add(Me.lbFehler)
         Me.Controls.Add(Me.LbDauerauftraege)
         Me.Controls.Add(Me.Image6)

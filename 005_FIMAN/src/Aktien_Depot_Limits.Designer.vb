@@ -45,6 +45,7 @@ Partial Class Aktien_Depot_Limits
         Me.ColumnHeader17 = New System.Windows.Forms.ColumnHeader()
         Me.ColumnHeader18 = New System.Windows.Forms.ColumnHeader()
         Me.lbFehler = New System.Windows.Forms.ListBox()
+        Me.LblFehler = New System.Windows.Forms.Label()
         Me.BtnKursverwaltung = New System.Windows.Forms.Button()
         Me.BtnOK = New System.Windows.Forms.Button()
         Me.LvZusammenfassung = New System.Windows.Forms.ListView()
@@ -101,6 +102,7 @@ Partial Class Aktien_Depot_Limits
         resources.ApplyResources(Me.PanAuflistung, "PanAuflistung")
         Me.PanAuflistung.Controls.Add(Me.LvAktien)
         Me.PanAuflistung.Controls.Add(Me.lbFehler)
+        Me.PanAuflistung.Controls.Add(Me.LblFehler)
         Me.PanAuflistung.Controls.Add(Me.BtnKursverwaltung)
         Me.PanAuflistung.Controls.Add(Me.BtnOK)
         Me.PanAuflistung.Name = "PanAuflistung"
@@ -193,6 +195,12 @@ Partial Class Aktien_Depot_Limits
         resources.ApplyResources(Me.lbFehler, "lbFehler")
         Me.lbFehler.Name = "lbFehler"
         Me.HelpProvider1.SetShowHelp(Me.lbFehler, CType(resources.GetObject("lbFehler.ShowHelp"), Boolean))
+        '
+        'LblFehler
+        '
+        resources.ApplyResources(Me.LblFehler, "LblFehler")
+        Me.LblFehler.BackColor = System.Drawing.Color.Transparent
+        Me.LblFehler.Name = "LblFehler"
         '
         'BtnKursverwaltung
         '
@@ -351,6 +359,7 @@ Partial Class Aktien_Depot_Limits
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"
@@ -393,6 +402,7 @@ Partial Class Aktien_Depot_Limits
 
     End Sub
     Friend WithEvents tcAuflistungen As System.Windows.Forms.TabControl
+    Friend WithEvents LblFehler As System.Windows.Forms.Label
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
     Friend WithEvents TabPage3 As System.Windows.Forms.TabPage

@@ -98,6 +98,7 @@ Public Class Aktien_Depot_Limits
 
         Call ButtonAnpassung(BtnKursverwaltung, FormArt.Standard, True)
         Call ButtonAnpassung(BtnOK, FormArt.Standard, True)
+        Call LabelAnpassung(LblFehler, FormArt.Standard)
     End Sub
 
     Public Sub Aktualisieren()

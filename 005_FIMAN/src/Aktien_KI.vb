@@ -97,6 +97,8 @@ Public Class Aktien_KI
         FIMANFarben.ButtonAnpassung(BtnAktienAuswahl, FormArt.Standard, False)
         FIMANFarben.ButtonAnpassung(BtnAbhaken, FormArt.Standard, True)
         FIMANFarben.ButtonAnpassung(BtnLoeschen, FormArt.Standard, True)
+        FIMANFarben.ButtonAnpassung(BtnLoeschenZeitraum, FormArt.Standard, True)
+        chkKIAktivieren.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)   ' readable on the white window
         FIMANFarben.ComboBoxAnpassung(CbAktienBefehl1, FormArt.Standard)
         FIMANFarben.ComboBoxAnpassung(CbAktienBefehl2, FormArt.Standard)
         FIMANFarben.ComboBoxAnpassung(CbAktienBefehl3, FormArt.Standard)

@@ -445,7 +445,7 @@ Partial Module Aktien_Modul
                         ' The currency code goes in the last column so each sum row can be matched
                         ' to its currency.
                         itemZ.SubItems.Add(LStr_WaehrungsListe(b))
-                        itemZ.ForeColor = FIMANFarben.ListViewAnpassung_Summenzeile()
+                        itemZ.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)   ' the sum row in the title colour, readable on the list's light cyan
                         LvAktien.Items.Add(itemZ)
 
                         ' Amounts are multiplied by the factor, but percentages are not, since a
@@ -482,8 +482,8 @@ Partial Module Aktien_Modul
                             itemWU.SubItems.Add("")
                             itemWU.SubItems.Add("")
                             itemWU.SubItems.Add("Umrechnung EURO")
-                            itemWU.ForeColor = FIMANFarben.ListViewAnpassung_Summenzeile()
-                            itemWU.ForeColor = FIMANFarben.ListViewAnpassung_Summenzeile()
+                            itemWU.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
+                            itemWU.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
                             LvAktien.Items.Add(itemWU)
                         End If

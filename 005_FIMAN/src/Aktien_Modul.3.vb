@@ -569,7 +569,7 @@ Partial Module Aktien_Modul
                 LitmGewinnVerlust.SubItems.Add(Zahlformat(LDou_GewinnProzentSumme, ZAHLFORMAT_ART.Standard, False, False, 2))
 
                 ' Textfarbe anpassen
-                LitmGewinnVerlust.ForeColor = FIMANFarben.ListViewAnpassung_Summenzeile
+                LitmGewinnVerlust.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)   ' readable on the list's light cyan
                 LvZusammenfassung.Items.Add(LitmGewinnVerlust)
 
                 Chart_zeichnen(MSChart, LInt_Charts_ZaehlerAktienanzahl, LStr_Charts_AktienNamen, LDou_Charts_Summen)

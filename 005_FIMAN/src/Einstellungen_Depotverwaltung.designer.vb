@@ -104,6 +104,7 @@ Partial Class Einstellungen_Depotverwaltung
         resources.ApplyResources(Me.LvAktien, "LvAktien")
         Me.LvAktien.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.LvAktien.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20, Me.ColumnHeader21, Me.ColumnHeader22, Me.ColumnHeader23, Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader1, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35})
+        Me.LvAktien.ForeColor = System.Drawing.Color.Yellow
         Me.LvAktien.HideSelection = False
         Me.LvAktien.Name = "LvAktien"
         Me.HelpProvider1.SetShowHelp(Me.LvAktien, CType(resources.GetObject("LvAktien.ShowHelp"), Boolean))

@@ -105,6 +105,7 @@ Public Class Einstellungen_Intraday
         ButtonAnpassung(btnAbbrechen, FormArt.Vorlage, True)
         ButtonAnpassung(btnKursanbieter, FormArt.Vorlage, False)
         ButtonAnpassung(btnOK, FormArt.Vorlage, True)
+        ButtonAnpassung(Button2, FormArt.Vorlage, True)
         Label40.ForeColor = Color.Blue
         Label47.ForeColor = Color.Blue
         Label41.ForeColor = Color.Blue

@@ -47,7 +47,7 @@ Public Class News_melden_Form
         'SchriftanpassungenAlle
         SchriftanpassungenAlle(Me, FormArt.F0_Anzeigeform)
         Tablet_Textbox_Suchfeld(txtKennung)
-        Label1.ForeColor = Tablet_ForeColor_Hervorheben()
+        Label1.ForeColor = Tablet_ForeColor_Titel(FormArt.F0_Anzeigeform)   ' readable on the light window
         ButtonAnpassung(btnSendenOnline, FormArt.F0_Anzeigeform, True)
         ButtonAnpassung(btnTop, FormArt.F0_Anzeigeform, True)
         ButtonAnpassung(btnMailen, FormArt.F0_Anzeigeform, True)

@@ -195,7 +195,7 @@ Partial Class RSS_verwalten
         '
         Me.Label2.AutoSize = True
         Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Label2.Location = New System.Drawing.Point(15, 600)
+        Me.Label2.Location = New System.Drawing.Point(46, 600)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(38, 20)
         Me.Label2.TabIndex = 10

@@ -129,8 +129,9 @@ Public Class Votum_melden_Form
 
         'Allgemeine Einstellungen
         FIMANFarben.SchriftanpassungenAlle(CType(Me, Control), FormArt.Eingabe)
-        ' Set after SchriftanpassungenAlle, so the general pass does not decide Label1's colour.
-        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Hervorheben()
+        ' Set after SchriftanpassungenAlle, so the general pass does not decide Label1's colour: the title colour,
+        ' readable on the light input window.
+        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Eingabe)
 
         'Konkrete Einstellungen
         FIMANFarben.ButtonAnpassung(btnSendenOnline, FormArt.Eingabe, True)
@@ -175,6 +176,7 @@ Public Class Votum_melden_Form
     End Sub
 
     Private Sub Votum_melden_Load(sender As Object, e As EventArgs) Handles Me.Load
+        FarbenFestlegen()
         Info_Zeile("INFO", "Votum melden", "", False)
         Me.Text = Jahresanzeige(My.Resources.SpracheRessource.strVotumMelden)
 
