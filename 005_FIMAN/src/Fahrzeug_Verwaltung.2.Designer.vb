@@ -19,6 +19,7 @@ Partial Class Fahrzeug_Verwaltung
     Friend WithEvents txtHaendler As System.Windows.Forms.TextBox
     Friend WithEvents Label27 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents lblWaehrungStammdaten As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents txtKaufsumme As System.Windows.Forms.TextBox
     Friend WithEvents Label6 As System.Windows.Forms.Label

@@ -42,6 +42,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.txtHaendler = New System.Windows.Forms.TextBox()
         Me.Label27 = New System.Windows.Forms.Label()
         Me.Label14 = New System.Windows.Forms.Label()
+        Me.lblWaehrungStammdaten = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
         Me.txtKaufsumme = New System.Windows.Forms.TextBox()
         Me.Label6 = New System.Windows.Forms.Label()
@@ -275,6 +276,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.SuchenRefresh.Size = New System.Drawing.Size(36, 37)
         Me.SuchenRefresh.TabIndex = 85
         Me.SuchenRefresh.UseVisualStyleBackColor = False
+        Me.SuchenRefresh.Visible = False
         '
         'cboJahr
         '
@@ -340,7 +342,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.VSTab1.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.VSTab1.Name = "VSTab1"
         Me.VSTab1.SelectedIndex = 0
-        Me.VSTab1.Size = New System.Drawing.Size(1557, 721)
+        Me.VSTab1.Size = New System.Drawing.Size(1554, 716)
         Me.VSTab1.TabIndex = 64
         '
         'TabPage1
@@ -358,6 +360,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.TabPage1.Controls.Add(Me.TxtTitel)
         Me.TabPage1.Controls.Add(Me.Label2)
         Me.TabPage1.Controls.Add(Me.Label4)
+        Me.TabPage1.Controls.Add(Me.lblWaehrungStammdaten)
         Me.TabPage1.Controls.Add(Me.cboWaehrungStammdaten)
         Me.TabPage1.Controls.Add(Me.Label3)
         Me.TabPage1.Controls.Add(Me.txtBemerkung)
@@ -559,9 +562,9 @@ Partial Class Fahrzeug_Verwaltung
         Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label2.Name = "Label2"
         Me.HelpProvider1.SetShowHelp(Me.Label2, True)
-        Me.Label2.Size = New System.Drawing.Size(38, 20)
+        Me.Label2.Size = New System.Drawing.Size(112, 20)
         Me.Label2.TabIndex = 100
-        Me.Label2.Text = "Titel"
+        Me.Label2.Text = "Dokumenttitel"
         '
         'Label4
         '
@@ -584,7 +587,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.cboWaehrungStammdaten.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.0!)
         Me.cboWaehrungStammdaten.ForeColor = System.Drawing.Color.Yellow
         Me.cboWaehrungStammdaten.FormattingEnabled = True
-        Me.cboWaehrungStammdaten.Location = New System.Drawing.Point(442, 126)
+        Me.cboWaehrungStammdaten.Location = New System.Drawing.Point(530, 126)
         Me.cboWaehrungStammdaten.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.cboWaehrungStammdaten.MaxLength = 15
         Me.cboWaehrungStammdaten.Name = "cboWaehrungStammdaten"
@@ -594,13 +597,14 @@ Partial Class Fahrzeug_Verwaltung
         '
         'Label3
         '
-        Me.Label3.AutoSize = True
+        Me.Label3.AutoSize = False
         Me.Label3.ForeColor = System.Drawing.Color.White
         Me.Label3.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label3.Location = New System.Drawing.Point(14, 371)
+        Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label3.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(109, 20)
+        Me.Label3.Size = New System.Drawing.Size(246, 20)
         Me.Label3.TabIndex = 20
         Me.Label3.Text = "Bemerkungen"
         '
@@ -680,39 +684,53 @@ Partial Class Fahrzeug_Verwaltung
         '
         'Label27
         '
-        Me.Label27.AutoSize = True
+        Me.Label27.AutoSize = False
         Me.Label27.ForeColor = System.Drawing.Color.White
         Me.Label27.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label27.Location = New System.Drawing.Point(14, 320)
+        Me.Label27.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label27.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label27.Name = "Label27"
-        Me.Label27.Size = New System.Drawing.Size(87, 20)
+        Me.Label27.Size = New System.Drawing.Size(247, 20)
         Me.Label27.TabIndex = 4
         Me.Label27.Text = "Kaufdatum"
         '
         'Label14
         '
-        Me.Label14.AutoSize = True
+        Me.Label14.AutoSize = False
         Me.Label14.BackColor = System.Drawing.Color.Transparent
         Me.Label14.ForeColor = System.Drawing.Color.White
         Me.Label14.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label14.Location = New System.Drawing.Point(14, 129)
+        Me.Label14.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label14.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label14.Name = "Label14"
-        Me.Label14.Size = New System.Drawing.Size(94, 20)
+        Me.Label14.Size = New System.Drawing.Size(244, 20)
         Me.Label14.TabIndex = 9
         Me.Label14.Text = "Kaufsumme"
         '
+        'lblWaehrungStammdaten
+        '
+        Me.lblWaehrungStammdaten.AutoSize = True
+        Me.lblWaehrungStammdaten.BackColor = System.Drawing.Color.Transparent
+        Me.lblWaehrungStammdaten.ForeColor = System.Drawing.Color.White
+        Me.lblWaehrungStammdaten.Location = New System.Drawing.Point(442, 129)
+        Me.lblWaehrungStammdaten.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
+        Me.lblWaehrungStammdaten.Name = "lblWaehrungStammdaten"
+        Me.lblWaehrungStammdaten.Size = New System.Drawing.Size(71, 20)
+        Me.lblWaehrungStammdaten.Text = "Währung"
+        '
         'Label10
         '
-        Me.Label10.AutoSize = True
+        Me.Label10.AutoSize = False
         Me.Label10.BackColor = System.Drawing.Color.Transparent
         Me.Label10.ForeColor = System.Drawing.Color.White
         Me.Label10.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label10.Location = New System.Drawing.Point(12, 77)
+        Me.Label10.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label10.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label10.Name = "Label10"
-        Me.Label10.Size = New System.Drawing.Size(65, 20)
+        Me.Label10.Size = New System.Drawing.Size(246, 20)
         Me.Label10.TabIndex = 8
         Me.Label10.Text = "Händler"
         '
@@ -731,27 +749,29 @@ Partial Class Fahrzeug_Verwaltung
         '
         'Label6
         '
-        Me.Label6.AutoSize = True
+        Me.Label6.AutoSize = False
         Me.Label6.BackColor = System.Drawing.Color.Transparent
         Me.Label6.ForeColor = System.Drawing.Color.White
         Me.Label6.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label6.Location = New System.Drawing.Point(12, 174)
+        Me.Label6.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label6.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(72, 20)
+        Me.Label6.Size = New System.Drawing.Size(246, 20)
         Me.Label6.TabIndex = 4
         Me.Label6.Text = "Provision"
         '
         'Label9
         '
-        Me.Label9.AutoSize = True
+        Me.Label9.AutoSize = False
         Me.Label9.BackColor = System.Drawing.Color.Transparent
         Me.Label9.ForeColor = System.Drawing.Color.White
         Me.Label9.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label9.Location = New System.Drawing.Point(12, 25)
+        Me.Label9.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label9.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label9.Name = "Label9"
-        Me.Label9.Size = New System.Drawing.Size(170, 20)
+        Me.Label9.Size = New System.Drawing.Size(246, 20)
         Me.Label9.TabIndex = 7
         Me.Label9.Text = "Name des Fahrzeuges"
         '
@@ -770,27 +790,29 @@ Partial Class Fahrzeug_Verwaltung
         '
         'Label16
         '
-        Me.Label16.AutoSize = True
+        Me.Label16.AutoSize = False
         Me.Label16.BackColor = System.Drawing.Color.Transparent
         Me.Label16.ForeColor = System.Drawing.Color.White
         Me.Label16.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label16.Location = New System.Drawing.Point(12, 274)
+        Me.Label16.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label16.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label16.Name = "Label16"
-        Me.Label16.Size = New System.Drawing.Size(127, 20)
+        Me.Label16.Size = New System.Drawing.Size(246, 20)
         Me.Label16.TabIndex = 0
         Me.Label16.Text = "Art d. Fahrzeugs"
         '
         'Label7
         '
-        Me.Label7.AutoSize = True
+        Me.Label7.AutoSize = False
         Me.Label7.BackColor = System.Drawing.Color.Transparent
         Me.Label7.ForeColor = System.Drawing.Color.White
         Me.Label7.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label7.Location = New System.Drawing.Point(12, 223)
+        Me.Label7.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label7.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label7.Name = "Label7"
-        Me.Label7.Size = New System.Drawing.Size(160, 20)
+        Me.Label7.Size = New System.Drawing.Size(246, 20)
         Me.Label7.TabIndex = 5
         Me.Label7.Text = "gesamte Kaufsumme"
         '
@@ -1456,6 +1478,7 @@ Partial Class Fahrzeug_Verwaltung
         '
         Me.BtnAdresseAnschaffung.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.BtnAdresseAnschaffung.BackColor = System.Drawing.Color.Transparent
+        Me.BtnAdresseAnschaffung.ForeColor = System.Drawing.SystemColors.ControlText
         Me.BtnAdresseAnschaffung.Location = New System.Drawing.Point(756, 491)
         Me.BtnAdresseAnschaffung.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnAdresseAnschaffung.Name = "BtnAdresseAnschaffung"
@@ -1763,7 +1786,7 @@ Partial Class Fahrzeug_Verwaltung
         Me.Label88.Location = New System.Drawing.Point(348, 435)
         Me.Label88.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label88.Name = "Label88"
-        Me.Label88.Size = New System.Drawing.Size(150, 25)
+        Me.Label88.Size = New System.Drawing.Size(166, 25)
         Me.Label88.TabIndex = 102
         Me.Label88.Text = "Summe Einnahmen"
         '
@@ -1951,13 +1974,14 @@ Partial Class Fahrzeug_Verwaltung
         'Label32
         '
         Me.Label32.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Label32.AutoSize = True
+        Me.Label32.AutoSize = False
         Me.Label32.ForeColor = System.Drawing.Color.White
         Me.Label32.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label32.Location = New System.Drawing.Point(12, 573)
+        Me.Label32.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label32.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label32.Name = "Label32"
-        Me.Label32.Size = New System.Drawing.Size(109, 20)
+        Me.Label32.Size = New System.Drawing.Size(186, 20)
         Me.Label32.TabIndex = 86
         Me.Label32.Text = "Anmerkungen"
         '
@@ -2213,13 +2237,14 @@ Partial Class Fahrzeug_Verwaltung
         'Label25
         '
         Me.Label25.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.Label25.AutoSize = True
+        Me.Label25.AutoSize = False
         Me.Label25.ForeColor = System.Drawing.Color.White
         Me.Label25.ImeMode = System.Windows.Forms.ImeMode.NoControl
         Me.Label25.Location = New System.Drawing.Point(12, 639)
+        Me.Label25.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.Label25.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label25.Name = "Label25"
-        Me.Label25.Size = New System.Drawing.Size(109, 20)
+        Me.Label25.Size = New System.Drawing.Size(210, 20)
         Me.Label25.TabIndex = 69
         Me.Label25.Text = "Anmerkungen"
         '

@@ -411,7 +411,7 @@ Partial Public Class Immobilien_Verwaltung
             GT_ImmobilienEinnahmen.Waehrung = cboWaehrungEinnahmen.Text
             GT_ImmobilienEinnahmen.MIETER = HelperModul.LeftS(TxtEinnahmenMieter.Text, 40)
             GT_ImmobilienEinnahmen.DATUM_FORDERUNG = DtpEinnahmenDatumForderung.Value
-            GT_ImmobilienEinnahmen.DATUM_ZAHLUNGSEINGANG = DtpEinnahmenDatumForderung.Value
+            GT_ImmobilienEinnahmen.DATUM_ZAHLUNGSEINGANG = DtpEinnahmenDatumZahlungseingang.Value
             GT_ImmobilienEinnahmen.ANMERKUNGEN = TxtEinnahmenAnmerkungen.Text
             GT_ImmobilienEinnahmen.MIETFORDERUNG = If(IsNumeric(TxtEinnahmenMietforderung.Text) = False, 0, Convert.ToDouble(TxtEinnahmenMietforderung.Text))
             GT_ImmobilienEinnahmen.MIETEINGANG = If(IsNumeric(TxtEinnahmenMieteingang.Text) = False, 0, Convert.ToDouble(TxtEinnahmenMieteingang.Text))

@@ -1123,6 +1123,14 @@ Partial Public Class Immobilien_Verwaltung
         FANS.GroupEditierenHinzufuegen = True
         FANS.GroupEditierenAendern = MBoo_AenderungsModus
         FANS.GroupEditierenLoeschen = MBoo_AenderungsModus
+        ' The edit buttons act on the section shown (Edit_Neu to Edit_Loeschen), so they name it.
+        Dim LStr_Bereich() As String = {"Immobilie", "Zählerablesung", "Abrechnung", "Anschaffungskosten", "Einnahmen", "Ausgaben", "Dokument"}
+        If MInt_ModulNummer >= 1 AndAlso MInt_ModulNummer <= 7 Then
+            FANS.TextNeu = If(MInt_ModulNummer = 7, "neues ", "neue ") & LStr_Bereich(MInt_ModulNummer - 1) & " beginnen"
+            FANS.TextHinzufuegen = LStr_Bereich(MInt_ModulNummer - 1) & " hinzufügen"
+            FANS.TextAendern = LStr_Bereich(MInt_ModulNummer - 1) & " ändern"
+            FANS.TextLoeschen = LStr_Bereich(MInt_ModulNummer - 1) & " löschen"
+        End If
         FANS.GroupAnsichtDrucken = False
         FANS.GroupAnsichtGrafik = True : FANS.TextGrafik = My.Resources.SpracheRessource.strGrafik
         FANS.GroupAktionen = True
@@ -1141,7 +1149,22 @@ Partial Public Class Immobilien_Verwaltung
         pForm = TabSteuerung(pForm, Me, tp)
         ZaehlerArten_auflisten()
         AbrechnungsArten_auflisten()
+        Eingabefelder_faerben(Me)
         Modul_Auswahl(1)
+    End Sub
+
+    ''' <summary>
+    ''' The input boxes that the designer left in the panels' own near-black get the scheme's colours for
+    ''' boxes (Tablet_TextBox), so that a box stands out from its panel.
+    ''' </summary>
+    Private Sub Eingabefelder_faerben(Behaelter As Control)
+        For Each C As Control In Behaelter.Controls
+            If (TypeOf C Is TextBox OrElse TypeOf C Is ComboBox) AndAlso C.BackColor.ToArgb() = Color.FromArgb(31, 36, 42).ToArgb() Then
+                FIMANFarben.Tablet_TextBox(C, FormArt.Eingabe)
+            ElseIf C.HasChildren Then
+                Eingabefelder_faerben(C)
+            End If
+        Next
     End Sub
 
     ''' <summary>Tells the main window that the properties are the active module, with their ribbon.</summary>

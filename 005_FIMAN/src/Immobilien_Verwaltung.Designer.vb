@@ -189,6 +189,9 @@ Partial Class Immobilien_Verwaltung
         Me.lblJahr_Einnahmen = New System.Windows.Forms.Label()
         Me.lblSummeEinnahmen = New System.Windows.Forms.Label()
         Me.Label88 = New System.Windows.Forms.Label()
+        Me.LblSummeAnschaffungenText = New System.Windows.Forms.Label()
+        Me.LblSummeAusgabenText = New System.Windows.Forms.Label()
+        Me.LblSummeEinnahmenText = New System.Windows.Forms.Label()
         Me.DtpEinnahmenDatumZahlungseingang = New System.Windows.Forms.DateTimePicker()
         Me.DtpEinnahmenDatumForderung = New System.Windows.Forms.DateTimePicker()
         Me.BtnEinnahmenAdresse = New System.Windows.Forms.Button()
@@ -398,6 +401,7 @@ Partial Class Immobilien_Verwaltung
         'BtnRefreshZaehler
         '
         Me.BtnRefreshZaehler.BackColor = System.Drawing.Color.Transparent
+        Me.BtnRefreshZaehler.ForeColor = System.Drawing.Color.White
         Me.BtnRefreshZaehler.Image = My.Resources.Resources._16refresh
         resources.ApplyResources(Me.BtnRefreshZaehler, "BtnRefreshZaehler")
         Me.BtnRefreshZaehler.Name = "BtnRefreshZaehler"
@@ -592,6 +596,7 @@ Partial Class Immobilien_Verwaltung
         Me.PanAusgabe.Controls.Add(Me.cboWaehrungAusgaben)
         Me.PanAusgabe.Controls.Add(Me.lblJahr_Ausgaben)
         Me.PanAusgabe.Controls.Add(Me.lblSummeAusgaben)
+        Me.PanAusgabe.Controls.Add(Me.LblSummeAusgabenText)
         Me.PanAusgabe.Controls.Add(Me.Label60)
         Me.PanAusgabe.Controls.Add(Me.BtnAdresseAusgabe)
         Me.PanAusgabe.Controls.Add(Me.DtpAusgabeDatumForderung)
@@ -628,6 +633,12 @@ Partial Class Immobilien_Verwaltung
         Me.lblJahr_Ausgaben.ForeColor = System.Drawing.Color.White
         Me.lblJahr_Ausgaben.Name = "lblJahr_Ausgaben"
         '
+        'LblSummeAusgabenText
+        '
+        resources.ApplyResources(Me.LblSummeAusgabenText, "LblSummeAusgabenText")
+        Me.LblSummeAusgabenText.ForeColor = System.Drawing.Color.White
+        Me.LblSummeAusgabenText.Name = "LblSummeAusgabenText"
+        '
         'lblSummeAusgaben
         '
         resources.ApplyResources(Me.lblSummeAusgaben, "lblSummeAusgaben")
@@ -646,6 +657,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnAdresseAusgabe, "BtnAdresseAusgabe")
         Me.BtnAdresseAusgabe.BackColor = System.Drawing.Color.Transparent
+        Me.BtnAdresseAusgabe.ForeColor = System.Drawing.Color.White
         Me.BtnAdresseAusgabe.Name = "BtnAdresseAusgabe"
         Me.HelpProvider1.SetShowHelp(Me.BtnAdresseAusgabe, CType(resources.GetObject("BtnAdresseAusgabe.ShowHelp"), Boolean))
         Me.BtnAdresseAusgabe.UseVisualStyleBackColor = False
@@ -836,6 +848,7 @@ Partial Class Immobilien_Verwaltung
         'BtnAdresseVerwalter
         '
         Me.BtnAdresseVerwalter.BackColor = System.Drawing.Color.Transparent
+        Me.BtnAdresseVerwalter.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnAdresseVerwalter, "BtnAdresseVerwalter")
         Me.BtnAdresseVerwalter.Name = "BtnAdresseVerwalter"
         Me.HelpProvider1.SetShowHelp(Me.BtnAdresseVerwalter, CType(resources.GetObject("BtnAdresseVerwalter.ShowHelp"), Boolean))
@@ -844,6 +857,7 @@ Partial Class Immobilien_Verwaltung
         'BtnAdresseBewohner
         '
         Me.BtnAdresseBewohner.BackColor = System.Drawing.Color.Transparent
+        Me.BtnAdresseBewohner.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnAdresseBewohner, "BtnAdresseBewohner")
         Me.BtnAdresseBewohner.Name = "BtnAdresseBewohner"
         Me.HelpProvider1.SetShowHelp(Me.BtnAdresseBewohner, CType(resources.GetObject("BtnAdresseBewohner.ShowHelp"), Boolean))
@@ -1503,6 +1517,7 @@ Partial Class Immobilien_Verwaltung
         'SSCommand3
         '
         Me.SSCommand3.BackColor = System.Drawing.Color.Transparent
+        Me.SSCommand3.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.SSCommand3, "SSCommand3")
         Me.SSCommand3.Name = "SSCommand3"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand3, CType(resources.GetObject("SSCommand3.ShowHelp"), Boolean))
@@ -1511,6 +1526,7 @@ Partial Class Immobilien_Verwaltung
         'SSCommand4
         '
         Me.SSCommand4.BackColor = System.Drawing.Color.Transparent
+        Me.SSCommand4.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.SSCommand4, "SSCommand4")
         Me.SSCommand4.Name = "SSCommand4"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand4, CType(resources.GetObject("SSCommand4.ShowHelp"), Boolean))
@@ -1789,6 +1805,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungSchrift
         '
         Me.BtnStammdatenBemerkungSchrift.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungSchrift.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungSchrift, "BtnStammdatenBemerkungSchrift")
         Me.BtnStammdatenBemerkungSchrift.Name = "BtnStammdatenBemerkungSchrift"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungSchrift, CType(resources.GetObject("BtnStammdatenBemerkungSchrift.ShowHelp"), Boolean))
@@ -1797,6 +1814,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungHintergrundWeiss
         '
         Me.BtnStammdatenBemerkungHintergrundWeiss.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungHintergrundWeiss.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungHintergrundWeiss, "BtnStammdatenBemerkungHintergrundWeiss")
         Me.BtnStammdatenBemerkungHintergrundWeiss.Name = "BtnStammdatenBemerkungHintergrundWeiss"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungHintergrundWeiss, CType(resources.GetObject("BtnStammdatenBemerkungHintergrundWeiss.ShowHelp"), Boolean))
@@ -1805,6 +1823,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungHintergrundGrau
         '
         Me.BtnStammdatenBemerkungHintergrundGrau.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungHintergrundGrau.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungHintergrundGrau, "BtnStammdatenBemerkungHintergrundGrau")
         Me.BtnStammdatenBemerkungHintergrundGrau.Name = "BtnStammdatenBemerkungHintergrundGrau"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungHintergrundGrau, CType(resources.GetObject("BtnStammdatenBemerkungHintergrundGrau.ShowHelp"), Boolean))
@@ -1813,6 +1832,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungHintergrundSchwarz
         '
         Me.BtnStammdatenBemerkungHintergrundSchwarz.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungHintergrundSchwarz.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungHintergrundSchwarz, "BtnStammdatenBemerkungHintergrundSchwarz")
         Me.BtnStammdatenBemerkungHintergrundSchwarz.Name = "BtnStammdatenBemerkungHintergrundSchwarz"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungHintergrundSchwarz, CType(resources.GetObject("BtnStammdatenBemerkungHintergrundSchwarz.ShowHelp"), Boolean))
@@ -1821,6 +1841,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungSchriftBlau
         '
         Me.BtnStammdatenBemerkungSchriftBlau.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungSchriftBlau.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungSchriftBlau, "BtnStammdatenBemerkungSchriftBlau")
         Me.BtnStammdatenBemerkungSchriftBlau.Name = "BtnStammdatenBemerkungSchriftBlau"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungSchriftBlau, CType(resources.GetObject("BtnStammdatenBemerkungSchriftBlau.ShowHelp"), Boolean))
@@ -1829,6 +1850,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungSchriftSchwarz
         '
         Me.BtnStammdatenBemerkungSchriftSchwarz.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungSchriftSchwarz.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungSchriftSchwarz, "BtnStammdatenBemerkungSchriftSchwarz")
         Me.BtnStammdatenBemerkungSchriftSchwarz.Name = "BtnStammdatenBemerkungSchriftSchwarz"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungSchriftSchwarz, CType(resources.GetObject("BtnStammdatenBemerkungSchriftSchwarz.ShowHelp"), Boolean))
@@ -1837,6 +1859,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungSchriftWeiss
         '
         Me.BtnStammdatenBemerkungSchriftWeiss.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungSchriftWeiss.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungSchriftWeiss, "BtnStammdatenBemerkungSchriftWeiss")
         Me.BtnStammdatenBemerkungSchriftWeiss.Name = "BtnStammdatenBemerkungSchriftWeiss"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungSchriftWeiss, CType(resources.GetObject("BtnStammdatenBemerkungSchriftWeiss.ShowHelp"), Boolean))
@@ -1845,6 +1868,7 @@ Partial Class Immobilien_Verwaltung
         'BtnStammdatenBemerkungSchriftGelb
         '
         Me.BtnStammdatenBemerkungSchriftGelb.BackColor = System.Drawing.Color.Transparent
+        Me.BtnStammdatenBemerkungSchriftGelb.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnStammdatenBemerkungSchriftGelb, "BtnStammdatenBemerkungSchriftGelb")
         Me.BtnStammdatenBemerkungSchriftGelb.Name = "BtnStammdatenBemerkungSchriftGelb"
         Me.HelpProvider1.SetShowHelp(Me.BtnStammdatenBemerkungSchriftGelb, CType(resources.GetObject("BtnStammdatenBemerkungSchriftGelb.ShowHelp"), Boolean))
@@ -1866,6 +1890,7 @@ Partial Class Immobilien_Verwaltung
         Me.PanEinnahmen.Controls.Add(Me.cboWaehrungEinnahmen)
         Me.PanEinnahmen.Controls.Add(Me.lblJahr_Einnahmen)
         Me.PanEinnahmen.Controls.Add(Me.lblSummeEinnahmen)
+        Me.PanEinnahmen.Controls.Add(Me.LblSummeEinnahmenText)
         Me.PanEinnahmen.Controls.Add(Me.Label88)
         Me.PanEinnahmen.Controls.Add(Me.DtpEinnahmenDatumZahlungseingang)
         Me.PanEinnahmen.Controls.Add(Me.DtpEinnahmenDatumForderung)
@@ -1904,6 +1929,12 @@ Partial Class Immobilien_Verwaltung
         Me.lblJahr_Einnahmen.Name = "lblJahr_Einnahmen"
         Me.HelpProvider1.SetShowHelp(Me.lblJahr_Einnahmen, CType(resources.GetObject("lblJahr_Einnahmen.ShowHelp"), Boolean))
         '
+        'LblSummeEinnahmenText
+        '
+        resources.ApplyResources(Me.LblSummeEinnahmenText, "LblSummeEinnahmenText")
+        Me.LblSummeEinnahmenText.ForeColor = System.Drawing.Color.White
+        Me.LblSummeEinnahmenText.Name = "LblSummeEinnahmenText"
+        '
         'lblSummeEinnahmen
         '
         resources.ApplyResources(Me.lblSummeEinnahmen, "lblSummeEinnahmen")
@@ -1936,6 +1967,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnEinnahmenAdresse, "BtnEinnahmenAdresse")
         Me.BtnEinnahmenAdresse.BackColor = System.Drawing.Color.Transparent
+        Me.BtnEinnahmenAdresse.ForeColor = System.Drawing.Color.White
         Me.BtnEinnahmenAdresse.Name = "BtnEinnahmenAdresse"
         Me.HelpProvider1.SetShowHelp(Me.BtnEinnahmenAdresse, CType(resources.GetObject("BtnEinnahmenAdresse.ShowHelp"), Boolean))
         Me.BtnEinnahmenAdresse.UseVisualStyleBackColor = False
@@ -2068,6 +2100,7 @@ Partial Class Immobilien_Verwaltung
         Me.PanAnschaffung.Controls.Add(Me.cboWaehrungAnschaffung)
         Me.PanAnschaffung.Controls.Add(Me.lblJahr_Anschaffungen)
         Me.PanAnschaffung.Controls.Add(Me.lblSummeAnschaffungen)
+        Me.PanAnschaffung.Controls.Add(Me.LblSummeAnschaffungenText)
         Me.PanAnschaffung.Controls.Add(Me.Label8)
         Me.PanAnschaffung.Controls.Add(Me.BtnArtikelAnschaffung)
         Me.PanAnschaffung.Controls.Add(Me.TxtAnschaffungName)
@@ -2106,6 +2139,12 @@ Partial Class Immobilien_Verwaltung
         Me.lblJahr_Anschaffungen.Name = "lblJahr_Anschaffungen"
         Me.HelpProvider1.SetShowHelp(Me.lblJahr_Anschaffungen, CType(resources.GetObject("lblJahr_Anschaffungen.ShowHelp"), Boolean))
         '
+        'LblSummeAnschaffungenText
+        '
+        resources.ApplyResources(Me.LblSummeAnschaffungenText, "LblSummeAnschaffungenText")
+        Me.LblSummeAnschaffungenText.ForeColor = System.Drawing.Color.White
+        Me.LblSummeAnschaffungenText.Name = "LblSummeAnschaffungenText"
+        '
         'lblSummeAnschaffungen
         '
         resources.ApplyResources(Me.lblSummeAnschaffungen, "lblSummeAnschaffungen")
@@ -2122,6 +2161,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnArtikelAnschaffung, "BtnArtikelAnschaffung")
         Me.BtnArtikelAnschaffung.BackColor = System.Drawing.Color.Transparent
+        Me.BtnArtikelAnschaffung.ForeColor = System.Drawing.Color.White
         Me.BtnArtikelAnschaffung.Name = "BtnArtikelAnschaffung"
         Me.HelpProvider1.SetShowHelp(Me.BtnArtikelAnschaffung, CType(resources.GetObject("BtnArtikelAnschaffung.ShowHelp"), Boolean))
         Me.BtnArtikelAnschaffung.UseVisualStyleBackColor = False
@@ -2383,6 +2423,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnRefreshJahr, "BtnRefreshJahr")
         Me.BtnRefreshJahr.BackColor = System.Drawing.Color.Transparent
+        Me.BtnRefreshJahr.ForeColor = System.Drawing.Color.White
         Me.BtnRefreshJahr.Image = My.Resources.Resources._16refresh
         Me.BtnRefreshJahr.Name = "BtnRefreshJahr"
         Me.BtnRefreshJahr.UseVisualStyleBackColor = False
@@ -2663,6 +2704,7 @@ Partial Class Immobilien_Verwaltung
         'BtnRefreshAbrechnungen
         '
         Me.BtnRefreshAbrechnungen.BackColor = System.Drawing.Color.Transparent
+        Me.BtnRefreshAbrechnungen.ForeColor = System.Drawing.Color.White
         Me.BtnRefreshAbrechnungen.Image = My.Resources.Resources._16refresh
         resources.ApplyResources(Me.BtnRefreshAbrechnungen, "BtnRefreshAbrechnungen")
         Me.BtnRefreshAbrechnungen.Name = "BtnRefreshAbrechnungen"
@@ -2673,6 +2715,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnVerbrauchRechnerGesamtkosten, "BtnVerbrauchRechnerGesamtkosten")
         Me.BtnVerbrauchRechnerGesamtkosten.BackColor = System.Drawing.Color.Transparent
+        Me.BtnVerbrauchRechnerGesamtkosten.ForeColor = System.Drawing.Color.White
         Me.BtnVerbrauchRechnerGesamtkosten.Image = My.Resources.Resources.btnTaschenrechner32
         Me.BtnVerbrauchRechnerGesamtkosten.Name = "BtnVerbrauchRechnerGesamtkosten"
         Me.HelpProvider1.SetShowHelp(Me.BtnVerbrauchRechnerGesamtkosten, CType(resources.GetObject("BtnVerbrauchRechnerGesamtkosten.ShowHelp"), Boolean))
@@ -2682,6 +2725,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnVerbrauchRechnerKostenEinheit, "BtnVerbrauchRechnerKostenEinheit")
         Me.BtnVerbrauchRechnerKostenEinheit.BackColor = System.Drawing.Color.Transparent
+        Me.BtnVerbrauchRechnerKostenEinheit.ForeColor = System.Drawing.Color.White
         Me.BtnVerbrauchRechnerKostenEinheit.Image = My.Resources.Resources.btnTaschenrechner32
         Me.BtnVerbrauchRechnerKostenEinheit.Name = "BtnVerbrauchRechnerKostenEinheit"
         Me.HelpProvider1.SetShowHelp(Me.BtnVerbrauchRechnerKostenEinheit, CType(resources.GetObject("BtnVerbrauchRechnerKostenEinheit.ShowHelp"), Boolean))
@@ -2766,6 +2810,7 @@ Partial Class Immobilien_Verwaltung
         'BtnLink
         '
         Me.BtnLink.BackColor = System.Drawing.Color.Transparent
+        Me.BtnLink.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnLink, "BtnLink")
         Me.BtnLink.Name = "BtnLink"
         Me.HelpProvider1.SetShowHelp(Me.BtnLink, CType(resources.GetObject("BtnLink.ShowHelp"), Boolean))
@@ -3036,6 +3081,7 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.BtnOK, "BtnOK")
         Me.BtnOK.BackColor = System.Drawing.Color.Transparent
+        Me.BtnOK.ForeColor = System.Drawing.Color.White
         Me.BtnOK.Image = My.Resources.Resources.I_OK
         Me.BtnOK.Name = "BtnOK"
         Me.HelpProvider1.SetShowHelp(Me.BtnOK, CType(resources.GetObject("BtnOK.ShowHelp"), Boolean))

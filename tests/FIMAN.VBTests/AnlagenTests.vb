@@ -137,6 +137,29 @@ Public Class AnlagenJobTests
     End Sub
 
     <Fact>
+    Public Sub Immobilien_Einnahme_behaelt_Forderungs_und_Zahlungsdatum()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = "Haus E"
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus E")
+        Ribbon(Auswahl.Aktion5, Auswahl.neu)                   ' Einnahmen
+        I.TxtEinnahmenMieter.Text = "Meier"
+        I.TxtEinnahmenMietforderung.Text = "800"
+        I.DtpEinnahmenDatumForderung.Value = New Date(2024, 12, 1)
+        I.DtpEinnahmenDatumZahlungseingang.Value = New Date(2024, 12, 5)
+        Ribbon(Auswahl.hinzufügen)
+        Dim E = FIMANImmobilienEinnahmen.ReadListeNrImmobilie(Helper.Get_Tag(I.LbImmobilienobjekte), M.Server, M.Mandant).Single()
+        Assert.Equal({New Date(2024, 12, 1), New Date(2024, 12, 5)}, {E.DATUM_FORDERUNG.Date, E.DATUM_ZAHLUNGSEINGANG.Date})
+        I.LvEinnahmen.Items(0).Focused = True
+        I.Darstellen_Immobilien_Einnahmen()                     ' as a click on the row does
+        Assert.Equal({New Date(2024, 12, 1), New Date(2024, 12, 5)}, {I.DtpEinnahmenDatumForderung.Value.Date, I.DtpEinnahmenDatumZahlungseingang.Value.Date})
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+    End Sub
+
+    <Fact>
     Public Sub Fuhrpark_Fahrzeuge_mit_Anschaffung_und_Ausgabe()
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
         Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung

@@ -1,0 +1,26 @@
+Imports FIMAN
+
+' Issue 51: the screens of the Rt Anlagenverwaltung tab that the Fact of issue 47 doesn't open: Fuhrpark's
+' areas (as its ribbon's Aktion buttons show them) and Lager.
+Partial Public Class BankingmaskenBeschriftetTests
+
+    <Fact>
+    Public Sub Anlagenmasken_beschriftet()
+        Dim Maengel As New List(Of String)
+        Lizenz_Modul.GBoo_Lizenz_Anlagen = True
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim Fuhrpark = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        For Bereich = 1 To 4                                   ' Stammdaten, Anschaffungen, Einnahmen, Ausgaben
+            Fuhrpark_Ribbon_Auswertung(Auswahl.Aktion1 + Bereich - 1)
+            Maengel.AddRange(Beschriftung.Maengel(Fuhrpark).Select(Function(m) "Fuhrpark " & Bereich & ": " & m))
+        Next
+        Lager_Modul.Lager_Verwaltung_aufrufen(Nothing, False)
+        Maengel.AddRange(Beschriftung.Maengel(FIMAN.My.MyProject.Forms.Lager_Verwaltung).Select(Function(m) "Lager: " & m))
+        FIMAN.My.MyProject.Forms.Lager_Verwaltung.Close()
+        Fuhrpark.Close()
+        Lizenz_Modul.Lizenz_Laden()
+
+        Programmfenster.Schliessen()
+        Assert.True(Maengel.Count = 0, String.Join(vbLf, Maengel))
+    End Sub
+End Class
