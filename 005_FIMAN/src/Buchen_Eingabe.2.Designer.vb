@@ -36,6 +36,22 @@ Partial Class Buchen_Eingabe
     Friend WithEvents lblDBKontoSoll1 As System.Windows.Forms.Label
     Friend WithEvents lblDBDatum As System.Windows.Forms.Label
     Friend WithEvents lblDBBeleg As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextSoll1 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragSoll1 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextHaben1 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragHaben1 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextSoll2 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragSoll2 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextHaben2 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragHaben2 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextSoll3 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragSoll3 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextHaben3 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragHaben3 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextSoll4 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragSoll4 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextHaben4 As System.Windows.Forms.Label
+    Friend WithEvents lblDBTextBetragHaben4 As System.Windows.Forms.Label
     Friend WithEvents lblDBZusatzText3_4 As System.Windows.Forms.Label
     Friend WithEvents lblDBBetragHaben4 As System.Windows.Forms.Label
     Friend WithEvents lblDBKontoHaben4 As System.Windows.Forms.Label

@@ -23,6 +23,7 @@ Partial Class Buchen_Eingabe
         Me.PagZwischengespeichert = New System.Windows.Forms.TabPage()
         Me.BtnZwischenspeichernLoeschen = New System.Windows.Forms.Button()
         Me.LbZwischengespeichert = New System.Windows.Forms.ListBox()
+        Me.LblZwischengespeichert = New System.Windows.Forms.Label()
         Me.QTCBuchungen = New System.Windows.Forms.TabControl()
         Me.pagEinzelbuchungen = New System.Windows.Forms.TabPage()
         Me.TabAdresseDokument = New System.Windows.Forms.TabControl()
@@ -238,6 +239,22 @@ Partial Class Buchen_Eingabe
         Me.lblDBKontoSoll1 = New System.Windows.Forms.Label()
         Me.lblDBDatum = New System.Windows.Forms.Label()
         Me.lblDBBeleg = New System.Windows.Forms.Label()
+        Me.lblDBTextSoll1 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragSoll1 = New System.Windows.Forms.Label()
+        Me.lblDBTextHaben1 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragHaben1 = New System.Windows.Forms.Label()
+        Me.lblDBTextSoll2 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragSoll2 = New System.Windows.Forms.Label()
+        Me.lblDBTextHaben2 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragHaben2 = New System.Windows.Forms.Label()
+        Me.lblDBTextSoll3 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragSoll3 = New System.Windows.Forms.Label()
+        Me.lblDBTextHaben3 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragHaben3 = New System.Windows.Forms.Label()
+        Me.lblDBTextSoll4 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragSoll4 = New System.Windows.Forms.Label()
+        Me.lblDBTextHaben4 = New System.Windows.Forms.Label()
+        Me.lblDBTextBetragHaben4 = New System.Windows.Forms.Label()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.panForm = New System.Windows.Forms.Panel()
@@ -393,6 +410,7 @@ Partial Class Buchen_Eingabe
         Me.PagZwischengespeichert.BackColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
         Me.PagZwischengespeichert.Controls.Add(Me.BtnZwischenspeichernLoeschen)
         Me.PagZwischengespeichert.Controls.Add(Me.LbZwischengespeichert)
+        Me.PagZwischengespeichert.Controls.Add(Me.LblZwischengespeichert)
         resources.ApplyResources(Me.PagZwischengespeichert, "PagZwischengespeichert")
         Me.PagZwischengespeichert.Name = "PagZwischengespeichert"
         '
@@ -405,6 +423,12 @@ Partial Class Buchen_Eingabe
         Me.BtnZwischenspeichernLoeschen.Name = "BtnZwischenspeichernLoeschen"
         Me.HelpProvider1.SetShowHelp(Me.BtnZwischenspeichernLoeschen, CType(resources.GetObject("BtnZwischenspeichernLoeschen.ShowHelp"), Boolean))
         Me.BtnZwischenspeichernLoeschen.TabStop = False
+        '
+        'LblZwischengespeichert
+        '
+        Me.LblZwischengespeichert.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.LblZwischengespeichert, "LblZwischengespeichert")
+        Me.LblZwischengespeichert.Name = "LblZwischengespeichert"
         '
         'LbZwischengespeichert
         '
@@ -1958,6 +1982,22 @@ Partial Class Buchen_Eingabe
         Me.panBuchung.Controls.Add(Me.lblDBKontoSoll1)
         Me.panBuchung.Controls.Add(Me.lblDBDatum)
         Me.panBuchung.Controls.Add(Me.lblDBBeleg)
+        Me.panBuchung.Controls.Add(Me.lblDBTextSoll1)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragSoll1)
+        Me.panBuchung.Controls.Add(Me.lblDBTextHaben1)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragHaben1)
+        Me.panBuchung.Controls.Add(Me.lblDBTextSoll2)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragSoll2)
+        Me.panBuchung.Controls.Add(Me.lblDBTextHaben2)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragHaben2)
+        Me.panBuchung.Controls.Add(Me.lblDBTextSoll3)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragSoll3)
+        Me.panBuchung.Controls.Add(Me.lblDBTextHaben3)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragHaben3)
+        Me.panBuchung.Controls.Add(Me.lblDBTextSoll4)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragSoll4)
+        Me.panBuchung.Controls.Add(Me.lblDBTextHaben4)
+        Me.panBuchung.Controls.Add(Me.lblDBTextBetragHaben4)
         Me.panBuchung.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.panBuchung.Name = "panBuchung"
         Me.HelpProvider1.SetShowHelp(Me.panBuchung, CType(resources.GetObject("panBuchung.ShowHelp"), Boolean))
@@ -2315,6 +2355,102 @@ Partial Class Buchen_Eingabe
         resources.ApplyResources(Me.lblDBDatum, "lblDBDatum")
         Me.lblDBDatum.Name = "lblDBDatum"
         Me.HelpProvider1.SetShowHelp(Me.lblDBDatum, CType(resources.GetObject("lblDBDatum.ShowHelp"), Boolean))
+        '
+        'lblDBTextSoll1
+        '
+        Me.lblDBTextSoll1.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextSoll1, "lblDBTextSoll1")
+        Me.lblDBTextSoll1.Name = "lblDBTextSoll1"
+        '
+        'lblDBTextBetragSoll1
+        '
+        Me.lblDBTextBetragSoll1.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragSoll1, "lblDBTextBetragSoll1")
+        Me.lblDBTextBetragSoll1.Name = "lblDBTextBetragSoll1"
+        '
+        'lblDBTextHaben1
+        '
+        Me.lblDBTextHaben1.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextHaben1, "lblDBTextHaben1")
+        Me.lblDBTextHaben1.Name = "lblDBTextHaben1"
+        '
+        'lblDBTextBetragHaben1
+        '
+        Me.lblDBTextBetragHaben1.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragHaben1, "lblDBTextBetragHaben1")
+        Me.lblDBTextBetragHaben1.Name = "lblDBTextBetragHaben1"
+        '
+        'lblDBTextSoll2
+        '
+        Me.lblDBTextSoll2.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextSoll2, "lblDBTextSoll2")
+        Me.lblDBTextSoll2.Name = "lblDBTextSoll2"
+        '
+        'lblDBTextBetragSoll2
+        '
+        Me.lblDBTextBetragSoll2.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragSoll2, "lblDBTextBetragSoll2")
+        Me.lblDBTextBetragSoll2.Name = "lblDBTextBetragSoll2"
+        '
+        'lblDBTextHaben2
+        '
+        Me.lblDBTextHaben2.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextHaben2, "lblDBTextHaben2")
+        Me.lblDBTextHaben2.Name = "lblDBTextHaben2"
+        '
+        'lblDBTextBetragHaben2
+        '
+        Me.lblDBTextBetragHaben2.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragHaben2, "lblDBTextBetragHaben2")
+        Me.lblDBTextBetragHaben2.Name = "lblDBTextBetragHaben2"
+        '
+        'lblDBTextSoll3
+        '
+        Me.lblDBTextSoll3.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextSoll3, "lblDBTextSoll3")
+        Me.lblDBTextSoll3.Name = "lblDBTextSoll3"
+        '
+        'lblDBTextBetragSoll3
+        '
+        Me.lblDBTextBetragSoll3.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragSoll3, "lblDBTextBetragSoll3")
+        Me.lblDBTextBetragSoll3.Name = "lblDBTextBetragSoll3"
+        '
+        'lblDBTextHaben3
+        '
+        Me.lblDBTextHaben3.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextHaben3, "lblDBTextHaben3")
+        Me.lblDBTextHaben3.Name = "lblDBTextHaben3"
+        '
+        'lblDBTextBetragHaben3
+        '
+        Me.lblDBTextBetragHaben3.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragHaben3, "lblDBTextBetragHaben3")
+        Me.lblDBTextBetragHaben3.Name = "lblDBTextBetragHaben3"
+        '
+        'lblDBTextSoll4
+        '
+        Me.lblDBTextSoll4.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextSoll4, "lblDBTextSoll4")
+        Me.lblDBTextSoll4.Name = "lblDBTextSoll4"
+        '
+        'lblDBTextBetragSoll4
+        '
+        Me.lblDBTextBetragSoll4.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragSoll4, "lblDBTextBetragSoll4")
+        Me.lblDBTextBetragSoll4.Name = "lblDBTextBetragSoll4"
+        '
+        'lblDBTextHaben4
+        '
+        Me.lblDBTextHaben4.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextHaben4, "lblDBTextHaben4")
+        Me.lblDBTextHaben4.Name = "lblDBTextHaben4"
+        '
+        'lblDBTextBetragHaben4
+        '
+        Me.lblDBTextBetragHaben4.BackColor = System.Drawing.Color.Transparent
+        resources.ApplyResources(Me.lblDBTextBetragHaben4, "lblDBTextBetragHaben4")
+        Me.lblDBTextBetragHaben4.Name = "lblDBTextBetragHaben4"
         '
         'lblDBBeleg
         '

@@ -139,6 +139,7 @@ Partial Public Class Buchen_Eingabe
     Friend WithEvents Label15 As System.Windows.Forms.Label
     Friend WithEvents PagZwischengespeichert As System.Windows.Forms.TabPage
     Friend WithEvents LbZwischengespeichert As System.Windows.Forms.ListBox
+    Friend WithEvents LblZwischengespeichert As System.Windows.Forms.Label
     Friend WithEvents BtnZwischenspeichernLoeschen As System.Windows.Forms.Button
     Friend WithEvents PagKostenverteilung As TabPage
     Friend WithEvents CbAusgabeArt As ComboBox

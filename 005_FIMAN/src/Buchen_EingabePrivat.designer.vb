@@ -212,6 +212,7 @@ Partial Class Buchen_EingabePrivat
         resources.ApplyResources(Me.BtnWeiterAuswahl, "BtnWeiterAuswahl")
         Me.BtnWeiterAuswahl.BackColor = System.Drawing.Color.Transparent
         Me.BtnWeiterAuswahl.Image = My.Resources.Resources.Vista_rechts
+        Me.BtnWeiterAuswahl.ForeColor = System.Drawing.Color.White
         Me.BtnWeiterAuswahl.Name = "BtnWeiterAuswahl"
         Me.HelpProvider1.SetShowHelp(Me.BtnWeiterAuswahl, CType(resources.GetObject("BtnWeiterAuswahl.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.BtnWeiterAuswahl, resources.GetString("BtnWeiterAuswahl.ToolTip"))
@@ -233,6 +234,7 @@ Partial Class Buchen_EingabePrivat
         resources.ApplyResources(Me.BtnAbbrechenBuchen, "BtnAbbrechenBuchen")
         Me.BtnAbbrechenBuchen.BackColor = System.Drawing.Color.Transparent
         Me.BtnAbbrechenBuchen.Image = My.Resources.Resources.btnAbbrechen48
+        Me.BtnAbbrechenBuchen.ForeColor = System.Drawing.Color.White
         Me.BtnAbbrechenBuchen.Name = "BtnAbbrechenBuchen"
         Me.HelpProvider1.SetShowHelp(Me.BtnAbbrechenBuchen, CType(resources.GetObject("BtnAbbrechenBuchen.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.BtnAbbrechenBuchen, resources.GetString("BtnAbbrechenBuchen.ToolTip"))
@@ -436,7 +438,7 @@ Partial Class Buchen_EingabePrivat
         'btnAdresse
         '
         Me.btnAdresse.BackColor = System.Drawing.Color.Transparent
-        Me.btnAdresse.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnAdresse.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.btnAdresse, "btnAdresse")
         Me.btnAdresse.Name = "btnAdresse"
         Me.HelpProvider1.SetShowHelp(Me.btnAdresse, CType(resources.GetObject("btnAdresse.ShowHelp"), Boolean))
@@ -479,7 +481,7 @@ Partial Class Buchen_EingabePrivat
         'BtnLink
         '
         Me.BtnLink.BackColor = System.Drawing.Color.Transparent
-        Me.BtnLink.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.BtnLink.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.BtnLink, "BtnLink")
         Me.BtnLink.Name = "BtnLink"
         Me.HelpProvider1.SetShowHelp(Me.BtnLink, CType(resources.GetObject("BtnLink.ShowHelp"), Boolean))
@@ -583,6 +585,7 @@ Partial Class Buchen_EingabePrivat
         'DtpDatum_Buchen
         '
         resources.ApplyResources(Me.DtpDatum_Buchen, "DtpDatum_Buchen")
+        Me.DtpDatum_Buchen.CustomFormat = "dd.MM.yyyy"
         Me.DtpDatum_Buchen.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.DtpDatum_Buchen.Name = "DtpDatum_Buchen"
         Me.HelpProvider1.SetShowHelp(Me.DtpDatum_Buchen, CType(resources.GetObject("DtpDatum_Buchen.ShowHelp"), Boolean))
@@ -599,7 +602,7 @@ Partial Class Buchen_EingabePrivat
         '
         Me.btnOP.BackColor = System.Drawing.Color.Transparent
         Me.btnOP.Cursor = System.Windows.Forms.Cursors.Default
-        Me.btnOP.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnOP.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.btnOP, "btnOP")
         Me.btnOP.Name = "btnOP"
         Me.HelpProvider1.SetShowHelp(Me.btnOP, CType(resources.GetObject("btnOP.ShowHelp"), Boolean))
@@ -646,7 +649,7 @@ Partial Class Buchen_EingabePrivat
         'Command12
         '
         resources.ApplyResources(Me.Command12, "Command12")
-        Me.Command12.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command12.ForeColor = System.Drawing.Color.White
         Me.Command12.Image = My.Resources.Resources.Vista_Oeffnen2
         Me.Command12.Name = "Command12"
         Me.HelpProvider1.SetShowHelp(Me.Command12, CType(resources.GetObject("Command12.ShowHelp"), Boolean))
@@ -656,7 +659,7 @@ Partial Class Buchen_EingabePrivat
         '
         resources.ApplyResources(Me.Command11, "Command11")
         Me.Command11.BackColor = System.Drawing.Color.Transparent
-        Me.Command11.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.Command11.ForeColor = System.Drawing.Color.White
         Me.Command11.Image = My.Resources.Resources.Vista_links
         Me.Command11.Name = "Command11"
         Me.HelpProvider1.SetShowHelp(Me.Command11, CType(resources.GetObject("Command11.ShowHelp"), Boolean))
@@ -702,7 +705,7 @@ Partial Class Buchen_EingabePrivat
         'btnHaben
         '
         Me.btnHaben.BackColor = System.Drawing.Color.Transparent
-        Me.btnHaben.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnHaben.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.btnHaben, "btnHaben")
         Me.btnHaben.Name = "btnHaben"
         Me.HelpProvider1.SetShowHelp(Me.btnHaben, CType(resources.GetObject("btnHaben.ShowHelp"), Boolean))
@@ -711,7 +714,7 @@ Partial Class Buchen_EingabePrivat
         'btnSoll
         '
         Me.btnSoll.BackColor = System.Drawing.Color.Transparent
-        Me.btnSoll.ForeColor = System.Drawing.SystemColors.ControlText
+        Me.btnSoll.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.btnSoll, "btnSoll")
         Me.btnSoll.Name = "btnSoll"
         Me.HelpProvider1.SetShowHelp(Me.btnSoll, CType(resources.GetObject("btnSoll.ShowHelp"), Boolean))
@@ -876,6 +879,7 @@ Partial Class Buchen_EingabePrivat
         Me.LvLetzteBuchungen.BackColor = System.Drawing.Color.Black
         Me.LvLetzteBuchungen.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9})
         Me.LvLetzteBuchungen.HideSelection = False
+        Me.LvLetzteBuchungen.ForeColor = System.Drawing.Color.White
         Me.LvLetzteBuchungen.Name = "LvLetzteBuchungen"
         Me.HelpProvider1.SetShowHelp(Me.LvLetzteBuchungen, CType(resources.GetObject("LvLetzteBuchungen.ShowHelp"), Boolean))
         Me.LvLetzteBuchungen.UseCompatibleStateImageBehavior = False
@@ -953,6 +957,7 @@ Partial Class Buchen_EingabePrivat
         'dtpDatum
         '
         resources.ApplyResources(Me.dtpDatum, "dtpDatum")
+        Me.dtpDatum.CustomFormat = "dd.MM.yyyy"
         Me.dtpDatum.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.dtpDatum.Name = "dtpDatum"
         Me.HelpProvider1.SetShowHelp(Me.dtpDatum, CType(resources.GetObject("dtpDatum.ShowHelp"), Boolean))
@@ -962,6 +967,7 @@ Partial Class Buchen_EingabePrivat
         resources.ApplyResources(Me.btnBuchen, "btnBuchen")
         Me.btnBuchen.BackColor = System.Drawing.Color.Transparent
         Me.btnBuchen.Image = My.Resources.Resources.Vista_Oeffnen2
+        Me.btnBuchen.ForeColor = System.Drawing.Color.White
         Me.btnBuchen.Name = "btnBuchen"
         Me.HelpProvider1.SetShowHelp(Me.btnBuchen, CType(resources.GetObject("btnBuchen.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.btnBuchen, resources.GetString("btnBuchen.ToolTip"))
@@ -972,6 +978,7 @@ Partial Class Buchen_EingabePrivat
         resources.ApplyResources(Me.btnZurueck, "btnZurueck")
         Me.btnZurueck.BackColor = System.Drawing.Color.Transparent
         Me.btnZurueck.Image = My.Resources.Resources.Vista_links
+        Me.btnZurueck.ForeColor = System.Drawing.Color.White
         Me.btnZurueck.Name = "btnZurueck"
         Me.HelpProvider1.SetShowHelp(Me.btnZurueck, CType(resources.GetObject("btnZurueck.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.btnZurueck, resources.GetString("btnZurueck.ToolTip"))
@@ -981,6 +988,7 @@ Partial Class Buchen_EingabePrivat
         '
         Me.Bezeichnung25.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         resources.ApplyResources(Me.Bezeichnung25, "Bezeichnung25")
+        Me.Bezeichnung25.ForeColor = System.Drawing.Color.White
         Me.Bezeichnung25.Name = "Bezeichnung25"
         Me.HelpProvider1.SetShowHelp(Me.Bezeichnung25, CType(resources.GetObject("Bezeichnung25.ShowHelp"), Boolean))
         '
@@ -1085,6 +1093,7 @@ Partial Class Buchen_EingabePrivat
         Me.GroupBox2.Controls.Add(Me.Combo_H0)
         Me.GroupBox2.Controls.Add(Me.Combo_S0)
         resources.ApplyResources(Me.GroupBox2, "GroupBox2")
+        Me.GroupBox2.ForeColor = System.Drawing.Color.White
         Me.GroupBox2.Name = "GroupBox2"
         Me.HelpProvider1.SetShowHelp(Me.GroupBox2, CType(resources.GetObject("GroupBox2.ShowHelp"), Boolean))
         Me.GroupBox2.TabStop = False
@@ -1588,11 +1597,11 @@ Partial Class Buchen_EingabePrivat
         'GroupBox1
         '
         Me.GroupBox1.BackColor = System.Drawing.Color.Transparent
-        Me.GroupBox1.Controls.Add(Me.Label25)
-        Me.GroupBox1.Controls.Add(Me.Label24)
-        Me.GroupBox1.Controls.Add(Me.Label23)
-        Me.GroupBox1.Controls.Add(Me.Label15)
-        Me.GroupBox1.Controls.Add(Me.Label14)
+        Me.GroupBox2.Controls.Add(Me.Label25)
+        Me.GroupBox2.Controls.Add(Me.Label24)
+        Me.GroupBox2.Controls.Add(Me.Label23)
+        Me.GroupBox2.Controls.Add(Me.Label15)
+        Me.GroupBox2.Controls.Add(Me.Label14)
         Me.GroupBox1.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.GroupBox1, "GroupBox1")
         Me.GroupBox1.Name = "GroupBox1"
@@ -1643,6 +1652,7 @@ Partial Class Buchen_EingabePrivat
         '
         Me.btnBelegnummer.BackColor = System.Drawing.Color.Transparent
         resources.ApplyResources(Me.btnBelegnummer, "btnBelegnummer")
+        Me.btnBelegnummer.ForeColor = System.Drawing.Color.White
         Me.btnBelegnummer.Name = "btnBelegnummer"
         Me.HelpProvider1.SetShowHelp(Me.btnBelegnummer, CType(resources.GetObject("btnBelegnummer.ShowHelp"), Boolean))
         Me.btnBelegnummer.UseVisualStyleBackColor = False
@@ -1651,6 +1661,7 @@ Partial Class Buchen_EingabePrivat
         '
         Me.btnKalender.BackColor = System.Drawing.Color.Transparent
         resources.ApplyResources(Me.btnKalender, "btnKalender")
+        Me.btnKalender.ForeColor = System.Drawing.Color.White
         Me.btnKalender.Name = "btnKalender"
         Me.HelpProvider1.SetShowHelp(Me.btnKalender, CType(resources.GetObject("btnKalender.ShowHelp"), Boolean))
         Me.btnKalender.UseVisualStyleBackColor = False

@@ -460,7 +460,7 @@ Partial Public Class Buchen_EingabePrivat
             LDou_Haben += HelperModul.ConvertToDouble(Betrag_H(I).Text)
         Next
         Bezeichnung25.Text = Zahlformat(LDou_Soll, ZAHLFORMAT_ART.Standard, True, True, 2) & " / " & Zahlformat(LDou_Haben, ZAHLFORMAT_ART.Standard, True, True, 2)
-        Bezeichnung25.ForeColor = If(Math.Round(LDou_Soll - LDou_Haben, 2) = 0, Color.Black, Color.Red)
+        Bezeichnung25.ForeColor = If(Math.Round(LDou_Soll - LDou_Haben, 2) = 0, Color.White, Color.Red)
     End Sub
 
     Private Function Betrag_S(I As Integer) As TextBox

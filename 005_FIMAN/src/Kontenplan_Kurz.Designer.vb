@@ -22,6 +22,7 @@ Partial Class Kontenplan_Kurz
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.btnSuchenLoeschen = New System.Windows.Forms.Button()
         Me.SuchenTextBox = New System.Windows.Forms.TextBox()
+        Me.LblSuchen = New System.Windows.Forms.Label()
         Me.Ribbon1 = New System.Windows.Forms.Ribbon()
         Me.RibbonTab1 = New System.Windows.Forms.RibbonTab()
         Me.RibbonPanel1 = New System.Windows.Forms.RibbonPanel()
@@ -58,12 +59,17 @@ Partial Class Kontenplan_Kurz
         Me.btnSuchenLoeschen.Name = "btnSuchenLoeschen"
         Me.HelpProvider1.SetShowHelp(Me.btnSuchenLoeschen, CType(resources.GetObject("btnSuchenLoeschen.ShowHelp"), Boolean))
         '
+        'LblSuchen
+        '
+        resources.ApplyResources(Me.LblSuchen, "LblSuchen")
+        Me.LblSuchen.Name = "LblSuchen"
+        '
         'SuchenTextBox
         '
         resources.ApplyResources(Me.SuchenTextBox, "SuchenTextBox")
         Me.SuchenTextBox.BackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         Me.SuchenTextBox.Cursor = System.Windows.Forms.Cursors.IBeam
-        Me.SuchenTextBox.ForeColor = System.Drawing.SystemColors.GrayText
+        Me.SuchenTextBox.ForeColor = System.Drawing.SystemColors.ControlText
         Me.SuchenTextBox.Name = "SuchenTextBox"
         Me.HelpProvider1.SetShowHelp(Me.SuchenTextBox, CType(resources.GetObject("SuchenTextBox.ShowHelp"), Boolean))
         '
@@ -130,6 +136,7 @@ Partial Class Kontenplan_Kurz
         Me.PanKontenplan.Controls.Add(Me.LvKontenplan)
         Me.PanKontenplan.Controls.Add(Me.btnSuchenLoeschen)
         Me.PanKontenplan.Controls.Add(Me.SuchenTextBox)
+        Me.PanKontenplan.Controls.Add(Me.LblSuchen)
         Me.PanKontenplan.Name = "PanKontenplan"
         '
         'LvKontenplan
@@ -244,6 +251,7 @@ Partial Class Kontenplan_Kurz
     Friend WithEvents PanKontenplan As System.Windows.Forms.Panel
     Friend WithEvents btnSuchenLoeschen As System.Windows.Forms.Button
     Friend WithEvents SuchenTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents LblSuchen As System.Windows.Forms.Label
     Friend WithEvents LvKontenplan As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
