@@ -37,6 +37,8 @@ Public Class Suche
         Call ButtonAnpassung(btnSuchen, FormArt.Standard, True)
         Call ButtonAnpassung(btnAbbrechen, FormArt.Standard, True)
         Call TextBoxAnpassung(TxtSuchbegriff, FormArt.Standard)
+        ' The panel turns white, so the caption takes the scheme's colour for texts on it.
+        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
     End Sub
 

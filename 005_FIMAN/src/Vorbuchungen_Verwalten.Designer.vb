@@ -82,6 +82,11 @@ Partial Class Vorbuchungen_Verwalten
         Me.cboWaehrungDB = New System.Windows.Forms.ComboBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.cboKontoSoll5 = New System.Windows.Forms.ComboBox()
+        Me.LblDVKontoSoll = New System.Windows.Forms.Label()
+        Me.LblDVKontoHaben = New System.Windows.Forms.Label()
+        Me.LblDVBetragSoll = New System.Windows.Forms.Label()
+        Me.LblDVBetragHaben = New System.Windows.Forms.Label()
+        Me.LblDVText = New System.Windows.Forms.Label()
         Me.cboKontoSoll6 = New System.Windows.Forms.ComboBox()
         Me.cboKontoSoll7 = New System.Windows.Forms.ComboBox()
         Me.cboKontoSoll8 = New System.Windows.Forms.ComboBox()
@@ -799,6 +804,11 @@ Partial Class Vorbuchungen_Verwalten
         'Panel1
         '
         resources.ApplyResources(Me.Panel1, "Panel1")
+        Me.Panel1.Controls.Add(Me.LblDVKontoSoll)
+        Me.Panel1.Controls.Add(Me.LblDVKontoHaben)
+        Me.Panel1.Controls.Add(Me.LblDVBetragSoll)
+        Me.Panel1.Controls.Add(Me.LblDVBetragHaben)
+        Me.Panel1.Controls.Add(Me.LblDVText)
         Me.Panel1.Controls.Add(Me.cboKontoSoll5)
         Me.Panel1.Controls.Add(Me.cboKontoSoll6)
         Me.Panel1.Controls.Add(Me.cboKontoSoll7)
@@ -841,6 +851,36 @@ Partial Class Vorbuchungen_Verwalten
         Me.Panel1.Controls.Add(Me.txtBetragHaben4)
         Me.Panel1.Name = "Panel1"
         Me.HelpProvider1.SetShowHelp(Me.Panel1, CType(resources.GetObject("Panel1.ShowHelp"), Boolean))
+        '
+        'LblDVKontoSoll
+        '
+        Me.LblDVKontoSoll.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.LblDVKontoSoll, "LblDVKontoSoll")
+        Me.LblDVKontoSoll.Name = "LblDVKontoSoll"
+        '
+        'LblDVKontoHaben
+        '
+        Me.LblDVKontoHaben.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.LblDVKontoHaben, "LblDVKontoHaben")
+        Me.LblDVKontoHaben.Name = "LblDVKontoHaben"
+        '
+        'LblDVBetragSoll
+        '
+        Me.LblDVBetragSoll.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.LblDVBetragSoll, "LblDVBetragSoll")
+        Me.LblDVBetragSoll.Name = "LblDVBetragSoll"
+        '
+        'LblDVBetragHaben
+        '
+        Me.LblDVBetragHaben.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.LblDVBetragHaben, "LblDVBetragHaben")
+        Me.LblDVBetragHaben.Name = "LblDVBetragHaben"
+        '
+        'LblDVText
+        '
+        Me.LblDVText.ForeColor = System.Drawing.Color.DimGray
+        resources.ApplyResources(Me.LblDVText, "LblDVText")
+        Me.LblDVText.Name = "LblDVText"
         '
         'cboKontoSoll5
         '

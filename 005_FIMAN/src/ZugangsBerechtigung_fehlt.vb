@@ -21,8 +21,9 @@ Public Class ZugangsBerechtigung_fehlt
         FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Normal)
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Normal)
         FIMANFarben.ButtonAnpassung(BtnOK, FormArt.Normal, True)
-        ' Replaces the red that the designer gave Label1.
-        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Hervorheben()
+        ' Replaces the red that the designer gave Label1 with the scheme's title colour, readable on
+        ' the background set above.
+        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Normal)
     End Sub
 
     Private Sub ZugangsBerechtigung_fehlt_Load(sender As Object, e As EventArgs) Handles Me.Load
