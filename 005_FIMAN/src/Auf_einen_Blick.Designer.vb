@@ -273,6 +273,7 @@ Partial Class Auf_einen_Blick
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"

@@ -223,7 +223,7 @@ Public Class Gesamt_Übersicht_Erfolgskonten
             LL.SubItems.Add(Zahlformat((T_Summe.SOLL), ZAHLFORMAT_ART.TausenderPunkt, False, False, 2))
         Next
         LL.ToolTipText = "Summe"
-        LL.ForeColor = ListViewAnpassung_Summenzeile()
+        LL.ForeColor = Tablet_ForeColor_Titel(FormArt.Standard)
         Gitter0.Items.Add(LL)
 
 

@@ -39,6 +39,8 @@ Partial Class Monatsabschluß_Übersicht
         Dim Title4 As System.Windows.Forms.DataVisualization.Charting.Title = New System.Windows.Forms.DataVisualization.Charting.Title()
         Me.lblJahresangabe = New System.Windows.Forms.Label()
         Me.LbJahre = New System.Windows.Forms.ListBox()
+        Me.lblBuchungsjahr = New System.Windows.Forms.Label()
+        Me.lblJahre = New System.Windows.Forms.Label()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.ChaAufwendungen = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.ChaErtraege = New System.Windows.Forms.DataVisualization.Charting.Chart()
@@ -405,7 +407,18 @@ Partial Class Monatsabschluß_Übersicht
         resources.ApplyResources(Me.PanJahre, "PanJahre")
         Me.PanJahre.BackColor = System.Drawing.Color.Transparent
         Me.PanJahre.Controls.Add(Me.LbJahre)
+        Me.PanJahre.Controls.Add(Me.lblJahre)
         Me.PanJahre.Name = "PanJahre"
+        '
+        'lblJahre
+        '
+        resources.ApplyResources(Me.lblJahre, "lblJahre")
+        Me.lblJahre.Name = "lblJahre"
+        '
+        'lblBuchungsjahr
+        '
+        resources.ApplyResources(Me.lblBuchungsjahr, "lblBuchungsjahr")
+        Me.lblBuchungsjahr.Name = "lblBuchungsjahr"
         '
         'Monatsabschluß_Übersicht
         '
@@ -416,6 +429,7 @@ Partial Class Monatsabschluß_Übersicht
         Me.Controls.Add(Me.TabMonatsabschluss)
         Me.Controls.Add(Me.PanJahre)
         Me.Controls.Add(Me.lblJahresangabe)
+        Me.Controls.Add(Me.lblBuchungsjahr)
         Me.Name = "Monatsabschluß_Übersicht"
         Me.HelpProvider1.SetShowHelp(Me, CType(resources.GetObject("$this.ShowHelp"), Boolean))
         Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
@@ -458,4 +472,6 @@ Partial Class Monatsabschluß_Übersicht
     Friend WithEvents PagVerluste As System.Windows.Forms.TabPage
     Friend WithEvents PagGewinne As System.Windows.Forms.TabPage
     Friend WithEvents ChWaehrung As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lblBuchungsjahr As System.Windows.Forms.Label
+    Friend WithEvents lblJahre As System.Windows.Forms.Label
 End Class

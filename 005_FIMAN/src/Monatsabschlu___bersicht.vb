@@ -729,7 +729,7 @@ Public Class Monatsabschluß_Übersicht
         lLvi_zeile.ToolTipText = LStr_Text
 
         If LBoo_Farbaenderung Then
-            lLvi_zeile.ForeColor = FIMANFarben.ListViewAnpassung_Summenzeile
+            lLvi_zeile.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Eingabeform)
         End If
 
         Me.LvMonatsabschluss.Items.Add(lLvi_zeile)

@@ -21,7 +21,7 @@ Public Class Zwischen_Bilanz_einfach
             LListe.FullRowSelect = True
             LListe.GridLines = True
             LListe.Columns.Add(If(LListe Is LvAktiv, "Aktiva", "Passiva"), 120)
-            LListe.Columns.Add("Bezeichnung", 200)
+            LListe.Columns.Add("Kontobezeichnung", 200)
             LListe.Columns.Add("Betrag", 120)
         Next
         LSplit.Panel1.Controls.Add(LvAktiv)

@@ -285,6 +285,42 @@ Public Class AuswertungenTests
         Assert.Equal(-100.0, F.Statistik_Grafik.ChChart.Series("Summe").Points(71).YValues(0))
     End Sub
 
+    ' Issue 50: Kontenvergleich → a comparison "Vergleich Bank" made with the ribbon's Hinzufügen, the account added
+    ' with the form's own Hinzufügen button (picked in the short chart of accounts) shows its figures in both views.
+    <Fact>
+    Public Sub Kontenvergleich_zeigt_das_zugewiesene_Konto()
+        Programmfenster.Zeigen()
+        HelperModul.Monate_festlegen()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            FIBU_Global.Kontenvergleich_aufrufen()
+            Dim K = F.Kontenvergleich
+            K.txtName.Text = "Vergleich Bank"
+            FIMAN_Professional.Kontenvergleich_Ribbon_Auswertung(Auswahl.KontenVergleichEditHinzufügen)
+            K.LvKontenvergleichsliste.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "Vergleich Bank").Selected = True
+            Programmfenster.Klick(K, "LvKontenvergleichsliste_Click")
+            Dim Gewaehlt = False
+            Meldung.MitDialog(Sub(Fo)
+                                  If TypeOf Fo Is Kontenplan_Kurz AndAlso Not Gewaehlt Then
+                                      Gewaehlt = True
+                                      Dim Plan = CType(Fo, Kontenplan_Kurz)
+                                      Plan.KontenKlasse_aufrufen(1, "")
+                                      Plan.LvKontenplan.Items(1).Selected = True     ' row 1 of class 1: 1200 Bank
+                                      Plan.Uebernehmen()
+                                  End If
+                              End Sub, Sub() K.btnHinzufuegen.PerformClick())
+            Assert.Equal({"1200", "Bank"}, {K.LvKontenvergleich.Items(0).Text, K.LvKontenvergleich.Items(0).SubItems(2).Text})
+            ' February: 300 paid from the bank (Haben); the year 2024: 200 in, 300 out, 100 credit balance
+            Dim Februar = K.LvMonatsvergleich.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "1200" AndAlso I.SubItems(2).Text = FIMANParameter.GStrF_Monate(2))
+            Assert.Equal(Betrag(300), Februar.SubItems(4).Text)
+            Dim Jahr = K.LvJahresvergleich.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "1200" AndAlso I.SubItems(1).Text = "2024")
+            Assert.Equal({Betrag(200), Betrag(300), Betrag(100)}, {Jahr.SubItems(2).Text, Jahr.SubItems(3).Text, Jahr.SubItems(5).Text})
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+    End Sub
+
     ' The other evaluations open over the same data without an error.
     <Fact>
     Public Sub Auswertungen_oeffnen_ohne_Fehler()

@@ -74,6 +74,12 @@ Partial Public Class Mandanten_Auswahl
         ' Label1, the client list's heading, too: the highlight colour (khaki) is faint on white.
         Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
+        ' The tiles' titles and texts are white on their own dark tile colours, as the designer gives the
+        ' texts; the font pass above gave them the colour meant for the white window.
+        For Each LLbl_Kachel As Label In {LblAnlegenTitel, LblAnlegenText, LblFortsetzenTitel, LblFortsetzenText, LblDemoTitel, LblDemoText}
+            LLbl_Kachel.ForeColor = Color.White
+        Next
+
         ' The year field is coloured directly rather than through a helper, so its back and fore
         ' colours must be kept in step with the list helpers by hand.
         Me.nudJahr.BackColor = FIMANFarben.Tablet_Backcolor(FormArt.Standard)
