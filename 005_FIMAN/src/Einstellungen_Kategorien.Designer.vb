@@ -25,6 +25,7 @@ Partial Class Einstellungen_Kategorien
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Einstellungen_Kategorien))
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.TxtKategorie = New System.Windows.Forms.TextBox()
+        Me.LblKategorie = New System.Windows.Forms.Label()
         Me.LvKategorien = New System.Windows.Forms.ListView()
         Me.ColumnHeader1 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Ribbon1 = New System.Windows.Forms.Ribbon()
@@ -41,12 +42,19 @@ Partial Class Einstellungen_Kategorien
         'TxtKategorie
         '
         Me.TxtKategorie.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TxtKategorie.Location = New System.Drawing.Point(0, 510)
+        Me.TxtKategorie.Location = New System.Drawing.Point(90, 510)
         Me.TxtKategorie.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.TxtKategorie.MaxLength = 250
         Me.TxtKategorie.Name = "TxtKategorie"
-        Me.TxtKategorie.Size = New System.Drawing.Size(488, 30)
+        Me.TxtKategorie.Size = New System.Drawing.Size(398, 30)
         Me.TxtKategorie.TabIndex = 94
+        '
+        'LblKategorie
+        '
+        Me.LblKategorie.Location = New System.Drawing.Point(0, 514)
+        Me.LblKategorie.Name = "LblKategorie"
+        Me.LblKategorie.Size = New System.Drawing.Size(86, 22)
+        Me.LblKategorie.Text = "Kategorie:"
         '
         'LvKategorien
         '
@@ -155,6 +163,7 @@ Partial Class Einstellungen_Kategorien
         Me.Controls.Add(Me.Ribbon1)
         Me.Controls.Add(Me.LvKategorien)
         Me.Controls.Add(Me.TxtKategorie)
+        Me.Controls.Add(Me.LblKategorie)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.MaximizeBox = False
@@ -167,6 +176,7 @@ Partial Class Einstellungen_Kategorien
     End Sub
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
     Friend WithEvents TxtKategorie As System.Windows.Forms.TextBox
+    Friend WithEvents LblKategorie As System.Windows.Forms.Label
     Friend WithEvents LvKategorien As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Ribbon1 As System.Windows.Forms.Ribbon
