@@ -150,7 +150,7 @@ Partial Class DB_Assistent_suchen
         Me.LabelTitel.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.0!, System.Drawing.FontStyle.Bold)
         Me.LabelTitel.Location = New System.Drawing.Point(70, 10)
         Me.LabelTitel.Name = "LabelTitel"
-        Me.LabelTitel.Size = New System.Drawing.Size(470, 28)
+        Me.LabelTitel.Size = New System.Drawing.Size(445, 28)
         Me.LabelTitel.Text = "Der Datenbank-Assistent"
         '
         'Label1
@@ -164,9 +164,9 @@ Partial Class DB_Assistent_suchen
         '
         Me.LblPfeilZurueck.Cursor = System.Windows.Forms.Cursors.Hand
         Me.LblPfeilZurueck.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.LblPfeilZurueck.Location = New System.Drawing.Point(548, 14)
+        Me.LblPfeilZurueck.Location = New System.Drawing.Point(518, 14)
         Me.LblPfeilZurueck.Name = "LblPfeilZurueck"
-        Me.LblPfeilZurueck.Size = New System.Drawing.Size(80, 20)
+        Me.LblPfeilZurueck.Size = New System.Drawing.Size(110, 20)
         Me.LblPfeilZurueck.Text = "<< zurück"
         '
         'PanBeginn

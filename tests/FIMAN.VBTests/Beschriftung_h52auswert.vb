@@ -43,6 +43,8 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(F.Kassenbuch_Anzeige).Select(Function(m) "Kassenbuch: " & m))
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is DatumsAbfrage AndAlso Fo.Visible Then
+                                  ' a day picked: the dialog shows it before OK
+                                  Fo.GetType().GetMethod("MonthView1_DateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Fo, {Fo, New DateRangeEventArgs(New Date(2024, 1, 15), New Date(2024, 1, 15))})
                                   Maengel.AddRange(Beschriftung.Maengel(Fo).Select(Function(m) "Datumsabfrage: " & m))
                                   CType(Fo, DatumsAbfrage).btnCancel.PerformClick()
                               End If
