@@ -67,6 +67,10 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(F.Zwischen_Bilanz_einfach).Select(Function(m) "Zwischenbilanz: " & m))
         ModulAufrufe.SchlussBilanz_aufrufen()
         Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz: " & m))
+        F.Schlußbilanz_erstellen.btnVorgabenWeiter.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz, Vorgaben: " & m))
+        F.Schlußbilanz_erstellen.btnVorgabenWeiter2.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz, Sicherheitscheck: " & m))
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
 
         ' the database assistant: its start page, then "Datenbank neu anlegen"
