@@ -43,6 +43,8 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(F.Kassenbuch_Anzeige).Select(Function(m) "Kassenbuch: " & m))
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is DatumsAbfrage AndAlso Fo.Visible Then
+                                  ' a day picked: the dialog shows it before OK
+                                  Fo.GetType().GetMethod("MonthView1_DateSelected", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Fo, {Fo, New DateRangeEventArgs(New Date(2024, 1, 15), New Date(2024, 1, 15))})
                                   Maengel.AddRange(Beschriftung.Maengel(Fo).Select(Function(m) "Datumsabfrage: " & m))
                                   CType(Fo, DatumsAbfrage).btnCancel.PerformClick()
                               End If
@@ -65,6 +67,10 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(F.Zwischen_Bilanz_einfach).Select(Function(m) "Zwischenbilanz: " & m))
         ModulAufrufe.SchlussBilanz_aufrufen()
         Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz: " & m))
+        F.Schlußbilanz_erstellen.btnVorgabenWeiter.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz, Vorgaben: " & m))
+        F.Schlußbilanz_erstellen.btnVorgabenWeiter2.PerformClick()
+        Maengel.AddRange(Beschriftung.Maengel(F.Schlußbilanz_erstellen).Select(Function(m) "Schlussbilanz, Sicherheitscheck: " & m))
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
 
         ' the database assistant: its start page, then "Datenbank neu anlegen"
