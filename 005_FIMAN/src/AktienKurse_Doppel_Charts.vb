@@ -150,6 +150,8 @@ Public Class AktienKurse_Doppel_Charts
 
 
         FIMANFarben.ChartsAnpassung(Me.ChVergleich, FormArt.Standard, False)
+        ' The legend naming each line lies on the chart's window colour, where its yellow can't be read.
+        Me.ChVergleich.Legends(0).ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Standard)
 
     End Sub
 

@@ -215,7 +215,7 @@ Public Class DepotTests
     End Sub
 
     ' A security whose AKTIEN row holds a 52-week high and low with their dates shows them under
-    ' "52 Wochen" on Historische Kurse, and saving the security (Ändern) keeps them.
+    ' "52 Wochen" on Historische Kurse, saving the security (Ändern) keeps them, and a new one does not take them over.
     <Fact>
     Public Sub Kursverwaltung_zeigt_und_behaelt_52_Wochen()
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
@@ -239,6 +239,11 @@ Public Class DepotTests
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Ändern)
         Wert = Aktien_Modul.Aktienname_readAktie("Hoch Tief AG", FIMANDatenbank.GSQLServer)
         Assert.Equal({120.5, New Date(2026, 3, 2).ToOADate(), 80.25, New Date(2025, 11, 3).ToOADate()}, {Wert.MAX52, Wert.DATUM_MAX, Wert.MIN52, Wert.DATUM_MIN})
+        ' A security begun with Neu after it does not take them over.
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        K.TxtAktie.Text = "Neu AG" : K.txtISIN.Text = "DE000NEU0001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        Assert.Equal(0.0, Aktien_Modul.Aktienname_readAktie("Neu AG", FIMANDatenbank.GSQLServer).MAX52)
     End Sub
 
     ' The import window opens tall enough to reach 'Übernahme in Stammdaten'.
