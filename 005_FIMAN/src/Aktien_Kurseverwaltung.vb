@@ -102,11 +102,15 @@ Partial Public Class Aktien_Kurseverwaltung
     Public WithEvents LblVortageskurs As System.Windows.Forms.Label
     Public WithEvents Label52 As System.Windows.Forms.Label
     Public WithEvents Label35 As System.Windows.Forms.Label
+    Public WithEvents lbl52WochenTief As System.Windows.Forms.Label
     Public WithEvents Label33 As System.Windows.Forms.Label
+    Public WithEvents lbl52WochenHoch As System.Windows.Forms.Label
     Public WithEvents Label34 As System.Windows.Forms.Label
     Public WithEvents lblKurspflegedatum As System.Windows.Forms.Label
     Public WithEvents PanAktuellUnsichtbar As System.Windows.Forms.Panel
     Public WithEvents LblKeineKursinformation As System.Windows.Forms.Label
+    Public WithEvents lbl52WochenTiefDatum As System.Windows.Forms.Label
+    Public WithEvents lbl52WochenHochDatum As System.Windows.Forms.Label
     Public WithEvents btnTagesEntwicklung As System.Windows.Forms.Button
     Public WithEvents TpNachrichten As System.Windows.Forms.TabPage
     Public WithEvents TpHistorischeKurse As System.Windows.Forms.TabPage
