@@ -2327,13 +2327,13 @@ Partial Class Fahrzeug_Verwaltung
         '
         Me.ColumnHeader14.Text = "Ford.Datum"
         Me.ColumnHeader14.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.ColumnHeader14.Width = 92
+        Me.ColumnHeader14.Width = 147
         '
         'ColumnHeader16
         '
         Me.ColumnHeader16.Text = "Verbindlichkeit"
         Me.ColumnHeader16.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
-        Me.ColumnHeader16.Width = 94
+        Me.ColumnHeader16.Width = 168
         '
         'ColumnHeader19
         '

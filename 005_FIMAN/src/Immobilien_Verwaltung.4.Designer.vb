@@ -49,6 +49,7 @@ Partial Class Immobilien_Verwaltung
     Friend WithEvents Label60 As Label
     Friend WithEvents lblSummeEinnahmen As Label
     Friend WithEvents Label88 As Label
+    Friend WithEvents LblDokumente As Label
     Friend WithEvents LblSummeAnschaffungenText As Label
     Friend WithEvents LblSummeAusgabenText As Label
     Friend WithEvents LblSummeEinnahmenText As Label

@@ -189,6 +189,7 @@ Partial Class Immobilien_Verwaltung
         Me.lblJahr_Einnahmen = New System.Windows.Forms.Label()
         Me.lblSummeEinnahmen = New System.Windows.Forms.Label()
         Me.Label88 = New System.Windows.Forms.Label()
+        Me.LblDokumente = New System.Windows.Forms.Label()
         Me.LblSummeAnschaffungenText = New System.Windows.Forms.Label()
         Me.LblSummeAusgabenText = New System.Windows.Forms.Label()
         Me.LblSummeEinnahmenText = New System.Windows.Forms.Label()
@@ -2740,6 +2741,7 @@ Partial Class Immobilien_Verwaltung
         '
         Me.ScDokument.Panel1.Controls.Add(Me.CboSkalierung)
         Me.ScDokument.Panel1.Controls.Add(Me.LbDokumente)
+        Me.ScDokument.Panel1.Controls.Add(Me.LblDokumente)
         Me.HelpProvider1.SetShowHelp(Me.ScDokument.Panel1, CType(resources.GetObject("ScDokument.Panel1.ShowHelp"), Boolean))
         '
         'ScDokument.Panel2
@@ -2759,10 +2761,17 @@ Partial Class Immobilien_Verwaltung
         '
         resources.ApplyResources(Me.LbDokumente, "LbDokumente")
         Me.LbDokumente.BackColor = System.Drawing.Color.Black
+        Me.LbDokumente.ForeColor = System.Drawing.Color.Yellow
         Me.LbDokumente.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.LbDokumente.FormattingEnabled = True
         Me.LbDokumente.Name = "LbDokumente"
         Me.HelpProvider1.SetShowHelp(Me.LbDokumente, CType(resources.GetObject("LbDokumente.ShowHelp"), Boolean))
+        '
+        'LblDokumente
+        '
+        resources.ApplyResources(Me.LblDokumente, "LblDokumente")
+        Me.LblDokumente.ForeColor = System.Drawing.Color.White
+        Me.LblDokumente.Name = "LblDokumente"
         '
         'PanDokument
         '

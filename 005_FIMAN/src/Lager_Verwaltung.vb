@@ -34,13 +34,13 @@ Public Class Lager_Verwaltung
         LvBewegungen.Columns.Add("Preis", 80, HorizontalAlignment.Right)
         LvBewegungen.Columns.Add("Währung", 60)
         LvBewegungen.Columns.Add("Anmerkungen", 300)
-        Dim LFlp_Artikel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .AutoSize = True}
+        Dim LFlp_Artikel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .AutoScroll = True}
         LFlp_Artikel.Controls.AddRange(New Control() {New Label With {.Text = "Artikelbezeichnung", .AutoSize = True}, txtBezeichnung,
                                                       New Label With {.Text = "Artikelnr.", .AutoSize = True}, txtArtikelNummer,
                                                       New Label With {.Text = "Soll", .AutoSize = True}, txtKontoSoll,
                                                       New Label With {.Text = "Haben", .AutoSize = True}, txtKontoHaben,
                                                       New Label With {.Text = "Anmerkungen", .AutoSize = True}, txtAnmerkungen})
-        Dim LFlp_Bewegung As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .AutoSize = True}
+        Dim LFlp_Bewegung As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 34, .AutoScroll = True}
         LFlp_Bewegung.Controls.AddRange(New Control() {New Label With {.Text = "Datum", .AutoSize = True}, dtpBewegung,
                                                        New Label With {.Text = "Menge", .AutoSize = True}, txtMenge,
                                                        New Label With {.Text = "Preis", .AutoSize = True}, txtPreis,
