@@ -9,33 +9,48 @@ Imports System.Data.Common
 Public Class AktienNews_verwalten
     Inherits System.Windows.Forms.Form
 
-    Private ReadOnly DtpVon As New DateTimePicker With {.Left = 8, .Top = 8, .Width = 110, .Format = DateTimePickerFormat.Short}
-    Private ReadOnly DtpBis As New DateTimePicker With {.Left = 126, .Top = 8, .Width = 110, .Format = DateTimePickerFormat.Short}
-    Private ReadOnly TxtSuchen As New TextBox With {.Left = 244, .Top = 8, .Width = 200}
-    Private WithEvents LvNews As New ListView With {.Left = 8, .Top = 36, .Width = 436, .Height = 520, .View = View.Details, .FullRowSelect = True,
+    Private ReadOnly DtpVon As New DateTimePicker With {.Left = 8, .Top = 26, .Width = 110, .Format = DateTimePickerFormat.Short}
+    Private ReadOnly DtpBis As New DateTimePicker With {.Left = 126, .Top = 26, .Width = 110, .Format = DateTimePickerFormat.Short}
+    Private ReadOnly TxtSuchen As New TextBox With {.Left = 244, .Top = 26, .Width = 200}
+    Private WithEvents LvNews As New ListView With {.Left = 8, .Top = 54, .Width = 436, .Height = 584, .View = View.Details, .FullRowSelect = True,
                                                     .HideSelection = False, .MultiSelect = False, .ShowItemToolTips = True,
                                                     .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left}
     Private ReadOnly LvFehler As New ListView With {.Visible = False}
-    Private ReadOnly TxtTitel As New TextBox With {.Left = 452, .Top = 8, .Width = 520, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
-    Private ReadOnly TxtAnbieter As New TextBox With {.Left = 452, .Top = 36, .Width = 170}
-    Private ReadOnly TxtWKN As New TextBox With {.Left = 630, .Top = 36, .Width = 170}
-    Private ReadOnly TxtISIN As New TextBox With {.Left = 808, .Top = 36, .Width = 164}
-    Private ReadOnly DtpDatum As New DateTimePicker With {.Left = 452, .Top = 64, .Width = 170, .Format = DateTimePickerFormat.Short}
-    Private ReadOnly TxtPubDate As New TextBox With {.Left = 630, .Top = 64, .Width = 342, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
-    Private ReadOnly TxtLink As New TextBox With {.Left = 452, .Top = 92, .Width = 520, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
-    Private ReadOnly TxtNachricht As New RichTextBox With {.Left = 452, .Top = 120, .Width = 520, .Height = 436,
+    Private ReadOnly TxtTitel As New TextBox With {.Left = 452, .Top = 26, .Width = 520, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+    Private ReadOnly TxtAnbieter As New TextBox With {.Left = 452, .Top = 70, .Width = 170}
+    Private ReadOnly TxtWKN As New TextBox With {.Left = 630, .Top = 70, .Width = 170}
+    Private ReadOnly TxtISIN As New TextBox With {.Left = 808, .Top = 70, .Width = 164}
+    Private ReadOnly DtpDatum As New DateTimePicker With {.Left = 452, .Top = 114, .Width = 170, .Format = DateTimePickerFormat.Short}
+    Private ReadOnly TxtPubDate As New TextBox With {.Left = 630, .Top = 114, .Width = 342, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+    Private ReadOnly TxtLink As New TextBox With {.Left = 452, .Top = 158, .Width = 520, .Anchor = AnchorStyles.Top Or AnchorStyles.Left Or AnchorStyles.Right}
+    Private ReadOnly TxtNachricht As New RichTextBox With {.Left = 452, .Top = 202, .Width = 520, .Height = 436,
                                                            .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
-    Private ReadOnly News_HTMLText As New WebBrowser With {.Left = 452, .Top = 120, .Width = 520, .Height = 436,
+    Private ReadOnly News_HTMLText As New WebBrowser With {.Left = 452, .Top = 202, .Width = 520, .Height = 436,
                                                            .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom Or AnchorStyles.Left Or AnchorStyles.Right}
+
+    ' Each box's caption above it: what the search takes, and the news fields NewsInhalt_anzeigen fills in.
+    Private ReadOnly Beschriftungen As Label() = {
+        New Label With {.Left = 8, .Top = 8, .Width = 110, .Height = 16, .Text = "Von:"},
+        New Label With {.Left = 126, .Top = 8, .Width = 110, .Height = 16, .Text = "Bis:"},
+        New Label With {.Left = 244, .Top = 8, .Width = 200, .Height = 16, .Text = "Suchbegriff:"},
+        New Label With {.Left = 452, .Top = 8, .Width = 170, .Height = 16, .Text = "Titel:"},
+        New Label With {.Left = 452, .Top = 52, .Width = 170, .Height = 16, .Text = "Anbieter:"},
+        New Label With {.Left = 630, .Top = 52, .Width = 170, .Height = 16, .Text = "WKN:"},
+        New Label With {.Left = 808, .Top = 52, .Width = 164, .Height = 16, .Text = "ISIN:"},
+        New Label With {.Left = 452, .Top = 96, .Width = 170, .Height = 16, .Text = "Datum:"},
+        New Label With {.Left = 630, .Top = 96, .Width = 200, .Height = 16, .Text = "Veröffentlicht:"},
+        New Label With {.Left = 452, .Top = 140, .Width = 170, .Height = 16, .Text = "Link:"},
+        New Label With {.Left = 452, .Top = 184, .Width = 170, .Height = 16, .Text = "Nachricht:"}}
 
     Public Sub New()
         Me.Text = "Nachrichten verwalten"
-        Me.ClientSize = New Size(980, 564)
-        LvNews.Columns.Add("Titel", 300)
+        Me.ClientSize = New Size(980, 646)
+        LvNews.Columns.Add("Überschrift", 300)
         LvNews.Columns.Add("Anbieter", 120)
         DtpVon.Value = Now.AddDays(-GInt_IntradayNews_Maximum_Anzeige)
         DtpBis.Value = Now
         Me.Controls.AddRange(New Control() {DtpVon, DtpBis, TxtSuchen, LvNews, TxtTitel, TxtAnbieter, TxtWKN, TxtISIN, DtpDatum, TxtPubDate, TxtLink, TxtNachricht, News_HTMLText})
+        Me.Controls.AddRange(Beschriftungen)
     End Sub
 
     Private Sub AktienNews_verwalten_Load(sender As Object, e As EventArgs) Handles MyBase.Load

@@ -68,6 +68,20 @@ Partial Public Class BankingmaskenBeschriftetTests
         Sammeln("KI", F.Aktien_KI)
         F.Aktien_KI.Close()
 
+        ' Kurs Favoriten, News verwalten, Wachstumswerte, Börsen Globus
+        KI.Chat_Eingabe("favoriten")
+        Sammeln("Kurs Favoriten", F.Aktien_Intraday_Menue)
+        F.Aktien_Intraday_Menue.Close()
+        KI.Chat_Eingabe("newsverwalten")
+        Sammeln("News verwalten", F.AktienNews_verwalten)
+        F.AktienNews_verwalten.Close()
+        KI.Chat_Eingabe("wachstumswerte")
+        Sammeln("Wachstumswerte", F.Aktien_Wachstumswerte_suchen)
+        F.Aktien_Wachstumswerte_suchen.Close()
+        KI.Chat_Eingabe("globus")
+        Sammeln("Börsen Globus", F.WeltKarteForm)
+        F.WeltKarteForm.Close()
+
         ' Einstellungen → Börse: Kurse, Kurs-Favoriten, Börse heute
         FIBU_Modul.Einstellungen_Allgemein_aufrufen()
         Dim Einstellungen = F.Einstellungen_Allgemein_neu
