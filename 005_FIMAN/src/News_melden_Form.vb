@@ -76,6 +76,8 @@ Public Class News_melden_Form
             ' Falls back to True when the INI has no entry. btnTop_Click writes the value back
             ' under the same key.
             TopMost = INIFile.Auslesen("NewsMelden", "TopMost", True, 4)
+            ' The button shows the state it keeps, as btnTop_Click sets it.
+            btnTop.Text = If(TopMost, My.Resources.SpracheRessource.strAutomatischImVordergrund, My.Resources.SpracheRessource.strAutomatischImHintergrund)
             ' This uses the same "NewsMelden" key that both closing handlers save under.
             Fenster_Koordinaten_laden("NewsMelden", Me, Width, Height)
             Werte_zuruecksetzen()

@@ -188,6 +188,8 @@ Public Class Votum_melden_Form
             Dim reault As Boolean = INIFile.Auslesen("VotumMelden", "TopMost", True, 4)
 
             Me.TopMost = reault
+            ' The button shows the state it keeps, as btnTop_Click sets it.
+            btnTop.Text = If(reault, My.Resources.SpracheRessource.strAutomatischImVordergrund, My.Resources.SpracheRessource.strAutomatischImHintergrund)
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "KOORD_VotumMelden", ex, ex.Message, True, True, False)
