@@ -1,4 +1,4 @@
-Imports System.Text.RegularExpressions
+﻿Imports System.Text.RegularExpressions
 Imports FIMAN
 
 ' What a new user reads on a screen: each box to fill has a caption beside it (left of it in its row, above
@@ -6,7 +6,8 @@ Imports FIMAN
 ' that says what it does, each figure a caption, each list column a heading, and no text too faint on its background or cut.
 Public Module Beschriftung
     ' Texts made from the controls' names: "Option", "Command 1", "Check 1", "Label 3 a", "Schaltfläche 2" …
-    Private ReadOnly Steuerelementname As New Regex("^(SS |Sev )?(Label|Bezeichnung|Option|Command|Check|Schaltfläche|Image|Spalte|Column( ?Header)?|Text|Combo|Frame|Gruppe|Pag|Seite|Titel)( ?\d+)?( ?[a-z]x?)?$")
+    ' Words that are captions of their own ("Bezeichnung", "Titel") read so only with a number.
+    Private ReadOnly Steuerelementname As New Regex("^(SS |Sev )?((Label|Option|Command|Check|Schaltfläche|Image|Column( ?Header)?|Combo|Frame|Pag)( ?\d+)?|(Bezeichnung|Spalte|Text|Gruppe|Seite|Titel) ?\d+)( ?[a-z]x?)?$")
     ' A figure shown to the user ("0,00", "35,50 %", "1.200,00 EUR"): it needs a caption as a box does, and is none.
     Private ReadOnly Zahl As New Regex("^-?[\d.]*\d(,\d+)? ?(%|€|EUR)?$")
 
