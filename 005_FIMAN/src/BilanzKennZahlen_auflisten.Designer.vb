@@ -671,7 +671,6 @@ Partial Class BilanzKennZahlen_auflisten
         'Linie2
         '
         Me.Linie2.BackColor = System.Drawing.Color.Transparent
-        Me.Linie2.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Linie2.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.Linie2, "Linie2")
         Me.Linie2.Name = "Linie2"
@@ -680,7 +679,6 @@ Partial Class BilanzKennZahlen_auflisten
         'Linie1
         '
         Me.Linie1.BackColor = System.Drawing.Color.Transparent
-        Me.Linie1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Linie1.ForeColor = System.Drawing.Color.White
         resources.ApplyResources(Me.Linie1, "Linie1")
         Me.Linie1.Name = "Linie1"
@@ -861,7 +859,7 @@ Partial Class BilanzKennZahlen_auflisten
         '
         resources.ApplyResources(Me.Picture7, "Picture7")
         Me.Picture7.BackColor = System.Drawing.Color.Transparent
-        Me.Picture7.Controls.Add(Me.Label45)
+        Me.Controls.Add(Me.Label45)
         Me.Picture7.Controls.Add(Me.Label44)
         Me.Picture7.Controls.Add(Me.Label43)
         Me.Picture7.Controls.Add(Me.Label42)

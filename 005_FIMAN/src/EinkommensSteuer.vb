@@ -58,6 +58,7 @@ Partial Public Class EinkommensSteuer_Erklärung
         'Label verändern mit HintergrundAnpassungLabel und für Checkbox Radiobutton gibt es die SpeziellenFarben
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Klient)
         FIMANFarben.ButtonAnpassung(Me.BtnWeiterStart, FormArt.Klient, True)
+        FIMANFarben.ButtonAnpassung(Me.BtnDokumentAnsehen, FormArt.Klient, True)
         FIMANFarben.ListViewAnpassung(LvSteuererklaerungen, True, FormArt.Klient, False, False, FormName.Keine)
         FIMANFarben.TitelAnpassung(LblTitel, True, FormArt.Klient)
     End Sub

@@ -209,11 +209,12 @@ Partial Public Class EinkommensSteuer_Berechnung
     End Sub
 
     ''' <summary>
-    ''' The income tax page's year box offers the years with a tariff, as the Vermietung page's.
+    ''' The income tax page's and the wage tax page's year boxes offer the years with a tariff, as the Vermietung page's.
     ''' The calculators' panels lie on top of each other: the introduction shows alone until one is chosen.
     ''' </summary>
     Private Sub EinkommensSteuer_Berechnung_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         EinkommensSteuer_Jahre(CboJahreEinkommensSteuer)
+        EinkommensSteuer_Jahre(Combo6)
         Panel_anzeigen(PanInfo)
     End Sub
 

@@ -315,7 +315,7 @@ Partial Class EinkommensSteuer_Berechnung
         Me.PanVermietungVerpachtung.Controls.Add(Me.Label96)
         Me.PanVermietungVerpachtung.Controls.Add(Me.Label88)
         Me.PanVermietungVerpachtung.Controls.Add(Me.Label90)
-        Me.PanVermietungVerpachtung.Controls.Add(Me.Label86)
+        Me.TabPage1.Controls.Add(Me.Label86)
         Me.PanVermietungVerpachtung.Controls.Add(Me.Label85)
         Me.PanVermietungVerpachtung.ForeColor = System.Drawing.Color.White
         Me.PanVermietungVerpachtung.Name = "PanVermietungVerpachtung"
@@ -351,7 +351,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.roCommand4, "roCommand4")
         Me.roCommand4.BackColor = System.Drawing.Color.Transparent
-        Me.roCommand4.ForeColor = System.Drawing.Color.Black
+        Me.roCommand4.ForeColor = System.Drawing.Color.White
         Me.roCommand4.Image = My.Resources.Resources.i_berech
         Me.roCommand4.Name = "roCommand4"
         Me.HelpProvider1.SetShowHelp(Me.roCommand4, CType(resources.GetObject("roCommand4.ShowHelp"),Boolean))
@@ -1334,7 +1334,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.SSCommand2, "SSCommand2")
         Me.SSCommand2.BackColor = System.Drawing.Color.Transparent
-        Me.SSCommand2.ForeColor = System.Drawing.Color.Black
+        Me.SSCommand2.ForeColor = System.Drawing.Color.White
         Me.SSCommand2.Image = My.Resources.Resources.i_berech
         Me.SSCommand2.Name = "SSCommand2"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand2, CType(resources.GetObject("SSCommand2.ShowHelp"),Boolean))
@@ -1488,7 +1488,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.SSCommand1, "SSCommand1")
         Me.SSCommand1.BackColor = System.Drawing.Color.Transparent
-        Me.SSCommand1.ForeColor = System.Drawing.Color.Black
+        Me.SSCommand1.ForeColor = System.Drawing.Color.White
         Me.SSCommand1.Image = My.Resources.Resources.i_berech
         Me.SSCommand1.Name = "SSCommand1"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand1, CType(resources.GetObject("SSCommand1.ShowHelp"),Boolean))
@@ -1582,7 +1582,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.Command1, "Command1")
         Me.Command1.BackColor = System.Drawing.Color.Transparent
-        Me.Command1.ForeColor = System.Drawing.Color.Black
+        Me.Command1.ForeColor = System.Drawing.Color.White
         Me.Command1.Image = My.Resources.Resources.i_berech
         Me.Command1.Name = "Command1"
         Me.HelpProvider1.SetShowHelp(Me.Command1, CType(resources.GetObject("Command1.ShowHelp"),Boolean))
@@ -1785,7 +1785,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.SSCommand4, "SSCommand4")
         Me.SSCommand4.BackColor = System.Drawing.Color.Transparent
-        Me.SSCommand4.ForeColor = System.Drawing.Color.Black
+        Me.SSCommand4.ForeColor = System.Drawing.Color.White
         Me.SSCommand4.Image = My.Resources.Resources.i_berech
         Me.SSCommand4.Name = "SSCommand4"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand4, CType(resources.GetObject("SSCommand4.ShowHelp"),Boolean))
@@ -1965,7 +1965,7 @@ Partial Class EinkommensSteuer_Berechnung
         '
         resources.ApplyResources(Me.SSCommand5, "SSCommand5")
         Me.SSCommand5.BackColor = System.Drawing.Color.Transparent
-        Me.SSCommand5.ForeColor = System.Drawing.Color.Black
+        Me.SSCommand5.ForeColor = System.Drawing.Color.White
         Me.SSCommand5.Image = My.Resources.Resources.i_berech
         Me.SSCommand5.Name = "SSCommand5"
         Me.HelpProvider1.SetShowHelp(Me.SSCommand5, CType(resources.GetObject("SSCommand5.ShowHelp"),Boolean))

@@ -275,7 +275,7 @@ Partial Class EinkommensSteuer_Erklärung
         Me.panStart.Controls.Add(Me.BtnDokumentHinzufuegen)
         Me.panStart.Controls.Add(Me.lblBerechnungsDatum)
         Me.panStart.Controls.Add(Me.PictureBox1)
-        Me.panStart.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Label1)
         Me.panStart.Controls.Add(Me.BtnWeiterStart)
         Me.panStart.ForeColor = System.Drawing.Color.White
         Me.panStart.Name = "panStart"
@@ -352,7 +352,7 @@ Partial Class EinkommensSteuer_Erklärung
         Me.panPersoenlicheDaten.Controls.Add(Me.txtVorname)
         Me.panPersoenlicheDaten.Controls.Add(Me.Text48)
         Me.panPersoenlicheDaten.Controls.Add(Me.Text55)
-        Me.panPersoenlicheDaten.Controls.Add(Me.Label67)
+        Me.panEinkuenfte.Controls.Add(Me.Label67)
         Me.panPersoenlicheDaten.Controls.Add(Me.Label66)
         Me.panPersoenlicheDaten.Controls.Add(Me.Label54)
         Me.panPersoenlicheDaten.Controls.Add(Me.Label53)
@@ -791,7 +791,6 @@ Partial Class EinkommensSteuer_Erklärung
         '
         'Label90
         '
-        Me.Label90.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         resources.ApplyResources(Me.Label90, "Label90")
         Me.Label90.Name = "Label90"
         Me.HelpProvider1.SetShowHelp(Me.Label90, CType(resources.GetObject("Label90.ShowHelp"),Boolean))
