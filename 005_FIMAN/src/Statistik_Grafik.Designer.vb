@@ -44,6 +44,7 @@ Partial Class Statistik_Grafik
         Me.TlpChart = New System.Windows.Forms.TableLayoutPanel()
         Me.SuchenTextBox = New System.Windows.Forms.TextBox()
         Me.btnSuchenLoeschen = New System.Windows.Forms.Button()
+        Me.LblSuchen = New System.Windows.Forms.Label()
         CType(Me.Image3, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Bezeichnung5.SuspendLayout()
         CType(Me.ChChart, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -90,7 +91,7 @@ Partial Class Statistik_Grafik
         Me.BtnMonatsstatistik.BackColor = System.Drawing.Color.Transparent
         Me.BtnMonatsstatistik.Enabled = False
         Me.BtnMonatsstatistik.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.BtnMonatsstatistik.Location = New System.Drawing.Point(7, 448)
+        Me.BtnMonatsstatistik.Location = New System.Drawing.Point(7, 252)
         Me.BtnMonatsstatistik.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnMonatsstatistik.Name = "BtnMonatsstatistik"
         Me.BtnMonatsstatistik.Size = New System.Drawing.Size(252, 49)
@@ -103,7 +104,7 @@ Partial Class Statistik_Grafik
         Me.BtnJahresstatistik.BackColor = System.Drawing.Color.Transparent
         Me.BtnJahresstatistik.Enabled = False
         Me.BtnJahresstatistik.ForeColor = System.Drawing.SystemColors.ControlText
-        Me.BtnJahresstatistik.Location = New System.Drawing.Point(8, 507)
+        Me.BtnJahresstatistik.Location = New System.Drawing.Point(8, 306)
         Me.BtnJahresstatistik.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.BtnJahresstatistik.Name = "BtnJahresstatistik"
         Me.BtnJahresstatistik.Size = New System.Drawing.Size(252, 49)
@@ -154,31 +155,29 @@ Partial Class Statistik_Grafik
         '
         'Bezeichnung15
         '
-        Me.Bezeichnung15.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left) _
-            Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
+        Me.Bezeichnung15.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) _
+            Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.Bezeichnung15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Bezeichnung15.Location = New System.Drawing.Point(12, 148)
+        Me.Bezeichnung15.Location = New System.Drawing.Point(12, 138)
         Me.Bezeichnung15.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Bezeichnung15.Name = "Bezeichnung15"
-        Me.Bezeichnung15.Size = New System.Drawing.Size(234, 322)
+        Me.Bezeichnung15.Size = New System.Drawing.Size(234, 36)
         Me.Bezeichnung15.TabIndex = 45
         '
         'Bezeichnung5
         '
-        Me.Bezeichnung5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.Bezeichnung5.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Bezeichnung5.Controls.Add(Me.Bezeichnung15)
         Me.Bezeichnung5.Controls.Add(Me.bezeichnung7)
         Me.Bezeichnung5.Controls.Add(Me.Bezeichnung8)
         Me.Bezeichnung5.Controls.Add(Me.bezeichnung10)
         Me.Bezeichnung5.Controls.Add(Me.bezeichnung11)
         Me.Bezeichnung5.ForeColor = System.Drawing.Color.White
-        Me.Bezeichnung5.Location = New System.Drawing.Point(4, 566)
+        Me.Bezeichnung5.Location = New System.Drawing.Point(4, 66)
         Me.Bezeichnung5.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.Bezeichnung5.Name = "Bezeichnung5"
         Me.Bezeichnung5.Padding = New System.Windows.Forms.Padding(4, 5, 4, 5)
-        Me.Bezeichnung5.Size = New System.Drawing.Size(258, 481)
+        Me.Bezeichnung5.Size = New System.Drawing.Size(258, 180)
         Me.Bezeichnung5.TabIndex = 46
         Me.Bezeichnung5.TabStop = False
         Me.Bezeichnung5.Text = "Kontenbezeichnung"
@@ -192,10 +191,12 @@ Partial Class Statistik_Grafik
         Me.LvKontoliste.ForeColor = System.Drawing.Color.Yellow
         Me.LvKontoliste.FullRowSelect = True
         Me.LvKontoliste.HideSelection = False
-        Me.LvKontoliste.Location = New System.Drawing.Point(8, 59)
+        Me.LvKontoliste.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+            Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LvKontoliste.Location = New System.Drawing.Point(8, 362)
         Me.LvKontoliste.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.LvKontoliste.Name = "LvKontoliste"
-        Me.LvKontoliste.Size = New System.Drawing.Size(251, 374)
+        Me.LvKontoliste.Size = New System.Drawing.Size(251, 680)
         Me.LvKontoliste.TabIndex = 47
         Me.LvKontoliste.UseCompatibleStateImageBehavior = False
         Me.LvKontoliste.View = System.Windows.Forms.View.Details
@@ -294,6 +295,7 @@ Partial Class Statistik_Grafik
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.PanKonten.Controls.Add(Me.btnSuchenLoeschen)
+        Me.PanKonten.Controls.Add(Me.LblSuchen)
         Me.PanKonten.Controls.Add(Me.SuchenTextBox)
         Me.PanKonten.Controls.Add(Me.BtnMonatsstatistik)
         Me.PanKonten.Controls.Add(Me.BtnJahresstatistik)
@@ -338,11 +340,18 @@ Partial Class Statistik_Grafik
         Me.SuchenTextBox.Cursor = System.Windows.Forms.Cursors.IBeam
         Me.SuchenTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!)
         Me.SuchenTextBox.ForeColor = System.Drawing.SystemColors.GrayText
-        Me.SuchenTextBox.Location = New System.Drawing.Point(4, 5)
+        Me.SuchenTextBox.Location = New System.Drawing.Point(4, 26)
         Me.SuchenTextBox.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.SuchenTextBox.Name = "SuchenTextBox"
         Me.SuchenTextBox.Size = New System.Drawing.Size(210, 33)
         Me.SuchenTextBox.TabIndex = 48
+        '
+        'LblSuchen
+        '
+        Me.LblSuchen.AutoSize = True
+        Me.LblSuchen.Location = New System.Drawing.Point(4, 2)
+        Me.LblSuchen.Name = "LblSuchen"
+        Me.LblSuchen.Text = "Konto suchen:"
         '
         'btnSuchenLoeschen
         '
@@ -350,7 +359,7 @@ Partial Class Statistik_Grafik
         Me.btnSuchenLoeschen.BackColor = System.Drawing.Color.Transparent
         Me.btnSuchenLoeschen.Image = My.Resources.Resources.btnUndo32
         Me.btnSuchenLoeschen.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.btnSuchenLoeschen.Location = New System.Drawing.Point(222, 7)
+        Me.btnSuchenLoeschen.Location = New System.Drawing.Point(222, 20)
         Me.btnSuchenLoeschen.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.btnSuchenLoeschen.Name = "btnSuchenLoeschen"
         Me.btnSuchenLoeschen.Size = New System.Drawing.Size(38, 42)
@@ -408,4 +417,5 @@ Partial Class Statistik_Grafik
     Friend WithEvents TlpChart As TableLayoutPanel
     Friend WithEvents SuchenTextBox As TextBox
     Friend WithEvents btnSuchenLoeschen As Button
+    Friend WithEvents LblSuchen As Label
 End Class
