@@ -21,46 +21,6 @@ Public Class SteuerSätze_festlegen
         Call Kombo1_Click(0)
     End Sub
 
-    Private Sub Command40_Click(sender As Object, e As EventArgs) Handles Command40.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo10.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command41_Click(sender As Object, e As EventArgs) Handles Command41.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo11.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command42_Click(sender As Object, e As EventArgs) Handles Command42.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo12.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command43_Click(sender As Object, e As EventArgs) Handles Command43.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo13.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command44_Click(sender As Object, e As EventArgs) Handles Command44.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo14.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command45_Click(sender As Object, e As EventArgs) Handles Command45.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo15.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command46_Click(sender As Object, e As EventArgs) Handles Command46.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo16.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
-    Private Sub Command47_Click(sender As Object, e As EventArgs) Handles Command47.Click
-        KurzKontenPlan_Modal_aufrufen(True)
-        Kombo17.Text = GStr_Kurzkontenplan_Konto_Suche
-    End Sub
-
 
     Private Sub Kombo11_SelectedIndexChanged(sender As Object, e As EventArgs) Handles Kombo11.SelectedIndexChanged
         Call Kombo1_Click(1)
@@ -225,7 +185,8 @@ Public Class SteuerSätze_festlegen
         Command4.Add(Command47)
 
         For ix = 0 To 7
-            ' The Tag holds the row index that Command4_Click reads back from the sender.
+            ' The Tag holds the row index that Command4_Click reads back from the sender. It is each
+            ' row button's only click handler: the dialog opens once, and a cancelled choice leaves the row.
             Command4(ix).Tag = ix
             AddHandler Command4(ix).Click, AddressOf Command4_Click
         Next ix
@@ -309,6 +270,8 @@ Public Class SteuerSätze_festlegen
         End If
 
 
+        ' The rates stored by Übernehmen (STEUERN.ART of the booking year), so that the rows show them.
+        FIMANSteuer.Steuern_laden(False, Hauptmenue_MDIForm.NotifyIcon1)
         For ix = 1 To 8
             ' RTrim drops the fifteen-character padding the stored account carries.
             Kombo1(ix - 1).Text = RTrim(FIMANSteuer.GT_STEUERN(ix).KONTO)
