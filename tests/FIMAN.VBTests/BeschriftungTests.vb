@@ -153,6 +153,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
     Public Sub New(M As TestMandant)
         Me.M = M
         FIMANFarben.XPFarbe_laden()                            ' the colour scheme, as the program's start loads it
+        FIMANParameter.GBoo_Lizenz_Anzeige = False             ' the licence notice was accepted at the first start (a test's reload sets it again)
         Programmfenster.Zeigen()
     End Sub
 
@@ -297,6 +298,7 @@ Public Class BankingmaskenBeschriftetTests
     Implements IClassFixture(Of BankMandant)
 
     Public Sub New(M As BankMandant)
+        FIMANParameter.GBoo_Lizenz_Anzeige = False
         Programmfenster.Zeigen()
     End Sub
 

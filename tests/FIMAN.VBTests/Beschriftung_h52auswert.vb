@@ -5,15 +5,6 @@ Imports FIMAN
 ' Zwischenbilanz, Schlussbilanz) and the database assistant the first start opens.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests
 
-    ' The licence notice was accepted at the first start; a Fact that reloads the settings sets it again, and the
-    ' next Fact's Programmfenster.Zeigen would wait on it. Field initialisers run before the constructor's body.
-    Private ReadOnly Lizenzhinweis_h52auswert As Boolean = Lizenzhinweis_angenommen_h52auswert()
-
-    Private Shared Function Lizenzhinweis_angenommen_h52auswert() As Boolean
-        FIMANParameter.GBoo_Lizenz_Anzeige = False
-        Return False
-    End Function
-
     <Fact>
     Public Sub Auswertungsmasken_beschriftet()
         Dim Maengel As New List(Of String)

@@ -58,8 +58,6 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         End With
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
 
-        ' The next test shows the main window again: without the licence terms at its start.
-        FIMANParameter.GBoo_Lizenz_Anzeige = False
         Programmfenster.Schliessen()
         Assert.True(Maengel.Count = 0, String.Join(vbLf, Maengel))
     End Sub
