@@ -27,6 +27,7 @@ Partial Class DokumentAnzeige
         Me.PicDokument = New System.Windows.Forms.PictureBox()
         Me.WBDokumentPDF = New System.Windows.Forms.WebBrowser()
         Me.LbDokumente = New System.Windows.Forms.ListBox()
+        Me.LblDokumente = New System.Windows.Forms.Label()
         Me.LblTitel = New System.Windows.Forms.Label()
         Me.LblBeschreibung = New System.Windows.Forms.Label()
         Me.CboSkalierung = New System.Windows.Forms.ComboBox()
@@ -94,9 +95,9 @@ Partial Class DokumentAnzeige
         Me.LbDokumente.BackColor = System.Drawing.Color.Black
         Me.LbDokumente.FormattingEnabled = True
         Me.LbDokumente.ItemHeight = 20
-        Me.LbDokumente.Location = New System.Drawing.Point(3, 46)
+        Me.LbDokumente.Location = New System.Drawing.Point(3, 66)
         Me.LbDokumente.Name = "LbDokumente"
-        Me.LbDokumente.Size = New System.Drawing.Size(248, 624)
+        Me.LbDokumente.Size = New System.Drawing.Size(248, 604)
         Me.LbDokumente.TabIndex = 8
         '
         'LblTitel
@@ -121,6 +122,13 @@ Partial Class DokumentAnzeige
         Me.LblBeschreibung.Size = New System.Drawing.Size(634, 78)
         Me.LblBeschreibung.TabIndex = 10
         Me.LblBeschreibung.Text = "Label2"
+        '
+        'LblDokumente
+        '
+        Me.LblDokumente.Location = New System.Drawing.Point(3, 44)
+        Me.LblDokumente.Name = "LblDokumente"
+        Me.LblDokumente.Size = New System.Drawing.Size(248, 20)
+        Me.LblDokumente.Text = "Dokumente:"
         '
         'CboSkalierung
         '
@@ -234,6 +242,7 @@ Partial Class DokumentAnzeige
         '
         Me.ScDokument.Panel1.Controls.Add(Me.CboSkalierung)
         Me.ScDokument.Panel1.Controls.Add(Me.LbDokumente)
+        Me.ScDokument.Panel1.Controls.Add(Me.LblDokumente)
         '
         'ScDokument.Panel2
         '
@@ -295,6 +304,7 @@ Partial Class DokumentAnzeige
     Friend WithEvents PanDokument As Panel
     Friend WithEvents PicDokument As PictureBox
     Friend WithEvents LbDokumente As ListBox
+    Friend WithEvents LblDokumente As System.Windows.Forms.Label
     Friend WithEvents LblTitel As Label
     Friend WithEvents LblBeschreibung As Label
     Friend WithEvents CboSkalierung As ComboBox

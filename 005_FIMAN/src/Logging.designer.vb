@@ -36,6 +36,7 @@ Partial Class Logging
         Me.btnSuchenLoeschen = New System.Windows.Forms.Button()
         Me.txtSuchen = New System.Windows.Forms.TextBox()
         Me.dtpDatum = New System.Windows.Forms.DateTimePicker()
+        Me.LblDatum = New System.Windows.Forms.Label()
         Me.txtDatum = New System.Windows.Forms.TextBox()
         Me.lblTitelLogging = New System.Windows.Forms.Label()
         Me.txtModul = New System.Windows.Forms.TextBox()
@@ -57,6 +58,7 @@ Partial Class Logging
         Me.Picture11.Controls.Add(Me.btnSuchenLoeschen)
         Me.Picture11.Controls.Add(Me.txtSuchen)
         Me.Picture11.Controls.Add(Me.dtpDatum)
+        Me.Picture11.Controls.Add(Me.LblDatum)
         Me.Picture11.Controls.Add(Me.txtDatum)
         Me.Picture11.Controls.Add(Me.lblTitelLogging)
         Me.Picture11.Controls.Add(Me.txtModul)
@@ -90,7 +92,7 @@ Partial Class Logging
         Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label2.AutoSize = True
         Me.Label2.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Label2.Location = New System.Drawing.Point(582, 600)
+        Me.Label2.Location = New System.Drawing.Point(620, 600)
         Me.Label2.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(63, 20)
@@ -115,7 +117,7 @@ Partial Class Logging
         Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label1.AutoSize = True
         Me.Label1.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Label1.Location = New System.Drawing.Point(582, 551)
+        Me.Label1.Location = New System.Drawing.Point(654, 551)
         Me.Label1.Margin = New System.Windows.Forms.Padding(4, 0, 4, 0)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(30, 20)
@@ -149,7 +151,7 @@ Partial Class Logging
         '
         'ColumnHeader3
         '
-        Me.ColumnHeader3.Text = "Text"
+        Me.ColumnHeader3.Text = "Meldung"
         Me.ColumnHeader3.Width = 250
         '
         'ColumnHeader4
@@ -198,17 +200,26 @@ Partial Class Logging
         Me.dtpDatum.Size = New System.Drawing.Size(202, 39)
         Me.dtpDatum.TabIndex = 112
         '
+        'LblDatum
+        '
+        Me.LblDatum.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.LblDatum.AutoSize = True
+        Me.LblDatum.Location = New System.Drawing.Point(1060, 25)
+        Me.LblDatum.Name = "LblDatum"
+        Me.LblDatum.Size = New System.Drawing.Size(80, 20)
+        Me.LblDatum.Text = "Logs vom"
+        '
         'txtDatum
         '
         Me.txtDatum.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.txtDatum.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.txtDatum.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtDatum.ForeColor = System.Drawing.Color.Yellow
-        Me.txtDatum.Location = New System.Drawing.Point(137, 548)
+        Me.txtDatum.Location = New System.Drawing.Point(85, 548)
         Me.txtDatum.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtDatum.MaxLength = 30
         Me.txtDatum.Name = "txtDatum"
-        Me.txtDatum.Size = New System.Drawing.Size(312, 26)
+        Me.txtDatum.Size = New System.Drawing.Size(364, 26)
         Me.txtDatum.TabIndex = 111
         '
         'lblTitelLogging
@@ -230,11 +241,11 @@ Partial Class Logging
         Me.txtModul.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.txtModul.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtModul.ForeColor = System.Drawing.Color.Yellow
-        Me.txtModul.Location = New System.Drawing.Point(137, 409)
+        Me.txtModul.Location = New System.Drawing.Point(85, 409)
         Me.txtModul.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtModul.MaxLength = 30
         Me.txtModul.Name = "txtModul"
-        Me.txtModul.Size = New System.Drawing.Size(785, 26)
+        Me.txtModul.Size = New System.Drawing.Size(837, 26)
         Me.txtModul.TabIndex = 2
         '
         'txtText
@@ -243,12 +254,12 @@ Partial Class Logging
         Me.txtText.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.txtText.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.txtText.ForeColor = System.Drawing.Color.Yellow
-        Me.txtText.Location = New System.Drawing.Point(137, 455)
+        Me.txtText.Location = New System.Drawing.Point(85, 455)
         Me.txtText.Margin = New System.Windows.Forms.Padding(4, 5, 4, 5)
         Me.txtText.MaxLength = 30
         Me.txtText.Multiline = True
         Me.txtText.Name = "txtText"
-        Me.txtText.Size = New System.Drawing.Size(785, 83)
+        Me.txtText.Size = New System.Drawing.Size(837, 83)
         Me.txtText.TabIndex = 3
         '
         'Label111
@@ -273,7 +284,7 @@ Partial Class Logging
         Me.Label110.Name = "Label110"
         Me.Label110.Size = New System.Drawing.Size(39, 20)
         Me.Label110.TabIndex = 39
-        Me.Label110.Text = "Text"
+        Me.Label110.Text = "Meldung"
         '
         'Label109
         '
@@ -315,6 +326,7 @@ Partial Class Logging
     Friend WithEvents Label109 As System.Windows.Forms.Label
     Friend WithEvents txtDatum As System.Windows.Forms.TextBox
     Friend WithEvents dtpDatum As System.Windows.Forms.DateTimePicker
+    Friend WithEvents LblDatum As System.Windows.Forms.Label
     Friend WithEvents btnSuchenLoeschen As System.Windows.Forms.Button
     Friend WithEvents txtSuchen As System.Windows.Forms.TextBox
     Friend WithEvents LvLogging As System.Windows.Forms.ListView

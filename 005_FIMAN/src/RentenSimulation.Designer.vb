@@ -24,6 +24,8 @@ Partial Class RentenSimulation
     Private Sub InitializeComponent()
         Me.LbRentenSimulationen = New System.Windows.Forms.ListBox()
         Me.Label1 = New System.Windows.Forms.Label()
+        Me.LblDatum = New System.Windows.Forms.Label()
+        Me.LblJahr = New System.Windows.Forms.Label()
         Me.TxtBezeichnung = New System.Windows.Forms.TextBox()
         Me.TxtEntgeltpunkte = New System.Windows.Forms.TextBox()
         Me.Label2 = New System.Windows.Forms.Label()
@@ -66,7 +68,27 @@ Partial Class RentenSimulation
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(102, 20)
         Me.Label1.TabIndex = 1
-        Me.Label1.Text = "Bezeichnung"
+        Me.Label1.Text = "Name der Simulation"
+        '
+        'LblDatum
+        '
+        Me.LblDatum.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LblDatum.AutoSize = True
+        Me.LblDatum.ForeColor = System.Drawing.Color.White
+        Me.LblDatum.Location = New System.Drawing.Point(866, 522)
+        Me.LblDatum.Name = "LblDatum"
+        Me.LblDatum.Size = New System.Drawing.Size(56, 20)
+        Me.LblDatum.Text = "Datum"
+        '
+        'LblJahr
+        '
+        Me.LblJahr.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.LblJahr.AutoSize = True
+        Me.LblJahr.ForeColor = System.Drawing.Color.White
+        Me.LblJahr.Location = New System.Drawing.Point(866, 587)
+        Me.LblJahr.Name = "LblJahr"
+        Me.LblJahr.Size = New System.Drawing.Size(171, 20)
+        Me.LblJahr.Text = "Jahr des Rentenwerts"
         '
         'TxtBezeichnung
         '
@@ -80,7 +102,7 @@ Partial Class RentenSimulation
         'TxtEntgeltpunkte
         '
         Me.TxtEntgeltpunkte.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TxtEntgeltpunkte.Location = New System.Drawing.Point(246, 613)
+        Me.TxtEntgeltpunkte.Location = New System.Drawing.Point(246, 605)
         Me.TxtEntgeltpunkte.Name = "TxtEntgeltpunkte"
         Me.TxtEntgeltpunkte.Size = New System.Drawing.Size(589, 26)
         Me.TxtEntgeltpunkte.TabIndex = 4
@@ -91,7 +113,7 @@ Partial Class RentenSimulation
         Me.Label2.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label2.AutoSize = True
         Me.Label2.ForeColor = System.Drawing.Color.White
-        Me.Label2.Location = New System.Drawing.Point(22, 619)
+        Me.Label2.Location = New System.Drawing.Point(22, 611)
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(109, 20)
         Me.Label2.TabIndex = 3
@@ -167,6 +189,8 @@ Partial Class RentenSimulation
         Me.PanSimulation.Controls.Add(Me.lblTitelEinkommensspiegel)
         Me.PanSimulation.Controls.Add(Me.LbRentenSimulationen)
         Me.PanSimulation.Controls.Add(Me.Label1)
+        Me.PanSimulation.Controls.Add(Me.LblDatum)
+        Me.PanSimulation.Controls.Add(Me.LblJahr)
         Me.PanSimulation.Controls.Add(Me.Label6)
         Me.PanSimulation.Controls.Add(Me.TxtBezeichnung)
         Me.PanSimulation.Controls.Add(Me.Label2)
@@ -269,6 +293,8 @@ Partial Class RentenSimulation
 
     Friend WithEvents LbRentenSimulationen As System.Windows.Forms.ListBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents LblDatum As System.Windows.Forms.Label
+    Friend WithEvents LblJahr As System.Windows.Forms.Label
     Friend WithEvents TxtBezeichnung As System.Windows.Forms.TextBox
     Friend WithEvents TxtEntgeltpunkte As System.Windows.Forms.TextBox
     Friend WithEvents Label2 As System.Windows.Forms.Label

@@ -67,7 +67,7 @@ Partial Class RentenUebersicht
         '
         'ColumnHeader1
         '
-        Me.ColumnHeader1.Text = "Bezeichnung"
+        Me.ColumnHeader1.Text = "Kategorie / Vertrag"
         Me.ColumnHeader1.Width = 304
         '
         'ColumnHeader2

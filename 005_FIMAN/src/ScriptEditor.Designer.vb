@@ -24,6 +24,7 @@ Partial Class ScriptEditor
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(ScriptEditor))
         Me.rtfScriptText = New System.Windows.Forms.RichTextBox()
+        Me.LblScript = New System.Windows.Forms.Label()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.BtnAbbrechen = New System.Windows.Forms.Button()
         Me.LvProtokoll = New System.Windows.Forms.ListView()
@@ -39,6 +40,11 @@ Partial Class ScriptEditor
         '
         resources.ApplyResources(Me.rtfScriptText, "rtfScriptText")
         Me.rtfScriptText.Name = "rtfScriptText"
+        '
+        'LblScript
+        '
+        resources.ApplyResources(Me.LblScript, "LblScript")
+        Me.LblScript.Name = "LblScript"
         '
         'HelpProvider1
         '
@@ -57,6 +63,7 @@ Partial Class ScriptEditor
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"
@@ -103,6 +110,7 @@ Partial Class ScriptEditor
         Me.Controls.Add(Me.panVerlaufsanzeige)
         Me.Controls.Add(Me.WebBrowser1)
         Me.Controls.Add(Me.rtfScriptText)
+        Me.Controls.Add(Me.LblScript)
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "ScriptEditor"
@@ -111,6 +119,7 @@ Partial Class ScriptEditor
     End Sub
 
     Friend WithEvents rtfScriptText As RichTextBox
+    Friend WithEvents LblScript As Label
     Friend WithEvents HelpProvider1 As HelpProvider
     Friend WithEvents WebBrowser1 As WebBrowser
     Friend WithEvents panVerlaufsanzeige As Panel

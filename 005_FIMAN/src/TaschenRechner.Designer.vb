@@ -29,6 +29,8 @@ Partial Class TaschenRechner
         Me.Button6 = New System.Windows.Forms.Button()
         Me.Button7 = New System.Windows.Forms.Button()
         Me.Button8 = New System.Windows.Forms.Button()
+        Me.LblDisplay = New System.Windows.Forms.Label()
+        Me.LblRechenweg = New System.Windows.Forms.Label()
         Me.txtDisplay = New System.Windows.Forms.TextBox()
         Me.btnPlus = New System.Windows.Forms.Button()
         Me.btnMinus = New System.Windows.Forms.Button()
@@ -109,6 +111,16 @@ Partial Class TaschenRechner
         resources.ApplyResources(Me.Button7, "Button7")
         Me.Button7.Name = "Button7"
         Me.Button7.UseVisualStyleBackColor = False
+        '
+        'LblDisplay
+        '
+        resources.ApplyResources(Me.LblDisplay, "LblDisplay")
+        Me.LblDisplay.Name = "LblDisplay"
+        '
+        'LblRechenweg
+        '
+        resources.ApplyResources(Me.LblRechenweg, "LblRechenweg")
+        Me.LblRechenweg.Name = "LblRechenweg"
         '
         'Button8
         '
@@ -249,6 +261,8 @@ Partial Class TaschenRechner
         Me.Panel1.Controls.Add(Me.Button7)
         Me.Panel1.Controls.Add(Me.Button20)
         Me.Panel1.Controls.Add(Me.Button8)
+        Me.Panel1.Controls.Add(Me.LblDisplay)
+        Me.Panel1.Controls.Add(Me.LblRechenweg)
         Me.Panel1.Controls.Add(Me.Button19)
         Me.Panel1.Controls.Add(Me.btnTeilen)
         Me.Panel1.Controls.Add(Me.Button18)
@@ -295,6 +309,8 @@ Partial Class TaschenRechner
     Friend WithEvents Button6 As Button
     Friend WithEvents Button7 As Button
     Friend WithEvents Button8 As Button
+    Friend WithEvents LblDisplay As System.Windows.Forms.Label
+    Friend WithEvents LblRechenweg As System.Windows.Forms.Label
     Friend WithEvents txtDisplay As TextBox
     Friend WithEvents btnPlus As Button
     Friend WithEvents btnMinus As Button

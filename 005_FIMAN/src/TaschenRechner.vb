@@ -26,6 +26,11 @@ Public Class TaschenRechner
         FIMANFarben.ButtonAnpassung(btnMinus, FormArt.Tablet, False)
         FIMANFarben.ButtonAnpassung(btnPlus, FormArt.Tablet, False)
         FIMANFarben.ButtonAnpassung(btnTeilen, FormArt.Tablet, False)
+        FIMANFarben.ButtonAnpassung(Button6, FormArt.Tablet, False)
+        FIMANFarben.ButtonAnpassung(Button7, FormArt.Tablet, False)
+        FIMANFarben.ButtonAnpassung(Button10, FormArt.Tablet, False)
+        LblDisplay.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Tablet)
+        LblRechenweg.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Tablet)
     End Sub
     Private Sub TaschenRechner_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         btnZahlen.Add(Button11)

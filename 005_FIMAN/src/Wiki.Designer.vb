@@ -42,6 +42,9 @@ Partial Class Wiki
     Me.txtSuchen = New System.Windows.Forms.TextBox()
     Me.Label1 = New System.Windows.Forms.Label()
     Me.Label2 = New System.Windows.Forms.Label()
+    Me.LblInfo = New System.Windows.Forms.Label()
+    Me.LblQuelle = New System.Windows.Forms.Label()
+    Me.LblKategorie = New System.Windows.Forms.Label()
     Me.dtpDatum = New System.Windows.Forms.DateTimePicker()
     Me.TxtKategorie = New System.Windows.Forms.TextBox()
     Me.TxtBezeichnung = New System.Windows.Forms.TextBox()
@@ -75,6 +78,9 @@ Partial Class Wiki
     Me.PanWiki.Controls.Add(Me.txtSuchen)
     Me.PanWiki.Controls.Add(Me.Label1)
     Me.PanWiki.Controls.Add(Me.Label2)
+    Me.PanWiki.Controls.Add(Me.LblInfo)
+    Me.PanWiki.Controls.Add(Me.LblQuelle)
+    Me.PanWiki.Controls.Add(Me.LblKategorie)
     Me.PanWiki.Controls.Add(Me.dtpDatum)
     Me.PanWiki.Controls.Add(Me.TxtKategorie)
     Me.PanWiki.Controls.Add(Me.TxtBezeichnung)
@@ -222,6 +228,27 @@ Partial Class Wiki
     Me.Label2.ForeColor = System.Drawing.Color.White
     Me.Label2.Name = "Label2"
     '
+    'LblInfo
+    '
+    resources.ApplyResources(Me.LblInfo, "LblInfo")
+    Me.LblInfo.BackColor = System.Drawing.Color.Transparent
+    Me.LblInfo.ForeColor = System.Drawing.Color.White
+    Me.LblInfo.Name = "LblInfo"
+    '
+    'LblQuelle
+    '
+    resources.ApplyResources(Me.LblQuelle, "LblQuelle")
+    Me.LblQuelle.BackColor = System.Drawing.Color.Transparent
+    Me.LblQuelle.ForeColor = System.Drawing.Color.White
+    Me.LblQuelle.Name = "LblQuelle"
+    '
+    'LblKategorie
+    '
+    resources.ApplyResources(Me.LblKategorie, "LblKategorie")
+    Me.LblKategorie.BackColor = System.Drawing.Color.Transparent
+    Me.LblKategorie.ForeColor = System.Drawing.Color.White
+    Me.LblKategorie.Name = "LblKategorie"
+    '
     'dtpDatum
     '
     resources.ApplyResources(Me.dtpDatum, "dtpDatum")
@@ -298,6 +325,9 @@ Partial Class Wiki
   Friend WithEvents txtSuchen As System.Windows.Forms.TextBox
   Friend WithEvents Label1 As System.Windows.Forms.Label
   Friend WithEvents Label2 As System.Windows.Forms.Label
+  Friend WithEvents LblInfo As System.Windows.Forms.Label
+  Friend WithEvents LblQuelle As System.Windows.Forms.Label
+  Friend WithEvents LblKategorie As System.Windows.Forms.Label
   Friend WithEvents dtpDatum As System.Windows.Forms.DateTimePicker
   Friend WithEvents TxtKategorie As System.Windows.Forms.TextBox
   Friend WithEvents TxtBezeichnung As System.Windows.Forms.TextBox

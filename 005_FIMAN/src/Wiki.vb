@@ -257,9 +257,11 @@ Public Class Wiki
       Case 0
         WbAnsicht.Visible = False
         RtbInfo.Visible = True
+        LblInfo.Visible = True
       Case 1
         WbAnsicht.Visible = True
         RtbInfo.Visible = False
+        LblInfo.Visible = False
     End Select
 
   End Sub

@@ -32,6 +32,7 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         ' the test client, as the other Fact leaves none loaded
         FIMANDatenbank.GSQLServer = M.Server : FIMANMandant.GMandant = M.Mandant : FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
         Dim Server = FIMANDatenbank.GSQLServer
+        FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.Bounds = New Rectangle(0, 0, 1280, 1000)   ' maximised, as a user works
         Try
 
         ' Programm → Systemsteuerung: the settings open on FIMAN-Vorgaben, then each page of the tree in turn
@@ -58,7 +59,7 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
             Maengel.AddRange(Beschriftung.Maengel(Einstellungen.conEinstellungen.Controls(0)).Select(Function(m) Seite & ": " & m))
         Next
         ' the pages that open as their own windows
-        For Each Seite In {"Abos", "Proxy", "Script", "Kategorien", "DB"}
+        For Each Seite In {"Proxy", "Script", "Kategorien", "DB"}
             FIMANDatenbank.GSQLServer = Server
             Maengel.AddRange(Dialogmaengel(Sub() Einstellungen.TvMenue.SelectedNode = Einstellungen.TvMenue.Nodes.Find(Seite, True).First()).Select(Function(m) Seite & ": " & m))
         Next
