@@ -6,7 +6,7 @@ Public Class Lizenz_Import
         Me.Opacity = FIMANFarben.Opacity_auslesen()
         FIMANFarben.HintergrundAnpassungForm(Me, FormArt.FIMAN_Professional)
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.FIMAN_Professional)
-        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Hervorheben()
+        Label1.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.FIMAN_Professional)
 
         FIMANFarben.ButtonAnpassung(btnAktivierungZurueck, FormArt.FIMAN_Professional, False)
         FIMANFarben.ButtonAnpassung(btnAktivierungWeiter, FormArt.FIMAN_Professional, False)
@@ -139,6 +139,7 @@ Public Class Lizenz_Import
         InitializeComponent()
         Button3.Visible = LBoo_Abbrechen_anzeigen
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        FarbenFestlegen()
     End Sub
 
     Private Sub Option14_Click(sender As Object, e As EventArgs) Handles Option14.Click

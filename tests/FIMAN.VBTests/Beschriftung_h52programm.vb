@@ -72,6 +72,28 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
             FIMANDatenbank.GSQLServer = Server
             Maengel.AddRange(Dialogmaengel(Sub() Einstellungen.TvMenue.SelectedNode = Einstellungen.TvMenue.Nodes.Find(Seite, True).First()).Select(Function(m) Seite & ": " & m))
         Next
+        ' Kurs-Abos: its pages Protokoll, Favoriten and Abo (Kurslisten is left open)
+        FIMANDatenbank.GSQLServer = Server
+        Meldung.MitDialog(Sub(Fo)
+                              Dim Abos = TryCast(Fo, Einstellungen_Internet)
+                              If Abos Is Nothing OrElse Abos.DialogResult <> DialogResult.None Then Return
+                              For Each Seite In {Abos.TabPageProtokoll, Abos.TabPageFavoriten, Abos.TabPageAbo}
+                                  Abos.TcEinstellungen.SelectedTab = Seite
+                                  Application.DoEvents()
+                                  Maengel.AddRange(Beschriftung.Maengel(Seite).Select(Function(m) "Abos: " & m))
+                              Next
+                              Try
+                                  Abos.DialogResult = DialogResult.Cancel
+                              Catch Fehler As Exception
+                                  Console.WriteLine("Kurs-Abos beim Schließen: " & Fehler.Message)
+                              End Try
+                          End Sub, Sub()
+                                       Try
+                                           Einstellungen.TvMenue.SelectedNode = Einstellungen.TvMenue.Nodes.Find("Abos", True).First()
+                                       Catch Fehler As Exception
+                                           Console.WriteLine("Kurs-Abos: " & Fehler.Message)
+                                       End Try
+                                   End Sub)
         Einstellungen.Close()
         FIMANDatenbank.GSQLServer = Server
 
@@ -107,6 +129,17 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
         Logging_Modul.Logging_Auswertung(Auswahl.Aktualisieren, F.Logging.txtSuchen.Text, F.Logging.dtpDatum.Value, F.Logging.LvLogging)
         Maengel.AddRange(Beschriftung.Maengel(F.Logging))
         F.Logging.Close()
+
+        ' Hilfe / Programm: Tipp des Tages, Lizenz, Report, Datenbank
+        Maengel.AddRange(Dialogmaengel(Sub() KI.Chat_Eingabe("tip des tages")))
+        Maengel.AddRange(Dialogmaengel(Sub() KI.Chat_Eingabe("lizenz")))
+        FIBU_Modul.Report_aufrufen()
+        Maengel.AddRange(Beschriftung.Maengel(F.Report_Anzeige).Select(Function(m) "Report: " & m))
+        F.Report_Anzeige.Close()
+        FIMAN_Professional.Datenbank_Tools_aufrufen()
+        Maengel.AddRange(Beschriftung.Maengel(F.Datenbank_Tool_Form).Select(Function(m) "Datenbank: " & m))
+        F.Datenbank_Tool_Form.Close()
+        FIMANDatenbank.GSQLServer = Server
 
         ' Dokumentanzeige, the printer settings (as the Journal's Drucken opens them), the folder choice
         HelperModul.Dokumentanzeige_Aufrufen(0, 0)
