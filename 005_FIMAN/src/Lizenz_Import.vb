@@ -139,7 +139,11 @@ Public Class Lizenz_Import
         InitializeComponent()
         Button3.Visible = LBoo_Abbrechen_anzeigen
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
-        FarbenFestlegen()
+        ' The window keeps its own dark background; its buttons get the program's button colours, as
+        ' FarbenFestlegen gives them (in the designer's transparent colours they could not be read).
+        For Each Knopf In {btnAktivierungZurueck, btnAktivierungWeiter, Button3, btnLizenzcodeWeiter, btnLizenzcodeZurueck, btnFertig, btnEndeZurueck, Command1}
+            FIMANFarben.ButtonAnpassung(Knopf, FormArt.FIMAN_Professional, False)
+        Next
     End Sub
 
     Private Sub Option14_Click(sender As Object, e As EventArgs) Handles Option14.Click
