@@ -3,15 +3,6 @@ Imports FIMAN
 ' Issue 52: the settings (Programm → Systemsteuerung), the program's end, and the screens of Extras and Hilfe.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests
 
-    ' The licence terms, accepted once, are not asked again when a Fact opens the main window anew: its Load
-    ' shows them modally while GBoo_Lizenz_Anzeige is set, which another Fact's client loading leaves so.
-    Private ReadOnly Lizenzhinweis_gelesen As Boolean = Lizenzhinweis_abschalten()
-
-    Private Shared Function Lizenzhinweis_abschalten() As Boolean
-        FIMANParameter.GBoo_Lizenz_Anzeige = False
-        Return True
-    End Function
-
     ' Maengel of each modal window that opens while Ablauf runs (each once), then Antwort closes it.
     Private Shared Function Dialogmaengel(Ablauf As Action, Optional Antwort As Action(Of Form) = Nothing) As List(Of String)
         Dim Liste As New List(Of String)
