@@ -46,14 +46,14 @@ Partial Class Überweisungen_Formular
         Me.txtUserID.Location = New Point(420, 65) : Me.txtUserID.Size = New Size(150, 20)
         Me.txtCustomerID.Location = New Point(660, 65) : Me.txtCustomerID.Size = New Size(150, 20)
         Me.txtTAN.Location = New Point(628, 65) : Me.txtTAN.Size = New Size(200, 20) : Me.txtTAN.Visible = False
-        Me.lblSepa.Location = New Point(10, 91) : Me.lblSepa.Size = New Size(100, 20) : Me.lblSepa.Text = "SEPA:"
+        Me.lblSepa.Location = New Point(10, 91) : Me.lblSepa.Size = New Size(100, 20) : Me.lblSepa.Text = "SEPA-Daten:"
         Me.lblIBAN.Location = New Point(116, 91) : Me.lblIBAN.Size = New Size(100, 20) : Me.lblIBAN.Text = "IBAN:"
         Me.txtIBAN.Location = New Point(222, 91) : Me.txtIBAN.Size = New Size(200, 20)
         Me.lblBIC.Location = New Point(428, 91) : Me.lblBIC.Size = New Size(100, 20) : Me.lblBIC.Text = "BIC:"
         Me.txtBIC.Location = New Point(534, 91) : Me.txtBIC.Size = New Size(200, 20)
         Me.Image12.Location = New Point(10, 117) : Me.Image12.Size = New Size(32, 32)
         Me.ProgressBar1.Location = New Point(48, 117) : Me.ProgressBar1.Size = New Size(300, 20)
-        Me.lbProtokollBankverbindungAufbauen.Location = New Point(10, 160) : Me.lbProtokollBankverbindungAufbauen.Size = New Size(960, 195)
+        Me.lbProtokollBankverbindungAufbauen.Location = New Point(10, 172) : Me.lbProtokollBankverbindungAufbauen.Size = New Size(960, 183)
         Me.Label40.Location = New Point(10, 41) : Me.Label40.Size = New Size(124, 16) : Me.Label40.Text = "Bankverbindung:"
         Me.Label25.Location = New Point(344, 41) : Me.Label25.Size = New Size(104, 16) : Me.Label25.Text = "Kontonummer:"
         Me.Label20.Location = New Point(10, 68) : Me.Label20.Size = New Size(124, 16) : Me.Label20.Text = "Bankleitzahl:"
@@ -61,7 +61,7 @@ Partial Class Überweisungen_Formular
         Me.Label24.Location = New Point(580, 68) : Me.Label24.Size = New Size(80, 16) : Me.Label24.Text = "Kunden-ID:"
         Me.Label12.Location = New Point(540, 361) : Me.Label12.Size = New Size(100, 20) : Me.Label12.Visible = False
         Me.Labellalal.Location = New Point(646, 361) : Me.Labellalal.Size = New Size(100, 20) : Me.Labellalal.Visible = False
-        Me.Label30.Location = New Point(10, 141) : Me.Label30.Size = New Size(200, 16) : Me.Label30.Text = "Protokoll:"
+        Me.Label30.Location = New Point(10, 152) : Me.Label30.Size = New Size(200, 18) : Me.Label30.Text = "Protokoll:"
         Me.PanUeberweisung.Controls.AddRange(New Control() {Me.lblTitelUeberweisungen, Me.cboKreditinstitutAuftraggeber, Me.cboVerfahren, Me.chkTransaktionDurchfuehren, Me.chkSEPA, Me.panBBAN, Me.panIBAN, Me.panEmpfaenger, Me.txtBetrag, Me.Währung, Me.DTPTerminDatum, Me.txtBeleg, Me.txtVerw1, Me.txtVerw2, Me.chkSepaSammelueberweisung, Me.txtVerw3, Me.txtVerw4, Me.chkBuchungBeiUeberweisungDurchfuehren, Me.lbBuchung, Me.CboKontoSoll_Erstellung, Me.btnKontoSoll, Me.CboKontoHaben_Erstellung, Me.btnKontoHaben, Me.CbTerminBuchen, Me.DtpOPTermin, Me.CboKontoSoll_Ausgleich, Me.CboKontoHaben_Ausgleich, Me.Label18, Me.cboSortierung, Me.FensterAusgabe1, Me.Picture2, Me.TabAdresseDokument, Me.LvUeberweisungen, Me.LvAusstehendeUeberweisungen, Me.Label4, Me.Label3, Me.Label2, Me.Label60, Me.Label61, Me.Label58, Me.Label56, Me.Label44, Me.Label45, Me.Label13})
         Me.PanUeberweisung.AutoScroll = True
         Me.lblTitelUeberweisungen.Location = New Point(10, 2) : Me.lblTitelUeberweisungen.Size = New Size(960, 34) : Me.lblTitelUeberweisungen.Text = "Überweisungen"
@@ -112,7 +112,7 @@ Partial Class Überweisungen_Formular
         Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a})
         Me.lblTitelOnlineUeberweisungen.Location = New Point(10, 2) : Me.lblTitelOnlineUeberweisungen.Size = New Size(960, 34) : Me.lblTitelOnlineUeberweisungen.Text = "Online Überweisungen"
         Me.cboKontoAusfuehren.Location = New Point(94, 38) : Me.cboKontoAusfuehren.Size = New Size(200, 21)
-        Me.DTPicker2.Location = New Point(358, 38) : Me.DTPicker2.Size = New Size(200, 20)
+        Me.DTPicker2.Location = New Point(358, 38) : Me.DTPicker2.Size = New Size(250, 20)
         Me.TxtBelegDurchfuehrung.Location = New Point(422, 38) : Me.TxtBelegDurchfuehrung.Size = New Size(200, 20) : Me.TxtBelegDurchfuehrung.Visible = False
         Me.btnAnmeldenAusfuehren.Location = New Point(10, 65) : Me.btnAnmeldenAusfuehren.Size = New Size(120, 26) : Me.btnAnmeldenAusfuehren.Text = "Anmelden Ausführen" : Me.btnAnmeldenAusfuehren.Visible = False
         Me.btnAusfuehren.Location = New Point(136, 65) : Me.btnAusfuehren.Size = New Size(120, 26) : Me.btnAusfuehren.Text = "Ausführen" : Me.btnAusfuehren.Visible = False
@@ -122,13 +122,18 @@ Partial Class Überweisungen_Formular
         Me.Label5.Location = New Point(304, 41) : Me.Label5.Size = New Size(54, 16) : Me.Label5.Text = "Datum:"
         Me.Label6a.Location = New Point(10, 363) : Me.Label6a.Size = New Size(200, 16) : Me.Label6a.Text = "Protokoll:"
         Me.PanKontoauszug.AutoScroll = True
-        Me.PanKontoauszug.Controls.AddRange(New Control() {Me.lblSummeHaben, Me.lblTitelKontoauszug, Me.cboKonto, Me.lblKontoNummer, Me.cboKontoNummer, Me.cboMonat, Me.LvKontoauszug, Me.LbBeleg, Me.LblKontoauszugSummeSoll, Me.LblKontoauszugSummeHaben, Me.LblKontoauszugSaldoSoll, Me.LblKontoauszugSaldoHaben, Me.Label38, Me.Label37})
+        Me.PanKontoauszug.Controls.AddRange(New Control() {Me.lblSummeHaben, Me.lblKontoauszugBank, Me.lblKontoauszugKontonummer, Me.lblKontoauszugZeitraum, Me.lblKontoauszugKonto, Me.lblTitelKontoauszug, Me.cboKonto, Me.lblKontoNummer, Me.cboKontoNummer, Me.cboMonat, Me.LvKontoauszug, Me.LbBeleg, Me.LblKontoauszugSummeSoll, Me.LblKontoauszugSummeHaben, Me.LblKontoauszugSaldoSoll, Me.LblKontoauszugSaldoHaben, Me.Label38, Me.Label37})
         Me.lblTitelKontoauszug.Location = New Point(10, 2) : Me.lblTitelKontoauszug.Size = New Size(960, 34) : Me.lblTitelKontoauszug.Text = "Kontoauszug"
-        Me.cboKonto.Location = New Point(10, 38) : Me.cboKonto.Size = New Size(200, 21)
-        Me.lblKontoNummer.Location = New Point(216, 38) : Me.lblKontoNummer.Size = New Size(100, 20)
-        Me.cboKontoNummer.Location = New Point(322, 38) : Me.cboKontoNummer.Size = New Size(200, 21)
-        Me.cboMonat.Location = New Point(528, 38) : Me.cboMonat.Size = New Size(200, 21)
-        Me.LvKontoauszug.Location = New Point(10, 65) : Me.LvKontoauszug.Size = New Size(960, 300)
+        Me.lblKontoauszugBank.Location = New Point(10, 41) : Me.lblKontoauszugBank.Size = New Size(124, 16) : Me.lblKontoauszugBank.Text = "Bankverbindung:"
+        Me.cboKonto.Location = New Point(134, 38) : Me.cboKonto.Size = New Size(200, 21)
+        Me.lblKontoauszugKonto.Location = New Point(344, 68) : Me.lblKontoauszugKonto.Size = New Size(54, 16) : Me.lblKontoauszugKonto.Text = "Konto:"
+        Me.lblKontoNummer.Location = New Point(398, 68) : Me.lblKontoNummer.Size = New Size(150, 16)
+        Me.lblKontoauszugKontonummer.Location = New Point(344, 41) : Me.lblKontoauszugKontonummer.Size = New Size(104, 16) : Me.lblKontoauszugKontonummer.Text = "Kontonummer:"
+        Me.cboKontoNummer.Location = New Point(448, 38) : Me.cboKontoNummer.Size = New Size(200, 21)
+        Me.lblKontoauszugZeitraum.Location = New Point(10, 68) : Me.lblKontoauszugZeitraum.Size = New Size(124, 16) : Me.lblKontoauszugZeitraum.Text = "Zeitraum:"
+        Me.cboMonat.Location = New Point(134, 65) : Me.cboMonat.Size = New Size(200, 21)
+        Me.LvKontoauszug.Location = New Point(10, 92) : Me.LvKontoauszug.Size = New Size(960, 273)
+        Me.LvKontoauszug.Columns.Add("Nr.", 50) : Me.LvKontoauszug.Columns.Add("Wertstellung", 90) : Me.LvKontoauszug.Columns.Add("Buchungstag", 90) : Me.LvKontoauszug.Columns.Add("Beschreibung", 420) : Me.LvKontoauszug.Columns.Add("Soll", 100) : Me.LvKontoauszug.Columns.Add("Haben", 100) : Me.LvKontoauszug.Columns.Add("Währung", 70) : Me.LvKontoauszug.View = View.Details
         Me.LbBeleg.Location = New Point(10, 389) : Me.LbBeleg.Size = New Size(960, 82)
         Me.LblKontoauszugSummeSoll.Location = New Point(102, 477) : Me.LblKontoauszugSummeSoll.Size = New Size(100, 20)
         Me.LblKontoauszugSummeHaben.Location = New Point(322, 477) : Me.LblKontoauszugSummeHaben.Size = New Size(100, 20)
@@ -137,22 +142,27 @@ Partial Class Überweisungen_Formular
         Me.Label38.Location = New Point(10, 371) : Me.Label38.Size = New Size(200, 16) : Me.Label38.Text = "Beleg:"
         Me.lblSummeHaben.Location = New Point(212, 480) : Me.lblSummeHaben.Size = New Size(110, 16) : Me.lblSummeHaben.Text = "Summe Haben:"
         Me.Label37.Location = New Point(10, 480) : Me.Label37.Size = New Size(92, 16) : Me.Label37.Text = "Summe Soll:"
-        Me.PanLetzterKontoauszug.Controls.AddRange(New Control() {Me.lblKontoauszugText, Me.lblTitelLetzterKontoauszug, Me.CbBankverbindung_letzterKontoauszug, Me.CbKontoNummer_letzterKontoauszug, Me.LblKontonummerLetzterAuszug, Me.CboDatumslisteKontoauszug, Me.btnLetztenKontoauszugAnzeigen, Me.TxtKontostand, Me.TxtKontoauszug, Me.Label49})
+        Me.PanLetzterKontoauszug.Controls.AddRange(New Control() {Me.lblKontoauszugText, Me.lblLetzterAuszugBank, Me.lblLetzterAuszugKontonummer, Me.lblLetzterAuszugDatum, Me.lblTitelLetzterKontoauszug, Me.CbBankverbindung_letzterKontoauszug, Me.CbKontoNummer_letzterKontoauszug, Me.LblKontonummerLetzterAuszug, Me.CboDatumslisteKontoauszug, Me.btnLetztenKontoauszugAnzeigen, Me.TxtKontostand, Me.TxtKontoauszug, Me.Label49})
         Me.lblTitelLetzterKontoauszug.Location = New Point(10, 2) : Me.lblTitelLetzterKontoauszug.Size = New Size(960, 34) : Me.lblTitelLetzterKontoauszug.Text = "Letzter Kontoauszug"
-        Me.CbBankverbindung_letzterKontoauszug.Location = New Point(10, 38) : Me.CbBankverbindung_letzterKontoauszug.Size = New Size(200, 21)
-        Me.CbKontoNummer_letzterKontoauszug.Location = New Point(216, 38) : Me.CbKontoNummer_letzterKontoauszug.Size = New Size(200, 21)
-        Me.LblKontonummerLetzterAuszug.Location = New Point(422, 38) : Me.LblKontonummerLetzterAuszug.Size = New Size(100, 20)
-        Me.CboDatumslisteKontoauszug.Location = New Point(10, 65) : Me.CboDatumslisteKontoauszug.Size = New Size(200, 21)
-        Me.btnLetztenKontoauszugAnzeigen.Location = New Point(216, 65) : Me.btnLetztenKontoauszugAnzeigen.Size = New Size(170, 26) : Me.btnLetztenKontoauszugAnzeigen.Text = "Kontoauszug anzeigen"
-        Me.TxtKontostand.Location = New Point(486, 65) : Me.TxtKontostand.Size = New Size(200, 20)
+        Me.lblLetzterAuszugBank.Location = New Point(10, 41) : Me.lblLetzterAuszugBank.Size = New Size(124, 16) : Me.lblLetzterAuszugBank.Text = "Bankverbindung:"
+        Me.CbBankverbindung_letzterKontoauszug.Location = New Point(134, 38) : Me.CbBankverbindung_letzterKontoauszug.Size = New Size(200, 21)
+        Me.lblLetzterAuszugKontonummer.Location = New Point(344, 41) : Me.lblLetzterAuszugKontonummer.Size = New Size(104, 16) : Me.lblLetzterAuszugKontonummer.Text = "Kontonummer:"
+        Me.CbKontoNummer_letzterKontoauszug.Location = New Point(448, 38) : Me.CbKontoNummer_letzterKontoauszug.Size = New Size(200, 21)
+        Me.LblKontonummerLetzterAuszug.Location = New Point(658, 41) : Me.LblKontonummerLetzterAuszug.Size = New Size(100, 20)
+        Me.lblLetzterAuszugDatum.Location = New Point(10, 68) : Me.lblLetzterAuszugDatum.Size = New Size(124, 16) : Me.lblLetzterAuszugDatum.Text = "Auszug vom:"
+        Me.CboDatumslisteKontoauszug.Location = New Point(134, 65) : Me.CboDatumslisteKontoauszug.Size = New Size(200, 21)
+        Me.btnLetztenKontoauszugAnzeigen.Location = New Point(344, 63) : Me.btnLetztenKontoauszugAnzeigen.Size = New Size(170, 26) : Me.btnLetztenKontoauszugAnzeigen.Text = "Kontoauszug anzeigen"
+        Me.TxtKontostand.Location = New Point(614, 65) : Me.TxtKontostand.Size = New Size(200, 20)
         Me.TxtKontoauszug.Location = New Point(10, 115) : Me.TxtKontoauszug.Size = New Size(960, 20)
         Me.lblKontoauszugText.Location = New Point(10, 97) : Me.lblKontoauszugText.Size = New Size(200, 16) : Me.lblKontoauszugText.Text = "Kontoauszug:"
-        Me.Label49.Location = New Point(396, 68) : Me.Label49.Size = New Size(90, 16) : Me.Label49.Text = "Kontostand:"
-        Me.PanDepotauszug.Controls.AddRange(New Control() {Me.lblDepotauszugText, Me.lblTitelDepotauszug, Me.CboBankkonten, Me.CbDatumDepotauszug, Me.BtnDepotauszugAnzeigen, Me.BtnDepotauszugAusfuehren, Me.sevCheck1, Me.txtDepotauszug})
+        Me.Label49.Location = New Point(524, 68) : Me.Label49.Size = New Size(90, 16) : Me.Label49.Text = "Kontostand:"
+        Me.PanDepotauszug.Controls.AddRange(New Control() {Me.lblDepotauszugText, Me.lblDepotauszugBank, Me.lblDepotauszugDatum, Me.lblTitelDepotauszug, Me.CboBankkonten, Me.CbDatumDepotauszug, Me.BtnDepotauszugAnzeigen, Me.BtnDepotauszugAusfuehren, Me.sevCheck1, Me.txtDepotauszug})
         Me.lblTitelDepotauszug.Location = New Point(10, 2) : Me.lblTitelDepotauszug.Size = New Size(960, 34) : Me.lblTitelDepotauszug.Text = "Depotauszug"
-        Me.CboBankkonten.Location = New Point(10, 38) : Me.CboBankkonten.Size = New Size(200, 21)
-        Me.CbDatumDepotauszug.Location = New Point(216, 38) : Me.CbDatumDepotauszug.Size = New Size(200, 21)
-        Me.BtnDepotauszugAnzeigen.Location = New Point(422, 38) : Me.BtnDepotauszugAnzeigen.Size = New Size(170, 26) : Me.BtnDepotauszugAnzeigen.Text = "Depotauszug anzeigen"
+        Me.lblDepotauszugBank.Location = New Point(10, 41) : Me.lblDepotauszugBank.Size = New Size(124, 16) : Me.lblDepotauszugBank.Text = "Bankverbindung:"
+        Me.CboBankkonten.Location = New Point(134, 38) : Me.CboBankkonten.Size = New Size(200, 21)
+        Me.lblDepotauszugDatum.Location = New Point(344, 41) : Me.lblDepotauszugDatum.Size = New Size(136, 16) : Me.lblDepotauszugDatum.Text = "Depotauszug vom:"
+        Me.CbDatumDepotauszug.Location = New Point(480, 38) : Me.CbDatumDepotauszug.Size = New Size(200, 21)
+        Me.BtnDepotauszugAnzeigen.Location = New Point(690, 36) : Me.BtnDepotauszugAnzeigen.Size = New Size(170, 26) : Me.BtnDepotauszugAnzeigen.Text = "Depotauszug anzeigen"
         Me.BtnDepotauszugAusfuehren.Location = New Point(10, 70) : Me.BtnDepotauszugAusfuehren.Size = New Size(170, 26) : Me.BtnDepotauszugAusfuehren.Text = "Depotauszug abrufen"
         Me.sevCheck1.Location = New Point(136, 70) : Me.sevCheck1.Size = New Size(200, 20) : Me.sevCheck1.Text = "Check 1" : Me.sevCheck1.Visible = False
         Me.lblDepotauszugText.Location = New Point(10, 102) : Me.lblDepotauszugText.Size = New Size(200, 16) : Me.lblDepotauszugText.Text = "Depotauszug:"

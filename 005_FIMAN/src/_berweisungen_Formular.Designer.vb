@@ -70,8 +70,17 @@ Partial Class Überweisungen_Formular
     Friend WithEvents Label21 As System.Windows.Forms.Label
     Friend WithEvents cboAuftraggeber_BIC As System.Windows.Forms.ComboBox
     Friend WithEvents Label23 As System.Windows.Forms.Label
-    ' Captions: Summe Haben on Kontoauszug, the statement boxes on letzter Auszug and Depotauszug
+    ' Captions of the boxes on Kontoauszug, letzter Auszug and Depotauszug
     Friend WithEvents lblSummeHaben As System.Windows.Forms.Label
     Friend WithEvents lblKontoauszugText As System.Windows.Forms.Label
     Friend WithEvents lblDepotauszugText As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugBank As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugKontonummer As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugZeitraum As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugKonto As System.Windows.Forms.Label
+    Friend WithEvents lblLetzterAuszugBank As System.Windows.Forms.Label
+    Friend WithEvents lblLetzterAuszugKontonummer As System.Windows.Forms.Label
+    Friend WithEvents lblLetzterAuszugDatum As System.Windows.Forms.Label
+    Friend WithEvents lblDepotauszugBank As System.Windows.Forms.Label
+    Friend WithEvents lblDepotauszugDatum As System.Windows.Forms.Label
 End Class
