@@ -53,6 +53,10 @@ Partial Class Aendern_Buchung
         Me.CboSteuerrelevanzKategorie = New System.Windows.Forms.ComboBox()
         Me.ChkSteuerrelevanz = New System.Windows.Forms.CheckBox()
         Me.Label7 = New System.Windows.Forms.Label()
+        Me.LblSollNr = New System.Windows.Forms.Label()
+        Me.LblHabenNr = New System.Windows.Forms.Label()
+        Me.LblArt = New System.Windows.Forms.Label()
+        Me.LblTexte = New System.Windows.Forms.Label()
         Me.Label6 = New System.Windows.Forms.Label()
         Me.TxtKontoSoll_Ausgleich = New System.Windows.Forms.TextBox()
         Me.TxtKontoHaben_Ausgleich = New System.Windows.Forms.TextBox()
@@ -324,6 +328,10 @@ Partial Class Aendern_Buchung
         Me.Panel1.Controls.Add(Me.ChkSteuerrelevanz)
         Me.Panel1.Controls.Add(Me.btnDatum)
         Me.Panel1.Controls.Add(Me.Label7)
+        Me.Panel1.Controls.Add(Me.LblSollNr)
+        Me.Panel1.Controls.Add(Me.LblHabenNr)
+        Me.Panel1.Controls.Add(Me.LblArt)
+        Me.Panel1.Controls.Add(Me.LblTexte)
         Me.Panel1.Controls.Add(Me.Label6)
         Me.Panel1.Controls.Add(Me.TxtKontoSoll_Ausgleich)
         Me.Panel1.Controls.Add(Me.TxtKontoHaben_Ausgleich)
@@ -384,6 +392,26 @@ Partial Class Aendern_Buchung
         Me.ChkSteuerrelevanz.Name = "ChkSteuerrelevanz"
         Me.HelpProvider1.SetShowHelp(Me.ChkSteuerrelevanz, CType(resources.GetObject("ChkSteuerrelevanz.ShowHelp"), Boolean))
         Me.ChkSteuerrelevanz.UseVisualStyleBackColor = False
+        '
+        'LblSollNr
+        '
+        resources.ApplyResources(Me.LblSollNr, "LblSollNr")
+        Me.LblSollNr.Name = "LblSollNr"
+        '
+        'LblHabenNr
+        '
+        resources.ApplyResources(Me.LblHabenNr, "LblHabenNr")
+        Me.LblHabenNr.Name = "LblHabenNr"
+        '
+        'LblArt
+        '
+        resources.ApplyResources(Me.LblArt, "LblArt")
+        Me.LblArt.Name = "LblArt"
+        '
+        'LblTexte
+        '
+        resources.ApplyResources(Me.LblTexte, "LblTexte")
+        Me.LblTexte.Name = "LblTexte"
         '
         'Label7
         '
@@ -642,6 +670,10 @@ Partial Class Aendern_Buchung
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents TxtAdresseSchluessel As System.Windows.Forms.TextBox
     Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents LblSollNr As System.Windows.Forms.Label
+    Friend WithEvents LblHabenNr As System.Windows.Forms.Label
+    Friend WithEvents LblArt As System.Windows.Forms.Label
+    Friend WithEvents LblTexte As System.Windows.Forms.Label
     Friend WithEvents Label6 As System.Windows.Forms.Label
     Friend WithEvents TxtKontoSoll_Ausgleich As System.Windows.Forms.TextBox
     Friend WithEvents TxtKontoHaben_Ausgleich As System.Windows.Forms.TextBox

@@ -51,6 +51,8 @@ Public Class Aendern_Buchung
         FIMANFarben.Schriftanpassung(Me.rdbBuchungsart2, FormArt.FormART_HAUPT)
         FIMANFarben.Schriftanpassung(Me.rdbBuchungsart3, FormArt.FormART_HAUPT)
         FIMANFarben.Schriftanpassung(Me.rdbBuchungsart4, FormArt.FormART_HAUPT)
+        FIMANFarben.LabelAnpassung(Me.rdbBuchungsart5, FormArt.FormART_HAUPT)
+        FIMANFarben.LabelAnpassung(Me.ChkSteuerrelevanz, FormArt.FormART_HAUPT)
 
         FIMANFarben.SchriftanpassungenLabel(Me, FormArt.FormART_HAUPT)
         FIMANFarben.SchriftanpassungenTextBoxen(Me, FormArt.FormART_HAUPT)

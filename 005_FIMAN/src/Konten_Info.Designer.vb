@@ -109,6 +109,9 @@ Partial Class Konten_Info
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.cboJahr = New System.Windows.Forms.ComboBox()
         Me.Label31 = New System.Windows.Forms.Label()
+        Me.LblName2 = New System.Windows.Forms.Label()
+        Me.LblName3 = New System.Windows.Forms.Label()
+        Me.LblBelegt = New System.Windows.Forms.Label()
         Me.Ribbon1 = New System.Windows.Forms.Ribbon()
         Me.RibbonTab1 = New System.Windows.Forms.RibbonTab()
         Me.RibbonPanel1 = New System.Windows.Forms.RibbonPanel()
@@ -898,6 +901,21 @@ Partial Class Konten_Info
         Me.cboJahr.Name = "cboJahr"
         Me.HelpProvider1.SetShowHelp(Me.cboJahr, CType(resources.GetObject("cboJahr.ShowHelp"), Boolean))
         '
+        'LblName2
+        '
+        resources.ApplyResources(Me.LblName2, "LblName2")
+        Me.LblName2.Name = "LblName2"
+        '
+        'LblName3
+        '
+        resources.ApplyResources(Me.LblName3, "LblName3")
+        Me.LblName3.Name = "LblName3"
+        '
+        'LblBelegt
+        '
+        resources.ApplyResources(Me.LblBelegt, "LblBelegt")
+        Me.LblBelegt.Name = "LblBelegt"
+        '
         'Label31
         '
         resources.ApplyResources(Me.Label31, "Label31")
@@ -1169,6 +1187,9 @@ Partial Class Konten_Info
         Me.PanKonto.Controls.Add(Me.Label32)
         Me.PanKonto.Controls.Add(Me.LblKontoBelegt)
         Me.PanKonto.Controls.Add(Me.Label31)
+        Me.PanKonto.Controls.Add(Me.LblName2)
+        Me.PanKonto.Controls.Add(Me.LblName3)
+        Me.PanKonto.Controls.Add(Me.LblBelegt)
         Me.PanKonto.Controls.Add(Me.cboJahr)
         Me.PanKonto.Controls.Add(Me.LblKontonummer)
         Me.PanKonto.Controls.Add(Me.Label1)
@@ -1331,6 +1352,9 @@ Partial Class Konten_Info
     Friend WithEvents lbFehler As System.Windows.Forms.ListBox
     Friend WithEvents chkSparkonto As System.Windows.Forms.CheckBox
     Friend WithEvents Label31 As System.Windows.Forms.Label
+    Friend WithEvents LblName2 As System.Windows.Forms.Label
+    Friend WithEvents LblName3 As System.Windows.Forms.Label
+    Friend WithEvents LblBelegt As System.Windows.Forms.Label
     Friend WithEvents cboJahr As System.Windows.Forms.ComboBox
     Friend WithEvents Ribbon1 As System.Windows.Forms.Ribbon
     Friend WithEvents RibbonTab1 As System.Windows.Forms.RibbonTab

@@ -18,19 +18,26 @@ Public Class Kontenplan_Komplex_Verwalten
     Public Sub New()
         Text = "Kontenplan"
         Dim PanOben As New Panel With {.Dock = DockStyle.Top, .Height = 30}
+        Dim LblKlasse As New Label With {.Text = "Klasse:"}
+        Dim LblSuchen As New Label With {.Text = "Suchen:"}
+        LblKlasse.SetBounds(4, 8, 50, 16)
         CboKlasse.DropDownStyle = ComboBoxStyle.DropDownList
-        CboKlasse.SetBounds(4, 4, 120, 22)
-        TxtSuchen.SetBounds(130, 4, 220, 22)
-        lblKontenZeile.SetBounds(360, 8, 60, 20)
-        lblKontenKlasse.SetBounds(420, 8, 60, 20)
-        PanOben.Controls.AddRange(New Control() {CboKlasse, TxtSuchen, lblKontenZeile, lblKontenKlasse})
+        CboKlasse.SetBounds(56, 4, 120, 22)
+        LblSuchen.SetBounds(186, 8, 55, 16)
+        TxtSuchen.SetBounds(243, 4, 220, 22)
+        ' The marked account's place in KontoDB, for the Start tab's actions; the list shows the account.
+        lblKontenZeile.SetBounds(480, 8, 60, 20)
+        lblKontenKlasse.SetBounds(540, 8, 60, 20)
+        lblKontenZeile.Visible = False
+        lblKontenKlasse.Visible = False
+        PanOben.Controls.AddRange(New Control() {LblKlasse, CboKlasse, LblSuchen, TxtSuchen, lblKontenZeile, lblKontenKlasse})
         LvKontenplan.Dock = DockStyle.Fill
         LvKontenplan.View = View.Details
         LvKontenplan.FullRowSelect = True
         LvKontenplan.MultiSelect = False
         LvKontenplan.Columns.Add("Konto", 100)
         LvKontenplan.Columns.Add("Kurzzeichen", 100)
-        LvKontenplan.Columns.Add("Bezeichnung", 300)
+        LvKontenplan.Columns.Add("Name", 300)
         Controls.Add(LvKontenplan)
         Controls.Add(PanOben)
         For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse

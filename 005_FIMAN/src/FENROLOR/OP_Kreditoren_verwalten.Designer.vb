@@ -31,6 +31,9 @@ Partial Class OP_Kreditoren_verwalten
         Me.ColumnHeader6 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.Bezeichnung15 = New System.Windows.Forms.Label()
         Me.lblSumme = New System.Windows.Forms.Label()
+        Me.LblSummeText = New System.Windows.Forms.Label()
+        Me.LblRestschuldText = New System.Windows.Forms.Label()
+        Me.LblKundennummer = New System.Windows.Forms.Label()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
         Me.TabPage1 = New System.Windows.Forms.TabPage()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -131,6 +134,21 @@ Partial Class OP_Kreditoren_verwalten
         Me.Bezeichnung15.Name = "Bezeichnung15"
         Me.HelpProvider1.SetShowHelp(Me.Bezeichnung15, CType(resources.GetObject("Bezeichnung15.ShowHelp"), Boolean))
         '
+        'LblSummeText
+        '
+        resources.ApplyResources(Me.LblSummeText, "LblSummeText")
+        Me.LblSummeText.Name = "LblSummeText"
+        '
+        'LblRestschuldText
+        '
+        resources.ApplyResources(Me.LblRestschuldText, "LblRestschuldText")
+        Me.LblRestschuldText.Name = "LblRestschuldText"
+        '
+        'LblKundennummer
+        '
+        resources.ApplyResources(Me.LblKundennummer, "LblKundennummer")
+        Me.LblKundennummer.Name = "LblKundennummer"
+        '
         'lblSumme
         '
         resources.ApplyResources(Me.lblSumme, "lblSumme")
@@ -151,6 +169,7 @@ Partial Class OP_Kreditoren_verwalten
         '
         Me.TabPage1.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.TabPage1.Controls.Add(Me.Label10)
+        Me.TabPage1.Controls.Add(Me.LblRestschuldText)
         Me.TabPage1.Controls.Add(Me.CboMahnstufe)
         Me.TabPage1.Controls.Add(Me.BtnAdresseSchluessel)
         Me.TabPage1.Controls.Add(Me.TxtAdresseSchluessel)
@@ -371,6 +390,7 @@ Partial Class OP_Kreditoren_verwalten
         '
         Me.TabPage2.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
         Me.TabPage2.Controls.Add(Me.Label14)
+        Me.TabPage2.Controls.Add(Me.LblKundennummer)
         Me.TabPage2.Controls.Add(Me.txtTelefax)
         Me.TabPage2.Controls.Add(Me.txtOrt)
         Me.TabPage2.Controls.Add(Me.txtName2)
@@ -547,6 +567,7 @@ Partial Class OP_Kreditoren_verwalten
         Me.Controls.Add(Me.lbFehler)
         Me.Controls.Add(Me.Bezeichnung15)
         Me.Controls.Add(Me.lblSumme)
+        Me.Controls.Add(Me.LblSummeText)
         Me.Controls.Add(Me.TabControl1)
         Me.Controls.Add(Me.LvOPK)
         Me.MaximizeBox = False
@@ -571,6 +592,9 @@ Partial Class OP_Kreditoren_verwalten
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
     Friend WithEvents Bezeichnung15 As System.Windows.Forms.Label
     Friend WithEvents lblSumme As System.Windows.Forms.Label
+    Friend WithEvents LblSummeText As System.Windows.Forms.Label
+    Friend WithEvents LblRestschuldText As System.Windows.Forms.Label
+    Friend WithEvents LblKundennummer As System.Windows.Forms.Label
     Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents Bezeichnung13 As System.Windows.Forms.Label

@@ -112,6 +112,9 @@ Public Class OP_Kreditoren_verwalten
 
         ComboBoxAnpassung(CboMahnstufe, FormArt.Normal, 2)
 #Enable Warning BC42016 ' Konvertierung von "Integer" in "Double".
+        ' The captions and the address page's boxes in the scheme's colours of the pages' background.
+        SchriftanpassungenAlle(TabPage1, FormArt.Normal)
+        SchriftanpassungenAlle(TabPage2, FormArt.Normal)
     End Sub
 
     Private Sub OP_Kreditoren_verwalten_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
