@@ -152,6 +152,9 @@ Public Class BuchhaltungsmaskenBeschriftetTests
     Public Sub New(M As TestMandant)
         Me.M = M
         FIMANFarben.XPFarbe_laden()                            ' the colour scheme, as the program's start loads it
+        ' The licence notice was accepted at the first start (settings reloaded by a Fact set it again,
+        ' and the next Fact's main window would show it and wait).
+        FIMANParameter.GBoo_Lizenz_Anzeige = False
         Programmfenster.Zeigen()
     End Sub
 
