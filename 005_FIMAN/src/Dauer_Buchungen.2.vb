@@ -105,6 +105,8 @@ Partial Public Class Dauer_Buchungen
             FIMANFarben.Tablet_TextBox(txtDauerbuchungBuchungstext2, FormArt.Haupt)
             FIMANFarben.Tablet_TextBox(txtDauerbuchungBuchungstext1, FormArt.Haupt)
             FIMANFarben.Tablet_TextBox(txtDauerbuchungBetrag, FormArt.Haupt)
+            FIMANFarben.Tablet_TextBox(txtDauerbuchungAdressenSchluessel, FormArt.Haupt)
+            FIMANFarben.ComboBoxAnpassung(cboWaehrungNormalBuchung, FormArt.Haupt)
             FIMANFarben.Tablet_TextBox(CboDauerbuchungHabenErstellung, FormArt.Haupt)
             FIMANFarben.Tablet_TextBox(CboDauerbuchungSollErstellung, FormArt.Haupt)
             FIMANFarben.Tablet_TextBox(TxtOffeneBuchung_Text3, FormArt.Haupt)

@@ -6,11 +6,6 @@ Partial Class Vorbuchungen_Verwalten
     Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
     Friend WithEvents cboKontoSoll5 As System.Windows.Forms.ComboBox
-    Friend WithEvents LblDVKontoSoll As System.Windows.Forms.Label
-    Friend WithEvents LblDVKontoHaben As System.Windows.Forms.Label
-    Friend WithEvents LblDVBetragSoll As System.Windows.Forms.Label
-    Friend WithEvents LblDVBetragHaben As System.Windows.Forms.Label
-    Friend WithEvents LblDVText As System.Windows.Forms.Label
     Friend WithEvents cboKontoSoll6 As System.Windows.Forms.ComboBox
     Friend WithEvents cboKontoSoll7 As System.Windows.Forms.ComboBox
     Friend WithEvents cboKontoSoll8 As System.Windows.Forms.ComboBox

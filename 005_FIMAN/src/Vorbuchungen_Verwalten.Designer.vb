@@ -82,11 +82,6 @@ Partial Class Vorbuchungen_Verwalten
         Me.cboWaehrungDB = New System.Windows.Forms.ComboBox()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.cboKontoSoll5 = New System.Windows.Forms.ComboBox()
-        Me.LblDVKontoSoll = New System.Windows.Forms.Label()
-        Me.LblDVKontoHaben = New System.Windows.Forms.Label()
-        Me.LblDVBetragSoll = New System.Windows.Forms.Label()
-        Me.LblDVBetragHaben = New System.Windows.Forms.Label()
-        Me.LblDVText = New System.Windows.Forms.Label()
         Me.cboKontoSoll6 = New System.Windows.Forms.ComboBox()
         Me.cboKontoSoll7 = New System.Windows.Forms.ComboBox()
         Me.cboKontoSoll8 = New System.Windows.Forms.ComboBox()
@@ -804,11 +799,11 @@ Partial Class Vorbuchungen_Verwalten
         'Panel1
         '
         resources.ApplyResources(Me.Panel1, "Panel1")
-        Me.Panel1.Controls.Add(Me.LblDVKontoSoll)
-        Me.Panel1.Controls.Add(Me.LblDVKontoHaben)
-        Me.Panel1.Controls.Add(Me.LblDVBetragSoll)
-        Me.Panel1.Controls.Add(Me.LblDVBetragHaben)
-        Me.Panel1.Controls.Add(Me.LblDVText)
+        Me.Panel1.Controls.Add(Me.Label17)
+        Me.Panel1.Controls.Add(Me.Label16)
+        Me.Panel1.Controls.Add(Me.Label15)
+        Me.Panel1.Controls.Add(Me.Label14)
+        Me.Panel1.Controls.Add(Me.Label13)
         Me.Panel1.Controls.Add(Me.cboKontoSoll5)
         Me.Panel1.Controls.Add(Me.cboKontoSoll6)
         Me.Panel1.Controls.Add(Me.cboKontoSoll7)
@@ -851,36 +846,6 @@ Partial Class Vorbuchungen_Verwalten
         Me.Panel1.Controls.Add(Me.txtBetragHaben4)
         Me.Panel1.Name = "Panel1"
         Me.HelpProvider1.SetShowHelp(Me.Panel1, CType(resources.GetObject("Panel1.ShowHelp"), Boolean))
-        '
-        'LblDVKontoSoll
-        '
-        Me.LblDVKontoSoll.ForeColor = System.Drawing.Color.DimGray
-        resources.ApplyResources(Me.LblDVKontoSoll, "LblDVKontoSoll")
-        Me.LblDVKontoSoll.Name = "LblDVKontoSoll"
-        '
-        'LblDVKontoHaben
-        '
-        Me.LblDVKontoHaben.ForeColor = System.Drawing.Color.DimGray
-        resources.ApplyResources(Me.LblDVKontoHaben, "LblDVKontoHaben")
-        Me.LblDVKontoHaben.Name = "LblDVKontoHaben"
-        '
-        'LblDVBetragSoll
-        '
-        Me.LblDVBetragSoll.ForeColor = System.Drawing.Color.DimGray
-        resources.ApplyResources(Me.LblDVBetragSoll, "LblDVBetragSoll")
-        Me.LblDVBetragSoll.Name = "LblDVBetragSoll"
-        '
-        'LblDVBetragHaben
-        '
-        Me.LblDVBetragHaben.ForeColor = System.Drawing.Color.DimGray
-        resources.ApplyResources(Me.LblDVBetragHaben, "LblDVBetragHaben")
-        Me.LblDVBetragHaben.Name = "LblDVBetragHaben"
-        '
-        'LblDVText
-        '
-        Me.LblDVText.ForeColor = System.Drawing.Color.DimGray
-        resources.ApplyResources(Me.LblDVText, "LblDVText")
-        Me.LblDVText.Name = "LblDVText"
         '
         'cboKontoSoll5
         '
@@ -1321,11 +1286,6 @@ Partial Class Vorbuchungen_Verwalten
         'GroupBox1
         '
         resources.ApplyResources(Me.GroupBox1, "GroupBox1")
-        Me.GroupBox1.Controls.Add(Me.Label17)
-        Me.GroupBox1.Controls.Add(Me.Label16)
-        Me.GroupBox1.Controls.Add(Me.Label15)
-        Me.GroupBox1.Controls.Add(Me.Label14)
-        Me.GroupBox1.Controls.Add(Me.Label13)
         Me.GroupBox1.FlatStyle = System.Windows.Forms.FlatStyle.Popup
         Me.GroupBox1.Name = "GroupBox1"
         Me.HelpProvider1.SetShowHelp(Me.GroupBox1, CType(resources.GetObject("GroupBox1.ShowHelp"), Boolean))
@@ -1333,30 +1293,35 @@ Partial Class Vorbuchungen_Verwalten
         '
         'Label17
         '
+        Me.Label17.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.Label17, "Label17")
         Me.Label17.Name = "Label17"
         Me.HelpProvider1.SetShowHelp(Me.Label17, CType(resources.GetObject("Label17.ShowHelp"), Boolean))
         '
         'Label16
         '
+        Me.Label16.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.Label16, "Label16")
         Me.Label16.Name = "Label16"
         Me.HelpProvider1.SetShowHelp(Me.Label16, CType(resources.GetObject("Label16.ShowHelp"), Boolean))
         '
         'Label15
         '
+        Me.Label15.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.Label15, "Label15")
         Me.Label15.Name = "Label15"
         Me.HelpProvider1.SetShowHelp(Me.Label15, CType(resources.GetObject("Label15.ShowHelp"), Boolean))
         '
         'Label14
         '
+        Me.Label14.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.Label14, "Label14")
         Me.Label14.Name = "Label14"
         Me.HelpProvider1.SetShowHelp(Me.Label14, CType(resources.GetObject("Label14.ShowHelp"), Boolean))
         '
         'Label13
         '
+        Me.Label13.ForeColor = System.Drawing.Color.DimGray
         resources.ApplyResources(Me.Label13, "Label13")
         Me.Label13.Name = "Label13"
         Me.HelpProvider1.SetShowHelp(Me.Label13, CType(resources.GetObject("Label13.ShowHelp"), Boolean))
