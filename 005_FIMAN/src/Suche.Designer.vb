@@ -74,9 +74,9 @@ Partial Class Suche
         '
         'TxtSuchbegriff
         '
-        Me.TxtSuchbegriff.Location = New System.Drawing.Point(150, 23)
+        Me.TxtSuchbegriff.Location = New System.Drawing.Point(188, 23)
         Me.TxtSuchbegriff.Name = "TxtSuchbegriff"
-        Me.TxtSuchbegriff.Size = New System.Drawing.Size(441, 26)
+        Me.TxtSuchbegriff.Size = New System.Drawing.Size(403, 26)
         Me.TxtSuchbegriff.TabIndex = 155
         '
         'Label1

@@ -300,6 +300,9 @@ Public Class BankingmaskenBeschriftetTests
     Public Sub New(M As BankMandant)
         FIMANParameter.GBoo_Lizenz_Anzeige = False
         Programmfenster.Zeigen()
+        ' The main window at the size a user works in (1280 x 1000 on the 1280 x 1024 screen); the MDI views fill it.
+        FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.WindowState = FormWindowState.Normal
+        FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.SetBounds(0, 0, 1280, 1000)
     End Sub
 
     <Fact>

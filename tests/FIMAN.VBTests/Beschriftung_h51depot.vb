@@ -22,9 +22,6 @@ Partial Public Class BankingmaskenBeschriftetTests
         FIMANParameter.Parameter_Datenbanken_speichern(Server, F.Hauptmenue_MDIForm.NotifyIcon1)
         FIMANParameter.Parameter_Währung_Laden(FENROLOR.INI.INI_Mandanten_Namen(FIMANMandant.GMandant), Server)
         Dim Sammeln = Sub(Name As String, Wurzel As Control) Maengel.AddRange(Beschriftung.Maengel(Wurzel).Select(Function(m) Name & ": " & m))
-        ' The main window at the size a user works in (1280 x 1000 on the 1280 x 1024 screen); the depot's MDI views fill it.
-        F.Hauptmenue_MDIForm.WindowState = FormWindowState.Normal
-        F.Hauptmenue_MDIForm.SetBounds(0, 0, 1280, 1000)
 
         ' Börse heute (Rt Börse → Börse heute), and its Kurse einrichten assistant
         KI.Chat_Eingabe("heute")
