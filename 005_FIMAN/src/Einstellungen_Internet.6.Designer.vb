@@ -62,6 +62,9 @@ Partial Class Einstellungen_Internet
     Friend WithEvents CbKurslisteDi As System.Windows.Forms.CheckBox
     Friend WithEvents CbKurslisteMo As System.Windows.Forms.CheckBox
     Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents Label108 As System.Windows.Forms.Label
     Friend WithEvents cboDatumsFormat As System.Windows.Forms.ComboBox
     Friend WithEvents Label65 As System.Windows.Forms.Label
     Friend WithEvents TextBox6 As System.Windows.Forms.TextBox

@@ -65,6 +65,9 @@ Partial Class Einstellungen_Internet
         Me.Label61 = New System.Windows.Forms.Label()
         Me.Label60 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
+        Me.Label106 = New System.Windows.Forms.Label()
+        Me.Label107 = New System.Windows.Forms.Label()
+        Me.Label108 = New System.Windows.Forms.Label()
         Me.TabPageFavoriten = New System.Windows.Forms.TabPage()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.TextBox1 = New System.Windows.Forms.TextBox()
@@ -540,6 +543,7 @@ Partial Class Einstellungen_Internet
         '
         resources.ApplyResources(Me.TabPageKurslisten, "TabPageKurslisten")
         Me.TabPageKurslisten.BackColor = System.Drawing.Color.FromArgb(CType(CType(31, Byte), Integer), CType(CType(36, Byte), Integer), CType(CType(42, Byte), Integer))
+        Me.TabPageKurslisten.Controls.Add(Me.Ribbon1)
         Me.TabPageKurslisten.Controls.Add(Me.ChkMailFehlerKurslisten)
         Me.TabPageKurslisten.Controls.Add(Me.RbQuellenArtCURLLink)
         Me.TabPageKurslisten.Controls.Add(Me.txtCurlFileLink)
@@ -550,7 +554,6 @@ Partial Class Einstellungen_Internet
         Me.TabPageKurslisten.Controls.Add(Me.txtCurlLink)
         Me.TabPageKurslisten.Controls.Add(Me.TxtDatumsSpalte)
         Me.TabPageKurslisten.Controls.Add(Me.Label2)
-        Me.TabPageKurslisten.Controls.Add(Me.Ribbon1)
         Me.TabPageKurslisten.Controls.Add(Me.chkHTTPPost)
         Me.TabPageKurslisten.Controls.Add(Me.cboDateiFormat)
         Me.TabPageKurslisten.Controls.Add(Me.Label16)
@@ -577,6 +580,9 @@ Partial Class Einstellungen_Internet
         Me.TabPageKurslisten.Controls.Add(Me.Label61)
         Me.TabPageKurslisten.Controls.Add(Me.Label60)
         Me.TabPageKurslisten.Controls.Add(Me.Label4)
+        Me.TabPageKurslisten.Controls.Add(Me.Label106)
+        Me.TabPageKurslisten.Controls.Add(Me.Label107)
+        Me.TabPageKurslisten.Controls.Add(Me.Label108)
         Me.TabPageKurslisten.Name = "TabPageKurslisten"
         Me.HelpProvider1.SetShowHelp(Me.TabPageKurslisten, CType(resources.GetObject("TabPageKurslisten.ShowHelp"), Boolean))
         '
@@ -756,6 +762,8 @@ Partial Class Einstellungen_Internet
         '
         Me.Command11.BackColor = System.Drawing.Color.Transparent
         Me.Command11.Image = My.Resources.Resources._16open
+        Me.Command11.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.Command11.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         resources.ApplyResources(Me.Command11, "Command11")
         Me.Command11.Name = "Command11"
         Me.HelpProvider1.SetShowHelp(Me.Command11, CType(resources.GetObject("Command11.ShowHelp"), Boolean))
@@ -921,6 +929,21 @@ Partial Class Einstellungen_Internet
         '
         resources.ApplyResources(Me.Label4, "Label4")
         Me.Label4.Name = "Label4"
+        '
+        'Label106
+        '
+        resources.ApplyResources(Me.Label106, "Label106")
+        Me.Label106.Name = "Label106"
+        '
+        'Label107
+        '
+        resources.ApplyResources(Me.Label107, "Label107")
+        Me.Label107.Name = "Label107"
+        '
+        'Label108
+        '
+        resources.ApplyResources(Me.Label108, "Label108")
+        Me.Label108.Name = "Label108"
 
         Me.InitializeComponentPart2()
         Me.InitializeComponentPart3()

@@ -62,12 +62,12 @@ Partial Public Class BuchhaltungsmaskenBeschriftetTests
                 FIMANDatenbank.GSQLServer = Server
                 Maengel.AddRange(Dialogmaengel(Sub() Einstellungen.TvMenue.SelectedNode = Einstellungen.TvMenue.Nodes.Find(Seite, True).First()).Select(Function(m) Seite & ": " & m))
             Next
-            ' Kurs-Abos: its pages Protokoll, Favoriten and Abo (Kurslisten is left open)
+            ' Kurs-Abos: its pages Protokoll, Kurslisten, Favoriten and Abo
             FIMANDatenbank.GSQLServer = Server
             Meldung.MitDialog(Sub(Fo)
                                   Dim Abos = TryCast(Fo, Einstellungen_Internet)
                                   If Abos Is Nothing OrElse Abos.DialogResult <> DialogResult.None Then Return
-                                  For Each Seite In {Abos.TabPageProtokoll, Abos.TabPageFavoriten, Abos.TabPageAbo}
+                                  For Each Seite In {Abos.TabPageProtokoll, Abos.TabPageKurslisten, Abos.TabPageFavoriten, Abos.TabPageAbo}
                                       Abos.TcEinstellungen.SelectedTab = Seite
                                       Application.DoEvents()
                                       Maengel.AddRange(Beschriftung.Maengel(Seite).Select(Function(m) "Abos: " & m))
