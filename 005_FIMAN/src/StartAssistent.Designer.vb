@@ -423,6 +423,7 @@ Partial Class StartAssistent
         Me.PanAnlagen.Controls.Add(Me.Label25)
         Me.PanAnlagen.Controls.Add(Me.Label26)
         Me.PanAnlagen.Name = "PanAnlagen"
+        Me.PanAnlagen.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.PanAnlagen, CType(resources.GetObject("PanAnlagen.ShowHelp"), Boolean))
         '
         'Label25
@@ -448,6 +449,7 @@ Partial Class StartAssistent
         Me.PanBanking.Controls.Add(Me.Label23)
         Me.PanBanking.Controls.Add(Me.Label24)
         Me.PanBanking.Name = "PanBanking"
+        Me.PanBanking.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.PanBanking, CType(resources.GetObject("PanBanking.ShowHelp"), Boolean))
         '
         'Label23
@@ -473,6 +475,7 @@ Partial Class StartAssistent
         Me.PanBoerse.Controls.Add(Me.Label20)
         Me.PanBoerse.Controls.Add(Me.Label22)
         Me.PanBoerse.Name = "PanBoerse"
+        Me.PanBoerse.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.PanBoerse, CType(resources.GetObject("PanBoerse.ShowHelp"), Boolean))
         '
         'Label20
@@ -498,6 +501,7 @@ Partial Class StartAssistent
         Me.PanFinanzen.Controls.Add(Me.Label19)
         Me.PanFinanzen.Controls.Add(Me.Label1)
         Me.PanFinanzen.Name = "PanFinanzen"
+        Me.PanFinanzen.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.PanFinanzen, CType(resources.GetObject("PanFinanzen.ShowHelp"), Boolean))
         '
         'Label19
@@ -967,6 +971,7 @@ Partial Class StartAssistent
         Me.lbFehler.FormattingEnabled = True
         resources.ApplyResources(Me.lbFehler, "lbFehler")
         Me.lbFehler.Name = "lbFehler"
+        Me.lbFehler.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.lbFehler, CType(resources.GetObject("lbFehler.ShowHelp"), Boolean))
         '
         'LblAktivitaetenInfo
@@ -993,6 +998,7 @@ Partial Class StartAssistent
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"

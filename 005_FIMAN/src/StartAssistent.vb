@@ -119,9 +119,15 @@ Public Class StartAssistent
             lblTitel.ForeColor = Tablet_ForeColor_Titel(FormArt.Tablet_)
             lblTitel.Font = Tablet_Font_Titel()
 
+            ' The tiles keep their own colours in every scheme, so their titles are white as the
+            ' tiles' texts are; the scheme's label colour is too faint on them.
+            LblStartTitel.ForeColor = Color.White
+            LblLizenzTitel.ForeColor = Color.White
+            LblUpdateTitel.ForeColor = Color.White
+            LblSpracheTitel.ForeColor = Color.White
+
             Label12.ForeColor = Tablet_ForeColor_Beschriftung()
             Label11.ForeColor = Tablet_ForeColor_Beschriftung()
-            lblTitel.ForeColor = Tablet_ForeColor_Beschriftung()
 
             Label18.ForeColor = Tablet_ForeColor_Beschriftung()
             RadioButton1.ForeColor = Tablet_ForeColor_Beschriftung()
@@ -130,7 +136,6 @@ Public Class StartAssistent
             Label16.ForeColor = Tablet_ForeColor_Beschriftung()
             Label10.ForeColor = Tablet_ForeColor_Beschriftung()
             Label21.ForeColor = Tablet_ForeColor_Beschriftung()
-            CheckBox10.ForeColor = Tablet_ForeColor_Beschriftung()
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "StartAssistent_FarbebFestlegen", ex, ex.Message, True, True, False)
