@@ -83,6 +83,7 @@ Partial Class EBK_Assistent_aufrufen
         '
         resources.ApplyResources(Me.LvProtokoll, "LvProtokoll")
         Me.LvProtokoll.BackColor = System.Drawing.Color.Black
+        Me.LvProtokoll.ForeColor = System.Drawing.Color.White
         Me.LvProtokoll.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll})
         Me.LvProtokoll.HideSelection = False
         Me.LvProtokoll.Name = "LvProtokoll"
@@ -107,6 +108,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.lbFehler.FormattingEnabled = True
         resources.ApplyResources(Me.lbFehler, "lbFehler")
         Me.lbFehler.Name = "lbFehler"
+        Me.lbFehler.Visible = False
         '
         'SSCommand3
         '
@@ -123,6 +125,7 @@ Partial Class EBK_Assistent_aufrufen
         resources.ApplyResources(Me.Label3, "Label3")
         Me.Label3.ForeColor = System.Drawing.Color.White
         Me.Label3.Name = "Label3"
+        Me.Label3.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Label3, CType(resources.GetObject("Label3.ShowHelp"), Boolean))
         '
         'Label8
@@ -156,6 +159,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.Picture5.Controls.Add(Me.Label4)
         resources.ApplyResources(Me.Picture5, "Picture5")
         Me.Picture5.Name = "Picture5"
+        Me.Picture5.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Picture5, CType(resources.GetObject("Picture5.ShowHelp"), Boolean))
         '
         'SSCommand4
@@ -192,6 +196,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.Picture2.Controls.Add(Me.Label7)
         resources.ApplyResources(Me.Picture2, "Picture2")
         Me.Picture2.Name = "Picture2"
+        Me.Picture2.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Picture2, CType(resources.GetObject("Picture2.ShowHelp"), Boolean))
         '
         'SSCommand10
@@ -236,6 +241,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.Picture3.Controls.Add(Me.Label6)
         resources.ApplyResources(Me.Picture3, "Picture3")
         Me.Picture3.Name = "Picture3"
+        Me.Picture3.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Picture3, CType(resources.GetObject("Picture3.ShowHelp"), Boolean))
         '
         'Button1
@@ -274,6 +280,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.Picture4.Controls.Add(Me.Label10)
         resources.ApplyResources(Me.Picture4, "Picture4")
         Me.Picture4.Name = "Picture4"
+        Me.Picture4.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Picture4, CType(resources.GetObject("Picture4.ShowHelp"), Boolean))
         '
         'SSCommand12
@@ -333,6 +340,7 @@ Partial Class EBK_Assistent_aufrufen
         Me.Picture1.Controls.Add(Me.Label2)
         resources.ApplyResources(Me.Picture1, "Picture1")
         Me.Picture1.Name = "Picture1"
+        Me.Picture1.Visible = False
         Me.HelpProvider1.SetShowHelp(Me.Picture1, CType(resources.GetObject("Picture1.ShowHelp"), Boolean))
         '
         'SSCommand2
