@@ -112,12 +112,7 @@ Public Class Grafik_Bilanzverhältnisse
         ' copied here.
         PrintDokument.DefaultPageSettings.Landscape = Einstellungen_Drucker.Landscape
         PrintPreview.Document = PrintDokument
-        ' Mono leaves the text of the preview's close button (a Popup button on its toolbar) undrawn.
-        AddHandler PrintPreview.Shown, Sub()
-                                           For Each LKnopf As Button In PrintPreview.Controls.OfType(Of ToolBar)().SelectMany(Function(L) L.Controls.OfType(Of Button)())
-                                               LKnopf.FlatStyle = FlatStyle.Standard : LKnopf.Text = "Schließen" : LKnopf.Size = New Size(90, 22)
-                                           Next
-                                       End Sub
+        PrintListView.Schliessen_beschriften(PrintPreview)
         PrintPreview.ShowDialog()
 
     End Sub

@@ -66,16 +66,22 @@ Namespace UserControls
                     For Each LLeiste As ToolBar In LDlg.Controls.OfType(Of ToolBar)()
                         AddHandler LLeiste.ButtonClick, Sub(s, a) If a.Button Is LLeiste.Buttons(0) Then LDoc.PrintController = New StandardPrintController() : LDoc.Print()
                     Next
-                    ' Mono leaves the text of the preview's close button (a Popup button on its toolbar)
-                    ' undrawn: a standard button that says what it does.
-                    AddHandler LDlg.Shown, Sub()
-                                               For Each LKnopf As Button In LDlg.Controls.OfType(Of ToolBar)().SelectMany(Function(L) L.Controls.OfType(Of Button)())
-                                                   LKnopf.FlatStyle = FlatStyle.Standard : LKnopf.Text = "Schließen" : LKnopf.Size = New Size(90, 22)
-                                               Next
-                                           End Sub
+                    Schliessen_beschriften(LDlg)
                     LDlg.ShowDialog()
                 End Using
             End Using
+        End Sub
+
+        ''' <summary>
+        ''' Mono leaves the text of a preview's close button (a Popup button on its toolbar) undrawn: once the
+        ''' preview is shown, that button becomes a standard button that says what it does.
+        ''' </summary>
+        Public Shared Sub Schliessen_beschriften(LDlg As PrintPreviewDialog)
+            AddHandler LDlg.Shown, Sub()
+                                       For Each LKnopf As Button In LDlg.Controls.OfType(Of ToolBar)().SelectMany(Function(L) L.Controls.OfType(Of Button)())
+                                           LKnopf.FlatStyle = FlatStyle.Standard : LKnopf.Text = "Schließen" : LKnopf.Size = New Size(90, 22)
+                                       Next
+                                   End Sub
         End Sub
 
         Private Function Spaltenbreiten(g As Graphics, LFont As Font, LSin_Seite As Single) As Single()
