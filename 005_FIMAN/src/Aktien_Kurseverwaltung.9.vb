@@ -166,6 +166,7 @@ Partial Public Class Aktien_Kurseverwaltung
         Try
             Dim LAktie As FIMANAktienName = AktienStamm_uebernehmen(New FIMANAktienName)
             If LAktie.Add(GSQLServer, GMandant) Then
+                lblAktienNummer.Text = Trim(Aktienname_readAktie(LAktie.AKTIE, GSQLServer).NR)
                 MBoo_Neusatz_Stamm = False
                 MBoo_Änderung_Stamm = False
                 auflisten(GSQLServer)
