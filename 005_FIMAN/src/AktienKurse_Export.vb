@@ -82,7 +82,7 @@ Public Class AktienKurse_Export
 
             ' Output mode creates the file or truncates an existing one, so each run replaces the
             ' previous export.
-            FileOpen(MLng_Datei, MStr_DateiName, OpenMode.Output, OpenAccess.Write)
+            FileOpen(MLng_Datei, MStr_Pfadname_komplett, OpenMode.Output, OpenAccess.Write)
 
             ' If this returns Nothing, the file is still created but stays empty, without even the
             ' header line.
