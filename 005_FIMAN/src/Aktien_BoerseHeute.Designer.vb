@@ -1176,6 +1176,7 @@ Partial Class Aktien_BoerseHeute
         '
         Me.RbRefresh.Image = My.Resources.Resources.btnRefresh481
         Me.RbRefresh.SmallImage = CType(resources.GetObject("RbRefresh.SmallImage"), System.Drawing.Image)
+        resources.ApplyResources(Me.RbRefresh, "RbRefresh")
         '
         'RpAktionen
         '
@@ -1261,6 +1262,7 @@ Partial Class Aktien_BoerseHeute
         '
         Me.RbSettings.Image = My.Resources.Resources.btnEinstellungen481
         Me.RbSettings.SmallImage = CType(resources.GetObject("RbSettings.SmallImage"), System.Drawing.Image)
+        resources.ApplyResources(Me.RbSettings, "RbSettings")
         '
         'RpHilfe
         '
