@@ -246,6 +246,47 @@ Public Class DepotTests
         Assert.Equal(0.0, Aktien_Modul.Aktienname_readAktie("Neu AG", FIMANDatenbank.GSQLServer).MAX52)
     End Sub
 
+    ' A security shown (Erst AG), then Neu and Hinzufügen of another (Dann AG), a field changed and Ändern:
+    ' the added security's row changes, the one shown before keeps its name and ISIN.
+    <Fact>
+    Public Sub Kursverwaltung_aendert_nach_Hinzufuegen_den_neuen_Wert()
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        K.TxtAktie.Text = "Erst AG" : K.txtISIN.Text = "DE000ERST001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
+        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Erst AG")
+        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        K.TxtAktie.Text = "Dann AG" : K.txtISIN.Text = "DE000DANN001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        K.txtInfo.Text = "geändert"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Ändern)
+        Assert.Equal(1, Anzahl("AKTIEN WHERE AKTIE='Dann AG' AND ISIN='DE000DANN001' AND INFO='geändert'"))
+        Assert.Equal(1, Anzahl("AKTIEN WHERE AKTIE='Erst AG' AND ISIN='DE000ERST001'"))
+    End Sub
+
+    ' Kurs-Export (Kursverwaltung → Suchen → Export Kursliste) writes the file typed into its Exportdatei box.
+    <Fact>
+    Public Sub KursExport_schreibt_in_getippte_Datei()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Export Kurs AG", .WKN = "EXPK01", .ISIN = "DE000EXPK001", .SPLITTINGFAKTOR = 1}
+        Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueExportKurslisteErstellen.PerformClick()
+        Dim E = FIMAN.My.MyProject.Forms.AktienKurse_Export
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName(), "kurse_export.csv")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Datei))
+        E.chkAktienArtAktie.Checked = True
+        E.TextBox1.Text = Datei
+        E.Command1.PerformClick()
+        E.Close()
+        Assert.Contains("EXPK01;", IO.File.ReadAllText(Datei))
+    End Sub
+
     ' The import window opens tall enough to reach 'Übernahme in Stammdaten'.
     <Fact>
     Public Sub Kursimport_zeigt_Uebernahme_in_Stammdaten()
