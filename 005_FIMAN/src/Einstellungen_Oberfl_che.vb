@@ -61,7 +61,7 @@ Public Class Einstellungen_Oberfläche
         GInt_Update_Zeit = CInt(Val(TextBox1.Text))
 
         GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(23) = CbAufEinenBlickTermine.Checked
-        GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(24) = CbAufEinenBlickTermine.Checked
+        GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(24) = CbAufEinenBlickFTP.Checked
 
         ' The save call receives no values from this page, only the tray icon and the database, so
         ' it runs after every global above has been assigned.

@@ -2,10 +2,11 @@ Imports FIMAN
 
 ' Hilfe: help pages go to the program's browser window at the configured help address; its browser
 ' control loads nothing from the help host. Programm → Ende, Abbrechen: the program stays open.
+' Oberfläche keeps Auf einen Blick's FTP box.
 Public Class EinstellungenTests
-    Implements IDisposable
+    Implements IClassFixture(Of TestMandant), IDisposable
 
-    Public Sub New()
+    Public Sub New(M As TestMandant)
         Zugriffe_Modul.User_Grundanlage()
         Programmfenster.Zeigen()
     End Sub
@@ -33,6 +34,23 @@ Public Class EinstellungenTests
         Assert.Same(FIMAN.My.MyProject.Forms.ScriptEditor, H.ActiveMdiChild)
         FIMAN.My.MyProject.Forms.ScriptEditor.Close()
         Assert.Equal("tpInternetBrowser_WebView", H.TabControl1.TabPages.Cast(Of TabPage).Single().Name)
+    End Sub
+
+    ' Einstellungen → Oberfläche → Auf einen Blick: FTP unticked (Termine ticked) and Übernehmen stays unticked after a restart.
+    <Fact>
+    Public Sub Oberflaeche_FTP_abgewaehlt_bleibt_nach_Neustart_abgewaehlt()
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+        Dim O = E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single()
+        O.CbAufEinenBlickTermine.Checked = True
+        O.CbAufEinenBlickFTP.Checked = False
+        O.btnUebernehmen.PerformClick()
+        FIMANAufEinenBlick.GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(24) = True
+        FIMANParameter.Parameter_laden_Standard(Nothing)          ' as the next start reads the settings
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("VorgabenAllgemein", True).First()
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+        Assert.False(E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single().CbAufEinenBlickFTP.Checked)
     End Sub
 
 End Class
