@@ -75,6 +75,27 @@ Public Class StartTests
         Assert.False(FIMANDatenbank.Create_DB_SQLCompact(Wieder.DateiPfad, Wieder.Dateiname, Wieder))
     End Sub
 
+    ' The Start-Assistent closed in its Profi view opens in it again: the module boxes and "Einsteiger-Ansicht"
+    ' stand below the ribbon (two rows with its Start tab in front), and Einsteiger-Ansicht brings the tiles back.
+    <Fact>
+    Public Sub StartAssistent_Profi_Ansicht_zeigt_Modulboxen_unter_dem_Menueband()
+        FIBU_Global.StartAssistent_aufrufen()
+        Programmfenster.Klick(FIMAN.My.MyProject.Forms.StartAssistent, "CheckBox10_Click")
+        FIMAN.My.MyProject.Forms.StartAssistent.Close()
+        FIBU_Global.StartAssistent_aufrufen()
+        Dim S = FIMAN.My.MyProject.Forms.StartAssistent
+        Assert.True(S.ModulProfi.Visible)
+        S.Ribbon1.Refresh()                                        ' the ribbon lays out its rows as it is drawn
+        For Each Box In {S.CheckBox1, S.CheckBox2, S.CheckBox3, S.CheckBox4, S.CheckBox5}
+            Assert.False(S.Ribbon1.Bounds.IntersectsWith(Box.Bounds), Box.Text & " under the ribbon")
+            Assert.True(Box.Bottom <= S.ModulProfi.ClientSize.Height, Box.Text & " cut off")
+        Next
+        Programmfenster.Klick(S, "CheckBox5_Click")
+        Assert.False(S.ModulProfi.Visible)
+        Assert.True(S.ModulStarter1.Visible)
+        S.Close()
+    End Sub
+
 End Class
 
 ' A year stored with JournalVersion 0 (a record before the journal database) is converted once on
