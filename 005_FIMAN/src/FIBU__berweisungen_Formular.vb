@@ -503,7 +503,7 @@ Partial Public Class Überweisungen_Formular
     ''' <summary>
     ''' Starts the library's wizard for setting up a new bank contact.
     ''' </summary>
-    Private Sub mnuNeuerKontakt_Click() Handles btnDiensteNeuerKontakt.Click
+    Private Sub mnuNeuerKontakt_Click()
         Try
             Dim aCustomer As IBACCustomer = CType(BAC.Banking, IBACBanking4).RunNewContactWizard()
         Catch ex As Exception

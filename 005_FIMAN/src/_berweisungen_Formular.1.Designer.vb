@@ -13,10 +13,10 @@ Partial Class Überweisungen_Formular
     ''' the panel that its declaration follows (panBBAN and panIBAN share one place: SEPA_anzeigen
     ''' shows one of them). Each box has a caption beside it or a heading above its column (on the
     ''' transfer panel sender and recipient rows under IBAN/BIC or Kontonummer/BLZ), each button says
-    ''' what its handler does, each list column what the code fills into it; the panels with lists
-    ''' below their boxes scroll to them. Buttons without any handler (befehl8, Command2, btnService,
-    ''' btnDiensteHBCIMonitor, btnAnmeldenAusfuehren, btnAusfuehren) and the boxes no code reads
-    ''' (txtTAN, TxtBelegDurchfuehrung, sevCheck1) are hidden.
+    ''' what its handler does, each list column what the code fills into it, as wide as its heading
+    ''' in the lists' 12-pt font (the lists scroll sideways); the panels with lists
+    ''' below their boxes scroll to them. The check box sevCheck1 is hidden: no handler and no code
+    ''' reads it (Load only colours it).
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
@@ -38,14 +38,14 @@ Partial Class Überweisungen_Formular
         Me.Label16.Location = New Point(222, 8) : Me.Label16.Size = New Size(100, 20)
         Me.FensterAusgabe2.Location = New Point(10, 34) : Me.FensterAusgabe2.Size = New Size(120, 38)
         Me.SplitContainer1.Location = New Point(10, 78) : Me.SplitContainer1.Size = New Size(960, 520)
-        Me.PanVerbindungAufbauen.Controls.AddRange(New Control() {Me.lblTitelBankverbindungAufbauen, Me.CbBankverbindung, Me.CbKontonummer, Me.txtBankCode, Me.txtUserID, Me.txtCustomerID, Me.txtTAN, Me.lblSepa, Me.lblIBAN, Me.txtIBAN, Me.lblBIC, Me.txtBIC, Me.Image12, Me.ProgressBar1, Me.lbProtokollBankverbindungAufbauen, Me.Label40, Me.Label25, Me.Label20, Me.Label22, Me.Label24, Me.Label12, Me.Labellalal, Me.Label30})
+        Me.PanVerbindungAufbauen.Controls.AddRange(New Control() {Me.lblTitelBankverbindungAufbauen, Me.CbBankverbindung, Me.CbKontonummer, Me.txtBankCode, Me.txtUserID, Me.txtCustomerID, Me.txtTAN, Me.lblSepa, Me.lblIBAN, Me.txtIBAN, Me.lblBIC, Me.txtBIC, Me.Image12, Me.ProgressBar1, Me.lbProtokollBankverbindungAufbauen, Me.Label40, Me.Label25, Me.Label20, Me.Label22, Me.Label24, Me.Label12, Me.Label30})
         Me.lblTitelBankverbindungAufbauen.Location = New Point(10, 2) : Me.lblTitelBankverbindungAufbauen.Size = New Size(960, 34) : Me.lblTitelBankverbindungAufbauen.Text = "Bankverbindung aufbauen"
         Me.CbBankverbindung.Location = New Point(134, 38) : Me.CbBankverbindung.Size = New Size(200, 21)
         Me.CbKontonummer.Location = New Point(448, 38) : Me.CbKontonummer.Size = New Size(200, 21)
         Me.txtBankCode.Location = New Point(134, 65) : Me.txtBankCode.Size = New Size(150, 20)
         Me.txtUserID.Location = New Point(420, 65) : Me.txtUserID.Size = New Size(150, 20)
         Me.txtCustomerID.Location = New Point(660, 65) : Me.txtCustomerID.Size = New Size(150, 20)
-        Me.txtTAN.Location = New Point(628, 65) : Me.txtTAN.Size = New Size(200, 20) : Me.txtTAN.Visible = False
+        Me.txtTAN.Location = New Point(790, 91) : Me.txtTAN.Size = New Size(180, 20)
         Me.lblSepa.Location = New Point(10, 91) : Me.lblSepa.Size = New Size(100, 20) : Me.lblSepa.Text = "SEPA-Daten:"
         Me.lblIBAN.Location = New Point(116, 91) : Me.lblIBAN.Size = New Size(100, 20) : Me.lblIBAN.Text = "IBAN:"
         Me.txtIBAN.Location = New Point(222, 91) : Me.txtIBAN.Size = New Size(200, 20)
@@ -59,8 +59,7 @@ Partial Class Überweisungen_Formular
         Me.Label20.Location = New Point(10, 68) : Me.Label20.Size = New Size(124, 16) : Me.Label20.Text = "Bankleitzahl:"
         Me.Label22.Location = New Point(294, 68) : Me.Label22.Size = New Size(126, 16) : Me.Label22.Text = "Benutzerkennung:"
         Me.Label24.Location = New Point(580, 68) : Me.Label24.Size = New Size(80, 16) : Me.Label24.Text = "Kunden-ID:"
-        Me.Label12.Location = New Point(540, 361) : Me.Label12.Size = New Size(100, 20) : Me.Label12.Visible = False
-        Me.Labellalal.Location = New Point(646, 361) : Me.Labellalal.Size = New Size(100, 20) : Me.Labellalal.Visible = False
+        Me.Label12.Location = New Point(744, 94) : Me.Label12.Size = New Size(44, 16) : Me.Label12.Text = "TAN:"
         Me.Label30.Location = New Point(10, 152) : Me.Label30.Size = New Size(200, 18) : Me.Label30.Text = "Protokoll:"
         Me.PanUeberweisung.Controls.AddRange(New Control() {Me.lblTitelUeberweisungen, Me.cboKreditinstitutAuftraggeber, Me.cboVerfahren, Me.chkTransaktionDurchfuehren, Me.chkSEPA, Me.panBBAN, Me.panIBAN, Me.panEmpfaenger, Me.txtBetrag, Me.Währung, Me.DTPTerminDatum, Me.txtBeleg, Me.txtVerw1, Me.txtVerw2, Me.chkSepaSammelueberweisung, Me.txtVerw3, Me.txtVerw4, Me.chkBuchungBeiUeberweisungDurchfuehren, Me.lbBuchung, Me.CboKontoSoll_Erstellung, Me.btnKontoSoll, Me.CboKontoHaben_Erstellung, Me.btnKontoHaben, Me.CbTerminBuchen, Me.DtpOPTermin, Me.CboKontoSoll_Ausgleich, Me.CboKontoHaben_Ausgleich, Me.Label18, Me.cboSortierung, Me.FensterAusgabe1, Me.Picture2, Me.TabAdresseDokument, Me.LvUeberweisungen, Me.LvAusstehendeUeberweisungen, Me.Label4, Me.Label3, Me.Label2, Me.Label60, Me.Label61, Me.Label58, Me.Label56, Me.Label44, Me.Label45, Me.Label13})
         Me.PanUeberweisung.AutoScroll = True
@@ -109,13 +108,14 @@ Partial Class Überweisungen_Formular
         Me.Label58.Location = New Point(602, 171) : Me.Label58.Size = New Size(45, 16) : Me.Label58.Text = "Beleg:"
         Me.Label56.Location = New Point(10, 194) : Me.Label56.Size = New Size(550, 16) : Me.Label56.Text = "Verwendungszweck (Zeilen 1–4):"
         Me.PanDurchzufUeberweisungen.AutoScroll = True
-        Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a})
+        Me.PanDurchzufUeberweisungen.Controls.AddRange(New Control() {Me.lblTitelOnlineUeberweisungen, Me.cboKontoAusfuehren, Me.DTPicker2, Me.TxtBelegDurchfuehrung, Me.btnAnmeldenAusfuehren, Me.btnAusfuehren, Me.LvDurchzufuehrendeUeberweisungen, Me.LbDurchgefuehrteUeberweisungen, Me.Label35, Me.Label5, Me.Label6a, Me.Labellalal})
         Me.lblTitelOnlineUeberweisungen.Location = New Point(10, 2) : Me.lblTitelOnlineUeberweisungen.Size = New Size(960, 34) : Me.lblTitelOnlineUeberweisungen.Text = "Online Überweisungen"
         Me.cboKontoAusfuehren.Location = New Point(94, 38) : Me.cboKontoAusfuehren.Size = New Size(200, 21)
         Me.DTPicker2.Location = New Point(358, 38) : Me.DTPicker2.Size = New Size(250, 20)
-        Me.TxtBelegDurchfuehrung.Location = New Point(422, 38) : Me.TxtBelegDurchfuehrung.Size = New Size(200, 20) : Me.TxtBelegDurchfuehrung.Visible = False
-        Me.btnAnmeldenAusfuehren.Location = New Point(10, 65) : Me.btnAnmeldenAusfuehren.Size = New Size(120, 26) : Me.btnAnmeldenAusfuehren.Text = "Anmelden Ausführen" : Me.btnAnmeldenAusfuehren.Visible = False
-        Me.btnAusfuehren.Location = New Point(136, 65) : Me.btnAusfuehren.Size = New Size(120, 26) : Me.btnAusfuehren.Text = "Ausführen" : Me.btnAusfuehren.Visible = False
+        Me.TxtBelegDurchfuehrung.Location = New Point(672, 38) : Me.TxtBelegDurchfuehrung.Size = New Size(150, 20)
+        Me.Labellalal.Location = New Point(618, 41) : Me.Labellalal.Size = New Size(52, 16) : Me.Labellalal.Text = "Beleg:"
+        Me.btnAnmeldenAusfuehren.Location = New Point(10, 65) : Me.btnAnmeldenAusfuehren.Size = New Size(170, 26) : Me.btnAnmeldenAusfuehren.Text = "Anmelden Ausführen"
+        Me.btnAusfuehren.Location = New Point(186, 65) : Me.btnAusfuehren.Size = New Size(120, 26) : Me.btnAusfuehren.Text = "Ausführen"
         Me.LvDurchzufuehrendeUeberweisungen.Location = New Point(10, 97) : Me.LvDurchzufuehrendeUeberweisungen.Size = New Size(960, 260)
         Me.LbDurchgefuehrteUeberweisungen.Location = New Point(10, 381) : Me.LbDurchgefuehrteUeberweisungen.Size = New Size(960, 102)
         Me.Label35.Location = New Point(10, 41) : Me.Label35.Size = New Size(84, 16) : Me.Label35.Text = "HBCI-Konto:"
@@ -133,7 +133,7 @@ Partial Class Überweisungen_Formular
         Me.lblKontoauszugZeitraum.Location = New Point(10, 68) : Me.lblKontoauszugZeitraum.Size = New Size(124, 16) : Me.lblKontoauszugZeitraum.Text = "Zeitraum:"
         Me.cboMonat.Location = New Point(134, 65) : Me.cboMonat.Size = New Size(200, 21)
         Me.LvKontoauszug.Location = New Point(10, 92) : Me.LvKontoauszug.Size = New Size(960, 273)
-        Me.LvKontoauszug.Columns.Add("Nr.", 50) : Me.LvKontoauszug.Columns.Add("Wertstellung", 90) : Me.LvKontoauszug.Columns.Add("Buchungstag", 90) : Me.LvKontoauszug.Columns.Add("Beschreibung", 420) : Me.LvKontoauszug.Columns.Add("Soll", 100) : Me.LvKontoauszug.Columns.Add("Haben", 100) : Me.LvKontoauszug.Columns.Add("Währung", 70) : Me.LvKontoauszug.View = View.Details
+        Me.LvKontoauszug.Columns.Add("Nr.", 50) : Me.LvKontoauszug.Columns.Add("Wertstellung", 125) : Me.LvKontoauszug.Columns.Add("Buchungstag", 130) : Me.LvKontoauszug.Columns.Add("Beschreibung", 340) : Me.LvKontoauszug.Columns.Add("Soll", 100) : Me.LvKontoauszug.Columns.Add("Haben", 100) : Me.LvKontoauszug.Columns.Add("Währung", 97) : Me.LvKontoauszug.View = View.Details
         Me.LbBeleg.Location = New Point(10, 389) : Me.LbBeleg.Size = New Size(960, 82)
         Me.LblKontoauszugSummeSoll.Location = New Point(102, 477) : Me.LblKontoauszugSummeSoll.Size = New Size(100, 20)
         Me.LblKontoauszugSummeHaben.Location = New Point(322, 477) : Me.LblKontoauszugSummeHaben.Size = New Size(100, 20)
@@ -208,12 +208,12 @@ Partial Class Überweisungen_Formular
         Me.SplitContainer1.Panel1.Controls.AddRange(New Control() {Me.Panel1})
         Me.Panel1.Location = New Point(10, 8) : Me.Panel1.Size = New Size(150, 500)
         Me.Panel1.Controls.AddRange(New Control() {Me.btnService, Me.btnEndDialog, Me.btnOnlineAktualisieren, Me.btnBeginDialog, Me.btnNeuerKontakt, Me.btnDiensteHBCIMonitor, Me.btnDiensteDruckereinrichtung, Me.btnDiensteDrucken, Me.btnDiensteDatenbank, Me.btnDiensteNeuerKontakt, Me.btnDiensteVerwaltung, Me.btnDiensteBankkontenVerwalten})
-        Me.btnService.Location = New Point(10, 8) : Me.btnService.Size = New Size(140, 26) : Me.btnService.Text = "Service" : Me.btnService.Visible = False
+        Me.btnService.Location = New Point(10, 8) : Me.btnService.Size = New Size(140, 26) : Me.btnService.Text = "Service-Dienste"
         Me.btnEndDialog.Location = New Point(10, 40) : Me.btnEndDialog.Size = New Size(140, 26) : Me.btnEndDialog.Text = "Abmelden"
         Me.btnOnlineAktualisieren.Location = New Point(10, 72) : Me.btnOnlineAktualisieren.Size = New Size(140, 26) : Me.btnOnlineAktualisieren.Text = "Online abrufen"
         Me.btnBeginDialog.Location = New Point(10, 104) : Me.btnBeginDialog.Size = New Size(140, 26) : Me.btnBeginDialog.Text = "Anmelden"
         Me.btnNeuerKontakt.Location = New Point(10, 136) : Me.btnNeuerKontakt.Size = New Size(140, 26) : Me.btnNeuerKontakt.Text = "Neuer Kontakt"
-        Me.btnDiensteHBCIMonitor.Location = New Point(10, 168) : Me.btnDiensteHBCIMonitor.Size = New Size(140, 26) : Me.btnDiensteHBCIMonitor.Text = "Dienste HBCI Monitor" : Me.btnDiensteHBCIMonitor.Visible = False
+        Me.btnDiensteHBCIMonitor.Location = New Point(10, 168) : Me.btnDiensteHBCIMonitor.Size = New Size(140, 26) : Me.btnDiensteHBCIMonitor.Text = "HBCI-Monitor"
         Me.btnDiensteDruckereinrichtung.Location = New Point(10, 200) : Me.btnDiensteDruckereinrichtung.Size = New Size(140, 26) : Me.btnDiensteDruckereinrichtung.Text = "Druckereinrichtung"
         Me.btnDiensteDrucken.Location = New Point(10, 232) : Me.btnDiensteDrucken.Size = New Size(140, 26) : Me.btnDiensteDrucken.Text = "Drucken"
         Me.btnDiensteDatenbank.Location = New Point(10, 264) : Me.btnDiensteDatenbank.Size = New Size(140, 26) : Me.btnDiensteDatenbank.Text = "Datenbank"
@@ -252,9 +252,9 @@ Partial Class Überweisungen_Formular
         Me.panEmpfaenger.Controls.AddRange(New Control() {Me.txtEmpfaenger, Me.txtEmpfaengerKreditInstitut, Me.befehl8, Me.Command2, Me.LbLAdresse, Me.Label53, Me.Label1})
         Me.txtEmpfaenger.Location = New Point(134, 2) : Me.txtEmpfaenger.Size = New Size(190, 20)
         Me.txtEmpfaengerKreditInstitut.Location = New Point(451, 2) : Me.txtEmpfaengerKreditInstitut.Size = New Size(187, 20)
-        Me.befehl8.Location = New Point(422, 8) : Me.befehl8.Size = New Size(120, 26) : Me.befehl8.Text = "Befehl 8" : Me.befehl8.Visible = False
-        Me.Command2.Location = New Point(548, 8) : Me.Command2.Size = New Size(120, 26) : Me.Command2.Text = "Command 2" : Me.Command2.Visible = False
-        Me.LbLAdresse.Location = New Point(650, 5) : Me.LbLAdresse.Size = New Size(300, 16)
+        Me.befehl8.Location = New Point(644, 1) : Me.befehl8.Size = New Size(150, 25) : Me.befehl8.Text = "Adresse übernehmen"
+        Me.Command2.Location = New Point(798, 1) : Me.Command2.Size = New Size(100, 25) : Me.Command2.Text = "BLZ suchen"
+        Me.LbLAdresse.Location = New Point(902, 5) : Me.LbLAdresse.Size = New Size(56, 16)
         Me.Label53.Location = New Point(10, 5) : Me.Label53.Size = New Size(124, 16) : Me.Label53.Text = "Empfänger-Name:"
         Me.Label1.Location = New Point(334, 5) : Me.Label1.Size = New Size(117, 16) : Me.Label1.Text = "Empfänger-Bank:"
         Me.PagDokument.Controls.AddRange(New Control() {Me.TxtTitel, Me.TxtLink, Me.BtnLink, Me.TxtBeschreibung, Me.BtnDokumentHinzufuegen, Me.BtnDokumentSave, Me.BtnDokumentAnsehen, Me.LblPfad, Me.Label8, Me.Label10, Me.Label11})
@@ -305,16 +305,17 @@ Partial Class Überweisungen_Formular
         Me.lblTitelDrucken.Location = New Point(10, 8) : Me.lblTitelDrucken.Size = New Size(460, 24) : Me.lblTitelDrucken.Text = "Drucken"
         Me.Panel3.Controls.AddRange(New Control() {Me.Button2})
         Me.Button2.Location = New Point(10, 8) : Me.Button2.Size = New Size(140, 26) : Me.Button2.Text = "Konto einrichten"
-        Me.ColumnHeader1.Text = "Buchen" : Me.ColumnHeader2.Text = "DTA" : Me.ColumnHeader3.Text = "HBCI" : Me.ColumnHeader4.Text = "PIN" : Me.ColumnHeader5.Text = "Empfänger" : Me.ColumnHeader6.Text = "Verwendungszweck" : Me.ColumnHeader7.Text = "Betrag" : Me.ColumnHeader8.Text = "Termin" : Me.ColumnHeader9.Text = "Auftraggeber-Bank" : Me.ColumnHeader10.Text = "BLZ/BIC Auftraggeber" : Me.ColumnHeader11.Text = "Konto/IBAN Auftraggeber" : Me.ColumnHeader12.Text = "BLZ/BIC Empfänger" : Me.ColumnHeader13.Text = "Konto/IBAN Empfänger" : Me.ColumnHeader14.Text = "Journal-Nr." : Me.ColumnHeader15.Width = 0
+        Me.ColumnHeader1.Text = "Buchen" : Me.ColumnHeader1.Width = 85 : Me.ColumnHeader2.Text = "DTA" : Me.ColumnHeader2.Width = 60 : Me.ColumnHeader3.Text = "HBCI" : Me.ColumnHeader3.Width = 64 : Me.ColumnHeader4.Text = "PIN" : Me.ColumnHeader4.Width = 55 : Me.ColumnHeader5.Text = "Empfänger" : Me.ColumnHeader5.Width = 150 : Me.ColumnHeader6.Text = "Verwendungszweck" : Me.ColumnHeader6.Width = 183 : Me.ColumnHeader7.Text = "Betrag" : Me.ColumnHeader7.Width = 90 : Me.ColumnHeader8.Text = "Termin" : Me.ColumnHeader8.Width = 100 : Me.ColumnHeader9.Text = "Auftraggeber-Bank" : Me.ColumnHeader9.Width = 176 : Me.ColumnHeader10.Text = "BLZ/BIC Auftraggeber" : Me.ColumnHeader10.Width = 200 : Me.ColumnHeader11.Text = "Konto/IBAN Auftraggeber" : Me.ColumnHeader11.Width = 226 : Me.ColumnHeader12.Text = "BLZ/BIC Empfänger" : Me.ColumnHeader12.Width = 182 : Me.ColumnHeader13.Text = "Konto/IBAN Empfänger" : Me.ColumnHeader13.Width = 210 : Me.ColumnHeader14.Text = "Journal-Nr." : Me.ColumnHeader14.Width = 108 : Me.ColumnHeader15.Width = 0
         Me.LvUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader1, Me.ColumnHeader2, Me.ColumnHeader3, Me.ColumnHeader4, Me.ColumnHeader5, Me.ColumnHeader6, Me.ColumnHeader7, Me.ColumnHeader8, Me.ColumnHeader9, Me.ColumnHeader10, Me.ColumnHeader11, Me.ColumnHeader12, Me.ColumnHeader13, Me.ColumnHeader14, Me.ColumnHeader15}) : Me.LvUeberweisungen.View = View.Details
-        Me.ColumnHeader16.Text = "Ausführen" : Me.ColumnHeader17.Text = "Empfänger" : Me.ColumnHeader18.Text = "Verwendungszweck" : Me.ColumnHeader19.Text = "Betrag" : Me.ColumnHeader20.Text = "Auftraggeber" : Me.ColumnHeader21.Text = "Auftraggeber-Bank" : Me.ColumnHeader22.Text = "Konto/IBAN Empfänger" : Me.ColumnHeader23.Text = "BLZ/BIC Empfänger" : Me.ColumnHeader24.Text = "Empfänger-Bank" : Me.ColumnHeader25.Text = "BLZ/BIC Auftraggeber" : Me.ColumnHeader26.Text = "Konto/IBAN Auftraggeber" : Me.ColumnHeader27.Text = "Beleg" : Me.ColumnHeader28.Text = "Soll-Konto" : Me.ColumnHeader29.Text = "Haben-Konto" : Me.ColumnHeader30.Text = "Journal-Nr." : Me.ColumnHeader31.Width = 0 : Me.ColumnHeader32.Width = 0 : Me.ColumnHeader33.Width = 0 : Me.ColumnHeader34.Width = 0 : Me.ColumnHeader35.Width = 0 : Me.ColumnHeader36.Width = 0
+        Me.ColumnHeader16.Text = "Ausführen" : Me.ColumnHeader16.Width = 106 : Me.ColumnHeader17.Text = "Empfänger" : Me.ColumnHeader17.Width = 150 : Me.ColumnHeader18.Text = "Verwendungszweck" : Me.ColumnHeader18.Width = 200 : Me.ColumnHeader19.Text = "Betrag" : Me.ColumnHeader19.Width = 90 : Me.ColumnHeader20.Text = "Auftraggeber" : Me.ColumnHeader20.Width = 131 : Me.ColumnHeader21.Text = "Auftraggeber-Bank" : Me.ColumnHeader21.Width = 176 : Me.ColumnHeader22.Text = "Konto/IBAN Empfänger" : Me.ColumnHeader22.Width = 210 : Me.ColumnHeader23.Text = "BLZ/BIC Empfänger" : Me.ColumnHeader23.Width = 182 : Me.ColumnHeader24.Text = "Empfänger-Bank" : Me.ColumnHeader24.Width = 160 : Me.ColumnHeader25.Text = "BLZ/BIC Auftraggeber" : Me.ColumnHeader25.Width = 200 : Me.ColumnHeader26.Text = "Konto/IBAN Auftraggeber" : Me.ColumnHeader26.Width = 226 : Me.ColumnHeader27.Text = "Beleg" : Me.ColumnHeader27.Width = 80 : Me.ColumnHeader28.Text = "Soll-Konto" : Me.ColumnHeader28.Width = 105 : Me.ColumnHeader29.Text = "Haben-Konto" : Me.ColumnHeader29.Width = 130 : Me.ColumnHeader30.Text = "Journal-Nr." : Me.ColumnHeader30.Width = 108 : Me.ColumnHeader31.Width = 0 : Me.ColumnHeader32.Width = 0 : Me.ColumnHeader33.Width = 0 : Me.ColumnHeader34.Width = 0 : Me.ColumnHeader35.Width = 0 : Me.ColumnHeader36.Width = 0
         Me.LvDurchzufuehrendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader16, Me.ColumnHeader17, Me.ColumnHeader18, Me.ColumnHeader19, Me.ColumnHeader20, Me.ColumnHeader21, Me.ColumnHeader22, Me.ColumnHeader23, Me.ColumnHeader24, Me.ColumnHeader25, Me.ColumnHeader26, Me.ColumnHeader27, Me.ColumnHeader28, Me.ColumnHeader29, Me.ColumnHeader30, Me.ColumnHeader31, Me.ColumnHeader32, Me.ColumnHeader33, Me.ColumnHeader34, Me.ColumnHeader35, Me.ColumnHeader36}) : Me.LvDurchzufuehrendeUeberweisungen.View = View.Details
-        Me.ColumnHeader37.Text = "Bankverbindung" : Me.ColumnHeader38.Text = "BLZ" : Me.ColumnHeader39.Text = "Kontonummer" : Me.ColumnHeader40.Text = "BIC" : Me.ColumnHeader41.Text = "IBAN" : Me.ColumnHeader42.Text = "Kontostand"
+        Me.ColumnHeader37.Text = "Bankverbindung" : Me.ColumnHeader37.Width = 155 : Me.ColumnHeader38.Text = "BLZ" : Me.ColumnHeader38.Width = 90 : Me.ColumnHeader39.Text = "Kontonummer" : Me.ColumnHeader39.Width = 140 : Me.ColumnHeader40.Text = "BIC" : Me.ColumnHeader40.Width = 120 : Me.ColumnHeader41.Text = "IBAN" : Me.ColumnHeader41.Width = 230 : Me.ColumnHeader42.Text = "Kontostand" : Me.ColumnHeader42.Width = 115
         Me.LvKontouebersicht.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42}) : Me.LvKontouebersicht.View = View.Details
-        Me.ColumnHeader43.Text = "Empfänger" : Me.ColumnHeader44.Text = "Betrag" : Me.ColumnHeader45.Text = "Termin"
+        Me.ColumnHeader43.Text = "Empfänger" : Me.ColumnHeader43.Width = 250 : Me.ColumnHeader44.Text = "Betrag" : Me.ColumnHeader44.Width = 120 : Me.ColumnHeader45.Text = "Termin" : Me.ColumnHeader45.Width = 120
         Me.LwAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45}) : Me.LwAusstehendeUeberweisungen.View = View.Details
-        Me.ColumnHeader46.Text = "Fällig" : Me.ColumnHeader47.Text = "Summe"
+        Me.ColumnHeader46.Text = "Fällig" : Me.ColumnHeader46.Width = 150 : Me.ColumnHeader47.Text = "Summe" : Me.ColumnHeader47.Width = 140
         Me.LvAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader46, Me.ColumnHeader47}) : Me.LvAusstehendeUeberweisungen.View = View.Details
+        Me.ChZeile.Text = "Zeile" : Me.ChZeile.Width = 70 : Me.ChCode.Text = "Code" : Me.ChCode.Width = 80 : Me.ChProtokoll.Text = "Protokoll" : Me.ChProtokoll.Width = 780
         Me.LvProtokoll.Columns.AddRange(New ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll}) : Me.LvProtokoll.View = View.Details
         Me.Controls.AddRange(New Control() {Me.PanUeberweisung, Me.PanUebersichtstabelle, Me.PanDauerauftrag, Me.PanLetzterKontoauszug,
                                             Me.PanDurchzufUeberweisungen, Me.Modul_Anzeige7_DTA, Me.PanOnline, Me.PanDatenbank,

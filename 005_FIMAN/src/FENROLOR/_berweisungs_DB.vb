@@ -636,6 +636,7 @@ Public Class Überweisungs_Datenbank
                 .EMPFAENGER_BLZ = txtEmpfaengerBLZ.Text
                 .EMPFAENGER_BANK = txtEmpfaengerBank.Text
                 .BETRAG = HelperModul.ConvertToDouble(Replace(txtBetrag.Text, Konstanten.Waehrung_Standard(), ""))
+                .WAEHRUNG = cboWaehrung.Text
                 .VERWENDUNGSZWECK1 = txtVerwendungszweck1.Text
                 .VERWENDUNGSZWECK2 = txtVerwendungszweck2.Text
                 .VERWENDUNGSZWECK3 = txtVerwendungszweck3.Text
