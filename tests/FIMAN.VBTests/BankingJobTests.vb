@@ -186,7 +186,7 @@ Public Class BankingJobTests
 
     ' An archived transfer picked in the transfer database shows its amount with the currency;
     ' Überweisung ändern keeps it, and Überweisung durchführen (the ribbon's first action) queues
-    ' the transfer with it.
+    ' the transfer with amount and currency.
     <Fact>
     Public Sub Ueberweisungs_Datenbank_aendern_und_durchfuehren_behalten_den_Betrag()
         Dim F = Datenbank_oeffnen()
@@ -211,6 +211,7 @@ Public Class BankingJobTests
             Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
             Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.EMPFAENGER_NAME = "Stadtwerke")
             Assert.Equal(95.5, Auftrag.BETRAG)
+            Assert.Equal("EUR", Auftrag.WAEHRUNG)               ' the HBCI run refuses an order without EUR
             Assert.Equal("Strom", Auftrag.VERWENDUNGSZWECK1)
         Finally
             ' The other tests of this class count the transfers and the archive.
@@ -268,6 +269,61 @@ Public Class BankingJobTests
         Ueberweisungs_Modul.DDBACKontakte_aufrufen()
         Uhr.Stop()
         Assert.Contains("10020030 / kunde1", Gelistet)
+    End Sub
+
+    ' Überweisungen ausführen: a queued SEPA transfer run from the view, as its buttons run it.
+    ' In the demo Anmelden Ausführen shows the login view and Ausführen stays off (no dialog can be
+    ' opened); with the dialog open as the full version's login opens it, Beleg and Ausführen send
+    ' the order to the banking stand-in and its answer stands in the view's protocol.
+    <Fact>
+    Public Sub Ueberweisung_in_der_Ansicht_ausfuehren()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.WindowState = FormWindowState.Maximized
+        F.Show()
+        Dim Auftrag As New FIMANUeberweisung With {.AUFTRAGGEBER_BANK = "Testbank", .AUFTRAGGEBER_KONTO = "4711", .EMPFAENGER_NAME = "Stadtwerke",
+            .EMPFAENGER_IBAN = "DE89370400440532013000", .BETRAG = 95.5, .WAEHRUNG = "EUR", .VERWENDUNGSZWECK1 = "Strom", .TERMIN_DATUM = Today,
+            .BANKMETHODE = "HBCI:" & BankMandant.HBCI_Konto, .AUSFUEHREN_HBCI = True, .AUSFUEHREN_SEPA = True}
+        Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
+        Try
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Ueberweisungen_ausfuehren)
+            F.cboKontoAusfuehren.Text = BankMandant.HBCI_Konto
+            F.btnAnmeldenAusfuehren.PerformClick()
+            Assert.True(F.PanVerbindungAufbauen.Visible)
+            Assert.False(F.btnAusfuehren.Enabled)                 ' demo: no dialog, nothing is sent
+
+            HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
+            HBCINet.BAC.Dialog.BeginDialog(BankingApplicationComponents.BACDialogTypes.bacDialogStandard, HBCINet.BAC.CustomerID, Nothing)
+            F.GetType().GetMethod("UpdateGUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Ueberweisungen_ausfuehren)
+            F.TxtBelegDurchfuehrung.Text = "B-56"
+            ' Its questions (book the transfers? delete them?) answered "Nein".
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.No, Sub() F.btnAusfuehren.PerformClick())
+            Assert.Contains("Auftrag entgegengenommen. (0010)", F.LbDurchgefuehrteUeberweisungen.Items.Cast(Of String))
+            Dim Gesendet = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.NR = Auftrag.NR)
+            Assert.Equal(1, Gesendet.UEBERWEISUNG_DURCHGEFUEHRT)
+            Assert.False(Gesendet.AUSFUEHREN_HBCI)
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            ' The other tests of this class count the transfers.
+            Auftrag.EinzelLoeschen(M.Server, M.Mandant)
+        End Try
+    End Sub
+
+    ' Übersicht -> Neuer Kontakt: one click, one contact wizard (its first question cancelled).
+    <Fact>
+    Public Sub Neuer_Kontakt_oeffnet_einen_Assistenten()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Uebersicht)
+        Dim Assistenten As New HashSet(Of Form)
+        Meldung.MitDialog(Sub(Fo)
+                              If Fo.Text <> "Neuer Kontakt" Then Return
+                              Assistenten.Add(Fo)
+                              Fo.DialogResult = DialogResult.Cancel
+                          End Sub, Sub() F.btnDiensteNeuerKontakt.PerformClick())
+        Assert.Equal(1, Assistenten.Count)
     End Sub
 
     <Fact>
