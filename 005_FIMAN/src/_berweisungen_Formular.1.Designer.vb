@@ -313,7 +313,7 @@ Partial Class Überweisungen_Formular
         Me.LvKontouebersicht.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader37, Me.ColumnHeader38, Me.ColumnHeader39, Me.ColumnHeader40, Me.ColumnHeader41, Me.ColumnHeader42}) : Me.LvKontouebersicht.View = View.Details
         Me.ColumnHeader43.Text = "Empfänger" : Me.ColumnHeader43.Width = 250 : Me.ColumnHeader44.Text = "Betrag" : Me.ColumnHeader44.Width = 120 : Me.ColumnHeader45.Text = "Termin" : Me.ColumnHeader45.Width = 120
         Me.LwAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader43, Me.ColumnHeader44, Me.ColumnHeader45}) : Me.LwAusstehendeUeberweisungen.View = View.Details
-        Me.ColumnHeader46.Text = "Fällig" : Me.ColumnHeader46.Width = 150 : Me.ColumnHeader47.Text = "Summe" : Me.ColumnHeader47.Width = 140
+        Me.ColumnHeader46.Text = "Fällig" : Me.ColumnHeader46.Width = 175 : Me.ColumnHeader47.Text = "Summe" : Me.ColumnHeader47.Width = 115
         Me.LvAusstehendeUeberweisungen.Columns.AddRange(New ColumnHeader() {Me.ColumnHeader46, Me.ColumnHeader47}) : Me.LvAusstehendeUeberweisungen.View = View.Details
         Me.ChZeile.Text = "Zeile" : Me.ChZeile.Width = 70 : Me.ChCode.Text = "Code" : Me.ChCode.Width = 80 : Me.ChProtokoll.Text = "Protokoll" : Me.ChProtokoll.Width = 780
         Me.LvProtokoll.Columns.AddRange(New ColumnHeader() {Me.ChZeile, Me.ChCode, Me.ChProtokoll}) : Me.LvProtokoll.View = View.Details
