@@ -22,6 +22,12 @@ Partial Class Journal_Anzeige
         Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Journal_Anzeige))
         Me.Bezeichnung8 = New System.Windows.Forms.Label()
+        Me.LblSuchbegriff = New System.Windows.Forms.Label()
+        Me.LblBuchung = New System.Windows.Forms.Label()
+        Me.LblSollKonten = New System.Windows.Forms.Label()
+        Me.LblSollBetraege = New System.Windows.Forms.Label()
+        Me.LblHabenKonten = New System.Windows.Forms.Label()
+        Me.LblHabenBetraege = New System.Windows.Forms.Label()
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.lblWaehrung1 = New System.Windows.Forms.Label()
         Me.lblHabenBetrag8 = New System.Windows.Forms.Label()
@@ -129,11 +135,57 @@ Partial Class Journal_Anzeige
         Me.Bezeichnung8.Name = "Bezeichnung8"
         Me.HelpProvider1.SetShowHelp(Me.Bezeichnung8, CType(resources.GetObject("Bezeichnung8.ShowHelp"), Boolean))
         '
+        'LblSuchbegriff
+        '
+        resources.ApplyResources(Me.LblSuchbegriff, "LblSuchbegriff")
+        Me.LblSuchbegriff.BackColor = System.Drawing.Color.Transparent
+        Me.LblSuchbegriff.ForeColor = System.Drawing.Color.White
+        Me.LblSuchbegriff.Name = "LblSuchbegriff"
+        '
+        'LblBuchung
+        '
+        resources.ApplyResources(Me.LblBuchung, "LblBuchung")
+        Me.LblBuchung.BackColor = System.Drawing.Color.Transparent
+        Me.LblBuchung.ForeColor = System.Drawing.Color.White
+        Me.LblBuchung.Name = "LblBuchung"
+        '
+        'LblSollKonten
+        '
+        resources.ApplyResources(Me.LblSollKonten, "LblSollKonten")
+        Me.LblSollKonten.BackColor = System.Drawing.Color.Transparent
+        Me.LblSollKonten.ForeColor = System.Drawing.Color.White
+        Me.LblSollKonten.Name = "LblSollKonten"
+        '
+        'LblSollBetraege
+        '
+        resources.ApplyResources(Me.LblSollBetraege, "LblSollBetraege")
+        Me.LblSollBetraege.BackColor = System.Drawing.Color.Transparent
+        Me.LblSollBetraege.ForeColor = System.Drawing.Color.White
+        Me.LblSollBetraege.Name = "LblSollBetraege"
+        '
+        'LblHabenKonten
+        '
+        resources.ApplyResources(Me.LblHabenKonten, "LblHabenKonten")
+        Me.LblHabenKonten.BackColor = System.Drawing.Color.Transparent
+        Me.LblHabenKonten.ForeColor = System.Drawing.Color.White
+        Me.LblHabenKonten.Name = "LblHabenKonten"
+        '
+        'LblHabenBetraege
+        '
+        resources.ApplyResources(Me.LblHabenBetraege, "LblHabenBetraege")
+        Me.LblHabenBetraege.BackColor = System.Drawing.Color.Transparent
+        Me.LblHabenBetraege.ForeColor = System.Drawing.Color.White
+        Me.LblHabenBetraege.Name = "LblHabenBetraege"
+        '
         'Panel1
         '
         resources.ApplyResources(Me.Panel1, "Panel1")
         Me.Panel1.BackColor = System.Drawing.Color.Transparent
         Me.Panel1.Controls.Add(Me.lblWaehrung1)
+        Me.Panel1.Controls.Add(Me.LblSollKonten)
+        Me.Panel1.Controls.Add(Me.LblSollBetraege)
+        Me.Panel1.Controls.Add(Me.LblHabenKonten)
+        Me.Panel1.Controls.Add(Me.LblHabenBetraege)
         Me.Panel1.Controls.Add(Me.lblHabenBetrag8)
         Me.Panel1.Controls.Add(Me.lblHabenKonto8)
         Me.Panel1.Controls.Add(Me.lblSollBetrag8)
@@ -843,6 +895,8 @@ Partial Class Journal_Anzeige
         Me.Controls.Add(Me.chkEinzeilig)
         Me.Controls.Add(Me.Combo3)
         Me.Controls.Add(Me.Bezeichnung8)
+        Me.Controls.Add(Me.LblSuchbegriff)
+        Me.Controls.Add(Me.LblBuchung)
         Me.Controls.Add(Me.prnListView)
         Me.Name = "Journal_Anzeige"
         Me.HelpProvider1.SetShowHelp(Me, CType(resources.GetObject("$this.ShowHelp"), Boolean))
@@ -858,6 +912,12 @@ Partial Class Journal_Anzeige
 
     End Sub
     Friend WithEvents Bezeichnung8 As Label
+    Friend WithEvents LblSuchbegriff As Label
+    Friend WithEvents LblBuchung As Label
+    Friend WithEvents LblSollKonten As Label
+    Friend WithEvents LblSollBetraege As Label
+    Friend WithEvents LblHabenKonten As Label
+    Friend WithEvents LblHabenBetraege As Label
     Friend WithEvents Panel1 As Panel
     Friend WithEvents lblHabenBetrag4 As Label
     Friend WithEvents lblHabenKonto4 As Label

@@ -228,14 +228,14 @@ Public Class Journal_Anzeige
         With1.Columns(0).Width = 0
         With1.Columns(1).Width = 70
         With1.Columns(2).Width = 60
-        With1.Columns(3).Width = 80
+        With1.Columns(3).Width = 115
         With1.Columns(4).Width = 70
         With1.Columns(5).Width = 90
         With1.Columns(6).Width = 400
         With1.Columns(7).Width = 150
         With1.Columns(8).Width = 120
         With1.Columns(9).Width = 108
-        With1.Columns(10).Width = 25
+        With1.Columns(10).Width = 110
         With1.Refresh()
         With1 = Nothing
 
@@ -730,7 +730,7 @@ Public Class Journal_Anzeige
             ' With no selection, only the document buttons are hidden and the detail panel keeps
             ' its old text.
             If LvJournal.SelectedItems.Count > 0 Then
-                LInt_Start = CInt(Helper.Get_Tag(LvJournal) + 1)
+                LInt_Start = CInt(Helper.Get_Tag(LvJournal))
 
                 ' These flags enable "Buchung ändern" and the clipboard action. SetMode must run
                 ' after they are set for the ribbon to show them.
@@ -747,8 +747,8 @@ Public Class Journal_Anzeige
                 ' values.
                 LBoo_Result = LFIMANJournal.Read(LInt_ID, GSQLServer, FIMANMandant.GMandant)
                 If LBoo_Result Then
-                    ' Str puts a leading space before a non-negative number. With MInt_von at 0
-                    ' and a tag of 41, the prefix is " 42:".
+                    ' Str puts a leading space before a non-negative number: booking 41 (its
+                    ' journal ID in the tag, as the Nr. column shows it) reads " 41:".
                     Me.Bezeichnung8.Text = Str(MInt_von + LInt_Start) & ":" &
                         LFIMANJournal.Text1 & vbCr & LFIMANJournal.Text2 & vbCr & LFIMANJournal.Text3
                     ToolTip1.ToolTipTitle = "Konto"

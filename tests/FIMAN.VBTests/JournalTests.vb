@@ -1,0 +1,27 @@
+Imports FIMAN
+
+' Journal: a booking clicked in the list shows its number and texts above the details, the number the
+' Nr. column shows (the journal ID that Journal_auflisten keeps in the row's tag).
+Public Class JournalTests
+    Implements IClassFixture(Of AuswertungMandant)
+
+    Public Sub New(Mandant As AuswertungMandant)
+        AuswertungMandant.Deutsch()
+        Programmfenster.Zeigen()
+    End Sub
+
+    <Fact>
+    Public Sub Gewaehlte_Buchung_zeigt_ihre_Nummer()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Zugriffe_Modul.User_Grundanlage()
+        FIBU_Modul.Journal_aufrufen()
+        Dim J = FIMAN.My.MyProject.Forms.Journal_Anzeige
+        Dim Zeile = J.LvJournal.Items.Cast(Of ListViewItem).First(Function(I) I.SubItems(2).Text = "2")
+        Zeile.Selected = True
+        Programmfenster.Klick(J, "LvJournal_Click")
+        Dim Gewaehlt = J.Bezeichnung8.Text.Trim()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Programmfenster.Schliessen()
+        Assert.StartsWith(Zeile.SubItems(1).Text & ":Test 2", Gewaehlt)
+    End Sub
+End Class
