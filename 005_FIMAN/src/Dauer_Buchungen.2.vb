@@ -187,7 +187,7 @@ Partial Public Class Dauer_Buchungen
             ' This has its own Try so that a failure restoring the position or column widths does
             ' not stop the lists from loading. The keys must match the ones written when the form
             ' closes.
-            FIMANKoordinaten.Fenster_Koordinaten_laden("DauerBuchungen", Me, 934, 611)
+            FIMANKoordinaten.Fenster_Koordinaten_laden("DauerBuchungen", Me, 934, 760)
             Helper.SpaltenBreite_laden_Tabelle("NET_BUCHEN", LvLetzteBuchungen)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "KOORD_DauerBuchungen", ex, ex.Message, True)
