@@ -906,13 +906,13 @@ Public Class Monatsabschluß_Übersicht
         With LvMonatsabschluss
             ' Keys SPALTE01 to SPALTE07 must match the ones Spaltenbreite_speichern writes. The
             ' eighth column (currency) is neither read nor saved.
-            .Columns(0).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE01", 80, 0)
+            .Columns(0).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE01", 140, 0)
             .Columns(1).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE02", 140, 0)
             .Columns(2).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE03", 140, 0)
             .Columns(3).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE04", 140, 0)
             .Columns(4).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE05", 140, 0)
             .Columns(5).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE06", 140, 0)
-            .Columns(6).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE07", 80, 0)
+            .Columns(6).Width = INIFile.Auslesen("Fenster", "Moantsabschluss_TAB_SPALTE07", 110, 0)
         End With
     End Sub
 
