@@ -1065,6 +1065,7 @@ Partial Public Class Immobilien_Verwaltung
         Call Liste_fuellen_Immobilien_Ausgaben(GSQLServer, True, MStr_gewaehltes_Jahr)
         Call Zaehler_auflisten()
         Call Abrechnungen_auflisten()
+        Call Dokumente_Auflisten()
     End Sub
 
     Public Sub Abrechnungen_auflisten()

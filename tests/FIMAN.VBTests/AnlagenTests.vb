@@ -160,6 +160,37 @@ Public Class AnlagenJobTests
     End Sub
 
     <Fact>
+    Public Sub Immobilien_Dokument_nach_Wiederoeffnen_gelistet_und_geloescht()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = "Haus D"
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus D")
+        Dim Nr = Helper.Get_Tag(I.LbImmobilienobjekte)
+        Dim Datei = IO.Path.Combine(M.Verzeichnis, "Mietvertrag.pdf")
+        IO.File.WriteAllText(Datei, "%PDF-1.4")
+        Ribbon(Auswahl.Aktion7, Auswahl.neu)                   ' Dokumente
+        I.TxtTitel.Text = "Mietvertrag" : I.TxtLink.Text = Datei
+        Ribbon(Auswahl.hinzufügen)
+        I.Close()
+
+        ' Reopened: choosing the property lists its document, which "löschen" deletes.
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus D")
+        Programmfenster.Klick(I, "LbImmobilienobjekte_Click")
+        Assert.Equal({"Mietvertrag"}, I.LbDokumente.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+        Ribbon(Auswahl.Aktion7)
+        I.LbDokumente.SelectedIndex = 0
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(I.LbDokumente.Items)
+        Assert.Empty(FIMANDokumente.ReadListe(Nr, eQuelle.Immobilie, M.Server, M.Mandant))
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+    End Sub
+
+    <Fact>
     Public Sub Fuhrpark_Fahrzeuge_mit_Anschaffung_und_Ausgabe()
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
         Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
