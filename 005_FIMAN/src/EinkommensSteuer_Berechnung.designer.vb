@@ -1008,6 +1008,7 @@ Partial Class EinkommensSteuer_Berechnung
         'Combo3
         '
         Me.Combo3.FormattingEnabled = true
+        Me.Combo3.Items.AddRange(New Object() {resources.GetString("Combo3.Items"), resources.GetString("Combo3.Items1"), resources.GetString("Combo3.Items2"), resources.GetString("Combo3.Items3")})
         resources.ApplyResources(Me.Combo3, "Combo3")
         Me.Combo3.Name = "Combo3"
         Me.HelpProvider1.SetShowHelp(Me.Combo3, CType(resources.GetObject("Combo3.ShowHelp"),Boolean))
@@ -1208,6 +1209,7 @@ Partial Class EinkommensSteuer_Berechnung
         'Combo1
         '
         Me.Combo1.FormattingEnabled = true
+        Me.Combo1.Items.AddRange(New Object() {resources.GetString("Combo1.Items"), resources.GetString("Combo1.Items1"), resources.GetString("Combo1.Items2"), resources.GetString("Combo1.Items3"), resources.GetString("Combo1.Items4"), resources.GetString("Combo1.Items5")})
         resources.ApplyResources(Me.Combo1, "Combo1")
         Me.Combo1.Name = "Combo1"
         Me.HelpProvider1.SetShowHelp(Me.Combo1, CType(resources.GetObject("Combo1.ShowHelp"),Boolean))

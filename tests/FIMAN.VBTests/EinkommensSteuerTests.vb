@@ -50,6 +50,28 @@ Public Class EinkommensSteuerTests
         End Using
     End Sub
 
+    ' Lohnsteuer (Extras, Steuer Zinsen, Lohnsteuer): class 1 and "Monat" chosen from the lists, 3,000 gross
+    ' give the monthly wage tax of the tariff (pay period code 2), a twelfth of the tax on 36,000 a year.
+    <Fact>
+    Public Sub Lohnsteuer_eines_Monats_aus_den_Listen()
+        Steuern_Modul.EinkommensSteuerBerechnung_aufrufen()
+        Dim F = FIMAN.My.MyProject.Forms.EinkommensSteuer_Berechnung
+        Try
+            Klick(F, "BtnLohnsteuer_Click")
+            F.Combo1.SelectedIndex = F.Combo1.FindStringExact("1")
+            F.Combo3.SelectedIndex = F.Combo3.FindStringExact("Monat")
+            F.Text13.Text = "3000"
+            F.BtnBerechnen.PerformClick()
+            Dim Monat = Steuern_Modul.LohnSteuer_Betrag(1, 3000, F.Combo6.Text, False, 0, 0, 0, False, False, 0, 0, 0, 0, 0, False, False, False, 2)
+            Dim Jahr = Steuern_Modul.LohnSteuer_Betrag(1, 36000, F.Combo6.Text, False, 0, 0, 0, False, False, 0, 0, 0, 0, 0, False, False, False, 1)
+            Assert.Equal(Format(Monat, "#,##0.00"), F.Label37.Text)
+            Assert.InRange(Monat, Jahr / 12 - 1, Jahr / 12 + 1)
+            Assert.True(Monat > 0)
+        Finally
+            F.Dispose()
+        End Try
+    End Sub
+
     ' Einkommensteuer-Erklärung (Extras, Einkommenssteuer): its ribbon carries captions, the wage field is found
     ' by the caption beside it, and 40,000 typed there gives 2024's tax on Refresh, again on a second Refresh.
     <Fact>
