@@ -1041,6 +1041,8 @@ Partial Public Class Immobilien_Verwaltung
     End Sub
 
     Private Sub LbImmobilienobjekte_Click(sender As Object, e As EventArgs) Handles LbImmobilienobjekte.Click
+        ' Mono raises Click before SelectedIndexChanged: the number of the chosen property is taken here too.
+        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(GSQLServer, LbImmobilienobjekte.Text)
         If MInt_Immobilien_Nummer > 0 Then Call Immobilie_Listen_fuellen()
     End Sub
 

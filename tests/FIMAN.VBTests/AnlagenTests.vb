@@ -77,6 +77,15 @@ Public Class AnlagenJobTests
         End Using
     End Sub
 
+    ''' <summary>A left click on row Zeile of Liste, as the mouse's messages bring it (Mono raises Click before SelectedIndexChanged).</summary>
+    Private Shared Sub Mausklick(Liste As ListBox, Zeile As Integer)
+        Dim Punkt = Liste.GetItemRectangle(Zeile).Location + New Size(5, 5)
+        Dim WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each Nachricht In {&H201, &H202}                    ' WM_LBUTTONDOWN, WM_LBUTTONUP
+            WndProc.Invoke(Liste, {Message.Create(Liste.Handle, Nachricht, New IntPtr(If(Nachricht = &H201, 1, 0)), New IntPtr(Punkt.Y << 16 Or Punkt.X))})
+        Next
+    End Sub
+
     <Fact>
     Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
         H.rbImmobilienVerwalten.PerformClick()                 ' Rt Anlagenverwaltung → Immobilien verwalten
@@ -178,8 +187,7 @@ Public Class AnlagenJobTests
         ' Reopened: choosing the property lists its document, which "löschen" deletes.
         Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
         I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
-        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus D")
-        Programmfenster.Klick(I, "LbImmobilienobjekte_Click")
+        Mausklick(I.LbImmobilienobjekte, I.LbImmobilienobjekte.FindStringExact("Haus D"))
         Assert.Equal({"Mietvertrag"}, I.LbDokumente.Items.Cast(Of Object).Select(Function(o) o.ToString()))
         Ribbon(Auswahl.Aktion7)
         I.LbDokumente.SelectedIndex = 0
