@@ -1041,6 +1041,8 @@ Partial Public Class Immobilien_Verwaltung
     End Sub
 
     Private Sub LbImmobilienobjekte_Click(sender As Object, e As EventArgs) Handles LbImmobilienobjekte.Click
+        ' Mono raises Click before SelectedIndexChanged: the number of the chosen property is taken here too.
+        MInt_Immobilien_Nummer = Immobilien_Modul.IMMOBILIENStamm_Auswahl(GSQLServer, LbImmobilienobjekte.Text)
         If MInt_Immobilien_Nummer > 0 Then Call Immobilie_Listen_fuellen()
     End Sub
 
@@ -1065,6 +1067,7 @@ Partial Public Class Immobilien_Verwaltung
         Call Liste_fuellen_Immobilien_Ausgaben(GSQLServer, True, MStr_gewaehltes_Jahr)
         Call Zaehler_auflisten()
         Call Abrechnungen_auflisten()
+        Call Dokumente_Auflisten()
     End Sub
 
     Public Sub Abrechnungen_auflisten()

@@ -77,6 +77,15 @@ Public Class AnlagenJobTests
         End Using
     End Sub
 
+    ''' <summary>A left click on row Zeile of Liste, as the mouse's messages bring it (Mono raises Click before SelectedIndexChanged).</summary>
+    Private Shared Sub Mausklick(Liste As ListBox, Zeile As Integer)
+        Dim Punkt = Liste.GetItemRectangle(Zeile).Location + New Size(5, 5)
+        Dim WndProc = GetType(Control).GetMethod("WndProc", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        For Each Nachricht In {&H201, &H202}                    ' WM_LBUTTONDOWN, WM_LBUTTONUP
+            WndProc.Invoke(Liste, {Message.Create(Liste.Handle, Nachricht, New IntPtr(If(Nachricht = &H201, 1, 0)), New IntPtr(Punkt.Y << 16 Or Punkt.X))})
+        Next
+    End Sub
+
     <Fact>
     Public Sub Immobilien_mit_Zaehler_und_Abrechnung()
         H.rbImmobilienVerwalten.PerformClick()                 ' Rt Anlagenverwaltung → Immobilien verwalten
@@ -155,6 +164,36 @@ Public Class AnlagenJobTests
         I.LvEinnahmen.Items(0).Focused = True
         I.Darstellen_Immobilien_Einnahmen()                     ' as a click on the row does
         Assert.Equal({New Date(2024, 12, 1), New Date(2024, 12, 5)}, {I.DtpEinnahmenDatumForderung.Value.Date, I.DtpEinnahmenDatumZahlungseingang.Value.Date})
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+    End Sub
+
+    <Fact>
+    Public Sub Immobilien_Dokument_nach_Wiederoeffnen_gelistet_und_geloescht()
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = "Haus D"
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus D")
+        Dim Nr = Helper.Get_Tag(I.LbImmobilienobjekte)
+        Dim Datei = IO.Path.Combine(M.Verzeichnis, "Mietvertrag.pdf")
+        IO.File.WriteAllText(Datei, "%PDF-1.4")
+        Ribbon(Auswahl.Aktion7, Auswahl.neu)                   ' Dokumente
+        I.TxtTitel.Text = "Mietvertrag" : I.TxtLink.Text = Datei
+        Ribbon(Auswahl.hinzufügen)
+        I.Close()
+
+        ' Reopened: choosing the property lists its document, which "löschen" deletes.
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Mausklick(I.LbImmobilienobjekte, I.LbImmobilienobjekte.FindStringExact("Haus D"))
+        Assert.Equal({"Mietvertrag"}, I.LbDokumente.Items.Cast(Of Object).Select(Function(o) o.ToString()))
+        Ribbon(Auswahl.Aktion7)
+        I.LbDokumente.SelectedIndex = 0
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+        Assert.Empty(I.LbDokumente.Items)
+        Assert.Empty(FIMANDokumente.ReadListe(Nr, eQuelle.Immobilie, M.Server, M.Mandant))
         Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
         MitJa(Sub() Ribbon(Auswahl.löschen))
     End Sub
