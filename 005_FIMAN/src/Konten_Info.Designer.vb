@@ -112,6 +112,10 @@ Partial Class Konten_Info
         Me.LblName2 = New System.Windows.Forms.Label()
         Me.LblName3 = New System.Windows.Forms.Label()
         Me.LblBelegt = New System.Windows.Forms.Label()
+        Me.LblKennzahlJahr1 = New System.Windows.Forms.Label()
+        Me.LblKennzahlJahr2 = New System.Windows.Forms.Label()
+        Me.LblKennzahlVor1 = New System.Windows.Forms.Label()
+        Me.LblKennzahlVor2 = New System.Windows.Forms.Label()
         Me.Ribbon1 = New System.Windows.Forms.Ribbon()
         Me.RibbonTab1 = New System.Windows.Forms.RibbonTab()
         Me.RibbonPanel1 = New System.Windows.Forms.RibbonPanel()
@@ -389,6 +393,10 @@ Partial Class Konten_Info
         Me.panUmsatzsteuer.Controls.Add(Me.Label20)
         Me.panUmsatzsteuer.Controls.Add(Me.Label14)
         Me.panUmsatzsteuer.Controls.Add(Me.Label14a)
+        Me.panUmsatzsteuer.Controls.Add(Me.LblKennzahlJahr1)
+        Me.panUmsatzsteuer.Controls.Add(Me.LblKennzahlJahr2)
+        Me.panUmsatzsteuer.Controls.Add(Me.LblKennzahlVor1)
+        Me.panUmsatzsteuer.Controls.Add(Me.LblKennzahlVor2)
         Me.panUmsatzsteuer.Controls.Add(Me.CbUmsatzsteuer)
         Me.panUmsatzsteuer.Controls.Add(Me.CkUmsatzsteuerabzug)
         Me.panUmsatzsteuer.Name = "panUmsatzsteuer"
@@ -911,6 +919,30 @@ Partial Class Konten_Info
         resources.ApplyResources(Me.LblName3, "LblName3")
         Me.LblName3.Name = "LblName3"
         '
+        'LblKennzahlJahr1
+        '
+        resources.ApplyResources(Me.LblKennzahlJahr1, "LblKennzahlJahr1")
+        Me.LblKennzahlJahr1.ForeColor = System.Drawing.Color.White
+        Me.LblKennzahlJahr1.Name = "LblKennzahlJahr1"
+        '
+        'LblKennzahlJahr2
+        '
+        resources.ApplyResources(Me.LblKennzahlJahr2, "LblKennzahlJahr2")
+        Me.LblKennzahlJahr2.ForeColor = System.Drawing.Color.White
+        Me.LblKennzahlJahr2.Name = "LblKennzahlJahr2"
+        '
+        'LblKennzahlVor1
+        '
+        resources.ApplyResources(Me.LblKennzahlVor1, "LblKennzahlVor1")
+        Me.LblKennzahlVor1.ForeColor = System.Drawing.Color.White
+        Me.LblKennzahlVor1.Name = "LblKennzahlVor1"
+        '
+        'LblKennzahlVor2
+        '
+        resources.ApplyResources(Me.LblKennzahlVor2, "LblKennzahlVor2")
+        Me.LblKennzahlVor2.ForeColor = System.Drawing.Color.White
+        Me.LblKennzahlVor2.Name = "LblKennzahlVor2"
+        '
         'LblBelegt
         '
         resources.ApplyResources(Me.LblBelegt, "LblBelegt")
@@ -1214,6 +1246,7 @@ Partial Class Konten_Info
         Me.RbAssistent.Image = Global.FIMAN.My.Resources.Resources.i_Assistent48
         Me.RbAssistent.MaxSizeMode = System.Windows.Forms.RibbonElementSizeMode.Overflow
         Me.RbAssistent.SmallImage = Global.FIMAN.My.Resources.Resources.i_Assistent32
+        resources.ApplyResources(Me.RbAssistent, "RbAssistent")
         '
         'RibbonSeparator1
         '
@@ -1355,6 +1388,10 @@ Partial Class Konten_Info
     Friend WithEvents LblName2 As System.Windows.Forms.Label
     Friend WithEvents LblName3 As System.Windows.Forms.Label
     Friend WithEvents LblBelegt As System.Windows.Forms.Label
+    Friend WithEvents LblKennzahlJahr1 As System.Windows.Forms.Label
+    Friend WithEvents LblKennzahlJahr2 As System.Windows.Forms.Label
+    Friend WithEvents LblKennzahlVor1 As System.Windows.Forms.Label
+    Friend WithEvents LblKennzahlVor2 As System.Windows.Forms.Label
     Friend WithEvents cboJahr As System.Windows.Forms.ComboBox
     Friend WithEvents Ribbon1 As System.Windows.Forms.Ribbon
     Friend WithEvents RibbonTab1 As System.Windows.Forms.RibbonTab

@@ -629,7 +629,7 @@ Public Class Konten_Info
             Me.cboErloesberichtigung.Visible = True
         Else
             Me.Label6.Visible = False
-            Me.cboErloesberichtigung.Visible = True
+            Me.cboErloesberichtigung.Visible = False
         End If
 
     End Sub
@@ -647,7 +647,7 @@ Public Class Konten_Info
             Me.cboErloesberichtigung.Visible = True
         Else
             Me.Label6.Visible = False
-            Me.cboErloesberichtigung.Visible = True
+            Me.cboErloesberichtigung.Visible = False
         End If
 
     End Sub
