@@ -487,7 +487,7 @@ Public Class Konten_Info
         Me.Label18.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "PLZ1", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
         Me.Label19.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Ort1", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
-        Me.TxtAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
+        Me.TxtAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
         TxtAdresse.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
 
