@@ -18,7 +18,7 @@ Public Class Grafik_Bilanzverhältnisse
         FIMANAnzeigen.Assistent = True
         FIMANAnzeigen.TextExit = My.Resources.SpracheRessource.strModulBeenden
         Hauptmenue_MDIForm.SetMode(FIMANAnzeigen)
-        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strBilanzVerhaeltnisse, Modul.FIBU, True, pForm, tp)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strBilanzVerhaeltnisse, Modul.BILANZ_VERHÄLTNISSE, True, pForm, tp)
     End Sub
 
     'WICHTIG: FIMAN Tab entfernen!

@@ -81,7 +81,7 @@ public enum Modul
     Mandanten_auswaehlen = 72,
     EXTRAS_Wiki = 73,
     // The names the Visual Basic program uses: each stands for the module of the same number above.
-    // FIBU is what both Eröffnungsbilanz and Bilanzverhältnisse pass; it counts as the EBK. Internet is the
+    // FIBU is what Eröffnungsbilanz passes; it counts as the EBK. Internet is the
     // WebView browser, INTERNETAPP the plain one.
     OPD_Modul = 1, mOPD = 1, Monatsabschluß_Modul = 2, KONTENPLAN_Modul = 3, KONTOAUSZUG_Modul = 4, Journal_Modul = 5, FIBUJournal = 5,
     SALDENLISTEN_Modul = 6, Salden = 6, TERMINE_Modul = 7, Termine = 7, VORBUCHUNG_Modul = 8, Module_Vorbuchungen = 8, AFA_LISTE_Modul = 9, AFA = 9,

@@ -195,6 +195,21 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Bilanzverhältnisse ("bilanzverhaeltnisse") → Modul beenden closes that window only: the booking
+    ' year stays loaded and its opening balance is not saved again (AbSchluss stays 0).
+    <Fact>
+    Public Sub Bilanzverhaeltnisse_beenden_laesst_das_Jahr_geladen()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("bilanzverhaeltnisse")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim G = F.Grafik_Bilanzverhältnisse
+        Assert.True(G.Visible)
+        F.Hauptmenue_MDIForm.BtnExit.PerformClick()
+        Assert.True(G.IsDisposed)
+        Assert.Equal("2024", FIMANParameter.GStr_BuchungsJahr)
+        Assert.Equal("0", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
+    End Sub
+
     ' Beginner form: the planned bookings are listed, and choosing one books it, also a second time
     ' after a booking (Weiter is enabled again by the choice).
     <Fact>
