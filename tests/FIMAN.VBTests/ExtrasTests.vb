@@ -192,19 +192,24 @@ Public Module Meldung
         Return Uhr
     End Function
 
-    ' Runs Aktion on each modal window that opens while Ablauf runs.
+    ' Runs Aktion on each modal window that opens while Ablauf runs, once the window waits for the
+    ' user: when its message loop is idle. A timer tick could come while its Load still runs (a Load
+    ' lets the info line draw with DoEvents), and Load then overwrote what Aktion chose. The timer
+    ' only wakes the loop.
     Public Sub MitDialog(Aktion As Action(Of Form), Ablauf As Action)
         Dim Uhr As New Timer With {.Interval = 200}
-        AddHandler Uhr.Tick, Sub()
-                                 For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
-                                     Aktion(Fo)
-                                 Next
-                             End Sub
+        Dim Bereit As EventHandler = Sub()
+                                         For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
+                                             Aktion(Fo)
+                                         Next
+                                     End Sub
+        AddHandler Application.Idle, Bereit
         Uhr.Start()
         Try
             Ablauf()
         Finally
             Uhr.Stop()
+            RemoveHandler Application.Idle, Bereit
         End Try
     End Sub
 End Module

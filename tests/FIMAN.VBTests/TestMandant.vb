@@ -41,6 +41,9 @@ Public Class TestMandant
         Dim Uhr As New Timer With {.Interval = 200}
         AddHandler Uhr.Tick, AddressOf Dialog_beantworten
         Uhr.Start()
+        ' The system accounts are entered once their screen is shown: its Load fills the boxes from the
+        ' chart after a pause for the info line (DoEvents), in which a tick could enter them too early.
+        AddHandler FIMAN.My.MyProject.Forms.Systemkonten_festlegen.Shown, Sub(S, E) CType(S, Form).Tag = "gezeigt"
         FIBU_Modul.Jahr_Anlegen2("2024", True, New ListView, True)
         FIMAN.My.MyProject.Forms.Eröffnungsbilanz_Buchen.EBK_abschließen_Ribbon()
         Uhr.Stop()
@@ -53,7 +56,7 @@ Public Class TestMandant
             If Not Fo.Modal Then Continue For
             If Fo.GetType().Name = "MessageBoxForm" Then
                 Fo.DialogResult = DialogResult.Yes
-            ElseIf TypeOf Fo Is Systemkonten_festlegen AndAlso Fo.Tag Is Nothing Then
+            ElseIf TypeOf Fo Is Systemkonten_festlegen AndAlso "gezeigt".Equals(Fo.Tag) Then
                 Fo.Tag = "eingetragen"
                 Dim S = CType(Fo, Systemkonten_festlegen)
                 S.Text4.Text = "9000" : S.Text5.Text = "EBK" : S.Text20.Text = "0" : S.Text16.Text = "9"
