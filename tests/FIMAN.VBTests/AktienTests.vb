@@ -138,6 +138,14 @@ Public Class DepotTests
         Assert.Equal(0.0, Bestand()("Zweite AG").Verkaufspreis)
     End Sub
 
+    ' Lists all securities (Suchen, alle Werte) and picks one by name, as a click in the list does.
+    Private Shared Sub Waehlen(K As Aktien_Kurseverwaltung, Name As String)
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
+        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact(Name)
+        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+    End Sub
+
     Private Shared Function Anzahl(Sql As String) As Integer
         Return FIMANDatenbank.Read("SELECT COUNT(*) AS N FROM " & Sql, "N", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
     End Function
@@ -197,10 +205,7 @@ Public Class DepotTests
         Assert.True(H.rbHinzufuegen.Visible AndAlso H.rbLoeschen.Visible)
         K.TxtAktie.Text = "Kurs AG" : K.txtISIN.Text = "DE000KURS001"
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
-        K.btnSuchen.PerformClick()
-        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
-        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Kurs AG")
-        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        Waehlen(K, "Kurs AG")
         K.TcKursverwaltung.SelectedTab = K.TpHistorischeKurse
         K.txtClose.Text = "12,34"
         ' The portal copy can't load here ("falsche Url."); the quote is stored all the same.
@@ -228,10 +233,7 @@ Public Class DepotTests
         Wert.MAX52 = 120.5 : Wert.DATUM_MAX = New Date(2026, 3, 2).ToOADate()
         Wert.MIN52 = 80.25 : Wert.DATUM_MIN = New Date(2025, 11, 3).ToOADate()
         Assert.True(Wert.ChangeAktie(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        K.btnSuchen.PerformClick()
-        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
-        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Hoch Tief AG")
-        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        Waehlen(K, "Hoch Tief AG")
         K.TcKursverwaltung.SelectedTab = K.TpHistorischeKurse
         Assert.Equal({Helper.Zahlformat(120.5, ZAHLFORMAT_ART.KURSE), "02.03.2026", Helper.Zahlformat(80.25, ZAHLFORMAT_ART.KURSE), "03.11.2025"},
                      {K.lblHoch52.Text, K.lblHoch52Datum.Text, K.lblTief52.Text, K.lblTief52Datum.Text})
@@ -255,10 +257,7 @@ Public Class DepotTests
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
         K.TxtAktie.Text = "Erst AG" : K.txtISIN.Text = "DE000ERST001"
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
-        K.btnSuchen.PerformClick()
-        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
-        K.LbAktienliste.SelectedIndex = K.LbAktienliste.FindStringExact("Erst AG")
-        GetType(Aktien_Kurseverwaltung).GetMethod("LbAktienliste_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(K, {K.LbAktienliste, EventArgs.Empty})
+        Waehlen(K, "Erst AG")
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
         K.TxtAktie.Text = "Dann AG" : K.txtISIN.Text = "DE000DANN001"
         Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)

@@ -69,6 +69,17 @@ Public Class AnlagenJobTests
     End Sub
 
     ''' <summary>Runs Aktion and answers its "really delete?" question with Yes.</summary>
+    ' Opens Immobilien verwalten, adds a property by its name (Neu, Hinzufügen) and selects it in the list.
+    Private Function Neue_Immobilie(Name As String) As Immobilien_Verwaltung
+        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
+        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
+        Ribbon(Auswahl.neu)
+        I.TxtStammdatenNameImmobilie.Text = Name
+        Ribbon(Auswahl.hinzufügen)
+        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact(Name)
+        Return I
+    End Function
+
     Private Shared Sub MitJa(Aktion As Action)
         Using T As New Timer With {.Interval = 100}
             AddHandler T.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList().ForEach(Sub(f) f.DialogResult = DialogResult.Yes)
@@ -123,12 +134,7 @@ Public Class AnlagenJobTests
 
     <Fact>
     Public Sub Zaehlergrafik_zeichnet_die_Ablesungen_eines_Zaehlers()
-        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
-        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
-        Ribbon(Auswahl.neu)
-        I.TxtStammdatenNameImmobilie.Text = "Haus Z"
-        Ribbon(Auswahl.hinzufügen)
-        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus Z")
+        Dim I = Neue_Immobilie("Haus Z")
         Ribbon(Auswahl.Aktion2)
         For Each Stand In {100, 150, 220}
             Ribbon(Auswahl.neu)
@@ -147,12 +153,7 @@ Public Class AnlagenJobTests
 
     <Fact>
     Public Sub Immobilien_Einnahme_behaelt_Forderungs_und_Zahlungsdatum()
-        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
-        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
-        Ribbon(Auswahl.neu)
-        I.TxtStammdatenNameImmobilie.Text = "Haus E"
-        Ribbon(Auswahl.hinzufügen)
-        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus E")
+        Dim I = Neue_Immobilie("Haus E")
         Ribbon(Auswahl.Aktion5, Auswahl.neu)                   ' Einnahmen
         I.TxtEinnahmenMieter.Text = "Meier"
         I.TxtEinnahmenMietforderung.Text = "800"
@@ -170,12 +171,7 @@ Public Class AnlagenJobTests
 
     <Fact>
     Public Sub Immobilien_Dokument_nach_Wiederoeffnen_gelistet_und_geloescht()
-        Immobilien_Modul.Immobilien_Verwaltung_aufrufen(Nothing, False)
-        Dim I = FIMAN.My.MyProject.Forms.Immobilien_Verwaltung
-        Ribbon(Auswahl.neu)
-        I.TxtStammdatenNameImmobilie.Text = "Haus D"
-        Ribbon(Auswahl.hinzufügen)
-        I.LbImmobilienobjekte.SelectedIndex = I.LbImmobilienobjekte.FindStringExact("Haus D")
+        Dim I = Neue_Immobilie("Haus D")
         Dim Nr = Helper.Get_Tag(I.LbImmobilienobjekte)
         Dim Datei = IO.Path.Combine(M.Verzeichnis, "Mietvertrag.pdf")
         IO.File.WriteAllText(Datei, "%PDF-1.4")
