@@ -267,23 +267,45 @@ Public Class DepotTests
         Assert.Equal(1, Anzahl("AKTIEN WHERE AKTIE='Erst AG' AND ISIN='DE000ERST001'"))
     End Sub
 
-    ' Kurs-Export (Kursverwaltung → Suchen → Export Kursliste) writes the file typed into its Exportdatei box.
-    <Fact>
-    Public Sub KursExport_schreibt_in_getippte_Datei()
-        Dim Aktie As New FIMANAktienName With {.AKTIE = "Export Kurs AG", .WKN = "EXPK01", .ISIN = "DE000EXPK001", .SPLITTINGFAKTOR = 1}
+    ' Adds a share and opens Kurs-Export (Kursverwaltung → Suchen → Export Kursliste) with shares ticked.
+    Private Shared Function KursExport(Name As String, WKN As String) As AktienKurse_Export
+        Dim Aktie As New FIMANAktienName With {.AKTIE = Name, .WKN = WKN, .ISIN = "DE000" & WKN & "1", .SPLITTINGFAKTOR = 1}
         Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
         Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
         Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
         K.btnSuchen.PerformClick()
         K.BtnServiceMenueExportKurslisteErstellen.PerformClick()
         Dim E = FIMAN.My.MyProject.Forms.AktienKurse_Export
+        E.chkAktienArtAktie.Checked = True
+        Return E
+    End Function
+
+    ' Kurs-Export writes the file typed into its Exportdatei box.
+    <Fact>
+    Public Sub KursExport_schreibt_in_getippte_Datei()
+        Dim E = KursExport("Export Kurs AG", "EXPK01")
         Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName(), "kurse_export.csv")
         IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(Datei))
-        E.chkAktienArtAktie.Checked = True
         E.TextBox1.Text = Datei
         E.Command1.PerformClick()
         E.Close()
         Assert.Contains("EXPK01;", IO.File.ReadAllText(Datei))
+    End Sub
+
+    ' After Pfad wählen and a folder, Kurs-Export writes into that folder under its default name Export.txt.
+    <Fact>
+    Public Sub KursExport_schreibt_nach_Pfad_waehlen_in_den_Ordner()
+        Dim E = KursExport("Ordner Kurs AG", "EXPK02")
+        Dim Ordner = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())).FullName
+        Meldung.MitDialog(Sub(Fo)
+                              Dim P = TryCast(Fo, Einstellungen_Pfadauswahl)
+                              If P Is Nothing Then Exit Sub
+                              P.VerzeichnisseAuflisten1.Verzeichnis = Ordner
+                              P.btnUebernehmen.PerformClick()
+                          End Sub, Sub() E.Button7.PerformClick())
+        E.Command1.PerformClick()
+        E.Close()
+        Assert.Contains("EXPK02;", IO.File.ReadAllText(IO.Path.Combine(Ordner, "Export.txt")))
     End Sub
 
     ' The import window opens tall enough to reach 'Übernahme in Stammdaten'.

@@ -96,6 +96,22 @@ Public Class StartTests
         S.Close()
     End Sub
 
+    ' The licence notice switched off and opened again by its command word shows its box unticked; Annehmen keeps it off.
+    <Fact>
+    Public Sub Lizenzhinweis_zeigt_die_gespeicherte_Wahl()
+        FIMANParameter.GBoo_Lizenz_Anzeige = False
+        Dim Angezeigt As Boolean = True
+        Meldung.MitDialog(Sub(Fo)
+                              Dim L = TryCast(Fo, FENROLOR.LizenzHinweis)
+                              If L Is Nothing Then Exit Sub
+                              Angezeigt = L.CheckBox5.Checked
+                              L.btnAnnehmen.PerformClick()
+                          End Sub, Sub() KI.Chat_Eingabe("lizenzhinweis"))
+        Assert.False(Angezeigt)
+        FIMANParameter.Parameter_Einleitung_laden(Nothing)
+        Assert.False(FIMANParameter.GBoo_Lizenz_Anzeige)
+    End Sub
+
 End Class
 
 ' A year stored with JournalVersion 0 (a record before the journal database) is converted once on

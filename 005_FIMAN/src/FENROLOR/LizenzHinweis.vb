@@ -5,7 +5,7 @@ Public Class LizenzHinweis
     ' *** FormClosed-Event
     ' *********************************************************************************************************
     Private Sub LizenzHinweis_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
-        ' The flag takes the checkbox state, which starts checked in the designer. This runs
+        ' The flag takes the checkbox state, which Load sets from the stored flag. This runs
         ' whichever way the form closes.
         FIMANParameter.GBoo_Lizenz_Anzeige = CheckBox5.Checked
         FIMANParameter.Parameter_Einleitung_speichern(Hauptmenue_MDIForm.NotifyIcon1)
@@ -28,6 +28,7 @@ Public Class LizenzHinweis
         FIMANFarben.TitelAnpassung(lblTitel)
         FIMANFarben.ButtonAnpassung(btnAnnehmen)
         FIMANFarben.ButtonAnpassung(btnAblehnen)
+        CheckBox5.Checked = FIMANParameter.GBoo_Lizenz_Anzeige
 
         ' Navigation zum gewünschten Dokument
         brwWebBrowser.Navigate(Helper.QualifyPath(Konstante.BootPfad()) + "Allgemein\Lizenz.html")
