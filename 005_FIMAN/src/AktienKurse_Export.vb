@@ -198,7 +198,7 @@ Public Class AktienKurse_Export
     Private Sub Button7_Click(sender As System.Object, e As System.EventArgs) Handles Button7.Click
         Einstellungen_Pfadauswahl.ShowDialog()
 
-        TextBox1.Text = Einstellungen_Pfadauswahl.Pfadname & IO.Path.GetFileName(MStr_DateiName)
+        If Einstellungen_Pfadauswahl.Pfadname <> "" Then TextBox1.Text = Einstellungen_Pfadauswahl.Pfadname & IO.Path.GetFileName(MStr_DateiName)
         Info_Zeile("INFO", "Pfade festlegen:" & Einstellungen_Pfadauswahl.Pfadname, "", False)
     End Sub
 
