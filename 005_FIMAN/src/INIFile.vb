@@ -269,6 +269,10 @@ Public Class INIFile
                 End Try
             Else
                 Try
+                    ' The registry on Windows matches value names without regard to case, Mono's
+                    ' matches case: a name stored in another case is taken when this one is missing.
+                    Dim LKey_Ort = My.Computer.Registry.CurrentUser.OpenSubKey("Software\" & GMandant.ProgrammName & GMandant.ProgrammNameZusatz & "\" & LStr_Ort)
+                    If LKey_Ort IsNot Nothing AndAlso LKey_Ort.GetValue(LStr_Stelle) Is Nothing Then LStr_Stelle = If(Array.Find(LKey_Ort.GetValueNames(), Function(LStr_Name) String.Compare(LStr_Name, LStr_Stelle, True) = 0), LStr_Stelle)
                     LObj_Dummy = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\" & GMandant.ProgrammName & GMandant.ProgrammNameZusatz & "\" & LStr_Ort, LStr_Stelle, LStr_Vorgabe)
                     Auslesen = LObj_Dummy
                     ' An empty stored string also compares equal to Nothing here and yields the

@@ -719,6 +719,8 @@ Public Class DravenoMANager_Form
             ' Hide keeps the form instance and its fields for whatever reads the clipboard section
             ' next.
             GBoo_keine_Übernahme = True
+            ' The result ends a ShowDialog with its closed events, which enable again the windows it disabled.
+            Me.DialogResult = DialogResult.OK
             Me.Hide()
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "qeiUebernehmen_MenuItemActivated", ex, ex.Message, True, True, False)
