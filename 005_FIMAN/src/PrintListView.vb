@@ -84,7 +84,7 @@ Namespace UserControls
                                    End Sub
         End Sub
 
-        Private Function Spaltenbreiten(g As Graphics, LFont As Font, LSin_Seite As Single) As Single()
+        Private Function Spaltenbreiten(g As Graphics, LFont As Font) As Single()
             Dim LBreiten(MLv.Columns.Count - 1) As Single
             For i As Integer = 0 To MLv.Columns.Count - 1
                 If AutoSizeColumn = SizeColumn.None Then
@@ -97,13 +97,6 @@ Namespace UserControls
                     LBreiten(i) += 6
                 End If
             Next
-            ' Wider than the page: all columns shrink in proportion.
-            Dim LSin_Summe As Single = LBreiten.Sum()
-            If LSin_Summe > LSin_Seite AndAlso LSin_Summe > 0 Then
-                For i As Integer = 0 To LBreiten.Length - 1
-                    LBreiten(i) = LBreiten(i) * LSin_Seite / LSin_Summe
-                Next
-            End If
             Return LBreiten
         End Function
 
@@ -126,11 +119,17 @@ Namespace UserControls
             g.PageUnit = GraphicsUnit.Point
             Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim y As Single = LRand.Top
+            Dim LBreiten As Single() = Spaltenbreiten(g, LFont)
+            ' Wider than the page: the columns and their font shrink alike, so every text stays whole.
+            Dim LSin_Faktor As Single = Math.Min(1.0F, LRand.Width / LBreiten.Sum())
+            If LSin_Faktor < 1 Then
+                LFont = New Font(LFont.FontFamily, LFont.Size * LSin_Faktor, LFont.Style, LFont.Unit)
+                LBreiten = LBreiten.Select(Function(b) b * LSin_Faktor).ToArray()
+            End If
             Dim h As Single = LFont.GetHeight(g) + 4
-            Dim LBreiten As Single() = Spaltenbreiten(g, LFont, LRand.Width)
 
             If Ueberschrift <> "" Then
-                Using LTitel As New Font(LFont.FontFamily, LFont.Size + 4, FontStyle.Bold)
+                Using LTitel As New Font(LFont.FontFamily, MLv.Font.Size + 4, FontStyle.Bold)
                     g.DrawString(Ueberschrift, LTitel, Brushes.Black, LRand.Left, y)
                     y += LTitel.GetHeight(g) + 8
                 End Using

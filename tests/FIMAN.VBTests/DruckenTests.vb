@@ -17,15 +17,16 @@ Public Class DruckenTests
         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Leiste, {New ToolBarButtonClickEventArgs(Leiste.Buttons(0))})
     End Sub
 
-    <Fact>
-    Public Sub Journal_drucken_legt_die_Zeilen_im_PDF_ab()
+    ' Prints the Journal through its Drucken: Einstellen sets the printer settings as a user does, Weiter,
+    ' then the preview's Print button; returns the text of the PDF that the PDF printer lays down.
+    Private Shared Function Journal_als_PDF(Einstellen As Action(Of Einstellungen_Drucker)) As String
         Dim Ordner = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Dim Vorher = If(Directory.Exists(Ordner), Directory.GetFiles(Ordner, "*.pdf"), New String() {})
         Dim Gesehen As New List(Of String)
         AuswertungenTests.Zeigen(AuswertungenTests.F.Journal_Anzeige)
         Meldung.MitDialog(Sub(Fo)
                               Gesehen.Add(Fo.GetType().Name)
-                              If TypeOf Fo Is Einstellungen_Drucker Then DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
+                              If TypeOf Fo Is Einstellungen_Drucker Then Einstellen(DirectCast(Fo, Einstellungen_Drucker)) : DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
                               If TypeOf Fo Is PrintPreviewDialog Then Drucken_klicken(Fo) : Fo.Close()
                           End Sub, Sub() AuswertungenTests.F.Journal_Anzeige.Journal_drucken())
         Assert.Equal({"Einstellungen_Drucker", "PrintPreviewDialog"}, Gesehen.Distinct())
@@ -38,9 +39,29 @@ Public Class DruckenTests
         Next
         Assert.NotNull(Neu)
         Threading.Thread.Sleep(1000)
-        Dim Text = Process.Start(New ProcessStartInfo("pdftotext", """" & Neu & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+        Return Process.Start(New ProcessStartInfo("pdftotext", "-layout """ & Neu & """ -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
+    End Function
+
+    <Fact>
+    Public Sub Journal_drucken_legt_die_Zeilen_im_PDF_ab()
+        Dim Text = Journal_als_PDF(Sub(D)
+                                   End Sub)
         Assert.Contains("Test 2", Text)
         Assert.Contains("4210", Text)
+    End Sub
+
+    ' A row wider than the page shrinks with its font: upright with the widths on screen ("fest") and
+    ' across with the widths of the content, every date, account number and amount stands whole.
+    <Fact>
+    Public Sub Journal_drucken_schneidet_keine_Spalte_ab()
+        For Each Hoch In {True, False}
+            Dim Woerter = Journal_als_PDF(Sub(D)
+                                              If Hoch Then D.rdbOrientierungHoch.PerformClick() : D.rdbNone.PerformClick() Else D.rdbOrientierungQuer.PerformClick() : D.rdbAutosize.PerformClick()
+                                          End Sub).Split({" "c, vbLf(0)}, StringSplitOptions.RemoveEmptyEntries)
+            For Each Wert In {"15.01.2024", "20.02.2024", "10.03.2024", "1000", "8400", "4210", "1200", "1000,00", "300,00", "200,00"}
+                Assert.Contains(Wert, Woerter)
+            Next
+        Next
     End Sub
 
 End Class
