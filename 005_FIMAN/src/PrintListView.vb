@@ -118,18 +118,16 @@ Namespace UserControls
             ' (1/100 inch) are laid out in points (1/72 inch).
             g.PageUnit = GraphicsUnit.Point
             Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
-            Dim y As Single = LRand.Top
             Dim LBreiten As Single() = Spaltenbreiten(g, LFont)
-            ' Wider than the page: the columns and their font shrink alike, so every text stays whole.
+            ' Wider than the page: the page is drawn smaller, columns and text alike, so every text stays whole.
             Dim LSin_Faktor As Single = Math.Min(1.0F, LRand.Width / LBreiten.Sum())
-            If LSin_Faktor < 1 Then
-                LFont = New Font(LFont.FontFamily, LFont.Size * LSin_Faktor, LFont.Style, LFont.Unit)
-                LBreiten = LBreiten.Select(Function(b) b * LSin_Faktor).ToArray()
-            End If
+            g.ScaleTransform(LSin_Faktor, LSin_Faktor)
+            LRand = New RectangleF(LRand.X / LSin_Faktor, LRand.Y / LSin_Faktor, LRand.Width / LSin_Faktor, LRand.Height / LSin_Faktor)
+            Dim y As Single = LRand.Top
             Dim h As Single = LFont.GetHeight(g) + 4
 
             If Ueberschrift <> "" Then
-                Using LTitel As New Font(LFont.FontFamily, MLv.Font.Size + 4, FontStyle.Bold)
+                Using LTitel As New Font(LFont.FontFamily, LFont.Size + 4, FontStyle.Bold)
                     g.DrawString(Ueberschrift, LTitel, Brushes.Black, LRand.Left, y)
                     y += LTitel.GetHeight(g) + 8
                 End Using

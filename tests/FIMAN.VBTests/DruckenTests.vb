@@ -50,16 +50,19 @@ Public Class DruckenTests
         Assert.Contains("4210", Text)
     End Sub
 
-    ' A row wider than the page shrinks with its font: upright with the widths on screen ("fest") and
-    ' across with the widths of the content, every date, account number and amount stands whole.
+    ' A row wider than the page is drawn smaller as a whole: upright and across, with the widths on screen
+    ' ("fest") and with the widths of the content ("nach Inhalt"), every date, account number and amount stands whole.
     <Fact>
     Public Sub Journal_drucken_schneidet_keine_Spalte_ab()
         For Each Hoch In {True, False}
-            Dim Woerter = Journal_als_PDF(Sub(D)
-                                              If Hoch Then D.rdbOrientierungHoch.PerformClick() : D.rdbNone.PerformClick() Else D.rdbOrientierungQuer.PerformClick() : D.rdbAutosize.PerformClick()
-                                          End Sub).Split({" "c, vbLf(0)}, StringSplitOptions.RemoveEmptyEntries)
-            For Each Wert In {"15.01.2024", "20.02.2024", "10.03.2024", "1000", "8400", "4210", "1200", "1000,00", "300,00", "200,00"}
-                Assert.Contains(Wert, Woerter)
+            For Each Inhalt In {False, True}
+                Dim Woerter = Journal_als_PDF(Sub(D)
+                                                  If Hoch Then D.rdbOrientierungHoch.PerformClick() Else D.rdbOrientierungQuer.PerformClick()
+                                                  If Inhalt Then D.rdbAutosize.PerformClick() Else D.rdbNone.PerformClick()
+                                              End Sub).Split({" "c, vbLf(0)}, StringSplitOptions.RemoveEmptyEntries)
+                For Each Wert In {"15.01.2024", "20.02.2024", "10.03.2024", "1000", "8400", "4210", "1200", "1000,00", "300,00", "200,00"}
+                    Assert.Contains(Wert, Woerter)
+                Next
             Next
         Next
     End Sub
