@@ -84,7 +84,7 @@ Namespace UserControls
                                    End Sub
         End Sub
 
-        Private Function Spaltenbreiten(g As Graphics, LFont As Font, LSin_Seite As Single) As Single()
+        Private Function Spaltenbreiten(g As Graphics, LFont As Font) As Single()
             Dim LBreiten(MLv.Columns.Count - 1) As Single
             For i As Integer = 0 To MLv.Columns.Count - 1
                 If AutoSizeColumn = SizeColumn.None Then
@@ -97,13 +97,6 @@ Namespace UserControls
                     LBreiten(i) += 6
                 End If
             Next
-            ' Wider than the page: all columns shrink in proportion.
-            Dim LSin_Summe As Single = LBreiten.Sum()
-            If LSin_Summe > LSin_Seite AndAlso LSin_Summe > 0 Then
-                For i As Integer = 0 To LBreiten.Length - 1
-                    LBreiten(i) = LBreiten(i) * LSin_Seite / LSin_Summe
-                Next
-            End If
             Return LBreiten
         End Function
 
@@ -125,9 +118,13 @@ Namespace UserControls
             ' (1/100 inch) are laid out in points (1/72 inch).
             g.PageUnit = GraphicsUnit.Point
             Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
+            Dim LBreiten As Single() = Spaltenbreiten(g, LFont)
+            ' Wider than the page: the page is drawn smaller, columns and text alike, so every text stays whole.
+            Dim LSin_Faktor As Single = Math.Min(1.0F, LRand.Width / LBreiten.Sum())
+            g.ScaleTransform(LSin_Faktor, LSin_Faktor)
+            LRand = New RectangleF(LRand.X / LSin_Faktor, LRand.Y / LSin_Faktor, LRand.Width / LSin_Faktor, LRand.Height / LSin_Faktor)
             Dim y As Single = LRand.Top
             Dim h As Single = LFont.GetHeight(g) + 4
-            Dim LBreiten As Single() = Spaltenbreiten(g, LFont, LRand.Width)
 
             If Ueberschrift <> "" Then
                 Using LTitel As New Font(LFont.FontFamily, LFont.Size + 4, FontStyle.Bold)
