@@ -63,7 +63,10 @@ namespace BankingApplicationComponents
     }
 
     [ComVisible(false)]
-    public interface DBACMonitorEvents_Event { }
+    public interface DBACMonitorEvents_Event
+    {
+        event DBACMonitorEvents_OnTraceEventHandler OnTrace;
+    }
 
     [ComVisible(false)]
     public interface DBACBankingEvents_Event { }
@@ -74,6 +77,15 @@ namespace BankingApplicationComponents
         {
             add { add_OnStateChange(value); }
             remove { remove_OnStateChange(value); }
+        }
+    }
+
+    sealed partial class DBACMonitorEvents_EventProvider
+    {
+        event DBACMonitorEvents_OnTraceEventHandler DBACMonitorEvents_Event.OnTrace
+        {
+            add { add_OnTrace(value); }
+            remove { remove_OnTrace(value); }
         }
     }
 
@@ -277,7 +289,7 @@ namespace BankingApplicationComponents
     public interface BACDialog : IBACDialog1, DBACDialogEvents_Event { }
     public interface BACMessage : IBACMessage2 { }
     public interface BACMessageBuffer : IBACMessageBuffer4 { }
-    public interface BACMonitor : IBACMonitor3 { }
+    public interface BACMonitor : IBACMonitor3, DBACMonitorEvents_Event { }
     public interface BACSyntax : IBACSyntax2 { }
     public interface BACSyntaxSegment : IBACSyntaxSegment { }
     public interface BACSyntaxElement : IBACSyntaxElement { }

@@ -103,9 +103,24 @@ namespace BankingApplicationComponents
         }
     }
 
+    /// <summary>The component's trace: Trace hands its text to OnTrace. Each dialog of the run
+    /// traces what it takes and its answer on every monitor made (see BACDialogStandIn).</summary>
     public class BACMonitorClass : BACMonitor
     {
-        public void Trace(int lSeverity, string sText) { }
+        private static readonly List<BACMonitorClass> Monitors = new List<BACMonitorClass>();
+
+        public BACMonitorClass() { lock (Monitors) Monitors.Add(this); }
+
+        public event DBACMonitorEvents_OnTraceEventHandler OnTrace;
+
+        internal static void TraceAll(string sText)
+        {
+            BACMonitorClass[] monitors;
+            lock (Monitors) monitors = Monitors.ToArray();
+            foreach (BACMonitorClass monitor in monitors) monitor.Trace(0, sText);
+        }
+
+        public void Trace(int lSeverity, string sText) { OnTrace?.Invoke(sText); }
         public void TraceMessage(BACMessageBuffer piMsgBuf) { }
         public void TracePerformance(int lEntry, int lBeforeSend, int lAfterReceive, int lExit) { }
         public void MessageBufferHook(int lWhen, BACMessageBuffer piMsgBuf) { }

@@ -2,7 +2,8 @@
 // message, transaction, segment, SEPA and data objects, written from the calls of HBCINet.BAC and
 // the transfer screens. No bank is called. A dialog that was begun for a contact with bank code
 // and user ID takes each segment with a plain acceptance (0010); a segment sent outside such a
-// dialog gets what an unreachable bank gives: no answer at all.
+// dialog gets what an unreachable bank gives: no answer at all. What a dialog takes and its answer
+// go to the monitors' trace (BACMonitorClass).
 using System;
 using System.Collections.Generic;
 using System.Runtime.CompilerServices;
@@ -50,41 +51,48 @@ namespace BankingApplicationComponents
             if (string.IsNullOrEmpty(Customer?.BankCode) || string.IsNullOrEmpty(Customer.UserID))
             {
                 State = BACDialogStates.bacDialogAborted;
-                return Unanswered(null);
+                return Unanswered("Dialoginitialisierung", null);
             }
             State = BACDialogStates.bacDialogReady;
-            return Answered(null, 10, "Nachricht entgegengenommen.");
+            return Answered("Dialoginitialisierung " + Customer.BankCode + " / " + Customer.UserID, null, 10, "Nachricht entgegengenommen.");
         }
 
         public IBACMessage EndDialog(IBACMessage paEndDialogMessage = null)
         {
             bool ready = m_State == BACDialogStates.bacDialogReady;
             State = BACDialogStates.bacDialogIdle;
-            return ready ? Answered(null, 100, "Dialog beendet.") : Unanswered(null);
+            return ready ? Answered("Dialogende", null, 100, "Dialog beendet.") : Unanswered("Dialogende", null);
         }
 
         public IBACMessage ExecuteSegment(IBACSegment piSegment) =>
-            m_State == BACDialogStates.bacDialogReady ? Answered(piSegment, 10, "Auftrag entgegengenommen.") : Unanswered(piSegment);
+            m_State == BACDialogStates.bacDialogReady ? Answered(Received(piSegment), piSegment, 10, "Auftrag entgegengenommen.") : Unanswered(Received(piSegment), piSegment);
 
         public void ExecuteMessage(IBACMessage paMessage) { }
-        public IBACMessage ExecuteSpecial(BACSpecialTransactionTypes nTransactionType, IBACMessage piMessage = null) => Unanswered(null);
-        public IBACMessage ChangeSecurityMedia(IBACSecurity piSecurity, BACSpecialTransactionTypes nTransactionType, IBACMessage piMessage = null) => Unanswered(null);
+        public IBACMessage ExecuteSpecial(BACSpecialTransactionTypes nTransactionType, IBACMessage piMessage = null) => Unanswered("Sonderauftrag", null);
+        public IBACMessage ChangeSecurityMedia(IBACSecurity piSecurity, BACSpecialTransactionTypes nTransactionType, IBACMessage piMessage = null) => Unanswered("Sonderauftrag", null);
         public void Abort() { State = BACDialogStates.bacDialogAborted; }
 
-        private BACMessageClass Answered(IBACSegment order, int code, string text)
+        private static string Received(IBACSegment order) => (order as IBACSegment2)?.GetXML() ?? order?.Type;
+
+        private static void Trace(string received, string answer) =>
+            BACMonitorClass.TraceAll("Gesendet: " + received + "\r\nAntwort: " + answer + "\r\n");
+
+        private BACMessageClass Answered(string received, IBACSegment order, int code, string text)
         {
             HBCIResultCode = code;
             HBCIResult = text;
+            Trace(received, text + " (" + code.ToString("0000") + ")");
             BACMessageClass message = new BACMessageClass { Acknowledgement = BACSegmentClass.Return("HIRMG", 0, code, text) };
             if (order != null) message.Transactions.Add(new BACTransactionStandIn(order, BACSegmentClass.Return("HIRMS", NextMessageSeqNo, code, text)));
             NextMessageSeqNo++;
             return message;
         }
 
-        private BACMessageClass Unanswered(IBACSegment order)
+        private BACMessageClass Unanswered(string received, IBACSegment order)
         {
             HBCIResultCode = (int)BACGlobals.bacErrorTransportFailure;
             HBCIResult = "Das Kreditinstitut ist nicht erreichbar.";
+            Trace(received, HBCIResult);
             BACMessageClass message = new BACMessageClass();
             if (order != null) message.Transactions.Add(new BACTransactionStandIn(order, null));
             return message;

@@ -277,6 +277,26 @@ Public Class BankingJobTests
     ' the order to the banking stand-in and its answer stands in the view's protocol.
     <Fact>
     Public Sub Ueberweisung_in_der_Ansicht_ausfuehren()
+        In_der_Ansicht_ausfuehren()
+    End Sub
+
+    ' HBCI-Monitor: opened as the banking tab's button opens it (behind the banking licence), its
+    ' box shows the stand-in's answer to the transfer run from the view.
+    <Fact>
+    Public Sub HBCI_Monitor_zeigt_den_Dialog()
+        Lizenz_Modul.GBoo_Lizenz_Banking = True
+        Try
+            ModulAufrufe.Aufrufen_HBCI_Monitor()
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Banking = False
+        End Try
+        In_der_Ansicht_ausfuehren()
+        Dim Trace = CType(FIMAN.My.MyProject.Forms.HBCI_Monitor.Controls("txtTrace"), TextBox)
+        Assert.Contains("Antwort: Auftrag entgegengenommen. (0010)", Trace.Text)
+        Assert.True(Trace.Multiline)
+    End Sub
+
+    Private Sub In_der_Ansicht_ausfuehren()
         Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
         F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
         F.WindowState = FormWindowState.Maximized

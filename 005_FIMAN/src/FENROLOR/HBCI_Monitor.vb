@@ -24,7 +24,10 @@ Partial Public Class HBCI_Monitor
 
     End Sub
 
-    Private Sub Monitor_OnTrace(sText As String)
+    ' The component's monitor, joined while the window is open: each traced text is appended.
+    Private WithEvents Monitor As BankingApplicationComponents.BACMonitor
+
+    Private Sub Monitor_OnTrace(sText As String) Handles Monitor.OnTrace
         ' Text accumulates with no limit for as long as the window stays open.
         txtTrace.Text += sText
         txtTrace.Select(txtTrace.Text.Length - 1, txtTrace.Text.Length - 1)
@@ -38,15 +41,17 @@ Partial Public Class HBCI_Monitor
     End Sub
 
     ''' <summary>
-    ''' Puts the window where it was closed last (key HBCI_Monitor) and joins frmMonitor_Closed,
-    ''' so the banking form drops its reference when the window closes.
+    ''' Puts the window where it was closed last (key HBCI_Monitor), joins the component's monitor
+    ''' and frmMonitor_Closed, so the banking form drops its reference when the window closes.
     ''' </summary>
     Private Sub frmMonitor_Load(sender As Object, e As EventArgs)
         Fenster_Koordinaten_laden("HBCI_Monitor", Me, Me.Width, Me.Height)
+        Monitor = HBCINet.BAC.Monitor
         AddHandler Me.FormClosed, AddressOf frmMonitor_Closed
     End Sub
 
     Private Sub frmMonitor_Closed(sender As Object, e As EventArgs)
+        Monitor = Nothing
         Überweisungen_Formular.MonitorWindowClosed()
     End Sub
 
