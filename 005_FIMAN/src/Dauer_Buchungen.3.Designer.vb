@@ -26,6 +26,9 @@ Partial Public Class Dauer_Buchungen
     Friend WithEvents Label42 As System.Windows.Forms.Label
     Friend WithEvents Label41 As System.Windows.Forms.Label
     Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents LblSollAusgleichUeberweisung As System.Windows.Forms.Label
+    Friend WithEvents LblHabenAusgleichUeberweisung As System.Windows.Forms.Label
+    Friend WithEvents LblHabenErstellungUeberweisung As System.Windows.Forms.Label
     Friend WithEvents Label39 As System.Windows.Forms.Label
     Friend WithEvents LbUeberweisungen As System.Windows.Forms.ListBox
     Friend WithEvents DTPTerminUeberweisung As System.Windows.Forms.DateTimePicker

@@ -237,6 +237,9 @@ Partial Class Dauer_Buchungen
         Me.Label42 = New System.Windows.Forms.Label
         Me.Label41 = New System.Windows.Forms.Label
         Me.Label40 = New System.Windows.Forms.Label
+        Me.LblSollAusgleichUeberweisung = New System.Windows.Forms.Label
+        Me.LblHabenAusgleichUeberweisung = New System.Windows.Forms.Label
+        Me.LblHabenErstellungUeberweisung = New System.Windows.Forms.Label
         Me.panBIC = New System.Windows.Forms.Panel
         Me.btnBankBIC = New System.Windows.Forms.Button
         Me.Label61 = New System.Windows.Forms.Label
@@ -1700,6 +1703,9 @@ Partial Class Dauer_Buchungen
         Me.Panel1.Controls.Add(Me.Label42)
         Me.Panel1.Controls.Add(Me.Label41)
         Me.Panel1.Controls.Add(Me.Label40)
+        Me.Panel1.Controls.Add(Me.LblSollAusgleichUeberweisung)
+        Me.Panel1.Controls.Add(Me.LblHabenAusgleichUeberweisung)
+        Me.Panel1.Controls.Add(Me.LblHabenErstellungUeberweisung)
         Me.Panel1.Controls.Add(Me.panBIC)
         Me.Panel1.Controls.Add(Me.panBLZ)
         Me.Panel1.Name = "Panel1"
@@ -1744,7 +1750,7 @@ Partial Class Dauer_Buchungen
         '
         resources.ApplyResources(Me.LblPfadUeberweisung, "LblPfadUeberweisung")
         Me.LblPfadUeberweisung.BackColor = System.Drawing.Color.Transparent
-        Me.LblPfadUeberweisung.ForeColor = System.Drawing.Color.White
+        Me.LblPfadUeberweisung.ForeColor = System.Drawing.Color.Black
         Me.LblPfadUeberweisung.Name = "LblPfadUeberweisung"
         Me.HelpProvider1.SetShowHelp(Me.LblPfadUeberweisung, CType(resources.GetObject("LblPfadUeberweisung.ShowHelp"), Boolean))
         '
@@ -2317,6 +2323,24 @@ Partial Class Dauer_Buchungen
         Me.Label40.ForeColor = System.Drawing.Color.Black
         Me.Label40.Name = "Label40"
         Me.HelpProvider1.SetShowHelp(Me.Label40, CType(resources.GetObject("Label40.ShowHelp"), Boolean))
+        '
+        'LblSollAusgleichUeberweisung
+        '
+        resources.ApplyResources(Me.LblSollAusgleichUeberweisung, "LblSollAusgleichUeberweisung")
+        Me.LblSollAusgleichUeberweisung.ForeColor = System.Drawing.Color.Black
+        Me.LblSollAusgleichUeberweisung.Name = "LblSollAusgleichUeberweisung"
+        '
+        'LblHabenAusgleichUeberweisung
+        '
+        resources.ApplyResources(Me.LblHabenAusgleichUeberweisung, "LblHabenAusgleichUeberweisung")
+        Me.LblHabenAusgleichUeberweisung.ForeColor = System.Drawing.Color.Black
+        Me.LblHabenAusgleichUeberweisung.Name = "LblHabenAusgleichUeberweisung"
+        '
+        'LblHabenErstellungUeberweisung
+        '
+        resources.ApplyResources(Me.LblHabenErstellungUeberweisung, "LblHabenErstellungUeberweisung")
+        Me.LblHabenErstellungUeberweisung.ForeColor = System.Drawing.Color.Black
+        Me.LblHabenErstellungUeberweisung.Name = "LblHabenErstellungUeberweisung"
         '
         'panBIC
         '

@@ -177,22 +177,26 @@ Partial Class Überweisungen_Formular
         Me.LvProtokoll.Location = New Point(10, 112) : Me.LvProtokoll.Size = New Size(960, 300)
         Me.Label47.Location = New Point(10, 418) : Me.Label47.Size = New Size(100, 20)
         Me.Label43.Location = New Point(116, 418) : Me.Label43.Size = New Size(100, 20)
-        Me.PanServiceDienste.Controls.AddRange(New Control() {Me.lblTitelServiceDienste, Me.GroupBox2, Me.Picture4, Me.GroupBox1, Me.btnHBCIVersion, Me.btnDiensteAktualisieren, Me.sevMonitor, Me.dtVon, Me.dtBis, Me.chkZeitraum, Me.chkAlleKonten, Me.cmdHKKAZ, Me.cmdHKSAL, Me.TxtKontoauszugNeueUmsaetze, Me.txtOut})
+        Me.PanServiceDienste.Controls.AddRange(New Control() {Me.lblTitelServiceDienste, Me.GroupBox2, Me.Picture4, Me.GroupBox1, Me.btnHBCIVersion, Me.btnDiensteAktualisieren, Me.sevMonitor, Me.dtVon, Me.dtBis, Me.chkZeitraum, Me.chkAlleKonten, Me.cmdHKKAZ, Me.cmdHKSAL, Me.TxtKontoauszugNeueUmsaetze, Me.txtOut, Me.lblZeitraumVon, Me.lblZeitraumBis, Me.lblNeueUmsaetze, Me.lblKontoauszugDienste})
         Me.lblTitelServiceDienste.Location = New Point(10, 2) : Me.lblTitelServiceDienste.Size = New Size(960, 34) : Me.lblTitelServiceDienste.Text = "Service Dienste"
-        Me.GroupBox2.Location = New Point(10, 38) : Me.GroupBox2.Size = New Size(178, 180)
-        Me.Picture4.Location = New Point(194, 38) : Me.Picture4.Size = New Size(178, 128)
-        Me.GroupBox1.Location = New Point(378, 38) : Me.GroupBox1.Size = New Size(218, 180)
-        Me.btnHBCIVersion.Location = New Point(10, 224) : Me.btnHBCIVersion.Size = New Size(120, 26) : Me.btnHBCIVersion.Text = "HBCI Version"
-        Me.btnDiensteAktualisieren.Location = New Point(136, 224) : Me.btnDiensteAktualisieren.Size = New Size(120, 26) : Me.btnDiensteAktualisieren.Text = "Dienste Aktualisieren"
-        Me.sevMonitor.Location = New Point(262, 224) : Me.sevMonitor.Size = New Size(200, 20) : Me.sevMonitor.Text = "Monitor"
-        Me.dtVon.Location = New Point(10, 256) : Me.dtVon.Size = New Size(200, 20)
-        Me.dtBis.Location = New Point(216, 256) : Me.dtBis.Size = New Size(200, 20)
-        Me.chkZeitraum.Location = New Point(422, 256) : Me.chkZeitraum.Size = New Size(200, 20) : Me.chkZeitraum.Text = "Zeitraum"
-        Me.chkAlleKonten.Location = New Point(628, 256) : Me.chkAlleKonten.Size = New Size(200, 20) : Me.chkAlleKonten.Text = "Alle Konten"
-        Me.cmdHKKAZ.Location = New Point(10, 282) : Me.cmdHKKAZ.Size = New Size(120, 26) : Me.cmdHKKAZ.Text = "HKKAZ"
-        Me.cmdHKSAL.Location = New Point(136, 282) : Me.cmdHKSAL.Size = New Size(120, 26) : Me.cmdHKSAL.Text = "HKSAL"
-        Me.TxtKontoauszugNeueUmsaetze.Location = New Point(10, 314) : Me.TxtKontoauszugNeueUmsaetze.Size = New Size(960, 20)
-        Me.txtOut.Location = New Point(10, 340) : Me.txtOut.Size = New Size(960, 20)
+        Me.GroupBox2.Location = New Point(10, 38) : Me.GroupBox2.Size = New Size(178, 180) : Me.GroupBox2.Text = "HBCI-Version"
+        Me.Picture4.Location = New Point(194, 38) : Me.Picture4.Size = New Size(178, 128) : Me.Picture4.Text = "Dialogsprache"
+        Me.GroupBox1.Location = New Point(378, 38) : Me.GroupBox1.Size = New Size(268, 180) : Me.GroupBox1.Text = "Geschäftsvorfälle"
+        Me.btnHBCIVersion.Location = New Point(10, 224) : Me.btnHBCIVersion.Size = New Size(170, 26) : Me.btnHBCIVersion.Text = "HBCI-Version wechseln"
+        Me.btnDiensteAktualisieren.Location = New Point(186, 224) : Me.btnDiensteAktualisieren.Size = New Size(150, 26) : Me.btnDiensteAktualisieren.Text = "Dienste Aktualisieren"
+        Me.sevMonitor.Location = New Point(342, 224) : Me.sevMonitor.Size = New Size(200, 20) : Me.sevMonitor.Text = "HBCI-Monitor anzeigen"
+        Me.lblZeitraumVon.Location = New Point(10, 259) : Me.lblZeitraumVon.Size = New Size(110, 16) : Me.lblZeitraumVon.Text = "Zeitraum von:"
+        Me.dtVon.Location = New Point(125, 256) : Me.dtVon.Size = New Size(150, 20)
+        Me.lblZeitraumBis.Location = New Point(285, 259) : Me.lblZeitraumBis.Size = New Size(30, 16) : Me.lblZeitraumBis.Text = "bis:"
+        Me.dtBis.Location = New Point(320, 256) : Me.dtBis.Size = New Size(150, 20)
+        Me.chkZeitraum.Location = New Point(480, 256) : Me.chkZeitraum.Size = New Size(200, 20) : Me.chkZeitraum.Text = "Zeitraum verwenden"
+        Me.chkAlleKonten.Location = New Point(686, 256) : Me.chkAlleKonten.Size = New Size(200, 20) : Me.chkAlleKonten.Text = "Alle Konten"
+        Me.cmdHKKAZ.Location = New Point(10, 282) : Me.cmdHKKAZ.Size = New Size(160, 26) : Me.cmdHKKAZ.Text = "Kontoauszug abrufen"
+        Me.cmdHKSAL.Location = New Point(176, 282) : Me.cmdHKSAL.Size = New Size(160, 26) : Me.cmdHKSAL.Text = "Kontostand abrufen"
+        Me.lblNeueUmsaetze.Location = New Point(10, 317) : Me.lblNeueUmsaetze.Size = New Size(110, 16) : Me.lblNeueUmsaetze.Text = "Neue Umsätze:"
+        Me.TxtKontoauszugNeueUmsaetze.Location = New Point(125, 314) : Me.TxtKontoauszugNeueUmsaetze.Size = New Size(845, 20)
+        Me.lblKontoauszugDienste.Location = New Point(10, 343) : Me.lblKontoauszugDienste.Size = New Size(110, 16) : Me.lblKontoauszugDienste.Text = "Kontoauszug:"
+        Me.txtOut.Location = New Point(125, 340) : Me.txtOut.Size = New Size(845, 20)
         Me.PanDatenbank.Controls.AddRange(New Control() {Me.lblTitelDatenbank, Me.Label48})
         Me.lblTitelDatenbank.Location = New Point(10, 2) : Me.lblTitelDatenbank.Size = New Size(960, 34) : Me.lblTitelDatenbank.Text = "Datenbank"
         Me.Label48.Location = New Point(10, 38) : Me.Label48.Size = New Size(100, 20)
@@ -281,24 +285,24 @@ Partial Class Überweisungen_Formular
         Me.CboSteuerrelevanzKategorie.Location = New Point(80, 32) : Me.CboSteuerrelevanzKategorie.Size = New Size(200, 21)
         Me.Label17.Location = New Point(6, 35) : Me.Label17.Size = New Size(70, 16) : Me.Label17.Text = "Kategorie:"
         Me.GroupBox2.Controls.AddRange(New Control() {Me.HBCI_Version5, Me.HBCI_Version4, Me.HBCI_Version0, Me.HBCI_Version1, Me.HBCI_Version3, Me.HBCI_Version2})
-        Me.HBCI_Version5.Location = New Point(8, 20) : Me.HBCI_Version5.Size = New Size(160, 20) : Me.HBCI_Version5.Text = "HBCI Version 5"
-        Me.HBCI_Version4.Location = New Point(8, 46) : Me.HBCI_Version4.Size = New Size(160, 20) : Me.HBCI_Version4.Text = "HBCI Version 4"
-        Me.HBCI_Version0.Location = New Point(8, 72) : Me.HBCI_Version0.Size = New Size(160, 20) : Me.HBCI_Version0.Text = "HBCI Version 0"
-        Me.HBCI_Version1.Location = New Point(8, 98) : Me.HBCI_Version1.Size = New Size(160, 20) : Me.HBCI_Version1.Text = "HBCI Version 1"
-        Me.HBCI_Version3.Location = New Point(8, 124) : Me.HBCI_Version3.Size = New Size(160, 20) : Me.HBCI_Version3.Text = "HBCI Version 3"
-        Me.HBCI_Version2.Location = New Point(8, 150) : Me.HBCI_Version2.Size = New Size(160, 20) : Me.HBCI_Version2.Text = "HBCI Version 2"
+        Me.HBCI_Version5.Location = New Point(8, 150) : Me.HBCI_Version5.Size = New Size(160, 20) : Me.HBCI_Version5.Text = "FinTS 3.0"
+        Me.HBCI_Version4.Location = New Point(8, 124) : Me.HBCI_Version4.Size = New Size(160, 20) : Me.HBCI_Version4.Text = "HBCI 2.2"
+        Me.HBCI_Version0.Location = New Point(8, 20) : Me.HBCI_Version0.Size = New Size(160, 20) : Me.HBCI_Version0.Text = "Standard"
+        Me.HBCI_Version1.Location = New Point(8, 46) : Me.HBCI_Version1.Size = New Size(160, 20) : Me.HBCI_Version1.Text = "HBCI 2.0"
+        Me.HBCI_Version3.Location = New Point(8, 98) : Me.HBCI_Version3.Size = New Size(160, 20) : Me.HBCI_Version3.Text = "HBCI 2.1"
+        Me.HBCI_Version2.Location = New Point(8, 72) : Me.HBCI_Version2.Size = New Size(160, 20) : Me.HBCI_Version2.Text = "HBCI 2.0.1"
         Me.Picture4.Controls.AddRange(New Control() {Me.HBCI_Sprache0, Me.HBCI_Sprache1, Me.HBCI_Sprache3, Me.HBCI_Sprache2})
-        Me.HBCI_Sprache0.Location = New Point(8, 20) : Me.HBCI_Sprache0.Size = New Size(160, 20) : Me.HBCI_Sprache0.Text = "HBCI Sprache 0"
-        Me.HBCI_Sprache1.Location = New Point(8, 46) : Me.HBCI_Sprache1.Size = New Size(160, 20) : Me.HBCI_Sprache1.Text = "HBCI Sprache 1"
-        Me.HBCI_Sprache3.Location = New Point(8, 72) : Me.HBCI_Sprache3.Size = New Size(160, 20) : Me.HBCI_Sprache3.Text = "HBCI Sprache 3"
-        Me.HBCI_Sprache2.Location = New Point(8, 98) : Me.HBCI_Sprache2.Size = New Size(160, 20) : Me.HBCI_Sprache2.Text = "HBCI Sprache 2"
+        Me.HBCI_Sprache0.Location = New Point(8, 20) : Me.HBCI_Sprache0.Size = New Size(160, 20) : Me.HBCI_Sprache0.Text = "Standard"
+        Me.HBCI_Sprache1.Location = New Point(8, 46) : Me.HBCI_Sprache1.Size = New Size(160, 20) : Me.HBCI_Sprache1.Text = "Deutsch"
+        Me.HBCI_Sprache3.Location = New Point(8, 98) : Me.HBCI_Sprache3.Size = New Size(160, 20) : Me.HBCI_Sprache3.Text = "Französisch"
+        Me.HBCI_Sprache2.Location = New Point(8, 72) : Me.HBCI_Sprache2.Size = New Size(160, 20) : Me.HBCI_Sprache2.Text = "Englisch"
         Me.GroupBox1.Controls.AddRange(New Control() {Me.ChkHBCI_HKKAZ, Me.ChkHBCI_HKWPD, Me.ChkHBCI_HKCCM, Me.ChkHBCI_HKSAL, Me.ChkHBCI_HKCAN, Me.ChkHBCI_HKKAN})
-        Me.ChkHBCI_HKKAZ.Location = New Point(8, 20) : Me.ChkHBCI_HKKAZ.Size = New Size(200, 20) : Me.ChkHBCI_HKKAZ.Text = "HBCI HKKAZ"
-        Me.ChkHBCI_HKWPD.Location = New Point(8, 46) : Me.ChkHBCI_HKWPD.Size = New Size(200, 20) : Me.ChkHBCI_HKWPD.Text = "HBCI HKWPD"
-        Me.ChkHBCI_HKCCM.Location = New Point(8, 72) : Me.ChkHBCI_HKCCM.Size = New Size(200, 20) : Me.ChkHBCI_HKCCM.Text = "HBCI HKCCM"
-        Me.ChkHBCI_HKSAL.Location = New Point(8, 98) : Me.ChkHBCI_HKSAL.Size = New Size(200, 20) : Me.ChkHBCI_HKSAL.Text = "HBCI HKSAL"
-        Me.ChkHBCI_HKCAN.Location = New Point(8, 124) : Me.ChkHBCI_HKCAN.Size = New Size(200, 20) : Me.ChkHBCI_HKCAN.Text = "HBCI HKCAN"
-        Me.ChkHBCI_HKKAN.Location = New Point(8, 150) : Me.ChkHBCI_HKKAN.Size = New Size(200, 20) : Me.ChkHBCI_HKKAN.Text = "HBCI HKKAN"
+        Me.ChkHBCI_HKKAZ.Location = New Point(8, 20) : Me.ChkHBCI_HKKAZ.Size = New Size(250, 20) : Me.ChkHBCI_HKKAZ.Text = "Kontoauszug (HKKAZ)"
+        Me.ChkHBCI_HKWPD.Location = New Point(8, 46) : Me.ChkHBCI_HKWPD.Size = New Size(250, 20) : Me.ChkHBCI_HKWPD.Text = "Depotauszug (HKWPD)"
+        Me.ChkHBCI_HKCCM.Location = New Point(8, 72) : Me.ChkHBCI_HKCCM.Size = New Size(250, 20) : Me.ChkHBCI_HKCCM.Text = "SEPA-Sammelüberweisung (HKCCM)"
+        Me.ChkHBCI_HKSAL.Location = New Point(8, 98) : Me.ChkHBCI_HKSAL.Size = New Size(250, 20) : Me.ChkHBCI_HKSAL.Text = "Kontostand (HKSAL)"
+        Me.ChkHBCI_HKCAN.Location = New Point(8, 124) : Me.ChkHBCI_HKCAN.Size = New Size(250, 20) : Me.ChkHBCI_HKCAN.Text = "Neue Umsätze (HKCAN)"
+        Me.ChkHBCI_HKKAN.Location = New Point(8, 150) : Me.ChkHBCI_HKKAN.Size = New Size(250, 20) : Me.ChkHBCI_HKKAN.Text = "Neue Kontoumsätze (HKKAN)"
         Me.PanDTA.Controls.AddRange(New Control() {Me.lblTitelDTA2})
         Me.lblTitelDTA2.Location = New Point(10, 8) : Me.lblTitelDTA2.Size = New Size(460, 24) : Me.lblTitelDTA2.Text = "DTA2"
         Me.PanDrucken.Controls.AddRange(New Control() {Me.lblTitelDrucken})

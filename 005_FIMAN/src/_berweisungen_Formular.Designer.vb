@@ -13,6 +13,10 @@ Partial Class Überweisungen_Formular
 
     Friend WithEvents chkZeitraum As System.Windows.Forms.CheckBox
     Friend WithEvents chkAlleKonten As System.Windows.Forms.CheckBox
+    Friend WithEvents lblZeitraumVon As System.Windows.Forms.Label
+    Friend WithEvents lblZeitraumBis As System.Windows.Forms.Label
+    Friend WithEvents lblNeueUmsaetze As System.Windows.Forms.Label
+    Friend WithEvents lblKontoauszugDienste As System.Windows.Forms.Label
     Private WithEvents timerState As System.Windows.Forms.Timer
     Friend WithEvents FensterAusgabe2 As System.Windows.Forms.Panel
     Friend WithEvents Label14 As System.Windows.Forms.Label
