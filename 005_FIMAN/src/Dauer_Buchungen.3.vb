@@ -472,6 +472,7 @@ Partial Public Class Dauer_Buchungen
         DTPTerminUeberweisung.Value = Now
         DTPTerminUeberweisungEnde.Value = GDat_Standard_DauerbuchungsEnde
         Option73.Checked = True ' monatlich
+        MInt_ZeitRhytmus = 3
 
         CbKostenartUeberweisung.SelectedIndex = 0
         Kostenarten_auflisten(CbKostenartUeberweisung, CbAusgabeArtUeberweisung, CbObjektUeberweisung)

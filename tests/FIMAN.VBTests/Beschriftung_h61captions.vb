@@ -48,4 +48,29 @@ Partial Public Class BankingmaskenBeschriftetTests
         End Try
         Assert.True(Maengel.Count = 0, String.Join(vbLf, Maengel))
     End Sub
+
+    ' A standing transfer made from the captions after another keeps the rhythm the page shows for it
+    ' (Hinzufügen leaves monatlich chosen for the next one).
+    <Fact>
+    Public Sub Dauerueberweisung_speichert_den_gezeigten_Rhythmus()
+        Dim D = FIMAN.My.MyProject.Forms.Dauer_Buchungen
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            FIBU_Modul.Dauerbuchungen_aufrufen()
+            Programmfenster.Klick(D, "BtnDauerUeberweisungen_Click_1")
+            Dim Eingeben = Sub(Name As String)
+                               D.chkAusfuehrenAuslandsueberweisungDB.Checked = True
+                               D.txtEmpfaengerName.Text = Name : D.txtEmpfaengerIBANDB.Text = "DE02120300000000202051" : D.txtEmpfaengerBICDB.Text = "BYLADEM1001" : D.txtBetrag.Text = "500"
+                           End Sub
+            Eingeben("Vermieter") : D.Option72.PerformClick() : Programmfenster.Klick(D, "BtnHinzufuegen_Click")
+            Assert.True(D.Option73.Checked)
+            Eingeben("Verein") : Programmfenster.Klick(D, "BtnHinzufuegen_Click")
+            Dim Liste = FIMANUeberweisung.DauerListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, FENROLOR.Konstanten.UeberweisungSortierung_Standard())
+            Assert.Equal(2, Liste.Single(Function(U) U.EMPFAENGER_NAME.Trim = "Vermieter").ZEIT_RHYMTMUS)
+            Assert.Equal(3, Liste.Single(Function(U) U.EMPFAENGER_NAME.Trim = "Verein").ZEIT_RHYMTMUS)
+        Finally
+            Lizenz_Modul.Lizenz_Laden()
+            Programmfenster.Schliessen()
+        End Try
+    End Sub
 End Class
