@@ -186,11 +186,11 @@ Partial Class Überweisungen_Formular
         Me.btnDiensteAktualisieren.Location = New Point(186, 224) : Me.btnDiensteAktualisieren.Size = New Size(150, 26) : Me.btnDiensteAktualisieren.Text = "Dienste Aktualisieren"
         Me.sevMonitor.Location = New Point(342, 224) : Me.sevMonitor.Size = New Size(200, 20) : Me.sevMonitor.Text = "HBCI-Monitor anzeigen"
         Me.lblZeitraumVon.Location = New Point(10, 259) : Me.lblZeitraumVon.Size = New Size(110, 16) : Me.lblZeitraumVon.Text = "Zeitraum von:"
-        Me.dtVon.Location = New Point(125, 256) : Me.dtVon.Size = New Size(150, 20)
-        Me.lblZeitraumBis.Location = New Point(285, 259) : Me.lblZeitraumBis.Size = New Size(30, 16) : Me.lblZeitraumBis.Text = "bis:"
-        Me.dtBis.Location = New Point(320, 256) : Me.dtBis.Size = New Size(150, 20)
-        Me.chkZeitraum.Location = New Point(480, 256) : Me.chkZeitraum.Size = New Size(200, 20) : Me.chkZeitraum.Text = "Zeitraum verwenden"
-        Me.chkAlleKonten.Location = New Point(686, 256) : Me.chkAlleKonten.Size = New Size(200, 20) : Me.chkAlleKonten.Text = "Alle Konten"
+        Me.dtVon.Location = New Point(125, 256) : Me.dtVon.Size = New Size(220, 20)
+        Me.lblZeitraumBis.Location = New Point(355, 259) : Me.lblZeitraumBis.Size = New Size(30, 16) : Me.lblZeitraumBis.Text = "bis:"
+        Me.dtBis.Location = New Point(390, 256) : Me.dtBis.Size = New Size(220, 20)
+        Me.chkZeitraum.Location = New Point(620, 256) : Me.chkZeitraum.Size = New Size(180, 20) : Me.chkZeitraum.Text = "Zeitraum verwenden"
+        Me.chkAlleKonten.Location = New Point(810, 256) : Me.chkAlleKonten.Size = New Size(150, 20) : Me.chkAlleKonten.Text = "Alle Konten"
         Me.cmdHKKAZ.Location = New Point(10, 282) : Me.cmdHKKAZ.Size = New Size(160, 26) : Me.cmdHKKAZ.Text = "Kontoauszug abrufen"
         Me.cmdHKSAL.Location = New Point(176, 282) : Me.cmdHKSAL.Size = New Size(160, 26) : Me.cmdHKSAL.Text = "Kontostand abrufen"
         Me.lblNeueUmsaetze.Location = New Point(10, 317) : Me.lblNeueUmsaetze.Size = New Size(110, 16) : Me.lblNeueUmsaetze.Text = "Neue Umsätze:"
