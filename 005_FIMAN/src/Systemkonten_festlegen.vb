@@ -90,28 +90,45 @@ Partial Public Class Systemkonten_festlegen
             GInt_Koordinaten_SBK2 = CInt(Str(Text13.Text))
 
             'ggf. Datenbank speichern
+            ' Each system account is in use (Konto_belegt 1) like an account made by Neues Konto, so
+            ' the routines that walk the accounts in use see it. Its kind in the simple and the
+            ' complex outline (kontenarten in FIBU_Global) is "1. Kapital" (16) / "I. Gekennzeichnetes
+            ' Kapital" (40) for Eigenkapital, a liability, and "1. System" (34 / 88) for EBK, GuV
+            ' and SBK, which are closed onto no other account and stand on neither side.
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Nummer = Text4.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Namen1 = Text5.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Namen2 = Text12.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Kurzzeichen = Text21.Text
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Konto_belegt = 1
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Kontenart_Gliederung_einfach = 34
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Kontenart_Gliederung_komplex = 88
             KontenplanDatenbank_speichern(gStr_BuchungsJahr, GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse, GSQLServer)
 
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Nummer = Text3.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Namen1 = Text6.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Namen2 = Text11.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Kurzzeichen = Text22.Text
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Konto_belegt = 1
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Kontenart_Gliederung_einfach = 34
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse).Kontenart_Gliederung_komplex = 88
             KontenplanDatenbank_speichern(gStr_BuchungsJahr, GInt_Koordinaten_SystemKonto_GuV_Zeile, GInt_Koordinaten_SystemKonto_GuV_Klasse, GSQLServer)
 
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Nummer = Text2.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Namen1 = Text7.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Namen2 = Text10.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Kurzzeichen = Text23.Text
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Konto_belegt = 1
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Kontenart_Gliederung_einfach = 16
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse).Kontenart_Gliederung_komplex = 40
             KontenplanDatenbank_speichern(gStr_BuchungsJahr, GInt_Koordinaten_SystemKonto_EigenKapital_Zeile, GInt_Koordinaten_SystemKonto_EigenKapital_Klasse, GSQLServer)
 
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Nummer = Text1.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Namen1 = Text8.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Namen2 = Text9.Text
             FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Kurzzeichen = Text24.Text
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Konto_belegt = 1
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Kontenart_Gliederung_einfach = 34
+            FIMANKontenplan.KontoDB(GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2).Kontenart_Gliederung_komplex = 88
             KontenplanDatenbank_speichern(gStr_BuchungsJahr, GInt_Koordinaten_SBK1, GInt_Koordinaten_SBK2, GSQLServer)
 
             ' The booking year is only saved as changed while GInt_AbSchluss is 0. The form stays

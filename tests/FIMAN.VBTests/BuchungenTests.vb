@@ -104,7 +104,8 @@ Public Class BuchungenTests
         FIBU_Modul.Buchen_aufrufen()
         Assert.DoesNotContain(F.Hauptmenue_MDIForm.MdiChildren, Function(x) TypeOf x Is Buchen_Eingabe)
         FIBU_Modul.Aufrufen_Buchen_Profi()
-        Assert.Equal(4, F.Buchen_Eingabe.CboKontoSollErstellung.Items.Count)
+        ' the four accounts from Neues Konto and the four system accounts
+        Assert.Equal(8, F.Buchen_Eingabe.CboKontoSollErstellung.Items.Count)
         Dim Vorher = Journal().Count
         Eingeben("7", "50", "4210", "1000")
         FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
@@ -192,6 +193,28 @@ Public Class BuchungenTests
         Uhr.Stop()
         Assert.True(Vorher >= 1000)
         Assert.Equal(Vorher, FIBU_Modul.KontenplanDatenbank_laden("2024", 1, 1, FIMANDatenbank.GSQLServer, False).Summe_Soll)
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
+    ' The system accounts entered when the year was made are in use: a booking on Eigenkapital is
+    ' summed in the chart and stands on the Zwischenbilanz's Passiva, while EBK, GuV and SBK, the
+    ' closing accounts, stand on neither side.
+    <Fact>
+    Public Sub Eigenkapital_steht_in_der_Zwischenbilanz_auf_Passiva()
+        FIBU_Modul.Aufrufen_Buchen_Profi()
+        Eingeben("60", "2500", "1200", "0800")
+        FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim EK = FIBU_Modul.KontenplanDatenbank_laden("2024", 0, 0, FIMANDatenbank.GSQLServer, False)
+        Assert.True(EK.Summe_Haben - EK.Summe_Soll >= 2500, EK.Summe_Haben.ToString)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("zwischenbilanz")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim Z = F.Zwischen_Bilanz_einfach
+        Dim Passiva = Z.LvPassiv.Items.Cast(Of ListViewItem).Single(Function(I) I.Text.Trim = "0800")
+        Assert.Equal(Format(EK.Summe_Haben - EK.Summe_Soll, "0.00") & " EUR", Passiva.SubItems(2).Text)
+        Dim Zeilen = Z.LvAktiv.Items.Cast(Of ListViewItem).Concat(Z.LvPassiv.Items.Cast(Of ListViewItem)).Select(Function(I) I.Text.Trim)
+        Assert.Empty(Zeilen.Intersect({"9000", "9100", "9800"}))
+        Z.Close()
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
