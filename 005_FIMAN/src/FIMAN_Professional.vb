@@ -766,9 +766,9 @@ Public Module FIMAN_Professional
                                         ' this check entirely.
                                         If GDat_Kurs_Direkt_Update_letztes_Update_Date < LDat_Heute Or LBoo_nur_NewsAktualisieren = True Then
                                             Dim Boersenoeffnungszeit As FIMANBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(GInt_Boerse_heute_BoersenschlussDownloadzeit)
-                                            ' An empty download time is reported as "other
+                                            ' A missing entry or an empty download time is reported as "other
                                             ' calculations running" and the update is postponed.
-                                            If Trim(Boersenoeffnungszeit.Downloadzeit) <> "" Then
+                                            If Boersenoeffnungszeit IsNot Nothing AndAlso Trim(Boersenoeffnungszeit.Downloadzeit) <> "" Then
                                                 ' TimeValue compares only the time of day. On the
                                                 ' NoFenster path the second operand is again always
                                                 ' True, so the download does not wait for the

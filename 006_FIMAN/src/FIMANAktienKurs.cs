@@ -1227,6 +1227,10 @@ namespace FIMAN
                         AktieSPLITTINGFAKTOR = 1;
                     }
 
+                    //Bereinigung auf letzten Kurs
+                    KursCloseBereinigt = KursClose * SPLITTINGFAKTOR / AktieSPLITTINGFAKTOR;
+                    KursCloseUnbereinigt = KursClose;
+
                     DATUM = FIMANDatenbank.DoubleMyDataReader(myDataReader, "DATUM");
                     KursDatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "KURSDATUM");
                     ERSATZ1 = FIMANDatenbank.StringMyDataReader(myDataReader, "ERSATZ1");
@@ -1294,6 +1298,10 @@ namespace FIMAN
                     {
                         AktienName.SPLITTINGFAKTOR = 1;
                     }
+
+                    //Bereinigung auf letzten Kurs
+                    KursCloseBereinigt = KursClose * SPLITTINGFAKTOR / AktienName.SPLITTINGFAKTOR;
+                    KursCloseUnbereinigt = KursClose;
 
                     DATUM = FIMANDatenbank.DoubleMyDataReader(myDataReader, "DATUM");
                     KursDatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "KURSDATUM");

@@ -369,6 +369,7 @@ Public Class KategorienDownload
             ' The requested count defaults to 50. After a non-empty result it is stored raised by
             ' 10 (50 is requested, 60 is stored), so each successful run asks for more.
             Dim DOWN_MAX As Integer = INIFile.Auslesen("Aktien", "KategorienDownload_Max", 50, 0)
+            If FIMANMandant.GHomepage.KategorienService = "" Then FIMANMandant.GHomepage.KategorienService = Konstante.KategorienService()
             Dim LStrFilename As String = FIMANMandant.GHomepage.KategorienService & "?format=json&num=" & DOWN_MAX.ToString
             DOWN_MAX += 10
 
