@@ -359,4 +359,74 @@ Public Class DepotTests
         Assert.Contains("Aktien_Depot_Limits", Offen)
     End Sub
 
+    ' A price of 25,50 added under Historische Kurse is the current price on Stammdaten, and Ändern
+    ' stores it as the security's KURSWERT.
+    <Fact>
+    Public Sub Kursverwaltung_zeigt_und_speichert_aktuellen_Kurs()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Neu)
+        K.TxtAktie.Text = "Muster AG" : K.txtWKN.Text = "MUST01" : K.txtISIN.Text = "DE000MUST001"
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen)
+        Waehlen(K, "Muster AG")
+        K.TcKursverwaltung.SelectedTab = K.TpHistorischeKurse
+        K.txtClose.Text = "25,50"
+        Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() Kursverwaltung_Ribbon_Auswertung(Auswahl.Hinzufügen))
+        K.TcKursverwaltung.SelectedTab = K.TpStammdaten
+        Waehlen(K, "Muster AG")
+        Assert.Equal("25,50", K.LblKursAktuell.Text)
+        Kursverwaltung_Ribbon_Auswertung(Auswahl.Ändern)
+        Assert.Equal(1, Anzahl("AKTIEN WHERE ISIN='DE000MUST001' AND KURSWERT=25.5"))
+    End Sub
+
+    ' Online Kurse in the full version on a client where no opening time was chosen: the update is
+    ' postponed with the program's own message.
+    <Fact>
+    Public Sub Online_Kurse_ohne_Oeffnungszeit_wird_verschoben()
+        Dim Demo = Werbe_Modu.GEnu_Demo
+        Werbe_Modu.GEnu_Demo = ENUM_DEMO_STATUS.STATUS0VOLLVERSION
+        Try
+            FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.rbOnlineKurse.PerformClick()
+        Finally
+            Werbe_Modu.GEnu_Demo = Demo
+        End Try
+        Assert.EndsWith("Die Aktualisierung wird später durchgeführt, da derzeit andere Berechnungen laufen.", FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.tssInfo.Text)
+    End Sub
+
+    ' The update's category download reads its address from the Homepage settings: pointed at a web
+    ' server on this machine, the categories it serves are stored and listed in Kursverwaltung.
+    <Fact>
+    Public Sub Kategorien_Download_von_der_Adresse_der_Homepage_Einstellungen()
+        Dim Frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Frei.Start() : Dim Port = CType(Frei.LocalEndpoint, Net.IPEndPoint).Port : Frei.Stop()
+        Dim Dienst As New Net.HttpListener
+        Dienst.Prefixes.Add("http://127.0.0.1:" & Port & "/")
+        Dienst.Start()
+        Dienst.BeginGetContext(Sub(R)
+                                   Dim Anfrage = Dienst.EndGetContext(R)
+                                   Dim Inhalt = Text.Encoding.UTF8.GetBytes("{""kategorien"":[{""kategorie"":{""NR"":""101"",""NAME"":""Technologie""}},{""kategorie"":{""NR"":""102"",""NAME"":""Rohstoffe""}}]}")
+                                   Anfrage.Response.OutputStream.Write(Inhalt, 0, Inhalt.Length)
+                                   Anfrage.Response.Close()
+                               End Sub, Nothing)
+        Dim Ini = FENROLOR.Konstante.BootPfad() & FENROLOR.Konstanten.INI_Standard_Homepage_Einstellungen()
+        Dim Vorher = If(IO.File.Exists(Ini), IO.File.ReadAllText(Ini), Nothing)
+        FENROLOR.INI.Write("Homepage", "KategorienService", "http://127.0.0.1:" & Port & "/kategorien", FENROLOR.INI.INIPROFIL.HOMEPAGE_EINSTELLUNGEN_11, Nothing)
+        Try
+            ' As the update does before its downloads.
+            Aktien_Modul.Optionen_freischalten(False, ImportFenster.Aktienstammdatenverwaltung)
+            Aktien_Modul.OnlineKurs_AnbieterOptionen_laden(False, ImportFenster.Aktienstammdatenverwaltung)
+            Internet_Kurs_Modul.Download_Kategorien(New FIMANProtokoll With {.LvProtokoll = New ListView}, ImportFenster.InternetUpdates, FIMANDatenbank.GSQLServer, New ListView)
+        Finally
+            Dienst.Stop()
+            If Vorher Is Nothing Then IO.File.Delete(Ini) Else IO.File.WriteAllText(Ini, Vorher)
+        End Try
+        Assert.Equal(2, Anzahl("AKTIEN_KATEGORIEN WHERE NRWeb IN (101, 102)"))
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        K.btnSuchen.PerformClick()
+        K.BtnServiceMenueAlleWerteSuchen.PerformClick()
+        Assert.True(K.LbAktienliste.FindStringExact("Technologie") >= 0)
+    End Sub
+
 End Class
