@@ -59,6 +59,8 @@ Namespace UserControls
                 LDoc.DefaultPageSettings.Landscape = Landscape
                 AddHandler LDoc.BeginPrint, Sub() MInt_Zeile = 0
                 AddHandler LDoc.PrintPage, AddressOf Seite_drucken
+                ' Mono's preview draws each page on an image of the paper standing upright: across, it gets the paper turned.
+                AddHandler LDoc.QueryPageSettings, Sub(s, a) If a.PageSettings.Landscape AndAlso LDoc.PrintController.IsPreview Then a.PageSettings.PaperSize = New PaperSize(a.PageSettings.PaperSize.PaperName, a.PageSettings.PaperSize.Height, a.PageSettings.PaperSize.Width) : a.PageSettings.Landscape = False
                 Using LDlg As New PrintPreviewDialog()
                     LDlg.Document = LDoc
                     ' Mono's preview dialog does not print on its Print button (its first toolbar
@@ -115,8 +117,9 @@ Namespace UserControls
             Dim LFont As Font = MLv.Font
             ' Mono places printed text right only when the page is measured in points (in its
             ' default unit text lands elsewhere and text in a rectangle is clipped away): the margins
-            ' (1/100 inch) are laid out in points (1/72 inch).
-            g.PageUnit = GraphicsUnit.Point
+            ' (1/100 inch) are laid out in points (1/72 inch). The preview's page is an image of 1/100 inch
+            ' a pixel, whose text heeds no page unit: there the points are scaled onto its pixels.
+            If DirectCast(sender, PrintDocument).PrintController.IsPreview Then g.ScaleTransform(1 / 0.72F, 1 / 0.72F) Else g.PageUnit = GraphicsUnit.Point
             Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim LBreiten As Single() = Spaltenbreiten(g, LFont)
             ' Wider than the page: the page is drawn smaller, columns and text alike, so every text stays whole.
@@ -124,12 +127,12 @@ Namespace UserControls
             g.ScaleTransform(LSin_Faktor, LSin_Faktor)
             LRand = New RectangleF(LRand.X / LSin_Faktor, LRand.Y / LSin_Faktor, LRand.Width / LSin_Faktor, LRand.Height / LSin_Faktor)
             Dim y As Single = LRand.Top
-            Dim h As Single = LFont.GetHeight(g) + 4
+            Dim h As Single = LFont.GetHeight(72) + 4
 
             If Ueberschrift <> "" Then
                 Using LTitel As New Font(LFont.FontFamily, LFont.Size + 4, FontStyle.Bold)
                     g.DrawString(Ueberschrift, LTitel, Brushes.Black, LRand.Left, y)
-                    y += LTitel.GetHeight(g) + 8
+                    y += LTitel.GetHeight(72) + 8
                 End Using
             End If
 

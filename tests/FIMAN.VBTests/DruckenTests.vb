@@ -67,4 +67,36 @@ Public Class DruckenTests
         Next
     End Sub
 
+    ' The print preview shows the pages as they print: its document, rendered as the preview renders it, gives
+    ' upright a standing page and across a lying one, each with the title, the column headings and every row
+    ' of the Journal (a line of dark pixels each).
+    <Fact>
+    Public Sub Journal_Vorschau_zeigt_Kopf_und_Zeilen()
+        For Each Hoch In {True, False}
+            Dim Seite As Bitmap = Nothing
+            AuswertungenTests.Zeigen(AuswertungenTests.F.Journal_Anzeige)
+            Meldung.MitDialog(Sub(Fo)
+                                  If TypeOf Fo Is Einstellungen_Drucker Then
+                                      If Hoch Then DirectCast(Fo, Einstellungen_Drucker).rdbOrientierungHoch.PerformClick() Else DirectCast(Fo, Einstellungen_Drucker).rdbOrientierungQuer.PerformClick()
+                                      DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
+                                  End If
+                                  If TypeOf Fo Is PrintPreviewDialog Then
+                                      Dim Vorschau As New Printing.PreviewPrintController()
+                                      DirectCast(Fo, PrintPreviewDialog).Document.PrintController = Vorschau
+                                      DirectCast(Fo, PrintPreviewDialog).Document.Print()
+                                      Seite = DirectCast(Vorschau.GetPreviewPageInfo()(0).Image, Bitmap)
+                                      Fo.Close()
+                                  End If
+                              End Sub, Sub() AuswertungenTests.F.Journal_Anzeige.Journal_drucken())
+            Assert.Equal(Hoch, Seite.Height > Seite.Width)
+            Dim Zeilen = 0, Dunkel = False
+            For y = 0 To Seite.Height - 1
+                Dim Vorher = Dunkel
+                Dunkel = Enumerable.Range(0, Seite.Width).Any(Function(x) Seite.GetPixel(x, y).GetBrightness() < 0.3F)
+                If Dunkel AndAlso Not Vorher Then Zeilen += 1
+            Next
+            Assert.Equal(2 + AuswertungenTests.F.Journal_Anzeige.LvJournal.Items.Count, Zeilen)
+        Next
+    End Sub
+
 End Class
