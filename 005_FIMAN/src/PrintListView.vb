@@ -118,7 +118,8 @@ Namespace UserControls
             ' Mono places printed text right only when the page is measured in points (in its
             ' default unit text lands elsewhere and text in a rectangle is clipped away): the margins
             ' (1/100 inch) are laid out in points (1/72 inch). The preview's page is an image of 1/100 inch
-            ' a pixel, whose text heeds no page unit: there the points are scaled onto its pixels.
+            ' a pixel, whose text heeds no page unit: there the points are scaled onto its pixels. Line heights
+            ' are read in points (72 dpi) in both.
             If DirectCast(sender, PrintDocument).PrintController.IsPreview Then g.ScaleTransform(1 / 0.72F, 1 / 0.72F) Else g.PageUnit = GraphicsUnit.Point
             Dim LRand As New RectangleF(e.MarginBounds.X * 0.72F, e.MarginBounds.Y * 0.72F, e.MarginBounds.Width * 0.72F, e.MarginBounds.Height * 0.72F)
             Dim LBreiten As Single() = Spaltenbreiten(g, LFont)
