@@ -98,6 +98,7 @@ Public Class Einstellungen_Oberfläche
             ' The page always opens on the general section.
             RegisterAnzeige(Auswahl.Allgemein)
 
+            CbObereWerkzeugleisteAnzeigen.Checked = GBoo_Toolbars_Anzeige
             CbAufEinenBlickBuchungen.Checked = GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(2)
             CbAufEinenBlickAktienvermoegen.Checked = GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(3)
             CbAufEinenBlickUeberweisungen.Checked = GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(4)

@@ -53,4 +53,20 @@ Public Class EinstellungenTests
         Assert.False(E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single().CbAufEinenBlickFTP.Checked)
     End Sub
 
+    ' Einstellungen → Oberfläche: the box shows the upper toolbar as set, and Übernehmen of another change keeps it.
+    <Fact>
+    Public Sub Oberflaeche_Uebernehmen_laesst_die_obere_Werkzeugleiste()
+        FIMANParameter.GBoo_Toolbars_Anzeige = True
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+        Dim O = E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single()
+        Assert.True(O.CbObereWerkzeugleisteAnzeigen.Checked)
+        O.CbAufEinenBlickTermine.Checked = Not O.CbAufEinenBlickTermine.Checked
+        O.btnUebernehmen.PerformClick()
+        FIMANParameter.GBoo_Toolbars_Anzeige = False
+        FIMANParameter.Parameter_laden_Standard(Nothing)          ' as the next start reads the settings
+        Assert.True(FIMANParameter.GBoo_Toolbars_Anzeige)
+    End Sub
+
 End Class
