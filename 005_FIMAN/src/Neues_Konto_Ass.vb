@@ -361,6 +361,7 @@ Public Class Neues_Konto_Ass
         Text3.Text = ""
         Text4.Text = ""
         Text5.Text = ""
+        txtBankname.Text = ""
         ' Resetting to class 0 assumes Load has already filled cboKontenklasse; an empty combo
         ' would throw here.
         cboKontenklasse.SelectedIndex = 0

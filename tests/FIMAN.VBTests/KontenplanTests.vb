@@ -71,4 +71,28 @@ Public Class KontenplanTests
         Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Neues Konto as a dialog: a bank account with its bank name, then on the window shown again an
+    ' account with no bank typed: that one is stored without the bank's name.
+    <Fact>
+    Public Sub Neues_Konto_nach_einem_Bankkonto_ohne_Bankname()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
+        Dim Fertig = False
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is Neues_Konto_Ass AndAlso Not Fertig Then
+                                  Fertig = True
+                                  Dim N = CType(Fo, Neues_Konto_Ass)
+                                  N.txtKontoNummer.Text = "2800" : N.txtKurzzeichen.Text = "Giro" : N.Text3.Text = "Giro" : N.cboKontenklasse.SelectedIndex = 2
+                                  N.txtBankname.Text = "Testbank"
+                                  Programmfenster.Klick(N, "Command5_Click")
+                              End If
+                          End Sub, Sub() FIMAN_Professional.Neues_Konto_anlegen_aufrufen(True))
+        Assert.True(F.Neues_Konto_Ass.Visible)
+        BuchungsMandant.Konto(3, "3000", "Lebensmittel")
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "2800"))
+        Assert.Equal("Testbank", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Bank.Trim)
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "3000"))
+        Assert.Equal("", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Bank.Trim)
+    End Sub
+
 End Class
