@@ -173,6 +173,7 @@ Public Class Neues_Konto_Ass
         ' saves also use.
         FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
         Text6.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+        Text6.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", 9)
     End Sub
 
     Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command4.Click
@@ -237,6 +238,7 @@ Public Class Neues_Konto_Ass
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Namen1 = Text3.Text
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Namen2 = Text4.Text
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Namen3 = Text5.Text
+                        FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).ad_ID = ConvertToInteger(Text6.Tag)
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Konto_belegt = 1
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Kontenart_Gliederung_einfach = CShort(MInt_Art1)
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Kontenart_Gliederung_komplex = CShort(MInt_Art2)
@@ -361,6 +363,8 @@ Public Class Neues_Konto_Ass
         Text3.Text = ""
         Text4.Text = ""
         Text5.Text = ""
+        Text6.Text = ""
+        Text6.Tag = ""
         txtBankname.Text = ""
         ' Resetting to class 0 assumes Load has already filled cboKontenklasse; an empty combo
         ' would throw here.
