@@ -366,6 +366,10 @@ Public Class Neues_Konto_Ass
         Text6.Text = ""
         Text6.Tag = ""
         txtBankname.Text = ""
+        txtBLZ.Text = ""
+        Text9.Text = ""
+        txtIBAN.Text = ""
+        txtBIC.Text = ""
         ' Resetting to class 0 assumes Load has already filled cboKontenklasse; an empty combo
         ' would throw here.
         cboKontenklasse.SelectedIndex = 0

@@ -83,7 +83,7 @@ Public Class KontenplanTests
                                   Fertig = True
                                   Dim N = CType(Fo, Neues_Konto_Ass)
                                   N.txtKontoNummer.Text = "2800" : N.txtKurzzeichen.Text = "Giro" : N.Text3.Text = "Giro" : N.cboKontenklasse.SelectedIndex = 2
-                                  N.txtBankname.Text = "Testbank"
+                                  N.txtBankname.Text = "Testbank" : N.txtBLZ.Text = "10020030"
                                   Programmfenster.Klick(N, "Command5_Click")
                               End If
                           End Sub, Sub() FIMAN_Professional.Neues_Konto_anlegen_aufrufen(True))
@@ -93,6 +93,7 @@ Public Class KontenplanTests
         Assert.Equal("Testbank", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Bank.Trim)
         Assert.True(FIBU_Modul.Kontopruefen("2024", "3000"))
         Assert.Equal("", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Bank.Trim)
+        Assert.Equal("", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).BLZ.Trim)
     End Sub
 
 End Class
