@@ -657,7 +657,9 @@ Public Class DravenoMANager_Form
                 ' a new automation instance.
                 WordBasic = GetObject("", "Word.Basic")
                 WordBasic.einfügen(Start_zeile)
-                ' The form is hidden rather than closed, so it keeps its state.
+                ' The form is hidden rather than closed, so it keeps its state; the result ends a
+                ' ShowDialog as Übernehmen does.
+                Me.DialogResult = DialogResult.OK
                 Me.Hide()
             End If
 
