@@ -789,8 +789,9 @@ Public Class DravenoMANager_Form
     Private Sub Mail_schreiben()
         Try
 
-            ' Index 23 of Text1 is TxtEMailAdresse, which is used as the recipient.
-            Dim Mailer As System.Net.Mail.MailMessage = New System.Net.Mail.MailMessage("", Text1(23).Text)
+            ' Index 23 of Text1 is TxtEMailAdresse, which is used as the recipient; sender and server
+            ' are the mail settings, used as Mail_versenden_SMTP uses them.
+            Dim Mailer As System.Net.Mail.MailMessage = New System.Net.Mail.MailMessage(FIMANMail.GStr_eMail_Absender, Text1(23).Text)
             With Mailer
                 .Subject = ""
                 .Body = ""
@@ -798,7 +799,9 @@ Public Class DravenoMANager_Form
                 .Priority = System.Net.Mail.MailPriority.Normal
             End With
             Try
-                Dim Client As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient("smarthost")
+                Dim Client As System.Net.Mail.SmtpClient = New System.Net.Mail.SmtpClient(FIMANMail.GStr_eMail_SMTP, CInt(FIMANMail.GStr_eMail_SMTP_Port))
+                Client.EnableSsl = FIMANMail.GBoo_eMail_SMTP_SSL
+                Client.Credentials = New System.Net.NetworkCredential(FIMANMail.GStr_eMail_Absender, FIMANMail.GStr_eMail_AbsenderKennwort)
 
                 Client.[Send](Mailer)
                 Call Agenten_Speak("Email Sende Status", "Ihre Adresse wurde erfolgreich übergeben.", True, True, AgentenSpeakIcons.Info)
