@@ -71,7 +71,7 @@ Public Class DravenoMANager_Form
 
         ' Each load step has its own Try, so a failure in one step still lets the later ones run.
         Try
-            Call FIMANKoordinaten.Fenster_Koordinaten_laden("DravenoMANager", Me, 819, 556)
+            Call FIMANKoordinaten.Fenster_Koordinaten_laden("DravenoMANager", Me, 819, 631)
 
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "KOORD_DravenoMANager", ex, ex.Message, True, True, False)
