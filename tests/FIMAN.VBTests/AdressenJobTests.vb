@@ -1,7 +1,10 @@
+Imports System.IO
 Imports FIMAN
 
-' Adressen: an address taken over in the address manager (Übernehmen) fills the screen that opened it,
-' and the program's windows are usable again afterwards.
+' Adressen and mail: an address taken over in the address manager (Übernehmen) fills the screen that
+' opened it, and the program's windows are usable again afterwards; Übergabe Word hands an address's
+' lines to Word, Mail schreiben mails an address through the kept SMTP settings, and the mail service
+' "Microsoft Outlook" sends the support mail through Outlook (the stand-ins under stubs/).
 Public Class AdressenJobTests
     Implements IClassFixture(Of BuchungsMandant)
 
@@ -11,9 +14,12 @@ Public Class AdressenJobTests
         FIMANMandant.GStr_Mandant_Name = M.Mandant.Name
         FIMANParameter.Parameter_Datenbanken_speichern(M.Server, Nothing)
         Programmfenster.Zeigen()
-        Assert.True(New FIMANAdresse With {.SCHLUESSEL = "MUELLER", .NACHNAME = "Müller", .VORNAME = "Jürgen", .STRAßE = "Hauptstraße 1", .PLZ1 = "10115", .ORT1 = "Berlin",
-            .ANREDE = "", .TITEL = "", .POSTFACH = "", .PLZ2 = "", .ORT2 = "", .TELEFON = "", .TELEFAX = "", .BERUF = "", .KUNDENNR = "", .ZAHLUNGSZIEL = "", .BANK = "Testbank",
-            .BLZ = "10020030", .KONTO = "4711", .IBAN = "", .BIC = "", .KONTO_FORD = "", .KONTO_ERLÖSE = "", .BRANCHE = "", .RESERVE1 = "", .RESERVE2 = "", .WWW = "", .BEMERKUNG = ""}.Add(M.Server, M.Mandant))
+        ' once for the class's client: the tests take the address by its key
+        If FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'MUELLER'", "NR", M.Server, M.Mandant) = 0 Then
+            Assert.True(New FIMANAdresse With {.SCHLUESSEL = "MUELLER", .NACHNAME = "Müller", .VORNAME = "Jürgen", .STRAßE = "Hauptstraße 1", .PLZ1 = "10115", .ORT1 = "Berlin",
+                .ANREDE = "", .TITEL = "", .POSTFACH = "", .PLZ2 = "", .ORT2 = "", .TELEFON = "", .TELEFAX = "", .BERUF = "", .KUNDENNR = "", .ZAHLUNGSZIEL = "", .BANK = "Testbank",
+                .BLZ = "10020030", .KONTO = "4711", .IBAN = "", .BIC = "", .KONTO_FORD = "", .KONTO_ERLÖSE = "", .BRANCHE = "", .RESERVE1 = "", .RESERVE2 = "mueller@test.example", .WWW = "", .BEMERKUNG = ""}.Add(M.Server, M.Mandant))
+        End If
     End Sub
 
     <Fact>
@@ -41,5 +47,103 @@ Public Class AdressenJobTests
         Assert.Equal(FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'MUELLER'", "NR", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant), CInt(K.TxtAdresse.Text))
         Assert.True(K.Enabled AndAlso F.Hauptmenue_MDIForm.Enabled)
         K.Close()
+    End Sub
+
+    ' Konten-Info, Adresse wählen: Übergabe Word puts the address's lines where Word (the stand-in) writes
+    ' them, Word.txt in the documents folder, and ends the manager's dialog.
+    <Fact>
+    Public Sub Konten_Info_Uebergabe_Word_gibt_die_Adresszeilen_an_Word()
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
+        Dim K = F.Konten_Info
+        K.KontenZeile = FIMANParameter.GInt_Konto_Suche_Zeile
+        K.KontenKlasse = FIMANParameter.GInt_Konto_Suche_Klasse
+        K.Show()
+        Programmfenster.Klick(K, "BtnSonstiges_Click")
+        Dim Word = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Word.txt")
+        Dim Vorher = If(File.Exists(Word), File.ReadAllText(Word).Length, 0)
+        Dim D As Global.FENROLOR.DravenoMANager_Form = Nothing
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is Global.FENROLOR.DravenoMANager_Form AndAlso Not "Word".Equals(Fo.Tag) Then
+                                  Fo.Tag = "Word"
+                                  D = CType(Fo, Global.FENROLOR.DravenoMANager_Form)
+                                  D.List1.SelectedIndex = D.List1.FindStringExact("MUELLER")
+                                  Programmfenster.Klick(D, "List1_Click")
+                                  D.BeginInvoke(Sub() D.BtnUebergabeWord.PerformClick())
+                              End If
+                          End Sub, Sub() K.btnAdresse.PerformClick())
+        D.Tag = Nothing
+        Assert.Equal({"", "Müller Jürgen", "", "Hauptstraße 1", "", "10115 Berlin"}, File.ReadAllText(Word).Substring(Vorher).Split({Environment.NewLine}, StringSplitOptions.None).Take(6).ToArray())
+        Assert.True(K.Enabled AndAlso F.Hauptmenue_MDIForm.Enabled)
+        K.Close()
+    End Sub
+
+    ' Hilfe → Support, Mailen, service "Microsoft Outlook": the support mail lands in Outlook's outbox (the
+    ' stand-in's Outlook/Postausgang) with its recipient, subject and text, and the program says it was sent.
+    <Fact>
+    Public Sub Support_Mail_ueber_Outlook_kommt_im_Postausgang_an()
+        ModulAufrufe.Support_Aufrufen()
+        Dim S = F.Support_Fenster
+        S.Text5.Text = "Test Person"
+        S.RichTextBox1.Text = "Bitte um Rückruf"
+        Dim Postausgang = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Postausgang")
+        Dim Vorher = If(Directory.Exists(Postausgang), Directory.GetFiles(Postausgang), New String() {})
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is Mail_Versand AndAlso Fo.Tag Is Nothing Then
+                                  Fo.Tag = "Outlook"
+                                  Dim V = CType(Fo, Mail_Versand)
+                                  V.RbOutlook.Checked = True
+                                  Programmfenster.Klick(V, "RadioButton1_Click")
+                                  V.BeginInvoke(Sub() V.BtnMail.PerformClick())
+                              End If
+                          End Sub, Sub() S.btnMailen.PerformClick())
+        Dim Mail = File.ReadAllLines(Directory.GetFiles(Postausgang).Except(Vorher).Single())
+        Assert.Equal("To: support@helpdesk.example", Mail(0))
+        Assert.StartsWith("Subject: Support-Anforderung ", Mail(1))
+        Assert.Contains("Ansprechpartner : Test Person", Mail)
+        Assert.Contains("Beschreibung    : Bitte um Rückruf", Mail)
+        Assert.Equal("Die eMail '" & Mail(1).Substring(9) & "' wurde abgesandt.", F.Hauptmenue_MDIForm.NotifyIcon1.BalloonTipText)
+    End Sub
+
+    ' Extras → Adressen: Mail schreiben sends a mail from the kept sender to the address's e-mail through the
+    ' kept SMTP server, here one on 127.0.0.1 that takes one mail, and says so.
+    <Fact>
+    Public Sub Mail_schreiben_sendet_ueber_den_eingestellten_SMTP_Server()
+        Dim Server As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Server.Start()
+        Dim Empfang = Threading.Tasks.Task.Run(
+            Function()
+                Using C = Server.AcceptTcpClient(), R As New StreamReader(C.GetStream()), W As New StreamWriter(C.GetStream()) With {.AutoFlush = True, .NewLine = vbCrLf}
+                    Dim Protokoll As New Text.StringBuilder
+                    W.WriteLine("220 localhost")
+                    Dim Zeile = R.ReadLine()
+                    Do While Zeile IsNot Nothing AndAlso Not Zeile.StartsWith("QUIT")
+                        Protokoll.AppendLine(Zeile)
+                        If Zeile.StartsWith("DATA") Then
+                            W.WriteLine("354 Daten")
+                            Do : Zeile = R.ReadLine() : Protokoll.AppendLine(Zeile) : Loop Until Zeile Is Nothing OrElse Zeile = "."
+                        End If
+                        W.WriteLine("250 OK")
+                        Zeile = R.ReadLine()
+                    Loop
+                    W.WriteLine("221 Ende")
+                    Return Protokoll.ToString()
+                End Using
+            End Function)
+        ' as Einstellungen → Mail (server, port) and the mail dialog (sender, SSL) keep them
+        FIMANMail.GStr_eMail_SMTP = "127.0.0.1"
+        FIMANMail.GStr_eMail_SMTP_Port = CType(Server.LocalEndpoint, Net.IPEndPoint).Port.ToString()
+        FIMANMail.GStr_eMail_Absender = "fiman@test.example"
+        FIMANMail.GBoo_eMail_SMTP_SSL = False
+        Programmfenster.Klick(F.Hauptmenue_MDIForm, "rbAdressen_Click")
+        Dim D = F.DravenoMANager_Form
+        D.List1.SelectedIndex = D.List1.FindStringExact("MUELLER")
+        Programmfenster.Klick(D, "List1_Click")
+        D.BtnMailSchreiben.PerformClick()
+        Assert.True(Empfang.Wait(10000))
+        Server.Stop()
+        Assert.Contains("MAIL FROM:<fiman@test.example>", Empfang.Result)
+        Assert.Contains("RCPT TO:<mueller@test.example>", Empfang.Result)
+        Assert.Equal("Ihre Adresse wurde erfolgreich übergeben.", F.Hauptmenue_MDIForm.NotifyIcon1.BalloonTipText)
+        D.BtnModul.PerformClick()
     End Sub
 End Class
