@@ -384,6 +384,8 @@ Public Class Schlußbilanz_erstellen
                     Buchen_Eingabe.Close()
 
                     Protokoll_SBK(My.Resources.SpracheRessource.strSBKDarstellen)
+                    ' The closing balance is read again, now from the closing bookings.
+                    SBK_Modul.SBK_Load(GStr_Datenpfad_Buchungsjahr)
                     ' SBK_Ansicht sets MBoo_Berechnung_laeuft back to False when it returns, so
                     ' from here on Modul_beenden can close the form even though this block has not
                     ' reached its end.
@@ -487,6 +489,14 @@ Public Class Schlußbilanz_erstellen
         End Select
         '******
         'Summen in T_Tageswerte ermitteln
+        ' The sums are those of the T account shown: the SBK (assets in soll, liabilities in haben)
+        ' on both balance sides, the profit-and-loss account on its own side.
+        For Each LInt_Seite As Integer In If(LInt_NR = 2, {2}, {0, 1})
+            For i = 1 To SBK_Modul.SBK_ermitteln(LInt_Seite)
+                typSummen_T.SOLL = typSummen_T.SOLL + T_SBK_BILANZ(i, LInt_Seite).soll
+                typSummen_T.HABEN = typSummen_T.HABEN + T_SBK_BILANZ(i, LInt_Seite).haben
+            Next
+        Next
         'Bezeichnung, bzw. Summen anzeigen
         Bezeichnung2.Text = Helper.Zahlformat(Math.Abs(typSummen_T.SOLL), ZAHLFORMAT_ART.Standard, True, True, 2)
         Bezeichnung3.Text = Helper.Zahlformat(Math.Abs(typSummen_T.HABEN), ZAHLFORMAT_ART.Standard, True, True, 2)
