@@ -46,6 +46,9 @@ Public Class Schlußbilanz_erstellen
         'Assistent
         tmpAnsicht.Assistent = True
 
+        'Gruppe Drucken
+        tmpAnsicht.GroupAnsichtDrucken = True
+
         'Mode des Hauptmenues ändern
         Hauptmenue_MDIForm.SetMode(tmpAnsicht)
 
