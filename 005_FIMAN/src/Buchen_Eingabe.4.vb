@@ -323,7 +323,7 @@ Partial Public Class Buchen_Eingabe
     Private Sub Buchen_Eingabe_Modul_KeyDown(sender As Object, e As KeyEventArgs) Handles Me.KeyDown
         Select Case e.KeyCode
             Case Keys.F2
-                Hinzufuegen()
+                If MBoo_BuchenErlaubt Then Hinzufuegen()
             Case Keys.F3
                 BuchenPruefen_Click()
             Case Keys.F4
