@@ -58,4 +58,16 @@ Public Class AbschlussTests
         Assert.DoesNotContain(Application.OpenForms.Cast(Of Form)(), Function(Fo) TypeOf Fo Is Schlußbilanz_erstellen)
     End Sub
 
+    ' In an open year the year-end closing begins on its start page; its Weiter leads on to the next
+    ' pages, and the balance panel stays hidden until a closing has made the balance.
+    <Fact>
+    Public Sub Jahresabschluss_beginnt_mit_der_Startseite()
+        Dim S = AuswertungenTests.F.Schlußbilanz_erstellen
+        AuswertungenTests.Zeigen(S)
+        Assert.True(S.panStart.Visible And Not S.PanBilanz.Visible)
+        S.btnVorgabenWeiter.PerformClick()
+        S.btnVorgabenWeiter2.PerformClick()
+        Assert.True(S.panInfo.Visible And S.btnAbschlussDurchfuehren.Visible And Not S.PanBilanz.Visible)
+    End Sub
+
 End Class
