@@ -153,7 +153,7 @@ Partial Class Überweisungen_Formular
         Me.CboDatumslisteKontoauszug.Location = New Point(134, 65) : Me.CboDatumslisteKontoauszug.Size = New Size(200, 21)
         Me.btnLetztenKontoauszugAnzeigen.Location = New Point(344, 63) : Me.btnLetztenKontoauszugAnzeigen.Size = New Size(170, 26) : Me.btnLetztenKontoauszugAnzeigen.Text = "Kontoauszug anzeigen"
         Me.TxtKontostand.Location = New Point(614, 65) : Me.TxtKontostand.Size = New Size(200, 20)
-        Me.TxtKontoauszug.Location = New Point(10, 115) : Me.TxtKontoauszug.Size = New Size(960, 20)
+        Me.TxtKontoauszug.Location = New Point(10, 115) : Me.TxtKontoauszug.Size = New Size(960, 360) : Me.TxtKontoauszug.Multiline = True : Me.TxtKontoauszug.ScrollBars = ScrollBars.Both : Me.TxtKontoauszug.WordWrap = False
         Me.lblKontoauszugText.Location = New Point(10, 97) : Me.lblKontoauszugText.Size = New Size(200, 16) : Me.lblKontoauszugText.Text = "Kontoauszug:"
         Me.Label49.Location = New Point(524, 68) : Me.Label49.Size = New Size(90, 16) : Me.Label49.Text = "Kontostand:"
         Me.PanDepotauszug.Controls.AddRange(New Control() {Me.lblDepotauszugText, Me.lblDepotauszugBank, Me.lblDepotauszugDatum, Me.lblTitelDepotauszug, Me.CboBankkonten, Me.CbDatumDepotauszug, Me.BtnDepotauszugAnzeigen, Me.BtnDepotauszugAusfuehren, Me.sevCheck1, Me.txtDepotauszug})
@@ -166,7 +166,7 @@ Partial Class Überweisungen_Formular
         Me.BtnDepotauszugAusfuehren.Location = New Point(10, 70) : Me.BtnDepotauszugAusfuehren.Size = New Size(170, 26) : Me.BtnDepotauszugAusfuehren.Text = "Depotauszug abrufen"
         Me.sevCheck1.Location = New Point(136, 70) : Me.sevCheck1.Size = New Size(200, 20) : Me.sevCheck1.Text = "Check 1" : Me.sevCheck1.Visible = False
         Me.lblDepotauszugText.Location = New Point(10, 102) : Me.lblDepotauszugText.Size = New Size(200, 16) : Me.lblDepotauszugText.Text = "Depotauszug:"
-        Me.txtDepotauszug.Location = New Point(10, 120) : Me.txtDepotauszug.Size = New Size(960, 20)
+        Me.txtDepotauszug.Location = New Point(10, 120) : Me.txtDepotauszug.Size = New Size(960, 360) : Me.txtDepotauszug.Multiline = True : Me.txtDepotauszug.ScrollBars = ScrollBars.Both : Me.txtDepotauszug.WordWrap = False
         Me.PanAssistent.Controls.AddRange(New Control() {Me.Label15, Me.Panel3})
         Me.Label15.Location = New Point(10, 8) : Me.Label15.Size = New Size(100, 20)
         Me.Panel3.Location = New Point(10, 34) : Me.Panel3.Size = New Size(160, 44)
@@ -194,9 +194,9 @@ Partial Class Überweisungen_Formular
         Me.cmdHKKAZ.Location = New Point(10, 282) : Me.cmdHKKAZ.Size = New Size(160, 26) : Me.cmdHKKAZ.Text = "Kontoauszug abrufen"
         Me.cmdHKSAL.Location = New Point(176, 282) : Me.cmdHKSAL.Size = New Size(160, 26) : Me.cmdHKSAL.Text = "Kontostand abrufen"
         Me.lblNeueUmsaetze.Location = New Point(10, 317) : Me.lblNeueUmsaetze.Size = New Size(110, 16) : Me.lblNeueUmsaetze.Text = "Neue Umsätze:"
-        Me.TxtKontoauszugNeueUmsaetze.Location = New Point(125, 314) : Me.TxtKontoauszugNeueUmsaetze.Size = New Size(845, 20)
-        Me.lblKontoauszugDienste.Location = New Point(10, 343) : Me.lblKontoauszugDienste.Size = New Size(110, 16) : Me.lblKontoauszugDienste.Text = "Kontoauszug:"
-        Me.txtOut.Location = New Point(125, 340) : Me.txtOut.Size = New Size(845, 20)
+        Me.TxtKontoauszugNeueUmsaetze.Location = New Point(125, 314) : Me.TxtKontoauszugNeueUmsaetze.Size = New Size(845, 150) : Me.TxtKontoauszugNeueUmsaetze.Multiline = True : Me.TxtKontoauszugNeueUmsaetze.ScrollBars = ScrollBars.Both : Me.TxtKontoauszugNeueUmsaetze.WordWrap = False
+        Me.lblKontoauszugDienste.Location = New Point(10, 473) : Me.lblKontoauszugDienste.Size = New Size(110, 16) : Me.lblKontoauszugDienste.Text = "Kontoauszug:"
+        Me.txtOut.Location = New Point(125, 470) : Me.txtOut.Size = New Size(845, 240) : Me.txtOut.Multiline = True : Me.txtOut.ScrollBars = ScrollBars.Both : Me.txtOut.WordWrap = False
         Me.PanDatenbank.Controls.AddRange(New Control() {Me.lblTitelDatenbank, Me.Label48})
         Me.lblTitelDatenbank.Location = New Point(10, 2) : Me.lblTitelDatenbank.Size = New Size(960, 34) : Me.lblTitelDatenbank.Text = "Datenbank"
         Me.Label48.Location = New Point(10, 38) : Me.Label48.Size = New Size(100, 20)

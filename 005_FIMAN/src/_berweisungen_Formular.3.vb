@@ -500,8 +500,9 @@ Partial Public Class Überweisungen_Formular
                     MInt_HBCI_Sprache = 3
             End Select
 
-            ' MInt_HBCI_Version drives both the radio button and BAC.HBCIVersion. Any value not
-            ' listed changes neither.
+            ' MInt_HBCI_Version, read back from the dialog as the language above, drives both the
+            ' radio button and BAC.HBCIVersion. Any value not listed changes neither.
+            MInt_HBCI_Version = HBCINet.BAC.Dialog.HBCIVersion
             Select Case MInt_HBCI_Version
                 Case 0
                     HBCI_Version0.Checked = True

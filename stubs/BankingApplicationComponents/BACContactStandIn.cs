@@ -1,7 +1,8 @@
 // Stand-in for the outside HBCI/FinTS banking component (COM, not to be had here): its contact,
 // account, account list and bank data objects, written from the calls of HBCINet.BAC and the
 // transfer screens. There is no user interface of the component here: its dialogs answer
-// "cancelled", and the bank data stay empty because no bank is ever reached.
+// "cancelled", and the bank data stay empty because no bank is ever reached; an account's user
+// parameters (its Segment) are its own values.
 using System;
 using System.Collections;
 using System.Collections.Generic;
@@ -124,8 +125,15 @@ namespace BankingApplicationComponents
     {
         private readonly Dictionary<string, string> m_Fields = new Dictionary<string, string>();
 
+        private IBACSegment m_Segment;
+
         public IBACCustomer Contact { get; set; }
-        public IBACSegment Segment { get; set; }
+        /// <summary>The account's user parameter segment (HIUPD): as set, or else made from the account's own values.</summary>
+        public IBACSegment Segment
+        {
+            get { return m_Segment ?? Upd(); }
+            set { m_Segment = value; }
+        }
         public string AccountNumber { get; set; } = "";
         public string SubAccountNumber { get; set; } = "";
         public string CountryCode { get; set; } = "";
@@ -146,6 +154,20 @@ namespace BankingApplicationComponents
         {
             get { string value; return m_Fields.TryGetValue(sName, out value) ? value : ""; }
             set { m_Fields[sName] = value; }
+        }
+
+        private BACSegmentClass Upd()
+        {
+            BACSegmentClass upd = new BACSegmentClass("HIUPD", 1);
+            upd["Kontoverbindung1", "Kontonummer1"] = AccountNumber;
+            upd["Kontoverbindung1", "Unterkontomerkmal1"] = SubAccountNumber;
+            upd["Kontoverbindung1", "Laenderkennzeichen1"] = CountryCode;
+            upd["Kontoverbindung1", "Kreditinstitutcode1"] = BankCode;
+            upd["Kontowaehrung1", 1] = Currency;
+            upd["NameEins1", 1] = NameEins;
+            if (!string.IsNullOrEmpty(NameZwei)) upd["NameZwei1", 1] = NameZwei;
+            upd["Kontoproduktbezeichnung1", 1] = AcctName;
+            return upd;
         }
 
         /// <summary>The stand-in bank offers every business transaction in version 1.</summary>

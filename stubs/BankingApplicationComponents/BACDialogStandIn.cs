@@ -1,11 +1,13 @@
 // Stand-in for the outside HBCI/FinTS banking component (COM, not to be had here): its dialog,
 // message, transaction, segment, SEPA and data objects, written from the calls of HBCINet.BAC and
 // the transfer screens. No bank is called. A dialog that was begun for a contact with bank code
-// and user ID takes each segment with a plain acceptance (0010); a segment sent outside such a
-// dialog gets what an unreachable bank gives: no answer at all. What a dialog takes and its answer
-// go to the monitors' trace (BACMonitorClass).
+// and user ID takes each segment with an acceptance (0010) and the response segments of the
+// stand-in bank (BACBankStandIn: transfers booked, balance, statements); a segment sent outside
+// such a dialog gets what an unreachable bank gives: no answer at all. What a dialog takes (a SEPA
+// segment with its message's orders) and its answer go to the monitors' trace (BACMonitorClass).
 using System;
 using System.Collections.Generic;
+using System.Linq;
 using System.Runtime.CompilerServices;
 using System.Security;
 using System.Text;
@@ -64,8 +66,12 @@ namespace BankingApplicationComponents
             return ready ? Answered("Dialogende", null, 100, "Dialog beendet.") : Unanswered("Dialogende", null);
         }
 
-        public IBACMessage ExecuteSegment(IBACSegment piSegment) =>
-            m_State == BACDialogStates.bacDialogReady ? Answered(Received(piSegment), piSegment, 10, "Auftrag entgegengenommen.") : Unanswered(Received(piSegment), piSegment);
+        public IBACMessage ExecuteSegment(IBACSegment piSegment)
+        {
+            if (m_State != BACDialogStates.bacDialogReady) return Unanswered(Received(piSegment), piSegment);
+            BACBankStandIn.Book((IBACSegment2)piSegment);
+            return Answered(Received(piSegment), piSegment, 10, "Auftrag entgegengenommen.", BACBankStandIn.Answer((IBACSegment2)piSegment, Customer));
+        }
 
         public void ExecuteMessage(IBACMessage paMessage) { }
         public IBACMessage ExecuteSpecial(BACSpecialTransactionTypes nTransactionType, IBACMessage piMessage = null) => Unanswered("Sonderauftrag", null);
@@ -77,13 +83,13 @@ namespace BankingApplicationComponents
         private static void Trace(string received, string answer) =>
             BACMonitorClass.TraceAll("Gesendet: " + received + "\r\nAntwort: " + answer + "\r\n");
 
-        private BACMessageClass Answered(string received, IBACSegment order, int code, string text)
+        private BACMessageClass Answered(string received, IBACSegment order, int code, string text, object[] responses = null)
         {
             HBCIResultCode = code;
             HBCIResult = text;
-            Trace(received, text + " (" + code.ToString("0000") + ")");
+            Trace(received, text + " (" + code.ToString("0000") + ")" + string.Concat((responses ?? new object[0]).Select(r => "\r\n" + ((IBACSegment2)r).GetXML())));
             BACMessageClass message = new BACMessageClass { Acknowledgement = BACSegmentClass.Return("HIRMG", 0, code, text) };
-            if (order != null) message.Transactions.Add(new BACTransactionStandIn(order, BACSegmentClass.Return("HIRMS", NextMessageSeqNo, code, text)));
+            if (order != null) message.Transactions.Add(new BACTransactionStandIn(order, BACSegmentClass.Return("HIRMS", NextMessageSeqNo, code, text), responses));
             NextMessageSeqNo++;
             return message;
         }
@@ -125,10 +131,15 @@ namespace BankingApplicationComponents
 
     public class BACTransactionStandIn : BACTransaction
     {
-        public BACTransactionStandIn(IBACSegment order, IBACSegment acknowledgement) { OrderSegment = order; Acknowledgement = acknowledgement; }
+        public BACTransactionStandIn(IBACSegment order, IBACSegment acknowledgement, object[] responses = null)
+        {
+            OrderSegment = order;
+            Acknowledgement = acknowledgement;
+            ResponseSegments = new BACListStandIn(responses ?? new object[0]);
+        }
         public IBACSegment OrderSegment { get; }
         public IBACSegment Acknowledgement { get; }
-        public BACSegments ResponseSegments { get; } = new BACListStandIn(new object[0]);
+        public BACSegments ResponseSegments { get; }
     }
 
     public class BACSegmentClass : BACSegment
@@ -142,6 +153,8 @@ namespace BankingApplicationComponents
         public string Type { get; }
         public int Version { get; }
         public int RefSeqNo { get; private set; }
+        /// <summary>The SEPA message whose segment this is: its orders are sent with the segment.</summary>
+        internal BACSepaMessageClass SepaMessage { get; set; }
 
         [IndexerName("Value")]
         public object this[object vGroup, object vElement]
@@ -158,6 +171,7 @@ namespace BankingApplicationComponents
                 string[] names = key.Split('|');
                 xml.Append("<" + names[0] + "><" + names[1] + ">" + SecurityElement.Escape(Convert.ToString(m_Values[key])) + "</" + names[1] + "></" + names[0] + ">");
             }
+            if (SepaMessage != null) xml.Append(SepaMessage.GetXML());
             return xml.Append("</" + Type + ">").ToString();
         }
 
@@ -173,11 +187,37 @@ namespace BankingApplicationComponents
         }
     }
 
+    /// <summary>A SEPA message: the segment it is given carries its orderer's account and orders when sent.</summary>
     public class BACSepaMessageClass : BACSepaMessage
     {
-        public BACSegment Segment { get; set; }
+        private BACSegment m_Segment;
+
+        public BACSegment Segment
+        {
+            get { return m_Segment; }
+            set { m_Segment = value; BACSegmentClass segment = value as BACSegmentClass; if (segment != null) segment.SepaMessage = this; }
+        }
         public BACAccount FromAccount { get; set; }
         public BACSepaOrders Orders { get; } = new BACListStandIn(new object[0]);
+
+        /// <summary>The orderer's IBAN and BIC, then per order the recipient, IBAN, BIC, amount, currency and purpose.</summary>
+        internal string GetXML()
+        {
+            StringBuilder xml = new StringBuilder();
+            if (FromAccount != null) xml.Append(Group("AuftraggeberKontoverbindung1", "IBAN1", FromAccount.IBAN, "BIC1", FromAccount.BIC));
+            foreach (BACSepaOrderStandIn order in Orders)
+                xml.Append(Group("SEPAAuftrag1", "EmpfaengerName1", order.ToAccount?.NameEins, "IBAN1", order.ToAccount?.IBAN, "BIC1", order.ToAccount?.BIC,
+                    "Betrag1", order.Amount.ToString("0.00"), "Waehrung1", order.CurrencyCode, "Verwendungszweck1", order.Purpose));
+            return xml.ToString();
+        }
+
+        private static string Group(string name, params string[] elements)
+        {
+            StringBuilder xml = new StringBuilder("<" + name + ">");
+            for (int i = 0; i < elements.Length; i += 2)
+                xml.Append("<" + elements[i] + ">" + SecurityElement.Escape(elements[i + 1] ?? "") + "</" + elements[i] + ">");
+            return xml.Append("</" + name + ">").ToString();
+        }
     }
 
     public class BACSepaOrderStandIn : BACSepaOrder
@@ -204,5 +244,6 @@ namespace BankingApplicationComponents
         public void Save() { }
         public void SaveAs(string sFilename) { System.IO.File.WriteAllText(sFilename, m_Data); }
         public void SaveCopyAs(string sFilename) { System.IO.File.WriteAllText(sFilename, m_Data); }
+        public override string ToString() => m_Data;
     }
 }

@@ -294,6 +294,9 @@ Public Class BankingJobTests
         Dim Trace = CType(FIMAN.My.MyProject.Forms.HBCI_Monitor.Controls("txtTrace"), TextBox)
         Assert.Contains("Antwort: Auftrag entgegengenommen. (0010)", Trace.Text)
         Assert.True(Trace.Multiline)
+        ' The transfer sent: recipient, IBAN, amount and purpose of its SEPA order.
+        Assert.Contains("<EmpfaengerName1>Stadtwerke</EmpfaengerName1><IBAN1>DE89370400440532013000</IBAN1>", Trace.Text)
+        Assert.Contains("<Betrag1>95,50</Betrag1><Waehrung1>EUR</Waehrung1><Verwendungszweck1>Strom</Verwendungszweck1>", Trace.Text)
     End Sub
 
     Private Sub In_der_Ansicht_ausfuehren()
@@ -352,6 +355,75 @@ Public Class BankingJobTests
         Assert.False(Ueberweisungs_Modul.IBANOK("DE88370400440532013000"))   ' wrong check digits
         Assert.False(Ueberweisungs_Modul.IBANOK("DE89-3704"))                ' other characters
         Assert.False(Ueberweisungs_Modul.IBANOK("DE8"))                      ' too short
+    End Sub
+
+    ' Service-Dienste in a dialog: Kontostand abrufen before and after a SEPA transfer of 95,50 to
+    ' Max Muster shows the balance 95,50 lower with today's date and stores that date; Kontoauszug
+    ' abrufen lists the transfer and stores it with its recipient; Depotauszug abrufen shows the
+    ' heading for the account and no entries (the bank keeps no securities for it).
+    <Fact>
+    Public Sub Kontostand_Kontoauszug_und_Depotauszug_nach_einer_Ueberweisung()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.WindowState = FormWindowState.Maximized
+        F.Show()
+        Dim Auftrag As New FIMANUeberweisung With {.AUFTRAGGEBER_BANK = "Testbank", .AUFTRAGGEBER_KONTO = "4711", .EMPFAENGER_NAME = "Max Muster",
+            .EMPFAENGER_IBAN = "DE89370400440532013000", .EMPFAENGER_BIC = "COBADEFFXXX", .BETRAG = 95.5, .WAEHRUNG = "EUR", .VERWENDUNGSZWECK1 = "Miete",
+            .TERMIN_DATUM = Today, .BANKMETHODE = "HBCI:" & BankMandant.HBCI_Konto, .AUSFUEHREN_HBCI = True, .AUSFUEHREN_SEPA = True}
+        Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
+        Dim Heute = Today.ToString("dd.MM.yyyy")
+        Dim Kontostand = Function() As Decimal
+                             F.cmdHKSAL.PerformClick()
+                             Dim Saldo = Text.RegularExpressions.Regex.Match(F.TxtKontoauszug.Text, "Kontostand \(" & Heute & "\):\s+EUR ([0-9.,]+)([+-])")
+                             Assert.True(Saldo.Success, F.TxtKontoauszug.Text)
+                             Return CDec(Saldo.Groups(1).Value) * If(Saldo.Groups(2).Value = "-", -1, 1)
+                         End Function
+        Try
+            HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
+            HBCINet.BAC.Dialog.BeginDialog(BankingApplicationComponents.BACDialogTypes.bacDialogStandard, HBCINet.BAC.CustomerID, Nothing)
+            F.btnService.PerformClick()
+            F.GetType().GetMethod("UpdateGUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+            Dim Vorher = Kontostand()
+            F.cboKontoAusfuehren.Text = BankMandant.HBCI_Konto
+            F.Überweisungen_durchführen_HBCI_Einzel(Auftrag, Auftrag.AUFTRAGGEBER_KONTO)
+            Assert.Equal(Vorher - 95.5D, Kontostand())
+            Assert.Equal(Today, FIMANHbciAuszug.ReadListe(2, F.CbBankverbindung.Text, M.Server, M.Mandant).First().Datum)
+
+            F.cmdHKKAZ.PerformClick()
+            Assert.Matches("\n\d\d\.\d\d\.\d\d " & Heute & " SEPA-UEBERWEISUNG +95,50 EUR\r\n +Miete\r\n", F.txtOut.Text)
+            Assert.Contains("neuer Kontostand (" & Heute & ") EUR " & HBCINet.BAC.FormatAmount(Vorher - 95.5D), F.txtOut.Text)
+            Assert.Contains(FIMANBankingKontoauszug.ReadListe(M.Server, M.Mandant), Function(z) z.UeberweisungsName = "Max Muster" AndAlso z.Amount = -95.5 AndAlso z.VerwendungsZweck0 = "Miete")
+
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Depotauszug)
+            F.BtnDepotauszugAusfuehren.PerformClick()
+            Assert.StartsWith("Depotauszug Nummer 1 Konto 10020030/4711" & vbNewLine & vbNewLine & "WKN/ISIN", F.txtDepotauszug.Text)
+            Assert.Equal(4, F.txtDepotauszug.Lines.Length)        ' heading, blank, column titles, nothing below
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            ' The other tests of this class count the transfers, and one opens the screen anew.
+            Auftrag.EinzelLoeschen(M.Server, M.Mandant)
+            F.Close()
+        End Try
+    End Sub
+
+    ' Service-Dienste: HBCI 2.2 ticked, then Anmelden (as the full version's button runs it): the
+    ' dialog is begun with 2.2, and the box and BAC.HBCIVersion stay on it.
+    <Fact>
+    Public Sub HBCI_Version_bleibt_nach_dem_Anmelden()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        Try
+            Klick(F, "HBCI_Version4_Click")
+            Klick(F, "cmdBeginDialog_Click")
+            Assert.True(HBCINet.BAC.Online)
+            Assert.True(F.HBCI_Version4.Checked)
+            Assert.Equal(220, HBCINet.BAC.HBCIVersion)
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            HBCINet.BAC.HBCIVersion = 0
+            F.Close()                                   ' one test opens the screen anew
+        End Try
     End Sub
 
 End Class
