@@ -397,7 +397,7 @@ Public Class BankingJobTests
             Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Depotauszug)
             F.BtnDepotauszugAusfuehren.PerformClick()
             Assert.StartsWith("Depotauszug Nummer 1 Konto 10020030/4711" & vbNewLine & vbNewLine & "WKN/ISIN", F.txtDepotauszug.Text)
-            Assert.Equal(4, F.txtDepotauszug.Lines.Length)        ' heading, blank, column titles, nothing below
+            Assert.EndsWith("Summe    Währung" & vbNewLine & vbNewLine, F.txtDepotauszug.Text)   ' nothing below the column titles
         Finally
             HBCINet.BAC.ReleaseDialog()
             ' The other tests of this class count the transfers, and one opens the screen anew.
