@@ -272,7 +272,7 @@ Public Class EBK_aus_SBK_Übernahme
         FIMAN.FIMANParameter.GBoo_Sbk_aus_Ebk_bilden = False
         ' The year is saved with the flag cleared, so the save does not run in the SBK-to-EBK
         ' mode.
-        Call BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, False, FIMAN.FIMANDatenbank.GSQLServer)
+        Call BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, True, FIMAN.FIMANDatenbank.GSQLServer)
         FIMAN.FIMANParameter.GBoo_Sbk_aus_Ebk_bilden = False
         MsgBox("Die Eröffnungsbilanz wurde aus der SBK übernommen und abgeschlossen !", MsgBoxStyle.Information, "EBK")
         MsgBox("Aus Sicherheitsgründen, müssen Sie die Zugriffscodes neu aktivieren ...", MsgBoxStyle.Information, "EBK")
@@ -285,12 +285,12 @@ Public Class EBK_aus_SBK_Übernahme
             End If
         End If
         OKOFF()
+        MBoo_Berechnung_laeuft = False
         If MBoo_Berechnung_laeuft = False Then
             Me.Close()
         Else
             Agenten_Speak("EBK aus SBK übernehmen", "Es läuft noch eine Berechnung. Bitte auf das Berechnungsende warten.", True, True, 0)
         End If
-        MBoo_Berechnung_laeuft = False
     End Sub
     Private Sub Command11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command11.Click
         ' Sets the year field to the current year, within the 1900 to 3000 range of Text5.
@@ -356,7 +356,13 @@ Public Class EBK_aus_SBK_Übernahme
         If Datenpfad_ermitteln(LStr_button, False, LvProtokoll) Then
             Datei_laden(FIMANParameter.GStr_BuchungsJahr, FIMANMandant.GMandant.Datenpfad, Helper.Trim(LStr_pfad) & Helper.Trim(LStr_name), FIMAN.FIMANDatenbank.GSQLServer, LvProtokoll, True)
         End If
-        Call SBK_EBK_buchen()
+        ' Loading makes the next year and fills the lists through SBK_EBK_buchen. Where the year
+        ' was not made, the wizard goes back to the client page and books nothing.
+        If Not FIMANMandant.GBoo_Mandanten_geladen Then
+            FIMAN.FIMANParameter.GBoo_Sbk_aus_Ebk_bilden = False
+            Picture1.Visible = False
+            Picture4.Visible = True
+        End If
     End Sub
     ''' <summary>
     ''' Loads the closing balance from the old data path and then points the year data path at the
@@ -437,8 +443,8 @@ Public Class EBK_aus_SBK_Übernahme
     End Sub
 
     ''' <summary>
-    ''' Allows moving forward only when no directory named after the year exists under path\client
-    ''' yet. If it exists, only the back button is enabled.
+    ''' Allows moving forward only when no directory named after the year that follows, the year the
+    ''' wizard makes, exists under path\client yet. If it exists, only the back button is enabled.
     ''' </summary>
     Private Sub Text5_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Text5.ValueChanged
         'Eingabeprüfung
@@ -446,11 +452,11 @@ Public Class EBK_aus_SBK_Übernahme
         Dim LStr_mandant As String
         Dim LStr_jahr As String
         Dim LStr_pfad As String
-        LStr_mandant = Text1.Text
-        LStr_pfad = Text2.Text
-        ' Str puts a leading space before non-negative numbers, so Str(2024) is " 2024". The Trim
+        LStr_mandant = Text6.Text
+        LStr_pfad = Text4.Text
+        ' Str puts a leading space before non-negative numbers, so Str(2025) is " 2025". The Trim
         ' is needed for the directory name comparison.
-        LStr_jahr = Helper.Trim(Str(Text5.Value))
+        LStr_jahr = Helper.Trim(Str(Text5.Value + 1))
         If Helper.RightS(LStr_pfad, 1) <> "\" Then
             LStr_pfad = LStr_pfad & "\"
         End If

@@ -1,0 +1,94 @@
+Imports System.IO
+Imports FIMAN
+
+' The client of issue 64 in 2024: 1200 Bank, 4000 Lebensmittel and 8400 Erlöse beside the system accounts,
+' booked 1200 an 0800 2.500,00; 4000 an 1200 150,00; 1200 an 8400 300,00.
+Public Class EbkMandant
+    Inherits TestMandant
+
+    Public Sub New()
+        AuswertungMandant.Deutsch()
+        Konto(0, 1, "1200", "Bank", 11)
+        Konto(0, 4, "4000", "Lebensmittel", 31)
+        Konto(0, 8, "8400", "Erlöse", 24)
+        AuswertungMandant.Buchen("1", "15.01.2024", 0, 1, 0, 0, 2500.0)
+        AuswertungMandant.Buchen("2", "20.02.2024", 0, 4, 0, 1, 150.0)
+        AuswertungMandant.Buchen("3", "10.03.2024", 0, 1, 0, 8, 300.0)
+    End Sub
+
+    Private Shared Sub Konto(Zeile As Integer, Klasse As Integer, Nummer As String, Name As String, Art As Integer)
+        FIMANKontenplan.KontoDB(Zeile, Klasse) = New FIMANKontenplan With {.Nummer = Nummer, .Kurzzeichen = Name, .Namen1 = Name, .Konto_belegt = 1, .Klasse = Klasse, .Kontenart_Gliederung_einfach = Art}
+        FIMANKontenplan.DBpruefen(Zeile, Klasse)
+        FIBU_Modul.KontenplanDatenbank_hinzufuegen("2024", Zeile, Klasse, FIMANDatenbank.GSQLServer)
+    End Sub
+End Class
+
+' EBK aus SBK übernehmen (Start-Assistent): the closing balance of the closed year opens the next year.
+Public Class EbkAusSbkTests
+    Implements IClassFixture(Of EbkMandant)
+
+    Private ReadOnly Mandant As EbkMandant
+
+    Public Sub New(M As EbkMandant)
+        Mandant = M
+        AuswertungMandant.Deutsch()
+    End Sub
+
+    ' 2024 closed as the Jahresabschluss closes it; the wizard, opened after a start as the Start-Assistent
+    ' opens it, makes 2025 from the closing balance, leaves 2024 closed and closes; run again it stops.
+    <Fact>
+    Public Sub EBK_aus_SBK_eroeffnet_das_Folgejahr_nur_einmal()
+        ' As the program on loading a client: settings saved, then loaded.
+        Dim Symbol = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.NotifyIcon1
+        FIMANParameter.Parameter_Datenbanken_speichern(Mandant.Server, Symbol)
+        FIMANParameter.Parameter_Laden(False, Mandant.Verzeichnis, Symbol)
+        FIMANMandant.Mandantenliste_laden()
+        SBK_Modul.SBK_Abschluss("9100", "9800")
+        FIBU_Global.GInt_AbSchluss = 1
+        FIBU_Modul.BuchungsJahr_speichernDB("2024", True, FIMANDatenbank.GSQLServer)
+        Dim Buchungen2024 = Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count
+        FIBU_Modul.GBoo_Exist = False
+
+        Dim Uhr As New Timer With {.Interval = 200}
+        AddHandler Uhr.Tick, Sub()
+                                 For Each Fo As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                     If Fo.Modal Then Fo.Close()
+                                 Next
+                             End Sub
+        Uhr.Start()
+        Dim Assistent = AuswertungenTests.F.EBK_aus_SBK_Übernahme
+        AuswertungenTests.Zeigen(Assistent)
+        Assistent.BtnStart.PerformClick()
+        Assistent.Text5.Value = 2024
+        Assistent.BtnWeiterMandant.PerformClick()
+        Assistent.BtnWeiter.PerformClick()
+        Assistent.btnFertig.PerformClick()
+
+        Assert.True(Assistent.IsDisposed)
+        Assert.True(Directory.Exists(Mandant.Verzeichnis & "Test/2025"))
+        Assert.Equal(2650.0, Buchungen("2025", "1200").Sum(Function(B) B.BetragSEinzelbuchung - B.BetragHEinzelbuchung))
+        Assert.Equal(-2650.0, Buchungen("2025", "0800").Sum(Function(B) B.BetragSEinzelbuchung - B.BetragHEinzelbuchung))
+        Assert.Equal("0", FIMANBuchungsjahr.ReadListe("2025", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
+        Assert.Equal("1", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
+        Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
+
+        Dim Buchungen2025 = Buchungen("2025", "1200").Count + Buchungen("2025", "0800").Count
+        ' 2025 is there now: the wizard on 2024 goes no further and books nothing.
+        Assistent = AuswertungenTests.F.EBK_aus_SBK_Übernahme
+        AuswertungenTests.Zeigen(Assistent)
+        Assistent.BtnStart.PerformClick()
+        Assistent.Text5.Value = 2024
+        Assistent.BtnWeiterMandant.PerformClick()
+        Uhr.Stop()
+        Assert.False(Assistent.Picture1.Visible)
+        Assert.Equal(Buchungen2025, Buchungen("2025", "1200").Count + Buchungen("2025", "0800").Count)
+        Assert.Equal("1", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
+        Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
+        Assistent.Close()
+    End Sub
+
+    Private Shared Function Buchungen(Jahr As String, Konto As String) As List(Of FIMANKontoauszug)
+        Return FIMANKontoauszug.ReadlisteJahrKonto(Jahr, Konto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+    End Function
+
+End Class
