@@ -273,6 +273,9 @@ Public Class EBK_aus_SBK_Übernahme
         ' The year is saved with the flag cleared, so the save does not run in the SBK-to-EBK
         ' mode.
         Call BuchungsJahr_speichernDB(FIMANParameter.GStr_BuchungsJahr, True, FIMAN.FIMANDatenbank.GSQLServer)
+        ' As the opening balance screen does when it closes the EBK: the new year's chart, stored
+        ' from the old year's, takes the sums of the new year's bookings.
+        Call SaldenListe_berechnen(FIMANParameter.GStr_BuchungsJahr, FIMAN.FIMANDatenbank.GSQLServer)
         FIMAN.FIMANParameter.GBoo_Sbk_aus_Ebk_bilden = False
         MsgBox("Die Eröffnungsbilanz wurde aus der SBK übernommen und abgeschlossen !", MsgBoxStyle.Information, "EBK")
         MsgBox("Aus Sicherheitsgründen, müssen Sie die Zugriffscodes neu aktivieren ...", MsgBoxStyle.Information, "EBK")

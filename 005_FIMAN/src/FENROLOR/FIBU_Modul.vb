@@ -270,6 +270,7 @@ Partial Module FIBU_Modul
                                         Buchenanlegen(GStr_BuchungsJahr, "JOURNAL", Format(DateAndTime.Now, "dd.MM.yyyy") & ":angelegt")
                                         HelperModul.OKON()
                                         Call Kontenarten_speichern(GStr_BuchungsJahr)
+                                        KontenplanDatenbank_speichern_komplett_neu(GStr_BuchungsJahr, LSQLServer)
                                         Steuern_save()
                                         ' AbSchluss is set to 2 before saving. The saved year is
                                         ' then marked as having its opening entries before
