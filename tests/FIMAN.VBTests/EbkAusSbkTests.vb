@@ -35,7 +35,8 @@ Public Class EbkAusSbkTests
     End Sub
 
     ' 2024 closed as the Jahresabschluss closes it; the wizard, opened after a start as the Start-Assistent
-    ' opens it, makes 2025 from the closing balance, leaves 2024 closed and closes; run again it stops.
+    ' opens it, makes 2025 with its chart from the closing balance, leaves 2024 closed and closes; run again
+    ' it stops.
     <Fact>
     Public Sub EBK_aus_SBK_eroeffnet_das_Folgejahr_nur_einmal()
         ' As the program on loading a client: settings saved, then loaded.
@@ -71,6 +72,13 @@ Public Class EbkAusSbkTests
         Assert.Equal("0", FIMANBuchungsjahr.ReadListe("2025", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
         Assert.Equal("1", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
         Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
+        ' 2025 has a chart of its own, stored in the format a year is loaded in, and its Saldenliste
+        ' shows the opening balances.
+        FIMANParameter.Parameter_Laden_Kontenplan_Format("2025", FIMANDatenbank.GSQLServer)
+        Assert.Equal(2, FIMANKontenplan.GInt_Kontenplan_Format)
+        Dim Bank = FIMANKontenplan.Read("1200", "2025", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Dim Kapital = FIMANKontenplan.Read("0800", "2025", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Assert.Equal({2650.0, 0.0, 0.0, 2650.0}, {Bank.Summe_Soll, Bank.Summe_Haben, Kapital.Summe_Soll, Kapital.Summe_Haben})
 
         Dim Buchungen2025 = Buchungen("2025", "1200").Count + Buchungen("2025", "0800").Count
         ' 2025 is there now: the wizard on 2024 goes no further and books nothing.
