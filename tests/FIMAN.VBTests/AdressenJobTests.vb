@@ -22,14 +22,20 @@ Public Class AdressenJobTests
         End If
     End Sub
 
-    <Fact>
-    Public Sub Konten_Info_Adresse_uebernehmen_fuellt_die_Felder_und_gibt_die_Fenster_frei()
+    ' Konten-Info of 1200 on its page Sonstiges, where "Adresse wählen" is.
+    Private Function Konten_Info_Sonstiges() As Konten_Info
         Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
         Dim K = F.Konten_Info
         K.KontenZeile = FIMANParameter.GInt_Konto_Suche_Zeile
         K.KontenKlasse = FIMANParameter.GInt_Konto_Suche_Klasse
         K.Show()
         Programmfenster.Klick(K, "BtnSonstiges_Click")
+        Return K
+    End Function
+
+    <Fact>
+    Public Sub Konten_Info_Adresse_uebernehmen_fuellt_die_Felder_und_gibt_die_Fenster_frei()
+        Dim K = Konten_Info_Sonstiges()
         ' Adresse wählen; in the address manager the address is clicked in the list and taken with Übernehmen
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is Global.FENROLOR.DravenoMANager_Form AndAlso Fo.Tag Is Nothing Then
@@ -84,12 +90,7 @@ Public Class AdressenJobTests
     ' them, Word.txt in the documents folder, and ends the manager's dialog.
     <Fact>
     Public Sub Konten_Info_Uebergabe_Word_gibt_die_Adresszeilen_an_Word()
-        Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
-        Dim K = F.Konten_Info
-        K.KontenZeile = FIMANParameter.GInt_Konto_Suche_Zeile
-        K.KontenKlasse = FIMANParameter.GInt_Konto_Suche_Klasse
-        K.Show()
-        Programmfenster.Klick(K, "BtnSonstiges_Click")
+        Dim K = Konten_Info_Sonstiges()
         Dim Word = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Word.txt")
         Dim Vorher = If(File.Exists(Word), File.ReadAllText(Word).Length, 0)
         Dim D As Global.FENROLOR.DravenoMANager_Form = Nothing

@@ -16,9 +16,9 @@ Public Class JahresabschlussMandant
         Programmfenster.Zeigen()
         FIMANParameter.Parameter_Währung_Laden("", Server)
         ' Girokonten, Aufw. für tägliches Überleben and sonstige Erträge in the year's outline
-        Konto(1, "1200", "Bank", 11)
-        Konto(4, "4000", "Lebensmittel", 31)
-        Konto(8, "8400", "Erlöse", 24)
+        BuchungsMandant.Konto(1, "1200", "Bank", 11)
+        BuchungsMandant.Konto(4, "4000", "Lebensmittel", 31)
+        BuchungsMandant.Konto(8, "8400", "Erlöse", 24)
         ' Neues Konto puts each at the first free row of its class; 0800 is the system accounts' Eigenkapital
         AuswertungMandant.Buchen("1", "15.01.2024", 0, 1, 0, 0, 2500.0)
         AuswertungMandant.Buchen("2", "20.02.2024", 0, 4, 0, 1, 150.0)
@@ -37,18 +37,6 @@ Public Class JahresabschlussMandant
             Schluss.btnAbschlussDurchfuehren.PerformClick()
         End Using
         Schluss.btnFertig.PerformClick()
-    End Sub
-
-    Private Shared Sub Konto(Klasse As Integer, Nummer As String, Name As String, Gliederung As Integer)
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
-        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
-        FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
-        Dim N = FIMAN.My.MyProject.Forms.Neues_Konto_Ass
-        N.txtKontoNummer.Text = Nummer : N.txtKurzzeichen.Text = Name : N.Text3.Text = Name : N.cboKontenklasse.SelectedIndex = Klasse
-        N.List1.SelectedIndex = Gliederung : Programmfenster.Klick(N, "List1_Click")
-        ' its button "Konto anlegen"
-        Programmfenster.Klick(N, "Command5_Click")
     End Sub
 
 End Class
