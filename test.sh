@@ -17,15 +17,23 @@ if [ -w /dev/shm ] && [ "$(df -Pk /dev/shm | awk 'NR==2 {print $4}')" -gt 200000
 run() {  # run <name> <display number> <dll> [runner options]: one runner process, its summary line kept in $results/<name>
   local name=$1 nr=$2 dll=$3; shift 3
   local OUT=$results/$name.out
-  # Mono's WinForms may crash while it shuts down after the last test, so the runner's own summary
-  # line counts, not its exit code.
+  local summary="^\s+$(basename "$dll" .dll)\s+Total:"
+  # Mono's WinForms may crash, or hang, while it shuts down after the last test, so the runner's own
+  # summary line counts, not its exit code, and a runner still there 10 s after it is ended.
   if [ -z "${DISPLAY:-}" ]; then
-    timeout 900 xvfb-run -n "$nr" -s "-screen 0 1280x1024x24" mono "$RUNNER" "$dll" -noshadow -noappdomain "$@" > "$OUT" 2>&1
+    timeout 900 xvfb-run -n "$nr" -s "-screen 0 1280x1024x24" mono "$RUNNER" "$dll" -noshadow -noappdomain "$@" > "$OUT" 2>&1 &
   else
-    timeout 900 mono "$RUNNER" "$dll" -noshadow -noappdomain "$@" > "$OUT" 2>&1
+    timeout 900 mono "$RUNNER" "$dll" -noshadow -noappdomain "$@" > "$OUT" 2>&1 &
   fi
+  local pid=$! left=-1
+  while kill -0 $pid 2>/dev/null && [ $left -ne 0 ]; do
+    sleep 2
+    if [ $left -lt 0 ] && grep -qE "$summary" "$OUT"; then left=5; elif [ $left -gt 0 ]; then left=$((left - 1)); fi
+  done
+  [ $left -eq 0 ] && pkill -KILL -f -- "^mono $RUNNER $dll -noshadow -noappdomain${*:+ $*}\$"
+  wait $pid
   cat "$OUT"
-  grep -E "^\s+$(basename "$dll" .dll)\s+Total:" "$OUT" | tail -1 > "$results/$name.sum"
+  grep -E "$summary" "$OUT" | tail -1 > "$results/$name.sum"
   [ -s "$results/$name.sum" ] || echo "no summary from $dll $*"
 }
 run_class() {  # run_class <number> <class>: a Visual Basic test class with a home folder of its own (the PDF printer's folder shared)
