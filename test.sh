@@ -25,12 +25,10 @@ run() {  # run <name> <display number> <dll> [runner options]: one runner proces
   else
     timeout 900 mono "$RUNNER" "$dll" -noshadow -noappdomain "$@" > "$OUT" 2>&1 &
   fi
-  local pid=$! left=-1
-  while kill -0 $pid 2>/dev/null && [ $left -ne 0 ]; do
-    sleep 2
-    if [ $left -lt 0 ] && grep -qE "$summary" "$OUT"; then left=5; elif [ $left -gt 0 ]; then left=$((left - 1)); fi
-  done
-  [ $left -eq 0 ] && pkill -KILL -f -- "^mono $RUNNER $dll -noshadow -noappdomain${*:+ $*}\$"
+  local pid=$! i
+  while kill -0 $pid 2>/dev/null && ! grep -qE "$summary" "$OUT"; do sleep 2; done
+  for i in 1 2 3 4 5; do kill -0 $pid 2>/dev/null || break; sleep 2; done
+  kill -0 $pid 2>/dev/null && pkill -KILL -f -- "^mono $RUNNER $dll -noshadow -noappdomain${*:+ $*}\$"
   wait $pid
   cat "$OUT"
   grep -E "$summary" "$OUT" | tail -1 > "$results/$name.sum"
