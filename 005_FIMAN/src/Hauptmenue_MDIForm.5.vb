@@ -878,9 +878,11 @@ Partial Public Class Hauptmenue_MDIForm
             End If
 
 
-            ' The stock update runs on every tick, in demo and full versions alike. Its own Try
+            ' The stock update runs on every tick once the client's database is open (without it the
+            ' update would open the database wizard), in demo and full versions alike. Its own Try
             ' reports failures under a separate name, so an update error does not look like a
             ' demo-timer error.
+            If FIMAN_DB.GBoo_Datenbank_geoeffnet = False Then Exit Sub
             Try
 
                 Dim ldbo_Fehler As Boolean = INIFile.Auslesen("Aktien", "M2UEB", False, 2)

@@ -394,6 +394,33 @@ Public Class DepotTests
         Assert.EndsWith("Die Aktualisierung wird später durchgeführt, da derzeit andere Berechnungen laufen.", FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.tssInfo.Text)
     End Sub
 
+    ' The timer's minute update in the full version while no client is loaded yet (Start-Assistent,
+    ' Mandanten Auswahl, the client's database wizard): no window opens of its own accord.
+    <Fact>
+    Public Sub Minuten_Update_vor_dem_Mandanten_oeffnet_keinen_Assistenten()
+        Dim Demo = Werbe_Modu.GEnu_Demo, Mandant = FIMANMandant.GMandant, Name = FIMANMandant.GStr_Mandant_Name
+        Dim Ordner = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & "/"
+        IO.Directory.CreateDirectory(Ordner)
+        FIMANMandant.GMandant = New FIMANMandant With {.Name = "", .Datenpfad = Ordner, .Boot_EigeneDateien = Ordner, .ProgrammName = Mandant.ProgrammName, .ProgrammNameZusatz = ""}
+        FIMANMandant.GStr_Mandant_Name = ""
+        FIMAN_DB.GBoo_Datenbank_geoeffnet = False
+        Werbe_Modu.GEnu_Demo = ENUM_DEMO_STATUS.STATUS0VOLLVERSION
+        Dim Fenster As New List(Of String)
+        Try
+            Meldung.MitDialog(Sub(Fo)
+                                  Fenster.Add(Fo.Name)
+                                  Fo.Close()
+                              End Sub, Sub() Programmfenster.Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "TimerDemoUndKurse_Tick"))
+        Finally
+            Werbe_Modu.GEnu_Demo = Demo
+            FIMANMandant.GMandant = Mandant
+            FIMANMandant.GStr_Mandant_Name = Name
+            FIMAN_DB.GBoo_Datenbank_geoeffnet = True
+            IO.Directory.Delete(Ordner, True)
+        End Try
+        Assert.Empty(Fenster)
+    End Sub
+
     ' The update's category download reads its address from the Homepage settings: pointed at a web
     ' server on this machine, the categories it serves are stored and listed in Kursverwaltung.
     <Fact>
