@@ -168,7 +168,7 @@ Public Class Einstellungen_Datenbanken
     Private Sub Einstellungen_Datenbanken_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Info_Zeile("INFO", "Datenbank-Einstellungen wurden aufgerufen", "", False)
-            FIMANDatenbank.GSQLServer = FIMANParameter.Parameter_Datenbanken_laden(INI_Mandanten_Namen(), Hauptmenue_MDIForm.NotifyIcon1)
+            FIMANDatenbank.GSQLServer = FIMANParameter.Parameter_Datenbanken_laden(INI_Mandanten_Namen(GMandant), Hauptmenue_MDIForm.NotifyIcon1)
             'Datenbank-Format
             Select Case MSQLDatenbankFormat
                 Case DatenbankFormat.SQLCompact

@@ -82,7 +82,7 @@ Partial Public Class Mandanten_Auswahl
             lblAnmerkungen.Text = LMandant.MANDANTEN_ZUSATZINFO
 
             If IsNothing(LMandant.MANDANTEN_NAME) = False Then
-                GMandant.Datenpfad = QualifyPath(LMandant.MANDANTEN_PFAD) & Trim$(LMandant.MANDANTEN_NAME)
+                GMandant.Datenpfad = QualifyPath(QualifyPath(Trim$(LMandant.MANDANTEN_PFAD)) & Trim$(LMandant.MANDANTEN_NAME))
 
                 Dim LStr_Verzeichnis As String = "Mandant-" & Trim$(LMandant.MANDANTEN_NAME) & "-"
 

@@ -75,6 +75,32 @@ Public Class StartTests
         Assert.False(FIMANDatenbank.Create_DB_SQLCompact(Wieder.DateiPfad, Wieder.Dateiname, Wieder))
     End Sub
 
+    ' Mandanten Auswahl before a client is loaded: the client picked in its list keeps its folder with the
+    ' separator, and Server, OK there writes the client's settings back into its own FENROLOR_M.INI unchanged.
+    <Fact>
+    Public Sub Mandanten_Auswahl_Server_OK_behaelt_die_Datenbank_des_Mandanten()
+        Dim Neu As New Mandant_Stamm With {.MANDANTEN_NAME = "Muster", .MANDANTEN_PFAD = Verzeichnis, .MANDANTEN_ZUSATZINFO = "Test"}
+        FIMANMandant.MandantListe(1) = Neu
+        FIMANMandant.Mandant_speichern(Neu, 1)
+        FIMANMandant.Mandant_Anlegen(1)
+        ' The client's database as the database wizard stored it.
+        FIMANMandant.GMandant.Name = "Muster"
+        FIMANMandant.GMandant.Datenpfad = Verzeichnis & "Muster/"
+        FIMANParameter.Parameter_Datenbanken_speichern(New SQLDatenbank With {.SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, .Zugriffsart = ENUM_DB.SQLCompact,
+                                                                              .DateiPfad = Verzeichnis & "Muster/", .Dateiname = "FIMAN"}, Nothing)
+        FIMANMandant.GStr_Mandant_Name = ""
+        Dim A = FIMAN.My.MyProject.Forms.Mandanten_Auswahl
+        A.Show()
+        A.LvBenutzer.Items(1).Selected = True
+        Programmfenster.Klick(A, "LvBenutzer_Click")
+        Assert.Equal(Verzeichnis & "Muster/", FIMANMandant.GMandant.Datenpfad)
+        Meldung.MitDialog(Sub(Fo) CType(Fo, Einstellungen_Datenbanken).btnOK.PerformClick(), Sub() Programmfenster.Klick(A, "btnServer_Click"))
+        A.Close()
+        Dim Gespeichert = FIMANParameter.Parameter_Datenbanken_laden(FENROLOR.INI.INI_Mandanten_Namen(FIMANMandant.GMandant), Nothing)
+        Assert.Equal(DatenbankFormat.SQLCompact_5, Gespeichert.SQLDatenbankFormat)
+        Assert.Equal("FIMAN", Gespeichert.Dateiname)
+    End Sub
+
     ' The Start-Assistent closed in its Profi view opens in it again: the module boxes and "Einsteiger-Ansicht"
     ' stand below the ribbon (two rows with its Start tab in front), and Einsteiger-Ansicht brings the tiles back.
     <Fact>
