@@ -1,25 +1,30 @@
-''' <summary>Settings page "Mail": the notification mail (address, text, on/off) of FIMANParameter and the SMTP server and port of FIMANMail.</summary>
+''' <summary>Settings page "Mail": the notification mail (address, text, on/off) of FIMANParameter and the sender, SMTP server, port and SSL of FIMANMail.</summary>
 Public Class Einstellungen_Mail
     Inherits UserControl
 
     Private ReadOnly chkMail As New CheckBox With {.Text = "Benachrichtigung per Mail", .Location = New Point(12, 12), .AutoSize = True}
     Private ReadOnly txtAdresse As New TextBox With {.Location = New Point(120, 40), .Width = 300}
     Private ReadOnly txtText As New TextBox With {.Location = New Point(120, 70), .Size = New Size(300, 80), .Multiline = True}
-    Private ReadOnly txtSMTP As New TextBox With {.Location = New Point(120, 160), .Width = 300}
-    Private ReadOnly txtSMTPPort As New TextBox With {.Location = New Point(120, 190), .Width = 80}
-    Private WithEvents btnSpeichern As New Button With {.Text = "Speichern", .Location = New Point(345, 220)}
+    Private ReadOnly txtAbsender As New TextBox With {.Location = New Point(120, 160), .Width = 300}
+    Private ReadOnly txtSMTP As New TextBox With {.Location = New Point(120, 190), .Width = 300}
+    Private ReadOnly txtSMTPPort As New TextBox With {.Location = New Point(120, 220), .Width = 80}
+    Private ReadOnly chkSSL As New CheckBox With {.Text = "SSL", .Location = New Point(220, 222), .AutoSize = True}
+    Private WithEvents btnSpeichern As New Button With {.Text = "Speichern", .Location = New Point(345, 250)}
 
     Public Sub New()
         Controls.AddRange(New Control() {chkMail, New Label With {.Text = "Mailadresse", .Location = New Point(12, 43), .AutoSize = True}, txtAdresse,
                                          New Label With {.Text = "Mailtext", .Location = New Point(12, 73), .AutoSize = True}, txtText,
-                                         New Label With {.Text = "SMTP-Server", .Location = New Point(12, 163), .AutoSize = True}, txtSMTP,
-                                         New Label With {.Text = "SMTP-Port", .Location = New Point(12, 193), .AutoSize = True}, txtSMTPPort, btnSpeichern})
+                                         New Label With {.Text = "Absender", .Location = New Point(12, 163), .AutoSize = True}, txtAbsender,
+                                         New Label With {.Text = "SMTP-Server", .Location = New Point(12, 193), .AutoSize = True}, txtSMTP,
+                                         New Label With {.Text = "SMTP-Port", .Location = New Point(12, 223), .AutoSize = True}, txtSMTPPort, chkSSL, btnSpeichern})
         chkMail.Checked = FIMANParameter.GBoo_BenachrichtigungsMail
         txtAdresse.Text = FIMANParameter.GStr_BenachtigungsMailadresse
         txtText.Text = FIMANParameter.GStr_BenachtigungsMailtext
-        ' The SMTP server and port of FIMANMail (the mail settings Mail_Versand also stores).
+        ' The sender, SMTP server, port and SSL of FIMANMail (the mail settings Mail_Versand also stores).
+        txtAbsender.Text = FIMANMail.GStr_eMail_Absender
         txtSMTP.Text = FIMANMail.GStr_eMail_SMTP
         txtSMTPPort.Text = FIMANMail.GStr_eMail_SMTP_Port
+        chkSSL.Checked = FIMANMail.GBoo_eMail_SMTP_SSL
     End Sub
 
     Private Sub btnSpeichern_Click(sender As Object, e As EventArgs) Handles btnSpeichern.Click
@@ -27,8 +32,10 @@ Public Class Einstellungen_Mail
         FIMANParameter.GStr_BenachtigungsMailadresse = txtAdresse.Text
         FIMANParameter.GStr_BenachtigungsMailtext = txtText.Text
         FIMANParameter.Parameter_MailBenachrichtigung_speichern(Hauptmenue_MDIForm.NotifyIcon1)
+        FIMANMail.GStr_eMail_Absender = txtAbsender.Text
         FIMANMail.GStr_eMail_SMTP = txtSMTP.Text
         FIMANMail.GStr_eMail_SMTP_Port = txtSMTPPort.Text
+        FIMANMail.GBoo_eMail_SMTP_SSL = chkSSL.Checked
         FIMANMail.Parameter_eMail_speichern(Hauptmenue_MDIForm.NotifyIcon1)
     End Sub
 

@@ -161,11 +161,17 @@ Public Class AdressenJobTests
                     Return Protokoll.ToString()
                 End Using
             End Function)
-        ' as Einstellungen → Mail (server, port) and the mail dialog (sender, SSL) keep them
-        FIMANMail.GStr_eMail_SMTP = "127.0.0.1"
-        FIMANMail.GStr_eMail_SMTP_Port = CType(Server.LocalEndpoint, Net.IPEndPoint).Port.ToString()
-        FIMANMail.GStr_eMail_Absender = "fiman@test.example"
-        FIMANMail.GBoo_eMail_SMTP_SSL = False
+        ' kept on Einstellungen → Mail (sender, server, port, SSL off), the support mail's dialog never opened
+        FIBU_Modul.Einstellungen_Allgemein_aufrufen()
+        Dim E = F.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Mail", True).Single()
+        Dim Seite = E.conEinstellungen.Controls.OfType(Of Einstellungen_Mail)().Single()
+        Dim T = Seite.Controls.OfType(Of TextBox)().ToArray()  ' Mailadresse, Mailtext, Absender, SMTP-Server, SMTP-Port
+        T(2).Text = "fiman@test.example" : T(3).Text = "127.0.0.1" : T(4).Text = CType(Server.LocalEndpoint, Net.IPEndPoint).Port.ToString()
+        Seite.Controls.OfType(Of CheckBox)().Last().Checked = False
+        Seite.Controls.OfType(Of Button)().Single().PerformClick()
+        E.Close()
+        FIMANMail.Parameter_eMail_laden(Nothing)
         Programmfenster.Klick(F.Hauptmenue_MDIForm, "rbAdressen_Click")
         Dim D = F.DravenoMANager_Form
         D.List1.SelectedIndex = D.List1.FindStringExact("MUELLER")
