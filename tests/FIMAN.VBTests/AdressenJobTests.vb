@@ -119,6 +119,9 @@ Public Class AdressenJobTests
         S.RichTextBox1.Text = "Bitte um Rückruf"
         Dim Postausgang = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Postausgang")
         Dim Vorher = If(Directory.Exists(Postausgang), Directory.GetFiles(Postausgang), New String() {})
+        ' sent at 18 o'clock local time (a time zone chosen for it), where a 12-hour clock says 06
+        Dim TZ = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & (12 - (30 - Date.UtcNow.Hour) Mod 24).ToString("+0;-0;+0")) : TimeZoneInfo.ClearCachedData()
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is Mail_Versand AndAlso Fo.Tag Is Nothing Then
                                   Fo.Tag = "Outlook"
@@ -128,9 +131,12 @@ Public Class AdressenJobTests
                                   V.BeginInvoke(Sub() V.BtnMail.PerformClick())
                               End If
                           End Sub, Sub() S.btnMailen.PerformClick())
+        Dim Stunde = Now.ToString("HH")
+        Environment.SetEnvironmentVariable("TZ", TZ) : TimeZoneInfo.ClearCachedData()
         Dim Mail = File.ReadAllLines(Directory.GetFiles(Postausgang).Except(Vorher).Single())
         Assert.Equal("To: support@helpdesk.example", Mail(0))
         Assert.StartsWith("Subject: Support-Anforderung ", Mail(1))
+        Assert.Equal(Stunde, Mail(1).Substring(Mail(1).Length - 5, 2))
         Assert.Contains("Ansprechpartner : Test Person", Mail)
         Assert.Contains("Beschreibung    : Bitte um Rückruf", Mail)
         Assert.Equal("Die eMail '" & Mail(1).Substring(9) & "' wurde abgesandt.", F.Hauptmenue_MDIForm.NotifyIcon1.BalloonTipText)

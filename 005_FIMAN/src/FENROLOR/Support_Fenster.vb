@@ -34,7 +34,7 @@ Public Class Support_Fenster
         Dim Betreff As String
         Dim BodyText As String
 
-        Betreff = "Support-Anforderung " & Space(1) & Format(Now(), "dd.MM.yyyy hh:mm")
+        Betreff = "Support-Anforderung " & Space(1) & Format(Now(), "dd.MM.yyyy HH:mm")
 
         Empfaenger = "support@helpdesk.example"
         BodyText = ""
