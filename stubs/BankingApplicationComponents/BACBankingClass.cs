@@ -1,16 +1,17 @@
 // Stand-in for the outside HBCI/FinTS banking component (COM, not to be had here): its classes
 // BACBankingClass, BACContactsClass, BACMonitorClass and BACSyntaxClass, written from the calls of
-// HBCINet.BAC and the transfer screens. Contacts and accounts entered are kept for the run; no bank
-// is ever called (see BACDialogStandIn.cs).
+// HBCINet.BAC and the transfer screens. Contacts and accounts entered are kept in a file in the
+// user's home, as the component keeps its contacts; no bank is ever called (see BACDialogStandIn.cs).
 using System;
 using System.Collections.Generic;
+using System.IO;
 using System.Runtime.CompilerServices;
 
 namespace BankingApplicationComponents
 {
     public class BACBankingClass : BACBanking
     {
-        internal static readonly List<BACContactStandIn> Contacts = new List<BACContactStandIn>();
+        internal static readonly List<BACContactStandIn> Contacts = Load();
         private readonly Dictionary<string, string> m_Options = new Dictionary<string, string>();
 
         public IBACCustomer NewCustomer(int lCountryCode, string sBankCode, string sUserID = "")
@@ -31,7 +32,7 @@ namespace BankingApplicationComponents
             set { m_Options[sOptionName] = value; }
         }
 
-        /// <summary>The contacts' control panel: lists the contacts of the run with their accounts;
+        /// <summary>The contacts' control panel: lists the contacts kept with their accounts;
         /// "Neuer Kontakt" creates one through the contact wizard.</summary>
         public void RunContactsCPL()
         {
@@ -78,12 +79,53 @@ namespace BankingApplicationComponents
                     BIC = Microsoft.VisualBasic.Interaction.InputBox("BIC", "Neuer Kontakt").Trim(),
                 });
             }
+            contact.Save();
             return contact;
         }
 
         public void DeleteCustomer(int lCountryCode, string sBankCode, string sUserID)
         {
             lock (Contacts) Contacts.RemoveAll(c => c.CountryCode == lCountryCode && c.BankCode == sBankCode && c.UserID == sUserID);
+            Save();
+        }
+
+        /// <summary>The contacts' file in the user's home: a line "Kontakt" with country code, bank code and
+        /// user ID for each contact, below it a line "Konto" with the values of each of its accounts, tab-separated.</summary>
+        private static string ContactsFile =>
+            Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "BankingApplicationComponents", "Kontakte.txt");
+
+        private static List<BACContactStandIn> Load()
+        {
+            List<BACContactStandIn> contacts = new List<BACContactStandIn>();
+            if (!File.Exists(ContactsFile)) return contacts;
+            foreach (string line in File.ReadAllLines(ContactsFile))
+            {
+                string[] v = line.Split('\t');
+                if (v[0] == "Kontakt")
+                    contacts.Add(new BACContactStandIn { CountryCode = int.Parse(v[1]), BankCode = v[2], UserID = v[3] });
+                else
+                    contacts[contacts.Count - 1].Accounts.Add(new BACAccountClass
+                    {
+                        AccountNumber = v[1], SubAccountNumber = v[2], CountryCode = v[3], BankCode = v[4], CustomerID = v[5], Currency = v[6],
+                        NameEins = v[7], NameZwei = v[8], AcctName = v[9], IBAN = v[10], BIC = v[11],
+                    });
+            }
+            return contacts;
+        }
+
+        internal static void Save()
+        {
+            List<string> lines = new List<string>();
+            lock (Contacts)
+                foreach (BACContactStandIn c in Contacts)
+                {
+                    lines.Add(string.Join("\t", "Kontakt", c.CountryCode, c.BankCode, c.UserID));
+                    foreach (BACAccountClass a in c.Accounts)
+                        lines.Add(string.Join("\t", "Konto", a.AccountNumber, a.SubAccountNumber, a.CountryCode, a.BankCode, a.CustomerID, a.Currency,
+                            a.NameEins, a.NameZwei, a.AcctName, a.IBAN, a.BIC));
+                }
+            Directory.CreateDirectory(Path.GetDirectoryName(ContactsFile));
+            File.WriteAllLines(ContactsFile, lines);
         }
 
         // No card terminal and no bank: nothing to open or to synchronise.

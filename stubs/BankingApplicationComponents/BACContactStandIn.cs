@@ -79,11 +79,11 @@ namespace BankingApplicationComponents
         public int TransactionNeedsTAN(string sSegmentType) => 0;
         public void UpdateAccountInformation(BACDialog piDialog) { }
 
-        // Kept for the run: the list in BACBankingClass is the store.
+        // The list in BACBankingClass is the store, kept in its file (Save writes it).
         public void Create() { }
         public void Load(string bstrID) { }
-        public void Save() { }
-        public void Delete() { lock (BACBankingClass.Contacts) BACBankingClass.Contacts.Remove(this); }
+        public void Save() { BACBankingClass.Save(); }
+        public void Delete() { lock (BACBankingClass.Contacts) BACBankingClass.Contacts.Remove(this); BACBankingClass.Save(); }
         public bool IsPersistant() => true;
         public string QueryPin() => "";
 

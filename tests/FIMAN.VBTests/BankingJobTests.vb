@@ -48,6 +48,7 @@ Public Class BankMandant
         Dim Kontakt = CType(New BankingApplicationComponents.BACBankingClass().NewCustomer(280, "10020030", "kunde1"), BankingApplicationComponents.BACContact)
         Kontakt.Accounts.Add(New BankingApplicationComponents.BACAccountClass With {.AccountNumber = "4711", .BankCode = "10020030", .CountryCode = "280",
             .CustomerID = "kunde1", .Currency = "EUR", .IBAN = "DE02100200300000004711", .BIC = "TESTDEBBXXX"})
+        Kontakt.Save()
         Lizenz_Modul.Lizenz_Laden()                 ' as at program start: demo, no module licence
         Zugriffe_Modul.User_Grundanlage()
         FIMANParameter.GBoo_Info_Zeile_Log = True
@@ -403,6 +404,27 @@ Public Class BankingJobTests
             ' The other tests of this class count the transfers, and one opens the screen anew.
             Auftrag.EinzelLoeschen(M.Server, M.Mandant)
             F.Close()
+        End Try
+    End Sub
+
+    ' After a restart: the contact made in the run before (10020030/kunde1 with its account 4711, as
+    ' the contact wizard saves it) is there again, and Anmelden opens its dialog without the contact
+    ' being made anew.
+    <Fact>
+    Public Sub Anmelden_nach_einem_Neustart()
+        ' The banking component as a new program start finds it: its contacts read anew, none selected.
+        GetType(BankingApplicationComponents.BACBankingClass).TypeInitializer.Invoke(Nothing, Nothing)
+        HBCINet.BAC.Contact = Nothing
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        Try
+            Klick(F, "cmdBeginDialog_Click")
+            Assert.True(HBCINet.BAC.Online)
+            Assert.Equal("4711", F.CbKontonummer.Text)
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            F.Close()                                   ' one test opens the screen anew
         End Try
     End Sub
 
