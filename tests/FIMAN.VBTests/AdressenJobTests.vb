@@ -119,6 +119,9 @@ Public Class AdressenJobTests
         S.RichTextBox1.Text = "Bitte um Rückruf"
         Dim Postausgang = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "Outlook", "Postausgang")
         Dim Vorher = If(Directory.Exists(Postausgang), Directory.GetFiles(Postausgang), New String() {})
+        ' sent at 18 o'clock local time (a time zone chosen for it), where a 12-hour clock says 06
+        Dim TZ = Environment.GetEnvironmentVariable("TZ")
+        Environment.SetEnvironmentVariable("TZ", "Etc/GMT" & (12 - (30 - Date.UtcNow.Hour) Mod 24).ToString("+0;-0;+0")) : TimeZoneInfo.ClearCachedData()
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is Mail_Versand AndAlso Fo.Tag Is Nothing Then
                                   Fo.Tag = "Outlook"
@@ -128,9 +131,12 @@ Public Class AdressenJobTests
                                   V.BeginInvoke(Sub() V.BtnMail.PerformClick())
                               End If
                           End Sub, Sub() S.btnMailen.PerformClick())
+        Dim Stunde = Now.ToString("HH")
+        Environment.SetEnvironmentVariable("TZ", TZ) : TimeZoneInfo.ClearCachedData()
         Dim Mail = File.ReadAllLines(Directory.GetFiles(Postausgang).Except(Vorher).Single())
         Assert.Equal("To: support@helpdesk.example", Mail(0))
         Assert.StartsWith("Subject: Support-Anforderung ", Mail(1))
+        Assert.Equal(Stunde, Mail(1).Substring(Mail(1).Length - 5, 2))
         Assert.Contains("Ansprechpartner : Test Person", Mail)
         Assert.Contains("Beschreibung    : Bitte um Rückruf", Mail)
         Assert.Equal("Die eMail '" & Mail(1).Substring(9) & "' wurde abgesandt.", F.Hauptmenue_MDIForm.NotifyIcon1.BalloonTipText)
@@ -161,11 +167,17 @@ Public Class AdressenJobTests
                     Return Protokoll.ToString()
                 End Using
             End Function)
-        ' as Einstellungen → Mail (server, port) and the mail dialog (sender, SSL) keep them
-        FIMANMail.GStr_eMail_SMTP = "127.0.0.1"
-        FIMANMail.GStr_eMail_SMTP_Port = CType(Server.LocalEndpoint, Net.IPEndPoint).Port.ToString()
-        FIMANMail.GStr_eMail_Absender = "fiman@test.example"
-        FIMANMail.GBoo_eMail_SMTP_SSL = False
+        ' kept on Einstellungen → Mail (sender, server, port, SSL off), the support mail's dialog never opened
+        FIBU_Modul.Einstellungen_Allgemein_aufrufen()
+        Dim E = F.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Mail", True).Single()
+        Dim Seite = E.conEinstellungen.Controls.OfType(Of Einstellungen_Mail)().Single()
+        Dim T = Seite.Controls.OfType(Of TextBox)().ToArray()  ' Mailadresse, Mailtext, Absender, SMTP-Server, SMTP-Port
+        T(2).Text = "fiman@test.example" : T(3).Text = "127.0.0.1" : T(4).Text = CType(Server.LocalEndpoint, Net.IPEndPoint).Port.ToString()
+        Seite.Controls.OfType(Of CheckBox)().Last().Checked = False
+        Seite.Controls.OfType(Of Button)().Single().PerformClick()
+        E.Close()
+        FIMANMail.Parameter_eMail_laden(Nothing)
         Programmfenster.Klick(F.Hauptmenue_MDIForm, "rbAdressen_Click")
         Dim D = F.DravenoMANager_Form
         D.List1.SelectedIndex = D.List1.FindStringExact("MUELLER")
