@@ -490,8 +490,10 @@ Public Class EBK_aus_SBK_Übernahme
     ''' </summary>
     Private Sub List2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles List2.Click
         Text5.Value = Val(MStr_Jahre(List2.SelectedIndex + 1))
-        ' NumericUpDown raises ValueChanged only when the value actually changes. The explicit
-        ' call refreshes the button state when the same year is picked again.
+        ' NumericUpDown raises ValueChanged and shows the value only when it actually changes. The
+        ' year is written into the box, which List1_Click empties and BtnWeiterMandant reads, and
+        ' the explicit call refreshes the button state when the same year is picked again.
+        Text5.Text = MStr_Jahre(List2.SelectedIndex + 1)
         Text5_ValueChanged(sender, e)
     End Sub
 

@@ -36,7 +36,8 @@ Public Class EbkAusSbkTests
 
     ' 2024 closed as the Jahresabschluss closes it; the wizard, opened after a start as the Start-Assistent
     ' opens it, makes 2025 with its chart from the closing balance, leaves 2024 closed and closes; run again
-    ' it stops.
+    ' it stops; Benutzer fortsetzen then opens 2025. One run for issue 70.3 and 70.4: the wizard makes the
+    ' next year once per client.
     <Fact>
     Public Sub EBK_aus_SBK_eroeffnet_das_Folgejahr_nur_einmal()
         ' As the program on loading a client: settings saved, then loaded.
@@ -60,8 +61,19 @@ Public Class EbkAusSbkTests
         Dim Assistent = AuswertungenTests.F.EBK_aus_SBK_Übernahme
         AuswertungenTests.Zeigen(Assistent)
         Assistent.BtnStart.PerformClick()
-        Assistent.Text5.Value = 2024
+        ' Client and year picked in the lists (issue 70.3). The box holds the client's year as Load
+        ' writes the current year into it; picking the client empties the box, and picking the year the
+        ' box's value already holds changes no value.
+        Assistent.Text5.Text = ""
+        Assistent.Text5.Text = "2024"
+        Assistent.List1.SelectedIndex = 0
+        Klick(Assistent, "List1_Click")
+        Assistent.List2.SelectedIndex = Assistent.List2.Items.IndexOf("2024")
+        Klick(Assistent, "List2_Click")
         Assistent.BtnWeiterMandant.PerformClick()
+        Assert.True(Assistent.Picture1.Visible)
+        Dim Zeile = Assistent.Gitter0.Items.Cast(Of ListViewItem).Single(Function(I) I.Text.Trim() = "1200")
+        Assert.Equal("2650,00 EUR", Zeile.SubItems(1).Text.Trim())
         Assistent.BtnWeiter.PerformClick()
         Assistent.btnFertig.PerformClick()
 
@@ -87,12 +99,27 @@ Public Class EbkAusSbkTests
         Assistent.BtnStart.PerformClick()
         Assistent.Text5.Value = 2024
         Assistent.BtnWeiterMandant.PerformClick()
-        Uhr.Stop()
         Assert.False(Assistent.Picture1.Visible)
         Assert.Equal(Buchungen2025, Buchungen("2025", "1200").Count + Buchungen("2025", "0800").Count)
         Assert.Equal("1", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
         Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
         Assistent.Close()
+
+        ' Benutzer fortsetzen in the same session (issue 70.4), with the database the wizard opened:
+        ' Fortsetzen, the client, Weiter, 2025, Öffnen opens 2025 as after a restart.
+        Dim Auswahl = AuswertungenTests.F.Mandanten_Auswahl
+        Auswahl.Show()
+        Klick(Auswahl, "CommandLink2_Click")
+        Auswahl.LvBenutzer.Items.Cast(Of ListViewItem).Single(Function(I) I.Text = "Test").Selected = True
+        Klick(Auswahl, "LvBenutzer_Click")
+        Klick(Auswahl, "Button9_Click")
+        Auswahl.nudJahr.Value = 2025
+        Auswahl.btnOeffnen.PerformClick()
+        Uhr.Stop()
+        Assert.False(Auswahl.Visible)
+        Assert.True(FIBU_Modul.GBoo_Exist)
+        Assert.Equal("2025", FIMANParameter.GStr_BuchungsJahr)
+        Assert.Equal({"1200", "2650"}, {FIMANKontenplan.KontoDB(0, 1).Nummer.Trim(), CStr(FIMANKontenplan.KontoDB(0, 1).Summe_Soll)})
     End Sub
 
     Private Shared Function Buchungen(Jahr As String, Konto As String) As List(Of FIMANKontoauszug)
