@@ -190,17 +190,17 @@ Partial Module FIBU_Modul
                 GStr_SBK_EBK_jahr = FIMANMandant.FStr_Jahr(FIMANParameter.GInt_Gewähltes_Jahr + 1)
             End If
 
-            ' The database is opened only once. When it is already open (as EBK aus SBK leaves it),
-            ' the LSQLServer passed in is used, and its format is returned as well.
-            If Not FIMAN_DB.GBoo_Datenbank_geoeffnet Then
-                'Datenbank_laden 
+            ' The database is opened for every year loaded, also when it is open already (as EBK
+            ' aus SBK leaves it): the settings of the client being loaded are read again, as at the
+            ' first load after a start, for GSQLServer may hold another database meanwhile (the
+            ' price update opens the one of the client then selected).
+            'Datenbank_laden 
 
-                LSQLServer = FIMAN_DB.FiBu_Datenbank_oeffnen(False, False, Aktien_Modul.ENU_FORMMODULE.FiBu_BuchungsjahrLaden, LvFehler, LBoo_Neuanlage)
-                If LSQLServer.SQLDatenbankFormat = DatenbankFormat.unknownFormat Then
-                    'Abbruch
-                End If
-            End If
+            LSQLServer = FIMAN_DB.FiBu_Datenbank_oeffnen(False, False, Aktien_Modul.ENU_FORMMODULE.FiBu_BuchungsjahrLaden, LvFehler, LBoo_Neuanlage)
             Datei_laden = LSQLServer.SQLDatenbankFormat
+            If LSQLServer.SQLDatenbankFormat = DatenbankFormat.unknownFormat Then
+                'Abbruch
+            End If
             If LSQLServer.SQLDatenbankFormat = DatenbankFormat.unknownFormat Then
                 'Abbruch
             Else
