@@ -200,9 +200,6 @@ Partial Module FIBU_Modul
             Datei_laden = LSQLServer.SQLDatenbankFormat
             If LSQLServer.SQLDatenbankFormat = DatenbankFormat.unknownFormat Then
                 'Abbruch
-            End If
-            If LSQLServer.SQLDatenbankFormat = DatenbankFormat.unknownFormat Then
-                'Abbruch
             Else
                 ' The booking year is loaded only when the database format is known.
                 BuchungsJahr_LadenDB(0, LStr_Buchungsjahr, LStr_Mandanten_Pfad, LSQLServer, LvFehler, LBoo_Neuanlage)
