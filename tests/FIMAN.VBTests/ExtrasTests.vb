@@ -194,11 +194,13 @@ Public Module Meldung
 
     ' Runs Aktion on each modal window that opens while Ablauf runs, once the window waits for the
     ' user: when its message loop is idle. A timer tick could come while its Load still runs (a Load
-    ' lets the info line draw with DoEvents), and Load then overwrote what Aktion chose. The timer
-    ' only wakes the loop.
+    ' lets the info line draw with DoEvents), and Load then overwrote what Aktion chose. Nor is an
+    ' idle inside DoEvents one of the window: Mono raises it there too once a DoEvents nested in it
+    ' (a timer tick's info line during Load's) has ended. The timer only wakes the loop.
     Public Sub MitDialog(Aktion As Action(Of Form), Ablauf As Action)
         Dim Uhr As New Timer With {.Interval = 200}
         Dim Bereit As EventHandler = Sub()
+                                         If New StackTrace().GetFrames().Any(Function(x) x.GetMethod().Name = "DoEvents") Then Exit Sub
                                          For Each Fo In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal).ToList()
                                              Aktion(Fo)
                                          Next
