@@ -292,9 +292,11 @@ Public Class Konten_Info
                 'Umsatzsteuer
 
                 If GBoo_UST_Jahresmeldung_Text_eingelesen = False Then
+                    Umsatz_Steuer_Beschriftung()
                 End If
 
                 If GBoo_UST_Voranmeldung_Text_eingelesen = False Then
+                    UmsatzSteuerVoranmeldung_Beschriftung()
                 End If
 
                 CbUmsatzsteuer.Items.Clear()
@@ -667,6 +669,8 @@ Public Class Konten_Info
             FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).Steuerkennung = Me.CkUmsatzsteuerabzug.Checked
             FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).UST_Jahresmeldung_Kennung = Me.CbUmsatzsteuer.SelectedIndex
             FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).UST_Voranmeldung_Kennung = Me.Combo4.SelectedIndex
+            FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).UST_Jahresmeldung_Spalte = If(Me.RadioButton2.Checked, 1, 0)
+            FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).UST_Voranmeldung_Spalte = If(Me.RadioButton4.Checked, 1, 0)
 
             If Me.cboUnterkonto.SelectedIndex > 0 Then
                 FIMANKontenplan.KontoDB(Me.mKontenZeile, Me.mKontenKlasse).Unterkonto = Me.cboUnterkonto.Text

@@ -164,7 +164,7 @@ Public Class Neues_Konto_Ass
             Agenten_Speak("Gliederungszugehörigkeit", "Sie haben noch keine Gliederungszordnung vorgenommen. Bitte geben Sie die Zugehörigkeit zur Gliederung an.", True, True, AgentenSpeakIcons.Keine)
         Else
             Module_ausblenden()
-            Picture4.Visible = True
+            Picture8.Visible = True
         End If
     End Sub
 
@@ -260,6 +260,8 @@ Public Class Neues_Konto_Ass
                         End If
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).UST_Jahresmeldung_Kennung = CShort(cboUmsatzsteuerkennung.SelectedIndex)
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).UST_Voranmeldung_Kennung = CShort(cboUmsatzsteuerVorauszahlungKennung.SelectedIndex)
+                        FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).UST_Jahresmeldung_Spalte = If(Option_spalte1.Checked, 1, 0)
+                        FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).UST_Voranmeldung_Spalte = If(Option_spalte_VZ1.Checked, 1, 0)
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Bank = txtBankname.Text
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).BLZ = txtBLZ.Text
                         FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).IBAN = txtIBAN.Text
@@ -443,6 +445,17 @@ Public Class Neues_Konto_Ass
         Next MInt_Index
 
         cboUmsatzsteuerkennung.SelectedIndex = 0
+
+        cboUmsatzsteuerVorauszahlungKennung.Items.Clear()
+        cboUmsatzsteuerVorauszahlungKennung.Items.Add("- keine Zuordnung")
+        For MInt_Index = 1 To CInt_Max_UmsatzSteuer_Voranmeldung
+            If T_UmsatzSteuer_Voranmeldung(MInt_Index).TEXT <> "" Then
+                cboUmsatzsteuerVorauszahlungKennung.Items.Add(T_UmsatzSteuer_Voranmeldung(MInt_Index).TEXT)
+            Else
+                cboUmsatzsteuerVorauszahlungKennung.Items.Add(" ")
+            End If
+        Next MInt_Index
+        cboUmsatzsteuerVorauszahlungKennung.SelectedIndex = 0
 
         cboKontenklasse.Items.Clear()
         For MInt_Index = 0 To 9

@@ -59,11 +59,7 @@ Public Class AdressenJobTests
     ' number, and Konten-Info shows it.
     <Fact>
     Public Sub Neues_Konto_Adresse_waehlen_speichert_die_Adressnummer()
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
-        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
-        FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
-        Dim N = F.Neues_Konto_Ass
+        Dim N = BuchungsMandant.Neues_Konto()
         N.txtKontoNummer.Text = "1600" : N.txtKurzzeichen.Text = "Lieferant" : N.Text3.Text = "Lieferant" : N.cboKontenklasse.SelectedIndex = 1
         Dim Gewaehlt = False
         Meldung.MitDialog(Sub(Fo)

@@ -215,11 +215,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
         Maengel.AddRange(Beschriftung.Maengel(Vorgaben))
         Fenster.Close()
         ' Neues Konto, as the Haushaltsbuch opens it
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
-        FIMANParameter.GBoo_Assistent_Konto_anlegen = True
-        FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
-        Dim Konto = F.Neues_Konto_Ass
+        Dim Konto = BuchungsMandant.Neues_Konto()
         ' each page of the assistant in turn, in the order its Weiter buttons show them
         Maengel.AddRange(Beschriftung.MaengelSeitenweise(Konto, {Konto.Picture1, Konto.Picture2, Konto.Picture3, Konto.Picture9, Konto.Picture5, Konto.Picture7, Konto.Picture8, Konto.Picture6, Konto.Picture4}))
         Konto.Close()

@@ -15,12 +15,17 @@ Public Class BuchungsMandant
         FIMANParameter.GBoo_Info_Zeile_Log = True
     End Sub
 
-    Friend Shared Sub Konto(Klasse As Integer, Nummer As String, Name As String, Optional Gliederung As Integer = -1)
+    ' Neues Konto, the assistant, as the Haushaltsbuch opens it.
+    Friend Shared Function Neues_Konto() As Neues_Konto_Ass
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
         FIMANParameter.GBoo_Assistent_Konto_anlegen = True
         FIMAN_Professional.Neues_Konto_anlegen_aufrufen(False)
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
-        Dim N = FIMAN.My.MyProject.Forms.Neues_Konto_Ass
+        Return FIMAN.My.MyProject.Forms.Neues_Konto_Ass
+    End Function
+
+    Friend Shared Sub Konto(Klasse As Integer, Nummer As String, Name As String, Optional Gliederung As Integer = -1)
+        Dim N = Neues_Konto()
         N.txtKontoNummer.Text = Nummer : N.txtKurzzeichen.Text = Name : N.Text3.Text = Name : N.cboKontenklasse.SelectedIndex = Klasse
         ' the account's place in the balance outline, where one is given
         If Gliederung >= 0 Then N.List1.SelectedIndex = Gliederung : Programmfenster.Klick(N, "List1_Click")

@@ -1,3 +1,4 @@
+Imports System.IO
 Imports FIMAN
 
 ' Kontenplan: the account list with class choice and search, the short chart, the account check
@@ -94,6 +95,63 @@ Public Class KontenplanTests
         Assert.True(FIBU_Modul.Kontopruefen("2024", "3000"))
         Assert.Equal("", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Bank.Trim)
         Assert.Equal("", FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).BLZ.Trim)
+    End Sub
+
+    ' Neues Konto gives an account a line and column of the annual and of the advance VAT return
+    ' (UST_JM.cfg, UST_VA.cfg beside the program); Konten-Info, opened first after a restart, reads
+    ' the two tables itself, offers a column only where the line has one, and stores a change.
+    <Fact>
+    Public Sub Umsatzsteuer_Zeilen_und_Spalten_in_Neues_Konto_und_Konten_Info()
+        ' the two tables where the program reads them, in the folder of the process (the runner's here)
+        Dim Dateien = {"UST_JM.cfg", "UST_VA.cfg"}.Select(Function(x) FENROLOR.Konstante.BootPfad() & x).Where(Function(x) Not File.Exists(x)).ToList()
+        For Each x In Dateien : File.Copy(Path.Combine(Path.GetDirectoryName(GetType(Neues_Konto_Ass).Assembly.Location), Path.GetFileName(x)), x) : Next
+        Try
+            ' a restart: the tables are empty and not read
+            Dim Neustart = Sub()
+                               Array.Clear(T_UmsatzSteuer_Jahresmeldung, 0, T_UmsatzSteuer_Jahresmeldung.Length) : GBoo_UST_Jahresmeldung_Text_eingelesen = False
+                               Array.Clear(T_UmsatzSteuer_Voranmeldung, 0, T_UmsatzSteuer_Voranmeldung.Length) : GBoo_UST_Voranmeldung_Text_eingelesen = False
+                           End Sub
+            Neustart()
+            F.Neues_Konto_Ass.Close()
+            Dim N = BuchungsMandant.Neues_Konto()
+            N.txtKontoNummer.Text = "8300" : N.txtKurzzeichen.Text = "Erloese7" : N.Text3.Text = "Erloese 7" : N.cboKontenklasse.SelectedIndex = 8
+            ' after the balance outline its Weiter leads to the page of the VAT lines
+            N.List1.SelectedIndex = 1 : Programmfenster.Klick(N, "List1_Click")
+            Programmfenster.Klick(N, "Command10_Click")
+            Assert.True(N.Picture8.Visible)
+            Assert.Equal("Umsätze zu anderen Steuersätzen", N.cboUmsatzsteuerkennung.Items(11).ToString.Trim)
+            N.cboUmsatzsteuerkennung.SelectedIndex = 11 : N.Option_spalte1.Checked = True
+            Assert.Equal("Steuerpflichtige Umsätze zum Steuersatz von 7 %", N.cboUmsatzsteuerVorauszahlungKennung.Items(7).ToString.Trim)
+            N.cboUmsatzsteuerVorauszahlungKennung.SelectedIndex = 7 : N.Option_spalte_VZ0.Checked = True
+            Programmfenster.Klick(N, "Command5_Click")
+            N.Close()
+            Assert.True(FIBU_Modul.Kontopruefen("2024", "8300"))
+            Dim Zeile = FIMANParameter.GInt_Konto_Suche_Zeile, Klasse = FIMANParameter.GInt_Konto_Suche_Klasse
+            Dim Gespeichert As New FIMANKontenplan
+            Assert.True(Gespeichert.Read(Klasse, Zeile, "2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+            Assert.Equal({11, 1, 7, 0}, {Gespeichert.UST_Jahresmeldung_Kennung, Gespeichert.UST_Jahresmeldung_Spalte, Gespeichert.UST_Voranmeldung_Kennung, Gespeichert.UST_Voranmeldung_Spalte})
+            Neustart()
+            F.Konten_Info.Close()
+            Dim K = F.Konten_Info
+            K.KontenZeile = Zeile : K.KontenKlasse = Klasse
+            K.Show()
+            Programmfenster.Klick(K, "BtnUmsatzsteuer_Click")
+            Assert.Equal({"Umsätze zu anderen Steuersätzen", "154", "155"}, {K.Label8.Text.Trim, K.Label14.Text.Trim, K.Label20.Text.Trim})
+            Assert.True(K.RadioButton1.Visible And K.RadioButton2.Checked)
+            Assert.Equal({"Steuerpflichtige Umsätze zum Steuersatz von 7 %", "86", ""}, {K.Label9.Text.Trim, K.Label21.Text.Trim, K.Label22.Text.Trim})
+            Assert.True(K.RadioButton3.Checked And Not K.RadioButton4.Visible)
+            ' changed there to the input tax from invoices (66), a right column only
+            K.Combo4.SelectedIndex = 25
+            Assert.True(K.RadioButton4.Checked And Not K.RadioButton3.Visible)
+            Programmfenster.Klick(K, "BtnSichern_Click")
+            K.Close()
+            Assert.True(Gespeichert.Read(Klasse, Zeile, "2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+            Assert.Equal({11, 1, 25, 1}, {Gespeichert.UST_Jahresmeldung_Kennung, Gespeichert.UST_Jahresmeldung_Spalte, Gespeichert.UST_Voranmeldung_Kennung, Gespeichert.UST_Voranmeldung_Spalte})
+            Dim Fe = B.NeueFehler() : Assert.True(Fe = "", Fe)
+        Finally
+            For Each x In Dateien : File.Delete(x) : Next
+            For Each Ko In F.Hauptmenue_MDIForm.MdiChildren.OfType(Of Kontenplan_Komplex_Verwalten).ToList() : Ko.Close() : Next
+        End Try
     End Sub
 
 End Class
