@@ -431,31 +431,8 @@ Public Class Neues_Konto_Ass
         If GBoo_UST_Jahresmeldung_Text_eingelesen = False Then Umsatz_Steuer_Beschriftung()
         If GBoo_UST_Voranmeldung_Text_eingelesen = False Then UmsatzSteuerVoranmeldung_Beschriftung()
         'Combobox füllen für erlaubte Werte für Umsatzsteuerkennung:
-        cboUmsatzsteuerkennung.Items.Clear()
-        cboUmsatzsteuerkennung.Items.Add("- keine Zuordnung")
-        ' Blank texts are added as " " rather than skipped. That keeps the combo index equal to
-        ' the table index, with 0 being "- keine Zuordnung", which is why konto_anlegen stores
-        ' SelectedIndex directly.
-        For MInt_Index = 1 To 113
-            If T_UmsatzSteuer_Jahresmeldung(MInt_Index).TEXT <> "" Then
-                cboUmsatzsteuerkennung.Items.Add(T_UmsatzSteuer_Jahresmeldung(MInt_Index).TEXT)
-            Else
-                cboUmsatzsteuerkennung.Items.Add(" ")
-            End If
-        Next MInt_Index
-
-        cboUmsatzsteuerkennung.SelectedIndex = 0
-
-        cboUmsatzsteuerVorauszahlungKennung.Items.Clear()
-        cboUmsatzsteuerVorauszahlungKennung.Items.Add("- keine Zuordnung")
-        For MInt_Index = 1 To CInt_Max_UmsatzSteuer_Voranmeldung
-            If T_UmsatzSteuer_Voranmeldung(MInt_Index).TEXT <> "" Then
-                cboUmsatzsteuerVorauszahlungKennung.Items.Add(T_UmsatzSteuer_Voranmeldung(MInt_Index).TEXT)
-            Else
-                cboUmsatzsteuerVorauszahlungKennung.Items.Add(" ")
-            End If
-        Next MInt_Index
-        cboUmsatzsteuerVorauszahlungKennung.SelectedIndex = 0
+        Umsatzsteuer_Liste_fuellen(cboUmsatzsteuerkennung, T_UmsatzSteuer_Jahresmeldung, 113)
+        Umsatzsteuer_Liste_fuellen(cboUmsatzsteuerVorauszahlungKennung, T_UmsatzSteuer_Voranmeldung, CInt_Max_UmsatzSteuer_Voranmeldung)
 
         cboKontenklasse.Items.Clear()
         For MInt_Index = 0 To 9
@@ -468,6 +445,24 @@ Public Class Neues_Konto_Ass
 
         HelpProvider1.SetHelpKeyword(Me, "OFFLINE_HILFE_NeuesKonto")
 
+    End Sub
+
+    Private Sub Umsatzsteuer_Liste_fuellen(Liste As ComboBox, Tabelle() As UMSATZ_STEUER_ERKLÄRUNG, Bis As Integer)
+        Dim MInt_Index As Integer
+        Liste.Items.Clear()
+        Liste.Items.Add("- keine Zuordnung")
+        ' Blank texts are added as " " rather than skipped. That keeps the combo index equal to
+        ' the table index, with 0 being "- keine Zuordnung", which is why konto_anlegen stores
+        ' SelectedIndex directly.
+        For MInt_Index = 1 To Bis
+            If Tabelle(MInt_Index).TEXT <> "" Then
+                Liste.Items.Add(Tabelle(MInt_Index).TEXT)
+            Else
+                Liste.Items.Add(" ")
+            End If
+        Next MInt_Index
+
+        Liste.SelectedIndex = 0
     End Sub
 
     Public Sub Hilfe_Assistent()
