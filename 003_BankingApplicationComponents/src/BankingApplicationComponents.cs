@@ -47,6 +47,24 @@ namespace BankingApplicationComponents
   [ComImport, Guid("DD00000C-3E33-11D1-A006-0060088FF6B8"), ClassInterface(ClassInterfaceType.None)]
   public class BACCustomerClass : IBACCustomer5, BACCustomer, IBACCustomer4, IBACCustomer3, IBACCustomer2, IBACCustomer
   {
+    [DispId(0x60020000)]
+    public virtual extern int CountryCode { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+
+    [DispId(0x60020001)]
+    public virtual extern string BankCode { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+
+    [DispId(0x60020002)]
+    public virtual extern string UserID { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; }
+
+    [DispId(0x60020003)]
+    public virtual extern BACAccountData AccountData { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+    [DispId(0x60020004)]
+    public virtual extern BACBankData BankData { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.Interface)] get; }
+
+    [IndexerName("Fields"), DispId(0)]
+    public virtual extern string this[[In, MarshalAs(UnmanagedType.BStr)] string sName] { [MethodImpl(MethodImplOptions.InternalCall)] [return: MarshalAs(UnmanagedType.BStr)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: In] [param: MarshalAs(UnmanagedType.BStr)] set; }
+
     /// <summary>
     /// The passphrase crosses to the component as a BSTR, so it sits in unmanaged memory for the
     /// length of the call. The returned dialog is a COM interface the caller holds.

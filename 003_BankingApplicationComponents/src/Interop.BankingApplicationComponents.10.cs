@@ -222,6 +222,32 @@ namespace BankingApplicationComponents
     [global::System.Runtime.InteropServices.TypeLibTypeAttribute(((short)(4288)))]
     public interface IBACCustomer5 : BankingApplicationComponents.IBACCustomer4
     {
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743808)]
+        new int CountryCode { [global::System.Runtime.InteropServices.DispIdAttribute(1610743808)] [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
+
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743809)]
+        new string BankCode { [global::System.Runtime.InteropServices.DispIdAttribute(1610743809)] [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] get; }
+
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743810)]
+        new string UserID { [global::System.Runtime.InteropServices.DispIdAttribute(1610743810)] [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] get; }
+
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743811)]
+        new BankingApplicationComponents.BACAccountData AccountData { [global::System.Runtime.InteropServices.DispIdAttribute(1610743811)] [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.Interface)] get; }
+
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743812)]
+        new BankingApplicationComponents.BACBankData BankData { [global::System.Runtime.InteropServices.DispIdAttribute(1610743812)] [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.Interface)] [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get; }
+
+        [System.Runtime.CompilerServices.IndexerName("Fields")]
+        [global::System.Runtime.InteropServices.DispIdAttribute(0)]
+        new string this[
+                        [global::System.Runtime.InteropServices.In()]
+                        [global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
+                        string sName] {
+            [global::System.Runtime.InteropServices.DispIdAttribute(0)]
+            [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] get;
+            [global::System.Runtime.InteropServices.DispIdAttribute(0)] [global::System.Runtime.CompilerServices.MethodImplAttribute(global::System.Runtime.CompilerServices.MethodImplOptions.InternalCall)] [param: global::System.Runtime.InteropServices.In()] [param: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] set;
+        }
+
         [global::System.Runtime.InteropServices.DispIdAttribute(1610743815)]
         [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.Interface)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
@@ -399,9 +425,23 @@ namespace BankingApplicationComponents
         new void SaveCopyAs([global::System.Runtime.InteropServices.In()] [global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)] string sFilename);
 
         /// <summary>
-        /// IsDirty and CurrentFilename are not declared again between SaveCopyAs and PutData, so
+        /// IsDirty and CurrentFilename are declared again between SaveCopyAs and PutData, so
         /// the slots from here on depend on this exact list.
         /// </summary>
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743812)]
+        new bool IsDirty {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [global::System.Runtime.InteropServices.DispIdAttribute(1610743812)] get;
+        }
+
+        [global::System.Runtime.InteropServices.DispIdAttribute(1610743813)]
+        new string CurrentFilename {
+            [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
+            [return: global::System.Runtime.InteropServices.MarshalAsAttribute(global::System.Runtime.InteropServices.UnmanagedType.BStr)]
+            [global::System.Runtime.InteropServices.DispIdAttribute(1610743813)]
+            get;
+        }
+
         [global::System.Runtime.InteropServices.DispIdAttribute(1610809344)]
         [System.Runtime.CompilerServices.MethodImpl(System.Runtime.CompilerServices.MethodImplOptions.InternalCall)]
         new void PutData([global::System.Runtime.InteropServices.In()] [global::System.Runtime.InteropServices.Out()] ref System.Array ppsaData);
