@@ -149,6 +149,36 @@ namespace BankingApplicationComponents
         [DispId(1610743811)]
         new void SaveCopyAs([In, MarshalAs(UnmanagedType.BStr)] string sFilename);
 
+        [DispId(1610743812)]
+        new bool IsDirty { get; }
+        
+        [DispId(1610743813)]
+        new string CurrentFilename { [return: MarshalAs(UnmanagedType.BStr)] get; }
+
+        [DispId(1610809344)]
+        new BACTransactions Transactions { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1610809345)]
+        new IBACSegment Acknowledgement { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1610809346)]
+        new BACSignatures Signatures { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1610809347)]
+        new BACSegments OrphanResponseSegments { [return: MarshalAs(UnmanagedType.Interface)] get; }
+        
+        [DispId(1610809348)]
+        new BACMessageStates State { get; }
+
+        [DispId(1610809349)]
+        new int NumSignaturesRequired { get; set; }
+
+        [DispId(1610809351)]
+        new string DialogID { [return: MarshalAs(UnmanagedType.BStr)] get; }
+        
+        [DispId(1610809352)]
+        new int SequenceNumber { get; }
+
         [DispId(1610809353)]
         new void AddTransaction([In, MarshalAs(UnmanagedType.Interface)] IBACSegment piOrderSegment);
         

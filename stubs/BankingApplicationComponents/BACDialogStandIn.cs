@@ -113,6 +113,9 @@ namespace BankingApplicationComponents
         BACTransactions IBACMessage.Transactions => Transactions;
         BACSignatures IBACMessage.Signatures => new BACListStandIn(new object[0]);
         BACSegments IBACMessage.OrphanResponseSegments => OrphanResponseSegments;
+        BACTransactions IBACMessage2.Transactions => Transactions;
+        BACSignatures IBACMessage2.Signatures => new BACListStandIn(new object[0]);
+        BACSegments IBACMessage2.OrphanResponseSegments => OrphanResponseSegments;
         public BACMessageStates State => default(BACMessageStates);
         public int NumSignaturesRequired { get; set; }
         public string DialogID => "0";
