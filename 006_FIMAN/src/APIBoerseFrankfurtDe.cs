@@ -43,11 +43,14 @@ namespace FIMAN
         /// </summary>
         public static  List<APIBoerseFrankfurtDe> API_read(string Link, List<APIBoerseFrankfurtDe> Kursliste, SQLDatenbank LSQLServer)
         {
-            WebClient client = new WebClient();
+            string webData;
 
             // The download sits outside the try, so network errors reach the caller without being
             // logged here.
-            string webData = client.DownloadString(Link);
+            using (WebClient client = new WebClient())
+            {
+                webData = client.DownloadString(Link);
+            }
 
             try
             {
