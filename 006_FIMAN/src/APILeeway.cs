@@ -61,14 +61,16 @@ namespace FIMAN
         public static List<APILeeway> API_read(string Link, List<APILeeway> Kursliste)
         {
 
-            WebClient client = new WebClient();
-
-            // A WebException from the download is thrown here, outside the try, so it escapes
-            // without the logging below, including the 429 check.
-            string webData = client.DownloadString(Link);
-
+            // A WebException from the download is thrown inside the try, so it goes through
+            // the logging below, including the 429 check.
             try
             {
+                string webData;
+                using (WebClient client = new WebClient())
+                {
+                    webData = client.DownloadString(Link);
+                }
+
                 if (webData != "[]")
                 {
                     List<APILeeway> list = JsonConvert.DeserializeObject<List<APILeeway>>(webData);
@@ -110,9 +112,11 @@ namespace FIMAN
         /// </summary>
         public static List<APILeeway> API_read(string LStr_Land, string Link, List<APILeeway> Kursliste)
         {
-            WebClient client = new WebClient();
-
-            string webData = client.DownloadString(Link);
+            string webData;
+            using (WebClient client = new WebClient())
+            {
+                webData = client.DownloadString(Link);
+            }
 
             try
             {
