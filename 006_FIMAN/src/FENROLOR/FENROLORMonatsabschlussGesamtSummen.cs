@@ -137,20 +137,23 @@ namespace FENROLOR
 
                 transaction.Commit();
 
-                // The connection is closed only on the success path here. The error path rolls
-                // back and rethrows.
-                FIMANDatenbank.conClose(BoolFlag, con);
-
                 LBoo_OK = true;
             }
             catch (Exception ex)
             {
-                transaction.Rollback();
+                if (transaction != null)
+                {
+                    transaction.Rollback();
+                }
 
                 LBoo_OK = false;
 
                 FIMANLogging.WriteErrorLog("ERROR", "FENROLORMonatsabschlussGesamtSummen_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(BoolFlag, con);
             }
             return LBoo_OK;
         }
