@@ -106,14 +106,14 @@ namespace FENROLOR
         /// <returns>String</returns>
         public string Read(string Ort, string Stelle, bool Vorgabe)
         {
-            // The buffer is allocated but never filled, so this overload always returns an empty
-            // string, whatever the file holds. The int read into i is not used.
+            // The buffer is allocated but never filled. The int read into i is returned as its
+            // decimal text.
             StringBuilder temp = new StringBuilder(255);
             // Convert.ToInt32 on a bool gives 1 for true and 0 for false, so the default is handed
             // to the API as 0 or 1.
             int i = GetPrivateProfileInt(Ort, Stelle, Convert.ToInt32(Vorgabe), path);
 
-            return temp.ToString();
+            return i.ToString();
         }   //Read
 
         /// <summary>
@@ -409,9 +409,9 @@ namespace FENROLOR
                     try
                     {
                         // Registry.GetValue returns null when the key path does not exist and the
-                        // default when only the value is missing. The null check below covers the
+                        // default when only the value is missing. The ?? fallback covers the
                         // first case.
-                        LStr_return = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe));
+                        LStr_return = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe) ?? Vorgabe);
                         if (LStr_return == null)
                         {
                             LStr_return = Vorgabe;
@@ -445,8 +445,8 @@ namespace FENROLOR
             try
             {
                 FENROLORMandant LMandant = FENROLORMandant.GMandant;
-                // This overload has no registry branch. For profiles that route to the registry it
-                // returns Vorgabe unchanged, whatever is stored there.
+                // Profiles that route to the registry are read from there, as in the overload
+                // with a client object.
                 bool LBoo_IniNutzen = INI_lesen(Profil, LMandant);
 
                 string lStr_Datei = _MStr_INI_Datei;
@@ -459,6 +459,18 @@ namespace FENROLOR
                     {
                         GetPrivateProfileString(Ort, Stelle, Vorgabe, temp, temp.Capacity, lStr_Datei);
                         LStr_return = temp.ToString();
+                    }
+                    catch (Exception)
+                    {
+                        throw;
+                    }
+                }
+                else
+                {
+                    //Einlesen aus den Registrierungsdateien
+                    try
+                    {
+                        LStr_return = CStr(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe) ?? Vorgabe);
                     }
                     catch (Exception)
                     {
@@ -748,9 +760,8 @@ namespace FENROLOR
         }
 
         /// <summary>
-        /// Convert.ToString(null) returns an empty string, not null. So in the registry reads the
-        /// null check after this call does not fire for a missing key path, and "" comes back
-        /// instead of the default.
+        /// Convert.ToString(null) returns an empty string, not null. So the registry reads supply
+        /// the default before this call for a missing key path.
         /// </summary>
         private static string CStr(object readValue)
         {
