@@ -244,7 +244,7 @@ namespace FIMAN
                 // Every matching row overwrites the same properties, so if more than one row came
                 // back the object would hold the last one. With no row the properties keep their
                 // previous values and the method returns false.
-                DbDataReader Reader = cmd.ExecuteReader();
+                using (DbDataReader Reader = cmd.ExecuteReader())
 
                 while (Reader.Read() == true)
                 {
@@ -276,8 +276,10 @@ namespace FIMAN
                     this.KONTO = FIMANDatenbank.StringMyDataReader(Reader, "konto");
                     this.IBAN = FIMANDatenbank.StringMyDataReader(Reader, "iban");
                     this.BIC = FIMANDatenbank.StringMyDataReader(Reader, "bic");
-                    // RESERVE1, INDEX1, LEER and ANGELEGT are not loaded here, so after Read they
-                    // keep whatever this object held before.
+                    this.RESERVE1 = FIMANDatenbank.StringMyDataReader(Reader, "reserve1");
+                    this.INDEX1 = FIMANDatenbank.IntMyDataReader(Reader, "index1");
+                    this.LEER = FIMANDatenbank.IntMyDataReader(Reader, "leer");
+                    this.ANGELEGT = FIMANDatenbank.DoubleMyDataReader(Reader, "angelegt");
                     this.RESERVE2 = FIMANDatenbank.StringMyDataReader(Reader, "reserve2");
                     this.BEMERKUNG = FIMANDatenbank.StringMyDataReader(Reader, "bemerkung");
                     this.WWW = FIMANDatenbank.StringMyDataReader(Reader, "WWW");
