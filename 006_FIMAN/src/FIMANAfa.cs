@@ -401,9 +401,8 @@ namespace FIMAN
                 cmdDbCommand.ExecuteNonQuery();
 
                 conTransaction.Commit();
-                // The connection is closed only on the success path. When an exception occurs, the
-                // rollback runs but conClose is not reached.
-                FIMANDatenbank.conClose(b_Open, con);
+                // The connection is closed in the finally block, both on success and after a
+                // rollback.
                 LBoolReturn = true;
             }
             catch (Exception ex)
@@ -415,6 +414,13 @@ namespace FIMAN
                     conTransaction.Rollback();
                 LBoolReturn = false;
                 throw;
+            }
+            finally
+            {
+                if (conTransaction != null)
+                    conTransaction.Dispose();
+                cmdDbCommand.Dispose();
+                FIMANDatenbank.conClose(b_Open, con);
             }
             return LBoolReturn;
         }
