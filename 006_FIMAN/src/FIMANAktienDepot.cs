@@ -455,7 +455,8 @@ namespace FIMAN
 
     /// <summary>
     /// Builds one object per row and looks up today's and the previous closing price for each.
-    /// Consecutive rows with the same Aktienfirma reuse the prices of the row before, so the lookup
+    /// Consecutive rows with the same Aktienfirma, ISIN, WKN, Kuerzel, WAEHRUNG, Splittingfaktor and
+    /// AKTIEN_ART reuse the prices of the row before, so the lookup
     /// runs once per run of equal names. This only saves work when the sort order groups equal
     /// names together.
     /// </summary>
@@ -467,9 +468,10 @@ namespace FIMAN
       double num2 = 0.0;
       double num3 = 0.0;
       List<FIMANAktienDepot> depotList = new List<FIMANAktienDepot>();
+      DbDataReader dbDataReader = null;
       try
       {
-        DbDataReader dbDataReader = cmd.ExecuteReader();
+        dbDataReader = cmd.ExecuteReader();
         while (dbDataReader.Read())
         {
           FIMANAktienDepot fimanAktienDepot = new FIMANAktienDepot();
@@ -518,10 +520,10 @@ namespace FIMAN
           fimanAktienDepot.KursdatumGestern = 0.0;
           fimanAktienDepot.KurswertHeute = 0.0;
           fimanAktienDepot.KurswertGestern = 0.0;
-          // str1 starts as "", so the first row always triggers a lookup unless its Aktienfirma is
-          // empty. Two different holdings that share a company name but differ in ISIN, WKN or
-          // currency will share the first one's prices.
-          if (fimanAktienDepot.Aktienfirma != str1)
+          // str1 starts as "", so the first row always triggers a lookup. The key holds every value
+          // the lookup depends on, so holdings that only share a company name get their own prices.
+          string str2 = fimanAktienDepot.Aktienfirma + ";" + fimanAktienDepot.ISIN + ";" + fimanAktienDepot.WKN + ";" + fimanAktienDepot.Kuerzel + ";" + fimanAktienDepot.WAEHRUNG + ";" + fimanAktienDepot.Splittingfaktor.ToString() + ";" + fimanAktienDepot.AKTIEN_ART.ToString();
+          if (str2 != str1)
           {
             FIMANAktienKurs fimanAktienKurs1 = new FIMANAktienKurs();
             // Trim is called on ISIN, WKN and Kuerzel. StringMyDataReader must return a non-null
@@ -558,7 +560,7 @@ namespace FIMAN
             fimanAktienDepot.KurswertGestern = num2;
             fimanAktienDepot.KursdatumGestern = num3;
           }
-          str1 = fimanAktienDepot.Aktienfirma;
+          str1 = str2;
           LDoub_Tageskurs = fimanAktienDepot.KursdatumHeute;
           num1 = fimanAktienDepot.KurswertHeute;
           num2 = fimanAktienDepot.KurswertGestern;
@@ -575,6 +577,11 @@ namespace FIMAN
         FIMANLogging.WriteErrorLog("ERROR", "FIMANAktienDepot_auslesen", ex);
         throw;
       }
+      finally
+      {
+        if (dbDataReader != null)
+          dbDataReader.Close();
+      }
       return depotList;
     }
 
@@ -586,9 +593,10 @@ namespace FIMAN
     private bool Auslesen(DbCommand cmd, SQLDatenbank LSQLServer, int LInt_Währung_Nr, FIMANMandant LMandant)
     {
       bool flag = false;
+      DbDataReader dbDataReader = null;
       try
       {
-        DbDataReader dbDataReader = cmd.ExecuteReader();
+        dbDataReader = cmd.ExecuteReader();
         while (dbDataReader.Read())
         {
           this.Depot_leer();
@@ -608,8 +616,11 @@ namespace FIMAN
           this.Nennwert /= Helper.WaehrungsFaktor(this.WAEHRUNG);
           this.Anzahl = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "Anzahl");
           this.Splittingfaktor = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "Splittingfaktor");
-          // The price lookup runs before AKTIEN_ART is read from this row, so it uses the value
-          // set by Depot_leer (0).
+          if (this.Splittingfaktor == 0.0)
+            this.Splittingfaktor = 1.0;
+          // AKTIEN_ART is read from this row before the price lookup, so the lookup uses the
+          // row's kind.
+          this.AKTIEN_ART = FIMANDatenbank.IntMyDataReader(dbDataReader, "AKTIEN_ART");
           FIMANAktienKurs fimanAktienKurs1 = new FIMANAktienKurs();
           if (fimanAktienKurs1.ReadIsinWknKuerzelDatum(this.ISIN.Trim(), this.WKN.Trim(), this.Kuerzel.Trim(), this.WAEHRUNG, System.DateTime.Now, 1, LSQLServer, this.Splittingfaktor, this.AKTIEN_ART, LMandant))
           {
@@ -649,8 +660,8 @@ namespace FIMAN
           this.VK_COURTAGE = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "VK_COURTAGE") / Helper.WaehrungsFaktor(this.WAEHRUNG);
           this.VK_ZIEL = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "VK_ZIEL") / Helper.WaehrungsFaktor(this.WAEHRUNG);
           this.EK_LIMIT = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "EK_LIMIT") / Helper.WaehrungsFaktor(this.WAEHRUNG);
-          // STOOP_LIMIT is taken here without currency conversion, unlike in the list reader.
-          this.STOOP_LIMIT = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "STOOP_LIMIT");
+          // STOOP_LIMIT is converted by the currency factor, as in the list reader.
+          this.STOOP_LIMIT = FIMANDatenbank.DoubleMyDataReader(dbDataReader, "STOOP_LIMIT") / Helper.WaehrungsFaktor(this.WAEHRUNG);
           this.DEPOT_NUMMER = FIMANDatenbank.IntMyDataReader(dbDataReader, "DEPOT_NUMMER");
           this.BERECHNEN_UNTERDRÜCKEN = Convert.ToBoolean(FIMANDatenbank.IntMyDataReader(dbDataReader, "BERECHNEN_UNTERDRÜCKEN"));
           this.WertIstVerkauft = Convert.ToBoolean(FIMANDatenbank.IntMyDataReader(dbDataReader, "BESTANDS_ART"));
@@ -663,6 +674,11 @@ namespace FIMAN
         flag = false;
         FIMANLogging.WriteErrorLog("ERROR", "FIMANAktienDepot_auslesen", ex);
         throw;
+      }
+      finally
+      {
+        if (dbDataReader != null)
+          dbDataReader.Close();
       }
       return flag;
     }
@@ -834,9 +850,9 @@ namespace FIMAN
         List<FIMANAktienDepot> readListe = FIMANAktienDepot.ReadListe(LInt_DepotNummer, LBoo_VerkaufteAnzeigen, LSQLServer, Help.Waehrung_Nr, LMandant, LStr_Sortierung);
         if (readListe.Count > 0)
         {
-          // ToShortDateString follows the current culture. A culture whose date format contains
-          // '/' would turn part of the date into a folder path.
-          string str1 = Helper.QualifyPath(Pfadname) + Konstanten.Depot_Export() + System.DateTime.Now.ToShortDateString() + ".csv";
+          // ToShortDateString follows the current culture. Any '/' in it is replaced, so the date
+          // stays part of the file name.
+          string str1 = Helper.QualifyPath(Pfadname) + Konstanten.Depot_Export() + System.DateTime.Now.ToShortDateString().Replace('/', '-') + ".csv";
           if (System.IO.File.Exists(str1))
             System.IO.File.Delete(str1);
           string str2 = FIMANAktienDepot.Kopfzeile() + Help.NewLine();
