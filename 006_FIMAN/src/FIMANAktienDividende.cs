@@ -85,11 +85,11 @@ namespace FIMAN
                 // same values.
                 Pruefen(LSQLServer);
 
-                // The search text is Info, ISIN, WKN and TICKER joined in that order with no
+                // The search text is ISIN, WKN and TICKER joined in that order with no
                 // separator. The duplicate query compares it with the stored ISIN, WKN and Ticker
                 // joined the same way, with NULL read as empty. For example, ISIN "DE0001", WKN ""
                 // and Ticker "ABC" give "DE0001ABC".
-                var LStr_SuchText = Info + ISIN + WKN + TICKER;
+                var LStr_SuchText = ISIN + WKN + TICKER;
                 // The insert happens only when no stored row matches the search text at exactly
                 // this Datum, time of day included. A found duplicate returns false without
                 // throwing.
@@ -409,9 +409,9 @@ namespace FIMAN
                 string Sqlwkn = "";
                 string Sqlisin = "";
 
-                // Both WKN and ISIN must be non-null. Otherwise no query runs and the empty list
-                // is returned.
-                if (AktienName.WKN != null && AktienName.ISIN != null)
+                // Both WKN and ISIN must be non-null and at least one must be non-blank. Otherwise
+                // no query runs and the empty list is returned.
+                if (AktienName.WKN != null && AktienName.ISIN != null && (AktienName.WKN.Trim() != "" || AktienName.ISIN.Trim() != ""))
                 {
                     // Only a non-blank WKN adds its condition, and its parameter is added under
                     // the same rule in the connection overload. Clause and parameters stay in
