@@ -17,7 +17,7 @@ namespace FIMAN
             get { return mInfo; }
             // Cuts Info to its first 250 characters, so a 300-character text keeps characters 0 to
             // 249.
-            set { mInfo = value; if (mInfo.Length > 250) { mInfo = mInfo.Substring(0, 250); } }
+            set { mInfo = value; if (mInfo != null && mInfo.Length > 250) { mInfo = mInfo.Substring(0, 250); } }
         }
         public string AktienFirma { get; set; }
         public string WKN { get; set; }
