@@ -139,7 +139,7 @@ namespace FIMAN
         private static List<FIMANAktienImportDatum> ReadListe(DbConnection con, List<DbParameter> ParameterListe, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             bool ConStatus = false;
-            string SQLStr = "Select * from AKTIEN_IMPORT_DATUM order by ANBIETER";
+            string SQLStr = ParameterListe.Count > 0 ? "Select * from AKTIEN_IMPORT_DATUM where Anbieter = @Anbieter order by ANBIETER" : "Select * from AKTIEN_IMPORT_DATUM order by ANBIETER";
             List<FIMANAktienImportDatum> LFIMANAktienImportDatumListe = new List<FIMANAktienImportDatum>();
             DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             foreach (DbParameter Parameter in ParameterListe)
