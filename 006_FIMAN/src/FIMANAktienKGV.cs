@@ -399,11 +399,11 @@ namespace FIMAN
                 KGV = FIMANDatenbank.DoubleMyDataReader(myDataReader, "KGV");
                 KCV = FIMANDatenbank.DoubleMyDataReader(myDataReader, "KCV");
                 RENDITE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "RENDITE");
-                // GEWINN_WACHSTUM, MARKTKAPITAL and DIVIDENDE are divided by the currency factor
+                // MARKTKAPITAL and DIVIDENDE are divided by the currency factor
                 // for Waehrung as they are read, so Waehrung has to be set before these lines.
                 // With a factor of 100, a stored 2500 becomes 25. Writing the object back through
                 // change or Add stores the divided value, not the original.
-                GEWINN_WACHSTUM = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEWINN_WACHSTUM") / Helper.WaehrungsFaktor(Waehrung);
+                GEWINN_WACHSTUM = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEWINN_WACHSTUM");
                 UMSATZ = FIMANDatenbank.DoubleMyDataReader(myDataReader, "UMSATZ");
                 MARKTKAPITAL = FIMANDatenbank.DoubleMyDataReader(myDataReader, "MARKTKAPITAL") / Helper.WaehrungsFaktor(Waehrung);
                 DATUM = FIMANDatenbank.DoubleMyDataReader(myDataReader, "DATUM");
