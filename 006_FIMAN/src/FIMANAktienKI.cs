@@ -150,9 +150,6 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [AktienKI] WHERE NR= @Nr";
                 cmd.ExecuteNonQuery();
                 trans.Commit();
-                // The connection is closed only on the success path; after an exception it stays
-                // as it is once the rollback is done.
-                FIMANDatenbank.conClose(OK1, con);
                 OK = true;
             }
             catch (Exception exc)
@@ -164,6 +161,12 @@ namespace FIMAN
                 }
                 OK = false;
                 throw;
+            }
+            finally
+            {
+                // The connection is closed on every path; after an exception this happens once
+                // the rollback is done.
+                FIMANDatenbank.conClose(OK1, con);
             }
 
             return OK;
