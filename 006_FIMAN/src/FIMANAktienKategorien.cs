@@ -99,10 +99,10 @@ namespace FIMAN
 				cmd.CommandText = LStr_SQL;
 				blnConnectionIstGeöffnet = FIMANDatenbank.conOpen(con);
 
-				// The reader is never closed here; the loop only records whether at least one
+				// The reader is disposed after the loop; the loop only records whether at least one
 				// matching row exists, so the result is true for one or more rows and false for
 				// none.
-				DbDataReader myReader = cmd.ExecuteReader();
+				using (DbDataReader myReader = cmd.ExecuteReader())
 				while (myReader.Read())
 				{
 					blnErg = true;
@@ -141,7 +141,7 @@ namespace FIMAN
 				cmd.Parameters.Add(FIMANDatenbank.Parameter("@NRWeb", System.Data.DbType.Int32, LSQLServer, nrWeb));
 				blnConnectionIstGeöffnet = FIMANDatenbank.conOpen(con);
 
-				DbDataReader myReader = cmd.ExecuteReader();
+				using (DbDataReader myReader = cmd.ExecuteReader())
 				while (myReader.Read())
 				{
 					blnErg = true;
