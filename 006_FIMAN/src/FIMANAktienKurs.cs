@@ -340,7 +340,10 @@ namespace FIMAN
             bool LBoo_rückmeldung = false;
             try
             {
-                Pruefen(LSQLServer);
+                if (mAKTIENFIRMA != null)
+                {
+                    Pruefen(LSQLServer);
+                }
                 DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
                 LBoo_rückmeldung = ChangeName(LStr_SQL, LStr_Aktienfirma, LStr_AlterName, con, LMandant, LSQLServer);
             }
@@ -797,9 +800,8 @@ namespace FIMAN
                                       "KUERZEL=@kuerzel " +
                                   "order by DATUM DESC,UMSATZ DESC";
                 DateTime LDat_Datum_bis = DateTime.Now;
-                // This always opens a SQL Server client connection, whatever the configured
-                // database format.
-                DbConnection con = FIMANDatenbank.GetConnectionSql(LSQLServer);
+                // This opens a connection matching the configured database format.
+                DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
 
                 List<DbParameter> ParameterListe = new List<DbParameter>();
                 ParameterListe.Add(FIMANDatenbank.Parameter("@aktienfirma", DbType.String, LSQLServer, LStr_Suchtext));
@@ -2171,6 +2173,10 @@ namespace FIMAN
                     }
                     // Example: WKN and ISIN set, ticker set gives "( (WKN = @WKN ...) OR  (ISIN =
                     // @ISIN ...) OR (KUERZEL = @KUERZEL ...))".
+                    if (ODER_WKN == "" && ODER_ISIN == "" && IntradayODERKuerzel != "")
+                    {
+                        IntradayODERKuerzel = IntradayODERKuerzel.Substring(4);
+                    }
                     WHERE_WKN_ODER_ISIN_ODER_Kuerzel = "(" + ODER_WKN + ODER_ISIN + IntradayODERKuerzel + ")";
                     LStr_SQL = "Select * from AKTIENKURSE where  " + WHERE_WKN_ODER_ISIN_ODER_Kuerzel + " AND " +
                                     "(DATUM >= @DATUM_VON and DATUM <= @DATUM_BIS) " + Waehrung + " order by DATUM " + SortierenNachDatumDESC;
@@ -2559,9 +2565,10 @@ namespace FIMAN
         private static List<FIMANAktienKurs> Intraday_TagesKurse_Laden(string LStr_SQL, int LInt_AktienNr, DateTime LDat_Datum_von, DateTime LDat_Datum_bis, DbConnection con, List<DbParameter> ParameterListe, FIMANMandant LMandant, SQLDatenbank LSQLServer)
         {
             List<FIMANAktienKurs> LList_rückmeldung = new List<FIMANAktienKurs>();
+            bool copen = false;
             try
             {
-                FIMANDatenbank.conOpen(con);
+                copen = FIMANDatenbank.conOpen(con);
                 DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
                 cmd.Connection = con;
                 cmd.CommandText = LStr_SQL;
@@ -2618,6 +2625,10 @@ namespace FIMAN
             {
                 FIMANLogging.WriteErrorLog(ENUM_Exception_Typ.ERROR.ToString(), "FIMANAktienKurs:Intraday_TagesKurse_Laden", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(copen, con);
             }
 
             return LList_rückmeldung;
@@ -2716,6 +2727,7 @@ namespace FIMAN
             {
                 LBoo_EinlesenKorrekt = false;
                 FIMANLogging.WriteErrorLog(ENUM_Exception_Typ.ERROR.ToString(), "FIMANAktienKurs:Import_KurseDataTable_allgemein", ex);
+                throw;
             }
 
             return LInt_Anzahl_Import_Korrekt;
