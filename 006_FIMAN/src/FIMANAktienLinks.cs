@@ -213,15 +213,15 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter(item.ParameterName, item.DbType, LSQLServer, item.Value));
                 }
                 openCon = FIMANDatenbank.conOpen(con);
-                DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
-
-                while (myDataReader.Read())
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 {
-                    FIMANAktienLinks _FIMANAktienLinks = new FIMANAktienLinks();
-                    if (_FIMANAktienLinks.Auslesen(myDataReader))
+                    while (myDataReader.Read())
                     {
-                        Rueckmeldungsliste.Add(_FIMANAktienLinks);
+                        FIMANAktienLinks _FIMANAktienLinks = new FIMANAktienLinks();
+                        if (_FIMANAktienLinks.Auslesen(myDataReader))
+                        {
+                            Rueckmeldungsliste.Add(_FIMANAktienLinks);
+                        }
                     }
                 }
             }
@@ -232,6 +232,7 @@ namespace FIMAN
             }
             finally
             {
+                cmd.Dispose();
                 FIMANDatenbank.conClose(openCon, con);
             }
             return Rueckmeldungsliste;
@@ -280,19 +281,20 @@ namespace FIMAN
         {
             try
             {
-                DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
-                while (myDataReader.Read())
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 {
-                    NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
-                    ISIN = FIMANDatenbank.StringMyDataReader(myDataReader, "ISIN");
-                    WKN = FIMANDatenbank.StringMyDataReader(myDataReader, "WKN");
-                    TICKER = FIMANDatenbank.StringMyDataReader(myDataReader, "TICKER");
-                    QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
-                    LINK = FIMANDatenbank.StringMyDataReader(myDataReader, "LINK");
-                    INHALT = FIMANDatenbank.StringMyDataReader(myDataReader, "INHALT");
-                    DATUM = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM");
-                    booRueckmeldung = true;
+                    while (myDataReader.Read())
+                    {
+                        NR = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                        ISIN = FIMANDatenbank.StringMyDataReader(myDataReader, "ISIN");
+                        WKN = FIMANDatenbank.StringMyDataReader(myDataReader, "WKN");
+                        TICKER = FIMANDatenbank.StringMyDataReader(myDataReader, "TICKER");
+                        QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
+                        LINK = FIMANDatenbank.StringMyDataReader(myDataReader, "LINK");
+                        INHALT = FIMANDatenbank.StringMyDataReader(myDataReader, "INHALT");
+                        DATUM = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "DATUM");
+                        booRueckmeldung = true;
+                    }
                 }
             }
             catch (Exception exc)
