@@ -84,11 +84,13 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NRWeb", System.Data.DbType.Int32, LSQLServer, nrWeb));
                 openCon = FIMANDatenbank.conOpen(con);
                 DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
-                // Reading all rows only to set the flag means any row count above zero gives true.
-                while (myDataReader.Read())
+                using (myDataReader = cmd.ExecuteReader())
                 {
-                    ok = true;
+                    // Reading all rows only to set the flag means any row count above zero gives true.
+                    while (myDataReader.Read())
+                    {
+                        ok = true;
+                    }
                 }
             }
             catch (Exception exc)
@@ -217,22 +219,23 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NRWeb", System.Data.DbType.Int32, LSQLServer, Markt_Nr));
                 openCon = FIMANDatenbank.conOpen(con);
                 DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
                 bool booAdd = false;
-                while (myDataReader.Read())       
+                using (myDataReader = cmd.ExecuteReader())
                 {
-                    // With duplicate NRWeb rows the last name read is returned.
-                    Rueckmeldung = (string)myDataReader["NAME"];
-                    booRueckmeldung = true;
-                    booAdd = true;
+                    while (myDataReader.Read())
+                    {
+                        // With duplicate NRWeb rows the last name read is returned.
+                        Rueckmeldung = (string)myDataReader["NAME"];
+                        booRueckmeldung = true;
+                        booAdd = true;
+                    }
                 }
                 if (!booAdd)
                 {
                    FIMANAktienMarkt _FIMANAktienMarkt = new FIMANAktienMarkt();
                    _FIMANAktienMarkt.NrWeb = Markt_Nr; 
                    _FIMANAktienMarkt.Name = Markt_Name;
-                   // Add opens its own connection while this reader is still open on the other
-                   // one.
+                   // Add opens its own connection after this reader has been closed.
                    _FIMANAktienMarkt.Add(LSQLServer, LMandant);
                 }
             }
