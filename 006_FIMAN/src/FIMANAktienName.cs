@@ -225,9 +225,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AKTIE", DbType.String, LSQLServer, this.AKTIE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@LOGO", DbType.String, LSQLServer, this.LOGO));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", DbType.String, LSQLServer, this.INFO));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NENNWERT", DbType.Double, LSQLServer, this.NENNWERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NENNWERT", DbType.Double, LSQLServer, this.NENNWERT * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AKTIENART", DbType.Double, LSQLServer, this.AKTIENART));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT", DbType.Double, LSQLServer, this.KURSWERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT", DbType.Double, LSQLServer, this.KURSWERT * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSDATUM", DbType.Double, LSQLServer, this.KURSDATUM));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSSCHÜTTUNG", DbType.Double, LSQLServer, this.AUSSCHÜTTUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSSCHDATUM", DbType.Double, LSQLServer, this.AUSSCHDATUM));
@@ -239,14 +239,14 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIN52", DbType.Double, LSQLServer, this.MIN52));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_MIN", DbType.Double, LSQLServer, this.DATUM_MIN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SEGMENT", DbType.String, LSQLServer, this.SEGMENT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_K_PAUSCHAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_K_BANKPROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_CLEARING", DbType.Double, LSQLServer, this.GEB_K_CLEARING));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_COURTAGE", DbType.Double, LSQLServer, this.GEB_K_COURTAGE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_V_PAUSCHAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_V_BANKPROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_CLEARING", DbType.Double, LSQLServer, this.GEB_V_CLEARING));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_COURTAGE", DbType.Double, LSQLServer, this.GEB_V_COURTAGE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_K_PAUSCHAL * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_K_BANKPROVISION * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_CLEARING", DbType.Double, LSQLServer, this.GEB_K_CLEARING * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_COURTAGE", DbType.Double, LSQLServer, this.GEB_K_COURTAGE * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_V_PAUSCHAL * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_V_BANKPROVISION * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_CLEARING", DbType.Double, LSQLServer, this.GEB_V_CLEARING * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_COURTAGE", DbType.Double, LSQLServer, this.GEB_V_COURTAGE * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@TICKER2", DbType.String, LSQLServer, this.TICKER2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUCHNAME", DbType.String, LSQLServer, this.SUCHNAME));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPLITTINGFAKTOR", DbType.Double, LSQLServer, this.SPLITTINGFAKTOR));
@@ -294,7 +294,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BUCHWERT", DbType.String, LSQLServer, this.BUCHWERT));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MARKTKAPITALISIERUNG", DbType.String, LSQLServer, this.MARKTKAPITALISIERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BOERSENWERT", DbType.String, LSQLServer, this.BOERSENWERT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT2", DbType.Double, LSQLServer, this.KURSWERT2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT2", DbType.Double, LSQLServer, this.KURSWERT2 * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSDATUM2", DbType.Double, LSQLServer, this.KURSDATUM2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZUSCHL_KAUF", DbType.String, LSQLServer, this.ZUSCHL_KAUF));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZUSCHL_VERW", DbType.String, LSQLServer, this.ZUSCHL_VERW));
@@ -538,9 +538,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AKTIE", DbType.String, LSQLServer, this.AKTIE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", DbType.String, LSQLServer, this.INFO));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@LOGO", DbType.String, LSQLServer, this.LOGO));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NENNWERT", DbType.Double, LSQLServer, this.NENNWERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NENNWERT", DbType.Double, LSQLServer, this.NENNWERT * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AKTIENART", DbType.Double, LSQLServer, this.AKTIENART));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT", DbType.Double, LSQLServer, this.KURSWERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT", DbType.Double, LSQLServer, this.KURSWERT * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSDATUM", DbType.Double, LSQLServer, this.KURSDATUM));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSSCHÜTTUNG", DbType.Double, LSQLServer, this.AUSSCHÜTTUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSSCHDATUM", DbType.Double, LSQLServer, this.AUSSCHDATUM));
@@ -552,14 +552,14 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIN52", DbType.Double, LSQLServer, this.MIN52));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_MIN", DbType.Double, LSQLServer, this.DATUM_MIN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SEGMENT", DbType.String, LSQLServer, this.SEGMENT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_K_PAUSCHAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_K_BANKPROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_CLEARING", DbType.Double, LSQLServer, this.GEB_K_CLEARING));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_COURTAGE", DbType.Double, LSQLServer, this.GEB_K_COURTAGE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_V_PAUSCHAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_V_BANKPROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_CLEARING", DbType.Double, LSQLServer, this.GEB_V_CLEARING));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_COURTAGE", DbType.Double, LSQLServer, this.GEB_V_COURTAGE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_K_PAUSCHAL * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_K_BANKPROVISION * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_CLEARING", DbType.Double, LSQLServer, this.GEB_K_CLEARING * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_K_COURTAGE", DbType.Double, LSQLServer, this.GEB_K_COURTAGE * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_PAUSCHAL", DbType.Double, LSQLServer, this.GEB_V_PAUSCHAL * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_BANKPROVISION", DbType.Double, LSQLServer, this.GEB_V_BANKPROVISION * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_CLEARING", DbType.Double, LSQLServer, this.GEB_V_CLEARING * Helper.WaehrungsFaktor(this.WAEHRUNG)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEB_V_COURTAGE", DbType.Double, LSQLServer, this.GEB_V_COURTAGE * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@TICKER2", DbType.String, LSQLServer, this.TICKER2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUCHNAME", DbType.String, LSQLServer, this.SUCHNAME));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPLITTINGFAKTOR", DbType.Double, LSQLServer, this.SPLITTINGFAKTOR));
@@ -606,7 +606,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BUCHWERT", DbType.String, LSQLServer, this.BUCHWERT));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MARKTKAPITALISIERUNG", DbType.String, LSQLServer, this.MARKTKAPITALISIERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BOERSENWERT", DbType.String, LSQLServer, this.BOERSENWERT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT2", DbType.Double, LSQLServer, this.KURSWERT2));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSWERT2", DbType.Double, LSQLServer, this.KURSWERT2 * Helper.WaehrungsFaktor(this.WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KURSDATUM2", DbType.Double, LSQLServer, this.KURSDATUM2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZUSCHL_KAUF", DbType.String, LSQLServer, this.ZUSCHL_KAUF));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZUSCHL_VERW", DbType.String, LSQLServer, this.ZUSCHL_VERW));
@@ -1437,8 +1437,8 @@ namespace FIMAN
                 this.INFO = FIMANDatenbank.StringMyDataReader(myDataReader, "INFO");
                 // Amounts are stored scaled by the currency factor and divided back here. For
                 // example, with a factor of 100 a stored 2500 reads as 25. AKTIENART and date
-                // values are not scaled. Add and ChangeAktie write the properties back without
-                // multiplying, so a value read and saved again is stored divided.
+                // values are not scaled. Add and ChangeAktie multiply the amounts by the factor
+                // again when writing them back.
                 this.NENNWERT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "NENNWERT")/Helper.WaehrungsFaktor(this.WAEHRUNG);
                 this.AKTIENART = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AKTIENART");
                 this.KURSWERT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "KURSWERT")/Helper.WaehrungsFaktor(this.WAEHRUNG);
@@ -1958,6 +1958,12 @@ namespace FIMAN
                             int_Anzahl2 = int_Anzahl2 + 1;
                         }
                     }
+                }
+                if (int_Anzahl2 > 0)
+                {
+                    FIMANAktienName AKTIENTICKER = new FIMANAktienName();
+                    AKTIENTICKER.TICKER = str_Ticker;
+                    liste.Add(AKTIENTICKER);
                 }
 
             }
