@@ -193,7 +193,7 @@ namespace FIMAN
             // Only the empty string selects the DB_ID branch; a null UID goes to the UID branch.
             if (LStr_UID == "")
             {
-                LStr_SQLTEMP = "SELECT IsNULL(DB_ID,'') +IsNULL(Votum,'') + IsNULL(Institut, '') + IsNULL(ISIN, '') + IsNULL(WKN, '') from [AKTIENVOTUM] where DB_ID = @DB_ID";
+                LStr_SQLTEMP = "SELECT IsNULL(CONVERT(varchar(20), DB_ID),'') +IsNULL(Votum,'') + IsNULL(Institut, '') + IsNULL(ISIN, '') + IsNULL(WKN, '') from [AKTIENVOTUM] where DB_ID = @DB_ID";
             }
             else
             {
@@ -417,7 +417,7 @@ namespace FIMAN
             bool rsp = false;
             string LStr_SQL = "";
             // LInt_Tage is concatenated into the SQL as a number. A value of 0 returns no rows.
-            LStr_SQL = "Select TOP " + LInt_Tage.ToString() + " * from [AKTIENVOTUM] WHERE ((WKN=@wkn                   and @wkn !='')  OR (ISIN=@isin                     and @isin !='')     OR (Institut=@Institut             and @Institut !='')) AND KURSDATUM < @Datum                            "
+            LStr_SQL = "Select TOP " + LInt_Tage.ToString() + " * from [AKTIENVOTUM] WHERE ((WKN=@wkn                   and @wkn !='')  OR (ISIN=@isin                     and @isin !='')     OR (Institut=@Institut             and @Institut !='')) AND DatumStand < @DatumStand                            "
                     + "order by DatumStand DESC";
             DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
             DbConnection con = FIMANDatenbank.GetConnection(LSQLServer);
@@ -427,10 +427,7 @@ namespace FIMAN
             {
                 cmd.CommandText = LStr_SQL;
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@wkn", DbType.String, LSQLServer, LStr_WKN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@wkn", DbType.String, LSQLServer, LStr_WKN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@isin", DbType.String, LSQLServer, LStr_ISIN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@isin", DbType.String, LSQLServer, LStr_ISIN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Institut", DbType.String, LSQLServer, LStr_Institut));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Institut", DbType.String, LSQLServer, LStr_Institut));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DatumStand", DbType.DateTime, LSQLServer, datDatumsuche));
                 // DateTime.MinValue has year 1, so an unset date skips the query and the method
@@ -525,11 +522,12 @@ namespace FIMAN
         {
             try
             {
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     ID = FIMANDatenbank.IntMyDataReader(myDataReader, "ID");
                     Aktie_ID = FIMANDatenbank.IntMyDataReader(myDataReader, "Aktie_ID");
+                    DB_ID = FIMANDatenbank.IntMyDataReader(myDataReader, "DB_ID");
                     WKN = FIMANDatenbank.StringMyDataReader(myDataReader, "WKN");
                     ISIN = FIMANDatenbank.StringMyDataReader(myDataReader, "ISIN");
                     Votum = FIMANDatenbank.StringMyDataReader(myDataReader, "Votum");
