@@ -469,17 +469,20 @@ namespace FIMAN
 
                 LSQLDatenbankTransaktion.Commit();
 
-                // The connection is closed here, after the commit, on the success path.
-                FIMANDatenbank.conClose(connectionOpen, LSQLDatenbankDaten);
                 Erfolg = true;
             }
             catch (Exception ex)
             {
-                // Rolls back the open transaction before the error is logged and rethrown.
-                LSQLDatenbankTransaktion.Rollback();
+                // Rolls back the transaction, if one was begun, before the error is logged and
+                // rethrown.
+                if (LSQLDatenbankTransaktion != null) LSQLDatenbankTransaktion.Rollback();
                 Erfolg = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANBankingKontoauszug_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(connectionOpen, LSQLDatenbankDaten);
             }
             return Erfolg;
         }
