@@ -312,7 +312,7 @@ namespace FIMAN
                             {
                                 //Trennzeichen zwischen BLZ und Bezeichnung
                                 d = 1;
-                                l = 1;
+                                l = 0;
                                 // The search starts at index 1, so a line needs a separator after
                                 // its first character to be processed.
                                 d = des.IndexOf(trennzeichen, d, StringComparison.Ordinal);
@@ -340,7 +340,8 @@ namespace FIMAN
                                     l = d + 1;
                                     d = des.IndexOf(trennzeichen, l);
                                     bzBTX_Kennung = des.Substring(l, d - l);
-                                    Add(LSQLServer, LMandant);
+                                    if (Add(LSQLServer, LMandant))
+                                        booRueckmeldung = true;
                                 }
                             }
                         }
