@@ -81,9 +81,9 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", DbType.String, LSQLServer, Vertragsinformationen));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNr", DbType.String, LSQLServer, VertragsNr));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_Beitrag", DbType.Double, LSQLServer, JA_Beitrag));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_Beitrag", DbType.Double, LSQLServer, JA_Beitrag * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Rate_Art", DbType.Int32, LSQLServer, Rate_Art));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Von", DbType.DateTime, LSQLServer, Von));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bis", DbType.DateTime, LSQLServer, Bis));
@@ -91,7 +91,7 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index1", DbType.Int32, LSQLServer, Index1));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index2", DbType.Int32, LSQLServer, Index2));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index3", DbType.Int32, LSQLServer, Index3));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bausparsumme", DbType.Double, LSQLServer, Bausparsumme));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bausparsumme", DbType.Double, LSQLServer, Bausparsumme * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben_Zins", DbType.Double, LSQLServer, Guthaben_Zins));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Darlehens_Zins", DbType.Double, LSQLServer, Darlehens_Zins));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, NR));
@@ -184,9 +184,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", DbType.String, LSQLServer, Vertragsinformationen));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNr", DbType.String, LSQLServer, VertragsNr));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_Beitrag", DbType.Double, LSQLServer, JA_Beitrag));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_Beitrag", DbType.Double, LSQLServer, JA_Beitrag * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Rate_Art", DbType.Int32, LSQLServer, Rate_Art));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Von", DbType.DateTime, LSQLServer, Von));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bis", DbType.DateTime, LSQLServer, Bis));
@@ -194,7 +194,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index1", DbType.Int32, LSQLServer, Index1));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index2", DbType.Int32, LSQLServer, Index2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Index3", DbType.Int32, LSQLServer, Index3));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bausparsumme", DbType.Double, LSQLServer, Bausparsumme));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Bausparsumme", DbType.Double, LSQLServer, Bausparsumme * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben_Zins", DbType.Double, LSQLServer, Guthaben_Zins));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Darlehens_Zins", DbType.Double, LSQLServer, Darlehens_Zins));
                 bool connectionIsHere = false;
@@ -283,9 +283,6 @@ namespace FIMAN
                 myDBCommand.CommandText = "Delete from [Bausparen] WHERE NR=@NR";
                 myDBCommand.ExecuteNonQuery();
                 tran.Commit();
-                // The connection is closed here only on the success path, because this method has
-                // no finally block.
-                FIMANDatenbank.conClose(connectionIsHere, myConnection);
                 erg = true;
             }
             catch (Exception ex)
@@ -297,6 +294,14 @@ namespace FIMAN
                 erg = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANBausparen_delete", ex);
                 throw;
+            }
+            finally
+            {
+                if (tran != null)
+                {
+                    tran.Dispose();
+                }
+                FIMANDatenbank.conClose(connectionIsHere, myConnection);
             }
             return erg;
         }
@@ -319,9 +324,8 @@ namespace FIMAN
                 Vertragsinformationen = FIMANDatenbank.StringMyDataReader(myDataReader, "Vertragsinformationen");
                 Konto = FIMANDatenbank.StringMyDataReader(myDataReader, "Konto");
                 VertragsNr = FIMANDatenbank.StringMyDataReader(myDataReader, "VertragsNr");
-                // Change and Add write Betrag, JA_Beitrag and Bausparsumme back without
-                // multiplying by the factor, so a read followed by a save stores the divided
-                // value.
+                // Change and Add multiply Betrag, JA_Beitrag and Bausparsumme by the factor
+                // when writing, so a read followed by a save stores the original value.
                 Betrag = FIMANDatenbank.DoubleMyDataReader(myDataReader, "Betrag")/Helper.WaehrungsFaktor(Waehrung);
                 JA_Beitrag = FIMANDatenbank.DoubleMyDataReader(myDataReader, "JA_Beitrag") / Helper.WaehrungsFaktor(Waehrung);
                 Rate_Art = FIMANDatenbank.IntMyDataReader(myDataReader, "Rate_Art");
