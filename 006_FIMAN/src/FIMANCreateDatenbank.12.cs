@@ -142,7 +142,7 @@ namespace FIMAN
                     Str_Befehl += "kp_ONLINE                           INT NOT NULL,";
                     Str_Befehl += "kp_BANK                             VARCHAR(40) NOT NULL,";
                     Str_Befehl += "kp_BLZ                              VARCHAR(8) NOT NULL,";
-                    Str_Befehl += "kp_IBAN                             VARCHAR(20) NOT NULL,";
+                    Str_Befehl += "kp_IBAN                             VARCHAR(34) NOT NULL,";
                     Str_Befehl += "kp_KONTONUMMER                      VARCHAR(15) NOT NULL,";
                     Str_Befehl += "kp_KENNUNG1                         INT NOT NULL,";
                     Str_Befehl += "kp_KENNUNG1_TEXT                    VARCHAR(40) NOT NULL,";
@@ -207,7 +207,7 @@ namespace FIMAN
                     Str_Befehl += "kp_ONLINE                           INT NOT NULL,";
                     Str_Befehl += "kp_BANK                             NVARCHAR(40) NOT NULL,";
                     Str_Befehl += "kp_BLZ                              NVARCHAR(8) NOT NULL,";
-                    Str_Befehl += "kp_IBAN                             NVARCHAR(20) NOT NULL,";
+                    Str_Befehl += "kp_IBAN                             NVARCHAR(34) NOT NULL,";
                     Str_Befehl += "kp_KONTONUMMER                      NVARCHAR(15) NOT NULL,";
                     Str_Befehl += "kp_KENNUNG1                         INT NOT NULL,";
                     Str_Befehl += "kp_KENNUNG1_TEXT                    NVARCHAR(40) NOT NULL,";
