@@ -221,6 +221,10 @@ namespace FIMAN
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_AKTIEN_SQL", ex);
                     throw;
                 }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(MySQLDbCommand);
+                }
             }
             return Ergebnis;
         }
@@ -661,6 +665,10 @@ namespace FIMAN
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_AKTIENKURSE_SQL", ex);
                     throw;
                 }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd);
+                }
             }
             return Ergebnis;
         }
@@ -720,6 +728,10 @@ namespace FIMAN
                 {
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_AKTIENKURSE_SqlCe", ex);
                     throw;
+                }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd);
                 }
             }
             return Ergebnis;
