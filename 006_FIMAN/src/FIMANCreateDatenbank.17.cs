@@ -278,17 +278,13 @@ namespace FIMAN
             {
                 case DatenbankFormat.SQL2005Express_1:
                 case DatenbankFormat.SQL2005Server_2:
-                    // A single command on one connection is reused for both tables.
-                    // Tabelle_Termin_Sql calls CloseDB on it before the SETTINGS step runs.
-                    SqlConnection connectionDB = FIMANDatenbank.GetConnectionSql(LSQLServer);
-                    SqlCommand cmd = new SqlCommand();
-                    cmd.Connection = connectionDB;
-
+                    // TERMIN and SETTINGS each get a command of their own, opened here and closed
+                    // by Tabelle_Termin_Sql and Tabelle_SETTINGS_SQL.
                     // TERMIN is handled before SETTINGS. A thrown exception from the TERMIN step
                     // leaves SETTINGS uncreated, because no catch is shown here.
                     if (FIMANDatenbank.TabelleExist("TERMIN", LSQLServer) == false)
                     {
-                        if (Tabelle_Termin_Sql(cmd, LSQLServer) == false)
+                        if (Tabelle_Termin_Sql(FIMANDatenbank.Datenbank_openSql(LSQLServer), LSQLServer) == false)
                         {
                             ReturnWert = false;
                         }
@@ -296,7 +292,7 @@ namespace FIMAN
 
                     if (FIMANDatenbank.TabelleExist("SETTINGS", LSQLServer) == false)
                     {
-                        if (Tabelle_SETTINGS_Sql(cmd, LSQLServer) == false)
+                        if (Tabelle_SETTINGS_SQL(FIMANDatenbank.Datenbank_openSql(LSQLServer), LSQLServer) == false)
                         {
                             ReturnWert = false;
                         }
@@ -306,13 +302,9 @@ namespace FIMAN
                 // The Compact path mirrors the server path but uses SqlCe connection and command
                 // types. The same SQL text builders serve both paths.
                 case DatenbankFormat.SQLCompact_5:
-                    SqlCeConnection connectionCBCe = FIMANDatenbank.GetConnectionSqlCe(LSQLServer);
-                    SqlCeCommand cmdCe = new SqlCeCommand();
-                    cmdCe.Connection = connectionCBCe;
-
                     if (FIMANDatenbank.TabelleExist("TERMIN", LSQLServer) == false)
                     {
-                        if (Tabelle_Termin_SqlCe(cmdCe, LSQLServer) == false)
+                        if (Tabelle_Termin_SqlCe(FIMANDatenbank.Datenbank_openSqlCe(LSQLServer), LSQLServer) == false)
                         {
                             ReturnWert = false;
                         }
@@ -320,9 +312,17 @@ namespace FIMAN
 
                     if (FIMANDatenbank.TabelleExist("SETTINGS", LSQLServer) == false)
                     {
-                        if (Tabelle_SETTINGS_SqlCe(cmdCe, LSQLServer) == false)
+                        SqlCeCommand cmdSettingsCe = FIMANDatenbank.Datenbank_openSqlCe(LSQLServer);
+                        try
                         {
-                            ReturnWert = false;
+                            if (Tabelle_SETTINGS_SqlCe(cmdSettingsCe, LSQLServer) == false)
+                            {
+                                ReturnWert = false;
+                            }
+                        }
+                        finally
+                        {
+                            FIMANDatenbank.CloseDB(cmdSettingsCe);
                         }
                     }
                     break;
@@ -617,10 +617,26 @@ namespace FIMAN
                     {
                         case DatenbankFormat.SQL2005Express_1:
                         case DatenbankFormat.SQL2005Server_2:
-                            ReturnWert = FIMANCreateDatenbank.Tabelle_INTRADAY_Sql(FIMANDatenbank.Datenbank_openSql(LSQLServer), LSQLServer);
+                            SqlCommand cmdIntraday = FIMANDatenbank.Datenbank_openSql(LSQLServer);
+                            try
+                            {
+                                ReturnWert = FIMANCreateDatenbank.Tabelle_INTRADAY_Sql(cmdIntraday, LSQLServer);
+                            }
+                            finally
+                            {
+                                FIMANDatenbank.CloseDB(cmdIntraday);
+                            }
                             break;
                         case DatenbankFormat.SQLCompact_5:
-                            ReturnWert = FIMANCreateDatenbank.Tabelle_INTRADAY_SqlCe(FIMANDatenbank.Datenbank_openSqlCe(LSQLServer), LSQLServer);
+                            SqlCeCommand cmdIntradayCe = FIMANDatenbank.Datenbank_openSqlCe(LSQLServer);
+                            try
+                            {
+                                ReturnWert = FIMANCreateDatenbank.Tabelle_INTRADAY_SqlCe(cmdIntradayCe, LSQLServer);
+                            }
+                            finally
+                            {
+                                FIMANDatenbank.CloseDB(cmdIntradayCe);
+                            }
                             break;
                     }
                 }
@@ -767,7 +783,15 @@ namespace FIMAN
                     case DatenbankFormat.SQLCompact_5:
                         if (FIMANDatenbank.TabelleExist("SETTINGS", LSQLServer) == false)
                         {
-                            ReturnWert = FIMANCreateDatenbank.Tabelle_SETTINGS_SqlCe(FIMANDatenbank.Datenbank_openSqlCe(LSQLServer), LSQLServer);
+                            SqlCeCommand cmdSettingsCe = FIMANDatenbank.Datenbank_openSqlCe(LSQLServer);
+                            try
+                            {
+                                ReturnWert = FIMANCreateDatenbank.Tabelle_SETTINGS_SqlCe(cmdSettingsCe, LSQLServer);
+                            }
+                            finally
+                            {
+                                FIMANDatenbank.CloseDB(cmdSettingsCe);
+                            }
                         }
                         break;
                 }
