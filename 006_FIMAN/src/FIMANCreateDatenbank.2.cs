@@ -252,6 +252,14 @@ private static bool DB_DatenbankAnlegen_TestFeldLaenge(string LStr_Tabelle, stri
                     FIMANLogging.WriteErrorLog("ERROR" ,System.Reflection.MethodBase.GetCurrentMethod().Name, ex);
                     throw;
                     }
+                finally
+                    {
+                    FIMANDatenbank.CloseDB(cmd);
+                    }
+                }
+            else
+                {
+                FIMANDatenbank.CloseDB(cmd);
                 }
             return LBoo_Return;
             }
@@ -354,8 +362,8 @@ private static bool DB_DatenbankAnlegen_TestFeldLaenge(string LStr_Tabelle, stri
                         {
                         if (FIMANDatenbank.TabelleExist("RenteKategorien", LSQLServer) == false)
                             {
-                                // The embedded creator for this table does not call CloseDB, so
-                                // what happens to the command afterwards is up to FIMANDatenbank.
+                                // The embedded creator for this table passes the command to
+                                // CloseDB, so it is not used again here.
                                 LBoo_Return = Tabelle_RenteKategorien_SqlCe(FIMANDatenbank.Datenbank_openSqlCe(LSQLServer), LSQLServer);
                             }
                         break;
@@ -386,6 +394,10 @@ private static bool DB_DatenbankAnlegen_TestFeldLaenge(string LStr_Tabelle, stri
                 {
                 FIMANLogging.WriteErrorLog("ERROR" ,System.Reflection.MethodBase.GetCurrentMethod().Name, ex);
                 throw;
+                }
+            finally
+                {
+                FIMANDatenbank.CloseDB(cmd);
                 }
             return LBoo_Return;
             }
@@ -438,6 +450,10 @@ private static bool DB_DatenbankAnlegen_TestFeldLaenge(string LStr_Tabelle, stri
                 {
                 FIMANLogging.WriteErrorLog("ERROR", System.Reflection.MethodBase.GetCurrentMethod().Name, ex);
                 throw;
+                }
+            finally
+                {
+                FIMANDatenbank.CloseDB(MySQLDbCommand);
                 }
             return LBoo_Return;
             }
