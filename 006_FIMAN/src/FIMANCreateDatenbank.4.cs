@@ -170,6 +170,7 @@ namespace FIMAN
                 // The connection is fetched before the switch but opened only after the statement
                 // text has been built.
                 DbConnection conn = FIMANDatenbank.GetConnection(LSQLServer);
+                DbCommand cmd = null;
                 try
                 {
                     string strSQLCommand = "";
@@ -200,7 +201,7 @@ namespace FIMAN
                     }
 
                     FIMANDatenbank.conOpen(conn);
-                    DbCommand cmd = FIMANDatenbank.Command(LSQLServer);
+                    cmd = FIMANDatenbank.Command(LSQLServer);
                     // The command is bound to the connection opened just above. The ALTER runs on
                     // that connection, not on any connection the command may have had before.
                     cmd.Connection = conn;
@@ -215,6 +216,18 @@ namespace FIMAN
                     // leaves the method before the return.
                     flow = false;
                     throw;
+                }
+                finally
+                {
+                    if (cmd != null)
+                    {
+                        cmd.Dispose();
+                    }
+                    if (conn != null)
+                    {
+                        conn.Close();
+                        conn.Dispose();
+                    }
                 }
             }
             return flow;
