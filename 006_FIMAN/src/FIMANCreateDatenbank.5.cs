@@ -480,10 +480,12 @@ namespace FIMAN
                     
                     // The command comes from the factory for the current format and is bound to
                     // the connection opened above, not to a connection of its own.
-                    cmd = FIMANDatenbank.Command(LSQLServer);
-                    cmd.Connection = cnn;
-                    cmd.CommandText = LStr_SQL;
-                    cmd.ExecuteNonQuery();
+                    using (cmd = FIMANDatenbank.Command(LSQLServer))
+                    {
+                        cmd.Connection = cnn;
+                        cmd.CommandText = LStr_SQL;
+                        cmd.ExecuteNonQuery();
+                    }
 
                     LBoo_Result = true;
                 }
