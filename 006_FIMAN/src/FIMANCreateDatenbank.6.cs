@@ -605,7 +605,7 @@ namespace FIMAN
 
 
           DbConnection myConnection = FIMANDatenbank.GetConnection(LSQLServer);
-
+          bool myBoo_Back_Conn_Open = false;
           try
           {
             string myStr = "";
@@ -625,7 +625,7 @@ namespace FIMAN
             // returned.
             if (myStr != "")
             {
-              FIMANDatenbank.conOpen(myConnection);
+              myBoo_Back_Conn_Open = FIMANDatenbank.conOpen(myConnection);
 
               DbCommand myCommand = FIMANDatenbank.Command(LSQLServer);
 
@@ -640,6 +640,10 @@ namespace FIMAN
           {
             FIMANLogging.WriteErrorLog("ERROR", "DB_DatenbankAnlegen_Testen_Umbenennen", fehler);
             throw;
+          }
+          finally
+          {
+            FIMANDatenbank.conClose(myBoo_Back_Conn_Open, myConnection);
           }
         }
         else
