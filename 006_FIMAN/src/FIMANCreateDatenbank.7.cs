@@ -160,6 +160,10 @@ namespace FIMAN
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_KursKategorien_SQL", ex);
                     throw;
                 }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd); // Datenbankverbindung wird geschlossen									
+                }
             }
             return b;
         }
