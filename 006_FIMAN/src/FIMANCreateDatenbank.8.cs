@@ -416,6 +416,10 @@ namespace FIMAN
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_KursCharts_SqlCe", ex);
                     throw;
                 }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd);
+                }
             }
 
             return LBoo_Return;
@@ -722,6 +726,10 @@ namespace FIMAN
                 {
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_AKTIENIMPORT_SQL", ex);
                     throw;
+                }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd);
                 }
             }
 
