@@ -1691,7 +1691,7 @@ namespace FIMAN
             String StrProzedur = "DBCC SHRINKFILE(" + LStr_DBName + ")";
             try
             {
-                // On SqlCe the same DBCC text is sent to the Compact engine through DBausfuehren.
+                // On SqlCe the Compact engine shrinks the database file instead of running DBCC.
                 switch (LSQLServer.SQLDatenbankFormat)
                 {
                     case DatenbankFormat.SQL2005Express_1:
@@ -1704,7 +1704,11 @@ namespace FIMAN
                         break;
                     case DatenbankFormat.SQLCompact_5:
                         SqlCeConnection conSqlCe = GetConnectionSqlCe(LSQLServer);
-                        Status = komprimieren(StrProzedur, conSqlCe, LMandant);
+                        using (SqlCeEngine engine = new SqlCeEngine(conSqlCe.ConnectionString))
+                        {
+                            engine.Shrink();
+                        }
+                        Status = true;
                         break;
                     case DatenbankFormat.keineDatenbank_0:
                         break;
@@ -1910,6 +1914,13 @@ namespace FIMAN
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANDatenbank_TabelleExist", ex);
                 throw;
             }
+            finally
+            {
+                if (myCon != null)
+                {
+                    myCon.Dispose();
+                }
+            }
             return ExistMyTable;
         }
 
@@ -1933,7 +1944,7 @@ namespace FIMAN
                 GetTimeout(cmd, LMandant);
                 cmd.CommandText = LStr_SQL;
                 // No transaction is used, unlike DBausfuehren. The statement runs in autocommit
-                // mode and the connection is not closed here.
+                // mode and the connection is closed in the finally block.
                 cmd.ExecuteNonQuery();
                 Status = true;
             }
@@ -1955,6 +1966,10 @@ namespace FIMAN
                         Konstanten.NewsEmpfaenger(), mail_Header, mail_body, false);
                 }
                 throw;
+            }
+            finally
+            {
+                con.Close();
             }
             return Status;
         }
@@ -1988,7 +2003,14 @@ namespace FIMAN
                 }
                 );
                 cmd.Connection = con;
-                GetTimeout(cmd, LMandant);
+                if (cmd is SqlCeCommand)
+                {
+                    GetTimeout((SqlCeCommand)cmd, LMandant);
+                }
+                else
+                {
+                    GetTimeout(cmd, LMandant);
+                }
                 cmd.CommandText = LStr_SQL;
                 cmd.ExecuteNonQuery();
                 Status = true;
@@ -1997,6 +2019,13 @@ namespace FIMAN
             {
                 FIMANLogging.WriteErrorLog("ERROR", "Datenbank_Befehl", ex);
                 throw;
+            }
+            finally
+            {
+                if (con != null)
+                {
+                    con.Close();
+                }
             }
             return Status;
         }
@@ -2024,6 +2053,10 @@ namespace FIMAN
             {
                 FIMANLogging.WriteErrorLog("ERROR", "Datenbank_Befehl", ex);
                 throw;
+            }
+            finally
+            {
+                con.Close();
             }
             return Status;
         }
@@ -2667,9 +2700,15 @@ namespace FIMAN
                     // The engine's connection string uses "DataSource" with no space. The file
                     // name is the path plus name plus ".SDF", the same as in
                     // DatenbankProvider_Access.
-                    engine.LocalConnectionString = "DataSource = " + LStr_Pf;
-                    engine.CreateDatabase();
-                    engine.Dispose();
+                    try
+                    {
+                        engine.LocalConnectionString = "DataSource = " + LStr_Pf;
+                        engine.CreateDatabase();
+                    }
+                    finally
+                    {
+                        engine.Dispose();
+                    }
                     Boo_passt = true;
                 }
             }

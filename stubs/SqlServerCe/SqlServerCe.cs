@@ -453,6 +453,17 @@ namespace System.Data.SqlServerCe
             SqliteConnection.CreateFile(path);
         }
 
+        /// <summary>Gives the free pages of the database file back, as SQL Server Compact's Shrink does.</summary>
+        public void Shrink()
+        {
+            using (SqliteConnection connection = new SqliteConnection(SqlCeDialect.SqliteConnectionString(LocalConnectionString)))
+            using (SqliteCommand command = new SqliteCommand("VACUUM", connection))
+            {
+                connection.Open();
+                command.ExecuteNonQuery();
+            }
+        }
+
         public void Dispose() { }
     }
 }
