@@ -428,9 +428,7 @@ namespace FIMAN
                 cmd.ExecuteNonQuery();
 
                 myDBTransAction.Commit();
-                // The connection is only closed on success; after an error it is left to the
-                // caller and the rollback.
-                FIMANDatenbank.conClose(conOpened, con);
+                // The connection is closed in the finally block, after any rollback.
                 Erg = true;
             }
             catch (Exception ex)
@@ -443,6 +441,10 @@ namespace FIMAN
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANDauerbuchung_Delete", ex);
 
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(conOpened, con);
             }
 
 
