@@ -196,7 +196,7 @@ namespace FIMAN
             try
             {
 
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 // Every row overwrites the same properties, so with several rows the last one
                 // wins. ReadDBNR limits the result to one row with TOP 1; ReadNR relies on NR
                 // matching at most one row.
@@ -432,6 +432,7 @@ namespace FIMAN
             finally
             {
                 FIMANDatenbank.conClose(LBoo_Open, con);
+                cmd.Dispose();
             }
 
 
@@ -521,7 +522,7 @@ namespace FIMAN
 
                 LBoo_Open = FIMANDatenbank.conOpen(con);
 
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     // Each row gets its own new instance, so the list entries share no state.
@@ -548,6 +549,7 @@ namespace FIMAN
                 // The connection is closed on both success and failure. The data reader is used
                 // only inside the try block.
                 FIMANDatenbank.conClose(LBoo_Open, con);
+                cmd.Dispose();
             }
 
 
