@@ -27,10 +27,10 @@ namespace FIMAN
                 HtmlWeb hw = new HtmlWeb();
                 HtmlAgilityPack.HtmlDocument doc = hw.Load(LStr_Link);
 
-                // The path "//tr" searches the whole document, not just the current table, so rows
-                // are collected from the entire page.
-                var query = from table in doc.DocumentNode.SelectNodes("//table/cnttable zebra to le").Cast<HtmlNode>()
-                            from row in table.SelectNodes("//tr").Cast<HtmlNode>()
+                // The path ".//tr" searches only the current table, so rows are collected from
+                // the matched table alone.
+                var query = from table in doc.DocumentNode.SelectNodes("//table[@class='cnttable zebra to le']").Cast<HtmlNode>()
+                            from row in table.SelectNodes(".//tr").Cast<HtmlNode>()
                             from cell in row.SelectNodes("th|td").Cast<HtmlNode>()
                             select new
                             {
@@ -80,10 +80,10 @@ namespace FIMAN
                 }
                 catch (Exception ex)
                 {
-                    // This exact German message is the one Cast raises when SelectNodes returned
-                    // null because nothing matched. In that case the rows gathered so far are kept
-                    // and no exception is raised. Any other message is rethrown.
-                    if (ex.Message != "Der Wert darf nicht NULL sein.\r\nParametername: source")
+                    // An ArgumentNullException for parameter "source" is what Cast raises when
+                    // SelectNodes returned null because nothing matched. In that case the rows
+                    // gathered so far are kept and no exception is raised. Any other exception is rethrown.
+                    if (!(ex is ArgumentNullException && ((ArgumentNullException)ex).ParamName == "source"))
                     {
                         FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML4", ex);
                         throw;
