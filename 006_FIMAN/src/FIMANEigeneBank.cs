@@ -301,9 +301,6 @@ namespace FIMAN
                 dbcom.ExecuteNonQuery();
 
                 myTrans.Commit();
-                // The connection is closed only on the success path. There is no finally block
-                // here, unlike in the other methods.
-                FIMANDatenbank.conClose(LBoo_isOpen, dbcon);
 
                 LBoo_erg = true;
             }
@@ -311,9 +308,17 @@ namespace FIMAN
             {
                 // When the failure happens before BeginTransaction, myTrans is still null at this
                 // point.
-                myTrans.Rollback();
+                if (myTrans != null)
+                {
+                    myTrans.Rollback();
+                }
                 LBoo_erg = false;
                 throw;
+            }
+            finally
+            {
+                // The connection is closed on every path, as in the other methods.
+                FIMANDatenbank.conClose(LBoo_isOpen, dbcon);
             }
 
             return LBoo_erg;
