@@ -195,28 +195,28 @@ namespace FIMAN
                     cmd.Connection = cn;
 
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@JAHR", System.Data.DbType.Int32, LSQLServer, JAHR));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMENSTEUER", System.Data.DbType.Double, LSQLServer, EINKOMMENSTEUER));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@KIRCHENSTEUER", System.Data.DbType.Double, LSQLServer, KIRCHENSTEUER));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@SOLI", System.Data.DbType.Double, LSQLServer, SOLI));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_LANDFORST", System.Data.DbType.Double, LSQLServer, EINKOMMEN_LANDFORST));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GEWERBE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GEWERBE));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SELBSTAENDIG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_NICHTSELBSTIG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_KAPITAL", System.Data.DbType.Double, LSQLServer, EINKOMMEN_KAPITAL));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERMIETUNG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERMIETUNG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SONSTIGE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SONSTIGE));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GESAMT", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GESAMT));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_LANDFORST", System.Data.DbType.Double, LSQLServer, WERBUNG_LANDFORST));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GEWERBE", System.Data.DbType.Double, LSQLServer, WERBUNG_GEWERBE));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, WERBUNG_SELBSTAENDIG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, WERBUNG_NICHTSELBSTIG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_KAPITAL", System.Data.DbType.Double, LSQLServer, WERBUNG_KAPITAL));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_VERMIETUNG", System.Data.DbType.Double, LSQLServer, WERBUNG_VERMIETUNG));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SONSTIGE", System.Data.DbType.Double, LSQLServer, WERBUNG_SONSTIGE));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GESAMT", System.Data.DbType.Double, LSQLServer, WERBUNG_GESAMT));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERSTEUERN", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERSTEUERN));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@SONDERAUSGABEN", System.Data.DbType.Double, LSQLServer, SONDERAUSGABEN));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@VORSORGE", System.Data.DbType.Double, LSQLServer, VORSORGE));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMENSTEUER", System.Data.DbType.Double, LSQLServer, EINKOMMENSTEUER * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@KIRCHENSTEUER", System.Data.DbType.Double, LSQLServer, KIRCHENSTEUER * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@SOLI", System.Data.DbType.Double, LSQLServer, SOLI * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_LANDFORST", System.Data.DbType.Double, LSQLServer, EINKOMMEN_LANDFORST * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GEWERBE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GEWERBE * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SELBSTAENDIG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_NICHTSELBSTIG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_KAPITAL", System.Data.DbType.Double, LSQLServer, EINKOMMEN_KAPITAL * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERMIETUNG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERMIETUNG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SONSTIGE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SONSTIGE * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GESAMT", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GESAMT * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_LANDFORST", System.Data.DbType.Double, LSQLServer, WERBUNG_LANDFORST * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GEWERBE", System.Data.DbType.Double, LSQLServer, WERBUNG_GEWERBE * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, WERBUNG_SELBSTAENDIG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, WERBUNG_NICHTSELBSTIG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_KAPITAL", System.Data.DbType.Double, LSQLServer, WERBUNG_KAPITAL * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_VERMIETUNG", System.Data.DbType.Double, LSQLServer, WERBUNG_VERMIETUNG * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SONSTIGE", System.Data.DbType.Double, LSQLServer, WERBUNG_SONSTIGE * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GESAMT", System.Data.DbType.Double, LSQLServer, WERBUNG_GESAMT * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERSTEUERN", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERSTEUERN * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@SONDERAUSGABEN", System.Data.DbType.Double, LSQLServer, SONDERAUSGABEN * Helper.WaehrungsFaktor(Waehrung)));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@VORSORGE", System.Data.DbType.Double, LSQLServer, VORSORGE * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", System.Data.DbType.String, LSQLServer, INFO));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", System.Data.DbType.String, LSQLServer, Konto));
@@ -341,28 +341,28 @@ namespace FIMAN
                 cmd.CommandText = cmdText2;
                 cmd.Connection = cn;
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@JAHR", System.Data.DbType.Int32, LSQLServer, JAHR));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMENSTEUER", System.Data.DbType.Double, LSQLServer, EINKOMMENSTEUER));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KIRCHENSTEUER", System.Data.DbType.Double, LSQLServer, KIRCHENSTEUER));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SOLI", System.Data.DbType.Double, LSQLServer, SOLI));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_LANDFORST", System.Data.DbType.Double, LSQLServer, EINKOMMEN_LANDFORST));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GEWERBE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GEWERBE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SELBSTAENDIG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_NICHTSELBSTIG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_KAPITAL", System.Data.DbType.Double, LSQLServer, EINKOMMEN_KAPITAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERMIETUNG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERMIETUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SONSTIGE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SONSTIGE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GESAMT", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GESAMT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_LANDFORST", System.Data.DbType.Double, LSQLServer, WERBUNG_LANDFORST));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GEWERBE", System.Data.DbType.Double, LSQLServer, WERBUNG_GEWERBE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, WERBUNG_SELBSTAENDIG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, WERBUNG_NICHTSELBSTIG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_KAPITAL", System.Data.DbType.Double, LSQLServer, WERBUNG_KAPITAL));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_VERMIETUNG", System.Data.DbType.Double, LSQLServer, WERBUNG_VERMIETUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SONSTIGE", System.Data.DbType.Double, LSQLServer, WERBUNG_SONSTIGE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GESAMT", System.Data.DbType.Double, LSQLServer, WERBUNG_GESAMT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERSTEUERN", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERSTEUERN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SONDERAUSGABEN", System.Data.DbType.Double, LSQLServer, SONDERAUSGABEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VORSORGE", System.Data.DbType.Double, LSQLServer, VORSORGE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMENSTEUER", System.Data.DbType.Double, LSQLServer, EINKOMMENSTEUER * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KIRCHENSTEUER", System.Data.DbType.Double, LSQLServer, KIRCHENSTEUER * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SOLI", System.Data.DbType.Double, LSQLServer, SOLI * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_LANDFORST", System.Data.DbType.Double, LSQLServer, EINKOMMEN_LANDFORST * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GEWERBE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GEWERBE * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SELBSTAENDIG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_NICHTSELBSTIG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_KAPITAL", System.Data.DbType.Double, LSQLServer, EINKOMMEN_KAPITAL * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERMIETUNG", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERMIETUNG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_SONSTIGE", System.Data.DbType.Double, LSQLServer, EINKOMMEN_SONSTIGE * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_GESAMT", System.Data.DbType.Double, LSQLServer, EINKOMMEN_GESAMT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_LANDFORST", System.Data.DbType.Double, LSQLServer, WERBUNG_LANDFORST * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GEWERBE", System.Data.DbType.Double, LSQLServer, WERBUNG_GEWERBE * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SELBSTAENDIG", System.Data.DbType.Double, LSQLServer, WERBUNG_SELBSTAENDIG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_NICHTSELBSTIG", System.Data.DbType.Double, LSQLServer, WERBUNG_NICHTSELBSTIG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_KAPITAL", System.Data.DbType.Double, LSQLServer, WERBUNG_KAPITAL * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_VERMIETUNG", System.Data.DbType.Double, LSQLServer, WERBUNG_VERMIETUNG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_SONSTIGE", System.Data.DbType.Double, LSQLServer, WERBUNG_SONSTIGE * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@WERBUNG_GESAMT", System.Data.DbType.Double, LSQLServer, WERBUNG_GESAMT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINKOMMEN_VERSTEUERN", System.Data.DbType.Double, LSQLServer, EINKOMMEN_VERSTEUERN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SONDERAUSGABEN", System.Data.DbType.Double, LSQLServer, SONDERAUSGABEN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VORSORGE", System.Data.DbType.Double, LSQLServer, VORSORGE * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", System.Data.DbType.String, LSQLServer, INFO));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", System.Data.DbType.String, LSQLServer, Konto));
@@ -493,8 +493,6 @@ namespace FIMAN
                 cmd.ExecuteNonQuery();
 
                 tn.Commit();
-                // The connection is closed here only on the success path, after the commit.
-                FIMANDatenbank.conClose(IsCon, cn);
 
 
                 success = true;
@@ -502,9 +500,17 @@ namespace FIMAN
             catch (Exception)
             {
 
-                tn.Rollback();
+                if (tn != null)
+                {
+                    tn.Rollback();
+                }
                 success = false;
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(IsCon, cn);
+                cn.Dispose();
             }
 
             return success;
