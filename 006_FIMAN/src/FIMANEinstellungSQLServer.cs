@@ -270,8 +270,8 @@ namespace FIMAN
                 }
                 else
                 {
-                    btnWeiter2.Enabled = true;
-                    btnFertig.Enabled = true;
+                    btnWeiter2.Enabled = IsOpen(mCon);
+                    btnFertig.Enabled = IsOpen(mCon);
                 }
             }
             // Runs after both branches so the button text and the locked inputs match the new
@@ -589,8 +589,8 @@ namespace FIMAN
             DGVsrv.Enabled = MBln_Neu;
             lbServer.Enabled = MBln_Neu;
             chkIntSec.Enabled = MBln_Neu;
-            txtUserID.Enabled = MBln_Neu;
-            txtPwd.Enabled = MBln_Neu;
+            txtUserID.Enabled = MBln_Neu && !chkIntSec.Checked;
+            txtPwd.Enabled = txtUserID.Enabled;
         }
 
         /// <summary>
