@@ -167,20 +167,23 @@ namespace FIMAN
 			int LInt_AnzahlZeilen = 0;
 			try
 			{
-				FileStream stream = new FileStream(LStr_Dateiname_Lesen, FileMode.Open, FileAccess.Read, FileShare.ReadWrite);
-				Stopwatch stopwatch = new Stopwatch();
-				stopwatch.Start();
-				// UseHeaderRow = false keeps the first sheet row as data, so the row count
-				// includes it. UseColumnDataType = false leaves the columns untyped.
-				result = ExcelDataReader.ExcelDataReaderExtensions.AsDataSet(ExcelReaderFactory.CreateReader(stream), new ExcelDataSetConfiguration()
+				using (FileStream stream = new FileStream(LStr_Dateiname_Lesen, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+				using (IExcelDataReader reader = ExcelReaderFactory.CreateReader(stream))
 				{
-					UseColumnDataType = false,
-					// Gets or sets a callback to obtain configuration options for a DataTable. 
-					ConfigureDataTable = tableReader => new ExcelDataTableConfiguration()
+					Stopwatch stopwatch = new Stopwatch();
+					stopwatch.Start();
+					// UseHeaderRow = false keeps the first sheet row as data, so the row count
+					// includes it. UseColumnDataType = false leaves the columns untyped.
+					result = ExcelDataReader.ExcelDataReaderExtensions.AsDataSet(reader, new ExcelDataSetConfiguration()
 					{
-						UseHeaderRow = false
-					}
-				});
+						UseColumnDataType = false,
+						// Gets or sets a callback to obtain configuration options for a DataTable. 
+						ConfigureDataTable = tableReader => new ExcelDataTableConfiguration()
+						{
+							UseHeaderRow = false
+						}
+					});
+				}
 
 				// Only the first sheet (index 0) is converted, however many the workbook has.
 				if (GetTablenames(result.Tables).Count > 0)
@@ -209,18 +212,21 @@ namespace FIMAN
 			List<List<String>> LList_Daten = null;
 			try
 			{
-				FileStream stream = new FileStream(LStr_Dateiname_Lesen, FileMode.Open, FileAccess.Read, FileShare.ReadWrite);
-				Stopwatch stopwatch = new Stopwatch();
-				stopwatch.Start();
-				result = ExcelDataReader.ExcelDataReaderExtensions.AsDataSet(ExcelReaderFactory.CreateReader(stream), new ExcelDataSetConfiguration()
+				using (FileStream stream = new FileStream(LStr_Dateiname_Lesen, FileMode.Open, FileAccess.Read, FileShare.ReadWrite))
+				using (IExcelDataReader reader = ExcelReaderFactory.CreateReader(stream))
 				{
-					UseColumnDataType = false,
-					// Gets or sets a callback to obtain configuration options for a DataTable. 
-					ConfigureDataTable = tableReader => new ExcelDataTableConfiguration()
+					Stopwatch stopwatch = new Stopwatch();
+					stopwatch.Start();
+					result = ExcelDataReader.ExcelDataReaderExtensions.AsDataSet(reader, new ExcelDataSetConfiguration()
 					{
-						UseHeaderRow = false
-					}
-				});
+						UseColumnDataType = false,
+						// Gets or sets a callback to obtain configuration options for a DataTable. 
+						ConfigureDataTable = tableReader => new ExcelDataTableConfiguration()
+						{
+							UseHeaderRow = false
+						}
+					});
+				}
 
 				if (GetTablenames(result.Tables).Count > 0)
 				{
@@ -299,6 +305,16 @@ namespace FIMAN
 
 										break;
 
+									case XmlNodeType.EndElement:
+										// The end of a Row element flushes it too, so the last
+										// row is written and text after it stays out of it.
+										if (xmlreader.Name == "Row")
+										{
+											if (Zeilenwert != "") objalParts.Add(Zeilenwert);
+											Zeilenwert = "";
+										}
+										break;
+
 									case XmlNodeType.Text:
 										// Line feeds inside a cell become spaces so that one row
 										// stays on one output line.
@@ -311,7 +327,6 @@ namespace FIMAN
 						{
 							if (xmlreader != null) xmlreader.Close();
 						}
-						Console.Read();
 						string LStr_Ausgabe = "";
 						foreach (var LStr_Zeile in objalParts)
 						{
@@ -337,20 +352,20 @@ namespace FIMAN
 					ArrayList objalParts = new ArrayList();
 					try
 					{
-						string strResult = new StreamReader(LStr_Dateiname_Lesen).ReadToEnd();
+						string strResult = File.ReadAllText(LStr_Dateiname_Lesen);
 						HtmlWeb web = new HtmlWeb();
 						var doc = new HtmlAgilityPack.HtmlDocument();
 						doc.LoadHtml(strResult);
-						var data = doc.DocumentNode
-							.SelectNodes("//table")
+						var data = (doc.DocumentNode
+							.SelectNodes("//table") ?? Enumerable.Empty<HtmlNode>())
 							.Cast<HtmlNode>()
-							.SelectMany(table => table
-								.SelectNodes("//tr")
+							.SelectMany(table => (table
+								.SelectNodes(".//tr") ?? Enumerable.Empty<HtmlNode>())
 								.Cast<HtmlNode>()
 								.Select(row => new { table, row })
 							)
-							.SelectMany(c => c.row
-								.SelectNodes("th|td")
+							.SelectMany(c => (c.row
+								.SelectNodes("th|td") ?? Enumerable.Empty<HtmlNode>())
 								.Cast<HtmlNode>()
 								.Select(cell => new
 								{
@@ -391,14 +406,14 @@ namespace FIMAN
 									throw;
 								}
 							}
+							if (objString != "") objalParts.Add(objString);
 						}
 						catch (Exception ex)
 						{
-							// If the document has no table, SelectNodes returns null and LINQ's
-							// Cast throws ArgumentNullException for "source". That case is matched
-							// by its localized message and ignored, so an empty file is still
-							// written. Under another UI language the message differs and the
-							// exception is rethrown.
+							// A document without any table gives an empty sequence, so an empty
+							// file is written. An ArgumentNullException for "source" from LINQ's
+							// Cast is matched by its localized message and ignored. Under another
+							// UI language the message differs and the exception is rethrown.
 							if (ex.Message != "Der Wert darf nicht NULL sein.\r\nParametername: source")
 							{
 								FIMANLogging.WriteErrorLog("ERROR", "FIMANExcelKonverter:getExcelDataHTML4", ex);
@@ -506,7 +521,7 @@ namespace FIMAN
 
 				if (results != null)
 				{
-					for (int i = 0; i < results.Rows.Count - 1; i++)
+					for (int i = 0; i < results.Rows.Count; i++)
 					{
 						for (int x = 0; x < results.Columns.Count; x++)
 						{
