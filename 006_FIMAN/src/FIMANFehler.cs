@@ -90,33 +90,33 @@ namespace FIMAN
         /// <returns></returns>
         public static bool FehlerPruefung(Boolean LBoo_Fehler_anzeigen, String LStr_Text)
         {
-            // IndexOf > 0 misses a term at position 0, so a text that begins with "(404)" is still
-            // shown regardless of the setting.
-            if (LStr_Text.IndexOf("(308)") > 0)
+            // A term found anywhere in the text, including at position 0, applies the
+            // 404 display setting.
+            if (LStr_Text.IndexOf("(308)") >= 0)
             {
                 // All listed codes share the single 404 display setting; later matches overwrite
                 // earlier ones with the same value, so order does not matter.
                 LBoo_Fehler_anzeigen = Help.GBoo_Anzeige_Fehler404;
             }
 
-            if (LStr_Text.IndexOf("(404)") > 0)
+            if (LStr_Text.IndexOf("(404)") >= 0)
             {
                 LBoo_Fehler_anzeigen = Help.GBoo_Anzeige_Fehler404;
             }
 
-            if (LStr_Text.IndexOf("(403)") > 0)
+            if (LStr_Text.IndexOf("(403)") >= 0)
             {
                 LBoo_Fehler_anzeigen = Help.GBoo_Anzeige_Fehler404;
             }
 
-            if (LStr_Text.IndexOf("(502)") > 0)
+            if (LStr_Text.IndexOf("(502)") >= 0)
             {
                 LBoo_Fehler_anzeigen = Help.GBoo_Anzeige_Fehler404;
             }
 
             // The comparison is culture-sensitive and case-sensitive, so the connection message
             // only matches this exact German wording.
-            if (LStr_Text.IndexOf("Die Verbindung wurde unerwartet getrennt.") > 0)
+            if (LStr_Text.IndexOf("Die Verbindung wurde unerwartet getrennt.") >= 0)
             {
                 LBoo_Fehler_anzeigen = Help.GBoo_Anzeige_Fehler404;
             }
