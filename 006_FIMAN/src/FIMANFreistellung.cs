@@ -65,7 +65,7 @@ namespace FIMAN
 
                     dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BANK", DbType.String, LSQLServer, BANK));
                     dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@Nummer", DbType.String, LSQLServer, Nummer));
-                    dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                    dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                     dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@AENDERUNG", DbType.DateTime, LSQLServer, AENDERUNG));
                     dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@frist", DbType.DateTime, LSQLServer, frist));
@@ -148,7 +148,7 @@ namespace FIMAN
 
                 dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BANK", DbType.String, LSQLServer, BANK));
                 dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@Nummer", DbType.String, LSQLServer, Nummer));
-                dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                 dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@AENDERUNG", DbType.DateTime, LSQLServer, AENDERUNG));
                 dbcomand.Parameters.Add(FIMANDatenbank.Parameter("@frist", DbType.DateTime, LSQLServer, frist));
@@ -257,8 +257,6 @@ namespace FIMAN
                 dbcomand.ExecuteNonQuery();
 
                 Transaction.Commit();
-                // The connection is closed only on success; on an exception no close is made here.
-                FIMANDatenbank.conClose(isopen, con);
                 LBoo_erfolgreich = true;
             }
             catch (System.Exception ex)
@@ -270,6 +268,10 @@ namespace FIMAN
                 LBoo_erfolgreich = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANFreistellungen_Delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(isopen, con);
             }
             return (LBoo_erfolgreich);
         }
@@ -290,8 +292,8 @@ namespace FIMAN
                 BANK = FIMANDatenbank.StringMyDataReader(myDataReader, "BANK");
                 Nummer = FIMANDatenbank.StringMyDataReader(myDataReader, "Nummer");
                 // The stored amount is divided by the currency factor, e.g. 80100 stored with a
-                // factor of 100 gives 801.00. Change and Add write BETRAG back without multiplying
-                // by that factor.
+                // factor of 100 gives 801.00. Change and Add write BETRAG back multiplied by that
+                // factor.
                 BETRAG = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BETRAG") / Helper.WaehrungsFaktor(Waehrung);
                 AENDERUNG = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "AENDERUNG");
                 frist = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "frist");
