@@ -140,8 +140,14 @@ namespace FIMAN
             private String GetEntryName(string entry)
             {
                 // Takes the text after the last colon, i.e. after a time like "12:30", then
-                // everything after the next space. A line without a colon makes LastIndexOf return
-                // -1 and Substring throw; a name that itself contains a colon is cut short.
+                // everything after the next space. A line without a colon takes the ninth
+                // whitespace-separated field, or an empty name if there are fewer fields; a name
+                // that itself contains a colon is cut short.
+                if (entry.LastIndexOf(":") < 0)
+                {
+                    var parts = entry.Split((char[])null, 9, StringSplitOptions.RemoveEmptyEntries);
+                    return parts.Length == 9 ? parts[8] : "";
+                }
                 var y = entry.Substring(entry.LastIndexOf(":"));
                 return y.Substring(y.IndexOf(" ") + 1);
             }
