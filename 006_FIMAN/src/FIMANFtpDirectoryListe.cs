@@ -244,7 +244,14 @@ namespace FIMAN
             }
             catch (Exception ex)
             {
-                Info_Zeile("ERROR", ex.Message);
+                try
+                {
+                    tssInfo.Text = ex.Message;
+                }
+                catch (Exception)
+                {
+                    // The error is still reported below.
+                }
                 FIMANFehler.Anzeige(
                     NotifyIcon1,
                     Konstanten.ProgrammnameFassade(),
