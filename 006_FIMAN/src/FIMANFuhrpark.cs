@@ -405,19 +405,28 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [" + Tabelle + "] WHERE " + Spalte + "= @NR";
                 cmd.ExecuteNonQuery();
                 trans.Commit();
-                // The connection is closed only on success. On an error the Rollback runs and the
-                // connection stays open, since there is no finally.
-                FIMANDatenbank.conClose(conOpenErfolg, con);
+                // The connection is closed in the finally, on success and on error alike.
                 retval = true;
             }
             catch (Exception e)
             {
-                // trans is still null if conOpen or BeginTransaction threw. The Rollback then
-                // throws a NullReferenceException that hides the first error.
-                trans.Rollback();
+                // trans is still null if conOpen or BeginTransaction threw, so there is nothing to
+                // roll back then.
+                if (trans != null)
+                {
+                    trans.Rollback();
+                }
                 retval = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANFuhrpark:DeleteWerte", e.Message);
                 throw;
+            }
+            finally
+            {
+                if (trans != null)
+                {
+                    trans.Dispose();
+                }
+                FIMANDatenbank.conClose(conOpenErfolg, con);
             }
             return retval;
         }
