@@ -580,6 +580,7 @@ namespace FIMAN
             try
             {
                 Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Nr_Fuhrpark = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_FUHRPARK");
                 Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
                 // The QUELLE column is held in the Adresse property.
                 Adresse = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
