@@ -38,7 +38,7 @@ namespace FIMAN
 		{
 			// Every column is overwritten, so the caller must fill all properties, not only the
 			// changed ones. NR selects the row and is never updated. Nr_Fuhrpark is written here
-			// but Auslesen never reads it back, so a read entry keeps its default fleet number.
+			// and Auslesen reads it back, so a read entry keeps its fleet number.
 			string Str_SQL = "Update FuhrparkAUSGABEN Set ";
 			Str_SQL = Str_SQL + "NR_FUHRPARK = @NR_FUHRPARK, ";
 			Str_SQL = Str_SQL + "QUELLE = @QUELLE, ";
@@ -408,6 +408,7 @@ namespace FIMAN
             {
 
                 this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                this.Nr_Fuhrpark = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_FUHRPARK");
                 this.Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
                 this.Adresse = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
                 this.ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
