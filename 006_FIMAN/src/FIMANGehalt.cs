@@ -249,20 +249,25 @@ namespace FIMAN
                 lDbcmd.ExecuteNonQuery();
 
                 transaktion.Commit();
-                // The connection is closed only on the success path; on failure it is left as it
-                // was.
-                FIMANDatenbank.conClose(con_war_offen, con);
 
                 lBoo_return = true;
             }
             catch (Exception ex)
             {
                 // The transaction is null if the failure happened before BeginTransaction, so the
-                // rollback itself would throw there.
-                transaktion.Rollback();
+                // rollback is skipped there.
+                if (transaktion != null)
+                {
+                    transaktion.Rollback();
+                }
                 lBoo_return = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANGehalt_delete", ex);
                 throw;
+            }
+            finally
+            {
+                // The connection is closed whether the delete succeeded or failed.
+                FIMANDatenbank.conClose(con_war_offen, con);
             }
             return lBoo_return;
         }
