@@ -9,7 +9,7 @@ namespace FIMAN
 {
    /// <summary>
    /// Holds one row of the IMMOBILIEN table and the database operations for it. Reading divides
-   /// money columns by the currency factor, while writing stores them as held. Text lengths are
+   /// money columns by the currency factor, while Add and Change multiply them back. Text lengths are
    /// trimmed in place before each write.
    /// </summary>
    public  class FIMANImmobilien
@@ -532,10 +532,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Runs the query and copies each row into this instance's properties. A property without a
-        /// matching read below, such as IMMOBILIE, BAUTRAEGER, MAKLER, BILD, BESCHREIBUNG, MIETER,
-        /// VERWALTER, MEHRERE_MIETPARTEIEN, KENNUNG and ADRESSE_OBJEKT_DRAVENO, keeps whatever value
-        /// it already had.
+        /// Runs the query and copies each row into this instance's properties. Every property is
+        /// read from the row.
         /// </summary>
         private int Auslesen(DbCommand cmd)
         {
@@ -553,6 +551,16 @@ namespace FIMAN
                     NAME = FIMANDatenbank.StringMyDataReader(myDataReader, "NAME");
                     INFO = FIMANDatenbank.StringMyDataReader(myDataReader, "INFO");
                     ZIMMER_ANZAHL = FIMANDatenbank.DoubleMyDataReader(myDataReader, "ZIMMER_ANZAHL");
+                    IMMOBILIE = FIMANDatenbank.StringMyDataReader(myDataReader, "IMMOBILIE");
+                    BAUTRAEGER = FIMANDatenbank.StringMyDataReader(myDataReader, "BAUTRAEGER");
+                    MAKLER = FIMANDatenbank.StringMyDataReader(myDataReader, "MAKLER");
+                    ADRESSE_OBJEKT_DRAVENO = FIMANDatenbank.StringMyDataReader(myDataReader, "ADRESSE_OBJEKT_DRAVENO");
+                    BILD = FIMANDatenbank.StringMyDataReader(myDataReader, "BILD");
+                    MEHRERE_MIETPARTEIEN = (int)FIMANDatenbank.DoubleMyDataReader(myDataReader, "MEHRERE_MIETPARTEIEN");
+                    BESCHREIBUNG = FIMANDatenbank.StringMyDataReader(myDataReader, "BESCHREIBUNG");
+                    MIETER = FIMANDatenbank.StringMyDataReader(myDataReader, "MIETER");
+                    VERWALTER = FIMANDatenbank.StringMyDataReader(myDataReader, "VERWALTER");
+                    KENNUNG = FIMANDatenbank.IntMyDataReader(myDataReader, "KENNUNG");
                     Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
                     // Stored amounts are divided by the factor for the row's own currency, so
                     // Waehrung must be read before any money column. With a factor of 2, a stored
@@ -595,7 +603,7 @@ namespace FIMAN
                     NEBENKOSTEN = FIMANDatenbank.DoubleMyDataReader(myDataReader, "NEBENKOSTEN") / Helper.WaehrungsFaktor(Waehrung);
                     // KAUTION is read as stored, with no division by the currency factor. Change
                     // and Add also write it back unchanged, so it round-trips as it is. The other
-                    // money fields are divided on read but written back as held in memory.
+                    // money fields are divided on read and multiplied back by Add and Change.
                     KAUTION = FIMANDatenbank.DoubleMyDataReader(myDataReader, "KAUTION");
                     BAD_AUSSTATTUNG = FIMANDatenbank.StringMyDataReader(myDataReader, "BAD_AUSSTATTUNG");
                     SUMME_ANSCHAFFUNGEN = FIMANDatenbank.DoubleMyDataReader(myDataReader, "SUMME_ANSCHAFFUNGEN") / Helper.WaehrungsFaktor(Waehrung);
@@ -641,6 +649,16 @@ namespace FIMAN
                 NAME = FIMANDatenbank.StringMyDataReader(myDataReader, "NAME");
                 INFO = FIMANDatenbank.StringMyDataReader(myDataReader, "INFO");
                 ZIMMER_ANZAHL = FIMANDatenbank.DoubleMyDataReader(myDataReader, "ZIMMER_ANZAHL");
+                IMMOBILIE = FIMANDatenbank.StringMyDataReader(myDataReader, "IMMOBILIE");
+                BAUTRAEGER = FIMANDatenbank.StringMyDataReader(myDataReader, "BAUTRAEGER");
+                MAKLER = FIMANDatenbank.StringMyDataReader(myDataReader, "MAKLER");
+                ADRESSE_OBJEKT_DRAVENO = FIMANDatenbank.StringMyDataReader(myDataReader, "ADRESSE_OBJEKT_DRAVENO");
+                BILD = FIMANDatenbank.StringMyDataReader(myDataReader, "BILD");
+                MEHRERE_MIETPARTEIEN = (int)FIMANDatenbank.DoubleMyDataReader(myDataReader, "MEHRERE_MIETPARTEIEN");
+                BESCHREIBUNG = FIMANDatenbank.StringMyDataReader(myDataReader, "BESCHREIBUNG");
+                MIETER = FIMANDatenbank.StringMyDataReader(myDataReader, "MIETER");
+                VERWALTER = FIMANDatenbank.StringMyDataReader(myDataReader, "VERWALTER");
+                KENNUNG = FIMANDatenbank.IntMyDataReader(myDataReader, "KENNUNG");
                 // Waehrung has to be assigned before the divisions below, because each one looks
                 // up the factor for this row's currency. If it is read later, the amounts are
                 // scaled by the currency of whatever object state was there before.
@@ -785,9 +803,7 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Updates the row whose NR equals this instance's Nr with every property, including
-        /// columns that Auslesen never loads. If this instance was filled by reading, those
-        /// unloaded columns are written back with their in-memory values. Pruefen trims text
+        /// Updates the row whose NR equals this instance's Nr with every property. Pruefen trims text
         /// lengths first, so the stored text may be shorter than the property was.
         /// </summary>
         public bool Change(SQLDatenbank LSQLServer, FIMANMandant LMandant)
@@ -927,14 +943,13 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NAME", DbType.String, LSQLServer, NAME));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@IMMOBILIE", DbType.String, LSQLServer, IMMOBILIE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", DbType.String, LSQLServer, INFO));
-                // Money fields are written exactly as held in memory, with no multiplication by
-                // the currency factor. A record loaded through Auslesen holds amounts already
-                // divided by that factor, so saving it stores the divided value. With a factor of
-                // 2, a stored 200000 is read as 100000 and written back as 100000.
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUFSUMME", DbType.Double, LSQLServer, KAUFSUMME));
+                // Money fields are multiplied by the currency factor before writing, which
+                // reverses the division made in Auslesen. KAUTION is written as held. With a
+                // factor of 2, a stored 200000 is read as 100000 and written back as 200000.
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUFSUMME", DbType.Double, LSQLServer, KAUFSUMME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@PROVISION", DbType.Double, LSQLServer, PROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GESAMTE_KAUFSUMME", DbType.Double, LSQLServer, GESAMTE_KAUFSUMME));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@PROVISION", DbType.Double, LSQLServer, PROVISION * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GESAMTE_KAUFSUMME", DbType.Double, LSQLServer, GESAMTE_KAUFSUMME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BAUTRAEGER", DbType.String, LSQLServer, BAUTRAEGER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BAUTRAEGER_ADRESSE_DRAVENO", DbType.String, LSQLServer, BAUTRAEGER_ADRESSE_DRAVENO));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MAKLER", DbType.String, LSQLServer, MAKLER));
@@ -946,15 +961,15 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FERTIGSTELLUNG", DbType.DateTime, LSQLServer, DATUM_FERTIGSTELLUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ERSTBEZUG", DbType.DateTime, LSQLServer, DATUM_ERSTBEZUG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ART_IMMOBILIE", DbType.String, LSQLServer, ART_IMMOBILIE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETEINNAME", DbType.Double, LSQLServer, LETZTE_MIETEINNAME));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETEINNAME", DbType.Double, LSQLServer, LETZTE_MIETEINNAME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZIMMER_ANZAHL", DbType.Double, LSQLServer, ZIMMER_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BILD", DbType.String, LSQLServer, BILD));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MEHRERE_MIETPARTEIEN", DbType.Int32, LSQLServer, MEHRERE_MIETPARTEIEN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BESCHREIBUNG", DbType.String, LSQLServer, BESCHREIBUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_KAUF", DbType.DateTime, LSQLServer, DATUM_KAUF));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEITSWERT", DbType.Double, LSQLServer, EINHEITSWERT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_BRAND", DbType.Double, LSQLServer, SUMME_BRAND));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_WERT", DbType.Double, LSQLServer, SUMME_WERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEITSWERT", DbType.Double, LSQLServer, EINHEITSWERT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_BRAND", DbType.Double, LSQLServer, SUMME_BRAND * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_WERT", DbType.Double, LSQLServer, SUMME_WERT * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@GROESSE_GRUND", DbType.Double, LSQLServer, GROESSE_GRUND));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER", DbType.String, LSQLServer, MIETER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER_ADRESSE_DRAVENO", DbType.String, LSQLServer, MIETER_ADRESSE_DRAVENO));
@@ -965,7 +980,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@HEIZUNGSTYP", DbType.String, LSQLServer, HEIZUNGSTYP));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NUTZFLAECHE", DbType.Double, LSQLServer, NUTZFLAECHE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETANPASSUNG", DbType.DateTime, LSQLServer, LETZTE_MIETANPASSUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NEBENKOSTEN", DbType.Double, LSQLServer, NEBENKOSTEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NEBENKOSTEN", DbType.Double, LSQLServer, NEBENKOSTEN * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUTION", DbType.Double, LSQLServer, KAUTION));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BALKON_ANZAHL", DbType.Double, LSQLServer, BALKON_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BALKON_FLAECHE", DbType.Double, LSQLServer, BALKON_FLAECHE));
@@ -979,9 +994,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPEICHER_ANZAHL", DbType.Double, LSQLServer, SPEICHER_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPEICHER_FLAECHE", DbType.Double, LSQLServer, SPEICHER_FLAECHE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KENNUNG", DbType.Int32, LSQLServer, KENNUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_ANSCHAFFUNGEN", DbType.Double, LSQLServer, SUMME_ANSCHAFFUNGEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_AUSGABEN", DbType.Double, LSQLServer, SUMME_AUSGABEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_EINNAHMEN", DbType.Double, LSQLServer, SUMME_EINNAHMEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_ANSCHAFFUNGEN", DbType.Double, LSQLServer, SUMME_ANSCHAFFUNGEN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_AUSGABEN", DbType.Double, LSQLServer, SUMME_AUSGABEN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_EINNAHMEN", DbType.Double, LSQLServer, SUMME_EINNAHMEN * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieEndenergieverbrauch", DbType.String, LSQLServer, EnergieEndenergieverbrauch));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieEnergieklasse", DbType.String, LSQLServer, EnergieEnergieklasse));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieErneuerbareEnergienArt", DbType.String, LSQLServer, EnergieErneuerbareEnergienArt));
@@ -1170,12 +1185,12 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NAME", DbType.String, LSQLServer, NAME));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@IMMOBILIE", DbType.String, LSQLServer, IMMOBILIE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@INFO", DbType.String, LSQLServer, INFO));
-                // As in Change, amounts are inserted without applying the currency factor. Only
-                // the read path divides by Helper.WaehrungsFaktor.
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUFSUMME", DbType.Double, LSQLServer, KAUFSUMME));
+                // As in Change, amounts are multiplied by the currency factor, which the read
+                // path divides out again. KAUTION is written as held.
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUFSUMME", DbType.Double, LSQLServer, KAUFSUMME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@PROVISION", DbType.Double, LSQLServer, PROVISION));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GESAMTE_KAUFSUMME", DbType.Double, LSQLServer, GESAMTE_KAUFSUMME));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@PROVISION", DbType.Double, LSQLServer, PROVISION * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GESAMTE_KAUFSUMME", DbType.Double, LSQLServer, GESAMTE_KAUFSUMME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BAUTRAEGER", DbType.String, LSQLServer, BAUTRAEGER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BAUTRAEGER_ADRESSE_DRAVENO", DbType.String, LSQLServer, BAUTRAEGER_ADRESSE_DRAVENO));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MAKLER", DbType.String, LSQLServer, MAKLER));
@@ -1187,15 +1202,15 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FERTIGSTELLUNG", DbType.DateTime, LSQLServer, DATUM_FERTIGSTELLUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ERSTBEZUG", DbType.DateTime, LSQLServer, DATUM_ERSTBEZUG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ART_IMMOBILIE", DbType.String, LSQLServer, ART_IMMOBILIE));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETEINNAME", DbType.Double, LSQLServer, LETZTE_MIETEINNAME));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETEINNAME", DbType.Double, LSQLServer, LETZTE_MIETEINNAME * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ZIMMER_ANZAHL", DbType.Double, LSQLServer, ZIMMER_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BILD", DbType.String, LSQLServer, BILD));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MEHRERE_MIETPARTEIEN", DbType.Int32, LSQLServer, MEHRERE_MIETPARTEIEN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BESCHREIBUNG", DbType.String, LSQLServer, BESCHREIBUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_KAUF", DbType.DateTime, LSQLServer, DATUM_KAUF));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEITSWERT", DbType.Double, LSQLServer, EINHEITSWERT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_BRAND", DbType.Double, LSQLServer, SUMME_BRAND));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_WERT", DbType.Double, LSQLServer, SUMME_WERT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINHEITSWERT", DbType.Double, LSQLServer, EINHEITSWERT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_BRAND", DbType.Double, LSQLServer, SUMME_BRAND * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_WERT", DbType.Double, LSQLServer, SUMME_WERT * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@GROESSE_GRUND", DbType.Double, LSQLServer, GROESSE_GRUND));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER", DbType.String, LSQLServer, MIETER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER_ADRESSE_DRAVENO", DbType.String, LSQLServer, MIETER_ADRESSE_DRAVENO));
@@ -1206,7 +1221,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@HEIZUNGSTYP", DbType.String, LSQLServer, HEIZUNGSTYP));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NUTZFLAECHE", DbType.Double, LSQLServer, NUTZFLAECHE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@LETZTE_MIETANPASSUNG", DbType.DateTime, LSQLServer, LETZTE_MIETANPASSUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NEBENKOSTEN", DbType.Double, LSQLServer, NEBENKOSTEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@NEBENKOSTEN", DbType.Double, LSQLServer, NEBENKOSTEN * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KAUTION", DbType.Double, LSQLServer, KAUTION));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BALKON_ANZAHL", DbType.Double, LSQLServer, BALKON_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BALKON_FLAECHE", DbType.Double, LSQLServer, BALKON_FLAECHE));
@@ -1220,9 +1235,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPEICHER_ANZAHL", DbType.Double, LSQLServer, SPEICHER_ANZAHL));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SPEICHER_FLAECHE", DbType.Double, LSQLServer, SPEICHER_FLAECHE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KENNUNG", DbType.Int32, LSQLServer, KENNUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_ANSCHAFFUNGEN", DbType.Double, LSQLServer, SUMME_ANSCHAFFUNGEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_AUSGABEN", DbType.Double, LSQLServer, SUMME_AUSGABEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_EINNAHMEN", DbType.Double, LSQLServer, SUMME_EINNAHMEN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_ANSCHAFFUNGEN", DbType.Double, LSQLServer, SUMME_ANSCHAFFUNGEN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_AUSGABEN", DbType.Double, LSQLServer, SUMME_AUSGABEN * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@SUMME_EINNAHMEN", DbType.Double, LSQLServer, SUMME_EINNAHMEN * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieEndenergieverbrauch", DbType.String, LSQLServer, EnergieEndenergieverbrauch));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieEnergieklasse", DbType.String, LSQLServer, EnergieEnergieklasse));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EnergieErneuerbareEnergienArt", DbType.String, LSQLServer, EnergieErneuerbareEnergienArt));
