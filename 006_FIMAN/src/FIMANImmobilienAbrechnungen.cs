@@ -233,9 +233,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Copies the current reader row into this object. NR_IMMOBILIE is not read, so
-        /// Nr_Immobilie keeps whatever value the object already had. Returns true or throws, never
-        /// false.
+        /// Copies the current reader row into this object, including NR_IMMOBILIE. Returns true or
+        /// throws, never false.
         /// </summary>
         private bool Auslesen(DbDataReader myDataReader)
         {
@@ -243,6 +242,7 @@ namespace FIMAN
             try
             {
                 Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Nr_Immobilie = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_IMMOBILIE");
 
                 Lieferant = FIMANDatenbank.StringMyDataReader(myDataReader, "Lieferant");
                 Anmerkungen = FIMANDatenbank.StringMyDataReader(myDataReader, "Anmerkungen");
