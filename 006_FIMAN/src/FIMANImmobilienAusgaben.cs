@@ -153,11 +153,11 @@ namespace FIMAN
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", System.Data.DbType.Int32, LSQLServer, Nr_Immobilie));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", System.Data.DbType.String, LSQLServer, QUELLE));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, ANMERKUNGEN));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", System.Data.DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", System.Data.DbType.String, LSQLServer, KONTO_SOLL));
@@ -296,11 +296,11 @@ namespace FIMAN
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", System.Data.DbType.Int32, LSQLServer, Nr_Immobilie));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", System.Data.DbType.String, LSQLServer, QUELLE));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, ANMERKUNGEN));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", System.Data.DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", System.Data.DbType.String, LSQLServer, KONTO_SOLL));
@@ -452,8 +452,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Fills this instance from the current reader row. Nr_Immobilie and Adresse_Schluessel are
-        /// not read, so on a fresh object they stay 0.
+        /// Fills this instance from the current reader row. Adresse_Schluessel is
+        /// not read, so on a fresh object it stays 0.
         /// </summary>
         private bool Auslesen(System.Data.Common.DbDataReader myDataReader)
         {
@@ -462,6 +462,8 @@ namespace FIMAN
             try
             {
                 Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+
+                Nr_Immobilie = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_IMMOBILIE");
 
                 // The currency must be read before the amounts, because each amount is divided by
                 // the factor for this currency. For example, a stored 1000 with a factor of 100
@@ -472,9 +474,8 @@ namespace FIMAN
 
                 ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
 
-                // Add and Change write the amounts without multiplying by this factor. Whenever
-                // the factor is not 1, saving a loaded object stores the divided value, and every
-                // load-and-save cycle divides again.
+                // Add and Change multiply the amounts by this factor when writing, so saving a
+                // loaded object stores the original value again.
                 AUSGABE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
 
                 VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
