@@ -156,8 +156,7 @@ namespace FIMAN
 
                 lb_Opend = FIMANDatenbank.conOpen(con);
 
-                var myDataReader = myCommand.ExecuteReader();
-
+                using (var myDataReader = myCommand.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     // Auslesen throws instead of returning false, so lInt_NR is set for every row
@@ -203,8 +202,7 @@ namespace FIMAN
 
                 lb_Opend = FIMANDatenbank.conOpen(con);
 
-                var myDataReader = myCommand.ExecuteReader();
-
+                using (var myDataReader = myCommand.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     // Lade die Daten aus der Datenbank
@@ -230,8 +228,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Nr_Immobilie is not read from the row, so an object loaded here keeps its previous or
-        /// default property number. A Change that follows would write that value to NR_IMMOBILIE.
+        /// Loads NR, NR_IMMOBILIE, BETREFF, BERICHT and DATUM from the current row, so a Change
+        /// that follows writes the loaded property number back to NR_IMMOBILIE.
         /// </summary>
         private bool Auslesen(System.Data.Common.DbDataReader myDataReader)
         {
@@ -240,6 +238,8 @@ namespace FIMAN
             try
             {
                 Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+
+                Nr_Immobilie = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_IMMOBILIE");
 
                 BETREFF = FIMANDatenbank.StringMyDataReader(myDataReader, "BETREFF");
 
