@@ -92,9 +92,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", System.Data.DbType.Int32, LSQLServer, this.Nr_Immobilie));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER", System.Data.DbType.String, LSQLServer, this.MIETER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, this.ANMERKUNGEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETEINGANG", System.Data.DbType.Double, LSQLServer, this.MIETEINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETEINGANG", System.Data.DbType.Double, LSQLServer, this.MIETEINGANG * Helper.WaehrungsFaktor(this.Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, this.Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETRÜCKSTAND", System.Data.DbType.Double, LSQLServer, this.MIETRÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETRÜCKSTAND", System.Data.DbType.Double, LSQLServer, this.MIETRÜCKSTAND * Helper.WaehrungsFaktor(this.Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, this.DATUM_FORDERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", System.Data.DbType.DateTime, LSQLServer, this.DATUM_ZAHLUNGSEINGANG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", System.Data.DbType.String, LSQLServer, this.KONTO_SOLL));
@@ -374,9 +374,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETER", System.Data.DbType.String, LSQLServer, this.MIETER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, this.ANMERKUNGEN));
                 // Only Add writes MIETFORDERUNG; Change does not set this column.
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETFORDERUNG", System.Data.DbType.Double, LSQLServer, this.MIETFORDERUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETEINGANG", System.Data.DbType.Double, LSQLServer, this.MIETEINGANG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETRÜCKSTAND", System.Data.DbType.Double, LSQLServer, this.MIETRÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETFORDERUNG", System.Data.DbType.Double, LSQLServer, this.MIETFORDERUNG * Helper.WaehrungsFaktor(this.Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETEINGANG", System.Data.DbType.Double, LSQLServer, this.MIETEINGANG * Helper.WaehrungsFaktor(this.Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@MIETRÜCKSTAND", System.Data.DbType.Double, LSQLServer, this.MIETRÜCKSTAND * Helper.WaehrungsFaktor(this.Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, this.Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, this.DATUM_FORDERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", System.Data.DbType.DateTime, LSQLServer, this.DATUM_ZAHLUNGSEINGANG));
