@@ -195,13 +195,13 @@ namespace FIMAN
             {
                 // Replaces the query assigned above; a year of 0 or below means no date filter and
                 // takes the else branch instead.
-                LStr_Sql = "Select * from [ZAEHLER] where NR_IMMOBILIE = @NR_IMMOBILIE and Datum >= @DatumVon1 and Datum <= @DatumVon2 order by DATUM DESC";
+                LStr_Sql = "Select * from [ZAEHLER] where NR_IMMOBILIE = @NR_IMMOBILIE and Datum >= @DatumVon1 and Datum < @DatumVon2 order by DATUM DESC";
                 // The year bounds come from parsing a day.month.year string with the current
                 // culture's DateTime.Parse, so they depend on the thread culture accepting that
-                // order; the upper bound is midnight at the start of 31 December, so a reading
-                // stamped later that day (for example 31.12.2023 14:00) falls outside the filter.
+                // order; the upper bound is midnight at the start of the following year and is
+                // excluded, so every reading of 31 December is included.
                 DateTime LowerLimit = DateTime.Parse("01.01." + LInt_Jahr.ToString());
-                DateTime UpperLimit = DateTime.Parse("31.12." + LInt_Jahr.ToString());
+                DateTime UpperLimit = LowerLimit.AddYears(1);
                 ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon1", DbType.DateTime, LSQLServer, LowerLimit));
                 ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon2", DbType.DateTime, LSQLServer, UpperLimit));
             }
@@ -242,12 +242,12 @@ namespace FIMAN
             {
                 // Only a year above 0 adds the date range; the meter type filter is applied in
                 // both branches.
-                LStr_sql = "Select * from [ZAEHLER] where NR_IMMOBILIE = @NR_IMMOBILIE AND ART = @Art and Datum >= @DatumVon1 and Datum <= @DatumVon2 order by DATUM DESC";
+                LStr_sql = "Select * from [ZAEHLER] where NR_IMMOBILIE = @NR_IMMOBILIE AND ART = @Art and Datum >= @DatumVon1 and Datum < @DatumVon2 order by DATUM DESC";
                 // Same bounds as the overload without a meter type: parsed with the current
-                // culture, and the upper limit is 31 December at 00:00, so readings with a time of
-                // day on that date are excluded.
+                // culture, and the excluded upper limit is 1 January of the following year, so
+                // readings with a time of day on 31 December are included.
                 DateTime LowerLimit = DateTime.Parse("01.01." + LInt_Jahr.ToString());
-                DateTime UpperLimit = DateTime.Parse("31.12." + LInt_Jahr.ToString());
+                DateTime UpperLimit = LowerLimit.AddYears(1);
                 ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon1", DbType.DateTime, LSQLServer, LowerLimit));
                 ParameterListe.Add(FIMANDatenbank.Parameter("@DatumVon2", DbType.DateTime, LSQLServer, UpperLimit));
             }
