@@ -220,17 +220,17 @@ namespace FIMAN
                 myCommand.CommandText = "Delete from [Investitionen] WHERE NR= @NR";
                 myCommand.ExecuteNonQuery();
                 trans.Commit();
-                // The connection is closed only on the success path. Success both commits and
-                // closes, so reordering these steps would leave an uncommitted transaction on a
-                // closed connection.
-                FIMANDatenbank.conClose(blnOpenedLocalConnection, con);
                 myreturn = true;
             }
             catch (Exception)
             {
-                trans.Rollback();
+                if (trans != null) trans.Rollback();
                 myreturn = false;
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(blnOpenedLocalConnection, con);
             }
             return myreturn;
         }
