@@ -185,7 +185,6 @@ namespace FIMAN
 				int i = cmd.ExecuteNonQuery();
 
 				trans.Commit();
-				FIMANDatenbank.conClose(LBol_conClose, con);
 				LBol_Ret = true;
 			}
 			catch (Exception ex)
@@ -196,6 +195,10 @@ namespace FIMAN
 				if (trans != null) trans.Rollback();
 				LBol_Ret = false;
 				throw;
+			}
+			finally
+			{
+				FIMANDatenbank.conClose(LBol_conClose, con);
 			}
 			return LBol_Ret;
 		}
@@ -229,7 +232,6 @@ namespace FIMAN
 				int i = cmd.ExecuteNonQuery();
 
 				trans.Commit();
-				FIMANDatenbank.conClose(LBol_conClose, con);
 				LBol_Ret = true;
 			}
 			catch (Exception ex)
@@ -238,6 +240,10 @@ namespace FIMAN
 				if (trans != null) trans.Rollback();
 				LBol_Ret = false;
 				throw;
+			}
+			finally
+			{
+				FIMANDatenbank.conClose(LBol_conClose, con);
 			}
 			return LBol_Ret;
 		}
@@ -410,7 +416,7 @@ namespace FIMAN
 			bool Lbol_Ret = false;
 			try
 			{
-				DbDataReader objDBX = cmd.ExecuteReader();
+				using (DbDataReader objDBX = cmd.ExecuteReader())
 
 				// Each row overwrites the fields, so if several rows arrived the last one would
 				// win.
