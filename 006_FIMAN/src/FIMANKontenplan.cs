@@ -747,7 +747,8 @@ namespace FIMAN
                         myInstance.UST_Jahresmeldung_Kennung = FIMANDatenbank.IntMyDataReader(myDataReader, "kp_UST_JAHRESMELDUNG_KENNUNG");
                         myInstance.UST_Jahresmeldung_Spalte = FIMANDatenbank.IntMyDataReader(myDataReader, "kp_UST_JAHRESMELDUNG_SPALTE");
                         myInstance.ad_ID = FIMANDatenbank.IntMyDataReader(myDataReader, "ad_ID");
-
+                        myInstance.Reserve1 = FIMANDatenbank.StringMyDataReader(myDataReader, "kp_RESERVE1");
+                        myInstance.Reserve2 = FIMANDatenbank.StringMyDataReader(myDataReader, "kp_RESERVE2");
                         myInstance.UST_Voranmeldung_Kennung = FIMANDatenbank.IntMyDataReader(myDataReader, "kp_UST_VORANMELDUNG_KENNUNG");
                         myInstance.UST_Voranmeldung_Spalte = FIMANDatenbank.IntMyDataReader(myDataReader, "kp_UST_VORANMELDUNG_SPALTE");
                         myInstance.Pos_Gliederung = FIMANDatenbank.IntMyDataReader(myDataReader, "kp_POS_GLIEDERUNG");
