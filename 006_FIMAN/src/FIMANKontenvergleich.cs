@@ -131,11 +131,8 @@ namespace FIMAN
 
                 CMD.ExecuteNonQuery();
 
-                // The connection is closed only on the success path, because there is no finally
-                // block in this method.
+                // The connection is closed in the finally block, on success and on error alike.
                 Statement.Commit();
-
-                FIMANDatenbank.conClose(OpenCon, con);
 
                 Löschen = true;
             }
@@ -143,10 +140,17 @@ namespace FIMAN
             {
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANKontenvergleich:Delete", ex);
                 // Statement is still null if opening the connection or BeginTransaction fails, so
-                // this line runs only after a transaction has been started.
-                Statement.Rollback();
+                // the rollback runs only after a transaction has been started.
+                if (Statement != null)
+                    Statement.Rollback();
                 Löschen = false;
                 throw;
+            }
+            finally
+            {
+                if (Statement != null)
+                    Statement.Dispose();
+                FIMANDatenbank.conClose(OpenCon, con);
             }
 
             return (Löschen);
