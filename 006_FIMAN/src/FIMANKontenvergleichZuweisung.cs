@@ -126,17 +126,20 @@ namespace FIMAN
 
                 Statement.Commit();
 
-                FIMANDatenbank.conClose(OpenCon, con);
-
                 Löschen = true;
             }
             catch (Exception ex)
             {
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANKontenvergleichZuweisung:Delete", ex);
                 // Statement is null until BeginTransaction has succeeded.
-                Statement.Rollback();
+                if (Statement != null)
+                    Statement.Rollback();
                 Löschen = false;
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(OpenCon, con);
             }
 
             return (Löschen);
@@ -201,8 +204,8 @@ namespace FIMAN
             try
             {
 
-                DbDataReader dr = cmd.ExecuteReader();
-
+                using (DbDataReader dr = cmd.ExecuteReader())
+                {
                 while (dr.Read())
                 {
                     FIMANKontenvergleichZuweisung objListe = new FIMANKontenvergleichZuweisung();
@@ -217,6 +220,7 @@ namespace FIMAN
                 }
 
                 dr.Close();
+                }
             }
             catch (Exception ex)
             {
