@@ -28,10 +28,11 @@ namespace FIMAN
                 HtmlAgilityPack.HtmlDocument doc = hw.Load(LStr_Link);
 
                 // The path ".//tr" searches only the current table, so rows are collected from
-                // the matched table alone.
+                // the matched table alone. A table without rows or a row without cells gives
+                // nothing and the rows after it are still read.
                 var query = from table in doc.DocumentNode.SelectNodes("//table[@class='cnttable zebra to le']").Cast<HtmlNode>()
-                            from row in table.SelectNodes(".//tr").Cast<HtmlNode>()
-                            from cell in row.SelectNodes("th|td").Cast<HtmlNode>()
+                            from row in (table.SelectNodes(".//tr") ?? Enumerable.Empty<HtmlNode>()).Cast<HtmlNode>()
+                            from cell in (row.SelectNodes("th|td") ?? Enumerable.Empty<HtmlNode>()).Cast<HtmlNode>()
                             select new
                             {
                                 Table = cell.FirstChild,
