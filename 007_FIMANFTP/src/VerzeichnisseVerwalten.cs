@@ -543,7 +543,14 @@ namespace FIMANFTP
             catch (Exception ex)
             {
                 //Zeile Aktualisieren
-                Info_Zeile("ERROR", ex.Message, "");
+                try
+                {
+                    tssInfo.Text = ex.Message;
+                }
+                catch (Exception)
+                {
+                    // The error is still reported below.
+                }
 
                 //Fehler anzeigen
                 FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFTP(), "ERROR", "Info_Zeile", ex, ex.Message, true, true, false);
