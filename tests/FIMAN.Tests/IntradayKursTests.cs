@@ -27,5 +27,42 @@ namespace FIMAN.Tests
                 Assert.Equal("", gelesen.ISIN);
             }
         }
+
+        // The n-tv.de price list page: only the rows of its price table are written, one line each.
+        [Fact]
+        public void NtvDeKurslisteLiestDieKurstabelle()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
+            Directory.CreateDirectory(dir);
+            var dienst = new System.Net.HttpListener();
+            try
+            {
+                // The page is served by a web server on this machine.
+                var frei = new System.Net.Sockets.TcpListener(System.Net.IPAddress.Loopback, 0);
+                frei.Start();
+                string adresse = "http://127.0.0.1:" + ((System.Net.IPEndPoint)frei.LocalEndpoint).Port + "/";
+                frei.Stop();
+                dienst.Prefixes.Add(adresse);
+                dienst.Start();
+                dienst.BeginGetContext(r =>
+                {
+                    var anfrage = dienst.EndGetContext(r);
+                    byte[] seite = System.Text.Encoding.UTF8.GetBytes("<html><body><table><tr><td>Menü</td></tr></table>" +
+                        "<table class=\"cnttable zebra to le\"><tr><th>Name</th><th>Kurs</th></tr><tr></tr>" +
+                        "<tr><td>SAP</td><td>141,20</td></tr><tr><td>Allianz</td><td>250,50</td></tr></table></body></html>");
+                    anfrage.Response.OutputStream.Write(seite, 0, seite.Length);
+                    anfrage.Response.Close();
+                }, null);
+                string datei = Path.Combine(dir, "liste.txt");
+                Assert.Equal(3, FIMANDownloadKurslistenNtvDe.GetData(adresse + "liste", datei));
+                Assert.Equal(new[] { "Name;Kurs", "SAP;141,20", "Allianz;250,50" }, File.ReadAllLines(datei));
+            }
+            finally
+            {
+                dienst.Close();
+                Directory.Delete(dir, true);
+            }
+        }
+
     }
 }
