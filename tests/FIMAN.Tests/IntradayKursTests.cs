@@ -64,5 +64,32 @@ namespace FIMAN.Tests
             }
         }
 
+        // A price list fetched as HTML or as an Excel XML sheet is converted to one line per table row.
+        [Fact]
+        public void KurslisteAusHtmlUndXmlWirdJedeZeileEinmalKonvertiert()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName());
+            Directory.CreateDirectory(dir);
+            try
+            {
+                string html = Path.Combine(dir, "kurse.html"), xml = Path.Combine(dir, "kurse.xml");
+                File.WriteAllText(html, "<html><body><table><tr><td>SAP</td><td>141,20</td></tr></table>" +
+                    "<table><tr><td>Allianz</td><td>250,50</td></tr></table></body></html>");
+                Assert.Equal(2, FIMANExcelKonverter.Convert(html, html + ".txt", ";", -1));
+                Assert.Equal(new[] { "SAP;141,20", "Allianz;250,50" }, File.ReadAllLines(html + ".txt"));
+
+                File.WriteAllText(xml, "<?xml version=\"1.0\"?><Workbook xmlns=\"urn:schemas-microsoft-com:office:spreadsheet\">" +
+                    "<Worksheet><Table><Row><Cell><Data>SAP</Data></Cell><Cell><Data>141,20</Data></Cell></Row>" +
+                    "<Row><Cell><Data>Allianz</Data></Cell><Cell><Data>250,50</Data></Cell></Row></Table>" +
+                    "<WorksheetOptions xmlns=\"urn:schemas-microsoft-com:office:excel\"><ProtectObjects>False</ProtectObjects></WorksheetOptions>" +
+                    "</Worksheet></Workbook>");
+                Assert.Equal(2, FIMANExcelKonverter.Convert(xml, xml + ".txt", ";", -1));
+                Assert.Equal(new[] { ";SAP;141,20", ";Allianz;250,50" }, File.ReadAllLines(xml + ".txt"));
+            }
+            finally
+            {
+                Directory.Delete(dir, true);
+            }
+        }
     }
 }
