@@ -782,6 +782,7 @@ namespace FIMAN
                     if (Datenbank_TabellenCheck_FiBuKONTENPLAN(LSQLServer) == true)
                     {
                         DB_DatenbankAnlegen_Testen_Feld_String("FiBuKONTENPLAN", "kp_IBAN", 34, LSQLServer, false);
+                        DB_DatenbankAnlegen_TestFeldLaenge("FiBuKONTENPLAN", "kp_IBAN", LSQLServer, 34, false);
                         DB_DatenbankAnlegen_Testen_Feld_String("FiBuKONTENPLAN", "kp_BIC", 11, LSQLServer, false);
                         DB_DatenbankAnlegen_Testen_Feld_Boolean("FiBuKONTENPLAN", "kp_Sparkonto", LSQLServer, false);
                         DB_DatenbankAnlegen_Testen_Feld_String("FiBuKONTENPLAN", "WAEHRUNG", 3, LSQLServer, false);
