@@ -229,6 +229,10 @@ private static bool DB_DatenbankAnlegen_TestFeldLaenge(string LStr_Tabelle, stri
                     FIMANLogging.WriteErrorLog("ERROR" ,System.Reflection.MethodBase.GetCurrentMethod().Name, ex);
                     throw;
                     }
+                finally
+                    {
+                    FIMANDatenbank.CloseDB(cmd);
+                    }
                 }
             return LBoo_Return;
             }
