@@ -978,9 +978,8 @@ namespace FIMAN
         #endregion
         #region "AKTIEN Index - Create Table"
         /// <summary>
-        /// Creates the AKTIEN table only when TabelleExist reports it missing. Unlike the other
-        /// SqlCe creators, this one has no finally block, so the command is not passed to CloseDB
-        /// here and the caller keeps responsibility for it. LMandant is not read in the shown body.
+        /// Creates the AKTIEN table only when TabelleExist reports it missing, and then passes the
+        /// command to CloseDB, as the other SqlCe creators do. LMandant is not read in the shown body.
         /// </summary>
         private static Boolean Tabelle_AKTIEN_SqlCe(SqlCeCommand cmd, SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
@@ -997,6 +996,10 @@ namespace FIMAN
                 {
                     FIMANLogging.WriteErrorLog("ERROR", "Tabelle_AKTIEN_SqlCe", ex);
                     throw;
+                }
+                finally
+                {
+                    FIMANDatenbank.CloseDB(cmd);
                 }
             }
             return Erstellt;
