@@ -158,14 +158,15 @@ namespace FIMAN
             try
             {
                 DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
-
-                while (myDataReader.Read())
+                using (myDataReader = cmd.ExecuteReader())
                 {
-                    FIMANAktienMarkt _FIMANAktienMarkt = new FIMANAktienMarkt();
-                    if (_FIMANAktienMarkt.Auslesen(false, cmd, myDataReader, LMandant))
+                    while (myDataReader.Read())
                     {
-                        Ergebnis.Add(_FIMANAktienMarkt);
+                        FIMANAktienMarkt _FIMANAktienMarkt = new FIMANAktienMarkt();
+                        if (_FIMANAktienMarkt.Auslesen(false, cmd, myDataReader, LMandant))
+                        {
+                            Ergebnis.Add(_FIMANAktienMarkt);
+                        }
                     }
                 }
             }
