@@ -39,5 +39,30 @@ namespace FIMAN.Tests
                 Assert.Equal("8401", gelesen.KONTO_ERLÖSE);
             }
         }
+
+        // An address read, edited and saved keeps the stored fields the address manager does not show.
+        [Fact]
+        public void AdresseLesenAendernBehaeltGespeicherteFelder()
+        {
+            using (var m = new CompactMandant())
+            {
+                Assert.True(new FIMANAdresse
+                {
+                    SCHLUESSEL = "Schmidt", ANREDE = "", NACHNAME = "Schmidt", VORNAME = "", TITEL = "", POSTFACH = "", PLZ1 = "", ORT1 = "Bonn", STRAßE = "", PLZ2 = "",
+                    ORT2 = "", TELEFON = "", TELEFAX = "", BERUF = "", KUNDENNR = "", ZAHLUNGSZIEL = "", BANK = "", BLZ = "", KONTO = "", IBAN = "", BIC = "", KONTO_FORD = "",
+                    KONTO_ERLÖSE = "", BRANCHE = "", RESERVE1 = "Stammkunde", INDEX1 = 3, LEER = 1, ANGELEGT = 45000, RESERVE2 = "", WWW = "", BEMERKUNG = ""
+                }.Add(m.Server, m.Mandant));
+                int nr = FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'Schmidt'", "NR", m.Server, m.Mandant);
+
+                var adresse = new FIMANAdresse();
+                Assert.True(adresse.Read(nr, m.Server, m.Mandant));
+                adresse.ORT1 = "Köln";
+                Assert.True(adresse.Change(m.Server, m.Mandant));
+
+                var gelesen = new FIMANAdresse();
+                Assert.True(gelesen.Read(nr, m.Server, m.Mandant));
+                Assert.Equal(new object[] { "Köln", "Stammkunde", 3, 1, 45000.0 }, new object[] { gelesen.ORT1, gelesen.RESERVE1, gelesen.INDEX1, gelesen.LEER, gelesen.ANGELEGT });
+            }
+        }
     }
 }
