@@ -62,6 +62,20 @@ Public Class KontenplanTests
         Assert.False(FIBU_Modul.KontoSperre("2024", "1000"))
     End Sub
 
+    ' An account of the chart (loaded by Kontopruefen) saved again keeps the reserve fields stored with it.
+    <Fact>
+    Public Sub Konto_erneut_gespeichert_behaelt_die_Reservefelder()
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
+        Dim Z = FIMANParameter.GInt_Konto_Suche_Zeile, K = FIMANParameter.GInt_Konto_Suche_Klasse
+        FIMANKontenplan.KontoDB(Z, K).Reserve1 = "R1" : FIMANKontenplan.KontoDB(Z, K).Reserve2 = "R2"
+        Assert.True(FIBU_Modul.KontenplanDatenbank_aendern("2024", Z, K, FIMANDatenbank.GSQLServer))
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
+        Assert.True(FIBU_Modul.KontenplanDatenbank_aendern("2024", Z, K, FIMANDatenbank.GSQLServer))
+        Dim Gespeichert As New FIMANKontenplan
+        Assert.True(Gespeichert.Read(K, Z, "2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Assert.Equal({"R1", "R2"}, {Gespeichert.Reserve1, Gespeichert.Reserve2})
+    End Sub
+
     <Fact>
     Public Sub Systemkonten_und_KontenInfo_oeffnen()
         KI.Chat_Eingabe("systemkonten")
