@@ -213,6 +213,7 @@ namespace FIMAN
             try
             {
                 this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                this.Nr_Immobilie = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_IMMOBILIE");
                 // Read early because the amount conversions below depend on it.
                 this.Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
                 this.MIETER = FIMANDatenbank.StringMyDataReader(myDataReader, "MIETER");
