@@ -102,16 +102,16 @@ namespace FENROLOR
             bool LBol_OpenConnection = false;
             try
             {
-                // The Add and Change methods write the amounts as they are held in the properties,
-                // with no currency factor. Only reading applies the factor.
+                // Add and Change multiply the amounts by the currency factor that reading divides
+                // out again.
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
@@ -203,11 +203,11 @@ namespace FENROLOR
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_IMMOBILIE", DbType.Int32, LSQLServer, Nr_Immobilie));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", DbType.String, LSQLServer, QUELLE));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", DbType.String, LSQLServer, KONTO_SOLL));
@@ -666,6 +666,7 @@ namespace FENROLOR
                 // conversion error it logs and rethrows, so the true return value is the only
                 // outcome that reaches the caller.
                 Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                Nr_Immobilie = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_IMMOBILIE");
                 Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
                 QUELLE = FIMANDatenbank.StringMyDataReader(myDataReader, "QUELLE");
