@@ -90,6 +90,30 @@ Public Class AktienDatenTests
         Assert.Equal("DE000AUS1234", Kennungen.ISIN)
     End Sub
 
+    ' A security quoted in DM (factor 1,95583): price and fees come back as entered after Add, also
+    ' after a read record is saved again with ChangeAktie.
+    <Fact>
+    Public Sub Aktie_in_DM_behaelt_Kurs_und_Gebuehr_nach_Lesen_und_Aendern()
+        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
+        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
+        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
+        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
+        Try
+            Assert.True(New FIMANAktienName With {.AKTIE = "DM AG", .WKN = "DMAG01", .ISIN = "DE000DMAG001", .TICKER = "DMAG", .SPLITTINGFAKTOR = 1, .WAEHRUNG = "DM", .KURSWERT = 25.5, .GEB_K_PAUSCHAL = 9.9}.Add(M.Server, M.Mandant))
+            Dim A As New FIMANAktienName
+            Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
+            Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
+            Assert.True(A.ChangeAktie(M.Server, M.Mandant))
+            A = New FIMANAktienName
+            Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
+            Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
+        Finally
+            FIMANWaehrung.GStr_Währung_Name = Namen
+            FENROLOR.Konstanten.EuroFaktor = Faktoren
+            FIMANDatenbank.Datenbank_Befehl("Delete From AKTIEN WHERE AKTIE = 'DM AG'", M.Server, M.Mandant)
+        End Try
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
