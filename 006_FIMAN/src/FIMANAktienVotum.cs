@@ -245,7 +245,7 @@ namespace FIMAN
 
             if (LStr_UID == "")
             {
-                LStr_SQLTEMP = "SELECT COALESCE(DB_ID,'') +COALESCE(Votum,'') + COALESCE(Institut, '') + COALESCE(ISIN, '') + COALESCE(WKN, '') from [AKTIENVOTUM] where DB_ID = @DB_ID";
+                LStr_SQLTEMP = "SELECT COALESCE(CAST(DB_ID AS nvarchar(20)),'') +COALESCE(Votum,'') + COALESCE(Institut, '') + COALESCE(ISIN, '') + COALESCE(WKN, '') from [AKTIENVOTUM] where DB_ID = @DB_ID";
             }
             else
             {
