@@ -32,7 +32,8 @@ Public Class AktienTests
 
 End Class
 
-' Aktien / Börse on a client: news entered by hand, the security picker.
+' Aktien / Börse on a client: news entered by hand, the security picker, depot prices, price list,
+' renaming and dividends.
 Public Class AktienDatenTests
     Implements IClassFixture(Of TestMandant)
 
@@ -112,6 +113,52 @@ Public Class AktienDatenTests
             FENROLOR.Konstanten.EuroFaktor = Faktoren
             FIMANDatenbank.Datenbank_Befehl("Delete From AKTIEN WHERE AKTIE = 'DM AG'", M.Server, M.Mandant)
         End Try
+    End Sub
+
+    ' A price of yesterday for the security, as a download stores it.
+    Private Sub Kurs_speichern(Name As String, ISIN As String, Ticker As String, Wert As Double)
+        Dim Kurs As New FIMANAktienKurs With {.AKTIENFIRMA = Name, .ISIN = ISIN, .WKN = "", .TICKER = Ticker, .Waehrung = "EUR",
+            .SPLITTINGFAKTOR = 1, .KursClose = Wert, .KursDatum = Today.AddDays(-1), .DATUM = Today.AddDays(-1).ToOADate()}
+        Assert.True(Kurs.Add(M.Server, M.Mandant))
+    End Sub
+
+    ' Depotverwaltung: two holdings of one company name with their own ISIN each get their own price.
+    <Fact>
+    Public Sub Depot_zeigt_je_Wertpapier_gleichen_Namens_seinen_Kurs()
+        For i = 1 To 2
+            Kurs_speichern("Gleich AG", "DE000GLEICH" & i, "", 10 * i)
+            Dim Bestand As New FIMANAktienDepot With {.Aktienfirma = "Gleich AG", .ISIN = "DE000GLEICH" & i, .WKN = "", .Kuerzel = "",
+                .Vermittler = "", .Info = "", .WAEHRUNG = "EUR", .Anzahl = 1, .Splittingfaktor = 1}
+            Assert.True(Bestand.Add(M.Server, M.Mandant))
+        Next
+        Dim Kurse = FIMANAktienDepot.ReadListe(M.Server, False, 0, M.Mandant, "").Where(Function(A) A.Aktienfirma = "Gleich AG")
+        Assert.Equal({10.0, 20.0}, Kurse.Select(Function(A) A.KurswertHeute).OrderBy(Function(W) W))
+    End Sub
+
+    ' Kursverwaltung: renaming a security renames its prices; the prices of a security known only by
+    ' its ticker are listed.
+    <Fact>
+    Public Sub Kurse_umbenennen_und_nur_mit_Ticker_listen()
+        Kurs_speichern("Alt AG", "DE000ALTAG01", "", 5)
+        Assert.True(New FIMANAktienKurs().ChangeName("Neu AG", "Alt AG", M.Server, M.Mandant))
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE AKTIENFIRMA='Neu AG'"))
+        Kurs_speichern("Ticker Inc", "", "TKI", 7)
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Ticker Inc", .WKN = "", .ISIN = "", .TICKER = "TKI", .IntradayYahoo = ""}
+        Assert.Equal(7.0, FIMANAktienKurs.ReadListe(M.Server, "", Aktie, Today.AddDays(-7).ToOADate(), Today.ToOADate(), False, M.Mandant).Single().KursClose)
+    End Sub
+
+    ' Kursverwaltung, Dividende: the same dividend entered twice is stored once; a security with neither
+    ' WKN nor ISIN lists no dividends.
+    <Fact>
+    Public Sub Dividende_doppelt_einmal_gespeichert_und_ohne_WKN_ISIN_leer()
+        For i = 1 To 2
+            Dim Dividende As New FIMANAktienDividende With {.AktienFirma = "Dividenden AG", .ISIN = "DE000DIVAG01", .WKN = "", .TICKER = "",
+                .Dividende = 1.5, .Datum = Today, .DatumEintrag = Now, .Jahr = Today.Year, .Monat = Today.Month, .Waehrung = "EUR",
+                .PROVIDER = "", .Info = "manuell", .Link = "", .UID = "D" & Guid.NewGuid.ToString}
+            Assert.Equal(i = 1, Dividende.Add(M.Server, M.Mandant))
+        Next
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM DIVIDENDE WHERE ISIN='DE000DIVAG01'"))
+        Assert.Empty(FIMANAktienDividende.ReadListe(M.Server, New FIMANAktienName With {.WKN = "", .ISIN = ""}, False, M.Mandant))
     End Sub
 
 End Class
