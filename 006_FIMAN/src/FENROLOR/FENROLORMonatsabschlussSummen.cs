@@ -186,16 +186,21 @@ namespace FENROLOR
 
                 transaction.Commit();
 
-                FIMANDatenbank.conClose(BoolFlag, con);
-
                 LBoo_OK = true;
             }
             catch (Exception)
             {
-                transaction.Rollback();
+                if (transaction != null)
+                {
+                    transaction.Rollback();
+                }
 
                 LBoo_OK = false;
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(BoolFlag, con);
             }
             return LBoo_OK;
         }
