@@ -37,6 +37,30 @@ namespace FIMAN.Tests
                 Assert.False(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
             }
         }
+
+        // A delete on a client whose database file is gone reports why it could not open the file,
+        // not a NullReferenceException from rolling back a transaction that never began.
+        [Fact]
+        public void LoeschenOhneDatenbankdateiMeldetDenEchtenFehler()
+        {
+            string dir = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) + "/";
+            var server = new SQLDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Zugriffsart = ENUM_DB.SQLCompact, DateiPfad = dir, Dateiname = "FIMAN" };
+            var mandant = new FIMANMandant { Name = "Test", Datenpfad = dir, Boot_EigeneDateien = dir, ProgrammName = "FIMANTest", ProgrammNameZusatz = "" };
+            var loeschen = new Func<bool>[]
+            {
+                () => FENROLORMonatsabschlussGesamtSummen.DeleteMonat("2024", 1, server, mandant),
+                () => FENROLORMonatsabschlussSummen.DeleteMonat("2024", 1, server, mandant),
+                () => new FIMANBankingKontoauszug().delete(server, mandant),
+                () => new FIMANEigeneBank().delete(server, mandant),
+                () => new FIMANFuhrpark().Delete(1, server, mandant),
+                () => new FIMANGehalt().Delete(server, mandant),
+                () => new FIMANInvestitionen().loeschen(server, mandant),
+                () => new FIMANKontenvergleich().Delete(server, mandant),
+                () => new FIMANKontenvergleichZuweisung().Delete(server, mandant),
+            };
+            foreach (var l in loeschen)
+                Assert.IsNotType<NullReferenceException>(Assert.ThrowsAny<Exception>(() => l()));
+        }
     }
     // A new client in a temporary folder with its SQL Server Compact file and every table, as the
     // database wizard creates them; the folder goes again on Dispose.
