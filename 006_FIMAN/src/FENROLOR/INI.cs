@@ -564,7 +564,7 @@ namespace FENROLOR
                     {
                         // Helper.ConvertToBoolean decides how registry text maps to a bool here.
                         // The INI switch above does not apply to this branch.
-                        LBoo_return = Helper.ConvertToBoolean(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + LStr_Ort, LStr_Stelle, LBoo_Vorgabe));
+                        LBoo_return = Helper.ConvertToBoolean(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + LStr_Ort, LStr_Stelle, LBoo_Vorgabe) ?? LBoo_Vorgabe);
                     }
                     catch (Exception)
                     {
@@ -626,7 +626,7 @@ namespace FENROLOR
                     {
                         // Unlike the INI branch, Convert.ToSingle throws on text that cannot be
                         // parsed, and that exception is passed on to the caller.
-                        LFlo_return = Convert.ToSingle(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe));
+                        LFlo_return = Convert.ToSingle(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe) ?? Vorgabe);
                     }
                     catch (Exception)
                     {
@@ -686,7 +686,7 @@ namespace FENROLOR
                     {
                         // The registry branch throws on unparsable text instead of falling back to
                         // the default.
-                        LDou_return = Convert.ToDouble(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe));
+                        LDou_return = Convert.ToDouble(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe) ?? Vorgabe);
                     }
                     catch (Exception)
                     {
@@ -743,7 +743,7 @@ namespace FENROLOR
                     {
                         // Helper.ConvertToInteger decides how a missing, null or non-numeric
                         // registry value is mapped.
-                        LInt_return = Helper.ConvertToInteger(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe));
+                        LInt_return = Helper.ConvertToInteger(Microsoft.Win32.Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + LMandant.ProgrammName + LMandant.ProgrammNameZusatz + @"\" + Ort, Stelle, Vorgabe) ?? Vorgabe);
                     }
                     catch (Exception)
                     {
