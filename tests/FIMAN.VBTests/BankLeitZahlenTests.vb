@@ -1,7 +1,7 @@
 Imports System.IO
 Imports FIMAN
 
-' Bankleitzahlen: rows written into a fresh database are found again by bank code and by BIC.
+' Bankleitzahlen: rows written into a fresh database, or imported from a file, are found again by bank code and by BIC.
 Public Class BankLeitZahlenTests
 
     <Fact>
@@ -22,6 +22,26 @@ Public Class BankLeitZahlenTests
             Assert.True(Suche.FindBIC("TESTDEBBXXX", Server, Mandant))
             Assert.Equal("10020030", Suche.bzBLZ)
             Assert.False(New FIMANBankleitzahlen().Find("99999999", 0, Server, Mandant))
+        Finally
+            Directory.Delete(Verzeichnis, True)
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ImportNimmtDieGanzeBLZ()
+        Dim Verzeichnis As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName()) & "/"
+        Directory.CreateDirectory(Verzeichnis)
+        Try
+            Dim Server As New SQLDatenbank With {.SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, .Zugriffsart = ENUM_DB.SQLCompact, .DateiPfad = Verzeichnis, .Dateiname = "FIMAN"}
+            Dim Mandant As New FIMANMandant With {.Name = "Test", .Datenpfad = Verzeichnis, .Boot_EigeneDateien = Verzeichnis, .ProgrammName = "FIMANTest", .ProgrammNameZusatz = ""}
+            Assert.True(FIMANDatenbank.Create_DB_SQLCompact(Verzeichnis, "FIMAN", Server))
+            Assert.True(FIMANCreateDatenbank.Datenbank_Check(Server, True, "24.04.22.2061", "Test", Mandant, "2024"))
+            File.WriteAllText(Verzeichnis & "blz.txt", "30040050;Importbank Bonn;Importbank;53111;Bonn;;" & vbCrLf)
+
+            Assert.True(New FIMANBankleitzahlen With {.bzBIC = "", .bzGUELTIGBIS = Date.Today}.Importieren(Verzeichnis & "blz.txt", Server, Mandant))
+            Dim Suche As New FIMANBankleitzahlen
+            Assert.True(Suche.Find("30040050", 0, Server, Mandant))
+            Assert.Equal("Importbank Bonn", Suche.bzBezeichnung)
         Finally
             Directory.Delete(Verzeichnis, True)
         End Try
