@@ -152,6 +152,17 @@ Public Class AnlagenJobTests
     End Sub
 
     <Fact>
+    Public Sub Zaehlerstand_vom_31_Dezember_steht_in_der_Jahresliste()
+        Dim Ablesung As New Date(2023, 12, 31, 14, 0, 0)
+        For Each Datum In {Ablesung, New Date(2024, 1, 1)}
+            Assert.True(New FIMANImmobilienZaehler With {.NR_IMMOBILIE = 9001, .ZAEHLER_BESCHREIBUNG = "Strom", .Art = 1, .ANMERKUNGEN = "",
+                .EINHEIT = "kWh", .ZAEHLER_NUMMER = "Z9", .DATUM = Datum}.Add(M.Server, M.Mandant))
+        Next
+        Assert.Equal({Ablesung}, FIMANImmobilienZaehler.ReadListeNrImmobilie(9001, 2023, M.Server, M.Mandant).Select(Function(z) z.DATUM))
+        Assert.Equal({Ablesung}, FIMANImmobilienZaehler.ReadListeNrImmobilie(9001, 2023, 1, M.Server, M.Mandant).Select(Function(z) z.DATUM))
+    End Sub
+
+    <Fact>
     Public Sub Immobilien_Einnahme_behaelt_Forderungs_und_Zahlungsdatum()
         Dim I = Neue_Immobilie("Haus E")
         Ribbon(Auswahl.Aktion5, Auswahl.neu)                   ' Einnahmen
