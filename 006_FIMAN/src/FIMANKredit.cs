@@ -259,8 +259,7 @@ namespace FIMAN
             string Befehl = "";
             Befehl = "Select * from [Kredit] WHERE NR=@nr order by Bank ASC";
             DbCommand myCommand = FIMANDatenbank.Command(LSQLServer);
-            // The connection is not in a using block; only conClose in finally releases it, and
-            // the data reader is never disposed.
+            // The connection is not in a using block; only conClose in finally releases it.
             DbConnection myCon = FIMANDatenbank.GetConnection(LSQLServer);
             myCommand.Connection = myCon;
             Boolean IsOpen = false;
@@ -270,13 +269,14 @@ namespace FIMAN
                 myCommand.CommandText = Befehl;
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Nr", System.Data.DbType.Int32, LSQLServer, SuchID));
                 IsOpen = FIMANDatenbank.conOpen(myCon);
-                DbDataReader myDataReader = myCommand.ExecuteReader();
-
-                // NR is the key, so at most one row is expected; if more came, the last one read
-                // would win.
-                while (myDataReader.Read())
+                using (DbDataReader myDataReader = myCommand.ExecuteReader())
                 {
-                    Resultstask = auslesen(myDataReader);
+                    // NR is the key, so at most one row is expected; if more came, the last one read
+                    // would win.
+                    while (myDataReader.Read())
+                    {
+                        Resultstask = auslesen(myDataReader);
+                    }
                 }
             }
             catch (Exception e)
@@ -318,18 +318,23 @@ namespace FIMAN
                 myCommand.CommandText = "Delete from [Kredit] WHERE NR= @NR";
                 myCommand.ExecuteNonQuery();
                 SqlTransaction.Commit();
-                // The connection is closed only on success; this method has no finally block.
-                FIMANDatenbank.conClose(IsOpen, myCon);
                 Resultstask = true;
             }
             catch (Exception e)
             {
-                // If opening or BeginTransaction fails, SqlTransaction is still null when this
-                // line runs.
-                SqlTransaction.Rollback();
+                // If opening or BeginTransaction fails, SqlTransaction is still null and there is
+                // nothing to roll back.
+                if (SqlTransaction != null)
+                {
+                    SqlTransaction.Rollback();
+                }
                 Resultstask = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANKredit_readListe", e);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(IsOpen, myCon);
             }
             return Resultstask;
         }
