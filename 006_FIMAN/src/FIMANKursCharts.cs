@@ -538,20 +538,25 @@ namespace FIMAN
                 cmd.Transaction = Tran;
                 cmd.CommandText = "Delete from [KursCharts] WHERE NR= @NR";
                 cmd.ExecuteNonQuery();
-                // The connection is closed only on success; on the error path it is not closed
-                // here.
+                // The connection is closed in the finally block on both paths.
                 Tran.Commit();
-                FIMANDatenbank.conClose(RET, con);
                 Boo_Rueckgabe = true;
             }
             catch (System.Exception ex)
             {
                 // Tran is still null if the failure came before BeginTransaction, so Rollback
-                // would then throw instead of the original error.
-                Tran.Rollback();
+                // is only called when a transaction was begun.
+                if (Tran != null)
+                {
+                    Tran.Rollback();
+                }
                 Boo_Rueckgabe = false;
                 FIMANHelper.FIMANLogging.WriteErrorLog("ERROR", "FIMANKursCharts_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(RET, con);
             }
             return Boo_Rueckgabe;
         }
