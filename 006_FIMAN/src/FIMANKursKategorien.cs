@@ -301,17 +301,23 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [KursKategorien] WHERE NR= @NR";
                 cmd.ExecuteNonQuery();
                 Tran.Commit();
-                FIMANDatenbank.conClose(RET, con);
                 Boo_Rueckgabe = true;
             }
             catch (System.Exception ex)
             {
-                // If the failure happened before BeginTransaction, Tran is null and Rollback
-                // throws in place of the original error.
-                Tran.Rollback();
+                // If the failure happened before BeginTransaction, Tran is null and there is
+                // nothing to roll back.
+                if (Tran != null)
+                {
+                    Tran.Rollback();
+                }
                 Boo_Rueckgabe = false;
                 FIMANHelper.FIMANLogging.WriteErrorLog("ERROR", "FIMANKursKategorien_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(RET, con);
             }
             return Boo_Rueckgabe;
         }
