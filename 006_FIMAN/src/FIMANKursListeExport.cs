@@ -85,13 +85,15 @@ namespace FIMAN
             try
             {
                 // FileMode.Create replaces an existing file of the same name.
-                System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Create);
-                bformatter.Serialize(stream, KursListeExport);
-                if (stream != null)
+                using (System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Create))
                 {
-                    // The stream is closed only when Serialize succeeds; on an exception it stays
-                    // open until collected.
-                    stream.Close();
+                    bformatter.Serialize(stream, KursListeExport);
+                    if (stream != null)
+                    {
+                        // The stream is closed here when Serialize succeeds; on an exception the
+                        // using block disposes it.
+                        stream.Close();
+                    }
                 }
             }
             catch (Exception)
@@ -111,15 +113,17 @@ namespace FIMAN
                 // The binder must be set before Deserialize, otherwise any type named in the file
                 // could be created.
                 bformatter.Binder = new KursListeExportBinder();
-                System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Open);
-                // The cast fails if the file holds anything other than an array of this type.
-                FIMANKursListeExport[] l = (FIMANKursListeExport[])bformatter.Deserialize(stream);
-                if (stream != null)
+                using (System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Open))
                 {
-                    stream.Close();
-                }
+                    // The cast fails if the file holds anything other than an array of this type.
+                    FIMANKursListeExport[] l = (FIMANKursListeExport[])bformatter.Deserialize(stream);
+                    if (stream != null)
+                    {
+                        stream.Close();
+                    }
 
-                return l;
+                    return l;
+                }
             }
             catch (Exception)
             {
