@@ -492,7 +492,7 @@ namespace FIMAN
             string Fehlertext = LStr_Titel + ";" + LStr_ProcedurName + Help.NewLine();
             Fehlertext += "Me:" + ex.Message + Help.NewLine();
             Fehlertext += "So:" + ex.Source + Help.NewLine();
-            Fehlertext += "ST:" + ex.StackTrace + Help.NewLine();
+            Fehlertext += "ST:" + StackTrace + Help.NewLine();
 
 
             string Datei = Helper.QualifyPath(FIMANHelper.Konstante.Boot_EigeneDateien()) + Konstanten.Fehler_Log();
