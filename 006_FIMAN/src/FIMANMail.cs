@@ -154,20 +154,24 @@ namespace FIMAN
         {
             try
             {
-                MailMessage email = new MailMessage(LStr_EMail_Absender, LStr_Empfaenger);
-                email.Subject = LStr_Betreff;
-                email.Body = LStr_Nachricht;
-                email.Priority = MailPriority.Normal;
+                using (MailMessage email = new MailMessage(LStr_EMail_Absender, LStr_Empfaenger))
+                {
+                    email.Subject = LStr_Betreff;
+                    email.Body = LStr_Nachricht;
+                    email.Priority = MailPriority.Normal;
 
-                // Convert.ToInt32 gives 0 for a null port and throws on text that isn't a number;
-                // either failure lands in the catch below and resets the service.
-                int LInt_SMTP = System.Convert.ToInt32(LStr_SMTPPort);
+                    // Convert.ToInt32 gives 0 for a null port and throws on text that isn't a number;
+                    // either failure lands in the catch below and resets the service.
+                    int LInt_SMTP = System.Convert.ToInt32(LStr_SMTPPort);
 
-                SmtpClient MailClient = new SmtpClient(LStr_SMTP, LInt_SMTP);
-                MailClient.EnableSsl = LBoo_SMTPSSL;
-                // The sender address is also used as the SMTP login name.
-                MailClient.Credentials = new System.Net.NetworkCredential(LStr_EMail_Absender, LStr_MailKennwort);
-                MailClient.Send(email);
+                    using (SmtpClient MailClient = new SmtpClient(LStr_SMTP, LInt_SMTP))
+                    {
+                        MailClient.EnableSsl = LBoo_SMTPSSL;
+                        // The sender address is also used as the SMTP login name.
+                        MailClient.Credentials = new System.Net.NetworkCredential(LStr_EMail_Absender, LStr_MailKennwort);
+                        MailClient.Send(email);
+                    }
+                }
             }
             catch (Exception ex)
             {
