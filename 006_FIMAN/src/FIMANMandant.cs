@@ -121,7 +121,7 @@ public class FIMANMandant
                     if (LBoo_Suchen)
                     {
                         i = 9;
-                        for (fehler = 7; fehler < 0; fehler--)
+                        for (fehler = 7; fehler >= 0; fehler--)
                         {
                             if (GStr_Mandant_Name.ToUpper() == MandantListe[fehler].MANDANTEN_NAME.ToUpper().Trim())
                             {
