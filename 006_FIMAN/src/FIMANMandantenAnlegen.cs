@@ -178,16 +178,14 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// Copies the contact details and creates the client directly from the info step.
+        /// Copies the contact details and moves on to the booking-year step.
         /// </summary>
         private void Button8_Click(object sender, EventArgs e)
         {
             this.PanBenutzerInformationen.Visible = false;
-            this.PanAnlegenFertig.Visible = true;
+            this.PanBuchungsjahr.Visible = true;
 
             this.Stammdaten_uebernehmen();
-
-            this.Mandanten_uebernehmen(sender, e);
         }
 
         private void Button11_Click(object sender, EventArgs e)
