@@ -311,10 +311,11 @@ public class FIMANMandantenAuswaehlen : Form
             // "Mandant-Firma-". Mandant_List reads the same section, so both must build it the
             // same way.
             string SektionsNamensteil = "Mandant-" + FIMANMandant.MandantListe[MInt_aendern].MANDANTEN_NAME.Trim() + "-";
-            // The missing-format warning does not stop the save; the settings are written anyway.
+            // Without a database format the warning is shown and nothing is written.
             if (MSQLServer_aendern.SQLDatenbankFormat == DatenbankFormat.keineDatenbank_0)
             {
                 Helper.Info_Zeile(tssInfo, NotifyIcon1, "WARNING", "Es wurde kein Datenbank-Format ausgewählt.", "", false);
+                return;
             }
             FIMANParameter.Parameter_Datenbanken_Format_speichern(MSQLServer_aendern, NotifyIcon1);
             FIMANParameter.Parameter_Datenbanken_speichern(SektionsNamensteil, MSQLServer_aendern, NotifyIcon1);
@@ -430,8 +431,8 @@ public class FIMANMandantenAuswaehlen : Form
             // The value is discarded; only the property read happens here.
             _ = FIMANDatenbank.GSQLServer;
             FIMANParameter.Parameter_Laden(true, str.Trim() + mandant.Trim(), NotifyIcon1);
+            FIMANMandant.GBoo_Mandanten_geladen = true;
         }
-        FIMANMandant.GBoo_Mandanten_geladen = true;
         Close();
         Hide();
     }
@@ -693,10 +694,10 @@ public class FIMANMandantenAuswaehlen : Form
                 RbLoeschen.Enabled = true;
                 MBoo_Menue_loeschen_hinzugefuegt = true;
             }
-            // The client number is one above the list position, so the first row selects
-            // MandantListe[1].
-            MInt_aendern = LbMandantenProfi.SelectedIndex + 1;
-            FIMANMandant.GInt_Mandanten_NR = LbMandantenProfi.SelectedIndex + 1;
+            // The client number equals the list position, so the first row selects
+            // MandantListe[0].
+            MInt_aendern = LbMandantenProfi.SelectedIndex;
+            FIMANMandant.GInt_Mandanten_NR = LbMandantenProfi.SelectedIndex;
             Mandant_List(MInt_aendern);
             string text = Helper.Trim(FIMANMandant.MandantListe[MInt_aendern].MANDANTEN_PFAD);
             Label9.Text = FIMANMandant.MandantListe[MInt_aendern].MANDANTEN_NAME;
@@ -972,7 +973,7 @@ public class FIMANMandantenAuswaehlen : Form
     {
         try
         {
-            FIMANEinstellungDatenbank fIMANEinstellungDatenbank = new FIMANEinstellungDatenbank();
+            using FIMANEinstellungDatenbank fIMANEinstellungDatenbank = new FIMANEinstellungDatenbank();
             fIMANEinstellungDatenbank.SQLDatenbankFormat = MSQLServer.SQLDatenbankFormat;
             fIMANEinstellungDatenbank.SQLServerDatabaseName = MSQLServer.SQLServerDatabaseName;
             fIMANEinstellungDatenbank.SQLServerintegrierteSicherheit = MSQLServer.SQLServerintegrierteSicherheit;
@@ -2301,6 +2302,7 @@ public class FIMANMandantenAuswaehlen : Form
         Icon = (Icon)resources.GetObject("$this.Icon");
         Name = "FIMANMandantenAuswaehlen";
         Text = "Benutzer auswählen";
+        FormClosing += FIMANMandantenAuswaehlen_FormClosing;
         FormClosed += FIMANMandantenAuswaehlen_FormClosed;
         Load += FIMANMandantenAuswaehlen_Load;
         PanEinsteiger.ResumeLayout(false);
