@@ -22,11 +22,14 @@ namespace FIMAN
             //Diese Methode liefert die aktive ExterneIP des Rechners (via https://www.myip.is)
            
                 WebRequest request = WebRequest.Create("http://www.myip.is");
-                WebResponse response = request.GetResponse();
-                Stream dataStream = response.GetResponseStream();
-                StreamReader sr = new StreamReader(dataStream);
-                string result = sr.ReadToEnd();
-                response.Close();
+                string result;
+                using (WebResponse response = request.GetResponse())
+                {
+                    Stream dataStream = response.GetResponseStream();
+                    StreamReader sr = new StreamReader(dataStream);
+                    result = sr.ReadToEnd();
+                    response.Close();
+                }
 
                 // Each octet alternative only allows 0 to 255 without leading zeros. The trailing
                 // \b stops a longer number from matching as a partial address, but several
@@ -85,10 +88,10 @@ namespace FIMAN
                 // Only the first reported network interface instance is sampled; with no instances
                 // this throws.
                 String sNIC = category.GetInstanceNames()[0];
-                PerformanceCounter pcSent = new PerformanceCounter("Network Interface", "Bytes Sent/sec",
-                    sNIC);
-                PerformanceCounter pcRecv = new PerformanceCounter("Network Interface", "Bytes Received/sec",
-                    sNIC);
+                using (PerformanceCounter pcSent = new PerformanceCounter("Network Interface", "Bytes Sent/sec",
+                    sNIC))
+                using (PerformanceCounter pcRecv = new PerformanceCounter("Network Interface", "Bytes Received/sec",
+                    sNIC))
                 // The loop takes 10 samples 500 ms apart, about 5 seconds blocking the caller.
                 // Rate counters compute from two readings, so the first NextValue of each counter
                 // is typically 0.
@@ -129,8 +132,8 @@ namespace FIMAN
                     erg.Add("Hersteller                   :" + mo["manufacturer"].ToString());
                     erg.Add("Modell                       :" + mo["model"].ToString());
                     erg.Add("Typ                          :" + mo["systemtype"].ToString());
-                    // This line reports TotalPhysicalMemory in bytes despite the label.
-                    erg.Add("FreierSpeicher               :" + mo["totalphysicalmemory"].ToString());
+                    // This line reports TotalPhysicalMemory in bytes.
+                    erg.Add("Gesamtspeicher (Bytes)       :" + mo["totalphysicalmemory"].ToString());
                     erg.Add("Part of Domain               :" + mo["PartOfDomain"].ToString());
                     erg.Add("Domäne                       :" + mo["Domain"].ToString());
                     erg.Add("Status                       :" + mo["Status"].ToString());
@@ -257,10 +260,9 @@ namespace FIMAN
                         var lDisks = partitionQuery.Get().Cast<ManagementObject>();
                         var disks = driveQuery.Get().Cast<ManagementObject>();
 
-                        // Matching uses Contains on the whole Dependent path, so the letter alone
-                        // is searched for anywhere in it, not only as the drive name, and the
-                        // result depends on the case of the letter passed in.
-                        var lDisk = lDisks.Where(d => d["Dependent"].ToString().Contains(driveLetter)).FirstOrDefault();
+                        // Matching looks for the drive name (DeviceID="C:") in the Dependent path,
+                        // whatever the case of the letter passed in.
+                        var lDisk = lDisks.Where(d => d["Dependent"].ToString().IndexOf("DeviceID=\"" + driveLetter, StringComparison.OrdinalIgnoreCase) >= 0).FirstOrDefault();
                         // The logical disk's Antecedent is expected to contain "Disk #N, Partition
                         // #M"; the text between the first '#' and the next ',' is taken as N, for
                         // example "Disk #0, Partition #1" gives "0". If no logical disk matched,
@@ -290,10 +292,14 @@ namespace FIMAN
 
         public static string GetCPUAuslastung()
         {
-            PerformanceCounter p = new PerformanceCounter("Processor", "% Processor Time", "_Total");
-            // A fresh counter's first NextValue usually returns 0, so this call alone does not
-            // measure real load.
-            return p.NextValue().ToString();
+            using (PerformanceCounter p = new PerformanceCounter("Processor", "% Processor Time", "_Total"))
+            {
+                // A fresh counter's first NextValue usually returns 0, so a second sample is
+                // taken after a short wait to measure real load.
+                p.NextValue();
+                Thread.Sleep(500);
+                return p.NextValue().ToString();
+            }
         }
         public static double GetProcessorSpeed()
         {
