@@ -780,16 +780,16 @@ namespace FIMAN
                         // Selects a single day counted back from today. For example, with today at
                         // 45000 and 2 days back, the range is 44998 to 44999.
                         if (LInt_Tag_ab_heute > 0)
-                            LStr_SQL = "select * from NEWS where DATUM>=" + (LDou_Datum_heute - LInt_Tag_ab_heute).ToString() + " AND DATUM<=" + (LDou_Datum_heute - LInt_Tag_ab_heute + 1).ToString() + " order by DATUM DESC";
+                            LStr_SQL = "select * from NEWS where DATUM>=" + (LDou_Datum_heute - LInt_Tag_ab_heute).ToString().Replace(",", ".") + " AND DATUM<=" + (LDou_Datum_heute - LInt_Tag_ab_heute + 1).ToString().Replace(",", ".") + " order by DATUM DESC";
                         else if (LDou_Datum_bis != 0 && LDou_Datum_von != 0)
-                            LStr_SQL = "Select * from [NEWS] where DATUM>=" + LDou_Datum_von + " AND DATUM<=" + (LDou_Datum_bis + 1).ToString() + " order by DATUM DESC";
+                            LStr_SQL = "Select * from [NEWS] where DATUM>=" + LDou_Datum_von.ToString().Replace(",", ".") + " AND DATUM<=" + (LDou_Datum_bis + 1).ToString().Replace(",", ".") + " order by DATUM DESC";
                         else
-                            LStr_SQL = "select * from [NEWS] where DATUM>=" + (LDou_Datum_heute - LInt_Akt_max).ToString() + " order by DATUM DESC";
+                            LStr_SQL = "select * from [NEWS] where DATUM>=" + (LDou_Datum_heute - LInt_Akt_max).ToString().Replace(",", ".") + " order by DATUM DESC";
                     }
                     else
                     {
                         // Today only: rows dated at or after today's value.
-                        LStr_SQL = "select * from [NEWS] where DATUM>=" + LDou_Datum_heute + " order by DATUM DESC";
+                        LStr_SQL = "select * from [NEWS] where DATUM>=" + LDou_Datum_heute.ToString().Replace(",", ".") + " order by DATUM DESC";
                     }
                 }
                 else //Kategorien
@@ -800,17 +800,17 @@ namespace FIMAN
                         if (LInt_Tag_ab_heute > 0)
                             LStr_SQL = "Select * from [NEWS] where WKN like '%" + Str_Kategorie + "%' order by DATUM DESC";
                         else
-                            LStr_SQL = "Select * from [NEWS] where WKN like '%" + Str_Kategorie + "%' and DATUM>=" + LDou_Datum_von + " AND DATUM<=" + LDou_Datum_bis + " order by DATUM DESC";
+                            LStr_SQL = "Select * from [NEWS] where WKN like '%" + Str_Kategorie + "%' and DATUM>=" + LDou_Datum_von.ToString().Replace(",", ".") + " AND DATUM<=" + LDou_Datum_bis.ToString().Replace(",", ".") + " order by DATUM DESC";
                     }
                     else
-                        LStr_SQL = "Select * from [NEWS] where WKN like '%" + Str_Kategorie + "%' and DATUM=" + DateTime.Now.ToString("dd.MM.yyyy") + " order by DATUM DESC";
+                        LStr_SQL = "Select * from [NEWS] where WKN like '%" + Str_Kategorie + "%' and DATUM>=" + LDou_Datum_heute.ToString().Replace(",", ".") + " order by DATUM DESC";
                 }
             }
             else // Suchbegriff
             {
                 // The search term is matched inside the message text, within the von to bis range.
                 // No day is added to bis here.
-                LStr_SQL = "Select * from NEWS where NACHRICHT like '%" + Str_Suchbegriff + "%' AND DATUM>=" + LDou_Datum_von + " AND DATUM<=" + LDou_Datum_bis + " order by DATUM DESC";
+                LStr_SQL = "Select * from NEWS where NACHRICHT like '%" + Str_Suchbegriff + "%' AND DATUM>=" + LDou_Datum_von.ToString().Replace(",", ".") + " AND DATUM<=" + LDou_Datum_bis.ToString().Replace(",", ".") + " order by DATUM DESC";
             }
 
             // The connection comes from GetConnection, not from the format switch in the public
@@ -1013,7 +1013,7 @@ namespace FIMAN
             try
             {
                 boo_rueckmeldung = FIMANDatenbank.Datenbank_Befehl("Delete from [NEWS] " +
-                    "where DATUM < " + LDou_Datum_bis.ToString(), LSQLServer, LMandant);
+                    "where DATUM < " + LDou_Datum_bis.ToString().Replace(",", "."), LSQLServer, LMandant);
             }
             catch (Exception ex)
             {
