@@ -383,8 +383,8 @@ namespace FIMAN
                 cmd.CommandText = ("Delete from [OpK] WHERE Nr= @NR");
                 cmd.ExecuteNonQuery();
                 myTransaction.Commit();
-                // The connection is closed here only on the success path; Delete has no finally
-                // block.
+                // The connection is closed here on the success path and in the catch block on
+                // failure; Delete has no finally block.
                 FIMANDatenbank.conClose(booConOpen, objConnection);
                 return true;
             }
@@ -396,6 +396,7 @@ namespace FIMAN
                 {
                     myTransaction.Rollback();
                 }
+                FIMANDatenbank.conClose(booConOpen, objConnection);
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANOpK_delete", ex);
                 throw;
             }
