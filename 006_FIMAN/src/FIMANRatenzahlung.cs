@@ -36,12 +36,13 @@ namespace FIMAN
             cmd.Connection = con;
             cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.NR));
             DbTransaction trs = null;
+            bool cnopen = false;
             try
             {
                 // The connection is opened before BeginTransaction, because a transaction can only
                 // start on an open connection. cnopen tells conClose whether this method opened
                 // it.
-                bool cnopen = FIMANDatenbank.conOpen(con);
+                cnopen = FIMANDatenbank.conOpen(con);
                 trs = con.BeginTransaction();
                 // The command must be enlisted in the transaction, otherwise ExecuteNonQuery fails
                 // on a connection that has a pending transaction.
@@ -50,7 +51,6 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [Ratenzahlung] WHERE NR= @Nr";
                 cmd.ExecuteNonQuery();
                 trs.Commit();
-                FIMANDatenbank.conClose(cnopen, con);
                 LBoo_Rueckgabe = true;
             }
             catch (Exception ex)
@@ -64,6 +64,14 @@ namespace FIMAN
                 LBoo_Rueckgabe = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANRatenzahlung_delete", ex);
                 throw;
+            }
+            finally
+            {
+                if (trs != null)
+                {
+                    trs.Dispose();
+                }
+                FIMANDatenbank.conClose(cnopen, con);
             }
             return LBoo_Rueckgabe;
         }
@@ -87,7 +95,7 @@ namespace FIMAN
                 cmd.Connection = con;
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@OBJEKT", DbType.String, LSQLServer, this.Objekt));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@HAENDLER", DbType.String, LSQLServer, this.Haendler));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.Betrag));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.Betrag * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung",  DbType.String, LSQLServer, this.Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KONTO", DbType.String, LSQLServer, this.Konto));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BEGINN", DbType.DateTime, LSQLServer, Beginn));
@@ -189,7 +197,7 @@ namespace FIMAN
                 cmd.Connection = con;
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Objekt", DbType.String, LSQLServer, this.Objekt));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Haendler", DbType.String, LSQLServer, this.Haendler));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, this.Betrag));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, this.Betrag * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, this.Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, this.Konto));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Beginn", DbType.DateTime, LSQLServer, this.Beginn));
