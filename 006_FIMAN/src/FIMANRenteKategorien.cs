@@ -228,7 +228,6 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [RenteKategorien] WHERE NR= @Nr";
                 cmd.ExecuteNonQuery();
                 trs.Commit();
-                FIMANDatenbank.conClose(cnopen, con);
                 LBoo_Rueckgabe = true;
             }
             catch (Exception ex)
@@ -240,6 +239,10 @@ namespace FIMAN
                 LBoo_Rueckgabe = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANRenteKategorien_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(cnopen, con);
             }
             return LBoo_Rueckgabe;
         }
