@@ -61,11 +61,11 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Ablauf", DbType.DateTime, LSQLServer, Ablauf));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Stand", DbType.DateTime, LSQLServer, Stand));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie", DbType.Int32, LSQLServer, Kategorie));
-                    // Guthaben and mtlBeitrag are written as held, without the currency factor
+                    // Guthaben and mtlBeitrag are written multiplied by the currency factor
                     // that auslesen divides out on reading.
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben", DbType.Double, LSQLServer, Guthaben));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben", DbType.Double, LSQLServer, Guthaben * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@mtlBeitrag", DbType.Double, LSQLServer, mtlBeitrag));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@mtlBeitrag", DbType.Double, LSQLServer, mtlBeitrag * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, NR));
 
                     bool xBoolOpen = false;
@@ -138,9 +138,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Ablauf", DbType.DateTime, LSQLServer, Ablauf));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Stand", DbType.DateTime, LSQLServer, Stand));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie", DbType.Int32, LSQLServer, Kategorie));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben", DbType.Double, LSQLServer, Guthaben));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@Guthaben", DbType.Double, LSQLServer, Guthaben * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@mtlBeitrag", DbType.Double, LSQLServer, mtlBeitrag));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@mtlBeitrag", DbType.Double, LSQLServer, mtlBeitrag * Helper.WaehrungsFaktor(Waehrung)));
                 bool xBoolOpen = false;
                 try
                 {
@@ -228,9 +228,7 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [RenteVertrag] WHERE NR= @NR";
                 cmd.ExecuteNonQuery();
                 trans.Commit();
-                // conClose runs only on the success path; after a rollback the exception is
-                // rethrown without closing here.
-                FIMANDatenbank.conClose(xBoolOpen, con);
+                // conClose runs in the finally block, on success and after a rollback alike.
 
                 BooReck = true;
             }
@@ -243,6 +241,10 @@ namespace FIMAN
                 BooReck = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANRenteVertrag_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(xBoolOpen, con);
             }
             return BooReck;
         }
