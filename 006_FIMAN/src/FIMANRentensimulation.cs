@@ -128,9 +128,10 @@ namespace FIMAN
             // the provider matching these names without regard to case.
             cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, NR));
             DbTransaction trans = null;
+            bool BooOpen = false;
             try
             {
-                bool BooOpen = FIMANDatenbank.conOpen(con);
+                BooOpen = FIMANDatenbank.conOpen(con);
                 // The transaction can only begin once the connection is open, so it follows
                 // conOpen.
                 trans = con.BeginTransaction();
@@ -139,9 +140,8 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [Rentensimulation] WHERE NR= @Nr";
                 cmd.ExecuteNonQuery();
                 trans.Commit();
-                // The connection is closed here only on success; the catch path rolls back and
-                // rethrows without calling conClose.
-                FIMANDatenbank.conClose(BooOpen, con);
+                // The connection is closed and disposed in the finally, after any rollback in the
+                // catch path.
 
                 BooReck = true;
             }
@@ -156,6 +156,11 @@ namespace FIMAN
                 BooReck = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANRentensimulation_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(BooOpen, con);
+                con.Dispose();
             }
             return BooReck;
         }
