@@ -10,8 +10,8 @@ namespace FIMAN
 {
     /// <summary>
     /// One record of the SonstigeVertraege table. BETRAG and JA_BEITRAG are held divided by the
-    /// currency factor of Waehrung after reading; Add and Change write them back as they are held,
-    /// without scaling.
+    /// currency factor of Waehrung after reading; Add and Change multiply them by that factor again
+    /// before writing.
     /// </summary>
     public class FIMANSonstigeVertraege
     {
@@ -75,7 +75,7 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@BEZEICHNUNG", DbType.String, LSQLServer, this.BEZEICHNUNG));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSPARTNER", DbType.String, LSQLServer, this.VERTRAGSPARTNER));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSART", DbType.String, LSQLServer, this.VERTRAGSART));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.BETRAG));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, this.Konto));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, this.Waehrung));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSBEGINN", DbType.DateTime, LSQLServer, this.VERTRAGSBEGINN));
@@ -85,7 +85,7 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN1", DbType.String, LSQLServer, this.ANMERKUNGEN1));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN2", DbType.String, LSQLServer, this.ANMERKUNGEN2));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN3", DbType.String, LSQLServer, this.ANMERKUNGEN3));
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, this.JA_BEITRAG));
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, this.JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUENDIGUNGSFRIST", DbType.String, LSQLServer, this.KUENDIGUNGSFRIST));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSNUMMER", DbType.String, LSQLServer, this.VERTRAGSNUMMER));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, this.NR));
@@ -175,7 +175,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BEZEICHNUNG", DbType.String, LSQLServer, this.BEZEICHNUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSPARTNER", DbType.String, LSQLServer, this.VERTRAGSPARTNER));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSART", DbType.String, LSQLServer, this.VERTRAGSART));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.BETRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, this.BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, this.Konto));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, this.Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSBEGINN", DbType.DateTime, LSQLServer, this.VERTRAGSBEGINN));
@@ -185,7 +185,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN1", DbType.String, LSQLServer, this.ANMERKUNGEN1));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN2", DbType.String, LSQLServer, this.ANMERKUNGEN2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN3", DbType.String, LSQLServer, this.ANMERKUNGEN3));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, this.JA_BEITRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, this.JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUENDIGUNGSFRIST", DbType.String, LSQLServer, this.KUENDIGUNGSFRIST));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERTRAGSNUMMER", DbType.String, LSQLServer, this.VERTRAGSNUMMER));
 
@@ -274,8 +274,8 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [SonstigeVertraege] WHERE NR= @NR";
                 cmd.ExecuteNonQuery();
                 sqlTransaction.Commit();
-                // The connection is closed only on the success path; there is no finally block
-                // here, unlike in the other methods.
+                // The connection is closed here on the success path and in the catch block on
+                // failure; there is no finally block here, unlike in the other methods.
                 FIMANDatenbank.conClose(connectionOpen, con);
                 BReturn = true;
             }
@@ -284,7 +284,9 @@ namespace FIMAN
                 if (sqlTransaction != null)
                 {
                     sqlTransaction.Rollback();
+                    sqlTransaction.Dispose();
                 }
+                FIMANDatenbank.conClose(connectionOpen, con);
                 BReturn = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANSonstigeVertraege_delete", Ex);
                 throw;
