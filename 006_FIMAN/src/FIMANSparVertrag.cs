@@ -76,10 +76,10 @@ namespace FIMAN
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERSICHERUNG_SPARVERTRAG", DbType.String, LSQLServer, VERSICHERUNG_SPARVERTRAG));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@GESELLSCHAFT", DbType.String, LSQLServer, GESELLSCHAFT));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", DbType.String, LSQLServer, VertragsNR));
-                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
-                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", DbType.DateTime, LSQLServer, VON));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", DbType.DateTime, LSQLServer, BIS));
@@ -178,10 +178,10 @@ namespace FIMAN
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERSICHERUNG_SPARVERTRAG", DbType.String, LSQLServer, VERSICHERUNG_SPARVERTRAG));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@GESELLSCHAFT", DbType.String, LSQLServer, GESELLSCHAFT));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", DbType.String, LSQLServer, VertragsNR));
-                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
-                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                    mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", DbType.DateTime, LSQLServer, VON));
                     mySqlCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", DbType.DateTime, LSQLServer, BIS));
@@ -282,7 +282,6 @@ namespace FIMAN
                 mySqlCommand.CommandText = "Delete from [Sparvertrag] WHERE NR= @NR";
                 mySqlCommand.ExecuteNonQuery();
                 Sqltransaktion.Commit();
-                FIMANDatenbank.conClose(OpenConnection, cnn);
                 myResult = true;
             }
 
@@ -294,6 +293,11 @@ namespace FIMAN
                 myResult = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANSparVertrag_delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(OpenConnection, cnn);
+                cnn.Dispose();
             }
             return myResult;
         }
