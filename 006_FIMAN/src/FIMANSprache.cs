@@ -45,13 +45,14 @@ namespace FIMAN
                     }
                     catch (Exception)
                     {
+                        throw;
                     }
                 }
                 else if (LInt_Sprache == CInt_Englisch)
                 {
                     //über das CultureInfo die englische Sprache einstellen
                     CultureInfo ci = CultureInfo.CreateSpecificCulture("en");
-                    // Unlike the German branch, a failure here is not swallowed. It goes to the
+                    // As in the German branch, a failure here is not swallowed. It goes to the
                     // outer handler and is reported through the tray icon.
                     Thread.CurrentThread.CurrentCulture = ci;
                     Thread.CurrentThread.CurrentUICulture = ci;
