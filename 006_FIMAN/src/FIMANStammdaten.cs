@@ -51,7 +51,7 @@ namespace FIMAN
                 T_STAMMDATEN.TELEFAX = INI.Read(iniMandantenNamen + "Stammdaten", "Telefax", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
                 T_STAMMDATEN.INFOZEILE1 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile1", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
                 T_STAMMDATEN.INFOZEILE2 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile2", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
-                T_STAMMDATEN.INFOZEILE3 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile3", " ", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
+                T_STAMMDATEN.INFOZEILE3 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile3", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
                 T_STAMMDATEN.INFOZEILE4 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile4", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
                 T_STAMMDATEN.INFOZEILE5 = INI.Read(iniMandantenNamen + "Stammdaten", "Infozeile5", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
                 T_STAMMDATEN.BANK_NAME = INI.Read(iniMandantenNamen + "Stammdaten", "Bank_Name", "", INI.INIPROFIL.SERVER_MANDANT_1, mandant);
