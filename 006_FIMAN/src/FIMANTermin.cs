@@ -542,9 +542,6 @@ namespace FIMAN
                cmd.CommandText = "Delete from [Termin] WHERE NR= @NR";
                 cmd.ExecuteNonQuery();
 
-                // conClose is called only on success inside try; there is no finally block here.
-                FIMANDatenbank.conClose(bConOpened, con);
-
                 booRueckmeldung = true;
             }
             catch (Exception ex)
@@ -553,6 +550,11 @@ namespace FIMAN
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANTermin_delete", ex);
                 
                 throw;
+            }
+            finally
+            {
+                // conClose is called in finally, so the connection is closed on success and on failure.
+                FIMANDatenbank.conClose(bConOpened, con);
             }
 
             return booRueckmeldung;
