@@ -109,9 +109,10 @@ namespace FIMAN
         private static List<FIMANUeberweisungErledigt> Auslesen(DbCommand cmd)
         {
             List<FIMANUeberweisungErledigt> listeBuchungssaetze = new List<FIMANUeberweisungErledigt>();
+            DbDataReader myDataReader = null;
             try
             {
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                myDataReader = cmd.ExecuteReader();
                 while (myDataReader.Read())
                 {
                     FIMANUeberweisungErledigt buchungssatz = new FIMANUeberweisungErledigt();
@@ -165,14 +166,21 @@ namespace FIMAN
                     }
 
                 }
-                // The reader is closed only on success; an exception skips this line, so the
-                // surrounding connection close in the caller is what ends it.
+                // The reader is closed here on success; if an exception skips this line, the
+                // finally block below closes it.
                 myDataReader.Close();
             }
             catch (Exception ex)
             {
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANUeberweisungErledigt_Auslesen", ex);
                 throw;
+            }
+            finally
+            {
+                if (myDataReader != null)
+                {
+                    myDataReader.Close();
+                }
             }
 
 
