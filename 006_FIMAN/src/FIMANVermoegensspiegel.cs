@@ -247,7 +247,7 @@ namespace FIMAN
             List<string> listeOpD = new List<string>();
             try
             {
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     FIMANVermoegensspiegel OpD = new FIMANVermoegensspiegel();
@@ -272,7 +272,7 @@ namespace FIMAN
             List<FIMANVermoegensspiegel> listeOpD = new List<FIMANVermoegensspiegel>();
             try
             {
-                DbDataReader myDataReader = cmd.ExecuteReader();
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 while (myDataReader.Read())
                 {
                     FIMANVermoegensspiegel OpD = new FIMANVermoegensspiegel();
