@@ -393,7 +393,7 @@ namespace FIMAN
         /// <summary>
         /// Deletes the row with this instance's NR inside a transaction. Success does not mean a
         /// row existed, because the affected count is not checked. There is no finally block, so
-        /// the connection is closed only on the success path.
+        /// the connection is closed after the commit and again in the catch block on failure.
         /// </summary>
         public bool Delete(SQLDatenbank LSQLServer, FIMANMandant LMandant)
         {
@@ -428,6 +428,7 @@ namespace FIMAN
                 {
                     tran.Rollback();
                 }
+                FIMANDatenbank.conClose(DatabaseOpen, con);
                 Result = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANVersicherung_delete", ex);
                 throw;
