@@ -56,7 +56,7 @@ namespace FIMAN
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Konto_Haben_Ausgleich", DbType.String, LSQLServer, Konto_Haben_Ausgleich));
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Soll", DbType.Int32, LSQLServer, Kategorie_Soll));
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Haben", DbType.Int32, LSQLServer, Kategorie_Haben));
-                comm.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag));
+                comm.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", DbType.Double, LSQLServer, Betrag * Helper.WaehrungsFaktor(Waehrung)));
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", DbType.Int32, LSQLServer, Adresse_Schluessel));
                 comm.Parameters.Add(FIMANDatenbank.Parameter("@Text1", DbType.String, LSQLServer, Text1));
@@ -412,19 +412,23 @@ namespace FIMAN
                 comm.CommandText = "Delete from [Vorbuchen] WHERE NR= @NR";
                 comm.ExecuteNonQuery();
                 trans.Commit();
-                // The connection is closed only on the success path; there is no finally block in
-                // this method.
-                FIMANDatenbank.conClose(conopen, conn);
                 lb_ret = true;
             }
             catch (Exception ex)
             {
                 // If opening the connection or BeginTransaction throws, trans is still null at
                 // this point.
-                trans.Rollback();
+                if (trans != null)
+                {
+                    trans.Rollback();
+                }
                 lb_ret = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANVorbuchen_Delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(conopen, conn);
             }
             return lb_ret;
 
@@ -459,10 +463,11 @@ namespace FIMAN
                 Kategorie_Soll = FIMANDatenbank.IntMyDataReader(myDataReader, "Kategorie_Soll");
                 Kategorie_Haben = FIMANDatenbank.IntMyDataReader(myDataReader, "Kategorie_Haben");
                 // The stored amount is divided by the currency factor for Waehrung, so Waehrung
-                // must be read before this line. Change and Add write Betrag as it stands, without
-                // multiplying by that factor, so a value read here and saved again is stored
-                // divided; with a factor of 100, a stored 1250 reads as 12.5 and is written back
-                // as 12.5.
+                // must be read before this line. Change multiplies Betrag by that factor when
+                // writing, so a value read here and saved again keeps its stored amount; with a
+                // factor of 100, a stored 1250 reads as 12.5 and is written back as 1250. Add
+                // stores Betrag as given: its caller (Vorbuchen_Einzel_hinzufuegen) passes the
+                // amount already multiplied by the factor.
                 Betrag = FIMANDatenbank.DoubleMyDataReader(myDataReader, "Betrag") / Helper.WaehrungsFaktor(Waehrung);
                 Text1 = FIMANDatenbank.StringMyDataReader(myDataReader, "Text1");
                 Text2 = FIMANDatenbank.StringMyDataReader(myDataReader, "Text2");
