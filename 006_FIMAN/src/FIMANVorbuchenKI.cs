@@ -145,8 +145,8 @@ namespace FIMAN
                 cmd.CommandText = "Delete from [VorbuchenKI] WHERE NR= @Nr";
                 cmd.ExecuteNonQuery();
                 MyTran.Commit();
-                // The connection is closed only on the success path. There is no finally here,
-                // unlike the other methods.
+                // The connection is closed here on success and in the catch block on failure.
+                // There is no finally here, unlike the other methods.
                 FIMANDatenbank.conClose(boo_Open, con);
                 boo_return = true;
 
@@ -159,6 +159,7 @@ namespace FIMAN
                 {
                     MyTran.Rollback();
                 }
+                FIMANDatenbank.conClose(boo_Open, con);
                 boo_return = false;
                 throw;
             }
