@@ -11,7 +11,8 @@ namespace FIMAN
         /// <summary>
         /// Reads the rate feed at urlDerXML into an import table and imports it as share-price
         /// rows. It returns the count from Import_KurseDataTable, or -1 when any error after the
-        /// reader setup is caught and logged. zielTabelle is not used.
+        /// reader setup is caught and logged (a failed download also sends the error mail when
+        /// LBoo_MailFehlerECB is set). zielTabelle is not used.
         /// </summary>
         private static int WaehrungsKursInDatenbankSpeichern(string urlDerXML, string zielTabelle, DateTime LDat_letztes_ImportDatum, SQLDatenbank LSQLServer, FIMANMandant LMandant, bool LBoo_MailFehlerECB)
         {
@@ -85,11 +86,10 @@ namespace FIMAN
 
                                         //Kurs wird ausgelesen
                                         currencyXMLReader.MoveToAttribute("rate");
-                                        // The decimal point is swapped for a comma before parsing
-                                        // with the current culture. For example, "1.0823" becomes
-                                        // "1,0823", which parses as 1.0823 only where the comma is
-                                        // the decimal separator.
-                                        currencyRate = decimal.Parse(currencyXMLReader.Value.Replace(".", ","));
+                                        // The rate is parsed with the invariant culture, so the
+                                        // dot is the decimal separator. For example, "1.0823"
+                                        // parses as 1.0823 under any current culture.
+                                        currencyRate = decimal.Parse(currencyXMLReader.Value, System.Globalization.CultureInfo.InvariantCulture);
 
                                         // UebernahmeKurs is given the table and its result
                                         // replaces ImportTable. The ticker is built as prefix, ISO
@@ -136,9 +136,23 @@ namespace FIMAN
                                                                            ImportierteZeilen, Info, LStr_PROVIDER, LDat_letztes_ImportDatum, MeinImportdatum,
                                                                            LSQLServer);
             }
+            catch (System.Net.WebException ex)
+            {
+                // A failed download shows only at the first Read. The error mail goes out, and
+                // the -1 lets the caller report it and go on with its other downloads.
+                if (LBoo_MailFehlerECB)
+                {
+                    Helper.Download_Fehler_MailVersand(urlDerXML);
+                }
+                FIMANLogging.WriteErrorLog("ERROR", "FIMANWaehrungskurse_WaehrungsKursInDatenbankSpeichern", ex);
+            }
             catch (Exception ex)
             {
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANWaehrungskurse_WaehrungsKursInDatenbankSpeichern", ex);
+            }
+            finally
+            {
+                currencyXMLReader.Close();
             }
             return zaehlerInDatenbank;
         }
