@@ -19,7 +19,7 @@ namespace FIMAN
             set
             {
                 mInfo = value;
-                if (mInfo.Length > 50000) { mInfo = mInfo.Substring(0, 50000); }
+                if (mInfo != null && mInfo.Length > 50000) { mInfo = mInfo.Substring(0, 50000); }
             }
         }
 
