@@ -32,8 +32,8 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// An empty query skips the request and returns "". The title is appended to the URL
-        /// unencoded, so spaces and '&amp;' go out as written. With several pages in the result,
+        /// An empty query skips the request and returns "". The title is escaped before it is
+        /// appended to the URL. With several pages in the result,
         /// only the last one is kept.
         /// </summary>
         public static string Abfrage(string LStr_Abfragetext)
@@ -47,7 +47,7 @@ namespace FIMAN
                 {
                     using (WebClient client = new WebClient())
                     {
-                        using (Stream stream = client.OpenRead("https://de.wikipedia.org/w/api.php?format=json&action=query&prop=extracts&explaintext=1&titles=" + LStr_Abfragetext))
+                        using (Stream stream = client.OpenRead("https://de.wikipedia.org/w/api.php?format=json&action=query&prop=extracts&explaintext=1&titles=" + Uri.EscapeDataString(LStr_Abfragetext)))
                         {
                             using (StreamReader streamReader = new StreamReader(stream))
                             {
