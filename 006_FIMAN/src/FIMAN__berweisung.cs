@@ -374,6 +374,9 @@ namespace FIMAN
             LStr_SQL += "reserve2 = @reserve2, ";
             LStr_SQL += "WAEHRUNG = @WAEHRUNG, ";
             LStr_SQL += "bemerkung = @bemerkung, ";
+            LStr_SQL += "iban = @iban, ";
+            LStr_SQL += "bic = @bic, ";
+            LStr_SQL += "zielland = @zielland, ";
             LStr_SQL += "Steuerrelevanz = @Steuerrelevanz, ";
             LStr_SQL += "SteuerrelevanzKategorie = @SteuerrelevanzKategorie ";
             LStr_SQL += "WHERE NR = @NR";
@@ -451,7 +454,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUFTR_IBAN", System.Data.DbType.String, LSQLServer, this.AUFTR_IBAN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUFTR_BIC", System.Data.DbType.String, LSQLServer, this.AUFTR_BIC));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM", System.Data.DbType.Double, LSQLServer, this.DATUM));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, this.BETRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, this.BETRAG * Helper.WaehrungsFaktor(WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW1", System.Data.DbType.String, LSQLServer, this.VERW1));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW2", System.Data.DbType.String, LSQLServer, this.VERW2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW3", System.Data.DbType.String, LSQLServer, this.VERW3));
@@ -473,6 +476,9 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@reserve2", System.Data.DbType.String, LSQLServer, this.reserve2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@WAEHRUNG", System.Data.DbType.String, LSQLServer, this.WAEHRUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@bemerkung", System.Data.DbType.String, LSQLServer, this.BEMERKUNG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@iban", System.Data.DbType.String, LSQLServer, this.EMPF_IBAN));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@bic", System.Data.DbType.String, LSQLServer, this.EMPF_BIC));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@zielland", System.Data.DbType.String, LSQLServer, this.ZIELLAND));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Steuerrelevanz", System.Data.DbType.Boolean, LSQLServer, this.Steuerrelevanz));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@SteuerrelevanzKategorie", System.Data.DbType.String, LSQLServer, this.SteuerrelevanzKategorie));
                 // NR only selects the row to update. It is never written itself.
@@ -621,7 +627,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUFTR_IBAN", System.Data.DbType.String, LSQLServer, this.AUFTR_IBAN));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@AUFTR_BIC", System.Data.DbType.String, LSQLServer, this.AUFTR_BIC));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM", System.Data.DbType.Double, LSQLServer, this.DATUM));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, this.BETRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, this.BETRAG * Helper.WaehrungsFaktor(WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW1", System.Data.DbType.String, LSQLServer, this.VERW1));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW2", System.Data.DbType.String, LSQLServer, this.VERW2));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@VERW3", System.Data.DbType.String, LSQLServer, this.VERW3));
