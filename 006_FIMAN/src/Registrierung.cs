@@ -45,7 +45,7 @@ public class Registrierung
             St = Registry.GetValue("HKEY_CURRENT_USER\\Software\\" + Konstanten.Programmname() + Konstanten.ProgrammNameZusatz() + "\\" + LStr_Ort, LStr_Stelle, LDou_Vorgabe);
             if (St != null)
             {
-                functionReturnValue = Helper.ConvertToInteger(St.ToString() ?? LDou_Vorgabe.ToString());
+                functionReturnValue = Helper.ConvertToDouble(St.ToString() ?? LDou_Vorgabe.ToString());
             }
             else
             {
