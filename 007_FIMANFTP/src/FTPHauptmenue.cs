@@ -292,7 +292,7 @@ namespace FIMANFTP
             }
             catch (Exception ex)
             {
-                FIMANFehler.Anzeige(NotifyIcon1, "ERROR", Konstanten.ProgrammnameFTP(), "Info_Zeile", ex, ex.Message, true, true);
+                FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFTP(), "ERROR", "Info_Zeile", ex, ex.Message, true, true);
             }
 
 
