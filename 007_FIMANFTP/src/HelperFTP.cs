@@ -31,7 +31,7 @@ namespace FIMANFTP {
             Jahr = Coms[2];
             if (LBoo_Suchen) {
               int Max = 8;
-              // Stays 9 when no entry matches, and is still passed on below.
+              // Stays 9 when no entry matches; then the selection dialog chooses the client.
               int idx = 9;
               // Only the first seven list entries are compared. Names are trimmed and compared
               // case-insensitively, and the last match wins.
@@ -42,10 +42,11 @@ namespace FIMANFTP {
                 }
               }
 
-              if (i > Max) {
+              if (idx > Max) {
                 HelperFTP.Mandanten(Jahr, 0, lbFehler, NotifyIcon1);
+              } else {
+                FIMANMandant.GMandant.INI_Mandant = Konstante.INI_Mandant_suche(idx);
               }
-              FIMANMandant.GMandant.INI_Mandant = Konstante.INI_Mandant_suche(idx);
             }
 
             Con = true;
@@ -94,6 +95,7 @@ namespace FIMANFTP {
           FIMANLogging.WriteInfoZeile_FTP(Konstanten.ProgrammnameHelper(), "INFO", "Mandanten anlegen", "");
           var LMandanten_Anlegen = new FIMANMandantenAnlegen();
           LMandanten_Anlegen.ShowDialog();
+          LMandanten_Anlegen.Dispose();
         } else {
           FIMANLogging.WriteInfoZeile_FTP(Konstanten.ProgrammnameHelper(), "INFO", "Mandanten auswählen", "");
           Umbruch = Mandanten_aufrufen(NotifyIcon1);
@@ -120,6 +122,7 @@ namespace FIMANFTP {
         // The dialog's Abbruch flag becomes the result. If an exception occurs first, the result
         // is false.
         Ret = FormMandanten.Abbruch;
+        FormMandanten.Dispose();
       }
       catch (Exception ex) {
         FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFTP(), "ERROR", "Mandanten_aufrufen", ex, ex.Message, true, true, false);
