@@ -12,15 +12,19 @@ namespace GarraVel
 
     public static string filename = Application.CommonAppDataPath + "\\FENROLOR-PCListe.txt";
     public static string filenameINI = Application.CommonAppDataPath + "\\FENROLOR-PCListe.ini";
+    private static bool readFailed;
     public int Zeile { get; set; }
 
     /// <summary>
     /// Appends this entry to the list read from disk and rewrites the whole file. Only Name is
-    /// written, so Domain is not kept.
+    /// written, so Domain is not kept. If the file cannot be read in full, it stays untouched and
+    /// the result is false.
     /// </summary>
     public bool add()
     {
       List<PC> liste = readListe();
+      if (readFailed)
+        return false;
 
       PC pc = new PC();
       pc.Name = this.Name;
@@ -61,6 +65,7 @@ namespace GarraVel
     public static List<PC> readListe()
     {
       List<PC> PCListe = new List<PC>();
+      readFailed = false;
 
       if (File.Exists(filename))
       {
@@ -84,6 +89,7 @@ namespace GarraVel
         }
         catch (System.Exception e)
         {
+          readFailed = true;
           System.Windows.Forms.MessageBox.Show(e.Message);
         }
       }
@@ -93,13 +99,15 @@ namespace GarraVel
 
     /// <summary>
     /// Removes the last entry whose Name matches. With no match, the fresh PC is not in the list,
-    /// Remove returns false and the file is left untouched.
+    /// Remove returns false and the file is left untouched; so too if the file cannot be read in full.
     /// </summary>
     public bool delete()
     {
       PC pc = new PC();
 
       List<PC> PCListe = readListe();
+      if (readFailed)
+        return false;
 
       for (int i = 0; i < PCListe.Count; i++)
       {
