@@ -54,43 +54,46 @@ namespace GarraVel
         {
           // Art 0, no first line and no date mean the file holds exactly the downloaded text plus
           // a line break.
-          Datei_speichern(KonstantenTool.BootEigeneDateien(), KonstantenTool.UpdateFileName(), s, 0, "", DateTime.Now, false);
+          if (!Datei_speichern(KonstantenTool.BootEigeneDateien(), KonstantenTool.UpdateFileName(), s, 0, "", DateTime.Now, false))
+            return programm;
 
           if (System.IO.File.Exists(KonstantenTool.BootEigeneDateien() + KonstantenTool.UpdateFileName()))
           {
-            XmlTextReader fileXML = new XmlTextReader(KonstantenTool.BootEigeneDateien() + KonstantenTool.UpdateFileName());
-            // With no resolver, external DTDs and entities are not fetched while reading.
-            fileXML.XmlResolver = null;
-            while (fileXML.Read())
+            // The using block also closes the reader when reading throws.
+            using (XmlTextReader fileXML = new XmlTextReader(KonstantenTool.BootEigeneDateien() + KonstantenTool.UpdateFileName()))
             {
-              // ReadString returns the element's text content. If a tag appears more than once,
-              // the last value wins.
-              if (fileXML.NodeType == XmlNodeType.Element)
+              // With no resolver, external DTDs and entities are not fetched while reading.
+              fileXML.XmlResolver = null;
+              while (fileXML.Read())
               {
-                if (fileXML.Name == "title")
+                // ReadString returns the element's text content. If a tag appears more than once,
+                // the last value wins.
+                if (fileXML.NodeType == XmlNodeType.Element)
                 {
-                  programm.Title = fileXML.ReadString();
-                }
-                if (fileXML.Name == "version")
-                {
-                  programm.Version = fileXML.ReadString();
-                }
-                if (fileXML.Name == "url")
-                {
-                  programm.URL = fileXML.ReadString();
-                }
-                if (fileXML.Name == "exe")
-                {
-                  programm.EXE = fileXML.ReadString();
-                }
-                if (fileXML.Name == "changelog")
-                {
-                  programm.Changelog = fileXML.ReadString();
+                  if (fileXML.Name == "title")
+                  {
+                    programm.Title = fileXML.ReadString();
+                  }
+                  if (fileXML.Name == "version")
+                  {
+                    programm.Version = fileXML.ReadString();
+                  }
+                  if (fileXML.Name == "url")
+                  {
+                    programm.URL = fileXML.ReadString();
+                  }
+                  if (fileXML.Name == "exe")
+                  {
+                    programm.EXE = fileXML.ReadString();
+                  }
+                  if (fileXML.Name == "changelog")
+                  {
+                    programm.Changelog = fileXML.ReadString();
+                  }
                 }
               }
+              fileXML.Close();
             }
-            // The reader is closed only on this path. An exception while reading skips this call.
-            fileXML.Close();
           }
           else
             Info_Zeile(lbInfos, "ERROR", "Die Datei " + KonstantenTool.BootEigeneDateien() + KonstantenTool.UpdateFileName() + " ist nicht vorhanden.");
@@ -117,9 +120,8 @@ namespace GarraVel
 
       try
       {
-        // Encoding.Default is the system ANSI code page, so characters outside it may not survive
-        // the round trip.
-        System.IO.StreamWriter StreamWriter = new System.IO.StreamWriter(Pfad + Datei, false, System.Text.Encoding.Default);
+        // UTF-8 keeps every character of the downloaded text across the round trip.
+        System.IO.StreamWriter StreamWriter = new System.IO.StreamWriter(Pfad + Datei, false, System.Text.Encoding.UTF8);
         using (StreamWriter)
         {
 
