@@ -177,8 +177,7 @@ namespace HBCINet
     {
       try
       {
-        new BACBankingClass();
-        Get_FinTS_Produktregistrierungsnummer();
+        m_oBanking = (BACBankingClass)Get_FinTS_Produktregistrierungsnummer();
       }
       catch (Exception ex)
       {
@@ -190,7 +189,7 @@ namespace HBCINet
 
     /// <summary>
     /// Registers the product number as both the product name and the UI customisation option on a
-    /// new banking object. That object is returned and is not stored in m_oBanking.
+    /// new banking object. That object is returned; GetBanking keeps it in m_oBanking.
     /// </summary>
     public static BACBanking Get_FinTS_Produktregistrierungsnummer()
     {
