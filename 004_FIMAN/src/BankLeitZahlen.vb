@@ -262,28 +262,28 @@ Public Class BankLeitZahlen
                             MT_BLZ(GInt_BLZ_Anzahl).BLZ = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
-                            LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
+                            LInt_Pos = Naechstes_Trennzeichen(LStrDatensatz, LInt_PosStart, LStr_Trennzeichen)
                             MT_BLZ(GInt_BLZ_Anzahl).BEZEICHNUNG = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
-                            LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
+                            LInt_Pos = Naechstes_Trennzeichen(LStrDatensatz, LInt_PosStart, LStr_Trennzeichen)
                             MT_BLZ(GInt_BLZ_Anzahl).KURZBEZEICHNUNG = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
-                            LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
+                            LInt_Pos = Naechstes_Trennzeichen(LStrDatensatz, LInt_PosStart, LStr_Trennzeichen)
                             MT_BLZ(GInt_BLZ_Anzahl).PLZ = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
-                            LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
+                            LInt_Pos = Naechstes_Trennzeichen(LStrDatensatz, LInt_PosStart, LStr_Trennzeichen)
                             MT_BLZ(GInt_BLZ_Anzahl).Ort = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
-                            LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
-                            MT_BLZ(GInt_BLZ_Anzahl).BTX_KENNUNG = Mid(LStrDatensatz, LInt_PosStart, Len(LStrDatensatz) - LInt_PosStart)
+                            LInt_Pos = Naechstes_Trennzeichen(LStrDatensatz, LInt_PosStart, LStr_Trennzeichen)
+                            MT_BLZ(GInt_BLZ_Anzahl).BTX_KENNUNG = Mid(LStrDatensatz, LInt_PosStart, LInt_Pos - LInt_PosStart)
                             LInt_PosStart = LInt_Pos + 1
 
                             LInt_Pos = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
-                            MT_BLZ(GInt_BLZ_Anzahl).BIC = Mid(LStrDatensatz, LInt_PosStart, Len(LStrDatensatz) - LInt_PosStart)
+                            MT_BLZ(GInt_BLZ_Anzahl).BIC = Mid(LStrDatensatz, LInt_PosStart, Math.Max(0, Len(LStrDatensatz) - LInt_PosStart))
                             LInt_PosStart = LInt_Pos + 1
                         End If
                     End If
@@ -292,11 +292,18 @@ Public Class BankLeitZahlen
             Catch Ex As Exception
                 FIMANLogging.WriteErrorLog("ERROR", "BankLeitZahlen", Ex)
                 Throw Ex
+            Finally
+                FileClose(LInt_DateiNr)
             End Try
-            FileClose(LInt_DateiNr)
         End If
 
     End Sub
+
+    Private Function Naechstes_Trennzeichen(ByVal LStrDatensatz As String, ByVal LInt_PosStart As Integer, ByVal LStr_Trennzeichen As String) As Integer
+        Dim LInt_Pos As Integer = InStr(LInt_PosStart, LStrDatensatz, LStr_Trennzeichen)
+        If LInt_Pos = 0 Then LInt_Pos = Math.Max(Len(LStrDatensatz) + 1, LInt_PosStart)
+        Return LInt_Pos
+    End Function
 
     ''' <summary>
     ''' A single click only copies the selection into the labels. A double click or the ribbon
