@@ -488,6 +488,7 @@ Public Class AFA_Verwaltung
             If LLis_Liste.Count > 0 Then
                 For LInt_Anzahl = 0 To LLis_Liste.Count - 1
                     LStr_Bezeichnung = LLis_Liste(LInt_Anzahl).BEZEICHNUNG
+                    If LStr_Suchbegriff <> "" AndAlso InStr(LStr_Bezeichnung, LStr_Suchbegriff, CompareMethod.Text) = 0 Then Continue For
                     Dim lvi4 = New ListViewItem(LStr_Bezeichnung)
                     'ein Fachbegriff wird im Vordergrundtext angezeigt, im Hintergrund die Textzahl
                     lvi4.Tag = LLis_Liste(LInt_Anzahl).NR
@@ -855,233 +856,236 @@ Public Class AFA_Verwaltung
         Dim LInt_Anschaffungsjahr As Integer
         Dim LInt_Monat As Integer = 0
 
-        ' Blocks Modul_beenden while the schedule is built. It is cleared at the end of the
-        ' successful read.
+        ' Blocks Modul_beenden while the schedule is built. It is cleared when this method
+        ' leaves.
         MBoo_Berechnung_laeuft = True
+        Try
 
-        ' GInt_AbSchluss 2 shows the EBK hint on the postings tab.
-        If GInt_AbSchluss = 2 Then
-            Me.LblHinweisEBK.Visible = True
-            Me.PicHinweisEBK.Visible = True
-        End If
+            ' GInt_AbSchluss 2 shows the EBK hint on the postings tab.
+            If GInt_AbSchluss = 2 Then
+                Me.LblHinweisEBK.Visible = True
+                Me.PicHinweisEBK.Visible = True
+            End If
 
-        Dim LInt_Nr As Integer
+            Dim LInt_Nr As Integer
 
-        ' Without a selected asset nothing is shown.
-        If Me.LvAfa.SelectedItems.Count > 0 Then
+            ' Without a selected asset nothing is shown.
+            If Me.LvAfa.SelectedItems.Count > 0 Then
 
-            LInt_Nr = Helper.Get_Tag(Me.LvAfa)
-            Dim FIMANAfa As New FIMANAfa
-            If FIMANAfa.Read(LInt_Nr, GSQLServer, GMandant) = True Then
-                Me.txtObjekt.Text = FIMANAfa.BEZEICHNUNG.TrimEnd
-                Me.dtpTagAnschaffung.Value = FIMANAfa.Anschaffungstag
-                Me.cboKontoHaben.Text = FIMANAfa.Konto_Haben_Erstellung.TrimEnd 'Anlage-Konto
-                Me.cboKontoSoll.Text = FIMANAfa.AFA_KONTO.TrimEnd 'Aufwandskonto = Aufwand
-                Me.txtAnschaffungswert.Text = Helper.Zahlformat(FIMANAfa.AnschaffungsWert_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
-                Me.txtBemerkungen.Text = FIMANAfa.Bemerkung
-                Me.txtLaufzeit.Text = FIMANAfa.LAUFZEIT.ToString
-                Me.txtAbschreibungsSatz.Text = Helper.Zahlformat(FIMANAfa.AFA_Satz_Prozent, ZAHLFORMAT_ART.EuroStellen, False, False, 2)
-                Me.txtAbschreibungsBetrag.Text = Helper.Zahlformat(FIMANAfa.AFA_Betrag_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
-                Me.txtBetrag.Text = Helper.Zahlformat(FIMANAfa.AFA_Betrag_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
-                Me.dtpDatumLetzteBuchung.Value = FIMANAfa.DATUM_LETZTE_BUCHUNG
-                FIMANAdresse.Adresse_Schluessel_ID(FIMANAfa.Adresse_Schluessel, TxtAdresseSchluessel, GSQLServer, GMandant)
-                Me.cboWaehrungEB.Text = FIMANAfa.Waehrung
+                LInt_Nr = Helper.Get_Tag(Me.LvAfa)
+                Dim FIMANAfa As New FIMANAfa
+                If FIMANAfa.Read(LInt_Nr, GSQLServer, GMandant) = True Then
+                    Me.txtObjekt.Text = FIMANAfa.BEZEICHNUNG.TrimEnd
+                    Me.dtpTagAnschaffung.Value = FIMANAfa.Anschaffungstag
+                    Me.cboKontoHaben.Text = FIMANAfa.Konto_Haben_Erstellung.TrimEnd 'Anlage-Konto
+                    Me.cboKontoSoll.Text = FIMANAfa.AFA_KONTO.TrimEnd 'Aufwandskonto = Aufwand
+                    Me.txtAnschaffungswert.Text = Helper.Zahlformat(FIMANAfa.AnschaffungsWert_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
+                    Me.txtBemerkungen.Text = FIMANAfa.Bemerkung
+                    Me.txtLaufzeit.Text = FIMANAfa.LAUFZEIT.ToString
+                    Me.txtAbschreibungsSatz.Text = Helper.Zahlformat(FIMANAfa.AFA_Satz_Prozent, ZAHLFORMAT_ART.EuroStellen, False, False, 2)
+                    Me.txtAbschreibungsBetrag.Text = Helper.Zahlformat(FIMANAfa.AFA_Betrag_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
+                    Me.txtBetrag.Text = Helper.Zahlformat(FIMANAfa.AFA_Betrag_EUR, ZAHLFORMAT_ART.EuroStellen, True, False, 2)
+                    Me.dtpDatumLetzteBuchung.Value = FIMANAfa.DATUM_LETZTE_BUCHUNG
+                    FIMANAdresse.Adresse_Schluessel_ID(FIMANAfa.Adresse_Schluessel, TxtAdresseSchluessel, GSQLServer, GMandant)
+                    Me.cboWaehrungEB.Text = FIMANAfa.Waehrung
 
-                Me.ChkSteuerrelevanz.Checked = FIMANAfa.Steuerrelevanz
-                Anzeige_Steuerrelevanz(CboSteuerrelevanzKategorie, FIMANAfa.SteuerrelevanzKategorie)
+                    Me.ChkSteuerrelevanz.Checked = FIMANAfa.Steuerrelevanz
+                    Anzeige_Steuerrelevanz(CboSteuerrelevanzKategorie, FIMANAfa.SteuerrelevanzKategorie)
 
-                Select Case FIMANAfa.AFA_ART
-                    Case 0
-                        Me.rbLinear.Checked = True
-                    Case 1
-                        Me.rbDegressiv.Checked = True
-                End Select
+                    MInt_AFAArt = FIMANAfa.AFA_ART
+                    Select Case FIMANAfa.AFA_ART
+                        Case 0
+                            Me.rbLinear.Checked = True
+                        Case 1
+                            Me.rbDegressiv.Checked = True
+                    End Select
 
-                ' Degressive amounts change every year, so no fixed posting amount is proposed. An
-                ' empty txtBetrag posts 0, which BuchenAfa refuses.
-                If FIMANAfa.AFA_ART = 1 Then
-                    Me.txtBetrag.Text = ""
-                End If
+                    ' Degressive amounts change every year, so no fixed posting amount is proposed. An
+                    ' empty txtBetrag posts 0, which BuchenAfa refuses.
+                    If FIMANAfa.AFA_ART = 1 Then
+                        Me.txtBetrag.Text = ""
+                    End If
 
-                ' Taken straight from the record; the radio buttons below only display it.
-                MInt_Jahr_Monats_AFA = FIMANAfa.MONATSAFA
-                FIMANAdresse.Adresse_Schluessel_ID(FIMANAfa.Adresse_Schluessel, TxtAdresseSchluessel, GSQLServer, GMandant)
+                    ' Taken straight from the record; the radio buttons below only display it.
+                    MInt_Jahr_Monats_AFA = FIMANAfa.MONATSAFA
+                    FIMANAdresse.Adresse_Schluessel_ID(FIMANAfa.Adresse_Schluessel, TxtAdresseSchluessel, GSQLServer, GMandant)
 
-                Select Case MInt_Jahr_Monats_AFA
-                    Case 0
-                        Me.rbGanzJahresAbschreibung.Checked = True
-                    Case 1
-                        Me.rbMonatsGenaueAbschreibung.Checked = True
-                    Case 2
-                        Me.rbHalbJahresRegelung.Checked = True
-                End Select
+                    Select Case MInt_Jahr_Monats_AFA
+                        Case 0
+                            Me.rbGanzJahresAbschreibung.Checked = True
+                        Case 1
+                            Me.rbMonatsGenaueAbschreibung.Checked = True
+                        Case 2
+                            Me.rbHalbJahresRegelung.Checked = True
+                    End Select
 
-                Me.cbhkRestwertBuchung.Checked = FIMANAfa.RestbuchwertBuchung
+                    Me.cbhkRestwertBuchung.Checked = FIMANAfa.RestbuchwertBuchung
 
-                MBoo_AenderungsModus = True
-                SetMode()
+                    MBoo_AenderungsModus = True
+                    SetMode()
 
-                ' The running book value starts at the cost. These fields are reused across calls
-                ' and are reset here.
-                MDou_Buchwert_EUR = FIMANAfa.AnschaffungsWert_EUR
-                MInt_Laufzeit_Jahre = FIMANAfa.LAUFZEIT
-                ' With RestbuchwertBuchung the table gets one extra year for both methods. A
-                ' yearly amount split between the first and last row then still adds up to
-                ' LAUFZEIT full years.
-                If FIMANAfa.RestbuchwertBuchung = True Then
-                    MInt_Laufzeit_Jahre = MInt_Laufzeit_Jahre + 1
-                End If
+                    ' The running book value starts at the cost. These fields are reused across calls
+                    ' and are reset here.
+                    MDou_Buchwert_EUR = FIMANAfa.AnschaffungsWert_EUR
+                    MInt_Laufzeit_Jahre = FIMANAfa.LAUFZEIT
+                    ' With RestbuchwertBuchung the table gets one extra year for both methods. A
+                    ' yearly amount split between the first and last row then still adds up to
+                    ' LAUFZEIT full years.
+                    If FIMANAfa.RestbuchwertBuchung = True Then
+                        MInt_Laufzeit_Jahre = MInt_Laufzeit_Jahre + 1
+                    End If
 
-                Me.LvAfaTabelle.Items.Clear()
+                    Me.LvAfaTabelle.Items.Clear()
 
-                LInt_Anschaffungsjahr = FIMANAfa.Anschaffungstag.Year
-                LInt_Monat = FIMANAfa.Anschaffungstag.Month
+                    LInt_Anschaffungsjahr = FIMANAfa.Anschaffungstag.Year
+                    LInt_Monat = FIMANAfa.Anschaffungstag.Month
 
-                For LInt_Anzahl = 1 To MInt_Laufzeit_Jahre
+                    For LInt_Anzahl = 1 To MInt_Laufzeit_Jahre
 
-                    ' Str puts a leading space before a positive number, so the right four
-                    ' characters of the padded text are the four-digit year.
-                    Dim LItem As New ListViewItem(RightS("                                                         " & Str(LInt_Anschaffungsjahr), 4))
+                        ' Str puts a leading space before a positive number, so the right four
+                        ' characters of the padded text are the four-digit year.
+                        Dim LItem As New ListViewItem(RightS("                                                         " & Str(LInt_Anschaffungsjahr), 4))
 
-                    If FIMANAfa.AFA_ART = 0 Then
-                        'linear
-                        ' Bei Restbuchwert und halbe AFA Not-AFA beachten im ersten und letzen jahr durch halbe AFA
-                        If FIMANAfa.RestbuchwertBuchung = True Then
-                            MDou_AFA_Wert_EUR = FIMANAfa.AFA_Betrag_EUR
+                        If FIMANAfa.AFA_ART = 0 Then
+                            'linear
+                            ' Bei Restbuchwert und halbe AFA Not-AFA beachten im ersten und letzen jahr durch halbe AFA
+                            If FIMANAfa.RestbuchwertBuchung = True Then
+                                MDou_AFA_Wert_EUR = FIMANAfa.AFA_Betrag_EUR
 
-                            ' Half-year rule: the first and the extra last year are halved, e.g.
-                            ' 1000 becomes 500 in each.
-                            If MInt_Jahr_Monats_AFA = 2 And (LInt_Anzahl = 1 Or LInt_Anzahl = MInt_Laufzeit_Jahre) Then
+                                ' Half-year rule: the first and the extra last year are halved, e.g.
+                                ' 1000 becomes 500 in each.
+                                If MInt_Jahr_Monats_AFA = 2 And (LInt_Anzahl = 1 Or LInt_Anzahl = MInt_Laufzeit_Jahre) Then
+                                    MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 2
+                                End If
+
+                                ' Monthly rule: the first year covers the acquisition month through
+                                ' December, and the extra last year covers the months before it.
+                                ' Example: 1200 per year bought in month 4 gives 1200 / 12 * 9 = 900
+                                ' first and 1200 / 12 * 3 = 300 last. For month 1 the last year is 0.
+                                If MInt_Jahr_Monats_AFA = 1 Then
+                                    If LInt_Anzahl = 1 Then
+                                        MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 12 * (12 - LInt_Monat + 1)
+                                    ElseIf LInt_Anzahl = MInt_Laufzeit_Jahre Then
+                                        MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 12 * (LInt_Monat - 1)
+                                    End If
+                                End If
+
+                            Else
+                                ' Without RestbuchwertBuchung every row uses the full AFA_Betrag_EUR,
+                                ' and the half-year and monthly rules are not applied to the table.
+                                MDou_AFA_Wert_EUR = FIMANAfa.AFA_Betrag_EUR
+                            End If
+
+                            ' Caps the yearly amount at the remaining book value, so the residual
+                            ' never drops below zero and later rows show 0.
+                            If MDou_AFA_Wert_EUR > MDou_Buchwert_EUR Then
+                                MDou_AFA_Wert_EUR = MDou_Buchwert_EUR
+                            End If
+
+                            MDou_RestBuchWert_EUR = MDou_Buchwert_EUR - MDou_AFA_Wert_EUR
+                            ' RightS on a space-padded string right-aligns each amount in 13
+                            ' characters. A longer formatted amount loses its leftmost characters.
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_Buchwert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_AFA_Wert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_RestBuchWert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            ' The residual becomes the opening book value of the next row, so rows
+                            ' must be built in year order.
+                            MDou_Buchwert_EUR = MDou_RestBuchWert_EUR
+                        ElseIf FIMANAfa.AFA_ART = 1 Then
+
+                            ' Degressive: the rate applies to the current book value, not to the cost.
+                            ' Example: 10000 at 20 % gives 2000, then 8000 * 20 % = 1600, then 1280.
+                            ' Below a rate of 100 % the book value never reaches zero by itself.
+                            MDou_AFA_Wert_EUR = MDou_Buchwert_EUR * FIMANAfa.AFA_Satz_Prozent / 100
+                            ' HALB of 1 or -1 halves the first and last year. Records saved by this
+                            ' form always carry HALB 0.
+                            If (FIMANAfa.HALB = 1 Or FIMANAfa.HALB = -1) And (LInt_Anzahl = 1 Or LInt_Anzahl = MInt_Laufzeit_Jahre) Then
                                 MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 2
                             End If
-
-                            ' Monthly rule: the first year covers the acquisition month through
-                            ' December, and the extra last year covers the months before it.
-                            ' Example: 1200 per year bought in month 4 gives 1200 / 12 * 9 = 900
-                            ' first and 1200 / 12 * 3 = 300 last. For month 1 the last year is 0.
-                            If MInt_Jahr_Monats_AFA = 1 Then
-                                If LInt_Anzahl = 1 Then
-                                    MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 12 * (12 - LInt_Monat + 1)
-                                ElseIf LInt_Anzahl = MInt_Laufzeit_Jahre Then
-                                    MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 12 * (LInt_Monat - 1)
-                                End If
+                            If MDou_AFA_Wert_EUR > MDou_Buchwert_EUR Then
+                                MDou_AFA_Wert_EUR = MDou_Buchwert_EUR
                             End If
+                            MDou_RestBuchWert_EUR = MDou_Buchwert_EUR - MDou_AFA_Wert_EUR
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_Buchwert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_AFA_Wert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_RestBuchWert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
+                            MDou_Buchwert_EUR = MDou_RestBuchWert_EUR
+                        End If
 
+                        LItem.ToolTipText = RightS("                                                         " & Str(LInt_Anschaffungsjahr), 4)
+                        Me.LvAfaTabelle.Items.Add(LItem)
+
+                        LInt_Anschaffungsjahr = LInt_Anschaffungsjahr + 1
+                    Next LInt_Anzahl
+
+                    Me.LvAfaBuchungen.Items.Clear()
+
+                    Dim LLis_FIMANAfa_Buchungen As New List(Of FIMANAfaBuchungen)
+                    LLis_FIMANAfa_Buchungen = FIMANAfaBuchungen.Liste(LInt_Nr, GSQLServer, GMandant)
+
+                    ' Each row holds thirteen values in the order of the thirteen columns of
+                    ' LvAfaBuchungen. Adding a value needs a matching column.
+                    For Each TAfaBuchung As FIMANAfaBuchungen In LLis_FIMANAfa_Buchungen
+
+                        Dim item1 As New ListViewItem(TAfaBuchung.NR.ToString)
+                        item1.SubItems.Add(TAfaBuchung.jo_NR.ToString)
+                        item1.SubItems.Add(TAfaBuchung.joBeleg)
+                        item1.SubItems.Add(Format(TAfaBuchung.joDatum, "dd.MM.yyyy"))
+                        item1.SubItems.Add(TAfaBuchung.Buchungsjahr)
+                        item1.SubItems.Add(TAfaBuchung.joSollKontoEinzelbuchung)
+                        item1.SubItems.Add(TAfaBuchung.joHabenKontoEinzelbuchung)
+                        Dim LStr_Betrag = Helper.Zahlformat(TAfaBuchung.joBetragEinzelbuchung, ZAHLFORMAT_ART.EuroStellen, False, False, 2)
+                        item1.SubItems.Add(LStr_Betrag)
+                        Dim LStr_Buchungstext1 = GStr_PlatzVorSpalte & TAfaBuchung.joText1
+                        item1.SubItems.Add(LStr_Buchungstext1)
+
+                        Dim LStr_Adresse_Name As String = ""
+                        Dim LInt_Adresse_Schluessel As Integer = TAfaBuchung.Adresse_Schluessel
+                        ' A key of 0 or below means no linked address, and no lookup is made.
+                        If LInt_Adresse_Schluessel > 0 Then
+                            LStr_Adresse_Name = FIMANAdresse.Adresse_Schluessel_ID(LInt_Adresse_Schluessel, GSQLServer, GMandant)
+                        End If
+                        item1.SubItems.Add(LStr_Adresse_Name)
+
+                        Dim LStr_Quelle As String = Buchungsquelle_Text(TAfaBuchung.joBuchungsquelle)
+                        item1.SubItems.Add(LStr_Quelle)
+
+                        Dim Ext As String = ""
+                        ' A failing document lookup is reported but leaves Ext empty, so the remaining
+                        ' postings are still listed.
+                        Try
+                            Ext = Dokument_darstellen(TAfaBuchung.jo_NR, 1, GSQLServer, GMandant)
+
+                        Catch ex As Exception
+                            Fehler.Anzeige("ERROR", "Afa_anzeigen_Dokument", ex, ex.Message, True, True, False)
+
+                        End Try
+                        item1.SubItems.Add(Ext)
+
+                        'Kontrolle
+                        Dim LStr_Kontrolle As String = ""
+                        If TAfaBuchung.joKontrolle = True Then
+                            LStr_Kontrolle = "X"
                         Else
-                            ' Without RestbuchwertBuchung every row uses the full AFA_Betrag_EUR,
-                            ' and the half-year and monthly rules are not applied to the table.
-                            MDou_AFA_Wert_EUR = FIMANAfa.AFA_Betrag_EUR
+                            LStr_Kontrolle = ""
                         End If
+                        item1.SubItems.Add(LStr_Kontrolle)
 
-                        ' Caps the yearly amount at the remaining book value, so the residual
-                        ' never drops below zero and later rows show 0.
-                        If MDou_AFA_Wert_EUR > MDou_Buchwert_EUR Then
-                            MDou_AFA_Wert_EUR = MDou_Buchwert_EUR
-                        End If
+                        ' The Tag holds the AfaBuchungen NR, not the journal number.
+                        item1.Tag = TAfaBuchung.NR
+                        item1.ToolTipText = TAfaBuchung.NR.ToString
+                        Me.LvAfaBuchungen.Items.Add(item1)
+                    Next
 
-                        MDou_RestBuchWert_EUR = MDou_Buchwert_EUR - MDou_AFA_Wert_EUR
-                        ' RightS on a space-padded string right-aligns each amount in 13
-                        ' characters. A longer formatted amount loses its leftmost characters.
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_Buchwert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_AFA_Wert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_RestBuchWert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        ' The residual becomes the opening book value of the next row, so rows
-                        ' must be built in year order.
-                        MDou_Buchwert_EUR = MDou_RestBuchWert_EUR
-                    ElseIf FIMANAfa.AFA_ART = 1 Then
-
-                        ' Degressive: the rate applies to the current book value, not to the cost.
-                        ' Example: 10000 at 20 % gives 2000, then 8000 * 20 % = 1600, then 1280.
-                        ' Below a rate of 100 % the book value never reaches zero by itself.
-                        MDou_AFA_Wert_EUR = MDou_Buchwert_EUR * FIMANAfa.AFA_Satz_Prozent / 100
-                        ' HALB of 1 or -1 halves the first and last year. Records saved by this
-                        ' form always carry HALB 0.
-                        If (FIMANAfa.HALB = 1 Or FIMANAfa.HALB = -1) And (LInt_Anzahl = 1 Or LInt_Anzahl = MInt_Laufzeit_Jahre) Then
-                            MDou_AFA_Wert_EUR = MDou_AFA_Wert_EUR / 2
-                        End If
-                        If MDou_AFA_Wert_EUR > MDou_Buchwert_EUR Then
-                            MDou_AFA_Wert_EUR = MDou_Buchwert_EUR
-                        End If
-                        MDou_RestBuchWert_EUR = MDou_Buchwert_EUR - MDou_AFA_Wert_EUR
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_Buchwert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_AFA_Wert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        LItem.SubItems.Add(RightS("                                                         " & Helper.Zahlformat(MDou_RestBuchWert_EUR, ZAHLFORMAT_ART.EuroStellen, False, False, 2), 13))
-                        MDou_Buchwert_EUR = MDou_RestBuchWert_EUR
-                    End If
-
-                    LItem.ToolTipText = RightS("                                                         " & Str(LInt_Anschaffungsjahr), 4)
-                    Me.LvAfaTabelle.Items.Add(LItem)
-
-                    LInt_Anschaffungsjahr = LInt_Anschaffungsjahr + 1
-                Next LInt_Anzahl
-
-                Me.LvAfaBuchungen.Items.Clear()
-
-                Dim LLis_FIMANAfa_Buchungen As New List(Of FIMANAfaBuchungen)
-                LLis_FIMANAfa_Buchungen = FIMANAfaBuchungen.Liste(LInt_Nr, GSQLServer, GMandant)
-
-                ' Each row holds thirteen values in the order of the thirteen columns of
-                ' LvAfaBuchungen. Adding a value needs a matching column.
-                For Each TAfaBuchung As FIMANAfaBuchungen In LLis_FIMANAfa_Buchungen
-
-                    Dim item1 As New ListViewItem(TAfaBuchung.NR.ToString)
-                    item1.SubItems.Add(TAfaBuchung.jo_NR.ToString)
-                    item1.SubItems.Add(TAfaBuchung.joBeleg)
-                    item1.SubItems.Add(Format(TAfaBuchung.joDatum, "dd.MM.yyyy"))
-                    item1.SubItems.Add(TAfaBuchung.Buchungsjahr)
-                    item1.SubItems.Add(TAfaBuchung.joSollKontoEinzelbuchung)
-                    item1.SubItems.Add(TAfaBuchung.joHabenKontoEinzelbuchung)
-                    Dim LStr_Betrag = Helper.Zahlformat(TAfaBuchung.joBetragEinzelbuchung, ZAHLFORMAT_ART.EuroStellen, False, False, 2)
-                    item1.SubItems.Add(LStr_Betrag)
-                    Dim LStr_Buchungstext1 = GStr_PlatzVorSpalte & TAfaBuchung.joText1
-                    item1.SubItems.Add(LStr_Buchungstext1)
-
-                    Dim LStr_Adresse_Name As String = ""
-                    Dim LInt_Adresse_Schluessel As Integer = TAfaBuchung.Adresse_Schluessel
-                    ' A key of 0 or below means no linked address, and no lookup is made.
-                    If LInt_Adresse_Schluessel > 0 Then
-                        LStr_Adresse_Name = FIMANAdresse.Adresse_Schluessel_ID(LInt_Adresse_Schluessel, GSQLServer, GMandant)
-                    End If
-                    item1.SubItems.Add(LStr_Adresse_Name)
-
-                    Dim LStr_Quelle As String = Buchungsquelle_Text(TAfaBuchung.joBuchungsquelle)
-                    item1.SubItems.Add(LStr_Quelle)
-
-                    Dim Ext As String = ""
-                    ' A failing document lookup is reported but leaves Ext empty, so the remaining
-                    ' postings are still listed.
-                    Try
-                        Ext = Dokument_darstellen(TAfaBuchung.jo_NR, 1, GSQLServer, GMandant)
-
-                    Catch ex As Exception
-                        Fehler.Anzeige("ERROR", "Afa_anzeigen_Dokument", ex, ex.Message, True, True, False)
-
-                    End Try
-                    item1.SubItems.Add(Ext)
-
-                    'Kontrolle
-                    Dim LStr_Kontrolle As String = ""
-                    If TAfaBuchung.joKontrolle = True Then
-                        LStr_Kontrolle = "X"
-                    Else
-                        LStr_Kontrolle = ""
-                    End If
-                    item1.SubItems.Add(LStr_Kontrolle)
-
-                    ' The Tag holds the AfaBuchungen NR, not the journal number.
-                    item1.Tag = TAfaBuchung.NR
-                    item1.ToolTipText = TAfaBuchung.NR.ToString
-                    Me.LvAfaBuchungen.Items.Add(item1)
-                Next
-
-                MBoo_AenderungsModus = True
-                SetMode()
-
-                MBoo_Berechnung_laeuft = False
-            Else
-                Fehler.Anzeige("Fehler bei Anzeige", "tlvAfa_ClickElement", "Der Datensatz konnte nicht gelesen werden", True, False, False)
+                    MBoo_AenderungsModus = True
+                    SetMode()
+                Else
+                    Fehler.Anzeige("Fehler bei Anzeige", "tlvAfa_ClickElement", "Der Datensatz konnte nicht gelesen werden", True, False, False)
+                End If
             End If
-        End If
+        Finally
+            MBoo_Berechnung_laeuft = False
+        End Try
 
     End Sub
 #End Region
