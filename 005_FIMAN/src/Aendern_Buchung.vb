@@ -285,7 +285,7 @@ Public Class Aendern_Buchung
                         ' stays, and the other fields are still saved.
                         If IsNumeric(TxtBetrag.Text) = False Then
                             Call HelperModul.Agenten_Speak("Falscher Betrag", "Ds ist ein ungültiger Betrag. Bitte korrigieren.", True, True, AgentenSpeakIcons.INFORMATION)
-                        Else
+                        ElseIf Mjournal.Splitting = False Then
                             Mjournal.BetragEinzelbuchung = Convert.ToDouble(TxtBetrag.Text)
                             Mjournal.BetragHaben1Doppelbuchung = Mjournal.BetragEinzelbuchung
                             Mjournal.BetragSoll1Doppelbuchung = Mjournal.BetragEinzelbuchung
@@ -837,12 +837,13 @@ Public Class Aendern_Buchung
     End Sub
 
     ''' <summary>
-    ''' A change is only allowed while a currency is entered.
+    ''' A change is only allowed while a currency is entered, and, as at load, for an entry with both
+    ''' account numbers and a known booking type.
     ''' </summary>
     Private Sub cboWaehrungEB_TextChanged(sender As Object, e As EventArgs) Handles cboWaehrungEB.TextChanged
         If cboWaehrungEB.Text.Trim = "" Then
             BtnAendern.Enabled = False
-        Else
+        ElseIf Mjournal.SOLLNR > 0 And Mjournal.HABENNR > 0 And MInt_Buchungsart <> 4 Then
             BtnAendern.Enabled = True
         End If
     End Sub
