@@ -353,10 +353,17 @@ Public Class AktienKurse_Doppel_Charts
 
         ' Only the orientation from the print settings dialog is passed on to the document.
         rptPageSetups.DefaultPageSettings.Landscape = Einstellungen_Drucker.Landscape
+        AddHandler rptPageSetups.PrintPage, AddressOf DoppelCharts_PrintPage
 
         rPreview.Document = rptPageSetups
+        PrintListView.Vorschau_einrichten(rPreview, rptPageSetups)
         rPreview.ShowDialog()
 
+    End Sub
+
+    Private Sub DoppelCharts_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs)
+        Me.ChVergleich.Printing.PrintPaint(e.Graphics, e.MarginBounds)
+        e.HasMorePages = False
     End Sub
 
     Public Sub FavoritenBerechnen()
@@ -413,7 +420,7 @@ Public Class AktienKurse_Doppel_Charts
 
         ' Rows are days back from now, with row 0 being today. Columns are the selected securities
         ' numbered from 1, and column 0 is not used.
-        Dim LDBL_DF(7400, 30) As Double
+        Dim LDBL_DF(,) As Double
 
         Dim LDBL_KURSStart As Double
         Dim LDBL_MAX As Double
@@ -436,9 +443,9 @@ Public Class AktienKurse_Doppel_Charts
 
         Dim Lint_Datendiff As Integer
         ' Whole days between the start date and now, rounded to the nearest day. This is the
-        ' oldest row used below. The longest period choice, 7300 days, stays inside the 7400 rows
-        ' of LDBL_DF.
+        ' oldest row used below. LDBL_DF has at least 7400 rows and more for older start dates.
         Lint_Datendiff = Convert.ToInt32(Now.ToOADate - LDat_Anfangsdatum.ToOADate)
+        ReDim LDBL_DF(Math.Max(7400, Lint_Datendiff + 1), 30)
 
 
         Try
@@ -644,8 +651,10 @@ Public Class AktienKurse_Doppel_Charts
                 For LDbl_i = 1 To LInt_Anz_Werte
 
                     ' Series names must be unique in the chart. A security that appears twice in
-                    ' the selection makes this Add throw, and the catch below then ends drawing
-                    ' for it and every later series.
+                    ' the selection is drawn only once.
+                    If Me.ChVergleich.Series.FindByName(LStr_Aktiename(LDbl_i)) IsNot Nothing Then
+                        Continue For
+                    End If
                     Me.ChVergleich.Series.Add(LStr_Aktiename(LDbl_i))
                     Me.ChVergleich.Series(LStr_Aktiename(LDbl_i)).Points.Clear()
                     Me.ChVergleich.Series(LStr_Aktiename(LDbl_i)).AxisLabel = LStr_Aktiename(LDbl_i)
@@ -792,9 +801,19 @@ Public Class AktienKurse_Doppel_Charts
         Dim LInt_i As Integer
 
 
-        ' The list position plus one is the array slot. This holds only while no slot has a blank
-        ' name, because GewaehlteAktien_auflisten leaves blank names out of the list.
-        LInt_Gewaehlt = Me.lbAusgewaehlteAktien.SelectedIndex + 1
+        ' The array slot is found by counting listed names, because GewaehlteAktien_auflisten
+        ' leaves blank names out of the list.
+        Dim LInt_Sichtbar As Integer = -1
+        LInt_Gewaehlt = 0
+        For LInt_i = 1 To MInt_GewaehlteAktienAnzahl
+            If MStr_GewaehlterAktienname(LInt_i) <> Nothing AndAlso Helper.Trim(MStr_GewaehlterAktienname(LInt_i)) <> "" Then
+                LInt_Sichtbar += 1
+                If LInt_Sichtbar = Me.lbAusgewaehlteAktien.SelectedIndex Then
+                    LInt_Gewaehlt = LInt_i
+                    Exit For
+                End If
+            End If
+        Next
 
         If LInt_Gewaehlt < 1 Then
             Exit Sub

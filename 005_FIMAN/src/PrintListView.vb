@@ -59,19 +59,26 @@ Namespace UserControls
                 LDoc.DefaultPageSettings.Landscape = Landscape
                 AddHandler LDoc.BeginPrint, Sub() MInt_Zeile = 0
                 AddHandler LDoc.PrintPage, AddressOf Seite_drucken
-                ' Mono's preview draws each page on an image of the paper standing upright: across, it gets the paper turned.
-                AddHandler LDoc.QueryPageSettings, Sub(s, a) If a.PageSettings.Landscape AndAlso LDoc.PrintController.IsPreview Then a.PageSettings.PaperSize = New PaperSize(a.PageSettings.PaperSize.PaperName, a.PageSettings.PaperSize.Height, a.PageSettings.PaperSize.Width) : a.PageSettings.Landscape = False
                 Using LDlg As New PrintPreviewDialog()
                     LDlg.Document = LDoc
-                    ' Mono's preview dialog does not print on its Print button (its first toolbar
-                    ' button): the document is printed here, to the printer chosen above.
-                    For Each LLeiste As ToolBar In LDlg.Controls.OfType(Of ToolBar)()
-                        AddHandler LLeiste.ButtonClick, Sub(s, a) If a.Button Is LLeiste.Buttons(0) Then LDoc.PrintController = New StandardPrintController() : LDoc.Print()
-                    Next
-                    Schliessen_beschriften(LDlg)
+                    Vorschau_einrichten(LDlg, LDoc)
                     LDlg.ShowDialog()
                 End Using
             End Using
+        End Sub
+
+        ''' <summary>
+        ''' Lets the preview LDlg of LDoc show and print under Mono as on Windows.
+        ''' </summary>
+        Public Shared Sub Vorschau_einrichten(LDlg As PrintPreviewDialog, LDoc As PrintDocument)
+            ' Mono's preview draws each page on an image of the paper standing upright: across, it gets the paper turned.
+            AddHandler LDoc.QueryPageSettings, Sub(s, a) If a.PageSettings.Landscape AndAlso LDoc.PrintController.IsPreview Then a.PageSettings.PaperSize = New PaperSize(a.PageSettings.PaperSize.PaperName, a.PageSettings.PaperSize.Height, a.PageSettings.PaperSize.Width) : a.PageSettings.Landscape = False
+            ' Mono's preview dialog does not print on its Print button (its first toolbar
+            ' button): the document is printed here, to the printer set on it.
+            For Each LLeiste As ToolBar In LDlg.Controls.OfType(Of ToolBar)()
+                AddHandler LLeiste.ButtonClick, Sub(s, a) If a.Button Is LLeiste.Buttons(0) Then LDoc.PrintController = New StandardPrintController() : LDoc.Print()
+            Next
+            Schliessen_beschriften(LDlg)
         End Sub
 
         ''' <summary>

@@ -152,6 +152,13 @@ namespace System.Windows.Forms.DataVisualization.Charting
         public Color PageColor { get; set; } = Color.White;
     }
 
+    public class PrintingManager
+    {
+        private readonly Chart _chart;
+        internal PrintingManager(Chart chart) { _chart = chart; }
+        public void PrintPaint(Graphics graphics, Rectangle position) => _chart.PaintChart(graphics, position);
+    }
+
     public class Chart : Control, ISupportInitialize
     {
         private static readonly Color[] Palette =
@@ -193,9 +200,15 @@ namespace System.Windows.Forms.DataVisualization.Charting
         protected override void OnPaint(PaintEventArgs e)
         {
             base.OnPaint(e);
-            Graphics g = e.Graphics;
+            PaintChart(e.Graphics, ClientRectangle);
+        }
+
+        /// <summary>Prints the chart as it is shown: Printing.PrintPaint draws it into the page's rectangle.</summary>
+        public PrintingManager Printing => new PrintingManager(this);
+
+        internal void PaintChart(Graphics g, Rectangle rest)
+        {
             g.SmoothingMode = Drawing.Drawing2D.SmoothingMode.AntiAlias;
-            Rectangle rest = ClientRectangle;
             rest.Inflate(-4, -4);
             if (rest.Width < 20 || rest.Height < 20) return;
 
