@@ -72,8 +72,8 @@ Public Class AktienStammDownload
                             ' Rows without a name are neither saved nor logged, and their NR does
                             ' not move the next start position.
                             If Zeile.AKTIE <> "" Then
-                                ' AktienStamm_suchen returns False on an error, so a failed lookup
-                                ' leads to a write attempt.
+                                ' AktienStamm_suchen passes a lookup error on, so the batch stops
+                                ' here without a write attempt.
                                 If Not AktienStamm_suchen(LSQLServer, ClsModel) Then
                                     If Aktien_Modul.AktienStamm_schreiben(ClsModel, LSQLServer) = True Then
                                         Aktien_Modul.Hauptprotokoll_anzeigen("AktienStammDownload", Protokoll, " sichere (" + ClsModel.NR.ToString + ") " + ClsModel.AKTIE, AgentenSpeakIcons.Stern)
@@ -116,7 +116,7 @@ Public Class AktienStammDownload
         Return l_ListX
     End Function
     ''' <summary>
-    ''' Any exception is reported and turned into False ("not found").
+    ''' Any exception is reported and then passed on to the caller.
     ''' </summary>
     Public Shared Function AktienStamm_suchen(ByVal LSQLServer As SQLDatenbank, ByVal clsAktie As FIMANAktienName) As Boolean
         Dim RC As Boolean = False
@@ -124,6 +124,7 @@ Public Class AktienStammDownload
             RC = clsAktie.AktienStamm_suchen(LSQLServer, FIMANMandant.GMandant)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "AktienStamm_suchen", ex, ex.Message, True, True, False)
+            Throw
         End Try
         Return RC
     End Function
