@@ -16,7 +16,7 @@ Public Class Aktien_Auswahl
     ''' <summary>
     ''' The share-class filter that search and list-mode changes reuse. -1 means all classes.
     ''' </summary>
-    Private MInt_AktienArt As Integer = 0
+    Private MInt_AktienArt As Integer = -1
 
     ''' <summary>
     ''' List mode: 1 means all stocks, 2 means favourites. It is passed to both the fragment builder
