@@ -629,9 +629,8 @@ Public Class Aktien_BoerseHeute_Einstellungen
     End Sub
 
     Private Sub DBList1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles LbAktien.LostFocus
-        ' Leaving the stock list blocks its handlers again, until the user returns to it or
-        ' presses Enter in the search box.
-        MBoo_Aktie_suchen = True
+        ' Leaving the stock list releases the flag, so a segment choice in cboMarkt is handled.
+        MBoo_Aktie_suchen = False
     End Sub
 
     Sub Offline_Hilfe_anzeigen()
@@ -705,11 +704,13 @@ Public Class Aktien_BoerseHeute_Einstellungen
     End Sub
 
     ''' <summary>
-    ''' Saves the lists whatever the load result was, then closes the form.
+    ''' Saves the lists when they were loaded, then closes the form.
     ''' </summary>
     Private Sub Modul_beenden()
 
-        Intraday_Listen_speichern()
+        If MInt_Intraday_Listen_laden_geladen = 2 Then
+            Intraday_Listen_speichern()
+        End If
         Me.Close()
 
     End Sub
@@ -748,7 +749,7 @@ Public Class Aktien_BoerseHeute_Einstellungen
     Public Sub WerteLoeschen(LInt_Aendern As Integer, LInt_Wert As Integer)
         Dim LInt_Satz_Anzahl As Integer
 
-        If GInt_IntradayKurse_Favoriten_Anzahl(LInt_Wert) > 0 Then
+        If GInt_IntradayKurse_Favoriten_Anzahl(LInt_Wert) > 0 And LInt_Aendern > 0 Then
 
             ' Count 3, deleting slot 2: slot 2 takes slot 3, and slot 3 takes slot 4, which is
             ' empty.
@@ -777,7 +778,7 @@ Public Class Aktien_BoerseHeute_Einstellungen
     Public Sub WertHoch(LInt_aendern As Integer, LInt_Wert As Integer, lb As ListBox)
         Dim ListBoxAlt As KursWert
 
-        If LInt_aendern > 0 Then
+        If LInt_aendern > 1 Then
 
             ListBoxAlt = GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern, LInt_Wert)
             GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern, LInt_Wert) = GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern - 1, LInt_Wert)
@@ -802,7 +803,7 @@ Public Class Aktien_BoerseHeute_Einstellungen
     Public Sub WertRunter(LInt_aendern As Integer, LInt_Wert As Integer, lb As ListBox)
         Dim ListBoxAlt As KursWert
 
-        If LInt_aendern >= 0 And LInt_aendern < lb.Items.Count - 1 Then
+        If LInt_aendern >= 1 And LInt_aendern < lb.Items.Count Then
 
             ListBoxAlt = GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern, LInt_Wert)
             GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern, LInt_Wert) = GKla_IntradayKurse_Favoriten_Inhalt(LInt_aendern + 1, LInt_Wert)
