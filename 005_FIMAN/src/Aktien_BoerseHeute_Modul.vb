@@ -671,6 +671,7 @@ Module Aktien_BoerseHeute_Modul
                         ' A file whose first line is not "NEWSANBIETER_CONFIG" is skipped without
                         ' a message. The Finally still unlocks and closes it.
                         If LStr_Zeile = "NEWSANBIETER_CONFIG" Then
+                            LStr_Anbieter = "unbekannt"
                             Dim LNews As AktienNews_Importieren = New AktienNews_Importieren
                             LNews.Browser = Browser
                             While EOF(LInt_Datei_Nummer) = False
