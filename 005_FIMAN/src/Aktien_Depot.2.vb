@@ -314,7 +314,7 @@ Partial Public Class Aktien_Depot
         Einstellungen_Drucker.Landscape = True
         Einstellungen_Drucker.Farbe = Drawing.Color.LightBlue
         Einstellungen_Drucker.SizeColumn = UserControls.PrintListView.SizeColumn.AutoSize
-        Einstellungen_Drucker.ShowDialog()
+        If Einstellungen_Drucker.ShowDialog() = DialogResult.Cancel Then Exit Sub
         ' A new PrintListView is built on every call, so it always prints the rows LvAktien
         ' holds at that moment.
         Me.PrintListView = New UserControls.PrintListView(Me.LvAktien)

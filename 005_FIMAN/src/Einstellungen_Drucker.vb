@@ -94,6 +94,8 @@ Public Class Einstellungen_Drucker
     ''' after construction.
     ''' </summary>
     Private Sub Einstellungen_Drucker_Load(sender As Object, e As EventArgs) Handles Me.Load
+        ' Mono keeps a shown-again dialog's last result: without this, its close box would return an earlier Weiter's OK.
+        Me.DialogResult = DialogResult.None
         Try
             Try
                 Select Case pBooOrientierung
@@ -201,7 +203,8 @@ Public Class Einstellungen_Drucker
             mColFarbe = Farben(cboFarbe.SelectedIndex)
             pStrUeberschrift = txtUeberschrift.Text
             mGitterlinienZeichnen = chkGitterlinienZeichnen.Checked
-            Me.Close()
+            ' Weiter confirms the settings: the caller prints only then, not after the close box.
+            Me.DialogResult = DialogResult.OK
         Catch ex As System.Exception
 
             Call Fehler.Anzeige("ERROR", "Einstellungen_Drucker_Command20", ex, ex.Message, True, True, False)
