@@ -576,10 +576,9 @@ Partial Public Class Aktien_Depot
 
         Try
             Dim LStr_Zeilentext As String
-            ' Copies only items 0 through Count-2, so the last list row is never copied; 10 rows
-            ' give 9 lines. Columns run from 1 to Count-2, so with 19 columns subitems 1 to 17 are
-            ' copied, and every line starts with a tab.
-            For LInt_Zeile = 1 To LvAktien.Items.Count - 1
+            ' Copies every list item, so 10 rows give 10 lines. Columns run from 1 to Count-2, so
+            ' with 19 columns subitems 1 to 17 are copied, and every line starts with a tab.
+            For LInt_Zeile = 1 To LvAktien.Items.Count
                 LStr_Zeilentext = ""
                 For LInt_Spalte = 1 To LvAktien.Columns.Count - 2
                     ' Missing subitems in short rows are skipped without a message.
