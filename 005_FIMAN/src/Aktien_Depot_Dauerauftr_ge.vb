@@ -35,9 +35,10 @@ Public Class Aktien_Depot_Daueraufträge
                     T_Aktien_DauerSparen(LInt_count).NAME = TxtBezeichnung.Text
                     T_Aktien_DauerSparen(LInt_count).AKTIE = TxtAktie.Text
                     ' Val reads only the leading number and always uses a period as the decimal
-                    ' point, so "12,50" gives 12 and text without a number gives 0.
-                    T_Aktien_DauerSparen(LInt_count).SPAR_BETRAG = Val(TxtSumme.Text)
-                    T_Aktien_DauerSparen(LInt_count).SPAR_STUECK = Val(TxtStueckzahl.Text)
+                    ' point, so a decimal comma is turned into a period first; text without a
+                    ' number gives 0.
+                    T_Aktien_DauerSparen(LInt_count).SPAR_BETRAG = Val(TxtSumme.Text.Replace(",", "."))
+                    T_Aktien_DauerSparen(LInt_count).SPAR_STUECK = Val(TxtStueckzahl.Text.Replace(",", "."))
 
                     DtpDatum.Value = HelperModul.Datum_Check(DtpDatum.Value, 0, True)
                     ' The start date is stored as an OLE Automation date number and read back with
@@ -45,10 +46,10 @@ Public Class Aktien_Depot_Daueraufträge
                     T_Aktien_DauerSparen(LInt_count).DATUM_BEGINN = DtpDatum.Value.ToOADate
                     T_Aktien_DauerSparen(LInt_count).Zeitraum = CboRhytmus.SelectedIndex
 
-                    T_Aktien_DauerSparen(LInt_count).EK_CLEARING = Val(TxtClearing.Text)
-                    T_Aktien_DauerSparen(LInt_count).EK_COURTAGE = Val(TxtCourtage.Text)
-                    T_Aktien_DauerSparen(LInt_count).EK_PAUSCH = Val(TxtGebuehren.Text)
-                    T_Aktien_DauerSparen(LInt_count).EK_PROZENT = Val(TxtProvision.Text)
+                    T_Aktien_DauerSparen(LInt_count).EK_CLEARING = Val(TxtClearing.Text.Replace(",", "."))
+                    T_Aktien_DauerSparen(LInt_count).EK_COURTAGE = Val(TxtCourtage.Text.Replace(",", "."))
+                    T_Aktien_DauerSparen(LInt_count).EK_PAUSCH = Val(TxtGebuehren.Text.Replace(",", "."))
+                    T_Aktien_DauerSparen(LInt_count).EK_PROZENT = Val(TxtProvision.Text.Replace(",", "."))
                     T_Aktien_DauerSparen(LInt_count).Waehrung = CboWährung.Text
                     LInt_count = GInt_Aktien_DauerSparen_Anzahl
                 End If
@@ -69,17 +70,17 @@ Public Class Aktien_Depot_Daueraufträge
         ' Writes in place, so a renamed plan keeps its slot and the list is not re-sorted.
         T_Aktien_DauerSparen(MInt_aendern).NAME = TxtBezeichnung.Text
         T_Aktien_DauerSparen(MInt_aendern).AKTIE = TxtAktie.Text
-        T_Aktien_DauerSparen(MInt_aendern).SPAR_BETRAG = Val(TxtSumme.Text)
-        T_Aktien_DauerSparen(MInt_aendern).SPAR_STUECK = Val(TxtStueckzahl.Text)
+        T_Aktien_DauerSparen(MInt_aendern).SPAR_BETRAG = Val(TxtSumme.Text.Replace(",", "."))
+        T_Aktien_DauerSparen(MInt_aendern).SPAR_STUECK = Val(TxtStueckzahl.Text.Replace(",", "."))
 
         DtpDatum.Value = HelperModul.Datum_Check(DtpDatum.Value, 0, True)
 
         T_Aktien_DauerSparen(MInt_aendern).DATUM_BEGINN = DtpDatum.Value.ToOADate
         T_Aktien_DauerSparen(MInt_aendern).Zeitraum = CboRhytmus.SelectedIndex
-        T_Aktien_DauerSparen(MInt_aendern).EK_CLEARING = Val(TxtClearing.Text)
-        T_Aktien_DauerSparen(MInt_aendern).EK_COURTAGE = Val(TxtCourtage.Text)
-        T_Aktien_DauerSparen(MInt_aendern).EK_PAUSCH = Val(TxtGebuehren.Text)
-        T_Aktien_DauerSparen(MInt_aendern).EK_PROZENT = Val(TxtProvision.Text)
+        T_Aktien_DauerSparen(MInt_aendern).EK_CLEARING = Val(TxtClearing.Text.Replace(",", "."))
+        T_Aktien_DauerSparen(MInt_aendern).EK_COURTAGE = Val(TxtCourtage.Text.Replace(",", "."))
+        T_Aktien_DauerSparen(MInt_aendern).EK_PAUSCH = Val(TxtGebuehren.Text.Replace(",", "."))
+        T_Aktien_DauerSparen(MInt_aendern).EK_PROZENT = Val(TxtProvision.Text.Replace(",", "."))
         T_Aktien_DauerSparen(MInt_aendern).Waehrung = CboWährung.Text
 
         DauerSparen_Speichern(GStr_Fonds_Pfad)
@@ -89,7 +90,7 @@ Public Class Aktien_Depot_Daueraufträge
     ''' <summary>Beschreibung: Einen Dauerauftrag löschen</summary>
     Private Sub Loeschen()
         ' --- Dauerauftraege löschen
-        If Not GInt_Aktien_DauerSparen_Anzahl < 0 Then
+        If MInt_aendern > 0 And MInt_aendern <= GInt_Aktien_DauerSparen_Anzahl Then
             ' Moves every later entry down one slot over the selected one. This relies on the
             ' delete button being enabled only after a click on the list.
             For m = MInt_aendern To GInt_Aktien_DauerSparen_Anzahl - 1
