@@ -65,7 +65,7 @@ Partial Public Class Aktien_Depot_Entwicklung
         Helper.SpaltenBreite_laden_Tabelle("DepotEntwicklung", LvDatumsliste)
 
         Me.BringToFront()
-        Me.Text = FIMANMandant.GMandant.ProgrammName & " " & FIMANMandant.GMandant.ProgrammNameVersionZusatz & " " & FIMANMandant.GMandant.ProgrammNameVersionZusatz & " Wertentwicklung"
+        Me.Text = FIMANMandant.GMandant.ProgrammName & " " & FIMANMandant.GMandant.ProgrammNameVersionZusatz & " Wertentwicklung"
         chaWertentwicklung.Visible = True
 
         Texte_Anzeigen_AktienDepot_Entwicklung()
@@ -277,8 +277,8 @@ Partial Public Class Aktien_Depot_Entwicklung
                 Dim MLst_DepotbestandEntwicklungSumme As List(Of FIMANAktienKurs)
                 MLst_DepotbestandEntwicklungSumme = New List(Of FIMANAktienKurs)
 
-                ' Runs up to Count inclusive, so an entry exists for every Zeile of the date list.
-                For i = 0 To MDatumsliste.Count
+                ' Runs up to Count - 1, so exactly one entry exists for every Zeile of the date list.
+                For i = 0 To MDatumsliste.Count - 1
                     Dim LGT_KursSumme As New FIMANAktienKurs
 
                     MLst_DepotbestandEntwicklungSumme.Add(LGT_KursSumme)
@@ -499,9 +499,9 @@ Partial Public Class Aktien_Depot_Entwicklung
         roCommand4.Enabled = False
         roCommand5.Enabled = False
         Zeitraeume_ermitteln()
+        Wertentwicklung_berechnen()
         roCommand4.Enabled = True
         roCommand5.Enabled = True
-        Wertentwicklung_berechnen()
     End Sub
 
     Private Sub Zeitraeume_ermitteln()
