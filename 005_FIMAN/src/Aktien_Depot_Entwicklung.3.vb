@@ -144,14 +144,6 @@ Partial Public Class Aktien_Depot_Entwicklung
                                 If LBoo_Berechnung_laeuft = True Then
                                     'Zaehler Anzahl Wertpapiere zählen
                                     LInt_Z = LInt_Z + 1
-                                    'Einkaufskurs einsetzen
-                                    LDou_EK_Kurs_ohne_Geb = LRec_Depot.Anzahl * LRec_Depot.Ausgabekurs
-
-                                    If LRec_Depot.BERECHNEN_UNTERDRÜCKEN = False Then 'Nur aktive Posten ausgeben
-
-                                        LDou_Aktiengesamtwert(WaehrungsID(LRec_Depot.WAEHRUNG)) = LDou_Aktiengesamtwert(WaehrungsID(LRec_Depot.WAEHRUNG)) + LDou_EK_Kurs_ohne_Geb
-
-                                    End If
                                     Dim LRec_Kurs_heute As New FIMANAktienKurs
                                     Dim LRec_Kurs_gestern As New FIMANAktienKurs
 
@@ -206,7 +198,7 @@ Partial Public Class Aktien_Depot_Entwicklung
 
                                             ' The price at the chosen date is read only when a
                                             ' current price was found. Otherwise LDou_Kurs_gestern
-                                            ' keeps its previous value.
+                                            ' is set to 0.
                                             If LDou_Kursdatum_heute > 0 Then
                                                 If LRec_Kurs_gestern.ReadIsinWknKuerzelDatum(Helper.Trim(LRec_Aktien_Suchdaten.ISIN), Helper.Trim(LRec_Aktien_Suchdaten.WKN), Helper.Trim(LRec_Aktien_Suchdaten.TICKER), LRec_Aktien_Suchdaten.Waehrung, dtpWertentwicklungDatum.Value, 1, LSQLServer, LRec_AktienStamm.SPLITTINGFAKTOR, LRec_AktienStamm.AKTIENART, GMandant) = True Then
                                                     LDou_Kurs_gestern = LRec_Kurs_gestern.KursClose
@@ -218,12 +210,7 @@ Partial Public Class Aktien_Depot_Entwicklung
                                                     ' therefore count from that date, not from the
                                                     ' stored purchase.
                                                     LDou_Kaufdatum = LRec_Kurs_gestern.DATUM
-                                                    'nur die Kurse aktualisieren, bei denen ein gueltiger Eurofaktor besteht,bzw. bei denen überhaupt ein Eurofaktor existiert.
-                                                    If Not LRec_AktienStamm.AKTIENART = 8 Then
-                                                        If Not LRec_Kurs_gestern.Eurofaktor = 0 Then
-                                                            LDou_Kurs_gestern *= LRec_Kurs_gestern.Eurofaktor
-                                                        End If
-                                                    End If
+                                                    'Kurs bleibt wie der aktuelle Kurs in der Währung der Aktie.
                                                 Else
                                                     LDou_Kurs_gestern = 0
                                                     LStr_DatumGestern = ""
@@ -236,10 +223,17 @@ Partial Public Class Aktien_Depot_Entwicklung
                                                 ' was found. If none was found, the next record of
                                                 ' the same company triggers a fresh lookup.
                                                 strAktienfirma = LRec_Depot.Aktienfirma
+                                            Else
+                                                LDou_Kurs_gestern = 0
+                                                LStr_DatumGestern = ""
+                                                LDou_Kaufdatum = LRec_Depot.Kaufdatum
                                             End If
                                         Else
                                             LDou_Kursdatum_heute = 0
                                             LDou_Kurs_heute = 0
+                                            LDou_Kurs_gestern = 0
+                                            LStr_DatumGestern = ""
+                                            LDou_Kaufdatum = LRec_Depot.Kaufdatum
                                         End If
                                     End If
 
@@ -253,6 +247,15 @@ Partial Public Class Aktien_Depot_Entwicklung
 
                                     LRec_Depot.Kaufdatum = LDou_Kaufdatum
                                     LRec_Depot.Ausgabekurs = LDou_Kurs_gestern
+
+                                    'Einkaufskurs einsetzen
+                                    LDou_EK_Kurs_ohne_Geb = LRec_Depot.Anzahl * LRec_Depot.Ausgabekurs
+
+                                    If LRec_Depot.BERECHNEN_UNTERDRÜCKEN = False Then 'Nur aktive Posten ausgeben
+
+                                        LDou_Aktiengesamtwert(WaehrungsID(LRec_Depot.WAEHRUNG)) = LDou_Aktiengesamtwert(WaehrungsID(LRec_Depot.WAEHRUNG)) + LDou_EK_Kurs_ohne_Geb
+
+                                    End If
 
 
                                     'Akuellenkurs einsetzen
