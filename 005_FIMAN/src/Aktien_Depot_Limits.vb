@@ -289,6 +289,8 @@ Public Class Aktien_Depot_Limits
         AddHandler Printdocument.PrintPage, New Drawing.Printing.PrintPageEventHandler(AddressOf Graph_PrintPage)
         PPD.Document = Printdocument
         PPD.ShowDialog()
+        PPD.Dispose()
+        Printdocument.Dispose()
 
         MBoo_Berechnung_laeuft = False
     End Sub
