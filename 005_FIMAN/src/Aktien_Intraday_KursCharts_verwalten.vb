@@ -191,6 +191,7 @@ Public Class Aktien_Intraday_KursCharts_verwalten
             Check1.Checked = Betrag.AUTOSTART
             Check2.Checked = Betrag.VORDERGRUND
 
+            MInt_KursCharts_Update = Betrag.UPDATEVARIANTE
             Select Case Betrag.UPDATEVARIANTE
                 Case 0
                     Option10.Checked = True
@@ -204,6 +205,7 @@ Public Class Aktien_Intraday_KursCharts_verwalten
 
             ' Str reserves a leading space for the sign, so 30 days shows as " 30".
             txtZeitraumTage.Text = Str(Val(Betrag.DAUER_TAGE))
+            MInt_KursCharts_Intraday = Betrag.Intraday
             Select Case Betrag.Intraday
                 Case 0
                     Option20.Checked = True
@@ -379,6 +381,7 @@ Public Class Aktien_Intraday_KursCharts_verwalten
         txtWKN.Text = ""
         txtZeitraumTage.Text = ""
         Option10.Checked = True
+        MInt_KursCharts_Update = 0
         ' Hides Change and Delete, so a cleared form can only be added as a new favourite.
         MenuepunkteAuflisten(False, True)
     End Sub
