@@ -307,9 +307,10 @@ Public Class Aktien_KI
     End Sub
 
     Public Sub Neu_AktienKI()
-        ' Only the text is cleared. TxtGesellschaft.Tag, the period boxes and the command boxes
+        ' The text and TxtGesellschaft.Tag are cleared. The period boxes and the command boxes
         ' keep their previous values.
         TxtGesellschaft.Text = ""
+        TxtGesellschaft.Tag = Nothing
         TxtKurschwankungMinus.Text = "0"
         TxtKurschwankungPlus.Text = "0"
         MBoo_AenderungsModus = False
