@@ -274,6 +274,6 @@ Public Class Aktien_Kurse_Charts_Einzel
     End Sub
 
     Private Sub Aktien_Kurse_Charts_Einzel_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-        Call FIMANKoordinaten.Fenster_Koordinaten_speichern("Aktien_Kurse_Charts_Einzel2", Me)
+        Call FIMANKoordinaten.Fenster_Koordinaten_speichern("AktienKurse_Charts_Einzel2", Me)
     End Sub
 End Class
