@@ -175,7 +175,7 @@ Public Class Aktien_Kurse_Import_Neuanlage
         txtAktiengesellschaft.Text = mAktienfirma
         txtInfo.Text = mInfo
         txtISIN.Text = mISIN
-        txtSplittingfaktor.Text = mSplittingfaktor.ToString
+        txtSplittingfaktor.Text = mSplittingfaktor.ToString(System.Globalization.CultureInfo.InvariantCulture)
         txtSuchname.Text = mSuchname
         txtTicker.Text = mTicker
         txtTicker2.Text = mTicker2
