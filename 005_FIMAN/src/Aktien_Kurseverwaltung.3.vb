@@ -639,6 +639,7 @@ Partial Public Class Aktien_Kurseverwaltung
                     txtSplittingfaktorKurs.Text = Zahlformat(LDbl_Import_Splittingfaktor, 0, False, , 4)
                 Else
                     txtSplittingfaktor.Text = Zahlformat(1, 0, False, , 4)
+                    txtSplittingfaktorKurs.Text = Zahlformat(1, 0, False, , 4)
                 End If
 
                 txtTicker2.Text = HTML_Wandler(Helper.Trim(AktienName.TICKER2))
