@@ -653,6 +653,7 @@ Partial Public Class Aktien_Kurseverwaltung
                             j = j - 1
                         End If
                     Loop While i <= j
+                    LSQLDatenbankliste.Sort(Function(x, y) x.DATUM.CompareTo(y.DATUM))
 
 
                     Dim LDou_Kursmin As Double = 0
