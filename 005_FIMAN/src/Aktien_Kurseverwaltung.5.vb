@@ -647,7 +647,7 @@ Partial Public Class Aktien_Kurseverwaltung
         Dim lBoo_Ergebnis As Boolean = False
 
         Try
-            If dtpDatumKurs.Value <= Now Then
+            If dtpDatumDividende.Value <= Now Then
                 BitteWarten_Anzeigen(True)
 
                 lStr_Aktiename = MStr_Aktiename_Kurse
