@@ -493,7 +493,7 @@ Partial Public Class Aktien_Kurseverwaltung
                     If LGT_Aktie IsNot Nothing Then
                         Try
                             Dim LGT_Kurse As New FIMANAktienKurs
-                            If Not LGT_Kurse.ChangeSplittingfaktor(LDbl_faktor, LGT_OaLong, LGT_OaShort, MStr_Aktiename_Kurse, Str(LGT_Aktie.NR), LSQLServer, GMandant) Then
+                            If LGT_Kurse.ChangeSplittingfaktor(LDbl_faktor, LGT_OaLong, LGT_OaShort, MStr_Aktiename_Kurse, Str(LGT_Aktie.NR), LSQLServer, GMandant) Then
                                 Info_Zeile("INFO", "Der Splittingfaktor wurde angepaßt")
                             End If
                         Catch ex As Exception
@@ -545,36 +545,39 @@ Partial Public Class Aktien_Kurseverwaltung
             LInt_Kanal = FreeFile()
             FileClose(LInt_Kanal)
             FileOpen(LInt_Kanal, LStr_Dateiname, OpenMode.Input, OpenAccess.Read)
-            Dim LInt_Zeile As Double
-            Do While Not EOF(LInt_Kanal)
-                LStr_TextZeile = LineInput(LInt_Kanal)
-                LInt_Zeile = LInt_Zeile + 1
-                LStr_Kennnummer = Trim(Mid(LStr_TextZeile, 1, 40))
-                LStr_Segment = Trim(Mid(LStr_TextZeile, 41, 40))
-                ' Val reads only a leading number with a dot as the decimal sign: "2" gives 2,
-                ' "2,5" gives 2 and a blank field gives 0. Unlike on the form, a 0 factor is
-                ' stored as read.
-                LDbl_Splittingfaktor = Val(Mid(LStr_TextZeile, 81, 40))
-                Dim LGT_Aktie As New FIMANAktienName
-                ' Lines whose identifier matches no security are skipped without a message.
-                LGT_Aktie = Aktienname_readKENNNR(Trim(LStr_Kennnummer), GSQLServer)
-                If LGT_Aktie IsNot Nothing Then
+            Try
+                Dim LInt_Zeile As Double
+                Do While Not EOF(LInt_Kanal)
+                    LStr_TextZeile = LineInput(LInt_Kanal)
+                    LInt_Zeile = LInt_Zeile + 1
+                    LStr_Kennnummer = Trim(Mid(LStr_TextZeile, 1, 40))
+                    LStr_Segment = Trim(Mid(LStr_TextZeile, 41, 40))
+                    ' Val reads only a leading number with a dot as the decimal sign: "2" gives 2,
+                    ' "2,5" gives 2 and a blank field gives 0. Unlike on the form, a 0 factor is
+                    ' stored as read.
+                    LDbl_Splittingfaktor = Val(Mid(LStr_TextZeile, 81, 40))
+                    Dim LGT_Aktie As New FIMANAktienName
+                    ' Lines whose identifier matches no security are skipped without a message.
+                    LGT_Aktie = Aktienname_readKENNNR(Trim(LStr_Kennnummer), GSQLServer)
+                    If LGT_Aktie IsNot Nothing Then
 
-                    ' An empty segment becomes "unbekannt" here, not Segment_Standard as on the
-                    ' form.
-                    If LStr_Segment = "" Then LStr_Segment = "unbekannt"
-                    LGT_Aktie.SEGMENT = LStr_Segment
-                    LGT_Aktie.SPLITTINGFAKTOR = LDbl_Splittingfaktor
+                        ' An empty segment becomes "unbekannt" here, not Segment_Standard as on the
+                        ' form.
+                        If LStr_Segment = "" Then LStr_Segment = "unbekannt"
+                        LGT_Aktie.SEGMENT = LStr_Segment
+                        LGT_Aktie.SPLITTINGFAKTOR = LDbl_Splittingfaktor
 
-                    ' A failed update shows a message and the import continues with the next line.
-                    If AktienStamm_aendern(LGT_Aktie, LSQLServer) Then
+                        ' A failed update shows a message and the import continues with the next line.
+                        If AktienStamm_aendern(LGT_Aktie, LSQLServer) Then
 
-                    Else
-                        Agenten_Speak("Fehler bei Änderung", "Ein Fehler ist bei der Änderung des Stammsatzes aufgetreten. Bitte nochmals probieren.", True, True)
+                        Else
+                            Agenten_Speak("Fehler bei Änderung", "Ein Fehler ist bei der Änderung des Stammsatzes aufgetreten. Bitte nochmals probieren.", True, True)
+                        End If
                     End If
-                End If
-            Loop
-            FileClose(LInt_Kanal)
+                Loop
+            Finally
+                FileClose(LInt_Kanal)
+            End Try
             Agenten_Speak("Import der Marktsegmente", "Die Datei " & LStr_Dateiname & " wurde importiert.", True, True)
         End If
         BitteWarten_Anzeigen(False)
