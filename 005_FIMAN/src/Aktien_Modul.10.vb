@@ -302,6 +302,8 @@ Partial Module Aktien_Modul
                 letztes_Import_Datum = LList_Import.Datum.ToString
             ElseIf LStr_Anbieter = "VotumV1" Then
                 letztes_Import_Datum = LList_Import.Datum.ToString
+            ElseIf LStr_Anbieter = "WikiV1" Then
+                letztes_Import_Datum = LList_Import.Datum.ToString
 
             ElseIf LStr_Anbieter = "" Then
                 letztes_Import_Datum = ""
@@ -343,11 +345,12 @@ Partial Module Aktien_Modul
             LList_Import = FIMANAktienImportDatum.ReadListe(LSQLServer, GMandant)
             If LList_Import.Count > 0 Then
                 For Each LReco_drin As FIMANAktienImportDatum In LList_Import
+                    Dim LBoo_OADatum As Boolean = False
                     LStr_Anbieter = LReco_drin.Anbieter
                     LStr_Anbieter_akt = LStr_Anbieter
                     ' For these named feeds, Datum is shown as the raw text of its number. Only
-                    ' feeds not named here treat it as an OLE Automation date. WikiV1 is named
-                    ' here but not in letztes_Import_Datum, so there it takes the date branch.
+                    ' feeds not named here treat it as an OLE Automation date, as in
+                    ' letztes_Import_Datum.
                     If LStr_Anbieter = "Nachrichten" Then
                         LStr_Datum = LReco_drin.Datum.ToString
                     ElseIf LStr_Anbieter = "NachrichtenV2" Then
@@ -370,6 +373,7 @@ Partial Module Aktien_Modul
                         If LReco_drin.Datum > 0 Then
                             Try
                                 LStr_Datum = Format(Date.FromOADate(LReco_drin.Datum), "dd.MM.yyyy")
+                                LBoo_OADatum = True
                             Catch ex As Exception
                                 ' Date.FromOADate throws for numbers outside its range. The row
                                 ' then shows the day a week before today, whereas
@@ -387,10 +391,11 @@ Partial Module Aktien_Modul
                     If LBoo_Auflistung_ergänzen = True Then
                         LInt_Zeile_Akt += 1
                         ' Values of 20000000 and above are listed without the year test. Smaller
-                        ' ones are listed only when the "yyyy" text of the number does not sort
-                        ' before "2000" when compared as a string.
+                        ' ones that were shown as a date are listed only when the "yyyy" text of
+                        ' that date does not sort before "2000" when compared as a string; the
+                        ' named feeds keep a number, not a date, and are always listed.
                         If LDbl_Datum < 20000000 Then
-                            If Format(LDbl_Datum, "yyyy") < "2000" Then
+                            If LBoo_OADatum AndAlso Format(Date.FromOADate(LDbl_Datum), "yyyy") < "2000" Then
                             Else
                                 Dim Kies As New ListViewItem(LStr_Anbieter)
                                 Kies.SubItems.Add(LStr_Datum)
