@@ -78,9 +78,8 @@ Partial Module Aktien_Modul
 
             Try
               ' Beginn Datenpunkte ansprechen
-              If LDat_Min > 0 Then
-                ' Index 0 counts as no minimum found, so neither marker is set when the lowest
-                ' price is the first plotted point.
+              If LInt_Grafik_Punkt > 0 Then
+                ' Both markers are set whenever at least one point was plotted, including index 0.
                 chKurse.Series("Kurs").Points(ConvertToInteger(LDat_Min)).MarkerImage = QualifyPath(BootPfad) & "Images\Min.bmp"
                 chKurse.Series("Kurs").Points(ConvertToInteger(LDat_Max)).MarkerImage = QualifyPath(BootPfad) & "Images\Max.bmp"
               End If
@@ -122,6 +121,7 @@ Partial Module Aktien_Modul
         Dim LInt_Pos As Integer
         Dim LDat_Datum As Double
         Dim LDou_Kurs, LDou_Kurs30 As Double
+        Dim LDou_Open, LDou_High, LDou_Low As Double
         Dim LStr_Tooltip30, LStr_Tooltip As String
         Dim LStr_Umsatz_Tooltip As String
         Dim LBoo_Umrechnung_Durchgeführt As Boolean
@@ -152,10 +152,10 @@ Partial Module Aktien_Modul
 
               If LInt_TrendZeitraum > 0 Then
                 Try
-                  ' Positions 0 to N, including N itself, get Kurs30 = 0, and the
+                  ' Positions 0 to N - 1 get Kurs30 = 0, and the
                   ' Durchschnittskurse branch below skips points whose Kurs30 is not above 0. If N
                   ' is 0 or less, Kurs30 keeps whatever value the list item already had.
-                  If LInt_Pos > LInt_TrendZeitraum Then
+                  If LInt_Pos >= LInt_TrendZeitraum Then
                     Dim LDou_Kurs_Summe As Double = 0
                     Dim LDou_Kurs_Mittel As Double
 
@@ -187,17 +187,19 @@ Partial Module Aktien_Modul
                   If LBoo_Werte_sind_Euro = True Then
                     LDou_Kurs = KursListe.Item(LInt_Pos).KursCloseBereinigt / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
                     LDou_Kurs30 = KursListe.Item(LInt_Pos).Kurs30 / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    ' Open, High and Low are overwritten in the caller's list items, while close
-                    ' and average are converted only into locals. The tooltip below reads the
-                    ' converted values from the list. Example: a factor of 1.1 turns a close of
-                    ' 110 into 100.
-                    KursListe.Item(LInt_Pos).KursOpen = KursListe.Item(LInt_Pos).KursOpen / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    KursListe.Item(LInt_Pos).KursHigh = KursListe.Item(LInt_Pos).KursHigh / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    KursListe.Item(LInt_Pos).KursLow = KursListe.Item(LInt_Pos).KursLow / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    ' Open, High, Low, close and average are converted only into locals, and the
+                    ' tooltip below reads the converted values from them. Example: a factor of
+                    ' 1.1 turns a close of 110 into 100.
+                    LDou_Open = KursListe.Item(LInt_Pos).KursOpen / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    LDou_High = KursListe.Item(LInt_Pos).KursHigh / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    LDou_Low = KursListe.Item(LInt_Pos).KursLow / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
                     LBoo_Umrechnung_Durchgeführt = True
                   Else
                     LDou_Kurs = KursListe.Item(LInt_Pos).KursCloseBereinigt
                     LDou_Kurs30 = KursListe.Item(LInt_Pos).Kurs30
+                    LDou_Open = KursListe.Item(LInt_Pos).KursOpen
+                    LDou_High = KursListe.Item(LInt_Pos).KursHigh
+                    LDou_Low = KursListe.Item(LInt_Pos).KursLow
                     LBoo_Umrechnung_Durchgeführt = False
                   End If
                 Else ' Indexe                                                              ' Index ist auch in der KursListe
@@ -206,13 +208,16 @@ Partial Module Aktien_Modul
                   If LBoo_EuroFaktor_bei_Index_anpassen = False Then
                     LDou_Kurs = KursListe.Item(LInt_Pos).KursCloseBereinigt
                     LDou_Kurs30 = KursListe.Item(LInt_Pos).Kurs30
+                    LDou_Open = KursListe.Item(LInt_Pos).KursOpen
+                    LDou_High = KursListe.Item(LInt_Pos).KursHigh
+                    LDou_Low = KursListe.Item(LInt_Pos).KursLow
                     LBoo_Umrechnung_Durchgeführt = False
                   Else
                     LDou_Kurs = KursListe.Item(LInt_Pos).KursCloseBereinigt / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
                     LDou_Kurs30 = KursListe.Item(LInt_Pos).Kurs30 / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    KursListe.Item(LInt_Pos).KursOpen = KursListe.Item(LInt_Pos).KursOpen / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    KursListe.Item(LInt_Pos).KursHigh = KursListe.Item(LInt_Pos).KursHigh / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
-                    KursListe.Item(LInt_Pos).KursLow = KursListe.Item(LInt_Pos).KursLow / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    LDou_Open = KursListe.Item(LInt_Pos).KursOpen / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    LDou_High = KursListe.Item(LInt_Pos).KursHigh / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
+                    LDou_Low = KursListe.Item(LInt_Pos).KursLow / WaehrungsFaktor(KursListe.Item(LInt_Pos).Waehrung)
                     LBoo_Umrechnung_Durchgeführt = (LBoo_Werte_sind_Euro = WaehrungsanzeigeFaktor(KursListe.Item(LInt_Pos).Waehrung))
                   End If
 
@@ -234,9 +239,9 @@ Partial Module Aktien_Modul
                 Try
                   LStr_Tooltip = "Datum: " & Format(System.DateTime.FromOADate(LDat_Datum), "dd.MM.yyyy") & vbCrLf _
                                            & "Uhrzeit: " & Format(Format(System.DateTime.FromOADate(KursListe.Item(LInt_Pos).DATUM), "HH:mm"), "") & vbCrLf _
-                                           & "Open : " & Zahlformat(KursListe.Item(LInt_Pos).KursOpen, 0, True, False, 4) & vbCrLf _
-                                           & "High : " & Zahlformat(KursListe.Item(LInt_Pos).KursHigh, 0, True, False, 4) & vbCrLf _
-                                           & "Low  : " & Zahlformat(KursListe.Item(LInt_Pos).KursLow, 0, True, False, 4) & vbCrLf _
+                                           & "Open : " & Zahlformat(LDou_Open, 0, True, False, 4) & vbCrLf _
+                                           & "High : " & Zahlformat(LDou_High, 0, True, False, 4) & vbCrLf _
+                                           & "Low  : " & Zahlformat(LDou_Low, 0, True, False, 4) & vbCrLf _
                                            & "Close: " & Zahlformat(LDou_Kurs, 0, True, False, 4)
                   LStr_Umsatz_Tooltip = "Datum : " & Format(System.DateTime.FromOADate(LDat_Datum), "dd.MM.yyyy") & vbCrLf _
                                            & "Umsatz : " & KursListe.Item(LInt_Pos).Umsatz.ToString
@@ -304,9 +309,8 @@ Partial Module Aktien_Modul
 
             Try
               ' Beginn Datenpunkte ansprechen
-              If LDat_Min > 0 Then
-                ' Index 0 counts as no minimum found, so neither marker is set when the lowest
-                ' price is the first plotted point.
+              If LInt_Grafik_Punkt > 0 Then
+                ' Both markers are set whenever at least one point was plotted, including index 0.
                 chKurse.Series("Kurs").Points(ConvertToInteger(LDat_Min)).MarkerImage = QualifyPath(BootPfad) & "Images\Min.bmp"
                 chKurse.Series("Kurs").Points(ConvertToInteger(LDat_Max)).MarkerImage = QualifyPath(BootPfad) & "Images\Max.bmp"
               End If
@@ -465,8 +469,8 @@ Partial Module Aktien_Modul
           Info_Zeile("INFO", "Verknuepfung wurde gesendet")
 
         Catch ex As Exception
-          ' Every failure in this block ends in this message, not only a bad address.
-          MessageBox.Show("falsche Url.", "Verknuepfung online speichern", MessageBoxButtons.OK, MessageBoxIcon.Error)
+          ' Every failure in this block is reported with its exception.
+          Fehler.Anzeige("ERROR", "Aktien_Modul:VerknuepfungenOnline_add", ex, ex.Message, True, True)
         End Try
 
       End If
@@ -527,7 +531,7 @@ Partial Module Aktien_Modul
           Info_Zeile("INFO", "Dividende wurde gesendet")
 
         Catch ex As Exception
-          MessageBox.Show("falsche Url.", "Dividende online speichern", MessageBoxButtons.OK, MessageBoxIcon.Error)
+          Fehler.Anzeige("ERROR", "Aktien_Modul:DividendeOnline_add", ex, ex.Message, True, True)
         End Try
 
       End If
