@@ -468,13 +468,13 @@ Partial Module Aktien_Modul
                             itemWU.SubItems.Add(Zahlformat(LDou_Summe_EK_Kurs_Geb(b) * WaehrungsUmrechnung, ZAHLFORMAT_ART.iWaehrung))
                             itemWU.SubItems.Add(Zahlformat(LDou_Summe_akt_Kurs_Geb(b) * WaehrungsUmrechnung, ZAHLFORMAT_ART.iWaehrung))
                             itemWU.SubItems.Add(Zahlformat((LDou_Summe_akt_Kurs_Geb(b) - LDou_Summe_EK_Kurs_Geb(b)) * WaehrungsUmrechnung, ZAHLFORMAT_ART.iWaehrung))
-                            If LDou_Summe_EK_Kurs_Geb(b) <> 0 Then
-                                itemWU.SubItems.Add(Zahlformat(((LDou_Summe_akt_Kurs_Geb(b) / LDou_Summe_EK_Kurs_Geb(b)) - 1) * 100, ZAHLFORMAT_ART.iWaehrung))
+                            If LDou_Summe_GuV_nachKapitalertragssteuer(b) <> 0 Then
+                                itemWU.SubItems.Add(Zahlformat(LDou_Summe_GuV_nachKapitalertragssteuer(b) * WaehrungsUmrechnung, ZAHLFORMAT_ART.iWaehrung))
                             Else
                                 itemWU.SubItems.Add("")
                             End If
-                            If LDou_Summe_GuV_nachKapitalertragssteuer(b) <> 0 Then
-                                itemWU.SubItems.Add("")
+                            If LDou_Summe_EK_Kurs_Geb(b) <> 0 Then
+                                itemWU.SubItems.Add(Zahlformat(((LDou_Summe_akt_Kurs_Geb(b) / LDou_Summe_EK_Kurs_Geb(b)) - 1) * 100, ZAHLFORMAT_ART.iWaehrung))
                             Else
                                 itemWU.SubItems.Add("")
                             End If
