@@ -255,6 +255,8 @@ Partial Module Aktien_Modul
         If Not (Depotwert.Ausgabekurs = 0) Then
             ' Change without fees. Example: bought at 50, now 60 gives (60 / 50 - 1) * 100 = 20.
             litSub.SubItems.Add(Helper.Zahlformat((Depotwert.KurswertHeute / Depotwert.Ausgabekurs - 1) * 100, ZAHLFORMAT_ART.MaxNachkommastellen, False, False, 4))
+        Else
+            litSub.SubItems.Add("")
         End If
         'EK mit Gebühren-Spalte 11
         litSub.SubItems.Add(Helper.Zahlformat(LDou_EK_Kurs_Geb, ZAHLFORMAT_ART.MaxNachkommastellen, False, False, 4))
@@ -286,10 +288,14 @@ Partial Module Aktien_Modul
                     ' Linear scaling to a year, not compounded. Example: 16.85 % held 730 days
                     ' gives 16.85 * 365 / 730 = 8.43.
                     litSub.SubItems.Add(Helper.Zahlformat((LDou_akt_Kurs_Geb / LDou_EK_Kurs_Geb - 1) * 100 * 365 / LDou_Zeitraum, ZAHLFORMAT_ART.MaxNachkommastellen, False, False, 4))
+                Else
+                    litSub.SubItems.Add("")
                 End If
             Else
                 litSub.SubItems.Add("")
             End If
+        Else
+            litSub.SubItems.Add("")
         End If
 
         If Not (LDou_Kurs_gestern = 0) Then
@@ -455,7 +461,7 @@ Partial Module Aktien_Modul
 
             Info_Text.txtTitel.Text = Help.HTML_Wandler(LT_AktienNews_Daten.Titel)
             Info_Text.txtLink.Text = LT_AktienNews_Daten.Link
-            Info_Text.Text = "Info: " + Format(DateTime.FromOADate(LT_AktienNews_Daten.Datum), "dd.MM.yyyy mm:hh")
+            Info_Text.Text = "Info: " + Format(DateTime.FromOADate(LT_AktienNews_Daten.Datum), "dd.MM.yyyy HH:mm")
             Info_Text.TxtNachricht.Text = NewsInhalt_erzeugen(True, LT_AktienNews_Daten)
             Info_Text.News_HTMLText.DocumentText = NewsInhalt_erzeugen(False, LT_AktienNews_Daten)
             Info_Text.TxtAnbieter.Text = LT_AktienNews_Daten.Anbieter
@@ -464,7 +470,7 @@ Partial Module Aktien_Modul
             If LT_AktienNews_Daten.PubDate.Trim <> "" Then
                 Info_Text.TxtDatum.Text = LT_AktienNews_Daten.PubDate
             Else
-                Info_Text.TxtDatum.Text = Format(DateTime.FromOADate(LT_AktienNews_Daten.Datum), "dd.MM.yyyy mm:hh")
+                Info_Text.TxtDatum.Text = Format(DateTime.FromOADate(LT_AktienNews_Daten.Datum), "dd.MM.yyyy HH:mm")
             End If
 
             Info_Text.Show()
@@ -576,8 +582,9 @@ Partial Module Aktien_Modul
                 Dim LStr_Anfang As String = "<html><head></head><body>"
                 Dim LStr_Ende As String = "</body></html>"
 
-                LStr_Inhalt = LStr_Anfang + "<h1>" + Help.HTML_darstellen(LStr_Inhalt) + "</h1>"
-                LStr_Inhalt = LStr_Inhalt + Help.HTML_darstellen(LStr_Inhalt)
+                Dim LStr_Text As String = LStr_Inhalt
+                LStr_Inhalt = LStr_Anfang + "<h1>" + Help.HTML_darstellen(LStr_Text) + "</h1>"
+                LStr_Inhalt = LStr_Inhalt + Help.HTML_darstellen(LStr_Text)
                 LStr_Inhalt = LStr_Inhalt + LStr_Ende
 
             Case True
@@ -616,7 +623,6 @@ Partial Module Aktien_Modul
 
         Try
 
-            Dim LSchrift As New Font("Arial", 9, FontStyle.Regular Or FontStyle.Bold)
             BitteWarten_Anzeigen(True)
             Info_Zeile("INFO", "Die Nachrichten werden geladen", "", False)
 
@@ -666,9 +672,11 @@ Partial Module Aktien_Modul
 
             End If
 
+            BitteWarten_Anzeigen(False)
             Info_Zeile("", "", "", False)
 
         Catch ex As Exception
+            BitteWarten_Anzeigen(False)
             Fehler.Anzeige("ERROR", "Aktien_Kurseverwaltung:Nachrichten_Auswahl", ex, ex.Message, True, True, False)
         End Try
 
