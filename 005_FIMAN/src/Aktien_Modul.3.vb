@@ -226,7 +226,7 @@ Partial Module Aktien_Modul
                             LSQLServer_Aktien.TabellenAktienVorhanden = False
                         End If
 
-                        If GBoo_AktienDatenbank_beiStart_geprueft_Datenfelder1 = False Then
+                        If LBoo_TabellenOK = True AndAlso GBoo_AktienDatenbank_beiStart_geprueft_Indizierung = False Then
                             Dim LBoo_IndexOK As Boolean
 
                             LBoo_IndexOK = AKTIEN_Index_Create_AKTIEN(LSQLServer_Aktien)
