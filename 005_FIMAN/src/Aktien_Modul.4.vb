@@ -140,7 +140,7 @@ Partial Module Aktien_Modul
         Dim lInt_Aktienart As Integer
         Dim lInt_Count As Integer
         Dim lDou_Aktie_Splitting_Factor As Double
-        Dim lDou_Kurs_Splitting_Factor As Double
+        Dim lDou_Kurs_Splitting_Factor As Double = 1
         Dim lDou_Kurs As Double
         Dim lclsAktienname As FIMANAktienName
         Dim lDou_Aktienkurse As Double = 0
@@ -346,11 +346,9 @@ Partial Module Aktien_Modul
             Fehler.Anzeige("ERROR", "AktienStamm_Auswahl2", ex, ex.Message, True, True, False)
         End Try
 
-        If IsNothing(lclsAktienstamm) = True Then
-            If IsNothing(lclsAktienstamm.AKTIE) Then
-                If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
-                    lclsAktienstamm = Nothing
-                End If
+        If IsNothing(lclsAktienstamm) = False Then
+            If IsNothing(lclsAktienstamm.AKTIE) OrElse Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
+                lclsAktienstamm = Nothing
             End If
         End If
         Return lclsAktienstamm
@@ -376,11 +374,9 @@ Partial Module Aktien_Modul
             Fehler.Anzeige("ERROR", "AktienStamm_Auswahl2", ex, ex.Message, True, True, False)
         End Try
 
-        If IsNothing(lclsAktienstamm) = True Then
-            If IsNothing(lclsAktienstamm.AKTIE) Then
-                If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
-                    lclsAktienstamm = Nothing
-                End If
+        If IsNothing(lclsAktienstamm) = False Then
+            If IsNothing(lclsAktienstamm.AKTIE) OrElse Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
+                lclsAktienstamm = Nothing
             End If
         End If
         Return lclsAktienstamm
@@ -401,11 +397,9 @@ Partial Module Aktien_Modul
             Fehler.Anzeige("ERROR", "AktienStamm_Auswahl2", ex, ex.Message, True, True, False)
         End Try
 
-        If IsNothing(lclsAktienstamm) = True Then
-            If IsNothing(lclsAktienstamm.AKTIE) Then
-                If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
-                    lclsAktienstamm = Nothing
-                End If
+        If IsNothing(lclsAktienstamm) = False Then
+            If IsNothing(lclsAktienstamm.AKTIE) OrElse Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
+                lclsAktienstamm = Nothing
             End If
         End If
         Return lclsAktienstamm
@@ -426,11 +420,9 @@ Partial Module Aktien_Modul
             Fehler.Anzeige("ERROR", "AktienStamm_Auswahl2", ex, ex.Message, True, True, False)
         End Try
 
-        If IsNothing(lclsAktienstamm) = True Then
-            If IsNothing(lclsAktienstamm.AKTIE) Then
-                If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
-                    lclsAktienstamm = Nothing
-                End If
+        If IsNothing(lclsAktienstamm) = False Then
+            If IsNothing(lclsAktienstamm.AKTIE) OrElse Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
+                lclsAktienstamm = Nothing
             End If
         End If
         Return lclsAktienstamm

@@ -378,7 +378,7 @@ Partial Module Aktien_Modul
             ' A record is created only when the lookup by name, WKN and ISIN returns no name or a
             ' blank one. An existing stock leaves the database unchanged and clears
             ' GBoo_Aktie_anlegen.
-            If LCls_Aktienname.AKTIE Is Nothing = True Then
+            If LCls_Aktienname Is Nothing OrElse LCls_Aktienname.AKTIE Is Nothing Then
                 Call AktienStamm_anlegen(AktienName, kurs, KURSTYP.FIXKURS, Protokoll, LSQLServer)
             Else
                 If LCls_Aktienname.AKTIE Is Nothing = False Then
@@ -514,7 +514,7 @@ Partial Module Aktien_Modul
             LCls_Aktienname = Aktienname_readAktieWKN(AktienName.AKTIE, AktienName.WKN, LSQLServer)
 
             ' ISIN is not passed to this lookup, unlike in AktienStamm_NeuAnlage.
-            If LCls_Aktienname.AKTIE Is Nothing = True Then
+            If LCls_Aktienname Is Nothing OrElse LCls_Aktienname.AKTIE Is Nothing Then
                 Call AktienStamm_anlegenWKN(AktienName, kurs, KURSTYP.FIXKURS, Protokoll, LSQLServer)
             Else
                 If LCls_Aktienname.AKTIE Is Nothing = False Then

@@ -170,7 +170,7 @@ Partial Module Aktien_Modul
             ' A record is created only if none exists with this name and ISIN, or if the one found
             ' has a blank name. An existing named record is left untouched and GBoo_Aktie_anlegen
             ' is reset to False.
-            If LName_alt.AKTIE Is Nothing Then
+            If LName_alt Is Nothing OrElse LName_alt.AKTIE Is Nothing Then
                 AktienStamm_anlegenISIN(AktienName, kurs, 0, Protokoll, LSQLServer)
             Else
 
