@@ -470,9 +470,9 @@ Partial Module Aktien_Modul
                         Dim FontNormal As System.Drawing.Font = Nothing
                         Dim FontKursiv2 As System.Drawing.Font = Nothing
 
-                        FontKursiv = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Italic)
-                        FontNormal = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Regular)
-                        FontKursiv2 = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Italic)
+                        If LEnu_Icon_Nummer = AgentenSpeakIcons.Harp Then FontKursiv = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Italic)
+                        If LEnu_Icon_Nummer = AgentenSpeakIcons.MagicWand OrElse LEnu_Icon_Nummer = AgentenSpeakIcons.None Then FontNormal = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Regular)
+                        If LEnu_Icon_Nummer = AgentenSpeakIcons.Arrow Then FontKursiv2 = New System.Drawing.Font(FIMANParameter.GStr_SchriftListen_Nachrichten.FONT, FIMANParameter.GStr_SchriftListen_Nachrichten.SIZE, System.Drawing.FontStyle.Italic)
 
                         ' Harp and Arrow rows are italic and marked "Warnung". Other icons leave
                         ' the warning column empty.
