@@ -284,9 +284,12 @@ Partial Module Aktien_Modul
             Dim LStr_Aktieninfo As String = ""
 
 
-            ' If AKTIE is blank, neither branch fills the locals, so the fields below are set to
+            ' In take-all mode a blank AKTIE leaves the locals unfilled, so the fields below are set to
             ' empty strings and the split factor to 0.
             If GBoo_Import_NeuAnlage_alle = False Then
+                If Helper.Trim(AktienName.AKTIE) = "" Then
+                    Exit Sub
+                End If
                 If Helper.Trim(AktienName.AKTIE) <> "" Then
                     Aktien_Kurse_Import_Neuanlage.Aktienfirma = AktienName.AKTIE
                     Aktien_Kurse_Import_Neuanlage.Info = AktienName.INFO
@@ -430,6 +433,9 @@ Partial Module Aktien_Modul
 
 
             If GBoo_Import_NeuAnlage_alle = False Then
+                If Helper.Trim(AktienName.AKTIE) = "" Then
+                    Exit Sub
+                End If
                 If Helper.Trim(AktienName.AKTIE) <> "" Then
                     Aktien_Kurse_Import_Neuanlage.Aktienfirma = AktienName.AKTIE
                     Aktien_Kurse_Import_Neuanlage.Info = AktienName.INFO
