@@ -562,13 +562,25 @@ Partial Module Aktien_Modul
 
 
 
+                    Dim LBoo_Kennung_vorhanden As Boolean = True
+                    Select Case LInt_KennungArt
+                        Case 0
+                            LBoo_Kennung_vorhanden = kursExport.WKN <> ""
+                        Case 1
+                            LBoo_Kennung_vorhanden = kursExport.ISIN <> ""
+                        Case 2
+                            LBoo_Kennung_vorhanden = kursExport.Ticker <> ""
+                        Case 3
+                            LBoo_Kennung_vorhanden = kursExport.IntradayYahoo <> ""
+                    End Select
+
                     Dim LeersTringint As New StringInt("00;10;08;09", 0)
 
                     ' Type filter: AKTIENART is padded to two digits and searched for in the
                     ' semicolon list from the setting. With the default "00;10;08;09", type 8
                     ' becomes "08" and is exported, while type 1 becomes "01" and is skipped. The
                     ' setting is read again for every record.
-                    If InStr(FIMANSettings.SettingAuslesen("DB_ISIN_Export", LeersTringint, "Aktienarten, die exportiert werden (00=Aktie;01=Fonds;02=Optionen;03=Anleihen;04=Devisen;05=Metalle;06=Münzen;07=Sonstige;08=Statistik;09=Zertifikat;10=Future)", FIMANDatenbank.GSQLServer, True, GMandant).Text, RightS("00" & Trim(kursExport.AktienArt.ToString), 2)) > 0 Then
+                    If LBoo_Kennung_vorhanden AndAlso InStr(FIMANSettings.SettingAuslesen("DB_ISIN_Export", LeersTringint, "Aktienarten, die exportiert werden (00=Aktie;01=Fonds;02=Optionen;03=Anleihen;04=Devisen;05=Metalle;06=Münzen;07=Sonstige;08=Statistik;09=Zertifikat;10=Future)", FIMANDatenbank.GSQLServer, True, GMandant).Text, RightS("00" & Trim(kursExport.AktienArt.ToString), 2)) > 0 Then
 
                         LLng_Exportzaehler = LLng_Exportzaehler + 1
 
