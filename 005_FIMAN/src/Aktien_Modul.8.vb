@@ -102,7 +102,7 @@ Partial Module Aktien_Modul
                                 ' Because list positions and provider indexes differ, the setting
                                 ' is looked up again by the displayed text rather than by li.
                                 LStr_Inhalt = Internet_Updates_MDI.lbAnbieterliste.Items(li).ToString
-                                LBoo_Inhalt = INIFile.Auslesen(INI_Mandanten_Namen() & "Online_Update", LStr_Inhalt, True, 2)
+                                LBoo_Inhalt = INIFile.Auslesen(INI_Mandanten_Namen() & "Online_Update", LStr_Inhalt, LStr_Inhalt <> GT_Str_InternetOnline_Text_Anbieter(10), 2)
 
                                 Internet_Updates_MDI.lbAnbieterliste.SetSelected(li, LBoo_Inhalt)
                             End If
@@ -239,6 +239,7 @@ Partial Module Aktien_Modul
         Dim LInt_Index As Integer
         Dim LInt_Anz As Integer
         Dim LInt_FileNum As Integer
+        Dim LBoo_Gesperrt As Boolean = False
 
         LInt_FileNum = FreeFile()
         Try
@@ -249,6 +250,7 @@ Partial Module Aktien_Modul
             ' The whole file stays locked while the plans are written, and it is unlocked and
             ' closed in Finally.
             Lock(LInt_FileNum)
+            LBoo_Gesperrt = True
 
             ' File layout: a version line, a count line, then exactly 11 lines per plan in the
             ' order below. A reader must use the same order and must read count + 1 records.
@@ -280,7 +282,7 @@ Partial Module Aktien_Modul
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "DauerSparen_Speichern", ex, ex.Message, True, True, False)
         Finally
-            Unlock(LInt_FileNum)
+            If LBoo_Gesperrt Then Unlock(LInt_FileNum)
             FileClose(LInt_FileNum)
         End Try
 
@@ -375,7 +377,7 @@ Partial Module Aktien_Modul
                 LDou_Datum_bis = Now.ToOADate
             End If
 
-            LStr_Kategorie = ""
+            If LBoo_Kategorien_filtern = False Then LStr_Kategorie = ""
 
             Parameter_AktienNews_laden()
 
@@ -434,7 +436,7 @@ Partial Module Aktien_Modul
                                                "order by DATUM DESC"
                         End If
                     Else
-                        LStr_Sortierbefehl = "Select * from NEWS where WKN like '%" & LStr_Kategorie & "%' and DATUM=" & Strings.Format(Now, "dd.MM.yyyy") & " order by DATUM DESC"
+                        LStr_Sortierbefehl = "Select * from NEWS where WKN like '%" & LStr_Kategorie & "%' and DATUM>=" & Str(LDou_Datum_heute) & " order by DATUM DESC"
                     End If
                 End If
             Else
@@ -506,7 +508,7 @@ Partial Module Aktien_Modul
                 If LDou_Darstellung > GDou_max_Darstellung_Aktien Then
                     If GDou_max_Darstellung_Aktien = 0 Then Fehler.Meldung_keineDarstellung_Aktienwerte()
                     OKOFF()
-                    Exit Function
+                    Return LInt_News_ungelesen
                 End If
             Next
         End If
