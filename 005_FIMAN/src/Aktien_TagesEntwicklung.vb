@@ -288,6 +288,7 @@ Public Class Aktien_TagesEntwicklung
 
         Catch ex As Exception
 
+            Call BitteWarten_Anzeigen(False)
             Call Fehler.Anzeige("ERROR", "Aktien_Tagesentwicklung:Liste_füllen_AKTIENKURSE", ex, ex.Message, True, True, False)
 
         End Try
