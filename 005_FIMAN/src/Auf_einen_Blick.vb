@@ -488,7 +488,7 @@ Public Class Auf_einen_Blick
                 If GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(2) = True Then
                     Info_Zeile("INFO", "letzte Buchungen darstellen", "", False)
                     PanFibu.Visible = True
-                    Call Lastbuchen_List(GStr_BuchungsJahr, LvLetzteBuchungen, FIMANDatenbank.GSQLServer)
+                    Call Lastbuchen_List(LStr_aktuelles_Jahr, LvLetzteBuchungen, LSQLServer)
                 Else
                     PanFibu.Visible = False
                 End If
