@@ -38,7 +38,7 @@ Partial Class Bitte_Warten_Anzeige
         resources.ApplyResources(Me.Label1, "Label1")
         Me.Label1.BackColor = System.Drawing.Color.Transparent
         Me.Label1.ForeColor = System.Drawing.Color.White
-        Me.Label1.ImageKey = My.Resources.SpracheRessource.String1
+        Me.Label1.Text = My.Resources.SpracheRessource.String1
         Me.Label1.Name = "Label1"
         '
         'Bitte_Warten_Anzeige
