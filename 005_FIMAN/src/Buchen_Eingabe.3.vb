@@ -489,9 +489,11 @@ Partial Public Class Buchen_Eingabe
                             Dim MInt_Buchungsquelle As Integer = 1
 
                             ' I_1 is the result of BUCHEN. It is 0 when the amount is not positive
-                            ' or the posting throws, and the document steps below use it as their
+                            ' or the posting throws; then nothing further is booked or stored and
+                            ' the form keeps its entries. The document steps below use it as their
                             ' key.
                             Dim I_1 As Integer = Buchen_Ust(Journal_DB1.Beleg, MStr_Datum & "." & GStr_BuchungsJahr, Journal_DB1.SollKontoEinzelbuchung_Erstellung, Journal_DB1.HabenKontoEinzelbuchung_Erstellung, Journal_DB1.SollKontoEinzelbuchung_Ausgleich, Journal_DB1.HabenKontoEinzelbuchung_Ausgleich, LDou_Betrag, Journal_DB1.Text1, Journal_DB1.Text2, Journal_DB1.Text3, Journal_DB1.Waehrung, MInt_Adresse_Schluessel, MInt_Buchungsquelle, MBooSteuerrelevanz, MStr_SteuerrelevanzKategorie)
+                            If I_1 = 0 Then Exit Sub
 
                             If List5.Visible Then
 
@@ -610,6 +612,12 @@ Partial Public Class Buchen_Eingabe
                                                                 ' Marks the following posting as the sales-tax
                                                                 ' entry.
                                                                 MInt_Buchungsquelle = 2
+                                                                Kontopruefen(GStr_BuchungsJahr, LStr_Konto2_1)
+                                                                GInt_BuchenKoordinaten_ox1 = GInt_Konto_Suche_Zeile
+                                                                GInt_BuchenKoordinaten_oy1 = GInt_Konto_Suche_Klasse
+                                                                Kontopruefen(GStr_BuchungsJahr, LStr_Konto1_1)
+                                                                GInt_BuchenKoordinaten_ox2 = GInt_Konto_Suche_Zeile
+                                                                GInt_BuchenKoordinaten_oy2 = GInt_Konto_Suche_Klasse
                                                                 Dim LStr_SollKontoEB_Ausgleich$ = ""
                                                                 Dim LStr_HabenKontoEB_Ausgleich$ = ""
 
@@ -663,8 +671,7 @@ Partial Public Class Buchen_Eingabe
                             Dim LStr_Dokumente_Beschreibung$ = TxtBeschreibung.Text
                             Dim LStr_Dokumente_Link$ = TxtLink.Text
                             Dim LDateiname$
-                            ' Documents are attached under the posting result I_1, so they are
-                            ' stored with key 0 when posting returned 0.
+                            ' Documents are attached under the posting result I_1.
                             Dokumente_speichern(eQuelle.Buchung, I_1, LStr_Dokumente_Titel, LStr_Dokumente_Beschreibung, LStr_Dokumente_Link)
 
                             ' Cleared after saving, so the next entry does not store the same
@@ -732,7 +739,7 @@ Partial Public Class Buchen_Eingabe
                     LStr_Waehrung, LInt_Adresse_Schluessel, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
 
                 ' Posts with the account coordinates stored by EinzelBuchen_Nach_Click. The tax
-                ' call at 572 does not set them again.
+                ' call at 572 sets them again for the tax accounts.
                 LInt_erg = BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(GInt_Buchungsart_Ist, GInt_Sprache).Code, LInt_eNr, LInt_Buchungsquelle, True, False, GInt_BuchenKoordinaten_oy1, GInt_BuchenKoordinaten_ox1, GInt_BuchenKoordinaten_oy2, GInt_BuchenKoordinaten_ox2, LDou_Betrag, LvLetzteBuchungen, LTyp_Journal)
 
             Catch ex As Exception
