@@ -33,11 +33,9 @@ Partial Public Class Buchen_Eingabe
                     txtBeleg.Text = ""
                 End If
                 If FIMANParameter.GBoo_Buchen_DatumText_lassen = False Then
-                    ' This builds today's day and month with the booking year's last two digits,
-                    ' e.g. today 14.03 and year "2023" give "14.03.23". The string is parsed by
-                    ' CDate with the current culture; if it throws, the Catch reports it and the
-                    ' fields after this step keep their values.
-                    dtpEinzelbuchungen.Value = CDate(Format(Now, "dd.MM") & "." & RightS(FIMANParameter.GStr_BuchungsJahr, 2))
+                    ' Today's day and month within the booking year, e.g. today 14.03 and year
+                    ' "2023" give 14.03.2023.
+                    dtpEinzelbuchungen.Value = Datum_im_Buchungsjahr()
                 End If
                 If FIMANParameter.GBoo_Buchen_SollText_lassen = False Then
                     CboKontoSollErstellung.Text = ""
@@ -51,7 +49,7 @@ Partial Public Class Buchen_Eingabe
                 If FIMANParameter.GBoo_Buchen_BuchungsText_lassen = False Then
                     txtText1.Text = ""
                     txtText2.Text = ""
-                    txtText3.Text = ""
+                    If GInt_AbSchluss <> 1 Then txtText3.Text = ""
                 End If
 
                 LblKontoBeschreibungSoll.Text = ""
@@ -89,9 +87,8 @@ Partial Public Class Buchen_Eingabe
                     txtBelegDB.Text = ""
                 End If
                 If FIMANParameter.GBoo_Buchen_DatumText_lassen = False Then
-                    ' On the split page the full current date is used, so the year comes from
-                    ' today, not from the booking year as on the single page.
-                    dtpDoppelbuchungen.Value = Now
+                    ' On the split page today's day and month are used within the booking year.
+                    dtpDoppelbuchungen.Value = Datum_im_Buchungsjahr()
                 End If
                 If FIMANParameter.GBoo_Buchen_SollText_lassen = False Then
                     cbKontoSoll1.Text = ""
@@ -147,7 +144,7 @@ Partial Public Class Buchen_Eingabe
                 Next
                 If FIMANParameter.GBoo_Buchen_BuchungsText_lassen = False Then
                     txtZusatzText1.Text = ""
-                    txtZusatzText2.Text = ""
+                    If GInt_AbSchluss <> 1 Then txtZusatzText2.Text = ""
                 End If
                 TxtAdresseSchluesselDoppelbuchung.Text = ""
                 TxtAdresseSchluesselDoppelbuchung.Tag = ""
@@ -579,10 +576,9 @@ Partial Public Class Buchen_Eingabe
             MBoo_KontenplanAnzeigen = False
             MInt_KontenKlasse = 0
 
-            ' The same day/month plus booking-year construction as in the clearing method, applied
-            ' to both date pickers.
-            dtpEinzelbuchungen.Value = CDate(Format(Now, "dd.MM") & "." & RightS(FIMANParameter.GStr_BuchungsJahr, 2))
-            dtpDoppelbuchungen.Value = CDate(Format(Now, "dd.MM") & "." & RightS(FIMANParameter.GStr_BuchungsJahr, 2))
+            ' Today's day and month within the booking year, applied to both date pickers.
+            dtpEinzelbuchungen.Value = Datum_im_Buchungsjahr()
+            dtpDoppelbuchungen.Value = Datum_im_Buchungsjahr()
 
             List_Buch_Leer()
 
@@ -608,6 +604,14 @@ Partial Public Class Buchen_Eingabe
         Waehrung_Standard_DM_EUR(cboWaehrungEB)
         Waehrung_Standard_DM_EUR(cboWaehrungDB)
     End Sub
+
+    ''' <summary>
+    ''' Today's day and month in the booking year; 29 February becomes the 28th in a year without it.
+    ''' </summary>
+    Private Function Datum_im_Buchungsjahr() As Date
+        Dim LInt_Jahr As Integer = CDate("01.01." & RightS(FIMANParameter.GStr_BuchungsJahr, 2)).Year
+        Return New Date(LInt_Jahr, Now.Month, Math.Min(Now.Day, Date.DaysInMonth(LInt_Jahr, Now.Month)))
+    End Function
 
     Sub Hilfe_Assistent()
         Dim Ass As New AssistentAllgemein
