@@ -346,7 +346,7 @@ Partial Public Class DB_Assistent_suchen
                 Agenten_Speak("Fehler beim anlegen", "Aktien-Datenbank konnte nicht angelegt werden.", True, True, AgentenSpeakIcons.Information)
             End If
 
-            BtnFertig.Enabled = True
+            BtnFertig.Enabled = anlegen
             ' For SQL Server the file name is cleared. The Compact and Access routines set it to
             ' FIMAN instead.
             FIMANDatenbank.GSQLServer.Dateiname = ""
@@ -682,8 +682,11 @@ Partial Public Class DB_Assistent_suchen
             '
             _abbrechen = False
             ' Close does not leave this handler. The path saving and the second Close below run
-            ' after a successful copy and also after a failed one, when no path has been assigned.
+            ' after a successful copy.
             Close()
+        Else
+            ' CopyFile has reported the failure; the wizard stays open on this page.
+            Exit Sub
         End If
         '
         If FIMANMandant.GStr_Mandant_Name <> "" Then
