@@ -193,7 +193,6 @@ Module DB_allg_Modul
 
             SQL_Server_FIMAN_anlegen = FIMANCreateDatenbank.Datenbank_Check(LSQLServer, LBoo_Meldung_senden, "24.04.22.2061", GStr_Mandant_Name, GMandant, GStr_BuchungsJahr)
             If SQL_Server_FIMAN_anlegen Then HelperModul.Info_Zeile("INFO", "Datenbank wurde auf die vorhandenen Datenfelder geprüft.", "", False)
-            SQL_Server_FIMAN_anlegen = True
         Catch ex As Exception
             ' Any exception from creation or from the field check ends here with False after the
             ' error is shown.
