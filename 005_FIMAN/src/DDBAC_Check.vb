@@ -19,6 +19,7 @@ Public Class DDBAC_Check
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim LBln_OKON As Boolean = False
+        Dim LBln_Download_OK As Boolean = False
         Dim success As Integer
         Select Case LInt_DDBAC_InstallationsMethode
             Case 0
@@ -29,20 +30,24 @@ Public Class DDBAC_Check
                 Parameter_Proxy_laden()
                 Try
 
-                    If Not My.Computer.FileSystem.FileExists(GMandant.Boot_EigeneDateien + GHomepage.DDBacEXE) Then
-                        My.Computer.Network.DownloadFile(GHomepage.Domain + GHomepage.DDBacEXEPfad, GMandant.Boot_EigeneDateien + GHomepage.DDBacEXE) 'Datei mit der AKTUELLSTEN Version ins EigeneDateien kopieren
+                    If My.Computer.FileSystem.FileExists(GMandant.Boot_EigeneDateien + GHomepage.DDBacEXE) Then
+                        My.Computer.FileSystem.DeleteFile(GMandant.Boot_EigeneDateien + GHomepage.DDBacEXE)
                     End If
+                    My.Computer.Network.DownloadFile(GHomepage.Domain + GHomepage.DDBacEXEPfad, GMandant.Boot_EigeneDateien + GHomepage.DDBacEXE) 'Datei mit der AKTUELLSTEN Version ins EigeneDateien kopieren
+                    LBln_Download_OK = True
 
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "DDBAC_Download", ex, ex.Message, True, True, False)
                 End Try
-                Info_Zeile("INFO", "Die Datei DDBAC.EXE wird nun installiert", "", False)
-                Try
-                    System.Diagnostics.Process.Start(GMandant.Boot_EigeneDateien + "DDBAC.EXE")
-                Catch ex As Exception
-                    Fehler.Anzeige("ERROR", "DDBAC_Installation", ex, ex.Message, True, True, False)
-                End Try
-                Agenten_Speak("DDBAC-Installation", "Die HBCI-Schnittstelle wurde installiert. Bitte rufen Sie das Online-Banking erneut auf", True, True, 0)
+                If LBln_Download_OK Then
+                    Info_Zeile("INFO", "Die Datei DDBAC.EXE wird nun installiert", "", False)
+                    Try
+                        System.Diagnostics.Process.Start(GMandant.Boot_EigeneDateien + "DDBAC.EXE")
+                    Catch ex As Exception
+                        Fehler.Anzeige("ERROR", "DDBAC_Installation", ex, ex.Message, True, True, False)
+                    End Try
+                    Agenten_Speak("DDBAC-Installation", "Die HBCI-Schnittstelle wurde installiert. Bitte rufen Sie das Online-Banking erneut auf", True, True, 0)
+                End If
                 OKOFF()
                 Me.Close()
             Case 1
