@@ -1,13 +1,15 @@
+Imports System.Runtime.InteropServices
+
 Module Datei_Suche
     'Do Files/Paths Exist?
     Public Declare Function FindClose Lib "kernel32" (ByVal hFindFile As Long) As Long
-    Public Declare Function FindFirstFile Lib "kernel32" Alias "FindFirstFileA" (ByVal lpFileName As String, lpFindFileData As WIN32_FIND_DATA) As Long
-    Public Declare Function FindNextFile Lib "kernel32" Alias "FindNextFileA" (ByVal hFindFile As Long, lpFindFileData As WIN32_FIND_DATA) As Long
+    Public Declare Function FindFirstFile Lib "kernel32" Alias "FindFirstFileA" (ByVal lpFileName As String, ByRef lpFindFileData As WIN32_FIND_DATA) As Long
+    Public Declare Function FindNextFile Lib "kernel32" Alias "FindNextFileA" (ByVal hFindFile As Long, ByRef lpFindFileData As WIN32_FIND_DATA) As Long
     Public Declare Function SearchTreeForFile Lib "imagehlp.dll" (ByVal sFileRoot As String, ByVal InputPathName As String, ByVal OutputPathBuffer As String) As Boolean
     Public Declare Function GetLogicalDriveStrings Lib "kernel32" Alias "GetLogicalDriveStringsA" (ByVal nBufferLength As Long, ByVal lpBuffer As String) As Long
     Public Declare Function GetDriveType Lib "kernel32" Alias "GetDriveTypeA" (ByVal nDrive As String) As Long
 
-    Public Const MAXDWORD As Long = &HFFFFFFF
+    Public Const MAXDWORD As Long = &HFFFFFFFFL
     Public Const INVALID_HANDLE_VALUE As Long = -1
     Public Const FILE_ATTRIBUTE_DIRECTORY As Long = &H10
 
@@ -19,21 +21,25 @@ Module Datei_Suche
     Public GInt_SuchPfade_Anzahl As Integer
     Public GStr_SuchPfade(CInt_max_SuchPfade) As String
 
+    <StructLayout(LayoutKind.Sequential)>
     Public Structure FILETIME
-        Dim dwLowDateTime As Long
-        Dim dwHighDateTime As Long
+        Dim dwLowDateTime As Integer
+        Dim dwHighDateTime As Integer
     End Structure
 
+    <StructLayout(LayoutKind.Sequential, CharSet:=CharSet.Ansi)>
     Public Structure WIN32_FIND_DATA
-        Dim dwFileAttributes As Long
+        Dim dwFileAttributes As Integer
         Dim ftCreationTime As FILETIME
         Dim ftLastAccessTime As FILETIME
         Dim ftLastWriteTime As FILETIME
-        Dim nFileSizeHigh As Long
-        Dim nFileSizeLow As Long
-        Dim dwReserved0 As Long
-        Dim dwReserved1 As Long
+        Dim nFileSizeHigh As UInteger
+        Dim nFileSizeLow As UInteger
+        Dim dwReserved0 As Integer
+        Dim dwReserved1 As Integer
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=260)>
         Dim cFileName As String
+        <MarshalAs(UnmanagedType.ByValTStr, SizeConst:=14)>
         Dim cAlternate As String
     End Structure
 
