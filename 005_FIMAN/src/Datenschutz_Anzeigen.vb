@@ -1,7 +1,7 @@
 Public Class Datenschutz_Anzeigen
     Private Sub roCommand2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAblehnen.Click
-        ' Closing via the title bar runs neither button handler, so the flag keeps whatever value
-        ' it held before.
+        ' Closing via the title bar runs neither button handler; the flag then keeps the False
+        ' that Datenschutz_Pruefung sets before showing the dialog.
         GBoo_Datenschutz_akzeptiert = False
         Me.Close()
     End Sub
