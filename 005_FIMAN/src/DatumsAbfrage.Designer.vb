@@ -38,7 +38,7 @@ Partial Class DatumsAbfrage
         Me.MonthView1.Font = New System.Drawing.Font("Arial", 8.25!)
         Me.MonthView1.MaxSelectionCount = 1
         Me.MonthView1.Name = "MonthView1"
-        Me.MonthView1.TodayDate = New Date(2008, 8, 22, 0, 0, 0, 0)
+        Me.MonthView1.TodayDate = Date.Today
         '
         'btnOK
         '
