@@ -49,6 +49,7 @@ Public Class DatumsAbfrage
         FIMANFarben.ButtonAnpassung(btnOK, FormArt.DialogRechts, True)
     End Sub
     Private Sub DatumsAbfrage_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        _MDat_AbfrageOk = False
         Info_Zeile("INFO", "Datum abfragen", "", False)
         TextAnzeige()
         OKOFF()
