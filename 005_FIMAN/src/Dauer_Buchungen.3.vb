@@ -111,6 +111,7 @@ Partial Public Class Dauer_Buchungen
 
         End If
 
+        cboWaehrungUeberweisungPflegen.Items.Clear()
         cboWaehrungUeberweisungPflegen.Items.Add("DEM")
         cboWaehrungUeberweisungPflegen.Items.Add("EUR")
         ' Index 1 is "EUR", so EUR is the default currency.
@@ -357,7 +358,7 @@ Partial Public Class Dauer_Buchungen
                         ' All 3310 slots are scanned. Each slot with the same Nummer adds its
                         ' account number. cboVerfahren is cleared on each match, so only the last
                         ' match's banking methods remain.
-                        If temp = KontoDB(Konto_Zeile, l_Konto_Klasse).Nummer Then 'Konto selektieren
+                        If KontoDB(Konto_Zeile, l_Konto_Klasse) IsNot Nothing AndAlso temp = KontoDB(Konto_Zeile, l_Konto_Klasse).Nummer Then 'Konto selektieren
                             TxtBLZUeberweisung.Text = KontoDB(Konto_Zeile, l_Konto_Klasse).BLZ
                             txtIBAN.Text = KontoDB(Konto_Zeile, l_Konto_Klasse).IBAN
                             txtBIC.Text = KontoDB(Konto_Zeile, l_Konto_Klasse).BIC
@@ -553,7 +554,7 @@ Partial Public Class Dauer_Buchungen
                 DUeberweisung.AUSFUEHREN_HBCI = True
             ElseIf LeftS(bankmethode, 4) = "DTA:" Then
                 DUeberweisung.AUSFUEHREN_DTA = True
-            ElseIf LeftS(bankmethode, 4) = "PIN:" Then
+            ElseIf LeftS(bankmethode, 8) = "PIN/TAN:" Then
                 DUeberweisung.AUSFUEHREN_PIN = True
             End If
         End If
@@ -578,6 +579,7 @@ Partial Public Class Dauer_Buchungen
                 ' NR, and DauerAendern needs it to pick the record.
                 l_DauerUeberweisung.NR = LInt_aendern
                 l_DauerUeberweisung = Me.DauerUeberweisungen_uebernehmen(l_DauerUeberweisung)
+                If l_DauerUeberweisung Is Nothing Then Exit Try
                 Dim ergebnis As Boolean = l_DauerUeberweisung.DauerAendern(GSQLServer, FIMANMandant.GMandant)
                 ' On failure the inputs stay on screen so the user can correct and retry.
                 If Not ergebnis Then
