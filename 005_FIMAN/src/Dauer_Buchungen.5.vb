@@ -76,14 +76,15 @@ Partial Public Class Dauer_Buchungen
                     IBAN_anzeigen(Überweisung.AUSFUEHREN_SEPA)
                     Dim BankMethodeDB As String = Helper.Trim(Überweisung.BANKMETHODE)
                     ' Only the execution flag that matches the stored method's prefix counts. A
-                    ' "DTA:" method with only AUSFUEHREN_HBCI set leaves sevCheck2 as it was,
-                    ' because this block only ever sets it to True.
+                    ' "DTA:" method with only AUSFUEHREN_HBCI set clears sevCheck2.
                     If LeftS(BankMethodeDB, 5) = "HBCI:" And Überweisung.AUSFUEHREN_HBCI = True Then
                         sevCheck2.Checked = True
                     ElseIf LeftS(BankMethodeDB, 4) = "DTA:" And Überweisung.AUSFUEHREN_DTA = True Then
                         sevCheck2.Checked = True
-                    ElseIf LeftS(BankMethodeDB, 4) = "PIN:" And Überweisung.AUSFUEHREN_PIN = True Then
+                    ElseIf LeftS(BankMethodeDB, 8) = "PIN/TAN:" And Überweisung.AUSFUEHREN_PIN = True Then
                         sevCheck2.Checked = True
+                    Else
+                        sevCheck2.Checked = False
                     End If
 
                     ' Values 0 to 5 map to Option70 to Option75. Any other value leaves the radio
@@ -367,7 +368,8 @@ Partial Public Class Dauer_Buchungen
                 Db.Konto_Haben_Ausgleich = CboDauerbuchungHabenAusgleich.Text
 
                 If Not IsNumeric(txtDauerbuchungBetrag.Text) Then
-                    Db.BETRAG = 0
+                    Agenten_Speak("Ändern", "Bitte einen gültigen Betrag eingeben", True, False, AgentenSpeakIcons.Hinweis)
+                    Exit Sub
                 Else
                     Db.BETRAG = Convert.ToDouble(txtDauerbuchungBetrag.Text)
                 End If
