@@ -165,6 +165,7 @@ Public Class Demo_Laden
             Call Protokoll_auflisten("Diesen Pfad gibt es nicht. Bitte legen Sie den Pfad erst an: " & LStr_ZielPfad)
             ' Goes back to the folder search when the target folder cannot be created, and nothing
             ' is copied.
+            Picture4.Visible = False
             Picture1.Visible = True
         End If
 
@@ -400,7 +401,11 @@ Public Class Demo_Laden
             ' folder. A later file with the same name replaces an earlier one.
             LStr_Dateiname = Mid(LStr_Text, LInt_Index + 1, Len(LStr_Text) - LInt_Index)
             If (FileExist(LStr_Text)) Then
-                FileCopy(LStr_Text, LStr_ZielPfad & "\" & LStr_Dateiname)
+                Try
+                    FileCopy(LStr_Text, LStr_ZielPfad & "\" & LStr_Dateiname)
+                Catch ex As Exception
+                    Call Protokoll_auflisten("Datei kann nicht kopiert werden :" & LStr_Text & " (" & ex.Message & ")")
+                End Try
             Else
                 Call Protokoll_auflisten("Datei existiert nicht :" & LStr_Text)
             End If
@@ -466,6 +471,7 @@ Public Class Demo_Laden
     End Sub
 
     Private Sub List2_Click(sender As Object, e As EventArgs) Handles List2.Click
+        If List2.SelectedIndex < 0 Then Exit Sub
         Me.Text5.Value = Val(MStr_Jahre(List2.SelectedIndex + 1))
         ' Called directly because NumericUpDown raises ValueChanged only when the value actually
         ' changes. The button state must also be rechecked when the same year is clicked again.
