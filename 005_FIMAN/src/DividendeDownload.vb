@@ -51,7 +51,7 @@ Public Class DividendeDownload
                             Dim bo As Integer = INIFile.Schreiben("Aktien", "AktienDividendeDownload_Max", IDMax, 0)
                         End If
                     Else
-                        Dim bo As Integer = INIFile.Schreiben("Aktien", "DividendeDownload_Max", Str(1), 0)
+                        Dim bo As Integer = INIFile.Schreiben("Aktien", "AktienDividendeDownload_Max", Str(1), 0)
                         Aktien_Modul.Hauptprotokoll_anzeigen("Download Dividende", Protokoll, " Der Dividende-Service steht online nicht zur Verfügung.", 2)
                     End If
                 Else
@@ -62,7 +62,7 @@ Public Class DividendeDownload
             End If
         Catch ex As Exception
             ' Entries stored before the exception stay in the database.
-            Dim bo As Integer = INIFile.Schreiben("Aktien", "DividendeDownload_Max", Str(1), 0)
+            Dim bo As Integer = INIFile.Schreiben("Aktien", "AktienDividendeDownload_Max", Str(1), 0)
             Fehler.Anzeige("ERROR", "download-Dividende", ex.Message, True, True)
         End Try
         ' Returns every parsed entry, including skipped and already present ones.
