@@ -83,8 +83,8 @@ Public Class DokumentAnzeige
             ' list is read with them.
             Dim Liste As List(Of FIMANDokumente) = FIMANDokumente.ReadListe(DBNR, Quelle, SQLServer, Mandant)
 
+            LbDokumente.Items.Clear()
             If Liste.Count > 0 Then
-                LbDokumente.Items.Clear()
 
                 For Each Dokument As FIMANDokumente In Liste
                     LbDokumente.Items.Add(New ListBoxItem(Dokument.Titel, Dokument.NR))
@@ -128,6 +128,8 @@ Public Class DokumentAnzeige
             WBDokumentPDF.Visible = False
             CboSkalierung.Visible = False
             LblDokumentArt.Text = ""
+            LblTitel.Text = ""
+            LblBeschreibung.Text = ""
 
             ' Only a positive document number is read from the database. Otherwise the viewers
             ' stay hidden.
@@ -158,6 +160,7 @@ Public Class DokumentAnzeige
                         ' scaling box and the zoom bar shown.
                         Case "jpg", "bmp", "gif", "jpeg", "tiff", "tif" ' Bild
                             Dim _Dokument As Image = Image.FromFile(FiLe)
+                            If mImageOriginal IsNot Nothing Then mImageOriginal.Dispose()
                             ' Keeps the unscaled picture for later zoom steps in Bild_anzeigen.
                             mImageOriginal = _Dokument
                             Call Bild_anzeigen()
@@ -215,14 +218,18 @@ Public Class DokumentAnzeige
         End Try
     End Sub
 
-    Private Sub DokumentAnzeige_FormClosing(sender As Object, e As FormClosingEventArgs) Handles MyBase.FormClosing
-
-        If IsNothing(PicDokument.Image) Then
-            PicDokument.Dispose()
-        End If
-    End Sub
-
     Private Sub DokumentAnzeige_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        ' Released only once the window is closed: a closing main window that the user keeps open
+        ' raises FormClosing here too.
+        If Not IsNothing(PicDokument.Image) Then
+            Dim altesBild As Image = PicDokument.Image
+            PicDokument.Image = Nothing
+            altesBild.Dispose()
+        End If
+        If Not IsNothing(mImageOriginal) Then
+            mImageOriginal.Dispose()
+            mImageOriginal = Nothing
+        End If
         Try
             Fenster_Koordinaten_speichern("DokumentAnzeige", Me)
         Catch ex As Exception
@@ -267,10 +274,14 @@ Public Class DokumentAnzeige
                 Dim NeueHoehe As Integer = Convert.ToInt32(mImageOriginal.Height * Prozent)
                 ' Each zoom step scales from the stored unscaled image, so repeated zooming does
                 ' not compound the scaling.
-                Dim neuesBild As New Bitmap(mImageOriginal, NeueBreite, NeueHoehe)
-                Dim grD As Graphics = Graphics.FromImage(neuesBild)
-                grD.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
+                Dim neuesBild As New Bitmap(NeueBreite, NeueHoehe)
+                Using grD As Graphics = Graphics.FromImage(neuesBild)
+                    grD.InterpolationMode = System.Drawing.Drawing2D.InterpolationMode.HighQualityBicubic
+                    grD.DrawImage(mImageOriginal, 0, 0, NeueBreite, NeueHoehe)
+                End Using
+                Dim altesBild As Image = PicDokument.Image
                 PicDokument.Image = neuesBild
+                If altesBild IsNot Nothing Then altesBild.Dispose()
             End If
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "DokumentAnzeige_TbZoom_Bild_anzeigen", ex, ex.Message, True, True, False)
