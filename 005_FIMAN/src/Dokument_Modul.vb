@@ -77,7 +77,7 @@ Module Dokument_Modul
             Dim t_Dokumentenart As eDokumentenart = 0                                                     'Typ des Dokumentes ermitteln
             ' The extension is matched without its dot, so "beleg.v2.pdf" gives "pdf". An empty
             ' link gives an empty extension, which matches nothing.
-            Select Case Replace(IO.Path.GetExtension(LStr_Link), ".", "")
+            Select Case LCase(Replace(IO.Path.GetExtension(LStr_Link), ".", ""))
                 Case "doc", "docx"
                     t_Dokumentenart = eDokumentenart.Word
                 Case "xls", "xlsx"
@@ -150,7 +150,7 @@ Module Dokument_Modul
                 FIMANMandant.GMandant.Datenpfad_Dokumente = Get_Datenpfad_Dokumente()
                 If CopyFile(t_Pfad, FIMANMandant.GMandant.Datenpfad_Dokumente, t_Dateiname, t_Guid, 1, 2, True) Then                                                                        'Kopieren der Datei in den Dokumentenordner
                     Dim t_Dokumentenart As eDokumentenart = 0                                                                                                                               'Typ des Dokumentes ermitteln
-                    Select Case Replace(IO.Path.GetExtension(LStr_Link), ".", "")
+                    Select Case LCase(Replace(IO.Path.GetExtension(LStr_Link), ".", ""))
                         Case "doc", "docx"
                             t_Dokumentenart = eDokumentenart.Word
                         Case "xls", "xlsx"
