@@ -89,10 +89,12 @@ Public Class Drucken_Auswahl_Kontenklasse
 #Region "Druckereinstellungen anzeigen"
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDruckereinstellungen.Click
         Try
-            ' The dialog edits this form's own PrintPageSettings object, not
-            ' GSet_PrintPageSettings.
+            ' The dialog edits this form's own PrintPageSettings object, which is
+            ' handed to GSet_PrintPageSettings when the user confirms with OK.
             PageSetupDialog1.PageSettings = PrintPageSettings
-            PageSetupDialog1.ShowDialog()
+            If PageSetupDialog1.ShowDialog() = DialogResult.OK Then
+                GSet_PrintPageSettings = PrintPageSettings
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
