@@ -205,6 +205,12 @@ Public Class EBK_Assistent_aufrufen
 
             If KontenplanDatenbank_speichern_komplett_neu(GStr_BuchungsJahr, SQL_d) = False Then
 
+                Info_Zeile("Warning", "Der Kontenplan konnte nicht gespeichert werden.", "", False)
+                OKOFF()
+                FortschrittsAnzeigeOff()
+                Picture4.Visible = tu
+                Exit Sub
+
             End If
 
             For MInt_Ebene = 0 To 330
