@@ -152,7 +152,7 @@ Partial Public Class EinkommensSteuer_Erklärung
         est.AussergewoehnlicheBelastungen = HelperModul.ConvertToDouble(TxtAussergewoehnlicheBelastungen.Text)
         est.Krankheitskosten = HelperModul.ConvertToDouble(TxtKrankheitskosten.Text)
         est.KrankheitskostenZumutbareBelastung = HelperModul.ConvertToDouble(TxtKrankheitskostenZumutbareBelastung.Text)
-        est.AbziehbareKrankheitskosten = est.Krankheitskosten - est.KrankheitskostenZumutbareBelastung
+        est.AbziehbareKrankheitskosten = System.Math.Max(0, est.Krankheitskosten - est.KrankheitskostenZumutbareBelastung)
         est.BehindertenPauschbetrag = HelperModul.ConvertToDouble(TxtBehindertenPauschbetrag.Text)
         est.ForderungWohneigentum = HelperModul.ConvertToDouble(TxtFoerderungWohneigentum.Text)
         
@@ -234,8 +234,8 @@ Partial Public Class EinkommensSteuer_Erklärung
         est.EinkuenfteNichtSelbstStaendigeArbeitSumme_Stpf = est.EinkuenfteNichtSelbstStaendigeArbeit_Stpf - est.EinkuenfteNichtSelbstStaendigeArbeitVorsorgefreibetrag_Stpf - est.EinkuenfteNichtSelbstStaendigeArbeitWerbungskosten_Stpf - est.EinkuenfteNichtSelbstStaendigeArbeitEntfernungspauschale_Stpf - est.EinkuenfteNichtSelbstStaendigeArbeitArbeitsmittel_Stpf - est.EinkuenfteNichtSelbstStaendigeArbeitHomeoffice_Stpf
         est.EinkuenfteNichtSelbstStaendigeArbeitSumme_Gatte = est.EinkuenfteNichtSelbstStaendigeArbeit_Gatte - est.EinkuenfteNichtSelbstStaendigeArbeitVorsorgefreibetrag_Gatte - est.EinkuenfteNichtSelbstStaendigeArbeitWerbungskosten_Gatte - est.EinkuenfteNichtSelbstStaendigeArbeitEntfernungspauschale_Gatte - est.EinkuenfteNichtSelbstStaendigeArbeitArbeitsmittel_Gatte - est.EinkuenfteNichtSelbstStaendigeArbeitHomeoffice_Gatte
 
-        est.EinkuenfteKapitalVermoegenSumme_Stpf = est.EinkuenfteKapitalVermoegen_Stpf - est.EinkuenfteKapitalVermoegenWerbungskosten_Stpf - est.EinkuenfteKapitalVermoegenSparerfreibetrag_Stpf
-        est.EinkuenfteKapitalVermoegenSumme_Gatte = est.EinkuenfteKapitalVermoegen_Gatte - est.EinkuenfteKapitalVermoegenWerbungskosten_Gatte - est.EinkuenfteKapitalVermoegenSparerfreibetrag_Gatte
+        est.EinkuenfteKapitalVermoegenSumme_Stpf = est.EinkuenfteKapitalVermoegen_Stpf - est.EinkuenfteKapitalVermoegenWerbungskosten_Stpf - System.Math.Min(est.EinkuenfteKapitalVermoegenSparerfreibetrag_Stpf, System.Math.Max(0, est.EinkuenfteKapitalVermoegen_Stpf - est.EinkuenfteKapitalVermoegenWerbungskosten_Stpf))
+        est.EinkuenfteKapitalVermoegenSumme_Gatte = est.EinkuenfteKapitalVermoegen_Gatte - est.EinkuenfteKapitalVermoegenWerbungskosten_Gatte - System.Math.Min(est.EinkuenfteKapitalVermoegenSparerfreibetrag_Gatte, System.Math.Max(0, est.EinkuenfteKapitalVermoegen_Gatte - est.EinkuenfteKapitalVermoegenWerbungskosten_Gatte))
 
         est.EinkuenfteVermietungVerpachtungSumme_Stpf = est.EinkuenfteVermietungVerpachtung_Stpf - est.EinkuenfteVermietungVerpachtungWerbungskosten_Stpf
         est.EinkuenfteVermietungVerpachtungSumme_Gatte = est.EinkuenfteVermietungVerpachtung_Gatte - est.EinkuenfteVermietungVerpachtungWerbungskosten_Gatte
@@ -259,7 +259,7 @@ Partial Public Class EinkommensSteuer_Erklärung
 
         ' Recomputed from the values Werte_uebernehmen just read, so the figure below matches the
         ' current input.
-        est.AbziehbareKrankheitskosten = est.Krankheitskosten - est.KrankheitskostenZumutbareBelastung
+        est.AbziehbareKrankheitskosten = System.Math.Max(0, est.Krankheitskosten - est.KrankheitskostenZumutbareBelastung)
 
         est.Einkommen = est.GesamtbetragEinkuenfte _
                             - est.Verlustabzug _
