@@ -335,7 +335,7 @@ Partial Public Class EinkommensSteuer_Erklärung
     End Sub
 
     Private Sub btnAendern_Click(sender As Object, e As EventArgs)
-        Refresh()
+        Aendern()
     End Sub
 
     ''' <summary>
