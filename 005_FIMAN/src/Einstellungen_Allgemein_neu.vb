@@ -24,12 +24,19 @@ Public Class Einstellungen_Allgemein_neu
     End Sub
 
     ''' <summary>
+    ''' Each page call creates a new page, so the one taken out of the panel is disposed.
+    ''' </summary>
+    Private Sub conEinstellungen_ControlRemoved(sender As Object, e As ControlEventArgs) Handles conEinstellungen.ControlRemoved
+        e.Control.Dispose()
+    End Sub
+
+    ''' <summary>
     ''' Runs on every activation, so the main window's mode and tab title follow whichever window is
     ''' in front.
     ''' </summary>
     Private Sub Einstellungen_Allgemein_neu_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         Einstellungen_Formular_SetMode()
-        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strBanking, Modul.Einstellungen, True, pForm, tp)
+        Hauptmenue_MDIForm.HauptMenue_Name_Anzeige(My.Resources.SpracheRessource.strEinstellungen, Modul.Einstellungen, True, pForm, tp)
     End Sub
 
     Sub Einstellungen_Formular_SetMode()
