@@ -244,6 +244,7 @@ Public Class Einstellungen_Drucker
             ' A new PrintDocument reports the system default printer as PrinterName.
             Dim printDoc As New PrintDocument()
             Dim defIndex As Integer = -1
+            Dim selIndex As Integer = -1
 
             ' Default printer
             Dim defPrinter As String = printDoc.PrinterSettings.PrinterName
@@ -258,15 +259,20 @@ Public Class Einstellungen_Drucker
 
                 ' see if this is current default printer
                 If (sPrinter = defPrinter) Then defIndex = i
+                If (sPrinter = mDrucker) Then selIndex = i
                 i = i + 1
 
             Next
 
+            ' Prefer the printer set in Drucker when it is installed
+            If Not (selIndex < 0) Then defIndex = selIndex
+
             ' Assign default index
             If Not (defIndex < 0) Then
                 ' This raises cboDrucker_SelectedIndexChanged, so mDrucker is replaced by the
-                ' default printer even if Drucker was set beforehand. If no installed printer
-                ' matches the default, nothing is selected and mDrucker keeps its value.
+                ' selected entry: the printer set in Drucker if installed, otherwise the default
+                ' printer. If no installed printer matches either, nothing is selected and
+                ' mDrucker keeps its value.
                 cboDrucker.SelectedIndex = defIndex
             End If
         Catch ex As System.Exception
