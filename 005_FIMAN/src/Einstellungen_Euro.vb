@@ -35,7 +35,7 @@ Public Class Einstellungen_Euro
                     tmpS.ID = tmpAktie.NR
                     tmpS.ISIN = tmpAktie.ISIN
                     tmpS.WKN = tmpAktie.WKN
-                    tmpS.Ticker = tmpAktie.WKN
+                    tmpS.Ticker = tmpAktie.Ticker
                 End If
             Next
 
@@ -89,10 +89,9 @@ Public Class Einstellungen_Euro
         Try
             Call CreateDataTable_AKTIEN(cboUSD)
 
-            ' Every currency with an ID above zero sets the text, so the last such entry in list
-            ' order is the one shown.
+            ' The USD currency with an ID above zero sets the text shown.
             For Each tmpS As FIMANWaehrung In FIMANWaehrung.WaehrungsListe
-                If tmpS.ID > 0 Then
+                If tmpS.Kennung = "USD" AndAlso tmpS.ID > 0 Then
                     cboUSD.Text = tmpS.Name
                 End If
             Next
