@@ -207,7 +207,8 @@ Partial Class Einstellungen_Internet
                 .TAG_FR = CbKurslisteFr.Checked,
                 .TAG_SA = CbKurslisteSa.Checked,
                 .TAG_SO = CbKurslisteSo.Checked,
-                .DatumsSpalte = ConvertToInteger(TxtDatumsSpalte.Text)
+                .DatumsSpalte = ConvertToInteger(TxtDatumsSpalte.Text),
+                .MailFehler = ChkMailFehlerKurslisten.Checked
             }
             If aktienDownloadliste.Add(GSQLServer, GMandant) Then
                 KurslistenDownload_neu()
