@@ -284,7 +284,7 @@ Public Class Einstellungen_Intraday
     End Sub
 
     Public Sub NewsAnbieter_hinzufuegen()
-        ' The maximum is checked once, before the file is read.
+        ' The maximum is checked before the file is read and again for each provider line.
         If GInt_NewsAnbieter_Anzahl < GCInt_NewsAnbieter_Max Then
             ' An empty result skips loading.
             Dim Newsanbieterfile As String = FileAbfrage("Newsanbieter laden", FIMANMandant.GMandant.Boot_EigeneDateien, "NEA", 0)
@@ -303,7 +303,7 @@ Public Class Einstellungen_Intraday
                             ' The length test stops Substring from throwing on lines shorter than
                             ' the 9-character prefix "Anbieter:". The whole line, prefix included,
                             ' is kept as the name.
-                            If Akt_Zeile.Length >= 9 AndAlso Akt_Zeile.Substring(0, 9) = "Anbieter:" Then
+                            If Akt_Zeile.Length >= 9 AndAlso Akt_Zeile.Substring(0, 9) = "Anbieter:" AndAlso GInt_NewsAnbieter_Anzahl < GCInt_NewsAnbieter_Max Then
                                 ' The count is raised before the write, so the first provider goes
                                 ' into slot 1 and slot 0 stays unused.
                                 GInt_NewsAnbieter_Anzahl += 1
