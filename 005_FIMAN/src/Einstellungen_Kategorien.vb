@@ -131,11 +131,12 @@ Public Class Einstellungen_Kategorien
     End Sub
 
     Public Sub Kategorien_anzeigen()
-        MInt_aendern = Helper.Get_Tag(LvKategorien)
+        Dim intNr As Integer = Helper.Get_Tag(LvKategorien)
         Dim Kategorie As New FIMANKursKategorien
         ' The field is filled and change/delete are enabled only when the read succeeds. Otherwise
         ' the form keeps its previous state.
-        If Kategorie.Read(MInt_aendern, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
+        If Kategorie.Read(intNr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
+            MInt_aendern = intNr
             TxtKategorie.Text = Kategorie.Name
             MenuepunkteAuflisten(True)
         End If
