@@ -39,15 +39,15 @@ Partial Public Class Einstellungen_Pfadauswahl
     Private Sub Command3D1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUebernehmen.Click
         Try
 
-            ' Stored before the test, so a rejected path is still held in Pfadname while the
-            ' dialog stays open.
-            MPfadname = VerzeichnisseAuflisten1.Verzeichnis
+            ' Stored only after the test passes, so a rejected path is never held in Pfadname.
+            Dim neuerPfad As String = VerzeichnisseAuflisten1.Verzeichnis
             ' The dialog closes only when the test passes. Otherwise the hint label is shown and
             ' the user must pick again or create the folder.
-            If HelperModul.Pfad_Test(Pfadname, False) = False Then
+            If HelperModul.Pfad_Test(neuerPfad, False) = False Then
                 PfadInfo.Visible = True
 
             Else
+                MPfadname = neuerPfad
                 PfadInfo.Visible = False
                 Me.Close()
             End If
