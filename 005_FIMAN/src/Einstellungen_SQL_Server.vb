@@ -220,8 +220,8 @@ Public Class Einstellungen_SQL_Server
                 Me.btnWeiter2.Enabled = False
                 Me.btnFertig.Enabled = False
             Else
-                Me.btnWeiter2.Enabled = True
-                Me.btnFertig.Enabled = True
+                Me.btnWeiter2.Enabled = IsOpen(mCon)
+                Me.btnFertig.Enabled = IsOpen(mCon)
             End If
         End If
 
@@ -341,6 +341,8 @@ Public Class Einstellungen_SQL_Server
             Me.lblInfoText.Text = "Ende der Datenbank-Suche"
 
         Catch ex As Exception
+            Me.Cursor = Cursors.Default
+            Me.btnListServers.Enabled = True
             Fehler.Anzeige("ERROR", "Einstellungen_SQL_Servers:FinSQLservers", ex, ex.Message, True, True, False)
         End Try
     End Sub
@@ -463,7 +465,7 @@ Public Class Einstellungen_SQL_Server
         If Me.cboTables.SelectedIndex > -1 Then
             If IsOpen(mCon) Then
 
-                Dim Str As String = "SELECT * From " & New SqlCommandBuilder().QuoteIdentifier(lbDatenbanken.Text)
+                Dim Str As String = "SELECT * From " & New SqlCommandBuilder().QuoteIdentifier(cboTables.Text)
 
                 Me.mDA.SelectCommand = New SqlCommand(Str, Me.mCon)
 
@@ -488,7 +490,7 @@ Public Class Einstellungen_SQL_Server
                 Me.mCMdata = CType(Me.BindingContext(Me.mDVdata),
                 CurrencyManager)
                 If Me.mDTdata.PrimaryKey.Length < 1 Then _
-                    Me.ShowMsgBox("Tabelle '" & Me.lbDatenbanken.Text & "' " &
+                    Me.ShowMsgBox("Tabelle '" & Me.cboTables.Text & "' " &
                         "enthält kein Primärschlüsselfeld." & ControlChars.CrLf &
                         "Änderungen an den Daten dieser Tabelle sind nicht " &
                         "möglich.", MessageBoxButtons.OK,
@@ -530,8 +532,8 @@ Public Class Einstellungen_SQL_Server
 
         'Toggle Entry for security, database and tables
         Me.chkIntSec.Enabled = Bool
-        Me.txtUserID.Enabled = Bool
-        Me.txtPwd.Enabled = Bool
+        Me.txtUserID.Enabled = Bool AndAlso Not Me.chkIntSec.Checked
+        Me.txtPwd.Enabled = Bool AndAlso Not Me.chkIntSec.Checked
 
 
     End Sub
