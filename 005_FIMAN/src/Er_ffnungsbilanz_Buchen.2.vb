@@ -221,8 +221,8 @@ Partial Public Class Eröffnungsbilanz_Buchen
             LStr_Konto = KontoDB(GInt_Koordinaten_SystemKonto_EBK_Zeile, GInt_Koordinaten_SystemKonto_EBK_Klasse).Nummer
             Protokoll_EBK("EBK-Konto ermittelt")
 
-            ' Zeroed first so that if Kontolesen throws below, neither booking branch runs and the
-            ' old capital comes out as 0.
+            ' Zeroed first; if Kontolesen throws below, the closing stops before any booking or
+            ' saving.
             LTyp_TagesWerte.SOLL = 0
             LTyp_TagesWerte.HABEN = 0
 
@@ -240,16 +240,17 @@ Partial Public Class Eröffnungsbilanz_Buchen
                         LInti = 1
                         LInti2 = 12
                         ' The range is 1 January to the last day of December of
-                        ' LStr_aktuelles_Jahr, built as day.month.year text. Date.Parse uses the
-                        ' current culture, so that culture must accept this order.
-                        datVon = Date.Parse(Helper.Trim("01." & LInti.ToString) & "." & LStr_aktuelles_Jahr)
-                        datBis = Date.Parse(Helper.Trim(GIntF_MonatsLaenge(LInti2).ToString) & "." & Helper.Trim(LInti2.ToString) & "." & LStr_aktuelles_Jahr)
+                        ' LStr_aktuelles_Jahr, in any language the program is switched to.
+                        datVon = New Date(CInt(LStr_aktuelles_Jahr), LInti, 1)
+                        datBis = New Date(CInt(LStr_aktuelles_Jahr), LInti2, GIntF_MonatsLaenge(LInti2))
 
                         strTemp = "00001"
                         LTyp_TagesWerte = Kontolesen(LStr_aktuelles_Jahr, False, LStr_Konto, GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse, datVon, datBis, False, False, FIMANDatenbank.GSQLServer, strTemp, "")
 
                     Catch excpt As Exception
                         Fehler.Anzeige("ERROR", "MonatsAbschluss22_Datum1", excpt, excpt.Message, True, True)
+                        btnFertig.Enabled = True
+                        Exit Sub
                     End Try
 
                     '-----------------------------------------------------------------
@@ -313,7 +314,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
                         Protokoll_EBK("buche " + LStr_Konto + " / " + LStr_Konto2 + " mit Betrag " + Helper.Zahlformat(LDou_EBK_Betrag, , False, LStr_Waehrung))
                         Dim jTemp_Buchung As New FIMANJournal
                         jTemp_Buchung = JournalZeile(GStr_BuchungsJahr, 0, 0, LStr_Beleg, LStr_Datum, LStr_Konto2, LStr_Konto, LStr_Konto7_ohne, LStr_Konto_ohne4, LDou_EBK_Betrag, "AB Eigenkapital", "", "", False, False, 0, 0, 0, 0, 0, 13, LStr_Konto4, "", "", "", "", "", "", "", LStr_Konto3, "", "", "", "", "", "", "", LDou_EBK_Betrag, 0, 0, 0, 0, 0, 0, 0, LDou_EBK_Betrag, 0, 0, 0, 0, 0, 0, 0, jTemp_Buchung, LStr_Waehrung, LInti, Result, LStr_Text2)
-                        BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(1, GInt_Sprache).Code, 0, 13, True, False, GInt_BuchenKoordinaten_oy1, GInt_BuchenKoordinaten_ox1, GInt_BuchenKoordinaten_oy2, GInt_BuchenKoordinaten_ox2, LDou_EBK_Betrag, LvLetzteBuchungen, jTemp_Buchung)
+                        BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(1, GInt_Sprache).Code, 0, 13, True, False, GInt_BuchenKoordinaten_oy2, GInt_BuchenKoordinaten_ox2, GInt_BuchenKoordinaten_oy1, GInt_BuchenKoordinaten_ox1, LDou_EBK_Betrag, LvLetzteBuchungen, jTemp_Buchung)
                     End If
 
                     GInt_AbSchluss = 0
@@ -400,6 +401,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
                             If LInti6 = 0 Then
                                 LStr_Konto = KontoDB(i, k).Nummer
                                 'Summen ermitteln
+                                LDou_Konto_Summe = 0
                                 Result = SaldenListe_Summen_ermitteln(GStr_BuchungsJahr, i, k)
                                 If Result = True Then
                                     ' The balance is shown as an absolute value, so the totals

@@ -24,6 +24,7 @@ Public Class TestMandant
         FIMANMandant.GMandant = Mandant
         ' as the program's start sets them
         FIBU_Global.Main_Grundwerte_Festlegung_Programm()
+        HelperModul.Monate_festlegen()
         Zugriffe_Modul.User_Grundanlage()
 
         FIMANMandant.GInt_Mandanten_NR = 1
