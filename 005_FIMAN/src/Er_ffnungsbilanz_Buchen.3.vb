@@ -307,7 +307,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
 
         Else
             ' kein Konto mit dieser Nr. vorhanden
-            Info_Zeile("Dieses Konto gibt es nicht !", "Fehler", "", False)
+            Info_Zeile("Fehler", "Dieses Konto gibt es nicht !", "", False)
             cboKontoSoll.Focus()
             intError = 0
 
@@ -323,7 +323,7 @@ Partial Public Class Eröffnungsbilanz_Buchen
 
         Else
             ' kein Konto mit dieser Nr. vorhanden
-            Info_Zeile("Dieses Konto gibt es nicht !", "Fehler", "", False)
+            Info_Zeile("Fehler", "Dieses Konto gibt es nicht !", "", False)
             cboKontoHaben.Focus()
             intError = 0
 
