@@ -322,7 +322,7 @@ Public Class AktienNews_Importieren
 
                             ' The link name starts right after LinkEnde and runs up to
                             ' LinkNameEnde.
-                            Linkname = Mid(LStr_Link, Pos_Ende + Len(Me.LinkEnde), Pos_Namenende - Pos_Ende - LinkNameEnde.Length)
+                            Linkname = Mid(LStr_Link, Pos_Ende + Len(Me.LinkEnde), Pos_Namenende - Pos_Ende - Len(Me.LinkEnde))
                             vorhanden = False
 
                             ' A link already in the list is not added a second time.
@@ -354,6 +354,8 @@ Public Class AktienNews_Importieren
                             End If
                         Catch ex As Exception
                         End Try
+                    Else
+                        Pos_Start = 0
                     End If
                 Loop
 
@@ -395,6 +397,7 @@ Public Class AktienNews_Importieren
                                 ' The article is only parsed when DataInService accepts the text
                                 ' returned by Internet_Readfile.
                                 If Helper.DataInService(Quellcode) Then
+                                    If Not LoadURL(Browser, LStr_Suchseite) Then Throw New System.TimeoutException(LStr_Suchseite)
                                     Innerhtml = Browser.Document.GetElementById(Me.ValueTag).InnerHtml.ToString
 
                                     Pos_Start = 1
@@ -459,14 +462,15 @@ Public Class AktienNews_Importieren
                                         If Durchlauf > 1000 Then
                                             Pos_Start = 0
                                             Fehler.Anzeige("ERROR", "Internet_News_Download", "Endlosschleife zwangs-beendet", True, True, False)
+                                            Exit Do
                                         End If
                                         If Pos_Ende > 0 Then
-                                            Pos_Start = InStr(Pos_Ende, Quellcode, ValueWKNBeginn)
+                                            Pos_Start = InStr(Pos_Ende, Innerhtml, ValueWKNBeginn)
                                         Else
 
                                         End If
                                         If Pos_Start > 0 Then
-                                            Pos_Ende = InStr(Pos_Start, Quellcode, Me.ValueWKNEnde)
+                                            Pos_Ende = InStr(Pos_Start + Len(Me.ValueWKNBeginn), Innerhtml, Me.ValueWKNEnde)
                                             If Pos_Ende > 0 And Pos_Start > 0 Then
                                                 Try
                                                     If WKN <> "" Then
@@ -482,6 +486,10 @@ Public Class AktienNews_Importieren
                                                 Catch ex As Exception
                                                     Fehler.Anzeige("ERROR", "Internet_News_Download", "WKN ermitteln", True, True, False)
                                                 End Try
+                                                ' The next WKN is searched after this end marker, so
+                                                ' an end marker equal to the begin marker is not
+                                                ' taken as the next begin.
+                                                Pos_Ende = Pos_Ende + Len(Me.ValueWKNEnde)
                                             End If
                                         Else
 
@@ -537,7 +545,7 @@ Public Class AktienNews_Importieren
 
                                         Try
 
-                                            Aktien_Modul.GT_AktienNews_Daten.Anbieter = " "
+                                            Aktien_Modul.GT_AktienNews_Daten.Anbieter = pStr_Anbieter
                                             Aktien_Modul.GT_AktienNews_Daten.Nachricht = Text
                                             Aktien_Modul.GT_AktienNews_Daten.Reserve1 = Format_Kennung
                                             Aktien_Modul.GT_AktienNews_Daten.Titel = LeftS(Kopf, 80)
@@ -572,6 +580,7 @@ Public Class AktienNews_Importieren
                                     End If
                                 End If
                             Catch ex As Exception
+                                Fehler.Anzeige("ERROR", "Internet_News_Download", "Nachricht laden", True, True, False)
                             End Try
                         Else
                             LStr_FehlerAnzeige = Linkname
