@@ -463,6 +463,7 @@ namespace FIMANFTP
 
                         //Wert übernehmen
                         TxtVerzeichnisFTP.Text = dlg.VerzeichnisFTP;
+                        dlg.Dispose();
                     }
                     else    //Fehler anzeigen
                     {
