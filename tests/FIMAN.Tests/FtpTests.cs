@@ -43,6 +43,30 @@ namespace FIMAN.Tests
                 using ((System.Windows.Forms.Form)Activator.CreateInstance(typ)) { }
         }
 
+        // The expert view's list shows client slot i in row i: its first row, selected at the start,
+        // offers the client of slot 0.
+        [Fact]
+        public void ExpertenansichtZeigtDenMandantenDerGewaehltenZeile()
+        {
+            var (altListe, altMandant) = ((Mandant_Stamm[])FIMANMandant.MandantListe.Clone(), FIMANMandant.GMandant);
+            try
+            {
+                FIMANMandant.GMandant = mandant;
+                FIMANMandant.MandantListe[0] = new Mandant_Stamm { MANDANTEN_NAME = "Erster", MANDANTEN_PFAD = dir, MANDANTEN_ZUSATZINFO = "" };
+                FIMANMandant.MandantListe[1] = new Mandant_Stamm { MANDANTEN_NAME = "Zweiter", MANDANTEN_PFAD = dir, MANDANTEN_ZUSATZINFO = "" };
+                using (var f = new FIMANMandantenAuswaehlen())
+                {
+                    f.Show();
+                    Assert.Equal("Erster", f.Controls.Find("Label9", true).Single().Text);
+                    Assert.Equal(0, FIMANMandant.GInt_Mandanten_NR);
+                }
+            }
+            finally
+            {
+                (FIMANMandant.MandantListe, FIMANMandant.GMandant) = (altListe, altMandant);
+            }
+        }
+
         // Without arguments the FTP program loads the chosen client as its selection does, from
         // "path,client,year": the client's database is found under the path as typed, and the FTP
         // account is saved in it.
