@@ -65,6 +65,28 @@ Public Class ExtrasTests
         Assert.Empty(Raten())
     End Sub
 
+    ' An instalment kept in DM (factor 1,95583): the amount entered comes back when read, also after the
+    ' read record is saved again as Ändern does.
+    <Fact>
+    Public Sub Ratenzahlung_in_DM_behaelt_Betrag_nach_Lesen_und_Aendern()
+        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
+        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
+        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
+        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
+        Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
+        Dim Rate = Function() FIMANRatenzahlung.ReadListe(S, Md).Single(Function(R) R.Objekt = "Moped")
+        Try
+            Assert.True(New FIMANRatenzahlung With {.Objekt = "Moped", .Haendler = "", .Konto = "", .Bemerkung = "", .Waehrung = "DM", .Betrag = 100, .Beginn = Now, .Ende = Now}.Add(S, Md))
+            Assert.Equal(100.0, Rate().Betrag, 6)
+            Assert.True(Rate().Change(S, Md))
+            Assert.Equal(100.0, Rate().Betrag, 6)
+        Finally
+            FIMANWaehrung.GStr_Währung_Name = Namen
+            FENROLOR.Konstanten.EuroFaktor = Faktoren
+            FIMANDatenbank.Datenbank_Befehl("Delete From Ratenzahlung WHERE Objekt = 'Moped'", S, Md)
+        End Try
+    End Sub
+
     ' Wiki: an entry added, listed, changed and deleted; the online copy (no browser engine, no portal) holds up none of them.
     <Fact>
     Public Sub Wiki_Eintrag_hinzufuegen_auflisten_aendern_loeschen()
