@@ -67,6 +67,32 @@ namespace FIMAN.Tests
             }
         }
 
+        // In the client wizard, Weiter on the contact step leads on to the booking-year step; the
+        // client is registered only there.
+        [Fact]
+        public void AssistentFuehrtVonDenKontaktdatenZumBuchungsjahr()
+        {
+            var (altAnzahl, altMandant) = (FIMANMandant.GInt_neue_Mandanten, FIMANMandant.GMandant);
+            try
+            {
+                FIMANMandant.GMandant = mandant;
+                using (var f = new FIMANMandantenAnlegen())
+                {
+                    f.Show();
+                    Func<string, System.Windows.Forms.Control> teil = n => f.Controls.Find(n, true).Single();
+                    teil("PanAssistentStart").Visible = false;
+                    teil("PanBenutzerInformationen").Visible = true;
+                    ((System.Windows.Forms.Button)teil("BtnWeiterBenutzerinfos")).PerformClick();
+                    Assert.True(teil("PanBuchungsjahr").Visible);
+                    Assert.Equal(altAnzahl, FIMANMandant.GInt_neue_Mandanten);
+                }
+            }
+            finally
+            {
+                (FIMANMandant.GInt_neue_Mandanten, FIMANMandant.GMandant) = (altAnzahl, altMandant);
+            }
+        }
+
         // Without arguments the FTP program loads the chosen client as its selection does, from
         // "path,client,year": the client's database is found under the path as typed, and the FTP
         // account is saved in it.
