@@ -53,9 +53,10 @@ Partial Module Aktien_Modul
             Dim LStr_Waehrung As String = ""
 
             If Not Aktien_Modul.GBoo_Import_NeuAnlage_alle Then
-                ' With a blank name neither branch runs. The locals keep their empty starting
-                ' values, so the assignments after the If blank the text fields and set the
-                ' splitting factor to 0.
+                ' With a blank name nothing is shown, changed or written.
+                If Trim(AktienName.AKTIE) = "" Then
+                    Exit Sub
+                End If
                 If Trim(AktienName.AKTIE) <> "" Then
                     '22.09.2014
                     Aktien_Kurse_Import_Neuanlage.Aktienfirma = AktienName.AKTIE
