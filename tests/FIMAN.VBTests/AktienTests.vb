@@ -161,6 +161,12 @@ Public Class AktienDatenTests
         Assert.Empty(FIMANAktienDividende.ReadListe(M.Server, New FIMANAktienName With {.WKN = "", .ISIN = ""}, False, M.Mandant))
     End Sub
 
+    ' A name that no security carries gives no record, so callers take their "not found" way.
+    <Fact>
+    Public Sub Unbekannter_Name_gibt_keinen_Stammsatz()
+        Assert.Null(Aktien_Modul.Aktienname_readAktie("Niemand AG", M.Server))
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
