@@ -167,6 +167,16 @@ Public Class AktienDatenTests
         Assert.Null(Aktien_Modul.Aktienname_readAktie("Niemand AG", M.Server))
     End Sub
 
+    ' Kurs-Import asking for each new security: one with a WKN but no name makes no master record.
+    <Fact>
+    Public Sub Import_ohne_Namen_legt_keinen_Stammsatz_an()
+        Aktien_Modul.GBoo_Import_NeuAnlage_alle = False
+        Dim Vorher = Anzahl("SELECT COUNT(*) AS N FROM AKTIEN")
+        Aktien_Modul.AktienStamm_NeuAnlage(New FIMANAktienName With {.AKTIE = "", .WKN = "OHNE01", .ISIN = "", .TICKER = ""}, New FIMANAktienKurs,
+            "", 0, New FIMANProtokoll With {.LvProtokoll = New ListView}, M.Server)
+        Assert.Equal(Vorher, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN"))
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
