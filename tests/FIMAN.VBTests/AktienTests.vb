@@ -177,6 +177,15 @@ Public Class AktienDatenTests
         Assert.Equal(Vorher, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN"))
     End Sub
 
+    ' Depotverwaltung: a holding bought at 0 keeps every value under its own heading (currency in the last column).
+    <Fact>
+    Public Sub Depotzeile_ohne_Kaufkurs_behaelt_ihre_Spalten()
+        Dim Liste As New ListView
+        Aktien_Modul.Depot_auflisten_ListView(New FIMANAktienDepot With {.Aktienfirma = "Geschenkt AG", .Anzahl = 10, .Ausgabekurs = 0, .KurswertHeute = 12,
+            .Kaufdatum = Today.AddDays(-30).ToOADate(), .WAEHRUNG = "EUR"}, "", "", 0, 120, 0, 0, Liste, Nothing)
+        Assert.Equal("EUR", Liste.Items(0).SubItems(18).Text)
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
