@@ -344,6 +344,21 @@ Public Class DepotTests
         Assert.Equal(0.0, Aktien_Modul.Aktienname_readAktie("Neu AG", FIMANDatenbank.GSQLServer).MAX52)
     End Sub
 
+    ' Kursverwaltung: a security stored without a split factor, shown after one with factor 2, offers 1
+    ' as the split factor of a new price.
+    <Fact>
+    Public Sub Kursverwaltung_Splitting_1_nach_Wert_mit_Splitting_2()
+        For Each Wert In {New FIMANAktienName With {.AKTIE = "Split AG", .WKN = "SPLT01", .ISIN = "DE000SPLT001", .SPLITTINGFAKTOR = 2},
+                          New FIMANAktienName With {.AKTIE = "Ohne Split AG", .WKN = "OSPL01", .ISIN = "DE000OSPL001", .SPLITTINGFAKTOR = 0}}
+            Assert.True(Wert.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Next
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        Waehlen(K, "Split AG")
+        Waehlen(K, "Ohne Split AG")
+        Assert.Equal(Helper.Zahlformat(1, 0, False, Nothing, 4), K.txtSplittingfaktorKurs.Text)
+    End Sub
+
     ' A security shown (Erst AG), then Neu and Hinzufügen of another (Dann AG), a field changed and Ändern:
     ' the added security's row changes, the one shown before keeps its name and ISIN.
     <Fact>
