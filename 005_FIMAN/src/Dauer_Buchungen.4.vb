@@ -98,7 +98,7 @@ Partial Public Class Dauer_Buchungen
     End Sub
 
     Private Sub Dauerbuchung_hinzufuegen()
-        ' Only emptiness is checked here. An amount that is not numeric is still saved, as 0.
+        ' Empty fields and a non-numeric amount are refused before anything is saved.
         If txtDauerbuchungBetreff.Text = "" Or CboDauerbuchungSollErstellung.Text = "" Or CboDauerbuchungHabenErstellung.Text = "" Or txtDauerbuchungBetrag.Text = "" Then
             Agenten_Speak("Hinzufügen", "Bitte alle Felder ausfüllen", True, False, AgentenSpeakIcons.Info)
             Me.Refresh()
@@ -114,7 +114,8 @@ Partial Public Class Dauer_Buchungen
             LFiba_Dauerbuchung.Konto_Soll_Ausgleich = CboDauerbuchungSollAusgleich.Text
             LFiba_Dauerbuchung.Konto_Haben_Ausgleich = CboDauerbuchungHabenAusgleich.Text
             If Not IsNumeric(txtDauerbuchungBetrag.Text) Then
-                LFiba_Dauerbuchung.BETRAG = 0
+                Agenten_Speak("Hinzufügen", "Bitte einen gültigen Betrag eingeben", True, False, AgentenSpeakIcons.Info)
+                Exit Sub
             Else
                 LFiba_Dauerbuchung.BETRAG = Convert.ToDouble(txtDauerbuchungBetrag.Text)
             End If
