@@ -361,7 +361,7 @@ Partial Public Class Dauer_Buchungen
                                     Laktuelles_Ueberweisung.AUSFUEHREN_HBCI = True
                                 ElseIf LeftS(LFiba_Dauerueberweisung.BANKMETHODE, 4) = "DTA:" Then
                                     Laktuelles_Ueberweisung.AUSFUEHREN_DTA = True
-                                ElseIf LeftS(LFiba_Dauerueberweisung.BANKMETHODE, 4) = "PIN:" Then
+                                ElseIf LeftS(LFiba_Dauerueberweisung.BANKMETHODE, 8) = "PIN/TAN:" Then
                                     Laktuelles_Ueberweisung.AUSFUEHREN_PIN = True
                                 End If
                                 ' A return of 0 means the single transfer was not saved. In that
