@@ -63,14 +63,14 @@ Partial Public Class Überweisungen_Formular
             Ueberweisung.BANKMETHODE = cboVerfahren.Text
             ' Only this checkbox decides whether an execution flag is set. The prefix check sets
             ' at most one flag to True and never resets one, and a method without a known prefix
-            ' sets none. "HBCI:" is five characters long, "DTA:" and "PIN:" four.
+            ' sets none. "HBCI:" is five characters long, "DTA:" four and "PIN/TAN:" eight.
             If chkTransaktionDurchfuehren.Checked Then
 
                 If LeftS(Ueberweisung.BANKMETHODE, 5) = "HBCI:" Then
                     Ueberweisung.AUSFUEHREN_HBCI = True
                 ElseIf LeftS(Ueberweisung.BANKMETHODE, 4) = "DTA:" Then
                     Ueberweisung.AUSFUEHREN_DTA = True
-                ElseIf LeftS(Ueberweisung.BANKMETHODE, 4) = "PIN:" Then
+                ElseIf LeftS(Ueberweisung.BANKMETHODE, 8) = "PIN/TAN:" Then
                     Ueberweisung.AUSFUEHREN_PIN = True
                 End If
             End If

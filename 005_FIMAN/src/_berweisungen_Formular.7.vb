@@ -399,7 +399,7 @@ Partial Public Class Überweisungen_Formular
 
                 chkTransaktionDurchfuehren.Checked = True
 
-            ElseIf LeftS(LStr_Bankmethode, 4) = "PIN:" And LUeberweisung.AUSFUEHREN_PIN = True Then
+            ElseIf LeftS(LStr_Bankmethode, 8) = "PIN/TAN:" And LUeberweisung.AUSFUEHREN_PIN = True Then
 
                 chkTransaktionDurchfuehren.Checked = True
 
