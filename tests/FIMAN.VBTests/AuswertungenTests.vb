@@ -130,6 +130,25 @@ Public Class AuswertungenTests
         Assert.Equal({"8400", Betrag(1000)}, {F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(3).Text, F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(4).Text})
     End Sub
 
+    ' The calendar confirmed with 15 January, then opened again and closed with its close box: the
+    ' day typed in between stays.
+    <Fact>
+    Public Sub Kassenbuch_Kalender_ohne_OK_laesst_den_Tag()
+        Zeigen(F.Kassenbuch_Anzeige)
+        Dim K = F.Kassenbuch_Anzeige
+        K.txtKonto.Text = "1000"
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is DatumsAbfrage AndAlso Fo.Visible Then
+                                  CType(Fo, DatumsAbfrage).MonthView1.SetDate(New Date(2024, 1, 15))
+                                  CType(Fo, DatumsAbfrage).btnOK.PerformClick()
+                              End If
+                          End Sub, Sub() K.btnKalender.PerformClick())
+        Assert.Equal("15", K.Text1.Text)
+        K.Text1.Text = "20"
+        Meldung.MitDialog(Sub(Fo) If TypeOf Fo Is DatumsAbfrage AndAlso Fo.Visible Then Fo.Close(), Sub() K.btnKalender.PerformClick())
+        Assert.Equal("20", K.Text1.Text)
+    End Sub
+
     ' Saldenliste: a row picked (1000, the first of class 1), the ribbon's Kontoauszug shows that account.
     <Fact>
     Public Sub Saldenliste_Kontoauszug_zeigt_das_gewaehlte_Konto()
