@@ -345,4 +345,23 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' A standing booking changed with a typo in its amount keeps the amount it had.
+    <Fact>
+    Public Sub Dauerbuchung_aendern_mit_Tippfehler_behaelt_den_Betrag()
+        Dim N As New FIMANDauerbuchung With {.NAME = "Wasser", .DATUM = New Date(2024, 1, 1), .BELEG = "", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 40, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 12, 1), .FRIST = 1,
+            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(N.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        KI.Chat_Eingabe("dauerbuchen")
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim D = F.Dauer_Buchungen
+        Klick(D, "BtnDauerbuchungen_Click")
+        D.LbDauerbuchungen.SelectedIndex = D.LbDauerbuchungen.FindString("Wasser")
+        Klick(D, "List1_Click")
+        D.txtDauerbuchungBetrag.Text = "4o"
+        Klick(D, "BtnAendern_Click")
+        Assert.Equal(40.0, FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Wasser").BETRAG)
+    End Sub
+
 End Class
