@@ -87,6 +87,20 @@ Public Class ExtrasTests
         End Try
     End Sub
 
+    ' Dokument anzeigen: deleting a record's only document leaves the list empty.
+    <Fact>
+    Public Sub Dokumentanzeige_letztes_Dokument_geloescht_leert_die_Liste()
+        Dokument_Modul.DokumenteLink_speichern(eQuelle.Buchung, 4711, "Beleg", "", "Beleg.pdf", "Beleg.pdf")
+        HelperModul.Dokumentanzeige_Aufrufen(4711, eQuelle.Buchung)
+        Dim A = FIMAN.My.MyProject.Forms.DokumentAnzeige
+        A.LbDokumente.SelectedIndex = 0
+        Using Meldung.Antworten(DialogResult.Yes)
+            A.Loeschen()
+        End Using
+        Assert.Empty(A.LbDokumente.Items)
+        A.Close()
+    End Sub
+
     ' Wiki: an entry added, listed, changed and deleted; the online copy (no browser engine, no portal) holds up none of them.
     <Fact>
     Public Sub Wiki_Eintrag_hinzufuegen_auflisten_aendern_loeschen()
