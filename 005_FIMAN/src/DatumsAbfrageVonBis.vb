@@ -27,6 +27,10 @@ Public Class DatumsAbfrageVonBis
         Me.CancelButton = BtnAbbrechen
     End Sub
 
+    Private Sub DatumsAbfrageVonBis_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        AbfrageOk = False
+    End Sub
+
     Public Sub TextAnzeige()
         LblBeschreibung.Text = Beschreibung
         DtpVon.Value = DatumVon
