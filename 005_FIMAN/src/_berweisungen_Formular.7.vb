@@ -60,7 +60,7 @@ Partial Public Class Überweisungen_Formular
                 For Kennzahl2 = 0 To 9
                     For Kennzahl1 = 0 To 330
 
-                        If ls_Konto_FIBU_Nummer = FIMANKontenplan.KontoDB(Kennzahl1, Kennzahl2).Nummer Then
+                        If FIMANKontenplan.KontoDB(Kennzahl1, Kennzahl2) IsNot Nothing AndAlso ls_Konto_FIBU_Nummer = FIMANKontenplan.KontoDB(Kennzahl1, Kennzahl2).Nummer Then
 
                             txtBLZAuftraggeber.Text = FIMANKontenplan.KontoDB(Kennzahl1, Kennzahl2).BLZ
                             cboAuftraggeber_IBAN.Text = FIMANKontenplan.KontoDB(Kennzahl1, Kennzahl2).IBAN
