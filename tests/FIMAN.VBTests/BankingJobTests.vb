@@ -272,6 +272,16 @@ Public Class BankingJobTests
         Assert.Contains("10020030 / kunde1", Gelistet)
     End Sub
 
+    ' Anmelden and Homebanking-Kontakte set up the banking component through BAC.GetBanking: the
+    ' component they go on with carries the program's FinTS product registration.
+    <Fact>
+    Public Sub Banking_Komponente_traegt_die_Produktregistrierung()
+        HBCINet.BAC.GetBanking()
+        Dim Banking = CType(HBCINet.BAC.Banking, BankingApplicationComponents.IBACBanking3)
+        Assert.Equal(FENROLOR.Konstanten.FinTS_Produktregistrierungsnummer(), Banking("ProductName"))
+        Assert.Equal(FENROLOR.Konstanten.FinTS_Produktregistrierungsnummer(), Banking("CustomizeUI"))
+    End Sub
+
     ' Überweisungen ausführen: a queued SEPA transfer run from the view, as its buttons run it.
     ' In the demo Anmelden Ausführen shows the login view and Ausführen stays off (no dialog can be
     ' opened); with the dialog open as the full version's login opens it, Beleg and Ausführen send
