@@ -150,6 +150,41 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' A booking with a tax key whose credit account carries the tax flag: the sales tax is booked
+    ' from that account to the key's account (here 1200), and the totals of those two accounts take
+    ' it, not those of the booking's own accounts.
+    <Fact>
+    Public Sub Umsatzsteuer_geht_auf_die_Steuerkonten()
+        Dim Summen = Function(Nummer As String) As Double()
+                         Assert.True(FIBU_Modul.Kontopruefen("2024", Nummer))
+                         Dim K = FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse)
+                         Return {K.Summe_Soll, K.Summe_Haben}
+                     End Function
+        Dim Steuerkennung = Sub(Wert As Boolean)
+                                Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
+                                FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Steuerkennung = Wert
+                                FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
+                            End Sub
+        Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
+        Steuerkennung(True)
+        FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
+        Try
+            Dim Kasse = Summen("1000"), Bank = Summen("1200")
+            FIBU_Modul.Aufrufen_Buchen_Profi()
+            Dim B = F.Buchen_Eingabe
+            B.List5.Visible = True          ' as the Profi setting shows the tax keys
+            Eingeben("11", "119", "1000", "8400")
+            B.List5.SelectedIndex = 1
+            FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+            Assert.Equal(Kasse(0) + 119, Summen("1000")(0))
+            Assert.Equal(Bank(1) + 19, Summen("1200")(1))
+        Finally
+            FIMANSteuer.GT_STEUERN(1) = Schluessel
+            Steuerkennung(False)
+        End Try
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     ' Steuerrelevanz, with the program's folder as the working folder (as the program starts there):
     ' the list offers the kinds of income of Steuer/Steuerarten.csv, and a booking marked steuerrelevant
     ' keeps the one chosen.
