@@ -340,6 +340,25 @@ Public Class AuswertungenTests
         End Try
     End Sub
 
+    ' Abschreibung: a degressive asset chosen in the list and changed (only its note) stays degressive.
+    <Fact>
+    Public Sub AfA_aendern_behaelt_die_degressive_Abschreibung()
+        Dim Anlage As New FIMANAfa With {.BEZEICHNUNG = "Drucker", .Konto_Haben_Erstellung = "1200", .AFA_KONTO = "4210", .Anschaffungstag = #1/10/2024#,
+            .AnschaffungsWert_EUR = 1000, .LAUFZEIT = 5, .AFA_Satz_Prozent = 20, .AFA_Betrag_EUR = 200, .AFA_ART = 1, .DATUM_LETZTE_BUCHUNG = #1/10/2024#,
+            .Waehrung = "EUR", .Bemerkung = "", .SteuerrelevanzKategorie = ""}
+        Assert.True(Anlage.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Zeigen(F.AFA_Verwaltung)
+        Dim A = F.AFA_Verwaltung
+        A.Währungs_Anzeige_AFA_Verwaltung()
+        A.LvAfa.Items.Cast(Of ListViewItem).Single(Function(I) I.Text.Trim = "Drucker").Selected = True
+        Programmfenster.Klick(A, "LvAfa_Click")
+        A.txtBemerkungen.Text = "neuer Toner"
+        A.Aendern()
+        Dim Gelesen = FIMANAfa.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.BEZEICHNUNG.Trim = "Drucker")
+        Assert.Equal("neuer Toner", Gelesen.Bemerkung.Trim)
+        Assert.Equal(1, Gelesen.AFA_ART)
+    End Sub
+
     ' The other evaluations open over the same data without an error.
     <Fact>
     Public Sub Auswertungen_oeffnen_ohne_Fehler()
