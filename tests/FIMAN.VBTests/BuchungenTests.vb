@@ -185,6 +185,30 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Buchung ändern on one row of a split booking (1000 an 8400 and 1200): a text change keeps the
+    ' split's amounts.
+    <Fact>
+    Public Sub Splittbuchung_Text_aendern_behaelt_die_Betraege()
+        Assert.Equal(2, FIBU_Modul.Splittbuchung_buchen("13", "15.03.2024", {"1000"}, {100.0}, {"8400", "1200"}, {60.0, 40.0}, "Split", "", "", "EUR",
+                                                        Buchungsquelle_ART.Doppelbuchung, New ListView))
+        Dim Zeile = Journal().First(Function(x) x.Beleg.Trim = "13")
+        ' The change saves the year's data: the year open, as it is stored.
+        Dim Abschluss = FIBU_Global.GInt_AbSchluss
+        FIBU_Global.GInt_AbSchluss = 0
+        Try
+            Dim A As New Aendern_Buchung With {.ID = Zeile.ID}
+            A.Show()
+            A.TxtText1.Text = "Split geändert"
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.Yes, Sub() A.BtnAendern.PerformClick())
+            If Not A.IsDisposed Then A.Close()
+        Finally
+            FIBU_Global.GInt_AbSchluss = Abschluss
+        End Try
+        Dim Neu = Journal().Single(Function(x) x.ID = Zeile.ID)
+        Assert.Equal("Split geändert", Neu.Text1.Trim)
+        Assert.Equal({100.0, 60.0, 40.0}, {Neu.BetragSoll1Doppelbuchung, Neu.BetragHaben1Doppelbuchung, Neu.BetragHaben2Doppelbuchung})
+    End Sub
+
     ' Steuerrelevanz, with the program's folder as the working folder (as the program starts there):
     ' the list offers the kinds of income of Steuer/Steuerarten.csv, and a booking marked steuerrelevant
     ' keeps the one chosen.
