@@ -145,32 +145,32 @@ namespace FIMAN
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GESELLSCHAFT", DbType.String, LSQLServer, GESELLSCHAFT));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", DbType.String, LSQLServer, Vertragsinformationen));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", DbType.String, LSQLServer, VertragsNR));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", DbType.DateTime, LSQLServer, VON));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", DbType.DateTime, LSQLServer, BIS));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@DatumLetzterStand", DbType.DateTime, LSQLServer, DatumLetzterStand));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@ZAHL", DbType.Double, LSQLServer, ZAHL));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@ZAHL", DbType.Double, LSQLServer, ZAHL * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VersicherungAktiv", DbType.Int32, LSQLServer, Help.CInt(VersicherungAktiv)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@index1", DbType.Int32, LSQLServer, index1));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@index2", DbType.Int32, LSQLServer, index2));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@INDEX3", DbType.Int32, LSQLServer, INDEX3));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie", DbType.Int32, LSQLServer, Kategorie));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GesamtVertragssummeEnde", DbType.Double, LSQLServer, GesamtVertragssummeEnde));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@MonatlicheVertragssummeEnde", DbType.Double, LSQLServer, MonatlicheVertragssummeEnde));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GesamtVertragssummeEnde", DbType.Double, LSQLServer, GesamtVertragssummeEnde * Helper.WaehrungsFaktor(Waehrung)));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@MonatlicheVertragssummeEnde", DbType.Double, LSQLServer, MonatlicheVertragssummeEnde * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART1", DbType.String, LSQLServer, SCHUTZ_ART1));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME1", DbType.Double, LSQLServer, SCHUTZ_SUMME1));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME1", DbType.Double, LSQLServer, SCHUTZ_SUMME1 * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART2", DbType.String, LSQLServer, SCHUTZ_ART2));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME2", DbType.Double, LSQLServer, SCHUTZ_SUMME2));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME2", DbType.Double, LSQLServer, SCHUTZ_SUMME2 * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART3", DbType.String, LSQLServer, SCHUTZ_ART3));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME3", DbType.Double, LSQLServer, SCHUTZ_SUMME3));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME3", DbType.Double, LSQLServer, SCHUTZ_SUMME3 * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART4", DbType.String, LSQLServer, SCHUTZ_ART4));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME4", DbType.Double, LSQLServer, SCHUTZ_SUMME4));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME4", DbType.Double, LSQLServer, SCHUTZ_SUMME4 * Helper.WaehrungsFaktor(Waehrung)));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART5", DbType.String, LSQLServer, SCHUTZ_ART5));
                     dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
-                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME5", DbType.Double, LSQLServer, SCHUTZ_SUMME5));
+                    dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME5", DbType.Double, LSQLServer, SCHUTZ_SUMME5 * Helper.WaehrungsFaktor(Waehrung)));
 
                     // @NR is added last, after the SET values. Providers that bind parameters by
                     // position and not by name rely on this order matching the statement text.
@@ -290,14 +290,14 @@ namespace FIMAN
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GESELLSCHAFT", DbType.String, LSQLServer, GESELLSCHAFT));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", DbType.String, LSQLServer, Vertragsinformationen));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", DbType.String, LSQLServer, VertragsNR));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", DbType.DateTime, LSQLServer, VON));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", DbType.DateTime, LSQLServer, BIS));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@DatumLetzterStand", DbType.DateTime, LSQLServer, DatumLetzterStand));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@ZAHL", DbType.Double, LSQLServer, ZAHL));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@ZAHL", DbType.Double, LSQLServer, ZAHL * Helper.WaehrungsFaktor(Waehrung)));
                 // The bool is stored as an integer column. Read turns it back with
                 // Convert.ToBoolean, so any nonzero value comes back as true.
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@VersicherungAktiv", DbType.Int32, LSQLServer, Help.CInt(VersicherungAktiv)));
@@ -305,19 +305,19 @@ namespace FIMAN
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@index2", DbType.Int32, LSQLServer, index2));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@INDEX3", DbType.Int32, LSQLServer, INDEX3));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie", DbType.Int32, LSQLServer, Kategorie));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GesamtVertragssummeEnde", DbType.Double, LSQLServer, GesamtVertragssummeEnde));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@MonatlicheVertragssummeEnde", DbType.Double, LSQLServer, MonatlicheVertragssummeEnde));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@GesamtVertragssummeEnde", DbType.Double, LSQLServer, GesamtVertragssummeEnde * Helper.WaehrungsFaktor(Waehrung)));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@MonatlicheVertragssummeEnde", DbType.Double, LSQLServer, MonatlicheVertragssummeEnde * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART1", DbType.String, LSQLServer, SCHUTZ_ART1));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME1", DbType.Double, LSQLServer, SCHUTZ_SUMME1));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME1", DbType.Double, LSQLServer, SCHUTZ_SUMME1 * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART2", DbType.String, LSQLServer, SCHUTZ_ART2));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME2", DbType.Double, LSQLServer, SCHUTZ_SUMME2));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME2", DbType.Double, LSQLServer, SCHUTZ_SUMME2 * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART3", DbType.String, LSQLServer, SCHUTZ_ART3));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME3", DbType.Double, LSQLServer, SCHUTZ_SUMME3));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME3", DbType.Double, LSQLServer, SCHUTZ_SUMME3 * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART4", DbType.String, LSQLServer, SCHUTZ_ART4));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME4", DbType.Double, LSQLServer, SCHUTZ_SUMME4));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME4", DbType.Double, LSQLServer, SCHUTZ_SUMME4 * Helper.WaehrungsFaktor(Waehrung)));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_ART5", DbType.String, LSQLServer, SCHUTZ_ART5));
                 dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
-                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME5", DbType.Double, LSQLServer, SCHUTZ_SUMME5));
+                dbCommand.Parameters.Add(FIMANDatenbank.Parameter("@SCHUTZ_SUMME5", DbType.Double, LSQLServer, SCHUTZ_SUMME5 * Helper.WaehrungsFaktor(Waehrung)));
 
                 bool DatabaseOpen = false;
                 try
@@ -459,10 +459,9 @@ namespace FIMAN
                 Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
                 Vertragsinformationen = FIMANDatenbank.StringMyDataReader(myDataReader, "Vertragsinformationen");
                 VertragsNR = FIMANDatenbank.StringMyDataReader(myDataReader, "VertragsNR");
-                // Amounts are divided by the currency factor on every read, but Add and Change
-                // write the properties unchanged. A record that is read and saved again therefore
-                // stores the divided value. With a factor of 2, a stored 100 reads as 50 and is
-                // written back as 50.
+                // Amounts are divided by the currency factor on every read, and Add and Change
+                // multiply them by it again. With a factor of 2, a stored 100 reads as 50 and is
+                // written back as 100.
                 BETRAG = FIMANDatenbank.DoubleMyDataReader(myDataReader, "BETRAG") / Helper.WaehrungsFaktor(Waehrung);
                 JA_BEITRAG = FIMANDatenbank.DoubleMyDataReader(myDataReader, "JA_BEITRAG") / Helper.WaehrungsFaktor(Waehrung);
                 RATE_ART = FIMANDatenbank.IntMyDataReader(myDataReader, "RATE_ART");
