@@ -579,6 +579,7 @@ namespace FIMAN
                 // The transaction may still be null if the failure happened while opening the
                 // connection, hence the null-conditional call.
                 myTransaction?.Rollback();
+                FIMANDatenbank.conClose(blnOpen, myConnection);
                 myReturn = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANDoppelVorbuchen:Delete", ex);
                 throw;
