@@ -221,6 +221,29 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' Überweisung ändern in the transfer database keeps a new recipient IBAN and BIC.
+    <Fact>
+    Public Sub Ueberweisungs_Datenbank_aendern_behaelt_die_neue_IBAN()
+        Dim F = Datenbank_oeffnen()
+        F.txtEmpfaengerName.Text = "Gaswerk"
+        F.txtBetrag.Text = "40,00"
+        F.txtEmpfaengerIBAN.Text = "DE02100200300000004711"
+        F.txtDatum.Text = "01.05.2024"
+        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Archiv = Function() FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "Gaswerk")
+        Try
+            Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single()
+            F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
+            F.txtEmpfaengerIBAN.Text = "DE89370400440532013000"
+            F.txtEmpfaengerBIC.Text = "COBADEFFXXX"
+            Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
+            Assert.Equal({"DE89370400440532013000", "COBADEFFXXX"}, {Archiv().EMPF_IBAN.Trim(), Archiv().EMPF_BIC.Trim()})
+        Finally
+            ' The other tests of this class count the archive.
+            FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
+        End Try
+    End Sub
+
     ' DTA on the banking tab: the file for the own bank picked in its assistant, and the transfer
     ' archived with that bank's name, BLZ, IBAN and BIC in their columns. Questions answered "Nein".
     <Fact>
