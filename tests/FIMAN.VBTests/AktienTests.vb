@@ -186,6 +186,21 @@ Public Class AktienDatenTests
         Assert.Equal("EUR", Liste.Items(0).SubItems(18).Text)
     End Sub
 
+    ' The ECB exchange rates with the program in English: the feed's 1.0823 is stored as 1.0823.
+    <Fact>
+    Public Sub Waehrungskurse_der_EZB_auf_Englisch_unveraendert()
+        Dim Datei = M.Verzeichnis & "eurofxref-daily.xml"
+        IO.File.WriteAllText(Datei, "<Envelope><Cube><Cube time=""2024-05-02""><Cube currency=""USD"" rate=""1.0823""/></Cube></Cube></Envelope>")
+        FIMANParameter.Set_Parameter_Mandant_DB("WaehrungsanbieterECBLink", "WaehrungsanbieterECBLink", Datei, M.Server, M.Mandant)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            Assert.True(FIMANWaehrungskurse.Aufruf_WährungsKurse(M.Server, M.Mandant) > 0)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        End Try
+        Assert.Equal(10823, Anzahl("SELECT CAST(Kurs * 10000 AS INT) AS N FROM AKTIENKURSE WHERE KUERZEL = 'EURUSD'"))
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
