@@ -485,6 +485,41 @@ Public Class DepotTests
         Assert.Contains("Aktien_Depot_Limits", Offen)
     End Sub
 
+    ' Kursvergleich: Drucken lays the chart of the compared security on the preview page, whole.
+    <Fact>
+    Public Sub Kursvergleich_Drucken_zeichnet_den_Chart()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Vergleich AG", .WKN = "VERG01", .ISIN = "DE000VERG001", .SPLITTINGFAKTOR = 1, .WAEHRUNG = "EUR"}
+        Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Dim D = FIMAN.My.MyProject.Forms.AktienKurse_Doppel_Charts
+        Aktien_Modul.ChartVergleich_aufrufen()
+        For Tag = 1 To 5
+            Dim Kurs As New FIMANAktienKurs With {.AKTIENFIRMA = "Vergleich AG", .ISIN = "DE000VERG001", .WKN = "VERG01", .TICKER = "", .Waehrung = D.cboWaehrung.Text,
+                .SPLITTINGFAKTOR = 1, .KursClose = 10 + Tag, .KursDatum = Today.AddDays(-Tag), .DATUM = Today.AddDays(-Tag).ToOADate()}
+            Kurs.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Next
+        D.DtpDatum.Value = Today.AddDays(-8)
+        D.Add("Vergleich AG")
+        D.Berechnen()
+        Assert.True(D.ChVergleich.Series("Vergleich AG").Points.Count > 0)
+        Dim Seite As Bitmap = Nothing
+        Meldung.MitDialog(Sub(Fo)
+                              If TypeOf Fo Is Einstellungen_Drucker Then DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
+                              If TypeOf Fo Is PrintPreviewDialog Then
+                                  Dim Vorschau As New Printing.PreviewPrintController()
+                                  DirectCast(Fo, PrintPreviewDialog).Document.PrintController = Vorschau
+                                  DirectCast(Fo, PrintPreviewDialog).Document.Print()
+                                  Seite = DirectCast(Vorschau.GetPreviewPageInfo()(0).Image, Bitmap)
+                                  Fo.Close()
+                              End If
+                          End Sub, Sub() D.DoppelCharts_drucken())
+        D.Close()
+        ' Across, as the print settings say; the chart's black area stands on the page, not cut off at its edge.
+        Assert.True(Seite.Width > Seite.Height)
+        Dim Schwarz = Function(x As Integer, y As Integer) Seite.GetPixel(x, y).GetBrightness() < 0.05F
+        Assert.True(Enumerable.Range(0, Seite.Height \ 4).Count(Function(y) Schwarz(Seite.Width \ 2, y * 4)) > 20)
+        Assert.False(Enumerable.Range(0, Seite.Height).Any(Function(y) Schwarz(Seite.Width - 1, y)))
+    End Sub
+
     ' A price of 25,50 added under Historische Kurse is the current price on Stammdaten, and Ändern
     ' stores it as the security's KURSWERT.
     <Fact>
