@@ -288,6 +288,7 @@ Public Class Aktien_Depot_Limits
 
         AddHandler Printdocument.PrintPage, New Drawing.Printing.PrintPageEventHandler(AddressOf Graph_PrintPage)
         PPD.Document = Printdocument
+        UserControls.PrintListView.Vorschau_einrichten(PPD, Printdocument)
         PPD.ShowDialog()
         PPD.Dispose()
         Printdocument.Dispose()
@@ -296,7 +297,8 @@ Public Class Aktien_Depot_Limits
     End Sub
 
     Private Sub Graph_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
-
+        chaDepotuebersicht.Printing.PrintPaint(e.Graphics, e.MarginBounds)
+        e.HasMorePages = False
     End Sub
 
 #End Region
