@@ -111,8 +111,10 @@ Public Class Grafik_Bilanzverhältnisse
         ' The settings dialog is modal, so Landscape already holds the user's choice when it is
         ' copied here.
         PrintDokument.DefaultPageSettings.Landscape = Einstellungen_Drucker.Landscape
+        ' The page shows the chart of the selected tab.
+        AddHandler PrintDokument.PrintPage, Sub(s, e) TabControl1.SelectedTab.Controls.OfType(Of Chart)().First().Printing.PrintPaint(e.Graphics, e.MarginBounds)
         PrintPreview.Document = PrintDokument
-        PrintListView.Schliessen_beschriften(PrintPreview)
+        PrintListView.Vorschau_einrichten(PrintPreview, PrintDokument)
         PrintPreview.ShowDialog()
 
     End Sub
