@@ -276,6 +276,26 @@ Public Class DepotTests
         Assert.Equal(1, Anzahl("AKTIEN_DEPOT WHERE AKTIENFIRMA='Verkauf AG' AND VERKAUFSPREIS=13.5"))
     End Sub
 
+    ' Daueraufträge: a savings plan added with its amount typed the German way keeps the cents, 12,50 is 12.5.
+    <Fact>
+    Public Sub Dauerauftrag_zu_12_50_speichert_12_5()
+        Dim Pfad = FIMANParameter.GStr_Fonds_Pfad
+        FIMANParameter.GStr_Fonds_Pfad = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & "/"
+        IO.Directory.CreateDirectory(FIMANParameter.GStr_Fonds_Pfad)
+        Try
+            FIMAN.My.MyProject.Forms.Aktien_Depot.Command14_Click()
+            Dim D = FIMAN.My.MyProject.Forms.Aktien_Depot_Daueraufträge
+            D.BtnNeu.PerformClick()
+            D.TxtBezeichnung.Text = "Sparplan Komma" : D.TxtSumme.Text = "12,50"
+            D.BtnHinzufuegen.PerformClick()
+            D.Close()
+        Finally
+            IO.Directory.Delete(FIMANParameter.GStr_Fonds_Pfad, True)
+            FIMANParameter.GStr_Fonds_Pfad = Pfad
+        End Try
+        Assert.Equal(12.5, Aktien_Modul.T_Aktien_DauerSparen.First(Function(P) P.NAME = "Sparplan Komma").SPAR_BETRAG)
+    End Sub
+
     ' Export speichern → Aktiendepot writes the file and reports success.
     <Fact>
     Public Sub Export_Aktiendepot_meldet_Erfolg()
