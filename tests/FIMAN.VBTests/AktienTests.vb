@@ -471,6 +471,24 @@ Public Class DepotTests
         End Using
     End Sub
 
+    ' Börse heute's list editor: a click on the Stelen list where no entry stands, then Löschen, deletes none.
+    <Fact>
+    Public Sub Boerse_heute_Loeschen_ohne_Auswahl_loescht_nichts()
+        Using E As New Aktien_BoerseHeute_Einstellungen
+            E.Show()
+            For Each Name In {"Stele A", "Stele B"}
+                Dim Aktie As New FIMANAktienName With {.AKTIE = Name, .WKN = "", .ISIN = "DE000" & Name.Last(), .SPLITTINGFAKTOR = 1}
+                Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                E.Favoriten_hinzufuegen(5, 20, 2, Aktie)
+            Next
+            Dim Vorher = E.lbStelen.Items.Cast(Of String).ToList()
+            E.lbStelen.SelectedIndex = -1
+            GetType(Aktien_BoerseHeute_Einstellungen).GetMethod("lbStelen_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(E, {E.lbStelen, EventArgs.Empty})
+            E.btnStelenWertDelete.PerformClick()
+            Assert.Equal(Vorher, E.lbStelen.Items.Cast(Of String))
+        End Using
+    End Sub
+
     ' Charts Gestern draws the mini-chart list's security with yesterday's intraday prices.
     <Fact>
     Public Sub Boerse_heute_zeichnet_Charts_von_gestern()
