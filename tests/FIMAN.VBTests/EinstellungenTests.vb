@@ -69,4 +69,16 @@ Public Class EinstellungenTests
         Assert.True(FIMANParameter.GBoo_Toolbars_Anzeige)
     End Sub
 
+    ' Einstellungen: choosing one page after another frees the page that the new one replaces.
+    <Fact>
+    Public Sub Seitenwechsel_gibt_die_alte_Seite_frei()
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Farbe", True).First()
+        Dim Alt = E.conEinstellungen.Controls(0)
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+        Assert.True(Alt.IsDisposed)
+        Assert.IsType(Of Einstellungen_Oberfläche)(E.conEinstellungen.Controls.Cast(Of Control).Single())
+    End Sub
+
 End Class
