@@ -99,4 +99,25 @@ Public Class EinkommensSteuerTests
         End Try
     End Sub
 
+    ' Einkommensteuer-Erklärung: medical costs below the reasonable burden, and a saver allowance above the
+    ' capital income, leave the income and so the tax on 40,000 wages as they are.
+    <Fact>
+    Public Sub Erklaerung_Krankheitskosten_und_Sparerfreibetrag_senken_nur_bis_null()
+        Zugriffe_Modul.User_Grundanlage()
+        ModulAufrufe.Aufrufen_MiniEinkommenssteuererklärung(Nothing, False)
+        Dim E = FIMAN.My.MyProject.Forms.EinkommensSteuer_Erklärung
+        Try
+            E.TxtEinkuenfteNichtSelbstaendigeArbeit_Stpf.Text = "40000"
+            E.TxtKrankheitskosten.Text = "100" : E.TxtKrankheitskostenZumutbareBelastung.Text = "1000"
+            Programmfenster.Klick(E, "RbRefresh_Click")
+            Assert.Equal(Format(7495.36, "0.00"), E.TxtZuversteuern.Text)
+            E.TxtKrankheitskosten.Text = "" : E.TxtKrankheitskostenZumutbareBelastung.Text = ""
+            E.TxtEinnahmenKapitalvermoegen_Stpf.Text = "100" : E.TxtEinnahmenKapitalvermoegenSparerfreibetrag_Stpf.Text = "1000"
+            Programmfenster.Klick(E, "RbRefresh_Click")
+            Assert.Equal(Format(7495.36, "0.00"), E.TxtZuversteuern.Text)
+        Finally
+            E.Dispose()
+        End Try
+    End Sub
+
 End Class
