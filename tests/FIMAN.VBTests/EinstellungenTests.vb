@@ -6,8 +6,12 @@ Imports FIMAN
 Public Class EinstellungenTests
     Implements IClassFixture(Of TestMandant), IDisposable
 
+    Private ReadOnly Server As SQLDatenbank
+
     Public Sub New(M As TestMandant)
+        Server = M.Server
         Zugriffe_Modul.User_Grundanlage()
+        FIMANParameter.GBoo_Lizenz_Anzeige = False             ' the licence notice was accepted at the first start (a test's reload sets it again)
         Programmfenster.Zeigen()
     End Sub
 
@@ -79,6 +83,26 @@ Public Class EinstellungenTests
         E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
         Assert.True(Alt.IsDisposed)
         Assert.IsType(Of Einstellungen_Oberfläche)(E.conEinstellungen.Controls.Cast(Of Control).Single())
+    End Sub
+
+    ' Einstellungen → Kurs-Abos → Kurslisten: a list added with "Mail bei Fehler" ticked keeps the tick.
+    <Fact>
+    Public Sub Kursliste_hinzufuegen_behaelt_Mail_bei_Fehler()
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        Dim Erledigt = False
+        FIMANDatenbank.GSQLServer = Server          ' the client's database (a test's settings reload leaves none)
+        Meldung.MitDialog(Sub(Fo)
+                              Dim Abos = TryCast(Fo, Einstellungen_Internet)
+                              If Abos Is Nothing OrElse Erledigt Then Return
+                              Erledigt = True
+                              Abos.TcEinstellungen.SelectedTab = Abos.TabPageKurslisten
+                              Abos.txtQuelle.Text = "Mailprobe"
+                              Abos.ChkMailFehlerKurslisten.Checked = True
+                              Programmfenster.Klick(Abos, "RbHinzufuegen_Click")
+                              Abos.DialogResult = DialogResult.Cancel
+                          End Sub, Sub() E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Abos", True).First())
+        Assert.True(FIMANAktienDownloadliste.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(L) L.BEZEICHNUNG = "Mailprobe").MailFehler)
     End Sub
 
 End Class
