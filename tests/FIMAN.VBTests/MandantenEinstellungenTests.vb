@@ -60,6 +60,24 @@ Public Class MandantenEinstellungenTests
     End Function
 
     ' Löschen takes the client off the list; with its files ("Ja") its folder goes too, without ("Nein") it stays.
+    ' Datenpfad wählen: a folder that doesn't exist is refused, and closing the window then leaves the path in the box.
+    <Fact>
+    Public Sub Datenpfad_abgelehnt_und_geschlossen_laesst_den_Pfad()
+        Dim A = F.Mandanten_Auswahl
+        A.Show()
+        A.TxtPfad.Text = Path.GetTempPath()
+        Dim Erledigt = False
+        Meldung.MitDialog(Sub(Fo)
+                      Dim P = TryCast(Fo, Einstellungen_Pfadauswahl)
+                      If P Is Nothing OrElse Erledigt Then Exit Sub
+                      Erledigt = True
+                      P.VerzeichnisseAuflisten1.Verzeichnis = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
+                      P.btnUebernehmen.PerformClick()
+                      P.Close()
+                  End Sub, Sub() Klick(A, "Button7_Click"))
+        Assert.Equal(Path.GetTempPath(), A.TxtPfad.Text)
+    End Sub
+
     <Fact>
     Public Sub Mandant_loeschen_mit_und_ohne_Dateien()
         Dim Pfad = Mandanten_mit_Ordnern(3)
