@@ -95,24 +95,20 @@ Public Class AktienDatenTests
     ' after a read record is saved again with ChangeAktie.
     <Fact>
     Public Sub Aktie_in_DM_behaelt_Kurs_und_Gebuehr_nach_Lesen_und_Aendern()
-        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
-        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
-        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
-        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
-        Try
-            Assert.True(New FIMANAktienName With {.AKTIE = "DM AG", .WKN = "DMAG01", .ISIN = "DE000DMAG001", .TICKER = "DMAG", .SPLITTINGFAKTOR = 1, .WAEHRUNG = "DM", .KURSWERT = 25.5, .GEB_K_PAUSCHAL = 9.9}.Add(M.Server, M.Mandant))
-            Dim A As New FIMANAktienName
-            Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
-            Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
-            Assert.True(A.ChangeAktie(M.Server, M.Mandant))
-            A = New FIMANAktienName
-            Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
-            Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
-        Finally
-            FIMANWaehrung.GStr_Währung_Name = Namen
-            FENROLOR.Konstanten.EuroFaktor = Faktoren
-            FIMANDatenbank.Datenbank_Befehl("Delete From AKTIEN WHERE AKTIE = 'DM AG'", M.Server, M.Mandant)
-        End Try
+        TestMandant.In_DM(Sub()
+            Try
+                Assert.True(New FIMANAktienName With {.AKTIE = "DM AG", .WKN = "DMAG01", .ISIN = "DE000DMAG001", .TICKER = "DMAG", .SPLITTINGFAKTOR = 1, .WAEHRUNG = "DM", .KURSWERT = 25.5, .GEB_K_PAUSCHAL = 9.9}.Add(M.Server, M.Mandant))
+                Dim A As New FIMANAktienName
+                Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
+                Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
+                Assert.True(A.ChangeAktie(M.Server, M.Mandant))
+                A = New FIMANAktienName
+                Assert.True(A.ReadAktie("DM AG", M.Server, M.Mandant))
+                Assert.Equal({25.5, 9.9}, {Math.Round(A.KURSWERT, 6), Math.Round(A.GEB_K_PAUSCHAL, 6)})
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From AKTIEN WHERE AKTIE = 'DM AG'", M.Server, M.Mandant)
+            End Try
+        End Sub)
     End Sub
 
     ' A price of yesterday for the security, as a download stores it.
@@ -542,13 +538,7 @@ Public Class DepotTests
         Dim Seite As Bitmap = Nothing
         Meldung.MitDialog(Sub(Fo)
                               If TypeOf Fo Is Einstellungen_Drucker Then DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
-                              If TypeOf Fo Is PrintPreviewDialog Then
-                                  Dim Vorschau As New Printing.PreviewPrintController()
-                                  DirectCast(Fo, PrintPreviewDialog).Document.PrintController = Vorschau
-                                  DirectCast(Fo, PrintPreviewDialog).Document.Print()
-                                  Seite = DirectCast(Vorschau.GetPreviewPageInfo()(0).Image, Bitmap)
-                                  Fo.Close()
-                              End If
+                              If TypeOf Fo Is PrintPreviewDialog Then Seite = DruckenTests.Erste_Vorschauseite(DirectCast(Fo, PrintPreviewDialog))
                           End Sub, Sub() D.DoppelCharts_drucken())
         D.Close()
         ' Across, as the print settings say; the chart's black area stands on the page, not cut off at its edge.

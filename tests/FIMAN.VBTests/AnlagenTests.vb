@@ -184,39 +184,35 @@ Public Class AnlagenJobTests
     ' read record is saved again as Ändern does, and its expense and income stay with the property.
     <Fact>
     Public Sub Immobilie_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
-        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
-        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
-        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
-        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
-        Dim Nr As Integer = 0
-        Try
-            Assert.True(New FIMANImmobilien With {.NAME = "Haus DM", .Waehrung = "DM", .KAUFSUMME = 200000, .BAUTRAEGER = "Bau GmbH"}.Add(M.Server, M.Mandant))
-            Dim S As New FIMANImmobilien
-            Nr = S.ReadNr("Haus DM", M.Server, M.Mandant)
-            Assert.Equal(200000.0, S.KAUFSUMME, 6)
-            Assert.True(S.Change(M.Server, M.Mandant))
-            S = New FIMANImmobilien
-            S.ReadNr("Haus DM", M.Server, M.Mandant)
-            Assert.Equal(200000.0, S.KAUFSUMME, 6)
-            Assert.Equal("Bau GmbH", S.BAUTRAEGER)
+        TestMandant.In_DM(Sub()
+            Dim Nr As Integer = 0
+            Try
+                Assert.True(New FIMANImmobilien With {.NAME = "Haus DM", .Waehrung = "DM", .KAUFSUMME = 200000, .BAUTRAEGER = "Bau GmbH"}.Add(M.Server, M.Mandant))
+                Dim S As New FIMANImmobilien
+                Nr = S.ReadNr("Haus DM", M.Server, M.Mandant)
+                Assert.Equal(200000.0, S.KAUFSUMME, 6)
+                Assert.True(S.Change(M.Server, M.Mandant))
+                S = New FIMANImmobilien
+                S.ReadNr("Haus DM", M.Server, M.Mandant)
+                Assert.Equal(200000.0, S.KAUFSUMME, 6)
+                Assert.Equal("Bau GmbH", S.BAUTRAEGER)
 
-            Assert.True(New FIMANImmobilienAusgaben With {.Nr_Immobilie = Nr, .Waehrung = "DM", .AUSGABE = 500, .QUELLE = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
-            Assert.True(New FIMANImmobilienEinnahmen With {.Nr_Immobilie = Nr, .Waehrung = "DM", .MIETEINGANG = 800, .MIETER = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
-            Dim A As New FIMANImmobilienAusgaben, E As New FIMANImmobilienEinnahmen
-            A.Read(FIMANImmobilienAusgaben.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
-            E.Read(FIMANImmobilienEinnahmen.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
-            Assert.Equal({500.0, 800.0}, {Math.Round(A.AUSGABE, 6), Math.Round(E.MIETEINGANG, 6)})
-            Assert.True(A.Change(M.Server, M.Mandant) And E.Change(M.Server, M.Mandant))
-            Assert.Equal(500.0, FIMANImmobilienAusgaben.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().AUSGABE, 6)
-            Assert.Equal(800.0, FIMANImmobilienEinnahmen.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().MIETEINGANG, 6)
-        Finally
-            FIMANWaehrung.GStr_Währung_Name = Namen
-            FENROLOR.Konstanten.EuroFaktor = Faktoren
-            For Each Tabelle In {"AUSGABEN", "EINNAHMEN"}
-                FIMANDatenbank.Datenbank_Befehl("Delete From " & Tabelle & " WHERE NR_IMMOBILIE IN (0, " & Nr & ")", M.Server, M.Mandant)
-            Next
-            FIMANDatenbank.Datenbank_Befehl("Delete From IMMOBILIEN WHERE NAME = 'Haus DM'", M.Server, M.Mandant)
-        End Try
+                Assert.True(New FIMANImmobilienAusgaben With {.Nr_Immobilie = Nr, .Waehrung = "DM", .AUSGABE = 500, .QUELLE = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
+                Assert.True(New FIMANImmobilienEinnahmen With {.Nr_Immobilie = Nr, .Waehrung = "DM", .MIETEINGANG = 800, .MIETER = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
+                Dim A As New FIMANImmobilienAusgaben, E As New FIMANImmobilienEinnahmen
+                A.Read(FIMANImmobilienAusgaben.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
+                E.Read(FIMANImmobilienEinnahmen.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
+                Assert.Equal({500.0, 800.0}, {Math.Round(A.AUSGABE, 6), Math.Round(E.MIETEINGANG, 6)})
+                Assert.True(A.Change(M.Server, M.Mandant) And E.Change(M.Server, M.Mandant))
+                Assert.Equal(500.0, FIMANImmobilienAusgaben.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().AUSGABE, 6)
+                Assert.Equal(800.0, FIMANImmobilienEinnahmen.ReadListeNrImmobilie(Nr, M.Server, M.Mandant).Single().MIETEINGANG, 6)
+            Finally
+                For Each Tabelle In {"AUSGABEN", "EINNAHMEN"}
+                    FIMANDatenbank.Datenbank_Befehl("Delete From " & Tabelle & " WHERE NR_IMMOBILIE IN (0, " & Nr & ")", M.Server, M.Mandant)
+                Next
+                FIMANDatenbank.Datenbank_Befehl("Delete From IMMOBILIEN WHERE NAME = 'Haus DM'", M.Server, M.Mandant)
+            End Try
+        End Sub)
     End Sub
 
     <Fact>

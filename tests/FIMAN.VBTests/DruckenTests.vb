@@ -17,6 +17,15 @@ Public Class DruckenTests
         GetType(ToolBar).GetMethod("OnButtonClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Leiste, {New ToolBarButtonClickEventArgs(Leiste.Buttons(0))})
     End Sub
 
+    ' The first page that the preview's document draws, as the preview shows it; the preview is closed.
+    Public Shared Function Erste_Vorschauseite(Vorschau As PrintPreviewDialog) As Bitmap
+        Dim Seiten As New Printing.PreviewPrintController()
+        Vorschau.Document.PrintController = Seiten
+        Vorschau.Document.Print()
+        Vorschau.Close()
+        Return DirectCast(Seiten.GetPreviewPageInfo()(0).Image, Bitmap)
+    End Function
+
     ' Prints the Journal through its Drucken: Einstellen sets the printer settings as a user does, Weiter,
     ' then the preview's Print button; returns the text of the PDF that the PDF printer lays down.
     Private Shared Function Journal_als_PDF(Einstellen As Action(Of Einstellungen_Drucker)) As String
@@ -80,13 +89,7 @@ Public Class DruckenTests
                                       If Hoch Then DirectCast(Fo, Einstellungen_Drucker).rdbOrientierungHoch.PerformClick() Else DirectCast(Fo, Einstellungen_Drucker).rdbOrientierungQuer.PerformClick()
                                       DirectCast(Fo, Einstellungen_Drucker).BtnWeiter.PerformClick()
                                   End If
-                                  If TypeOf Fo Is PrintPreviewDialog Then
-                                      Dim Vorschau As New Printing.PreviewPrintController()
-                                      DirectCast(Fo, PrintPreviewDialog).Document.PrintController = Vorschau
-                                      DirectCast(Fo, PrintPreviewDialog).Document.Print()
-                                      Seite = DirectCast(Vorschau.GetPreviewPageInfo()(0).Image, Bitmap)
-                                      Fo.Close()
-                                  End If
+                                  If TypeOf Fo Is PrintPreviewDialog Then Seite = Erste_Vorschauseite(DirectCast(Fo, PrintPreviewDialog))
                               End Sub, Sub() AuswertungenTests.F.Journal_Anzeige.Journal_drucken())
             Assert.Equal(Hoch, Seite.Height > Seite.Width)
             Dim Zeilen = 0, Dunkel = False

@@ -69,22 +69,18 @@ Public Class ExtrasTests
     ' read record is saved again as Ändern does.
     <Fact>
     Public Sub Ratenzahlung_in_DM_behaelt_Betrag_nach_Lesen_und_Aendern()
-        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
-        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
-        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
-        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
-        Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
-        Dim Rate = Function() FIMANRatenzahlung.ReadListe(S, Md).Single(Function(R) R.Objekt = "Moped")
-        Try
-            Assert.True(New FIMANRatenzahlung With {.Objekt = "Moped", .Haendler = "", .Konto = "", .Bemerkung = "", .Waehrung = "DM", .Betrag = 100, .Beginn = Now, .Ende = Now}.Add(S, Md))
-            Assert.Equal(100.0, Rate().Betrag, 6)
-            Assert.True(Rate().Change(S, Md))
-            Assert.Equal(100.0, Rate().Betrag, 6)
-        Finally
-            FIMANWaehrung.GStr_Währung_Name = Namen
-            FENROLOR.Konstanten.EuroFaktor = Faktoren
-            FIMANDatenbank.Datenbank_Befehl("Delete From Ratenzahlung WHERE Objekt = 'Moped'", S, Md)
-        End Try
+        TestMandant.In_DM(Sub()
+            Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
+            Dim Rate = Function() FIMANRatenzahlung.ReadListe(S, Md).Single(Function(R) R.Objekt = "Moped")
+            Try
+                Assert.True(New FIMANRatenzahlung With {.Objekt = "Moped", .Haendler = "", .Konto = "", .Bemerkung = "", .Waehrung = "DM", .Betrag = 100, .Beginn = Now, .Ende = Now}.Add(S, Md))
+                Assert.Equal(100.0, Rate().Betrag, 6)
+                Assert.True(Rate().Change(S, Md))
+                Assert.Equal(100.0, Rate().Betrag, 6)
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From Ratenzahlung WHERE Objekt = 'Moped'", S, Md)
+            End Try
+        End Sub)
     End Sub
 
     ' Dokument anzeigen: deleting a record's only document leaves the list empty.

@@ -74,6 +74,21 @@ Public Class TestMandant
         Next
     End Sub
 
+    ' Runs Aktion with the first currency set to DM (factor 1,95583), as a client kept in DM has it,
+    ' and sets the currencies back after it.
+    Public Shared Sub In_DM(Aktion As Action)
+        Dim Namen = CType(FIMANWaehrung.GStr_Währung_Name.Clone(), String())
+        Dim Faktoren = FENROLOR.Konstanten.EuroFaktor
+        FIMANWaehrung.GStr_Währung_Name(0) = "DM"
+        FENROLOR.Konstanten.EuroFaktor = FENROLOR.Konstanten.Euro_Faktor()
+        Try
+            Aktion()
+        Finally
+            FIMANWaehrung.GStr_Währung_Name = Namen
+            FENROLOR.Konstanten.EuroFaktor = Faktoren
+        End Try
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Try
             Directory.Delete(Verzeichnis, True)
