@@ -189,8 +189,10 @@ Partial Public Class Aktien_BoerseHeute
     Public Sub Metro_Text_Darstellen(ByVal lbl As Label, ByVal strInhalt As String, ByVal clr As Color, ByVal intGroesse As Integer)
         lbl.Text = strInhalt
         lbl.ForeColor = clr
-        Dim ft As New Font("Arial", intGroesse, FontStyle.Regular)
-        lbl.Font = ft
+        If lbl.Font.Name <> "Arial" OrElse lbl.Font.Size <> intGroesse OrElse lbl.Font.Style <> FontStyle.Regular OrElse lbl.Font.Unit <> GraphicsUnit.Point Then
+            Dim ft As New Font("Arial", intGroesse, FontStyle.Regular)
+            lbl.Font = ft
+        End If
     End Sub
 
     Public Sub Chart_zeichnen_ausDB(ByVal LInt_Chart_Art As Integer, ByVal LDou_AktienNr As Double, ByVal LStr_Titel As String, ByVal LInt_Chart_Nummer As Integer, ByVal LDat_Datum As DateTime, ByVal LDou_alter_Kurs As Double, Optional ByVal LDou_altes_Datum As Double = 0)
@@ -288,6 +290,7 @@ Partial Public Class Aktien_BoerseHeute
 
                         Dim LInt_Series_index As Integer
                         Dim LInt_Series_counter As Integer
+                        ' Index 0 is the loader's placeholder (DATUM 0), so the day's quotes start at 1.
                         For LInt_Counter = 1 To LListe_Intraday.Count - 1
                             LInt_Series_index += 1
                             LInt_Series_counter += 1
@@ -312,6 +315,7 @@ Partial Public Class Aktien_BoerseHeute
                             End If
 
                             Dim LMiniKursDiagramm As System.Drawing.Graphics = Me.CreateGraphics()
+                            LMiniKursDiagramm.Dispose()
 
                         Catch ex As Exception
                             Fehler.Anzeige("ERROR", "Chart_zeichnen2", ex, ex.Message, True, True, False)
@@ -342,7 +346,7 @@ Partial Public Class Aktien_BoerseHeute
                             ' decimals.
                             MiniChart_Differenz(LInt_Chart_Nummer).Text = Zahlformat(LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2)
                             If LDou_alter_Kurs <> 0 Then
-                                MiniChart_Prozent(LInt_Chart_Nummer).Text = "(" + Zahlformat(((LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs) * 100 + 0.5) / LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2) + " % )"
+                                MiniChart_Prozent(LInt_Chart_Nummer).Text = "(" + Zahlformat(((LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs) * 100) / LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2) + " % )"
                             Else
                                 MiniChart_Prozent(LInt_Chart_Nummer).Text = ""
                             End If
@@ -352,7 +356,7 @@ Partial Public Class Aktien_BoerseHeute
                             LblGewaehlterWertKurs.Text = Zahlformat(LDou_Boerse_heute_Kurs_aktuell_neu, ZAHLFORMAT_ART.WKN, False, False, 2)
                             LblGewaehlterWertDifferenz.Text = Zahlformat(LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2)
                             If LDou_alter_Kurs <> 0 Then
-                                LblGewaehlterWertDifferenzProzent.Text = "(" + Zahlformat(((LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs) * 100 + 0.5) / LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2) + " % )"
+                                LblGewaehlterWertDifferenzProzent.Text = "(" + Zahlformat(((LDou_Boerse_heute_Kurs_aktuell_neu - LDou_alter_Kurs) * 100) / LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2) + " % )"
                                 LblGewaehlterWertAlterKurs.Text = Zahlformat(LDou_alter_Kurs, ZAHLFORMAT_ART.WKN, False, False, 2)
                             Else
                                 LblGewaehlterWertDifferenzProzent.Text = ""
