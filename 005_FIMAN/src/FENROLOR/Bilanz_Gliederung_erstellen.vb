@@ -312,9 +312,9 @@ Public Class Bilanz_Gliederung_erstellen
     Private Sub RadioButton11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbGruppeUnter.Click
         Befehl5.Visible = False
         Befehl6.Visible = False
-        ' This is bound to Click, not CheckedChanged, so the field changes only on a user click.
-        ' Checking the button from ListBox1_Click does not update MInt_Kommentar, and
-        ' kontenarten_aendern writes whatever value the field still holds.
+        ' This is bound to Click, not CheckedChanged, so checking the button from code does not
+        ' change the field. ListBox1_Click loads MInt_Kommentar from the picked row, and
+        ' kontenarten_aendern writes whatever value the field holds.
         MInt_Kommentar = 1
     End Sub
     Private Sub RadioButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbGruppeOber.Click
@@ -339,8 +339,8 @@ Public Class Bilanz_Gliederung_erstellen
     Private Sub RadioButton15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rbBerechnungNormal.Click
         Befehl5.Visible = False
         Befehl6.Visible = False
-        ' The same Click rule as the group buttons applies: MInt_Berechnung is set only by a user
-        ' click, not when a row's BERECHNUNG is displayed.
+        ' The same Click rule as the group buttons applies: MInt_Berechnung is set by a user
+        ' click, or from the row's BERECHNUNG in ListBox1_Click.
         MInt_Berechnung = 0
     End Sub
 
@@ -390,6 +390,9 @@ Public Class Bilanz_Gliederung_erstellen
     End Sub
 
     Private Sub ListBox1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LbGliederung.Click
+        If LbGliederung.SelectedIndex < 0 Then
+            Exit Sub
+        End If
         MInt_aendern = LbGliederung.SelectedIndex
         txtKontenart.Text = Trim(T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).TEXT)
         txtKontenartInfo.Text = Trim(T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).INFO)
@@ -454,6 +457,8 @@ Public Class Bilanz_Gliederung_erstellen
                 rbBerechnungErgebnis.Checked = True
         End Select
 
+        MInt_Kommentar = T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).KOMMENTAR
+        MInt_Berechnung = T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).BERECHNUNG
         Kontroll1.Checked = T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).BERECH1
         MStr_a4 = T_BilanzGliederung_Art(MInt_aendern, GInt_Konten_Arten_Gruppe).ART2
         Dim MInt_zähler As Integer
@@ -491,6 +496,7 @@ Public Class Bilanz_Gliederung_erstellen
             MStr_art2 = Offene_Posten(MInt_Art2).TYP
             T_BilanzGliederung_Art(GInt_T_KoAnz(GInt_Konten_Arten_Gruppe), GInt_Konten_Arten_Gruppe).ART2 = MStr_art2
             T_BilanzGliederung_Art(GInt_T_KoAnz(GInt_Konten_Arten_Gruppe), GInt_Konten_Arten_Gruppe).BERECH1 = Kontroll1.Checked
+            T_BilanzGliederung_Art(GInt_T_KoAnz(GInt_Konten_Arten_Gruppe), GInt_Konten_Arten_Gruppe).POS_KONTENPLAN = -1
         Else
             MsgBox("Das Maximum ist erreicht !", MsgBoxStyle.Information, "Konten-Eingabe")
         End If
@@ -522,9 +528,9 @@ Public Class Bilanz_Gliederung_erstellen
         Refresh()
     End Sub
     Private Sub kontenarten_loeschen()
-        ' This returns without change when the row is the last one (index equal to GInt_T_KoAnz)
-        ' or beyond. Only rows before the last are removed here.
-        If MInt_aendern >= GInt_T_KoAnz(GInt_Konten_Arten_Gruppe) Then
+        ' This returns without change when the row lies beyond the last one (index greater than
+        ' GInt_T_KoAnz). Any row up to the last can be removed here.
+        If MInt_aendern > GInt_T_KoAnz(GInt_Konten_Arten_Gruppe) Then
             Exit Sub
         End If
         Dim MInt_Zähler As Integer
