@@ -14,6 +14,8 @@ Public Class Einstellungen_Aktienverwaltung
     End Sub
     Private Sub Befehl1_Click(sender As Object, e As EventArgs) Handles btnUebernehmen.Click
         Dim sqlDB As SQLDatenbank
+        Dim dMaxDarstellung, dTage, dSatz As Double
+        If Not Double.TryParse(Text22.Text, dMaxDarstellung) OrElse Not Double.TryParse(Text28.Text, dTage) OrElse Not Double.TryParse(Text1.Text, dSatz) Then Exit Sub
         ' Pfad auslesen
         '-------------------
         GStr_AktienDatenbank_Standard_Pfad = Text30.Text
@@ -24,12 +26,12 @@ Public Class Einstellungen_Aktienverwaltung
 
         ' max Anzahl darstellen
         '------------------------
-        GDou_max_Darstellung_Aktien = Convert.ToDouble(Text22.Text)
+        GDou_max_Darstellung_Aktien = dMaxDarstellung
 
         'Spekulationsfrist
         '---------------------------
-        GDou_Tage_Spekulationsfrist = Convert.ToDouble(Text28.Text)
-        GDou_Spekulationsteuer_Satz = Convert.ToDouble(Text1.Text)
+        GDou_Tage_Spekulationsfrist = dTage
+        GDou_Spekulationsteuer_Satz = dSatz
 
         ' Kurslisten nicht löschen, Kursanzeigen beim Start oder bei der Chartansicht
         '----------------------------
@@ -62,6 +64,10 @@ Public Class Einstellungen_Aktienverwaltung
         ' max Anzahl darstellen
         '------------------------
         GInt_max_Anzahl_AktienZeitRaum = cboZeitraumAktien.SelectedIndex
+
+        ' Durchschnitt
+        '---------------------
+        GInt_Durchschnitts_Zeiträume_Auswahl = Combo2.SelectedIndex
 
         ' Menü eventuell aktualisieren
         '------------------------------------
@@ -112,7 +118,7 @@ Public Class Einstellungen_Aktienverwaltung
             '----------------------
             Text22.Text = Zahlformat(GDou_max_Darstellung_Aktien, ZAHLFORMAT_ART.Dezimal_0_Stellen, True, False, 0)
             Text28.Text = Zahlformat(GDou_Tage_Spekulationsfrist, ZAHLFORMAT_ART.Dezimal_0_Stellen, True, False, 0)
-            Text1.Text = Zahlformat(GDou_Spekulationsteuer_Satz, ZAHLFORMAT_ART.Dezimal_0_Stellen, True, False, 0)
+            Text1.Text = GDou_Spekulationsteuer_Satz.ToString()
 
             CbKurslistenNichtLoeschen.Checked = GBoo_KursListen_Nicht_Loeschen
             CbSchnellChart.Checked = FIMANAktienName.Kursverwaltung_Schnellanzeige_Chart
