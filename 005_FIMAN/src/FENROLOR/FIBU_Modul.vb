@@ -172,8 +172,11 @@ Partial Module FIBU_Modul
                                                 ' wenn Kontenplan Aus alten Format laden alles ok
                                                 If Kontenplan_laden_Format706() = True Then LBoo_KontenplanErstellung_ok = True
                                                 ' wandeln der variablen KontoDB in das neue Format
-                                                KontenplanDatenbank_konvertieren_aus_Format706()
-                                                If KontenplanDatenbank_speichern_komplett_neu(GStr_BuchungsJahr, LSQLServer) = False Then
+                                                If LBoo_KontenplanErstellung_ok = True Then
+                                                    KontenplanDatenbank_konvertieren_aus_Format706()
+                                                    If KontenplanDatenbank_speichern_komplett_neu(GStr_BuchungsJahr, LSQLServer) = False Then
+                                                        LBoo_KontenplanErstellung_ok = False
+                                                    End If
                                                 End If
                                             Case 2 ' Daten sind schon im Datenbankformat
                                                 ' A Nothing result means the chart of accounts could
@@ -219,6 +222,7 @@ Partial Module FIBU_Modul
                                         End If
                                     Else
                                         Fehler.Anzeige("ERROR", "BuchungsJahr_laden", "In der fkonten.dat konnte das Buchungsjahr nicht ermittelt werden.", True, True, False)
+                                        LBoo_Programmfehler = True
                                     End If ' OK 
                                 Else
                                     Lint_buch_jahr = 0
@@ -229,7 +233,9 @@ Partial Module FIBU_Modul
                             ' login and versions not starting with "FIBU". Those paths skip the
                             ' settings and chart-of-accounts steps.
                             LBoo_Datenbanken_OK = Datenbank_Check(LSQLServer, LBoo_Neuanlage)
-                            If LBoo_Datenbanken_OK = True Then
+                            If LBoo_Programmfehler = True Then
+                                ' After a failed login the year is neither marked loaded nor created.
+                            ElseIf LBoo_Datenbanken_OK = True Then
                                 If GBoo_Sbk_aus_Ebk_bilden = False Then
                                     ' wenn keine neuanlage vorgenommen, dann ja
                                     If GInt_AbSchluss = 2 Then ' EBK ist schon gebucht!!
