@@ -30,7 +30,7 @@ Partial Public Class HBCI_Monitor
     Private Sub Monitor_OnTrace(sText As String) Handles Monitor.OnTrace
         ' Text accumulates with no limit for as long as the window stays open.
         txtTrace.Text += sText
-        txtTrace.Select(txtTrace.Text.Length - 1, txtTrace.Text.Length - 1)
+        txtTrace.Select(txtTrace.Text.Length, 0)
         ' Repaints at once, so new trace text shows even while the caller keeps the UI thread
         ' busy.
         Refresh()
