@@ -40,6 +40,7 @@ Partial Public Class Immobilien_Verwaltung
         Font.MaxSize = 20
         If Font.ShowDialog = Windows.Forms.DialogResult.OK Then
             RtbStammdatenBemerkungen.SelectionFont = New System.Drawing.Font(Font.Font.Name, Font.Font.Size, Font.Font.Style)
+            RtbStammdatenBemerkungen.SelectionColor = Font.Color
         End If
     End Sub
 
