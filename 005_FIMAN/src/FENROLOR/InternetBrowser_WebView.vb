@@ -107,9 +107,9 @@ Public Class InternetBrowser_WebView
                 If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                     Info_Zeile("INFO", "Die Internet-Seite wird aktualisiert.", "", False)
                     GoLink(TxtLink.Text, WvBrowser)
-                    ' Resetting to -1 makes later reloads take one tick longer than the first:
-                    ' with GInt_Update_Zeit = 5 the page reloads after 5 minutes, then every 6.
-                    MInt_Update_Zaehler = -1
+                    ' Resetting to 0 keeps every reload at the same interval:
+                    ' with GInt_Update_Zeit = 5 the page reloads every 5 minutes.
+                    MInt_Update_Zaehler = 0
                 End If
             End If
         Catch ex As Exception
@@ -128,13 +128,26 @@ Public Class InternetBrowser_WebView
     Private Sub LbFavoriten_SelectedIndexChanged(sender As Object, e As EventArgs) Handles LbFavoriten.SelectedIndexChanged
         Try
             MInt_aendern = LbFavoriten.SelectedIndex
-            ' SelectedIndex is used directly as the index into GT_Internet_Offline_Seiten.
+            If MInt_aendern < 0 Then Exit Sub
+            ' SelectedIndex is mapped to the matching index in GT_Internet_Offline_Seiten.
+            MInt_aendern = Seitenindex(MInt_aendern)
             TxtLink.Text = GT_Internet_Offline_Seiten(MInt_aendern).URL
             GoLink(TxtLink.Text, WvBrowser)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Internet_WebView:LbFavoriten_SelectedIndexChanged", ex, ex.Message, True, True, False)
         End Try
     End Sub
+
+    Private Function Seitenindex(LInt_Listenindex As Integer) As Integer
+        Dim LInt_Treffer As Integer = -1
+        For LInt_Zaehler As Integer = 0 To GInt_Internet_Seiten_Anzahl
+            If GT_Internet_Offline_Seiten(LInt_Zaehler).NAME <> Nothing Then
+                LInt_Treffer += 1
+                If LInt_Treffer = LInt_Listenindex Then Return LInt_Zaehler
+            End If
+        Next
+        Return LInt_Listenindex
+    End Function
 
     Private Sub InternetBrowser_WebView_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         InternetBrowser_SetMode()
