@@ -289,9 +289,9 @@ Partial Module Internet_Kurs_Modul
                                 Else
                                     ' No import date is stored yet for this provider, so nothing
                                     ' is downloaded and only the import log entry is written.
-                                    ' LDou_von_datum still holds the value from an earlier block,
-                                    ' or 0 if none ran.
-                                    Dim LStr_Datei_Name_Text As String = LDou_von_datum.ToString
+                                    ' The logged value is the day before this block's start
+                                    ' date, so the next run downloads from the start date.
+                                    Dim LStr_Datei_Name_Text As String = (DateValue(Mid(LStr_Börsendatum_von, 7, 2) & "." & Mid(LStr_Börsendatum_von, 5, 2) & "." & Mid(LStr_Börsendatum_von, 1, 4)).ToOADate - 1).ToString
                                     Protokoll_sichern_letzter_Import(LvGitter_ImportListe, LStr_Anbieter, LStr_Datei_Name_Text, True, LSQLServer, 2)
                                 End If
 
@@ -420,9 +420,9 @@ Partial Module Internet_Kurs_Modul
         ' been reached.
         Dim LBoe_AktuelleBoersenOeffnungszeit As FIMANBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_WaehrungsanbieterECB)
         If Not IsNothing(LBoe_AktuelleBoersenOeffnungszeit) Then LStr_DownloadZeit = LBoe_AktuelleBoersenOeffnungszeit.Downloadzeit
-        ' LStr_DownloadZeit starts as an empty string. This branch is therefore taken unless
-        ' Downloadzeit itself returned Nothing.
-        If Not IsNothing(LStr_DownloadZeit) Then
+        ' LStr_DownloadZeit starts as an empty string. This branch is therefore taken only when
+        ' a download time was found.
+        If LStr_DownloadZeit <> "" Then
             ' Only the time of day is compared. A call before the download time writes the "too
             ' early" message and fetches nothing.
             If TimeValue(Now.ToShortTimeString) >= TimeValue(LStr_DownloadZeit) Then
@@ -471,7 +471,7 @@ Partial Module Internet_Kurs_Modul
 
         Dim LBoe_AktuelleBoersenOeffnungszeit As FIMANBoersenoeffnungszeit = BoersenschlussDownloadZeit_ermitteln(FIMANParameter.GInt_Boerse_heute_BoersenschlussZeit_Leeway)
         If Not IsNothing(LBoe_AktuelleBoersenOeffnungszeit) Then LStr_DownloadZeit = LBoe_AktuelleBoersenOeffnungszeit.Downloadzeit
-        If Not IsNothing(LStr_DownloadZeit) Then
+        If LStr_DownloadZeit <> "" Then
             ' The same time gate as for the exchange rates applies, using the Leeway closing-time
             ' parameter.
             If TimeValue(Now.ToShortTimeString) >= TimeValue(LStr_DownloadZeit) Then
