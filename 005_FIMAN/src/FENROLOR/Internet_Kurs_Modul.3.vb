@@ -676,7 +676,7 @@ Partial Module Internet_Kurs_Modul
                                     ' If the lookup fails, the error is shown and the row
                                     ' continues with the object created above.
                                     Try
-                                        LStr_aktienname = Aktienname_readISIN("", LSQLServer)
+                                        LStr_aktienname = Aktienname_readISIN(LFIM_Kurs.ISIN, LSQLServer)
                                     Catch ex As Exception
                                         Call Fehler.Anzeige("ERROR", "Import_Methode2.3", ex, ex.Message, True, True, False)
                                     End Try
