@@ -63,16 +63,18 @@ Partial Module Internet_Kurs_Modul
                         Continue While
                     End If
                     Dim LStr_Spalten() As String = LStr_Zeile.Split(";")
-                    ' The record number counts every line that contains a semicolon, including
+                    If LStr_Spalten.Length < 9 Then
+                        Continue While
+                    End If
+                    ' The record number counts every line with at least nine fields, including
                     ' lines rejected later for a bad date or close price. A header line with
                     ' semicolons is counted too. With 100 such lines of which 3 fail, the count
                     ' passed on as LInt_Anzahl_Saetze is still 100.
                     LInt_Satz_nummer += 1
                     Dim LCls_AktienKurs As New FIMANAktienKurs()
                     LCls_AktienKurs.NR = LInt_Satz_nummer
-                    ' Fields are read by index with no column-count check. A line with fewer than
-                    ' nine fields throws, the catch below reports it, and the whole file is
-                    ' abandoned. Import_KurseDataTable is then not called for any row.
+                    ' Fields are read by index. A line with fewer than nine fields has already
+                    ' been skipped above, so it does not stop the rest of the file.
                     LCls_AktienKurs.ISIN = LStr_Spalten(0)
                     ' Only date and close price are mandatory. Open, high, low and volume fall
                     ' back to 0 when they cannot be parsed. A row failing a mandatory field is
@@ -204,6 +206,9 @@ Partial Module Internet_Kurs_Modul
                         Continue While
                     End If
                     Dim LStr_Spalten() As String = LStr_Zeile.Split(";")
+                    If LStr_Spalten.Length < 8 Then
+                        Continue While
+                    End If
                     LInt_Satz_nummer += 1
                     Dim LCls_AktienKurs As New FIMANAktienKurs()
                     LCls_AktienKurs.NR = LInt_Satz_nummer
