@@ -14,6 +14,7 @@ Module Internet_Kurs_Modul
     Public Sub Import_Methode_FENROLOR_SEGMENTPFLEGE(ByVal LStr_File_Name As String, ByVal LStr_Kennung As String, ByVal Protokoll As FIMANProtokoll, ByVal LInt_ImportFenster As ImportFenster, ByVal LBoo_UebernahmeInStammdaten As Boolean, ByVal LSQLServer As SQLDatenbank)
 
         Dim LStr_Zeile As String = String.Empty
+        Dim LInt_File As Integer
         OKON()
 
         Try
@@ -23,7 +24,6 @@ Module Internet_Kurs_Modul
             Dim LStr_Abgleich_Datenfeld As String = ""
             Dim LStr_Eingabe_Datenfeld As String = ""
             Dim LInt_sql_feldanzahl As Integer
-            Dim LInt_File As Integer
             Dim LInt_Prozent As Integer
 
             Aktien_Modul.ProgressbarAnzeige(Protokoll, LInt_ImportFenster, True)
@@ -118,6 +118,7 @@ Module Internet_Kurs_Modul
                             ' number. Segment numbers 1, 2 and 3 select the columns SEGMENT,
                             ' SEGMENT2 and SEGMENT3.
                             Dim LStr_Liste() As String = LStr_Zeile.Split(Char.Parse(LStr_Kennung_Trennung))
+                            If LStr_Liste.Length < 3 Then Continue Do
                             LObj_Kurs.WKN = LStr_Liste(0)
                             LObj_Kurs.AKTIENFIRMA = LStr_Liste(1)
                             LInt_Segment_Nr = ConvertToInteger(LStr_Liste(2))
@@ -132,6 +133,8 @@ Module Internet_Kurs_Modul
                                     LStr_Abgleich_Datenfeld = "SEGMENT2"
                                 Case 3
                                     LStr_Abgleich_Datenfeld = "SEGMENT3"
+                                Case Else
+                                    Continue Do
                             End Select
                             LStr_Eingabe_Datenfeld = LStr_Haltestelle
 
@@ -166,6 +169,7 @@ Module Internet_Kurs_Modul
                                             Aktien_Modul.Hauptprotokoll_anzeigen("Import-FENROLOR-Segment", Protokoll, Format(LObj_Kurs.KursDatum, "dd.MM.yyyy") & " " & LObj_Kurs.AKTIENFIRMA & " Fehler: Stammdaten konnten nicht geplegt werden.", AgentenSpeakIcons.Error_16x16)
                                         Else
                                             Aktien_Modul.Hauptprotokoll_anzeigen("Import-FENROLOR-Segment", Protokoll, "Das Datenfeld " & LStr_KennNr_Abgleich & " mit dem Feld " & LStr_Abgleich_Datenfeld & " wurde geändert.", AgentenSpeakIcons.ok_16x16)
+                                            LDou_Records_verarbeitet += 1
                                         End If
                                     End If
 
@@ -200,6 +204,7 @@ Module Internet_Kurs_Modul
 
         Catch objException As Exception
             Fehler.Anzeige("ERROR", "Import_Methode_FENROLOR_SEGMENTPFLEGE.1", objException, objException.Message, True, True, False)
+            If LInt_File > 0 Then FileClose(LInt_File)
 
         End Try
 
@@ -258,7 +263,7 @@ Module Internet_Kurs_Modul
                 Next
                 Aktien_Modul.Hauptprotokoll_anzeigen("n-tv.de_Liste_laden", Protokoll, "Von der Seite " & LStr_NtvDe_Seitenname & " wurden " & Anzahl.ToString & " Werte ausgelesen", AgentenSpeakIcons.ok_16x16)
 
-                If FileExist(LStr_FileName) Then Kill(LStr_FileName)
+                If FileExist(Filename2) Then Kill(Filename2)
             Else
                 Aktien_Modul.Hauptprotokoll_anzeigen("n-tv.de_Liste_laden", Protokoll, "Die Datei " & LStr_FileName & " kann nicht zwischengespeichert werden.", AgentenSpeakIcons.Error_16x16)
             End If
@@ -300,7 +305,7 @@ Module Internet_Kurs_Modul
             ' A backslash-comma after a digit is an escaped comma inside a number. For example,
             ' "1\,234" becomes "1234", so the later split on commas keeps the column count. All
             ' double quotes are removed as well.
-            LStr_ntv_de = LStr_ntv_de.Replace("1\,", "1").Replace("2\,", "2").Replace("3\,", "3").Replace("4\,", "4").Replace("5\,", "5")
+            LStr_ntv_de = LStr_ntv_de.Replace("0\,", "0").Replace("1\,", "1").Replace("2\,", "2").Replace("3\,", "3").Replace("4\,", "4").Replace("5\,", "5")
             LStr_ntv_de = LStr_ntv_de.Replace("6\,", "6").Replace("7\,", "7").Replace("8\,", "8").Replace("9\,", "9").Replace("""", "")
 
             Dim Filename2 As String = QualifyPath(Konstante.Boot_EigeneDateien) & "MSCI" & Datum & ".txt"
