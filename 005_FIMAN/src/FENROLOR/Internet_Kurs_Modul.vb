@@ -22,7 +22,7 @@ Partial Module Internet_Kurs_Modul
                         LStr_Boerse_heute_Close_Zeit = Intaday_Datum_Boerse_fertig.Downloadzeit
                     End If
 
-                    If Not IsNothing(LStr_Boerse_heute_Close_Zeit) Then
+                    If Not String.IsNullOrEmpty(LStr_Boerse_heute_Close_Zeit) Then
                         ' Only the time of day is compared. Before the configured closing download
                         ' time the routine just logs that it is too early and downloads nothing.
                         If TimeValue(Now.ToShortTimeString) >= TimeValue(LStr_Boerse_heute_Close_Zeit) Then
