@@ -123,7 +123,7 @@ Module Mail
                                    LStr_Nachricht_Titel As String, LStr_Empfaenger As String, LStr_Betreff As String, LStr_Nachricht As String)
 
         Try
-            Dim O_Mail As New System.Net.Mail.MailMessage(LStr_EMail_Absender, LStr_Empfaenger)
+            Using O_Mail As New System.Net.Mail.MailMessage(LStr_EMail_Absender, LStr_Empfaenger)
             With O_Mail
                 .Subject = LStr_Betreff
                 .Body = LStr_Nachricht
@@ -132,11 +132,13 @@ Module Mail
 
             ' CInt throws on an empty or non-numeric port. The Catch below reports that and resets
             ' the service like any send failure.
-            Dim O_SMTP As New System.Net.Mail.SmtpClient(LStr_SMTP, CInt(LStr_SMTPPort))
+            Using O_SMTP As New System.Net.Mail.SmtpClient(LStr_SMTP, CInt(LStr_SMTPPort))
             O_SMTP.EnableSsl = LBoo_SMTPSSL
             ' The sender address doubles as the SMTP user name.
             O_SMTP.Credentials = New System.Net.NetworkCredential(LStr_EMail_Absender, LStr_MailKennwort)
             O_SMTP.Send(O_Mail)
+            End Using
+            End Using
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Mail_versenden_SMTP", ex, ex.Message, True, True)
             ' Same reset as in the Outlook path, so a broken SMTP setup is not retried silently.
