@@ -72,10 +72,10 @@ Public Class NewsDownload
                             ' The title is cut to 80 characters before tag cleanup, so the stored
                             ' title can end up shorter.
                             Aktien_Modul.GT_AktienNews_Daten.Titel = Help.HTML_Wandler_schlechteTags(Left(L_news.Titel, 80))
-                            ' Adds the current time of day to the item date, e.g. a date at
-                            ' midnight fetched at 14:30 gets +0.604 days. ToShortTimeString drops
-                            ' the seconds.
-                            Aktien_Modul.GT_AktienNews_Daten.Datum = L_news.Datum.ToOADate + TimeValue(Now.ToShortTimeString).ToOADate
+                            ' Adds the current time of day to an item date without a time, e.g. a
+                            ' date at midnight fetched at 14:30 gets +0.604 days. ToShortTimeString
+                            ' drops the seconds. A date that has a time is kept as it is.
+                            Aktien_Modul.GT_AktienNews_Daten.Datum = If(L_news.Datum.TimeOfDay = TimeSpan.Zero, L_news.Datum.ToOADate + TimeValue(Now.ToShortTimeString).ToOADate, L_news.Datum.ToOADate)
                             ' The WKN column receives Kennung, cut to 250 characters, not the
                             ' item's WKN.
                             Aktien_Modul.GT_AktienNews_Daten.WKN = Left(L_news.Kennung, 250)
