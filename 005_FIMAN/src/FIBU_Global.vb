@@ -2045,9 +2045,9 @@ Module FIBU_Global
         ' The other-rows section of the commercial outline starts at index 87. This heading is
         ' followed only by the system row at 88, which is the value kontenarten3 sets as the last
         ' index.
-        T_BilanzGliederung_Original(87, 1).ABSCHLUSS_AUF = 0
+        T_BilanzGliederung_Original(87, 1).ABSCHLUSS_AUF = 1  ' 1 ==> GUV
         T_BilanzGliederung_Original(87, 1).ART2 = "00001"         ' 0 ==> nicht buchen
-        T_BilanzGliederung_Original(87, 1).ART3 = 0           ' wenn aktiv, dann 0, 1 wenn passiv,  2 bei guv
+        T_BilanzGliederung_Original(87, 1).ART3 = 3           ' wenn aktiv, dann 0, 1 wenn passiv,  2 bei guv
         T_BilanzGliederung_Original(87, 1).INFO = "                                                                                                                                                                "
         T_BilanzGliederung_Original(87, 1).KOMMENTAR = 4
         T_BilanzGliederung_Original(87, 1).BERECHNUNG = 0
