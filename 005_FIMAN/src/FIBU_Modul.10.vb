@@ -145,7 +145,7 @@ Partial Module FIBU_Modul
                                 FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Summe_Haben = lT_Tageswerte.HABEN
                                 FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Summe_Soll = lT_Tageswerte.SOLL
                                 Info_Zeile("INFO", "Speichere Konto (" & LInt_Klasse.ToString & "," & LInt_Zeile.ToString & ":" & FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Nummer & ")", "", False)
-                                If KontenplanDatenbank_aendern(FIMANParameter.GStr_BuchungsJahr, LInt_Zeile, LInt_Klasse, LSQLServer) = False Then
+                                If KontenplanDatenbank_aendern(LStr_Buchungsjahr, LInt_Zeile, LInt_Klasse, LSQLServer) = False Then
 
                                 End If
                             Catch ex As Exception
@@ -157,7 +157,7 @@ Partial Module FIBU_Modul
                                 FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Summe_Haben = 0
                                 FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Summe_Soll = 0
                                 Info_Zeile("INFO", "Speichere Konto (" & LInt_Klasse.ToString & "," & LInt_Zeile.ToString & ")", "", False)
-                                If KontenplanDatenbank_aendern(FIMANParameter.GStr_BuchungsJahr, LInt_Zeile, LInt_Klasse, LSQLServer) = False Then
+                                If KontenplanDatenbank_aendern(LStr_Buchungsjahr, LInt_Zeile, LInt_Klasse, LSQLServer) = False Then
 
                                 End If
                             Catch ex As Exception
