@@ -166,10 +166,10 @@ Partial Module FIBU_Modul
         Dim Zeile As Integer
         Dim Spalte As Integer
         'Suffix wird abgespalten,wenn nötig
-        Dim pos As Integer = InStr(LStr_Datei_Name, ".")
-        ' The cut is at the first dot anywhere in the path, then ".KPL" is appended.
-        ' "C:\Daten\plan.KPL" becomes "C:\Daten\plan", but "C:\a.b\plan.KPL" becomes "C:\a".
-        If pos > 0 Then
+        Dim pos As Integer = InStrRev(LStr_Datei_Name, ".")
+        ' The cut is at the last dot of the file name, then ".KPL" is appended.
+        ' "C:\Daten\plan.KPL" becomes "C:\Daten\plan", and "C:\a.b\plan.KPL" becomes "C:\a.b\plan".
+        If pos > InStrRev(LStr_Datei_Name, "\") Then
             LStr_Datei_Name = Left(LStr_Datei_Name, pos - 1)
         End If
         'Datei testen
@@ -300,6 +300,7 @@ Partial Module FIBU_Modul
 
             Catch ex As Exception
                 Anzeige("ERROR", "kp_laden", ex, ex.Message, True, True, False)
+                If neu > 0 Then FileClose(neu)
 
             End Try
 
@@ -336,8 +337,8 @@ Partial Module FIBU_Modul
 
             OKON()
 
-            Dim pos As Integer = InStr(GStr_Datei_Name, ".")
-            If pos > 0 Then
+            Dim pos As Integer = InStrRev(GStr_Datei_Name, ".")
+            If pos > InStrRev(GStr_Datei_Name, "\") Then
                 GStr_Datei_Name = Left(GStr_Datei_Name, pos - 1)
             End If
             'Datei testen
@@ -424,6 +425,7 @@ Partial Module FIBU_Modul
                     FileClose(neu)
                 Catch ex As Exception
                     Anzeige("ERROR", "Ko_arten_load2", ex, ex.Message, True, True, False)
+                    If neu > 0 Then FileClose(neu)
                 End Try
             End If
 
@@ -492,7 +494,7 @@ Partial Module FIBU_Modul
                              LStr_Termin_Text,
                              LStr_Termin_Notizen,
                              LDat_Termin_Datum,
-                             CDate(GDat_Standard_Uhrzeit), 3, True)
+                             LDat_Termin_Uhrzeit, 3, True)
     End Sub
 
 End Module
