@@ -107,6 +107,8 @@ Partial Module FIBU_Modul
                                 Dim LStr_Text As String
                                 Dim LDat_von, LDat_bis As Date
                                 T_Summen_von_Soll_Haben.Waehrung = ""
+                                T_Summen_von_Soll_Haben.SOLL = 0
+                                T_Summen_von_Soll_Haben.HABEN = 0
                                 LStr_Text = ""
                                 If LInt_Quartal = 0 Then
                                     Try
@@ -433,6 +435,8 @@ Partial Module FIBU_Modul
                                                                 LInt_data,
                                                                 LInt_klasse) Then
                                     LDou_Saldo_n = T_SaldenListe_Saldo.SUMME_SOLL - T_SaldenListe_Saldo.SUMME_HABEN
+                                Else
+                                    LDou_Saldo_n = 0
                                 End If
 
                                 If FIMANKontenplan.GInt_Konten_Arten_Gruppe = 0 Then
