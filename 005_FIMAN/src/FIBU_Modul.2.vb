@@ -437,6 +437,7 @@ Partial Module FIBU_Modul
             ' An exception is reported here and not rethrown.
             LBoo_Ok = FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Save(LSQLServer, FIMANMandant.GMandant, LStr_Buchungsjahr, LInt_Zeile, LInt_Klasse)
         Catch ex As Exception
+            LBoo_Ok = False
             Fehler.Anzeige("ERROR", "KontenplanDatenbank_speichern", "Fehler beim Speichern des Kontos", True, True)
         End Try
 
@@ -450,10 +451,11 @@ Partial Module FIBU_Modul
         LBoo_Ok = True
         Try
             ' Same as KontenplanDatenbank_speichern, but saves through Save_ohneSumme. The error
-            ' text names KontenplanDatenbank_speichern.
+            ' text names KontenplanDatenbank_speichern_ohneSummen.
             LBoo_Ok = FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse).Save_ohneSumme(LSQLServer, FIMANMandant.GMandant, LStr_Buchungsjahr, LInt_Zeile, LInt_Klasse)
         Catch ex As Exception
-            Fehler.Anzeige("ERROR", "KontenplanDatenbank_speichern", "Fehler beim Speichern des Kontos", True, True)
+            LBoo_Ok = False
+            Fehler.Anzeige("ERROR", "KontenplanDatenbank_speichern_ohneSummen", "Fehler beim Speichern des Kontos", True, True)
         End Try
 
         KontenplanDatenbank_speichern_ohneSummen = LBoo_Ok
