@@ -115,11 +115,9 @@ Partial Module FIBU_Modul
             KontenPlan(LInt_Zeile, LInt_Klasse).Namen5 = KontoDB(LInt_Zeile, LInt_Klasse).Namen5
             KontenPlan(LInt_Zeile, LInt_Klasse).Namen6 = KontoDB(LInt_Zeile, LInt_Klasse).Namen6
             KontenPlan(LInt_Zeile, LInt_Klasse).Unterkonto = KontoDB(LInt_Zeile, LInt_Klasse).Unterkonto
-            ' Formatting to "dd.MM.yyyy" and parsing it back drops the time of day, so a stamp
-            ' taken at 14:35 comes back as 00:00 of the same day. CDate parses with the current
-            ' culture, so the string has to match its day-month order. If it cannot be read, the
-            ' exception lands in the catch below and the remaining fields are left uncopied.
-            KontenPlan(LInt_Zeile, LInt_Klasse).Anlegen = CDate(Format(KontoDB(LInt_Zeile, LInt_Klasse).Anlegen, "dd.MM.yyyy"))
+            ' Taking only the date part drops the time of day, so a stamp taken at 14:35 comes
+            ' back as 00:00 of the same day, independent of the current culture.
+            KontenPlan(LInt_Zeile, LInt_Klasse).Anlegen = CDate(KontoDB(LInt_Zeile, LInt_Klasse).Anlegen).Date
             KontenPlan(LInt_Zeile, LInt_Klasse).Klasse = KontoDB(LInt_Zeile, LInt_Klasse).Klasse
             KontenPlan(LInt_Zeile, LInt_Klasse).Konto_belegt = KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt
 
