@@ -288,12 +288,12 @@ Partial Module FIBU_Modul
 
         HelperModul.OKON()
 
+        Dim DateiNr As Integer ' neuer Dateihandler
+        DateiNr = FreeFile()
+
         Try
             Dim i As Integer
             Dim ii As Integer
-
-            Dim DateiNr As Integer ' neuer Dateihandler
-            DateiNr = FreeFile()
 
             ' Datei zuvor schließen
             FileClose(DateiNr)
@@ -326,6 +326,7 @@ Partial Module FIBU_Modul
             Unlock(DateiNr)
             FileClose(DateiNr)
         Catch ex As Exception
+            FileClose(DateiNr)
             Fehler.Anzeige("ERROR", "ko_arten_save3", ex, ex.Message, True, True, False)
         End Try
 
@@ -513,7 +514,9 @@ Partial Module FIBU_Modul
         ' This runs after the Try, so the creation stamp is set even when the zero booking failed.
         ' It lands on KontoDB at the search row and class globals, which must point at this
         ' account.
-        FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Anlegen = Now
+        If Konten_Pruef Then
+            FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Anlegen = Now
+        End If
 
     End Sub
 
@@ -576,6 +579,7 @@ Partial Module FIBU_Modul
 
                         If RelOeffnen() = False Then
                             MsgBox("FSALDEN-Datei wird bereits benutzt ! Bitte beenden !", MsgBoxStyle.Critical, "Fehler !")
+                            Return False
                         End If
 
                         DateiNr = FreeFile()
@@ -596,6 +600,7 @@ Partial Module FIBU_Modul
                                 FileGet(DateiNr, Journalbuchen_alt, J_LNG + 1)
                             Catch ex As Exception
                                 Fehler.Anzeige("ERROR", "KONVERTIEREN_4_03_24_415a", ex, ex.Message, True, True, False)
+                                Continue For
                             End Try
 
                             Dim Kontenplan_RPCHL As String = ""
@@ -647,6 +652,7 @@ Partial Module FIBU_Modul
                         Next J_LNG
 
                         Unlock(DateiNr)
+                        FileClose(DateiNr)
 
                         MsgBox("Alle Buchungen sind durchgeführt worden ...")
                         MsgBox("Bitte lassen Sie den Monatsabschluß erneut durchrechnen, da hier das alte Format nicht mehr unterstützt wird ...")
@@ -667,6 +673,7 @@ Partial Module FIBU_Modul
                 End If
 
             Catch ex As Exception
+                If DateiNr <> 0 Then FileClose(DateiNr)
                 Fehler.Anzeige("ERROR", "KONVERTIEREN_4_03_24_415b", ex, ex.Message, True, True, False)
             End Try
 
