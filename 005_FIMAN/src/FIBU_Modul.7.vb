@@ -25,8 +25,8 @@ Partial Module FIBU_Modul
             journal.Beleg = LStr_Beleg
             ' A five-character date is day and month only, so the booking year is appended before
             ' conversion. Example: "15.03" with year "2024" becomes "15.03.2024". CDate uses the
-            ' current culture. If it throws, the catch reports the error and the journal comes
-            ' back with only the fields before Datum filled.
+            ' current culture. If it throws, the catch reports the error and passes the
+            ' exception on to the caller.
             If LStr_Datum.Length = 5 Then LStr_Datum = LStr_Datum & "." & LStr_Buchungsjahr
             journal.Datum = (CDate(LStr_Datum))
             journal.SollKontoEinzelbuchung_Erstellung = (LStr_Soll_Erstellung)
@@ -86,6 +86,7 @@ Partial Module FIBU_Modul
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "JournalZeile", ex, ex.Message, True, True, False)
+            Throw
         End Try
         ' The same journal object that was passed in is filled in place and returned. Callers may
         ' use either reference.
@@ -157,7 +158,10 @@ Partial Module FIBU_Modul
 
 
                 ' Journal öffnen
-                If Not FIBU_Modul.RelOeffnen = True Then MsgBox("FSALDEN-Datei wird bereits benutzt ! Bitte beenden !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler !")
+                If Not FIBU_Modul.RelOeffnen = True Then
+                    MsgBox("FSALDEN-Datei wird bereits benutzt ! Bitte beenden !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler !")
+                    Return False
+                End If
 
                 Dim LInt_Dateinummer As Integer = FreeFile()
                 Dim LInt_Idx As Integer
@@ -172,44 +176,48 @@ Partial Module FIBU_Modul
                 ' paired with this call.
                 Lock(LInt_Dateinummer)
 
-                For LInt_Idx = 0 To GLon_Journal_gebucht_Anzahl - 1
-                    Try
+                Try
+                    For LInt_Idx = 0 To GLon_Journal_gebucht_Anzahl - 1
+                        Try
 
-                        ' FileGet record numbers start at 1, so the zero-based loop index is
-                        ' shifted by one.
-                        FileGet(LInt_Dateinummer, Journalbuchen_alt2, LInt_Idx + 1)
+                            ' FileGet record numbers start at 1, so the zero-based loop index is
+                            ' shifted by one.
+                            FileGet(LInt_Dateinummer, Journalbuchen_alt2, LInt_Idx + 1)
 
-                    Catch ex As Exception
-                        Fehler.Anzeige("ERROR", "KONVERTIEREN_4_08", ex, ex.Message, True, True, False)
-                    End Try
+                        Catch ex As Exception
+                            Fehler.Anzeige("ERROR", "KONVERTIEREN_4_08", ex, ex.Message, True, True, False)
+                            Continue For
+                        End Try
 
-                    Dim LStr_Konto As String = ""
-                    Dim LInt_AdresseSchluessel As Integer = 0
-                    Dim LJournal As New FIMANJournal
-                    Dim LInt_SKonto As Integer = 0
-                    ' Converted entries are passed with booking type 0 and booking source 14.
-                    Dim LInt_Bart As Integer = 14
-                    Dim LStr_SKonto_Ausgleich As String = ""
-                    Dim LStr_HKonto_Ausgleich As String = ""
-                    Dim LBoo_Steuerrelevanz As Boolean = False
-                    Dim LStr_SteuerrelevanzKategorie As String = ""
+                        Dim LStr_Konto As String = ""
+                        Dim LInt_AdresseSchluessel As Integer = 0
+                        Dim LJournal As New FIMANJournal
+                        Dim LInt_SKonto As Integer = 0
+                        ' Converted entries are passed with booking type 0 and booking source 14.
+                        Dim LInt_Bart As Integer = 14
+                        Dim LStr_SKonto_Ausgleich As String = ""
+                        Dim LStr_HKonto_Ausgleich As String = ""
+                        Dim LBoo_Steuerrelevanz As Boolean = False
+                        Dim LStr_SteuerrelevanzKategorie As String = ""
 
-                    ' The single old amount fills the first debit and the first credit slot, and
-                    ' all other split slots stay empty or zero. The old debit and credit accounts
-                    ' serve both as creation accounts and as first double-booking accounts.
-                    LJournal = FIBU_Modul.JournalZeile(FIMANParameter.GStr_BuchungsJahr, 0, 0, Journalbuchen_alt2.beleg, Journalbuchen_alt2.datum, Journalbuchen_alt2.soll, Journalbuchen_alt2.haben, LStr_SKonto_Ausgleich, LStr_HKonto_Ausgleich, Journalbuchen_alt2.BETRAG, Journalbuchen_alt2.Text1, Journalbuchen_alt2.Text2, Journalbuchen_alt2.Text3, False, False, 0, 0, 0, 0, LInt_SKonto, LInt_Bart, Journalbuchen_alt2.soll, "", "", "", "", "", "", "", Journalbuchen_alt2.haben, "", "", "", "", "", "", "", Journalbuchen_alt2.BETRAG, 0, 0, 0, 0, 0, 0, 0, Journalbuchen_alt2.BETRAG, 0, 0, 0, 0, 0, 0, 0, LJournal, LStr_Konto, LInt_AdresseSchluessel, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
-                    ' Unlike Buchen_UST2, this passes False and zero coordinates instead of
-                    ' precomputed account positions.
-                    FIBU_Modul.BUCHEN(FIMANParameter.GStr_BuchungsJahr, 1, FIBU_Global.GT_BuchungsArt(FIBU_Modul.GInt_Buchungsart_Ist, FIMANSprache.GInt_Sprache).Code, LInt_SKonto, LInt_Bart, False, False, 0, 0, 0, 0, Journalbuchen_alt2.BETRAG, LJournal)
+                        ' The single old amount fills the first debit and the first credit slot, and
+                        ' all other split slots stay empty or zero. The old debit and credit accounts
+                        ' serve both as creation accounts and as first double-booking accounts.
+                        LJournal = FIBU_Modul.JournalZeile(FIMANParameter.GStr_BuchungsJahr, 0, 0, Journalbuchen_alt2.beleg, Journalbuchen_alt2.datum, Journalbuchen_alt2.soll, Journalbuchen_alt2.haben, LStr_SKonto_Ausgleich, LStr_HKonto_Ausgleich, Journalbuchen_alt2.BETRAG, Journalbuchen_alt2.Text1, Journalbuchen_alt2.Text2, Journalbuchen_alt2.Text3, False, False, 0, 0, 0, 0, LInt_SKonto, LInt_Bart, Journalbuchen_alt2.soll, "", "", "", "", "", "", "", Journalbuchen_alt2.haben, "", "", "", "", "", "", "", Journalbuchen_alt2.BETRAG, 0, 0, 0, 0, 0, 0, 0, Journalbuchen_alt2.BETRAG, 0, 0, 0, 0, 0, 0, 0, LJournal, LStr_Konto, LInt_AdresseSchluessel, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
+                        ' Unlike Buchen_UST2, this passes False and zero coordinates instead of
+                        ' precomputed account positions.
+                        FIBU_Modul.BUCHEN(FIMANParameter.GStr_BuchungsJahr, 1, FIBU_Global.GT_BuchungsArt(FIBU_Modul.GInt_Buchungsart_Ist, FIMANSprache.GInt_Sprache).Code, LInt_SKonto, LInt_Bart, False, False, 0, 0, 0, 0, Journalbuchen_alt2.BETRAG, LJournal)
 
-                    ' The progress line shows the zero-based index against the last index.
-                    ' Example: 3 records show 0/2, 1/2, 2/2.
-                    Info_Zeile("Konv.:" & LInt_Idx.ToString & "/" & (GLon_Journal_gebucht_Anzahl - 1).ToString & ":" & Journalbuchen_alt2.beleg & " " & Journalbuchen_alt2.datum & " " & Journalbuchen_alt2.soll & "/" & Journalbuchen_alt2.haben, "", "", False)
+                        ' The progress line shows the zero-based index against the last index.
+                        ' Example: 3 records show 0/2, 1/2, 2/2.
+                        Info_Zeile("Konv.:" & LInt_Idx.ToString & "/" & (GLon_Journal_gebucht_Anzahl - 1).ToString & ":" & Journalbuchen_alt2.beleg & " " & Journalbuchen_alt2.datum & " " & Journalbuchen_alt2.soll & "/" & Journalbuchen_alt2.haben, "", "", False)
 
-                Next LInt_Idx
+                    Next LInt_Idx
 
-
-                Unlock(LInt_Dateinummer)
+                Finally
+                    Unlock(LInt_Dateinummer)
+                    FileClose(LInt_Dateinummer)
+                End Try
 
                 MsgBox("Alle Buchungen sind durchgeführt worden ...")
 
@@ -376,11 +384,13 @@ Partial Module FIBU_Modul
                             ' here ends the whole import and skips the delete question.
                             If LInt_Tag_Datum < 1 Or LInt_Tag_Datum > 31 Then
                                 MsgBox("Solche Tage gibt es nicht !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler")
+                                FileClose(LInt_Übergabe_Dateinummer)
                                 Exit Sub
                             End If
 
                             If LInt_Monat_Datum < 1 Or LInt_Monat_Datum > 12 Then
                                 MsgBox("Solche Monate gibt es nicht !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler")
+                                FileClose(LInt_Übergabe_Dateinummer)
                                 Exit Sub
                             End If
 
@@ -397,6 +407,7 @@ Partial Module FIBU_Modul
 
                             If FIBU_Modul.Kontopruefen(FIMANParameter.GStr_BuchungsJahr, LStr_Konto) = False Then
                                 MsgBox("Konto:" & LStr_Konto & vbCr & "Dieses Konto gibt es nicht !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Fehler")
+                                FileClose(LInt_Übergabe_Dateinummer)
                                 Exit Sub
                             Else
 
@@ -499,7 +510,15 @@ Partial Module FIBU_Modul
                                                             Dim LStr_Haben_Ausgleich As String = ""
 
                                                             ' Umsatzsteuerzeile ggf. buchen:
-                                                            FIBU_Modul.Buchen_UST2(MStr_Beleg, FIBU_Modul.GStr_Datum, LStr_Konto_Ust_Kennung, LStr_Konto_Ust, LStr_Soll_Ausgleich, LStr_Haben_Ausgleich, LDou_USt_Betrag, "USt:" & LStr_Text1, LStr_Text2, LStr_Text3, LStrNew_Waehrung, LInt_Parameter_Pos, LInt_Buchungsart, LInt_Buchungsquelle, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
+                                                            If FIBU_Modul.Kontopruefen(FIMANParameter.GStr_BuchungsJahr, LStr_Konto_Ust_Kennung) = True Then
+                                                                FIBU_Modul.GInt_BuchenKoordinaten_ox1 = FIMANParameter.GInt_Konto_Suche_Zeile
+                                                                FIBU_Modul.GInt_BuchenKoordinaten_oy1 = FIMANParameter.GInt_Konto_Suche_Klasse
+                                                                If FIBU_Modul.Kontopruefen(FIMANParameter.GStr_BuchungsJahr, LStr_Konto_Ust) = True Then
+                                                                    FIBU_Modul.GInt_BuchenKoordinaten_ox2 = FIMANParameter.GInt_Konto_Suche_Zeile
+                                                                    FIBU_Modul.GInt_BuchenKoordinaten_oy2 = FIMANParameter.GInt_Konto_Suche_Klasse
+                                                                    FIBU_Modul.Buchen_UST2(MStr_Beleg, FIBU_Modul.GStr_Datum, LStr_Konto_Ust_Kennung, LStr_Konto_Ust, LStr_Soll_Ausgleich, LStr_Haben_Ausgleich, LDou_USt_Betrag, "USt:" & LStr_Text1, LStr_Text2, LStr_Text3, LStrNew_Waehrung, LInt_Parameter_Pos, LInt_Buchungsart, LInt_Buchungsquelle, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
+                                                                End If
+                                                            End If
 
                                                         Else
 
@@ -535,6 +554,7 @@ Partial Module FIBU_Modul
                     Else
 
                         MsgBox("Es werden derzeit noch keine Doppelbuchungen in diesem Modul unterstützt !", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
+                        FileClose(LInt_Übergabe_Dateinummer)
                         Exit Sub
 
                     End If
