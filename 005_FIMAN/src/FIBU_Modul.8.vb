@@ -206,6 +206,7 @@ Partial Module FIBU_Modul
             Catch LExc_Error As Exception
                 LBoo_OK = False
                 Fehler.Anzeige("ERROR", "LadenKonten_aktuell_706", LExc_Error, LExc_Error.Message, True, True)
+                FileClose(GInt_Dateinummer_SpeicherOpen)
             End Try
             HelperModul.OKOFF()
         Else
