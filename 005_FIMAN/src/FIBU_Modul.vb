@@ -73,6 +73,7 @@ Partial Module FIBU_Modul
         Dim LInt_BuchungenAnzahl As Integer
         Dim JournalEintrag As FIMANJournal
         Dim LBoo_mehrfacheBuchung As Boolean
+        Dim LBoo_Fehler As Boolean = False
 
         LBoo_konvertierenStart = True
 
@@ -129,9 +130,8 @@ Partial Module FIBU_Modul
                     JournalEintrag.Text6 = Journalbuchen.Text6
                     JournalEintrag.Kontrolle = Journalbuchen.KONTROLLE
 
-                    ' CShort throws above 32767. The inner Catch then reports that record and the
-                    ' loop goes on with the next one.
-                    JournalEintrag.Index1 = CInt(CShort(LInt_Buchung_Zaehler))
+                    ' The record number is stored as the first index.
+                    JournalEintrag.Index1 = CInt(LInt_Buchung_Zaehler)
                     JournalEintrag.Index2 = Journalbuchen.Index2
                     JournalEintrag.Index3 = Journalbuchen.Index3
                     JournalEintrag.Index4 = Journalbuchen.Index4
@@ -172,14 +172,19 @@ Partial Module FIBU_Modul
 
                         Case True
                             ' Only the first record of a run of split records is converted. A
-                            ' split record that repeats all eight debit and credit account fields
-                            ' of the record just before it, with both flagged as split, counts as
-                            ' a further line of the same split booking and is skipped. This works
-                            ' because Buchung_konvertieren posts all eight slots from that first
-                            ' record.
+                            ' split record that repeats all eight debit and credit account fields,
+                            ' their amounts and the date of the record just before it, with both
+                            ' flagged as split, counts as a further line of the same split booking
+                            ' and is skipped. This works because Buchung_konvertieren posts all
+                            ' eight slots from that first record.
                             If Journalbuchen_vorherige_Buchung.SOLL1 = Journalbuchen.SOLL1 And Journalbuchen_vorherige_Buchung.SOLL2 = Journalbuchen.SOLL2 And Journalbuchen_vorherige_Buchung.SOLL3 = Journalbuchen.SOLL3 And
                                     Journalbuchen_vorherige_Buchung.SOLL4 = Journalbuchen.SOLL4 And Journalbuchen_vorherige_Buchung.Haben1 = Journalbuchen.Haben1 And Journalbuchen_vorherige_Buchung.Haben2 = Journalbuchen.Haben2 And
                                     Journalbuchen_vorherige_Buchung.Haben3 = Journalbuchen.Haben3 And Journalbuchen_vorherige_Buchung.Haben4 = Journalbuchen.Haben4 _
+                                    And Journalbuchen_vorherige_Buchung.Datum = Journalbuchen.Datum _
+                                    And Journalbuchen_vorherige_Buchung.Betrag_soll1 = Journalbuchen.Betrag_soll1 And Journalbuchen_vorherige_Buchung.Betrag_soll2 = Journalbuchen.Betrag_soll2 _
+                                    And Journalbuchen_vorherige_Buchung.Betrag_soll3 = Journalbuchen.Betrag_soll3 And Journalbuchen_vorherige_Buchung.Betrag_soll4 = Journalbuchen.Betrag_soll4 _
+                                    And Journalbuchen_vorherige_Buchung.Betrag_haben1 = Journalbuchen.Betrag_haben1 And Journalbuchen_vorherige_Buchung.Betrag_haben2 = Journalbuchen.Betrag_haben2 _
+                                    And Journalbuchen_vorherige_Buchung.Betrag_haben3 = Journalbuchen.Betrag_haben3 And Journalbuchen_vorherige_Buchung.Betrag_haben4 = Journalbuchen.Betrag_haben4 _
                                     And Journalbuchen_vorherige_Buchung.SPLITTING = True And Journalbuchen.SPLITTING = True Then
 
                                 LBoo_mehrfacheBuchung = True
@@ -201,14 +206,17 @@ Partial Module FIBU_Modul
             ' every case.
             Unlock(LInt_Dateinr)
         Catch ex As Exception
+            LBoo_Fehler = True
             Call Fehler.Anzeige("ERROR", "JOURNAL_ANZEIGE", ex, ex.Message, True, True, False)
         End Try
 
         FileClose(LInt_Dateinr)
 
+        If LBoo_Fehler Then Exit Sub
+
         Call Agenten_Speak("Journal konvertieren", "Das Journal wurde in die Datenbank konvertiert", True, False, AgentenSpeakIcons.None)
-        ' The version is set to 1 after every run, even when records failed or the outer Catch
-        ' fired.
+        ' The version is set to 1 after every run in which the outer Catch did not fire, even
+        ' when single records failed.
         FIMANParameter.GInt_JournalVersion = 1
     End Sub
 
