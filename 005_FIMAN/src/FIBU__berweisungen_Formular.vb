@@ -204,7 +204,7 @@ Partial Public Class Überweisungen_Formular
             If F.BankLeitZahlen_übernommen = True Then
                 txtEmpfaengerBLZ.Text = F.Nummer
                 txtEmpfaengerKreditInstitut.Text = F.Bankname
-                cboAuftraggeber_BIC.Text = F.BIC
+                txtEmpfaengerBIC.Text = F.BIC
             End If
             '-------------------------------------------
         Catch ex As Exception
@@ -428,8 +428,8 @@ Partial Public Class Überweisungen_Formular
                 End If
 
                 btnBeginDialog.Enabled = False
-                btnEndDialog.Enabled = True
-                btnOnlineAktualisieren.Enabled = True
+                btnEndDialog.Enabled = (BAC.Dialog IsNot Nothing)
+                btnOnlineAktualisieren.Enabled = (BAC.Dialog IsNot Nothing)
 
                 Info_Zeile("INFO", "Freigabe des Zugangs", "", False)
                 '--------------------------------------------------------------------------------------------------------------------------
@@ -443,12 +443,12 @@ Partial Public Class Überweisungen_Formular
             CbKontonummer.Enabled = (BAC.Dialog Is Nothing)
 
 
-            btnBeginDialog.Enabled = True
+            btnBeginDialog.Enabled = (BAC.Dialog Is Nothing)
 
             UpdateGUI()
-        End Try
 
-        OKOFF()
+            OKOFF()
+        End Try
     End Sub
 
     ''' <summary>
@@ -456,7 +456,7 @@ Partial Public Class Überweisungen_Formular
     ''' </summary>
     Public Sub Protokoll_ergaenzen(LStr_Text As String)
         '------------------------------------------------------------------------------------
-        Dim LStr_Array As String() = LStr_Text.Split(CChar(Environment.NewLine))
+        Dim LStr_Array As String() = LStr_Text.Split(New String() {vbCrLf, vbLf}, StringSplitOptions.None)
         '------------------------------------------------------------------------------------
         If LStr_Array.Length > 0 Then
             For Each Element As String In LStr_Array
@@ -638,9 +638,11 @@ Partial Public Class Überweisungen_Formular
             End If
             '------------------------------------------------------------------------------------------------------------------------
             MBoo_Berechnung_läuft = False
+            Kontoauszug_Laden_Überweisungen = True
             '------------------------------------------------------------------------------------------------------------------------
         Catch ex As Exception
             Anzeige("ERROR", "Kontoauszug_Laden_Überweisungen", ex, ex.Message, True, True, False)
+            MBoo_Berechnung_läuft = False
         End Try
     End Function
 
