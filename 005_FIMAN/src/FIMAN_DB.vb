@@ -105,7 +105,7 @@ Module FIMAN_DB
                     ' later calls skip it and report success.
                     If GBoo_FiBuDatenbank_geprueft = False Then
                         ' The stored flags must be loaded before the check, because the index step
-                        ' below depends on the Datenfelder1 flag.
+                        ' below depends on the Indizierung flag.
                         Parameter_FiBuDB_Check_laden()
 
                         If (FiBu_DatenbankAnlegen_Testen(False, FiBu_Datenbank_oeffnen, LBoo_Neuanlage) = True) Then
@@ -118,11 +118,10 @@ Module FIMAN_DB
                             LBoo_Datenbankerstellung_OK = False
                         End If
 
-                        ' The index step runs only when the check failed and the stored
-                        ' Datenfelder1 flag was not set.
-                        If GBoo_FiBuDatenbank_beiStart_geprueft_Datenfelder1 = False Then
+                        ' The index step runs only when the stored Indizierung flag was not set.
+                        If GBoo_FiBuDatenbank_beiStart_geprueft_Indizierung = False Then
                             If FiBu_DatenbankAnlegen_Index() = True Then
-                                GBoo_FiBuDatenbank_geprueft = True
+                                GBoo_FiBuDatenbank_geprueft = LBoo_Datenbankerstellung_OK
                                 GBoo_FiBuDatenbank_beiStart_geprueft_Indizierung = True
                                 Parameter_FiBuDB_Check_speichern()
                             End If
@@ -181,7 +180,7 @@ Module FIMAN_DB
     ''' <summary>
     ''' Builds a file path only for the file formats SQLite and SQL Compact. Every other format returns "". ".SDF" is appended as is,
     ''' so Dateiname must come without an extension, e.g. "FiBu" gives "FiBu.SDF" in the qualified
-    ''' folder.
+    ''' folder when both flags are True.
     ''' </summary>
     Public Function Datenbank_Pfad_pruefen(ByVal LSQLServer As SQLDatenbank, ByVal LBoo_Endung_Rueckmelden As Boolean, ByVal LBoo_Pfad_ergaenzen As Boolean) As String
         Datenbank_Pfad_pruefen = ""
@@ -189,7 +188,9 @@ Module FIMAN_DB
 
             Select Case LSQLServer.SQLDatenbankFormat
                 Case DatenbankFormat.SQLite, DatenbankFormat.SQLCompact
-                    Datenbank_Pfad_pruefen = QualifyPath(LSQLServer.DateiPfad) + LSQLServer.Dateiname + ".SDF"
+                    Datenbank_Pfad_pruefen = LSQLServer.Dateiname
+                    If LBoo_Pfad_ergaenzen = True Then Datenbank_Pfad_pruefen = QualifyPath(LSQLServer.DateiPfad) + Datenbank_Pfad_pruefen
+                    If LBoo_Endung_Rueckmelden = True Then Datenbank_Pfad_pruefen = Datenbank_Pfad_pruefen + ".SDF"
                 Case Else
             End Select
 
@@ -350,7 +351,7 @@ Module FIMAN_DB
                 LDbKontoauszug.Kontrolle = True
             End If
 
-            Kontrolle_anpassen = LDbKontoauszug.Change(LInt_KontoauszugID, GSQLServer, GMandant)
+            Kontrolle_anpassen = LDbKontoauszug.Change(LInt_KontoauszugID, LSQLServer, GMandant)
 
         End If
 
