@@ -716,6 +716,8 @@ Public Module FIMAN_Professional
 
         If Lizenz_Modul.GBoo_Lizenz_Börse Then
 
+            Dim LBoo_Update_gestartet As Boolean = False
+
             Try
 
                 ' Access codes above 10 skip the whole body without any message. Only codes up
@@ -780,6 +782,7 @@ Public Module FIMAN_Professional
                                                     ' GBoo_OnlineUpdate check with "Es läuft bereits
                                                     ' eine Berechnung".
                                                     GBoo_OnlineUpdate = True
+                                                    LBoo_Update_gestartet = True
 
                                                     Hauptprotokoll_anzeigen("Internet-Update", Protokoll, "Internet-Update:Start", AgentenSpeakIcons.Information)
 
@@ -839,6 +842,7 @@ Public Module FIMAN_Professional
                 End If
 
             Catch ex As Exception
+                If LBoo_Update_gestartet Then GBoo_OnlineUpdate = False
                 Fehler.Anzeige("ERROR", "Internet_Updates_aufrufen", ex, ex.Message)
 
             End Try
