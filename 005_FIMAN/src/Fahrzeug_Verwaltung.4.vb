@@ -330,10 +330,12 @@ Partial Public Class Fahrzeug_Verwaltung
 
                             ' MInt_Fuhrpark_Nummer must be set before this, because the list
                             ' loaders check it. The vehicle is shown only after the lists are
-                            ' filled: in module 1 this call runs Stammdaten_auflisten, which
-                            ' clears the input fields. Showing the vehicle first would wipe it
-                            ' again.
-                            Call Listen_fuellen(MInt_ModulNummer, GSQLServer)
+                            ' filled. Module 1 is skipped: there this call would run
+                            ' Stammdaten_auflisten, which refills the vehicle list and clears
+                            ' the input fields.
+                            If MInt_ModulNummer <> 1 Then
+                                Call Listen_fuellen(MInt_ModulNummer, GSQLServer)
+                            End If
                             Darstellen_Fuhrpark_Stamm(fahrzeug)
                         End If
 
@@ -349,6 +351,8 @@ Partial Public Class Fahrzeug_Verwaltung
         Catch ex As Exception
             Fehler.Anzeige("ERROR", NameOf(Fuhrpark_auslesen), ex, ex.Message, True, True, False)
         End Try
+
+        MBoo_Berechnung_laeuft = False
 
         OKOFF()
 
