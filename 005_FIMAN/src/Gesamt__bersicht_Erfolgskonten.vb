@@ -85,13 +85,13 @@ Public Class Gesamt_Übersicht_Erfolgskonten
         Info_Zeile("INFO", "Übersichtsliste auflisten")
 
 
-        ' ... Spaltenbreiten aus Datenbank laden
-        Call SpaltenBreite_laden_Tabelle("GesamtuebersichtErfolgskonten", Gitter0)
-
         ' Mode 2 only sets up the tab and the title in Activated. No rows are filled here.
         If GInt_GesamtÜbersichtErfolgskonten_Berechnung = 1 Then
             ' ... die Listview ansprechen
             CreateListview()
+
+            ' ... Spaltenbreiten aus Datenbank laden
+            Call SpaltenBreite_laden_Tabelle("GesamtuebersichtErfolgskonten", Gitter0)
 
             ' The balance cells are accumulated rather than assigned, so every slot must start at
             ' zero or reopening the list would add to old values. Slots 0 to 3310 cover the most
@@ -263,7 +263,7 @@ Public Class Gesamt_Übersicht_Erfolgskonten
         Next
 
         ' ... den Inhalt in die Zwischenablage kopieren
-        Clipboard.SetText(Zwischenablageinhalt)
+        If Zwischenablageinhalt <> "" Then Clipboard.SetText(Zwischenablageinhalt)
         ' .... Agentenmeldung senden
         Agenten_Speak("Zwischenablage", "Die markierten Werte wurden in die Zwischenablage kopiert.")
     End Sub
