@@ -104,7 +104,7 @@ Public Class Grafik_Bilanzverhältnisse
             .Ueberschrift = ""
             .Landscape = True
             .SizeColumn = PrintListView.SizeColumn.Mittel
-            .ShowDialog()
+            If .ShowDialog() = DialogResult.Cancel Then Exit Sub
         End With
         Dim PrintDokument As New Printing.PrintDocument
         Dim PrintPreview As New PrintPreviewDialog
