@@ -367,7 +367,7 @@ Partial Public Class Hauptmenue_MDIForm
 
     Public Sub HauptMenue_Name_Anzeige(LStr_MenueName As String, LEnu_aktuelles_Modul As Modul, LBoo_MDI_Anzeige As Boolean, pForm As Hauptmenue_MDIForm, tp As TabPage)
         MEnu_aktuelles_Modul = LEnu_aktuelles_Modul
-        MStr_MenueName = LEnu_aktuelles_Modul.ToString()
+        MStr_MenueName = LStr_MenueName
         Call TabSteuerungRefresh(pForm, tp)
     End Sub
 
