@@ -638,14 +638,10 @@ Partial Public Class Hauptmenue_MDIForm
                 Case 0
 
                     Dim bm As New Bitmap(My.Resources.i_Deutschland)
-                    Dim newIcon As IntPtr = bm.GetHicon
-                    Dim ico As Icon = System.Drawing.Icon.FromHandle(newIcon)
 
                     tssSprache.Image = bm
                 Case 1
                     Dim bm As New Bitmap(My.Resources.i_England)
-                    Dim newIcon As IntPtr = bm.GetHicon
-                    Dim ico As Icon = System.Drawing.Icon.FromHandle(newIcon)
 
 
                     tssSprache.Image = bm
