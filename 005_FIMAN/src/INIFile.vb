@@ -204,10 +204,10 @@ Public Class INIFile
 
             If LBoo_INI_Datei = True Then
                 Try
-                    ' GetPrivateProfileInt reads whole numbers only. The Single default is
-                    ' converted to Int32 first, so a default of 2.5 becomes 2 (banker's rounding)
-                    ' and any fraction is lost.
-                    Auslesen = GetPrivateProfileInt(LStr_Ort, LStr_Stelle, LSin_Vorgabe, LStr_INI_Datei)
+                    ' A missing key returns Str(default). Val reads the text with "." as the
+                    ' decimal separator, so any fraction is kept.
+                    Dim dummy As Integer = GetPrivateProfileString(LStr_Ort, LStr_Stelle, Str(LSin_Vorgabe), buf, buf.Capacity, LStr_INI_Datei)
+                    Auslesen = Val(buf.ToString)
 
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "INI_AUSLESEN_INT:" & LStr_Ort & "/" & LStr_Stelle, ex.Message, True, True, False)
@@ -328,16 +328,16 @@ Public Class INIFile
             Else
                 Try
 
-                    LObj_Dummy = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\" & GMandant.ProgrammName & GMandant.ProgrammNameZusatz & "\" & LStr_Ort, LStr_Stelle, LDou_Vorgabe)
+                    LObj_Dummy = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\Software\" & GMandant.ProgrammName & GMandant.ProgrammNameZusatz & "\" & LStr_Ort, LStr_Stelle, Str(LDou_Vorgabe))
                     LStr_INI_Lesen = LObj_Dummy
                     If LStr_INI_Lesen = Nothing Then
                         LStr_INI_Lesen = Str(LDou_Vorgabe)
                     End If
 
-                    ' This implicit String to Double conversion uses the current culture, unlike
-                    ' Val in the file branch. Text that cannot be converted ends in the catch and
+                    ' This String to Double conversion uses the invariant culture, matching the
+                    ' "." that Str writes. Text that cannot be converted ends in the catch and
                     ' yields the default.
-                    Auslesen = LStr_INI_Lesen
+                    Auslesen = Double.Parse(LStr_INI_Lesen, System.Globalization.CultureInfo.InvariantCulture)
 
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "INI_AUSLESEN_DOUBLE:" & LStr_Ort & "/" & LStr_Stelle, ex.Message, True, True, False)
