@@ -1,6 +1,9 @@
 Partial Public Class Immobilien_Verwaltung
     Inherits System.Windows.Forms.Form
 
+    ' True after the last meter save was written successfully.
+    Private MBoo_ZaehlerGesichert As Boolean
+
     '  Für das Lesen und Füllen wird der verkürzte Weg yy eröffnet
     Public Sub CreateDataTable_IMMOBILIEN(LSQLServer As SQLDatenbank)
 
@@ -24,11 +27,10 @@ Partial Public Class Immobilien_Verwaltung
             ' ab Datenbankversion 3.0020
             ' erfolgt die Umstellung auf die neuen Tabellen
             LColl_IMMOBILIEN = FIMANImmobilien.ReadListe(LStr_Suchargument, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
-            ' An empty result leaves the list box as it was. Old entries stay visible instead of
-            ' being cleared.
+            ' Die Liste löschen, wird sonst fehlerhaft.
+            LbImmobilienobjekte.Items.Clear()
+            ' An empty result leaves the list box empty.
             If LColl_IMMOBILIEN.Count > 0 Then
-                ' Die Liste löschen, wird sonst fehlerhaft.
-                LbImmobilienobjekte.Items.Clear()
 
                 For Each LIA_IMMOBILIEN In LColl_IMMOBILIEN
                     ' Each entry carries the property number next to its name.
@@ -210,9 +212,8 @@ Partial Public Class Immobilien_Verwaltung
             '  Start bei Null = Monat vor dem Ersten
             Dim LDbl_Diff As Double = 0
 
-            ' Index 0 is not drawn, so the line starts at the second reading. Example: 5 readings
-            ' give 4 points, and a single reading gives an empty chart that is still shown.
-            For INaonatsnummer As Integer = 1 To LColl_ImmoZähler.Count - 1
+            ' Every reading is drawn, starting at index 0. Example: 5 readings give 5 points.
+            For INaonatsnummer As Integer = 0 To LColl_ImmoZähler.Count - 1
                 ' The X value is the reading date as text, so points are spaced by list order, not
                 ' by elapsed time. The Y value is the absolute new reading, not the usage since
                 ' the previous one.
@@ -240,7 +241,7 @@ Partial Public Class Immobilien_Verwaltung
             ' Sichern 
             Call Sichern_IMMOBILIEN_Zaehler(False)
             ' Fenster leeren
-            Call Zaehler_neu()
+            If MBoo_ZaehlerGesichert Then Call Zaehler_neu()
             ' Focus can only move to a visible control.
             If TxtZaehlerBeschreibung.Visible = True Then
                 'Falls das Control unsichtbar ist, den Fokus geht ist dort nicht möglich.
@@ -271,7 +272,7 @@ Partial Public Class Immobilien_Verwaltung
             ' Sichern 
             Call Sichern_IMMOBILIEN_Zaehler(True)
             ' Fenster leeren
-            Call Zaehler_neu()
+            If MBoo_ZaehlerGesichert Then Call Zaehler_neu()
             If TxtZaehlerBeschreibung.Visible = True Then
                 'Falls das Control unsichtbar ist, den Fokus geht ist dort nicht möglich.
                 Call TxtZaehlerBeschreibung.Focus()
@@ -300,6 +301,7 @@ Partial Public Class Immobilien_Verwaltung
 
         Try
 
+            MBoo_ZaehlerGesichert = False
             LDbl_AktuellesDatum = Now.ToOADate
 
             LInt_Jahr = HelperModul.ConvertToInteger(CbJahr.Text)
@@ -319,6 +321,7 @@ Partial Public Class Immobilien_Verwaltung
                     Call ImmobilienZaehler_uebernehmen()
                     ' neueinträge in einem Design
                     If ImmobilienZaehler_schreiben(FIMANDatenbank.GSQLServer) Then
+                        MBoo_ZaehlerGesichert = True
                         ' Fenster leeren
                         Call Zaehler_neu()
                         If MBoo_Suchbegriff_aendern Then
@@ -331,6 +334,7 @@ Partial Public Class Immobilien_Verwaltung
                     Call ImmobilienZaehler_uebernehmen()
                     ' Änderung/VerbraucherAendern
                     If ImmobilienZaehler_aendern(FIMANDatenbank.GSQLServer) Then
+                        MBoo_ZaehlerGesichert = True
                         ' Fenster leeren
                         Call Zaehler_neu()
                         If MBoo_Suchbegriff_aendern Then

@@ -146,7 +146,7 @@ Public Class AnlagenJobTests
         I.Darstellen_Immobilien_Zaehler()                      ' as a click on the reading does
         Ribbon(Auswahl.Grafik)
         Assert.True(I.ChZaehler.Visible)
-        Assert.Equal({150.0, 220.0}, I.ChZaehler.Series("Zaehlerstand").Points.Select(Function(p) p.YValues(0)))
+        Assert.Equal({100.0, 150.0, 220.0}, I.ChZaehler.Series("Zaehlerstand").Points.Select(Function(p) p.YValues(0)))
         Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
         MitJa(Sub() Ribbon(Auswahl.löschen))
     End Sub
