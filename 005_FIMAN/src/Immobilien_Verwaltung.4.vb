@@ -25,20 +25,20 @@ Partial Public Class Immobilien_Verwaltung
             TxtStammdatenWohnflaeche.Text = Zahlformat(GT_ImmobilienStamm_Daten.GROESSE)
             TxtStammdatenAdresseObjekt.Text = Trim(GT_ImmobilienStamm_Daten.ADRESSE_OBJEKT)
             TxtStammdatenBauzeitraum.Text = Trim(GT_ImmobilienStamm_Daten.BAUZEITRAUM)
-            ' An unset date leaves the picker showing its previous value, since only a set date is
-            ' assigned.
-            If GT_ImmobilienStamm_Daten.DATUM_FERTIGSTELLUNG <> Nothing Then DtpStammdatenDatumFertigstellung.Value = GT_ImmobilienStamm_Daten.DATUM_FERTIGSTELLUNG
+            ' An unset date sets the picker to its minimum date, so no previous value is carried
+            ' over.
+            If GT_ImmobilienStamm_Daten.DATUM_FERTIGSTELLUNG <> Nothing Then DtpStammdatenDatumFertigstellung.Value = GT_ImmobilienStamm_Daten.DATUM_FERTIGSTELLUNG Else DtpStammdatenDatumFertigstellung.Value = DtpStammdatenDatumFertigstellung.MinDate
             TxtStammdatenArtImmobilie.Text = Trim(GT_ImmobilienStamm_Daten.ART_IMMOBILIE)
             TxtStammdatenMieteinnameLetzte.Text = Zahlformat(GT_ImmobilienStamm_Daten.LETZTE_MIETEINNAME, , , , 2)
             TxtStammdatenEinheitswert.Text = Zahlformat(GT_ImmobilienStamm_Daten.EINHEITSWERT, , , , 2)
             TxtStammdatenGesamtwertGeschaetzt.Text = Zahlformat(GT_ImmobilienStamm_Daten.SUMME_WERT, , , , 2)
             TxtStammdatenBrandversicherungSumme.Text = Zahlformat(GT_ImmobilienStamm_Daten.SUMME_BRAND, , , , 2)
             TxtStammdatenGrundflaeche.Text = Zahlformat(GT_ImmobilienStamm_Daten.GROESSE_GRUND)
-            If GT_ImmobilienStamm_Daten.DATUM_KAUF <> Nothing Then DtpStammdatenKaufdatum.Value = GT_ImmobilienStamm_Daten.DATUM_KAUF
+            If GT_ImmobilienStamm_Daten.DATUM_KAUF <> Nothing Then DtpStammdatenKaufdatum.Value = GT_ImmobilienStamm_Daten.DATUM_KAUF Else DtpStammdatenKaufdatum.Value = DtpStammdatenKaufdatum.MinDate
             TxtStammdatenVerwalter.Text = Trim(GT_ImmobilienStamm_Daten.VERWALTER_ADRESSE_DRAVENO)
             TxtStammdatenBewohner.Text = Trim(GT_ImmobilienStamm_Daten.MIETER_ADRESSE_DRAVENO)
-            If GT_ImmobilienStamm_Daten.LETZTE_MIETANPASSUNG <> Nothing Then DtpStammdatenMietanpassungLetzte.Value = GT_ImmobilienStamm_Daten.LETZTE_MIETANPASSUNG
-            If GT_ImmobilienStamm_Daten.DATUM_ERSTBEZUG <> Nothing Then DtpStammdatenDatumErstbezug.Value = GT_ImmobilienStamm_Daten.DATUM_ERSTBEZUG
+            If GT_ImmobilienStamm_Daten.LETZTE_MIETANPASSUNG <> Nothing Then DtpStammdatenMietanpassungLetzte.Value = GT_ImmobilienStamm_Daten.LETZTE_MIETANPASSUNG Else DtpStammdatenMietanpassungLetzte.Value = DtpStammdatenMietanpassungLetzte.MinDate
+            If GT_ImmobilienStamm_Daten.DATUM_ERSTBEZUG <> Nothing Then DtpStammdatenDatumErstbezug.Value = GT_ImmobilienStamm_Daten.DATUM_ERSTBEZUG Else DtpStammdatenDatumErstbezug.Value = DtpStammdatenDatumErstbezug.MinDate
             TxtStammdatenNutzflaeche.Text = Zahlformat(GT_ImmobilienStamm_Daten.NUTZFLAECHE, , , , 2)
             TxtStammdatenBalkonanzahl.Text = Zahlformat(GT_ImmobilienStamm_Daten.BALKON_ANZAHL)
             TxtStammdatenBalkonflaeche.Text = Zahlformat(GT_ImmobilienStamm_Daten.BALKON_FLAECHE, , , , 2)
@@ -64,9 +64,9 @@ Partial Public Class Immobilien_Verwaltung
             TxtStammEnergiePrimaerenergieverbrauch.Text = GT_ImmobilienStamm_Daten.EnergiePrimaerenergieverbrauch
             TxtStammEnergieRegistriernummer.Text = GT_ImmobilienStamm_Daten.EnergieRegistriernummer
             TxtStammEnergieWesentlicheEnergietraeger.Text = GT_ImmobilienStamm_Daten.EnergieWesentlicheEnergietraeger
-            ' This date is assigned without the unset check used above. A value the picker rejects
+            ' This date uses the same unset check as above. A value the picker rejects
             ' raises an exception and is reported by the outer handler.
-            DtpStammEnergieStandDatum.Value = GT_ImmobilienStamm_Daten.EnergieStandDatum
+            If GT_ImmobilienStamm_Daten.EnergieStandDatum <> Nothing Then DtpStammEnergieStandDatum.Value = GT_ImmobilienStamm_Daten.EnergieStandDatum Else DtpStammEnergieStandDatum.Value = DtpStammEnergieStandDatum.MinDate
 
             ' This only runs if every assignment above succeeded. Any exception skips the mode
             ' switch.
@@ -135,7 +135,7 @@ Partial Public Class Immobilien_Verwaltung
                     ' An empty year means all years. Otherwise the year must be a four digit
                     ' string such as "2021", because it is compared as text with the "yyyy"
                     ' format.
-                    If LStr_Jahr = "" Or Format$(LAnschaffung.DATUM_FORDERUNG, "yyyy") = LStr_Jahr Then
+                    If LBoo_Auflisten AndAlso (LStr_Jahr = "" Or Format$(LAnschaffung.DATUM_FORDERUNG, "yyyy") = LStr_Jahr) Then
                         Dim LItem As New ListViewItem(LAnschaffung.QUELLE)
                         LItem.SubItems.Add(Format$(LAnschaffung.DATUM_FORDERUNG, "dd.MM.yyyy"))
                         LItem.SubItems.Add(Zahlformat(LAnschaffung.VERBINDLICHKEIT, , , , 2))
@@ -322,6 +322,10 @@ Partial Public Class Immobilien_Verwaltung
     Public Sub JahresSummenAuflisten(LSQLServer As SQLDatenbank)
         LvGuV.Items.Clear()
         Dim LListe_Summen As New List(Of FIMANImmobilienSummen)
+        Dim LStr_SummeEinnahmen = lblSummeEinnahmen.Text
+        Dim LStr_JahrEinnahmen = lblJahr_Einnahmen.Text
+        Dim LStr_SummeAusgaben = lblSummeAusgaben.Text
+        Dim LStr_JahrAusgaben = lblJahr_Ausgaben.Text
 
         Dim LInt_Jahr_Aktuell = Date.Now.Year
         ' Runs from the current year down to 1990, one row per year. In 2024 that is 35 rows, and
@@ -329,12 +333,12 @@ Partial Public Class Immobilien_Verwaltung
         For LInt_Jahr = LInt_Jahr_Aktuell To 1990 Step -1
             Dim LSumme As New FIMANImmobilienSummen
             LSumme.Jahr = Helper.Trim(LInt_Jahr.ToString)
-            ' Passing True clears and refills LvEinnahmen for every year. After the loop, that
-            ' list and its sum label hold only the last year handled, 1990.
-            LSumme.JahresEinnahmen = Liste_fuellen_Immobilien_Einnahmen(LSQLServer, True, LSumme.Jahr).JahresEinnahmen
-            ' Passing True clears and refills LvAusgaben on each pass. After the loop it shows the
-            ' 1990 entries.
-            LSumme.JahresAusgaben = Liste_fuellen_Immobilien_Ausgaben(LSQLServer, True, LSumme.Jahr).JahresAusgaben
+            ' Passing False leaves LvEinnahmen as it is. Its sum labels are restored after the
+            ' loop.
+            LSumme.JahresEinnahmen = Liste_fuellen_Immobilien_Einnahmen(LSQLServer, False, LSumme.Jahr).JahresEinnahmen
+            ' Passing False leaves LvAusgaben as it is. Its sum labels are restored after the
+            ' loop.
+            LSumme.JahresAusgaben = Liste_fuellen_Immobilien_Ausgaben(LSQLServer, False, LSumme.Jahr).JahresAusgaben
             ' Same rule per year: purchases are shown in their own column and do not lower the
             ' surplus.
             LSumme.JahresUeberschuss = LSumme.JahresEinnahmen - LSumme.JahresAusgaben
@@ -354,6 +358,10 @@ Partial Public Class Immobilien_Verwaltung
             LItem.ToolTipText = LSumme.Jahr
             LvGuV.Items.Add(LItem)
         Next
+        lblSummeEinnahmen.Text = LStr_SummeEinnahmen
+        lblJahr_Einnahmen.Text = LStr_JahrEinnahmen
+        lblSummeAusgaben.Text = LStr_SummeAusgaben
+        lblJahr_Ausgaben.Text = LStr_JahrAusgaben
 
     End Sub
 
