@@ -239,15 +239,15 @@ Public Class InternetBrowser
 
         If FIMANParameter.GBoo_Update_Internet = True Then
             MInt_Update_Zaehler = MInt_Update_Zaehler + 1
-            ' With the 60000 ms interval one tick is one minute. After the reset to -1, later
-            ' refreshes take GInt_Update_Zeit + 1 ticks; for example, with 5 the first comes after
-            ' 5 minutes and later ones every 6.
+            ' With the 60000 ms interval one tick is one minute. After the reset to 0, later
+            ' refreshes also take GInt_Update_Zeit ticks; for example, with 5 the first comes after
+            ' 5 minutes and later ones every 5.
             If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                 HelperModul.Info_Zeile("INFO", "Die Internet-Seite wird aktualisiert.", "", False)
                 ' TxtLink holds the last loaded address from Navigated, so this reloads the
                 ' current page.
                 Navigate()
-                MInt_Update_Zaehler = -1
+                MInt_Update_Zaehler = 0
             End If
         End If
     End Sub
