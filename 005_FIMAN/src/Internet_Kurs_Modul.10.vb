@@ -636,6 +636,8 @@ Partial Module Internet_Kurs_Modul
                     'Abbruch der Berechnung
                     If GBoo_Berechnungs_Abbruch Then
                         FileClose(hndFileInUse)
+                        GBoo_Berechnung_läuft = False
+                        ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
                         Exit Sub
                     End If
 
@@ -723,6 +725,8 @@ Partial Module Internet_Kurs_Modul
                                             ' with the next record.
                                             If Not LGesellschaftLink.Add(LSQLServer, FIMANMandant.GMandant) Then
                                                 Hauptprotokoll_anzeigen("Import-Links", Protokoll, "Der Link " & link & " zur Quelle" & " " & Links_QUELLE & " konnte nicht importiert werden", AgentenSpeakIcons.Information)
+                                            Else
+                                                Dbl_DatensaetzeImportiert += 1
                                             End If
 
                                         End If
