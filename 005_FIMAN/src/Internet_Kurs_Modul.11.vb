@@ -80,8 +80,8 @@ Partial Module Internet_Kurs_Modul
             LInt_Kurse = 0
 
             Do While Not EOF(Lint_Datei)
-                ' Cancel is checked before each line. Returning here skips the closing log,
-                ' the saved import date and the reset at the end.
+                ' Cancel is checked before each line. Returning here skips the closing log
+                ' and the saved import date; the Finally block still resets the run state.
                 If HelperModul.GBoo_Berechnungs_Abbruch Then
                     ' Die Datei wird im Finally-Block entsperrt und geschlossen
                     Return
@@ -166,10 +166,10 @@ Partial Module Internet_Kurs_Modul
                         LBoo_Aenderungsbeginn = False
                         LBoo_Anwenden = False
                     ElseIf Left(LStr_Daten_Zeile, 15) = "*NEUANLAGEWAHL*" Then
-                        ' In window mode, creation follows the overwrite option passed in; in
-                        ' any other log mode it is switched off.
+                        ' In window mode, creation follows the caller's master-data takeover
+                        ' choice; in any other log mode it is switched off.
                         If Protokoll.Protokoll_Art = FIMANProtokoll.Art.Fenster Then
-                            Aktien_Modul.GBoo_Import_NeuAnlage = LBoo_Kurse_ueberschreiben
+                            Aktien_Modul.GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten
                         Else
                             Aktien_Modul.GBoo_Import_NeuAnlage = False
                         End If
@@ -213,9 +213,9 @@ Partial Module Internet_Kurs_Modul
                                         Dim LAktienName_Neu As New FIMANAktienName
                                         LAktienName_Neu = Aktien_Modul.Aktienname_readAktie(MStr_NeuerName, LSQLServer)
                                         ' AktienName_aendern runs only when
-                                        ' Aktienname_readAktie returns a record for both the
-                                        ' old and the new name.
-                                        If LAktienName_Neu IsNot Nothing Then
+                                        ' Aktienname_readAktie returns a record for the old
+                                        ' name and none for the new name.
+                                        If LAktienName_Neu Is Nothing Then
                                             Aktien_Modul.AktienName_aendern(MStr_AlterName, MStr_NeuerName, LSQLServer)
                                             Aktien_Modul.Hauptprotokoll_anzeigen("Import-Methode2", Protokoll, Helper.Trim(LStr_Kurs_Datum) & " Der Wert " & MStr_AlterName & " wurde in " & MStr_NeuerName & " umbenannt", AgentenSpeakIcons.Information)
                                         Else
@@ -731,9 +731,9 @@ Partial Module Internet_Kurs_Modul
                                 ' Helper.DatumsPruefung using LInt_Protokoll_Index. Both are
                                 ' declared outside the loop, so a format or line that doesn't
                                 ' set them uses whatever an earlier line left; the index
-                                ' starts at 0. In format 1 this replaces the date read with
-                                ' CDate from field 11.
-                                LAktienKurs.KursDatum = Helper.DatumsPruefung(LInt_Protokoll_Index, LStr_Kurs_Datum)
+                                ' starts at 0. Format 1 keeps the date read with CDate from
+                                ' field 11.
+                                If MInt_Format <> 1 Then LAktienKurs.KursDatum = Helper.DatumsPruefung(LInt_Protokoll_Index, LStr_Kurs_Datum)
                                 LAktienKurs.DATUM = LAktienKurs.KursDatum.ToOADate()
                                 ' LDat_Kurs starts at the Date default, so the first valid
                                 ' price date always becomes the newest. After that, only later
@@ -904,13 +904,12 @@ Partial Module Internet_Kurs_Modul
                 End If
             End If
 
-            ' This is reached only on a normal end. After a cancel or an exception,
-            ' GBoo_Berechnung_läuft stays True and the progress display stays on.
-            HelperModul.GBoo_Berechnung_läuft = False
-            Aktien_Modul.ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
         Catch LException As Exception
             Fehler.Anzeige("ERROR", "Import_Methode2.1", LException, LException.Message, True, True, False)
         Finally
+            ' The run state is reset on a normal end, a cancel and an error alike.
+            HelperModul.GBoo_Berechnung_läuft = False
+            Aktien_Modul.ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
             ' Datei muss IMMER geschlossen werden, sonst alle nachfolgenden importsequenzen
             ' GESPERRT
             '   "Prozess kann nicht auf die Datei zugreifen, da die Datei von einem anderen Prozess verwendet wird"
