@@ -679,7 +679,7 @@ Partial Module Internet_Kurs_Modul
         Try
             Dim LokList_Content As List(Of String) = New List(Of String)
             LokList_Content = Help.Getfile(LStr_File_Name)
-            If LokList_Content.Count >= 0 Then
+            If LokList_Content.Count > 1 Then
 
                 Dim LokStr_Überschrift As String = LokList_Content(0).Replace(";", "")
                 If LokStr_Überschrift = "WisdomTree" Then
