@@ -490,6 +490,7 @@ Partial Module Internet_Kurs_Modul
                 DekaFile = New StreamReader(LStr_File_Name, System.Text.Encoding.Default)
                 Dim Inhalt As String = String.Empty
                 LStr_Zeile = DekaFile.ReadLine()
+                If Left(LStr_Zeile, 20) = "Fondspreise der Deka" Then London_time = Right(LStr_Zeile, 10)
                 ' Skips header lines until one starts with "ISIN". That line is consumed and never
                 ' parsed as data. After 100 further lines the search stops, and whatever follows
                 ' is read as data.
