@@ -52,6 +52,8 @@ Partial Module Internet_Kurs_Modul
             Lock(LInt_FileHandle)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Import_DIT", ex, ex.Message, True, True, False)
+            FileClose(LInt_FileHandle)
+            Exit Sub
         End Try
         ' An unset Date equals Nothing, so the user is asked for one. Cancelling closes the file
         ' and returns without logging anything.
@@ -80,6 +82,7 @@ Partial Module Internet_Kurs_Modul
         Else
             LStr_Trennzeichen = ","
 
+            Try
             Do While Not EOF(LInt_FileHandle)
                 ' Cancelling exits straight away, without the summary log or the last-import
                 ' record.
@@ -129,7 +132,7 @@ Partial Module Internet_Kurs_Modul
                 Else
                     If MInt_Art_DIT = 0 Then
                         ' This layout needs at least ten comma-separated fields. A shorter line
-                        ' throws out of this method, since the loop has no handler. Field 4 holds
+                        ' throws out of this method after the file is released. Field 4 holds
                         ' the close.
                         If InStr(1, LStr_Text, LStr_Trennzeichen) > 0 Then
                             Dim INT_Pos As String
@@ -197,7 +200,7 @@ Partial Module Internet_Kurs_Modul
 
                         Dim LRec_Aktienname = New FIMANAktienName
 
-                        LRec_Aktienname = Aktienname_readSuchtext("", LSQLServer)
+                        LRec_Aktienname = Aktienname_readSuchtext(LDat_Import.WKN, LSQLServer)
                         If LRec_Aktienname IsNot Nothing Then
                             LDat_Import.SPLITTINGFAKTOR = LRec_Aktienname.SPLITTINGFAKTOR
                             ' A stored split factor of 0 is treated as 1, the neutral factor.
@@ -248,6 +251,11 @@ Partial Module Internet_Kurs_Modul
 Weiter:
                 End If
             Loop
+            Catch
+                Unlock(LInt_FileHandle)
+                FileClose(LInt_FileHandle)
+                Throw
+            End Try
             Unlock(LInt_FileHandle)
             FileClose(LInt_FileHandle)
         End If
@@ -456,7 +464,7 @@ Weiter:
                         ' Each line needs at least fifteen fields. A shorter line throws to the
                         ' handler below, which ends the read with LBoo_ImportOK still False.
                         ' Numbers go through PunktUmwandlung and are parsed with the current
-                        ' culture, and a failed parse leaves 0.
+                        ' culture. A failed parse leaves 0, except for KGV, which skips the line.
                         If Double.TryParse(Aktien_Modul.PunktUmwandlung(result(6)), LRec_AktienKGV.KGV) = False Then
                             LBoo_Import = False
                         End If
@@ -489,7 +497,7 @@ Weiter:
                         LRec_AktienKGV.RESERVE3 = ""
                         LRec_AktienKGV.RESERVE4 = ""
                         LRec_AktienKGV.PROVIDER = "PflegeKGV"
-                        LDT_Kurse_Import = LRec_AktienKGV.UebernahmeKurs(LDT_Kurse_Import)
+                        If LBoo_Import = True Then LDT_Kurse_Import = LRec_AktienKGV.UebernahmeKurs(LDT_Kurse_Import)
                     End If
                 Loop
                 Wait(1)
@@ -499,7 +507,7 @@ Weiter:
             Catch ex As Exception
                 Fehler.Anzeige("ERROR", "Import_KGV_Einlesen", ex, ex.Message, True, True, False)
             Finally
-                reader.Close()
+                If reader IsNot Nothing Then reader.Close()
             End Try
 
             ' This runs even after a read error, using the rows gathered so far. LBoo_ImportOK
@@ -564,9 +572,9 @@ Weiter:
 
                     a_TYPE_DEF_TAG = TD_auslesen(a_TYPE_DEF_TAG.NeuerInhalt, ":volume"">", "", "</td>")
                     Dim LStr_Umsatz As String = a_TYPE_DEF_TAG.RueckgabeWert
+                    If LStr_Umsatz = "n.a." Then LStr_Umsatz = "0"
                     ' Dots are removed as thousands separators, so "1.234.567" becomes "1234567".
                     LStr_Umsatz = Replace(LStr_Umsatz, ".", "")
-                    If LStr_Umsatz = "n.a." Then LStr_Umsatz = "0"
 
                     a_TYPE_DEF_TAG = TD_auslesen(a_TYPE_DEF_TAG.NeuerInhalt, ":time_date"">", "", "</td>")
                     ' The time is the first five characters. The date is the six characters from
