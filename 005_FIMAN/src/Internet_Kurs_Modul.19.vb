@@ -143,8 +143,10 @@ Partial Module Internet_Kurs_Modul
                             If LBoo_Kurs_test = False Then LBoo_DateTime_ok = False
 
                             Lcls_Kurse.SPLITTINGFAKTOR = Helper.ConvertToDouble(LArr_Strings(8))
-                            Lcls_Kurse.Umsatz = Helper.ConvertToDouble(LArr_Strings(9))
-                            Lcls_Kurse.Waehrung = LArr_Strings(10)
+                            ' The 9-field line carries no turnover and no currency column, so
+                            ' the quote takes its security's currency.
+                            Lcls_Kurse.Umsatz = 0
+                            Lcls_Kurse.Waehrung = Waehrung_Wertpapier(Lcls_Kurse.WKN, LSQLServer)
 
                             ' The file carries only a closing price, so open, high and low are
                             ' stored as 0.
@@ -186,7 +188,7 @@ Partial Module Internet_Kurs_Modul
 
                                     Dim LClsAktieName As New FIMANAktienName
                                     Try
-                                        LClsAktieName = Aktienname_readWKN("", LSQLServer)
+                                        LClsAktieName = Aktienname_readWKN(Lcls_Kurse.WKN, LSQLServer)
 
                                     Catch ex As Exception
                                         Fehler.Anzeige("ERROR", "Import_Methode2.3", ex, ex.Message, True, True, False)
@@ -763,8 +765,10 @@ Partial Module Internet_Kurs_Modul
             FileOpen(Llng_file, LStr_File_Name, OpenMode.Input, OpenAccess.Read, OpenShare.Default)
             Lock(Llng_file)
         Catch ex As Exception
-            ' An open failure is only shown. The method then goes on with the date search.
+            ' An open failure is shown, the file number is closed, and the method ends.
             Fehler.Anzeige("ERROR", "Import_NORDINVEST", ex, ex.Message, True, True, False)
+            FileClose(Llng_file)
+            Exit Sub
         End Try
 
         'sicherheitshalber
@@ -778,7 +782,7 @@ Partial Module Internet_Kurs_Modul
         ' read in this loop.
         For L_Integer = 1 To 14
 
-            If lboo_OK = False Then
+            If lboo_OK = False AndAlso Not EOF(Llng_file) Then
 
                 LStr_Zeile = LineInput(Llng_file)
 
@@ -879,7 +883,7 @@ Partial Module Internet_Kurs_Modul
 
                         'Test auf Trennzeichen
 
-                        If InStr(1, LStr_Zeile, LStr_Trennzeichen) > 0 Then
+                        If InStr(1, LStr_Zeile, LStr_Trennzeichen) > 0 AndAlso LStr_Zeile.Split(Char.Parse(LStr_Trennzeichen)).Length >= 5 Then
 
 
                             ' Fields: 0 name, 1 WKN, 2 kept in LStr_temp, 3 price, 4 read into
@@ -933,7 +937,7 @@ Partial Module Internet_Kurs_Modul
                             Dim LClsAktieName As New FIMANAktienName
                             ' Only an existing security gets a price. The branch below can create
                             ' master data but imports no price for this line.
-                            LClsAktieName = Aktienname_readSuchtext("", LSQLServer)
+                            LClsAktieName = Aktienname_readSuchtext(LCls_File_Kurse.WKN, LSQLServer)
 
                             If LClsAktieName Is Nothing Then
 
@@ -996,11 +1000,11 @@ Partial Module Internet_Kurs_Modul
                     End If
                 End While
 
-                'Dateien schliessen
-                Unlock(Llng_file) : FileClose(Llng_file)
-
             End If
         End If
+
+        'Dateien schliessen
+        Unlock(Llng_file) : FileClose(Llng_file)
 
         ' The first count includes blank and skipped lines, so it can exceed the number imported
         ' even without errors.
@@ -1021,7 +1025,7 @@ Partial Module Internet_Kurs_Modul
         ' Logs the date that was read or chosen, even when no line was imported.
         Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "NORDINVEST", LDat_Datum_IN.ToShortDateString, True, LSQLServer, 2)
 
-        ' Reached on every normal end. Only the cancel and date-dialog exits skip it.
+        ' Reached on every normal end. Only the open-failure, cancel and date-dialog exits skip it.
         GBoo_Berechnung_läuft = False
 
         ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
