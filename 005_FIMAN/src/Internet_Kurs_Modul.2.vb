@@ -399,11 +399,9 @@ Partial Module Internet_Kurs_Modul
                             ' the file name.
                             Datei2.Close()
 
-                            ' The loop runs while the line does not start with the 41-character
-                            ' sentinel "Fondsname,WKN,Ausgabepreis,Rücknahmepreis". The body never
-                            ' reads another line. It ends only when the counter has passed 100 and
-                            ' the sentinel has been written into LStr_Zeile.
-                            While Left(LStr_Zeile, 41) <> "Fondsname,WKN,Ausgabepreis,Rücknahmepreis"
+                            ' The loop runs until the counter has passed 100. The body never
+                            ' reads another line.
+                            While LInt_Zeilen_Zaehler <= 100
 
                                 ' Counts passes of the loop. Only a value above 100 ends it.
                                 LInt_Zeilen_Zaehler = LInt_Zeilen_Zaehler + 1
@@ -553,10 +551,14 @@ Partial Module Internet_Kurs_Modul
                                     If Helper.Trim(LStr_Zeile) <> "" Then
                                         FIMANLogging.WriteErrorLog("WARNING", "Automatik_Erkennung", "-> Das folgende Format konnte nicht erkannt werden:" + LStr_Zeile)
                                     End If
+                                    Hauptprotokoll_anzeigen("Erkennungautomatisch", Protokoll, "->  Ich konnte leider kein Autoformat erkennen.", AgentenSpeakIcons.agsIConAusrufezeichen)
+                                    Hauptprotokoll_anzeigen("Erkennungautomatisch", Protokoll, "->  Bitte führen Sie einen manuellen Import durch.", AgentenSpeakIcons.agsIConAusrufezeichen)
+                                    Mail_versenden_allgemein(Konstanten.Programmname() + "-Datenimport-Fehler " + Format(Now(), "dd.MM.yyyy  HH:mm"), "Die Datei konnte nicht importiert werden " + Help.NewLine() + "Zeile :" + LStr_Zeile + Help.NewLine() + "Datei :" + strImportDateiname + Help.NewLine() + Format(Now(), "dd.MM.yyyy HH:mm") + "  " + GStr_Mandant_Name + ":" + GStr_BenachtigungsMailtext)
+                                    LInt_Zeilen_Zaehler = 101
                                 End If
-                                ' Every recognised branch sets the counter to 101. Overwriting the
-                                ' line with the sentinel then makes the While test fail, so each
-                                ' import runs exactly once.
+                                ' Every recognised branch sets the counter to 101, which ends the
+                                ' loop, so each import runs exactly once. The line is then
+                                ' overwritten with the sentinel.
                                 If LInt_Zeilen_Zaehler > 100 Then
                                     LStr_Zeile = "Fondsname,WKN,Ausgabepreis,Rücknahmepreis"
                                 End If
@@ -1110,7 +1112,9 @@ Partial Module Internet_Kurs_Modul
                     ' protocol line.
                     Fehler.Anzeige("ERROR", "AUTOMATIK_ERKENNUNG", ex, ex.Message, True, True, False)
                 Finally
-
+                    If Datei IsNot Nothing Then
+                        Datei.Close()
+                    End If
                 End Try
             Else
                 Hauptprotokoll_anzeigen("Erkennungautomatisch", Protokoll, "Kann Datei '" & MStr_File & "' nicht finden.", AgentenSpeakIcons.agsIConAusrufezeichen)
