@@ -65,7 +65,7 @@ Partial Module Internet_Kurs_Modul
                     'http://www.boerse.de/historische-kurse/Osram-Kurs/DE000LED6000
                     If Line.IndexOf(";") >= 0 Then
                         Dim LString_Array() As String = Line.Split(Char.Parse(";"))
-                        If LString_Array.Length >= 9 Then
+                        If LString_Array.Length >= 10 AndAlso (LBoo_EOD OrElse LString_Array.Length >= 14) Then
                             ' NR counts every row with enough fields, including rows dropped
                             ' below, so the numbers in the list can have gaps.
                             NR = NR + 1
@@ -174,7 +174,7 @@ Partial Module Internet_Kurs_Modul
                     'http://www.boerse.de/historische-kurse/Osram-Kurs/DE000LED6000
                     If Line.IndexOf(";") >= 0 Then
                         Dim LString_Array() As String = Line.Split(Char.Parse(";"))
-                        If LString_Array.Length >= 9 Then
+                        If LString_Array.Length >= 15 Then
                             NR = NR + 1
                             Dim LAktienKurs As New FIMANAktienKurs
                             LAktienKurs.NR = NR
@@ -258,7 +258,7 @@ Partial Module Internet_Kurs_Modul
                                  ByVal LBoo_Kurse_ueberschreiben As Boolean,
                                  ByVal LSQLServer As SQLDatenbank)
 
-        Dim XmlLesen As XmlTextReader
+        Dim XmlLesen As XmlTextReader = Nothing
         Dim Art(1, 1) As String
         Dim SWaehrung As String = Nothing
         Dim SWaehrungKurs As String = Nothing
@@ -331,9 +331,8 @@ Partial Module Internet_Kurs_Modul
             ' With n stored pairs Art has n+1 columns and Length 2n+2, so Length/2-2 = n-1 drops
             ' the empty last column; e.g. 3 pairs: 8/2-2 = 2 keeps columns 0 to 2.
             ReDim Preserve Art(1, Art.Length / 2 - 2)
-            ' Computed on the already trimmed array, so Zeilen is one less than the new upper
-            ' bound.
-            Zeilen = Art.Length / 2 - 2
+            ' Computed on the already trimmed array, so Zeilen equals the new upper bound.
+            Zeilen = Art.Length / 2 - 1
 
             ' The loop starts at 1, so column 0 is never imported.
             For Zeile = 1 To Zeilen
@@ -342,7 +341,7 @@ Partial Module Internet_Kurs_Modul
                 Kurswert.AKTIENFIRMA = Art(0, Zeile)
                 Dim LAktienname As New FIMANAktienName
                 Try
-                    LAktienname = Aktienname_readSuchtext("", LSQLServer)
+                    LAktienname = Aktienname_readSuchtext(Art(0, Zeile), LSQLServer)
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "Import_Methode2.3", ex, ex.Message, True, True, False)
                 End Try
@@ -382,6 +381,8 @@ Partial Module Internet_Kurs_Modul
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Import_MethodeXML", ex, ex.Message, True, True, False)
+        Finally
+            If XmlLesen IsNot Nothing Then XmlLesen.Close()
         End Try
 
     End Sub
@@ -482,6 +483,8 @@ Partial Module Internet_Kurs_Modul
                 ' lines are written.
                 If GBoo_Berechnungs_Abbruch = True Then
                     FileClose(LInt_File_Ziel)
+                    GBoo_Berechnung_läuft = False
+                    ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
                     Exit Sub
                 End If
                 LStr_Line = LineInput(LInt_File_Ziel)
@@ -508,10 +511,10 @@ Partial Module Internet_Kurs_Modul
                 End If
                 LInt_Zeilenkontrolle = 0
 
-                ' Both tests must pass before the line is split. LStr_Zeilenkennung and the field
-                ' variables are not reset per line, so a line failing either test reaches the
+                ' The line is split only when it contains the delimiter. LStr_Zeilenkennung and the field
+                ' variables are not reset per line, so a line failing that test reaches the
                 ' second Select with the values of the last split line.
-                If InStr(Pos1, LStr_Line, Feldtrenner) > 0 Then
+                If InStr(Pos1, LStr_Line, Begrenzer) > 0 Then
                     If InStr(Pos1, LStr_Line, Begrenzer) > 0 Then
                         ' A VERBINDUNG line needs at least ten fields; with fewer, the index
                         ' access throws and the outer Catch ends the whole import.
@@ -596,6 +599,7 @@ Partial Module Internet_Kurs_Modul
                                 If LBeteiligung_neu.Read(LBeteiligung_neu.HAUPT_ISIN, LBeteiligung_neu.HAUPT_KENNNR, LBeteiligung_neu.HAUPT_TICKER, LBeteiligung_neu.HAUPT_NAME, LBeteiligung_neu.TOCHTER_ISIN, LBeteiligung_neu.TOCHTER_KENNNR, LBeteiligung_neu.TOCHTER_TICKER, LBeteiligung_neu.TOCHTER_NAME, LSQLServer, FIMANMandant.GMandant) Then
                                 Else
                                     LBoo_Speichern = LBeteiligung_neu.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+                                    If LBoo_Speichern Then LDou_Datensaetze_Eingelesen += 1
                                 End If
                                 If LBoo_Speichern = False Then
                                     Hauptprotokoll_anzeigen("Import-AktienVerbindungen", Protokoll, Helper.Trim(LStr_Haupt_ISIN) & " Die Kennung " & LStr_Zeilenkennung & " konnte nicht gesichert werden", AgentenSpeakIcons.ErrorSpeak)
@@ -632,6 +636,9 @@ Partial Module Internet_Kurs_Modul
             ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Import_AktienVerbindungen", ex, ex.Message, True, True, False)
+            If LInt_File_Ziel > 0 Then FileClose(LInt_File_Ziel)
+            GBoo_Berechnung_läuft = False
+            ProgressbarAnzeige(Protokoll, LInt_ImportFenster, False)
         End Try
     End Sub
 
