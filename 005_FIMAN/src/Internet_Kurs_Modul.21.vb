@@ -55,9 +55,9 @@ Partial Module Internet_Kurs_Modul
                                 .ERSATZ1 = ""
                                 .ERSATZ2 = ""
                                 .SPLITTINGFAKTOR = 1
-                                ' Unlike the other imports, the factor here comes from Waehrung_Nr
-                                ' alone, not from the currency column of the row.
-                                .Eurofaktor = Konstanten.EuroFaktor(Waehrung_Nr)
+                                ' As in the other imports, the factor depends on the currency
+                                ' column of the row.
+                                .Eurofaktor = EuroFaktor_abhaengig_von_Waehrung(LStr_Spalten_Array(3), Waehrung_Nr, WaehrungDB.EZB)
                                 .PROVIDER = LStr_Anbieter
                                 .Waehrung = LStr_Spalten_Array(3)
                                 ' Rows with an unparsable date or price are dropped without a log
