@@ -289,7 +289,7 @@ Partial Module Internet_Kurs_Modul
                             'DE0005760029;"DE0005760029;DWS Vermögensbildungsgesellschaft mbH;;DWS Vermögensbildungsgesellschaft mbH;;;2021/05/21""";Letzter%20Preis;2021/05/21;-;2021/05/21;bondPrice;101.04
                             Dim LStrA_Zeile() As String = LString_Zeile.Split(CChar(";"))
 
-                            If LStrA_Zeile.Length = 7 Then
+                            If LStrA_Zeile.Length = 12 Then
                                 LInt_Zeilen_Gesamt += 1
 
                                 Dim LObj_Import_Kurs As New FIMANAktienKurs
@@ -704,9 +704,9 @@ Partial Module Internet_Kurs_Modul
                             Else
 
                                 Dim LStrA_Zeile() As String = LStr_InputLine.Split(CChar(";"))
-                                ' Lines with fewer than six fields are tallied as invalid. All
+                                ' Lines with fewer than seven fields are tallied as invalid. All
                                 ' others are counted as rows before any value is checked.
-                                If LStrA_Zeile.Length < 6 Then
+                                If LStrA_Zeile.Length < 7 Then
                                     ' Spaltenzahl ist ungültig
                                     LInt_ungueltigeZeilen += 1
                                     LInt_Spaltenzahl = LStrA_Zeile.Length
@@ -830,7 +830,7 @@ Partial Module Internet_Kurs_Modul
                             Else
 
                                 Dim LStrA_Zeile() As String = LStr_InputLine.Split(CChar(";"))
-                                If LStrA_Zeile.Length < 6 Then
+                                If LStrA_Zeile.Length < 7 Then
                                     ' Spaltenzahl ist ungültig
                                     LInt_ungueltigeZeilen += 1
                                     LInt_Spaltenzahl = LStrA_Zeile.Length
@@ -841,9 +841,9 @@ Partial Module Internet_Kurs_Modul
                                     Dim LObj_Import_Kurs As New FIMANAktienKurs
                                     LObj_Import_Kurs.NR = CLng(LInt_Zeilen_Gesamt)
 
-                                    ' Field 0 holds a time of day and field 4 is not read. Name,
-                                    ' ISIN, currency, close and date sit in fields 1, 2, 3, 5 and
-                                    ' 6.
+                                    ' Field 0 holds the 5-year performance and field 4 the issue
+                                    ' price; neither is read. Name, ISIN, currency, close and date
+                                    ' sit in fields 1, 2, 3, 5 and 6, so a row needs seven fields.
                                     LObj_Import_Kurs.AKTIENFIRMA = HTML_Wandler(LStrA_Zeile(1)) ' Name
                                     LObj_Import_Kurs.WKN = ""
                                     LObj_Import_Kurs.ISIN = LStrA_Zeile(2)
