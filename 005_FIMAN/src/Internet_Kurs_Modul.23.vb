@@ -84,15 +84,14 @@ Partial Module Internet_Kurs_Modul
                 If kurs.NR_Aktien <> 0 Then
                     Try
                         ' Only prices dated within 365 days of now may raise the high; e.g. MAX52
-                        ' 100 and close 105 gives MAX52 105. The stored date is the import time,
-                        ' not the price date.
+                        ' 100 and close 105 gives MAX52 105. The stored date is the price date.
                         If LT_MaxMin_Werte.MAX52_Wert < kurs.KursClose And kurs.KursDatum > LDat_Jetzt.AddDays(-365) Then
                             LT_MaxMin_Werte.MAX52_Wert = kurs.KursClose
-                            LT_MaxMin_Werte.MAX52_Datum = LDat_Jetzt.ToOADate
+                            LT_MaxMin_Werte.MAX52_Datum = kurs.KursDatum.ToOADate
                         End If
                         If LT_MaxMin_Werte.MIN52_Wert > kurs.KursClose And kurs.KursDatum > LDat_Jetzt.AddDays(-365) Then
                             LT_MaxMin_Werte.MIN52_Wert = kurs.KursClose
-                            LT_MaxMin_Werte.MIN52_Datum = LDat_Jetzt.ToOADate
+                            LT_MaxMin_Werte.MIN52_Datum = kurs.KursDatum.ToOADate
                         End If
                     Catch ex As Exception
                         Fehler.Anzeige("ERROR", "Import_Kurs3", ex, ex.Message, True, True, False)
@@ -124,11 +123,11 @@ Partial Module Internet_Kurs_Modul
                 Try
                     If LT_MaxMin_Werte.MAX52_Wert < kurs.KursClose And kurs.KursDatum > LDat_Jetzt.AddDays(-365) Then
                         LT_MaxMin_Werte.MAX52_Wert = kurs.KursClose
-                        LT_MaxMin_Werte.MAX52_Datum = LDat_Jetzt.ToOADate
+                        LT_MaxMin_Werte.MAX52_Datum = kurs.KursDatum.ToOADate
                     End If
                     If LT_MaxMin_Werte.MIN52_Wert > kurs.KursClose And kurs.KursDatum > LDat_Jetzt.AddDays(-365) Then
                         LT_MaxMin_Werte.MIN52_Wert = kurs.KursClose
-                        LT_MaxMin_Werte.MIN52_Datum = LDat_Jetzt.ToOADate
+                        LT_MaxMin_Werte.MIN52_Datum = kurs.KursDatum.ToOADate
                     End If
                 Catch ex As Exception
                     Fehler.Anzeige("ERROR", "Import_Kurs6", ex, ex.Message, True, True, False)
@@ -225,6 +224,7 @@ Partial Module Internet_Kurs_Modul
         Dim LStrMerkmalDatum As String
         Dim LDat_Letztes_Datum As DateTime
         Dim file_number As Integer
+        Dim LBoo_Datei_gesperrt As Boolean = False
         Dim LeseKursTyp As KURSTYP
         Dim input_line As String = String.Empty
         Dim LIntMerkmalDatasource As Integer = 0
@@ -255,6 +255,7 @@ Partial Module Internet_Kurs_Modul
                 ' The whole file stays locked while it is read; if opening fails, LOF below throws
                 ' and the outer Catch ends the import.
                 Lock(file_number)
+                LBoo_Datei_gesperrt = True
             Catch ex As Exception
                 Fehler.Anzeige("ERROR", "Import_Methode_Metastock", ex, ex.Message, True, True, False)
             End Try
@@ -351,10 +352,9 @@ Partial Module Internet_Kurs_Modul
                     ' that are skipped later.
                     Prozent_Anzeige(LInt_ImportFenster, Format(LKurs.KursDatum, "dd.MM.yyyy") & " " & LKurs.WKN & " " & LKurs.AKTIENFIRMA, Dir_File_Prozent, Protokoll)
                     If LKurs.KursClose <> 0 Then
-                        ' The date parsed from field 1 is not passed on; KursDatum is replaced by
-                        ' whatever DatumsPruefung returns for data source 1 and an always empty
-                        ' time string.
-                        LKurs.KursDatum = Helper.DatumsPruefung(LIntMerkmalDatasource, LStr_Kurse_Zeit)                  'Kurs Datum / Zeit Prüfung
+                        ' The date parsed from field 1 is kept; DatumsPruefung only replaces it
+                        ' when a time string is present.
+                        If LStr_Kurse_Zeit <> "" Then LKurs.KursDatum = Helper.DatumsPruefung(LIntMerkmalDatasource, LStr_Kurse_Zeit)                  'Kurs Datum / Zeit Prüfung
                         LKurs.DATUM = LKurs.KursDatum.ToOADate
                         ' Keeps the newest price date seen; its dd.MM.yyyy text is what gets
                         ' recorded as the last import day.
@@ -367,10 +367,10 @@ Partial Module Internet_Kurs_Modul
                         If LKurs.DATUM <> 0 Then
                             Try
                                 ' For format 1011 the ">= 11" test always matches, so the stock is
-                                ' looked up with an empty search text rather than by WKN; format
+                                ' looked up with the WKN as search text; format
                                 ' 10 matches neither branch and keeps the new empty AktienName.
                                 If MInt_Format < 3 Or MInt_Format = 4 Or MInt_Format = 5 Or MInt_Format = 6 Or MInt_Format = 7 Or MInt_Format = 8 Or MInt_Format = 9 Or MInt_Format >= 11 Then
-                                    AktienName = Aktienname_readSuchtext("", LSQLServer)
+                                    AktienName = Aktienname_readSuchtext(LKurs.WKN, LSQLServer)
                                 ElseIf MInt_Format = 3 Then
                                     AktienName = Aktienname_readAktie(LKurs.AKTIENFIRMA, LKurs.WKN, LKurs.ISIN, LSQLServer)
                                 End If
@@ -460,7 +460,7 @@ Partial Module Internet_Kurs_Modul
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Import_Methode_Metastock.1", ex, ex.Message, True, True, False)
         Finally
-            Unlock(file_number)
+            If LBoo_Datei_gesperrt Then Unlock(file_number)
             FileClose(file_number)
         End Try
     End Sub
