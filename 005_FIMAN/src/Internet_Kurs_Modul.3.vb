@@ -251,7 +251,7 @@ Partial Module Internet_Kurs_Modul
                     ' Below, only the time of day is compared. TimeValue drops the date and
                     ' ToShortTimeString drops the seconds, so the download is allowed from the
                     ' minute of LStr_Abrufzeit until midnight.
-                    If IsNothing(LStr_Abrufzeit) = False Then
+                    If String.IsNullOrEmpty(LStr_Abrufzeit) = False Then
                         'Wenn es nach Börsenschluss ist (21.17 oder 23.17) dann kann der Download beginnen:
 
                         If Microsoft.VisualBasic.TimeValue(Now.ToShortTimeString) >= Microsoft.VisualBasic.TimeValue(LStr_Abrufzeit) Then
@@ -322,7 +322,7 @@ Partial Module Internet_Kurs_Modul
                         LStr_Abrufzeit = BoersenZeit.Downloadzeit
                     End If
 
-                    If IsNothing(LStr_Abrufzeit) = False Then
+                    If String.IsNullOrEmpty(LStr_Abrufzeit) = False Then
                         'Wenn es nach Börsenschluss ist (21.17 oder 23.17) dann kann der Download beginnen:
 
                         If Microsoft.VisualBasic.TimeValue(Now.ToShortTimeString) >= Microsoft.VisualBasic.TimeValue(LStr_Abrufzeit) Then
@@ -386,7 +386,7 @@ Partial Module Internet_Kurs_Modul
                         LStr_Abrufzeit = BoersenZeit.Downloadzeit
                     End If
 
-                    If IsNothing(LStr_Abrufzeit) = False Then
+                    If String.IsNullOrEmpty(LStr_Abrufzeit) = False Then
                         'Wenn es nach Börsenschluss ist (21.17 oder 23.17) dann kann der Download beginnen:
 
                         If Microsoft.VisualBasic.TimeValue(Now.ToShortTimeString) >= Microsoft.VisualBasic.TimeValue(LStr_Abrufzeit) Then
