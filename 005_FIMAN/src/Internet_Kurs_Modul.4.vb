@@ -45,9 +45,12 @@ Partial Module Internet_Kurs_Modul
 
                     Dim eDatumsSpalte As Integer = LSTRU_Kursliste.DatumsSpalte
 
-                    ' Only an update date after today skips the entry. An entry already updated
-                    ' today is processed again on each call inside its window.
-                    If LSTRU_Kursliste.LETZTES_UPDATE.Date > Now.Date Then
+                    ' An entry already updated today at or after the start of its window is
+                    ' skipped, so it is not processed again inside the window. One added or last
+                    ' updated earlier today still runs.
+                    Dim LDat_Fenster_Beginn As Date
+                    If Not Date.TryParse(LSTRU_Kursliste.ZEIT_VON, LDat_Fenster_Beginn) Then LDat_Fenster_Beginn = Date.MinValue
+                    If LSTRU_Kursliste.LETZTES_UPDATE >= Now.Date.Add(LDat_Fenster_Beginn.TimeOfDay) Then
                         Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten", Protokoll, " " & LSTRU_Kursliste.BEZEICHNUNG & " ist noch nicht fällig", AgentenSpeakIcons.LinksOben)
                         Continue For
                     End If
@@ -64,11 +67,11 @@ Partial Module Internet_Kurs_Modul
                             LStr_KurslisteDownloadLink = LSTRU_Kursliste.DirektLink
                             Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten", Protokoll, " Versuche folgende Datei zu laden:" & LStr_KurslisteDownloadName, AgentenSpeakIcons.LinksOben)
                             Try
-                                Dim LOBJ_Network_WebClient As System.Net.WebClient
-                                LOBJ_Network_WebClient = New System.Net.WebClient()
+                                Using LOBJ_Network_WebClient As New System.Net.WebClient()
                                 Dim LStr_Datei_Inhalt As String = ""
                                 Dim LByt_Datei_Inhalt As Byte
                                 Dim LStr_Zeilen As Integer = 0
+                                LVar_Anzahl_Gesamt = 0
                                 ' Every file name below uses this eight-digit year-month-day
                                 ' stamp, so one run per day overwrites or reuses the same name.
                                 LStr_akt_Zeit = Format(Now, "yyyyMMdd")
@@ -100,8 +103,21 @@ Partial Module Internet_Kurs_Modul
                                                         HelperModul.Info_Zeile("ERROR", "Das Datum für das letzte Update konnte für die Downloadliste " & LSTRU_Kursliste.BEZEICHNUNG & " nicht geändert werden")
                                                     End If
                                                 End If
+                                                Automatik_Erkennung("", Helper.QualifyPath(LStr_Pfad_Ersetzt) & Format(Now, "yyyyMMdd") & ".txt",
+                                                    False,
+                                                    Protokoll,
+                                                    LInt_ImportFenster,
+                                                    LBoo_Protokoll_sichern,
+                                                    LBoo_Kurse_ueberschreiben, LvGitter_ImportListe,
+                                                    LBoo_UebernahmeInStammdaten,
+                                                    LSQLServer)
                                             Else
+                                                ' The POST download writes the file itself and
+                                                ' answers "ok" on success.
                                                 LStr_Datei_Inhalt = Aktien_Modul.HTTPPost_Download(LStr_KurslisteDownloadLink, LStr_Ziel_Datei_Name, LSTRU_Kursliste.MailFehler)
+                                                If LStr_Datei_Inhalt = "ok" AndAlso LSTRU_Kursliste.ChangeLetztesUpdate(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = False Then
+                                                    HelperModul.Info_Zeile("ERROR", "Das Datum für das letzte Update konnte für die Downloadliste " & LSTRU_Kursliste.BEZEICHNUNG & " nicht geändert werden")
+                                                End If
                                             End If
 
                                         Case "TXT"
@@ -152,9 +168,9 @@ Partial Module Internet_Kurs_Modul
                                             End If
 
                                             ' LVar_Anzahl_Gesamt is declared for the whole method.
-                                            ' When no conversion ran for this entry, it still
-                                            ' holds the count of an earlier one.
-                                            Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten:Konvertierung", Protokoll, " " & LSTRU_Kursliste.BEZEICHNUNG & ": Es wurden " & LVar_Anzahl_Gesamt.ToString & " für " & LStr_Datei_Inhalt & " Konvertierungen durchgeführt.", AgentenSpeakIcons.LinksOben)
+                                            ' It is reset for each entry, so it stays zero when
+                                            ' no conversion ran for this entry.
+                                            Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten:Konvertierung", Protokoll, " " & LSTRU_Kursliste.BEZEICHNUNG & ": Es wurden " & LVar_Anzahl_Gesamt.ToString & " für " & LStr_Ziel_Datei_Name & " Konvertierungen durchgeführt.", AgentenSpeakIcons.LinksOben)
                                             Automatik_Erkennung("", Helper.QualifyPath(LStr_Pfad_Ersetzt) & Format(Now, "yyyyMMdd") & ".txt", False, Protokoll,
                                                 LInt_ImportFenster,
                                                 LBoo_Protokoll_sichern,
@@ -182,7 +198,7 @@ Partial Module Internet_Kurs_Modul
                                                 End If
                                             End If
 
-                                            Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten:Konvertierung", Protokoll, " " & LSTRU_Kursliste.BEZEICHNUNG & ": Es wurden " & LVar_Anzahl_Gesamt.ToString & " für " & LStr_Datei_Inhalt & " Konvertierungen durchgeführt.", AgentenSpeakIcons.LinksOben)
+                                            Aktien_Modul.Hauptprotokoll_anzeigen("Download-Kurslisten:Konvertierung", Protokoll, " " & LSTRU_Kursliste.BEZEICHNUNG & ": Es wurden " & LVar_Anzahl_Gesamt.ToString & " für " & LStr_Ziel_Datei_Name & " Konvertierungen durchgeführt.", AgentenSpeakIcons.LinksOben)
 
                                             Automatik_Erkennung("", Helper.QualifyPath(LStr_Pfad_Ersetzt) & Format(Now, "yyyyMMdd") & ".txt", False, Protokoll,
                                                 LInt_ImportFenster,
@@ -362,6 +378,7 @@ Partial Module Internet_Kurs_Modul
                                         HelperModul.Info_Zeile("WARNING", "Der Datei-Link zu cURL ist leer:" & LSTRU_Kursliste.BEZEICHNUNG)
                                     End If
                                 End If
+                                End Using
                             Catch ex As Exception
                                 ' A failure while fetching or converting one entry is logged under
                                 ' its name. The loop then continues with the next entry.
