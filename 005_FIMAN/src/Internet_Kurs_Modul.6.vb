@@ -4,6 +4,10 @@ Imports System.Resources
 
 Partial Module Internet_Kurs_Modul
 
+    ''' <summary>
+    ''' The day on which an end-of-day run of KursDownload_Aktien_Boerse_de last built the day file.
+    ''' </summary>
+    Private MDat_AktienBoerseDe_EOD As Date
 
     Public Function KursDownload_Aktien_Boerse_de(Protokoll As FIMANProtokoll, LInt_ImportFenster As ImportFenster, LBoo_Protokoll_sichern As Boolean, LBoo_Kurse_ueberschreiben As Boolean, LvGitter_ImportListe As ListView, LBoo_UebernahmeInStammdaten As Boolean, LSQLServer As SQLDatenbank, LStr_Pfad_Zwischenablage As String, LBoo_EOD As Boolean) As String
         KursDownload_Aktien_Boerse_de = ""
@@ -25,15 +29,16 @@ Partial Module Internet_Kurs_Modul
         Hauptprotokoll_anzeigen("Download-Aktien-Boerse.de", Protokoll, "Aktualisierung der Kurse von Aktien.Boerse.de", 2)
 
         If FileExist(QualifyPath(GMandant.Boot_EigeneDateien) & LStr_ConfigDatei) = True Then
-            ' With LBoo_EOD False an existing file for today is deleted and rebuilt. With it True
-            ' the file is kept, so the next check fails and the run only logs that the file is
-            ' already there.
-            If FileExist(QualifyPath(LStr_Pfad_Zwischenablage) & LStr_Datei_Date) And LBoo_EOD = False Then
+            ' An existing file for today is deleted and rebuilt, on an intraday run and on the
+            ' first EOD run of the day, so that EOD run creates the file itself and can start the
+            ' import. A later EOD run the same day keeps the file and only logs that it is there.
+            If FileExist(QualifyPath(LStr_Pfad_Zwischenablage) & LStr_Datei_Date) And (LBoo_EOD = False Or MDat_AktienBoerseDe_EOD <> Today) Then
                 '//Datei vorhanden --> löschen und neu erstellen
                 File.Delete(QualifyPath(LStr_Pfad_Zwischenablage) & LStr_Datei_Date)
             End If
             If FileExist(QualifyPath(LStr_Pfad_Zwischenablage) & LStr_Datei_Date) = False Then
                 '//Liste herunterladen
+                If LBoo_EOD Then MDat_AktienBoerseDe_EOD = Today
                 Try
                     Dim LStr_Datei As String = QualifyPath(LStr_Pfad_Zwischenablage) & LStr_Datei_Date
                     ' Writing the header here creates the day file before any download.
