@@ -496,7 +496,7 @@ Partial Module Internet_Kurs_Modul
                         lStr_ZeitFeld = lfor_Oeffnungszeit.Downloadzeit
                     End If
 
-                    If Not IsNothing(lStr_ZeitFeld) Then
+                    If Not String.IsNullOrEmpty(lStr_ZeitFeld) Then
                         ' Only the time of day is compared. With a download time of "17:45", a
                         ' call at 17:40 just logs that it is too early, and nothing is
                         ' downloaded until a later call.
@@ -558,7 +558,7 @@ Partial Module Internet_Kurs_Modul
                         lStr_ZeitFeld = lfor_Oeffnungszeit.Downloadzeit
                     End If
 
-                    If Not IsNothing(lStr_ZeitFeld) Then
+                    If Not String.IsNullOrEmpty(lStr_ZeitFeld) Then
                         If TimeValue(Now.ToShortTimeString) >= TimeValue(lStr_ZeitFeld) Then
 
                             ' Same weekday rule as for Boerse-Frankfurt.de, under the key
