@@ -288,8 +288,9 @@ Partial Module Internet_Kurs_Modul
 			For Each BTable As String In lstrTagCol
 				' The table must contain the class marker after its first character.
 				If BTable.IndexOf(LStr_Quelle, 0) > 0 Then
-					Dim lstrTagTRCol As List(Of String) = Help.GetHtmlTabelsTR(LStr_InhaltTabelle)
+					Dim lstrTagTRCol As List(Of String) = Help.GetHtmlTabelsTR(BTable)
 					For Each ATR As String In lstrTagTRCol
+						LStr_Name = "" : LStr_Date = "" : LStr_Kurs = "" : LStr_WKN = "" : LStr_ISIN = "" : LStr_SYMBOL = "" : LStr_Currency = "" : LStr_Uhrzeit = ""
 						Dim LSTR_TagTDCol As List(Of String) = Help.GetHtmlTabelsTD(ATR)
 						' In the 12-column layout, name/symbol are in cell 0, WKN/ISIN in cell 2,
 						' price/time in cell 3 and currency/date in cell 7. Rows with 10 columns
