@@ -748,7 +748,7 @@ Partial Module Internet_Kurs_Modul
                                     LStr_Close_PKt = ""
                                     LStr_Symbol = LStr_Array(51)
                                     LStr_ISIN = LStr_Array(56)
-                                    LStr_WKN = LStr_Array(60)
+                                    LStr_WKN = LStr_Array(61)
 
                                 Case = 113
                                     'Siehe A
