@@ -76,7 +76,7 @@ Public Class Journal_Anzeige
                 Journal_auflisten(LStr_Jahr, LStr_Such, GSQLServer)
             Else
                 'Suche wurde abgebrochen
-
+                FIMANParameter.GBoo_Modale_Ansicht = False
             End If
 
         Catch ex As Exception
@@ -490,6 +490,26 @@ Public Class Journal_Anzeige
             lblHabenKonto4.Text = ""
             lblHabenBetrag4.Text = ""
 
+            lblSollKonto5.Text = ""
+            lblSollBetrag5.Text = ""
+            lblHabenKonto5.Text = ""
+            lblHabenBetrag5.Text = ""
+
+            lblSollKonto6.Text = ""
+            lblSollBetrag6.Text = ""
+            lblHabenKonto6.Text = ""
+            lblHabenBetrag6.Text = ""
+
+            lblSollKonto7.Text = ""
+            lblSollBetrag7.Text = ""
+            lblHabenKonto7.Text = ""
+            lblHabenBetrag7.Text = ""
+
+            lblSollKonto8.Text = ""
+            lblSollBetrag8.Text = ""
+            lblHabenKonto8.Text = ""
+            lblHabenBetrag8.Text = ""
+
             ' Journal_close refuses to close while this flag is True. It is reset here once the
             ' list has been rebuilt.
             MBoo_Berechnung_laeuft = False
@@ -570,16 +590,15 @@ Public Class Journal_Anzeige
 
         If FIMANParameter.GBoo_Update_Journal Then
             MInt_Update_Zaehler = MInt_Update_Zaehler + 1
-            ' Resetting to -1 rather than 0 makes every later reload take one tick more than the
-            ' first. With GInt_Update_Zeit 5 and the 60000 ms interval, the first reload comes
-            ' after 5 minutes and each one after that after 6.
+            ' The counter is reset to 0, so every reload takes the same number of ticks. With
+            ' GInt_Update_Zeit 5 and the 60000 ms interval, each reload comes after 5 minutes.
             If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                 HelperModul.Info_Zeile("INFO", "Das Journal wird aktualisiert.")
                 Dim LStr_Suche As String
                 LStr_Jahr = Helper.Trim(CboJahre.Text)
                 LStr_Suche = SuchenTextBox.Text
                 Journal_auflisten(LStr_Jahr, LStr_Suche, GSQLServer)
-                MInt_Update_Zaehler = -1
+                MInt_Update_Zaehler = 0
             End If
         End If
     End Sub
@@ -816,7 +835,7 @@ Public Class Journal_Anzeige
     Public Sub JournalZeile_markieren()
         Try
             Dim LInt_Kontrolle As Integer
-            LInt_Kontrolle = 11
+            LInt_Kontrolle = 12
             If LvJournal.SelectedItems.Count > 0 Then
 
                 Dim LInt_Selection As Integer
@@ -1087,8 +1106,8 @@ Public Class Journal_Anzeige
         Dim outList As ArrayList
 
         'Format 
-        outList = New ArrayList(New String() {"Zahl", "Zahl", "Text", "Datum", "Text", "Text", "Zahl", "Text", "Text", "Text", "Text", "Text"})
-        ' The compare type is looked up by the clicked column index and covers indices 0 to 11.
+        outList = New ArrayList(New String() {"Zahl", "Zahl", "Text", "Datum", "Text", "Text", "Zahl", "Text", "Text", "Text", "Text", "Text", "Text"})
+        ' The compare type is looked up by the clicked column index and covers indices 0 to 12.
         ' This list must follow the order of the subitems added in Journal_auflisten_Darstellung.
         ' This sort only reorders the rows on screen and leaves MStr_SortierSpalte as it was, so
         ' the next reload returns to the database order.
