@@ -534,11 +534,9 @@ Module KI
                             Dim LDatHeute As Date = Now
                             ' The cut-off is day TagMonat of the current month and year, moved
                             ' back one month. For example, TagMonat 15 gives day 15 of last month.
-                            ' The text is built as day.month.year, so parsing relies on the
-                            ' current culture reading that order. A day that does not exist in the
-                            ' current month makes Date.Parse throw, and the outer Catch then ends
-                            ' the check of all remaining entries.
-                            Dim LDatLetztesMonatsJahr As Date = Date.Parse(LVorbuchenKi.TagMonat.ToString & "." & Format(Now, "MM.yyyy")).AddMonths(-1)
+                            ' A day beyond the end of the current month is capped at its last
+                            ' day.
+                            Dim LDatLetztesMonatsJahr As Date = New Date(Now.Year, Now.Month, Math.Min(CInt(LVorbuchenKi.TagMonat), Date.DaysInMonth(Now.Year, Now.Month))).AddMonths(-1)
                             For Each LBuchung As FIMANJournal In LLstJournal
                                 LDatLetzteBuchung = LBuchung.Datum
                                 If LDatLetzteBuchung < LDatLetztesMonatsJahr Then 'Nur Buchungen, die älter als ein Monat waren
@@ -674,9 +672,9 @@ Module KI
                                 ' Rise threshold. With a base close of 100 and KursschwankungPlus
                                 ' 5, the current close must exceed 100 + 100 × 5 / 100 = 105. A
                                 ' rise to 107 is reported as (107 − 100) / 100 × 100 = 7 %.
-                                If LKurs_Datum.KursClose > LZeitraum1.KursClose + LZeitraum1.KursClose * LAktie.KursschwankungPlus / 100 Then
+                                If LDbl_Zeitraum1_Kurs_Close > 0 AndAlso LDbl_Kurs_Close > LDbl_Zeitraum1_Kurs_Close + LDbl_Zeitraum1_Kurs_Close * LAktie.KursschwankungPlus / 100 Then
                                     'Kurs ist gestiegen
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum1.KursClose) / LZeitraum1.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum1_Kurs_Close) / LDbl_Zeitraum1_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 1 (" & LStr_Zeitraum1 & "): Der Schlusskurs ist über " & LAktie.KursschwankungPlus.ToString & " Prozent gestiegen (" & LStr_Differenz & " %)"
                                     ' Entwicklung 1 (LInt_Objekt) colours rising entries light
                                     ' green in the list, and Aktivitaet 0 marks the entry as a
@@ -686,9 +684,9 @@ Module KI
                                 ' Fall threshold. With a base close of 100 and KursschwankungMinus
                                 ' 5, the current close must drop below 95. The difference is shown
                                 ' negative, for example 93 gives −7 %.
-                                If LKurs_Datum.KursClose < LZeitraum1.KursClose - LZeitraum1.KursClose * LAktie.KursschwankungMinus / 100 Then
+                                If LDbl_Kurs_Close < LDbl_Zeitraum1_Kurs_Close - LDbl_Zeitraum1_Kurs_Close * LAktie.KursschwankungMinus / 100 Then
                                     'Kurs ist gefallen
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum1.KursClose) / LZeitraum1.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum1_Kurs_Close) / LDbl_Zeitraum1_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 1 (" & LStr_Zeitraum1 & "): Der Schlusskurs ist über " & LAktie.KursschwankungMinus.ToString & " Prozent gefallen (" & LStr_Differenz & " %)"
                                     ' Entwicklung 2 (LInt_Gefunden) colours falling entries red.
                                     Aktivitaet_hinzufuegen(LAktie.Gesellschaft, LStr_Infotext, LAktie.Pruefungsdatum, LInt_Status, LAktie.Befehl1, LInt_Gefunden, 0)
@@ -700,7 +698,7 @@ Module KI
                                     LDbl_Zeitraum2_Kurs_Datum = LZeitraum2.DATUM
                                     LDbl_Zeitraum2_Kurs_Close = LZeitraum2.KursClose
                                     If LAktienkurs.AKTIENART <> 8 Then 'Keine Fonds
-                                        LDbl_Zeitraum2_Kurs_Close = LDbl_Zeitraum2_Kurs_Close * LZeitraum1.SPLITTINGFAKTOR / LAktienkurs.SPLITTINGFAKTOR
+                                        LDbl_Zeitraum2_Kurs_Close = LDbl_Zeitraum2_Kurs_Close * LZeitraum2.SPLITTINGFAKTOR / LAktienkurs.SPLITTINGFAKTOR
                                     Else
                                         LDbl_Zeitraum2_Kurs_Close = LDbl_Zeitraum2_Kurs_Close
                                     End If
@@ -709,15 +707,15 @@ Module KI
                                     LDbl_Zeitraum2_Kurs_Close = 0.0
                                 End If
                                 Dim LStr_Zeitraum2 As String = Format(Date.FromOADate(LDbl_Zeitraum2_Kurs_Datum), "dd.MM.yyyy HH:mm")
-                                If LKurs_Datum.KursClose > LZeitraum2.KursClose + LZeitraum2.KursClose * LAktie.KursschwankungPlus / 100 Then
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum2.KursClose) / LZeitraum2.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                If LDbl_Zeitraum2_Kurs_Close > 0 AndAlso LDbl_Kurs_Close > LDbl_Zeitraum2_Kurs_Close + LDbl_Zeitraum2_Kurs_Close * LAktie.KursschwankungPlus / 100 Then
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum2_Kurs_Close) / LDbl_Zeitraum2_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     'Kurs ist gestiegen
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 2 (" & LStr_Zeitraum2 & "): Der Schlusskurs ist über " & LAktie.KursschwankungPlus.ToString & " Prozent gestiegen (" & LStr_Differenz & " %)"
                                     Aktivitaet_hinzufuegen(LAktie.Gesellschaft, LStr_Infotext, LAktie.Pruefungsdatum, LInt_Status, LAktie.Befehl1, LInt_Objekt, 0)
                                 End If
-                                If LKurs_Datum.KursClose < LZeitraum2.KursClose - LZeitraum2.KursClose * LAktie.KursschwankungMinus / 100 Then
+                                If LDbl_Kurs_Close < LDbl_Zeitraum2_Kurs_Close - LDbl_Zeitraum2_Kurs_Close * LAktie.KursschwankungMinus / 100 Then
                                     'Kurs ist gefallen
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum2.KursClose) / LZeitraum2.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum2_Kurs_Close) / LDbl_Zeitraum2_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 2 (" & LStr_Zeitraum2 & "): Der Schlusskurs ist über " & LAktie.KursschwankungMinus.ToString & " Prozent gefallen (" & LStr_Differenz & " %)"
                                     Aktivitaet_hinzufuegen(LAktie.Gesellschaft, LStr_Infotext, LAktie.Pruefungsdatum, LInt_Status, LAktie.Befehl1, LInt_Gefunden, 0)
                                 End If
@@ -727,7 +725,7 @@ Module KI
                                     LDbl_Zeitraum3_Kurs_Datum = LZeitraum3.DATUM
                                     LDbl_Zeitraum3_Kurs_Close = LZeitraum3.KursClose
                                     If LAktienkurs.AKTIENART <> 8 Then 'Keine Fonds
-                                        LDbl_Zeitraum3_Kurs_Close = LDbl_Zeitraum3_Kurs_Close * LZeitraum1.SPLITTINGFAKTOR / LAktienkurs.SPLITTINGFAKTOR
+                                        LDbl_Zeitraum3_Kurs_Close = LDbl_Zeitraum3_Kurs_Close * LZeitraum3.SPLITTINGFAKTOR / LAktienkurs.SPLITTINGFAKTOR
                                     Else
                                         LDbl_Zeitraum3_Kurs_Close = LDbl_Zeitraum3_Kurs_Close
                                     End If
@@ -736,15 +734,15 @@ Module KI
                                     LDbl_Zeitraum3_Kurs_Close = 0.0
                                 End If
                                 Dim LStr_Zeitraum3 As String = Format(Date.FromOADate(LDbl_Zeitraum3_Kurs_Datum), "dd.MM.yyyy HH:mm")
-                                If LKurs_Datum.KursClose > LZeitraum3.KursClose + LZeitraum3.KursClose * LAktie.KursschwankungPlus / 100 Then
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum3.KursClose) / LZeitraum3.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                If LDbl_Zeitraum3_Kurs_Close > 0 AndAlso LDbl_Kurs_Close > LDbl_Zeitraum3_Kurs_Close + LDbl_Zeitraum3_Kurs_Close * LAktie.KursschwankungPlus / 100 Then
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum3_Kurs_Close) / LDbl_Zeitraum3_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     'Kurs ist gestiegen
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 3 (" & LStr_Zeitraum3 & "): Der Schlusskurs ist über " & LAktie.KursschwankungPlus.ToString & " Prozent gestiegen (" & LStr_Differenz & " %)"
                                     Aktivitaet_hinzufuegen(LAktie.Gesellschaft, LStr_Infotext, LAktie.Pruefungsdatum, LInt_Status, LAktie.Befehl1, LInt_Objekt, 0)
                                 End If
-                                If LKurs_Datum.KursClose < LZeitraum3.KursClose - LZeitraum3.KursClose * LAktie.KursschwankungMinus / 100 Then
+                                If LDbl_Kurs_Close < LDbl_Zeitraum3_Kurs_Close - LDbl_Zeitraum3_Kurs_Close * LAktie.KursschwankungMinus / 100 Then
                                     'Kurs ist gefallen
-                                    Dim LStr_Differenz As String = Helper.Zahlformat((LKurs_Datum.KursClose - LZeitraum3.KursClose) / LZeitraum3.KursClose * 100, ZAHLFORMAT_ART.normal, False, True, 2)
+                                    Dim LStr_Differenz As String = Helper.Zahlformat((LDbl_Kurs_Close - LDbl_Zeitraum3_Kurs_Close) / LDbl_Zeitraum3_Kurs_Close * 100, ZAHLFORMAT_ART.normal, False, True, 2)
                                     Dim LStr_Infotext As String = LAktie.Gesellschaft & Space(2) & "Zeitraum 3 (" & LStr_Zeitraum3 & "): Der Schlusskurs ist über " & LAktie.KursschwankungMinus.ToString & " Prozent gefallen (" & LStr_Differenz & " %)"
                                     Aktivitaet_hinzufuegen(LAktie.Gesellschaft, LStr_Infotext, LAktie.Pruefungsdatum, LInt_Status, LAktie.Befehl1, LInt_Gefunden, 0)
                                 End If
