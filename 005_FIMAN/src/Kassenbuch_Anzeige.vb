@@ -88,6 +88,7 @@ Public Class Kassenbuch_Anzeige
             ' the fields themselves keep what was typed.
             If LInt_Tag < 1 Or LInt_Tag > 31 Then LInt_Tag = HelperModul.ConvertToInteger(Format(Now, "dd"))
             If LInt_Monat < 1 Or LInt_Monat > 12 Then LInt_Monat = HelperModul.ConvertToInteger(Format(Now, "MM"))
+            If LInt_Tag > Date.DaysInMonth(HelperModul.ConvertToInteger(FIMANParameter.GStr_BuchungsJahr), LInt_Monat) Then LInt_Tag = Date.DaysInMonth(HelperModul.ConvertToInteger(FIMANParameter.GStr_BuchungsJahr), LInt_Monat)
 
 
             ' The date is built as "day.month.year" text, e.g. day 5 and month 3 give "5.3."
@@ -325,7 +326,7 @@ Public Class Kassenbuch_Anzeige
 
         ' One sort type per column, in ColumnHeader1 to ColumnHeader9 order, indexed by e.Column;
         ' a new column needs a new entry here.
-        Dim MstrLst_Sortierung As New ArrayList(New String() {"Zahl", "Text", "Datum", "Text", "Text", "Text", "Zahl", "Text", "Text"})
+        Dim MstrLst_Sortierung As New ArrayList(New String() {"Zahl", "Text", "Datum", "Text", "Zahl", "Zahl", "Zahl", "Text", "Text"})
 
         Call Helper.ListviewSorter(LvKontoauszug, sender, e, MstrLst_Sortierung.Item(e.Column).ToString())
     End Sub
