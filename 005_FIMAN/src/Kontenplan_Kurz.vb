@@ -212,9 +212,10 @@ Public Class Kontenplan_Kurz
     End Sub
 
     Public Sub Abbrechen()
-        ' The shared result is cleared so that a cancelled lookup does not hand back an earlier
-        ' pick.
+        ' The shared result and the picked account are cleared so that a cancelled lookup does
+        ' not hand back an earlier pick.
         GStr_Kurzkontenplan_Konto_Suche = ""
+        mGewaehltesKonto = ""
         Me.Close()
     End Sub
 
