@@ -90,6 +90,7 @@ Public Class Kontenvergleich
             If LLis_Werte.Count > 0 Then
                 For Each LKontenvergleich In LLis_Werte
                     Dim LStr_Name = LKontenvergleich.Name
+                    If InStr(1, LStr_Name, LStr_Suchbegriff, CompareMethod.Text) = 0 Then Continue For
                     Dim aItem2 As New ListViewItem(LStr_Name)
                     ' The Tag holds the comparison number that Helper.Get_Tag returns to Aendern,
                     ' Loeschen and Kontenvergleich_anzeigen.
