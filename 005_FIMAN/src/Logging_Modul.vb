@@ -69,6 +69,10 @@ Module Logging_Modul
             ' The list is reloaded with the same search text and date, so it shows the state after
             ' the deletion.
             Logging_Anzeigen(LStr_Suchtext, datDatum, LvLogging)
+            If Not LBoo_Ret Then
+                Info_Zeile("INFO", "Logging-Werte konnten nicht gelöscht werden.", "", False)
+                Exit Try
+            End If
             Info_Zeile("INFO", "Logging-Werte wurden gelöscht.", "", False)
 
 
