@@ -579,6 +579,7 @@ Partial Public Class Mandanten_Auswahl
             End If
 
         Catch ex As System.Exception
+            Fehler.Anzeige("ERROR", "Mandanten_Auswahl:Buchungsjahre_DoubleClick", ex, ex.Message, True, True, False)
 
         End Try
     End Sub
