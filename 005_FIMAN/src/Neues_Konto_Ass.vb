@@ -5,6 +5,7 @@ Imports CalendarLibrary
 Public Class Neues_Konto_Ass
     Private MInt_Art1 As Integer
     Private MInt_Art2 As Integer
+    Private MBoo_nicht_angelegt As Boolean
     Private Sub Command11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command11.Click
         Module_ausblenden()
         Picture1.Visible = True
@@ -60,7 +61,7 @@ Public Class Neues_Konto_Ass
         Try
 
 
-            Dim BankleitZahlen As New BankLeitZahlen
+            Using BankleitZahlen As New BankLeitZahlen
             BankleitZahlen.BootVerzeichnis = Konstante.BootPfad
             BankleitZahlen.Server = FIMANDatenbank.GSQLServer
             BankleitZahlen.ShowDialog()
@@ -72,6 +73,7 @@ Public Class Neues_Konto_Ass
                 txtBankname.Text = BankleitZahlen.Bankname
                 txtBIC.Text = BankleitZahlen.BIC
             End If
+            End Using
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "NeuesKontoAss:Command17_Click", ex, ex.Message, True, True, False)
@@ -182,9 +184,10 @@ Public Class Neues_Konto_Ass
     End Sub
 
     Private Sub Command5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command5.Click
-        ' Close runs after konto_anlegen in every case, whether or not an account was created.
+        ' Close runs after konto_anlegen unless a duplicate or a full class kept the account from being created;
+        ' a duplicate brings back the page of number and short code with its warning.
         konto_anlegen()
-        Me.Close()
+        If Not MBoo_nicht_angelegt Then Me.Close()
     End Sub
 
     Private Sub konto_anlegen()
@@ -195,6 +198,7 @@ Public Class Neues_Konto_Ass
         Dim MInt_I4 As Integer
 
         OKON()
+        MBoo_nicht_angelegt = False
         MStr_Nummer = HelperModul.LeftS(txtKontoNummer.Text & Space(200), 15)
         ' Nothing in the save block runs unless File_Check accepts the padded number, and that
         ' includes the refresh at the end.
@@ -202,12 +206,16 @@ Public Class Neues_Konto_Ass
             ' This repeats both duplicate checks from Command1_Click because the fields can still
             ' be edited after leaving that page.
             If FIBU_Modul.Kontopruefen(FIMANParameter.GStr_BuchungsJahr, MStr_Nummer) = True Then   'schon vorhanden
+                MBoo_nicht_angelegt = True
+                Module_ausblenden() : Picture2.Visible = True
                 Bezeichnung5.Visible = True
                 txtKontoNummer.Focus()
             Else
                 Bezeichnung5.Visible = False
                 MStr_Name1 = HelperModul.LeftS(txtKurzzeichen.Text & Space(200), 15)
                 If FIBU_Modul.Kontopruefen(FIMANParameter.GStr_BuchungsJahr, MStr_Name1) = True Then   'schon vorhanden
+                    MBoo_nicht_angelegt = True
+                    Module_ausblenden() : Picture2.Visible = True
                     Bezeichnung5.Visible = True
                     txtKurzzeichen.Focus()
                 Else
@@ -287,6 +295,7 @@ Public Class Neues_Konto_Ass
                         Label9.Text = FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Kurzzeichen
                         Label10.Text = FIMANKontenplan.KontoDB(MInt_leer, MInt_I4).Namen1
                     Else
+                        MBoo_nicht_angelegt = True
                         Agenten_Speak("Konto", "Konnte dieses Konto nicht anlegen !", True, True, AgentenSpeakIcons.Keine)
                     End If
                 End If
@@ -438,6 +447,7 @@ Public Class Neues_Konto_Ass
         For MInt_Index = 0 To 9
             cboKontenklasse.Items.Add(Helper.Trim(MInt_Index.ToString))
         Next
+        cboKontenklasse.SelectedIndex = 0
 
         Module_ausblenden()
         Picture1.Visible = True
