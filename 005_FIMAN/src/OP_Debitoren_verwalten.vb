@@ -68,6 +68,8 @@ Public Class OP_Debitoren_verwalten
 
     Public Sub Aktualisieren()
         Call Debitoren_list()
+        MBoo_AenderungsModus = False
+        Call OPD_SetMode()
     End Sub
 
     Sub FarbenFestlegen()
@@ -342,6 +344,7 @@ Public Class OP_Debitoren_verwalten
 
     Sub Debitoren_neu()
         txtAdresse.Text = ""
+        txtAdresse.Tag = Nothing
         txtBeleg.Text = ""
         dtpForderungsdatum.Value = Now
         dtpTermindatum.Value = Now
@@ -388,8 +391,8 @@ Public Class OP_Debitoren_verwalten
         LDeb.KontoHaben_Erstellung = lblKontoHaben_Erstellung.Text
         LDeb.KontoSoll_Ausgleich = cboKontoSoll_Ausgleich.Text
         LDeb.KontoHaben_Ausgleich = cboKontoHaben_Ausgleich.Text
-        ' txtAdresse.Tag is set only by BtnAdresse_Click. An address typed by hand does not update
-        ' it.
+        ' txtAdresse.Tag is set by BtnAdresse_Click and when a row is loaded. An address typed by
+        ' hand does not update it.
         LDeb.Adresse_Schluessel = ConvertToInteger(txtAdresse.Tag)
         Debitoren_uebernehmen = LDeb
 
@@ -423,6 +426,7 @@ Public Class OP_Debitoren_verwalten
                     ' Trailing spaces are removed so they do not show in the fields or get saved
                     ' back with the next change.
                     txtAdresse.Text = LDeb.Adresse.TrimEnd
+                    txtAdresse.Tag = LDeb.Adresse_Schluessel
                     txtBeleg.Text = LDeb.Beleg.TrimEnd
                     dtpForderungsdatum.Value = LDeb.Forderungsdatum
                     dtpTermindatum.Value = LDeb.Termindatum
