@@ -83,6 +83,7 @@ Public Class ProgrammEnde_Form
         InitializeComponent()
 
         ' Fügen Sie Initialisierungen nach dem InitializeComponent()-Aufruf hinzu.
+        Me.KeyPreview = True
 
         Call FarbenFestlegen()
     End Sub
