@@ -66,8 +66,8 @@ Public Class Programm_Update_Form
                 Info_Zeile("INFO", "Die Aktualisierung wird ausgeführt. Bitte warten ...", "", False)
                 Dim prozess = Process.Start(QualifyPath(GMandant.Boot_EigeneDateien) & ProgrammInfos.EXE)
                 If Not prozess.WaitForExit(10000) Then
-                    asyncCheckStatusLabel.Text = "Die SetupRoutine " & QualifyPath(GMandant.Boot_EigeneDateien) & ProgrammInfos.EXE & " hat nicht reagiert. Bitte prüfen."
-                    Info_Zeile("ERROR", "Die SetupRoutine " & QualifyPath(GMandant.Boot_EigeneDateien) & ProgrammInfos.EXE & " hat nicht reagiert. Bitte prüfen.", "", False)
+                    asyncCheckStatusLabel.Text = "Die SetupRoutine " & QualifyPath(GMandant.Boot_EigeneDateien) & ProgrammInfos.EXE & " wird ausgeführt."
+                    Info_Zeile("INFO", "Die SetupRoutine " & QualifyPath(GMandant.Boot_EigeneDateien) & ProgrammInfos.EXE & " wird ausgeführt.", "", False)
                     Me.Hide()
                     Programm_Ende(1)
                 Else
