@@ -53,7 +53,7 @@ Module Programm_Update_Modul
                     If My.Computer.FileSystem.FileExists(Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien) & "fiman.xml") Then
                         ' With no resolver, the reader loads no external DTDs or entities from the
                         ' file.
-                        Dim LClo_XMLReader As XmlReader = New XmlTextReader(Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien) & "fiman.xml") With {.XmlResolver = Nothing}
+                        Using LClo_XMLReader As XmlReader = New XmlTextReader(Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien) & "fiman.xml") With {.XmlResolver = Nothing}
 
                         Do While (LClo_XMLReader.Read())
                             Select Case LClo_XMLReader.NodeType
@@ -71,6 +71,7 @@ Module Programm_Update_Modul
                         Loop
 
                         LClo_XMLReader.Close()
+                        End Using
                     Else
                         Info_Zeile("ERROR", "Die Datei " & Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien) & "fiman.xml ist nicht vorhanden.", "", False)
                     End If
