@@ -279,7 +279,9 @@ Public Class RentenUebersicht
         Einstellungen_Drucker.Landscape = True
         Einstellungen_Drucker.Farbe = Color.LightBlue
         Einstellungen_Drucker.SizeColumn = PrintListView.SizeColumn.Automatic
-        Einstellungen_Drucker.ShowDialog()
+        If Einstellungen_Drucker.ShowDialog() = DialogResult.Cancel Then
+            Exit Sub
+        End If
         ' A new PrintListView is created on every print, so it reflects the list as it is now.
         PrintListView = New PrintListView(LvRentenUebersicht)
         OKON()
