@@ -89,10 +89,10 @@ Module ScriptEditorModul
                                         Exit Sub
                                     End If
                                     LStr_Zeile = LineInput(Datei)
-                                    GInt_ScriptZeilen += 1
                                     ' Lines are stored from index 1 upward; index 0 is not filled
                                     ' here.
-                                    GStr_ScriptTextZeile(GInt_ScriptZeilen) = LStr_Zeile
+                                    GStr_ScriptTextZeile(GInt_ScriptZeilen + 1) = LStr_Zeile
+                                    GInt_ScriptZeilen += 1
                                 End While
                             Else
                                 Agenten_Speak("Script-Ladefehler", "Es wurde ein neueres Script geladen. Es könnten Kompatibilitätsprobleme entstehen.", True, True, AgentenSpeakIcons.Keine)
@@ -198,7 +198,7 @@ Module ScriptEditorModul
             Exit Sub
         End If
         ' "Test" becomes "Test.FIS"; a name already ending in ".FIS" is kept.
-        If RightS(GStr_ScriptDatei, 4) <> ".FIS" Then
+        If UCase(RightS(GStr_ScriptDatei, 4)) <> ".FIS" Then
             GStr_ScriptDatei &= ".FIS"
         End If
 
