@@ -205,7 +205,7 @@ Public Class Statistik_Grafik
         ' Only the first 15 characters of the selected text are checked. Kontopruefen is followed
         ' directly by reads of GInt_Konto_Suche_Zeile and GInt_Konto_Suche_Klasse, so nothing may
         ' be called in between.
-        If Kontopruefen(GStr_BuchungsJahr, LeftS(LvKontoliste.Text, 15)) = False Then
+        If Kontopruefen(GStr_BuchungsJahr, LeftS(If(LvKontoliste.FocusedItem Is Nothing, "", LvKontoliste.FocusedItem.Text), 15)) = False Then
             Bezeichnung15.Text = "Dieses Konto gibt es nicht !"
         Else
             MInt_KontenZeile = GInt_Konto_Suche_Zeile
@@ -240,11 +240,13 @@ Public Class Statistik_Grafik
                 ' The row and class come from the Kontopruefen call just above.
                 bezeichnung7.Text = KontoDB(GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse).Namen1
 
-                ' If the sums cannot be determined, the debit and credit labels keep the values of
-                ' the previously shown account.
+                ' If the sums cannot be determined, the debit and credit labels are cleared.
                 If SaldenListe_Summen_ermitteln(GStr_BuchungsJahr, GInt_Konto_Suche_Zeile, GInt_Konto_Suche_Klasse) = True Then
                     bezeichnung10.Text = Helper.Zahlformat(T_SaldenListe_Saldo.SUMME_SOLL, ZAHLFORMAT_ART.Standard, True, False, 2)
                     bezeichnung11.Text = Helper.Zahlformat(T_SaldenListe_Saldo.SUMME_HABEN, ZAHLFORMAT_ART.Standard, True, False, 2)
+                Else
+                    bezeichnung10.Text = ""
+                    bezeichnung11.Text = ""
                 End If
 
             Catch ex As Exception
