@@ -555,7 +555,7 @@ Module Steuern_Modul
                 LDou_Progressionszone1 = 979.18
                 LDou_Progressionszone2 = 1400.0
                 LDou_Einkommensteuer12 = 16000.0
-                LDou_Einkommensteuer3 = 62806.0 ' Progression 2023
+                LDou_Einkommensteuer3 = 62809.0 ' Progression 2023
                 LDou_Einkommensteuer4 = 15999.0 ' Progression 2023
                 LDou_Progressionszone3 = 192.59
                 LDou_Progressionszone4 = 2397.0
@@ -619,7 +619,7 @@ Module Steuern_Modul
     ''' <summary>
     ''' Up to 2020 the surcharge is 5.5 % of the whole amount. From 2021 it is 5.5 % of the part
     ''' above the allowance. Example for 2024, type 1: (20,000 − 18,130) × 0.055 = 102.85. The
-    ''' difference is not floored, so an amount below the allowance gives a negative result. Any
+    ''' difference is floored at 0, so an amount below the allowance gives 0. Any
     ''' other year returns 0.
     ''' </summary>
     Public Function Solidaritaetszuschlag_Betrag(ByVal LDou_Einkommen As Double, ByVal LStr_Berechnungsjahr As String, ByVal LInt_Art As Integer) As Double
@@ -634,7 +634,7 @@ Module Steuern_Modul
             Case "2005", "2006", "2007", "2008", "2009", "2010", "2011", "2012", "2013", "2014", "2015", "2016", "2017", "2018", "2019", "2020"
                 Solidaritaetszuschlag_Betrag = LDou_Einkommen * LDou_Solidaritaetszuschlaginprozent
             Case "2021", "2022", "2023", "2024"
-                Solidaritaetszuschlag_Betrag = (LDou_Einkommen - LDou_SoliFreibetrag) * LDou_Solidaritaetszuschlaginprozent
+                Solidaritaetszuschlag_Betrag = Math.Max(LDou_Einkommen - LDou_SoliFreibetrag, 0) * LDou_Solidaritaetszuschlaginprozent
         End Select
 
     End Function
@@ -894,6 +894,8 @@ Module Steuern_Modul
                 Dim LDou_integerC As Double
                 LDou_integerC = LDou_jzre4brutto - LDou_primValue
                 MDou_Result = LDou_primValue - LDou_integerC
+            Else
+                MDou_Result = 0
             End If
 
         Else
@@ -918,7 +920,7 @@ Module Steuern_Modul
         Dim LDou_svpr2 As Double
         Dim LDou_svpr As Double
         Dim LDou_stkl As Double
-        Dim LDou_zkf As Double
+        Dim LDou_zkf As Double = zkf
         Dim LDou_svs As Double
         Dim LDou_Regionalkorrektur() As Double = {3068.0, 1334.0, 667.0, 1134.0}
 
@@ -1196,9 +1198,9 @@ Module Steuern_Modul
     ''' </summary>
     Public Function Einkommenssteuertexte() As List(Of FIMANSteuerarten)
         Dim LLis_Steuerarten As New List(Of FIMANSteuerarten)
+        Dim SR As System.IO.StreamReader = Nothing
 
         Try
-            Dim SR As System.IO.StreamReader = Nothing
             Dim LStr_datei As String = System.IO.Path.Combine("Steuer", "Steuerarten.csv")
 
             If My.Computer.FileSystem.FileExists(LStr_datei) Then
@@ -1223,6 +1225,8 @@ Module Steuern_Modul
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Steuern_Modul:Einkommenssteuertexte", ex, ex.Message, True, True, False)
+        Finally
+            If SR IsNot Nothing Then SR.Close()
         End Try
 
         Return LLis_Steuerarten
