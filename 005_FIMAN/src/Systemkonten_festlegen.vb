@@ -79,15 +79,24 @@ Partial Public Class Systemkonten_festlegen
             ' the new coordinates. Changing them moves the system account to a different chart
             ' position, and nothing here touches the position it had before. Empty or non-numeric
             ' text makes the conversion throw before any value is stored.
-            GInt_Koordinaten_SystemKonto_EBK_Zeile = CInt(Str(Text20.Text))
-            GInt_Koordinaten_SystemKonto_GuV_Zeile = CInt(Str(Text19.Text))
-            GInt_Koordinaten_SystemKonto_EigenKapital_Zeile = CInt(Str(Text18.Text))
-            GInt_Koordinaten_SBK1 = CInt(Str(Text17.Text))
+            Dim intEBKZeile As Integer = CInt(Str(Text20.Text))
+            Dim intGuVZeile As Integer = CInt(Str(Text19.Text))
+            Dim intEKZeile As Integer = CInt(Str(Text18.Text))
+            Dim intSBK1 As Integer = CInt(Str(Text17.Text))
+            Dim intEBKKlasse As Integer = CInt(Str(Text16.Text))
+            Dim intGuVKlasse As Integer = CInt(Str(Text15.Text))
+            Dim intEKKlasse As Integer = CInt(Str(Text14.Text))
+            Dim intSBK2 As Integer = CInt(Str(Text13.Text))
 
-            GInt_Koordinaten_SystemKonto_EBK_Klasse = CInt(Str(Text16.Text))
-            GInt_Koordinaten_SystemKonto_GuV_Klasse = CInt(Str(Text15.Text))
-            GInt_Koordinaten_SystemKonto_EigenKapital_Klasse = CInt(Str(Text14.Text))
-            GInt_Koordinaten_SBK2 = CInt(Str(Text13.Text))
+            GInt_Koordinaten_SystemKonto_EBK_Zeile = intEBKZeile
+            GInt_Koordinaten_SystemKonto_GuV_Zeile = intGuVZeile
+            GInt_Koordinaten_SystemKonto_EigenKapital_Zeile = intEKZeile
+            GInt_Koordinaten_SBK1 = intSBK1
+
+            GInt_Koordinaten_SystemKonto_EBK_Klasse = intEBKKlasse
+            GInt_Koordinaten_SystemKonto_GuV_Klasse = intGuVKlasse
+            GInt_Koordinaten_SystemKonto_EigenKapital_Klasse = intEKKlasse
+            GInt_Koordinaten_SBK2 = intSBK2
 
             'ggf. Datenbank speichern
             ' Each system account is in use (Konto_belegt 1) like an account made by Neues Konto, so
