@@ -58,8 +58,9 @@ Public Class TaschenRechner
         GetNumber(sender.text)
     End Sub
     Sub GetNumber(x As String)
+        If x = "," AndAlso InStr(MStr_ZahlenEingabe, ",") > 0 Then Exit Sub
         MInt_ZahlenAnzahl = MInt_ZahlenAnzahl + 1
-        ' Every key press counts, including the comma, and only C and CE reset the count.
+        ' Every accepted key press counts, including the comma, and the count starts again with each new number.
         If MInt_ZahlenAnzahl < 15 Then 'keine 15 stellige Zahl eingeben
             MStr_ZahlenEingabe = MStr_ZahlenEingabe + x 'Zahl wird hinten anzegügt
             ' A lone comma becomes "0," so the display shows a leading zero.
@@ -82,6 +83,7 @@ Public Class TaschenRechner
             MSin_ZahlNeu = 0
             WerteAuflisten(MStr_ZahlenEingabe)
             MStr_ZahlenEingabe = ""
+            MInt_ZahlenAnzahl = 0
         Else
             WerteAuflisten(MStr_Operator & MSin_ZahlNeu.ToString)
             Select Case MStr_Operator
@@ -97,7 +99,7 @@ Public Class TaschenRechner
                 Case "^"
                     MSin_ZahlAlt = MSin_ZahlAlt ^ MSin_ZahlNeu
                 Case "+/-"
-                    MSin_ZahlNeu = MSin_ZahlNeu * -1
+                    MSin_ZahlAlt = MSin_ZahlAlt * -1
             End Select
 
 
@@ -105,6 +107,7 @@ Public Class TaschenRechner
             WerteAuflisten(MSin_ZahlAlt.ToString)
             MSin_ZahlNeu = 0
             MStr_ZahlenEingabe = ""
+            MInt_ZahlenAnzahl = 0
         End If
     End Sub
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles btnC.Click
@@ -148,6 +151,7 @@ Public Class TaschenRechner
         MSin_ZahlNeu = Math.Sqrt(MSin_ZahlNeu)
         Me.txtDisplay.Text = MSin_ZahlNeu.ToString
         MStr_ZahlenEingabe = ""
+        MInt_ZahlenAnzahl = 0
     End Sub
     Private Sub Button13_Click(sender As Object, e As EventArgs) Handles btnCE.Click
         MStr_ZahlenEingabe = ""
