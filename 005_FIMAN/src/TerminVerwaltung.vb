@@ -85,7 +85,7 @@ Partial Public Class TerminVerwaltung
         SplitContainer1.SplitterDistance = Helper.SplittingCheck(150, "Terminverwaltung", "SplitterDistanz1")
         SplitContainer2.SplitterDistance = Helper.SplittingCheck(100, "Terminverwaltung", "SplitterDistanz2")
 
-        MonthCalendar1.SelectionRange.Start = Now()
+        MonthCalendar1.SelectionStart = Now()
         ' Load sets this flag True, and each edit path below resets it to False.
         GBoo_Termine_Save = True
         Termine_List(Format(Now(), "dd.MM.yyyy"))
@@ -133,14 +133,11 @@ Partial Public Class TerminVerwaltung
 
         LListe = FIMANTermin.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
-        ' On an empty list the existing calendar items are not cleared. Only the display is
-        ' rebuilt.
+        ' Items are cleared first so that repeated calls, such as Load followed by
+        ' Zeiten_anzeigen, do not add each appointment twice, and an empty list shows no items.
+        Me.Calendar4.CalendarItems.Clear()
         If LListe.Count > 0 Then
             Try
-
-                ' Items are cleared first so that repeated calls, such as Load followed by
-                ' Zeiten_anzeigen, do not add each appointment twice.
-                Me.Calendar4.CalendarItems.Clear()
 
                 Dim zeitTimerTermin As Date
                 Dim zeitMomentan As Date
