@@ -254,10 +254,11 @@ Public Class Top_Secret_Geheim
     End Sub
 
     Private Sub RbFehlerkorrektur_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RbFehlerkorrektur.Click
-        If Not IsNumeric(Text1.Text) Then
+        Dim i_wert As Integer
+        If Not Integer.TryParse(Text1.Text, i_wert) Then
             GInt_Fehler_Suche = 1
         Else
-            GInt_Fehler_Suche = Convert.ToInt32(Text1.Text)
+            GInt_Fehler_Suche = i_wert
         End If
         Call FehlerKorrektur_Anzeige_Laden()
 
