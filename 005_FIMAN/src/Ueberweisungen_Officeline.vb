@@ -22,6 +22,7 @@ Partial Public Class Überweisungen_Formular
     Dim Konto_ID As String = ""
     Dim data As String
     Dim Kontonummer As String
+    Dim AbrufFehler As Boolean = False
     Dim SatzVorhanden As Boolean
     Dim KontoSaldo_Datum As DateTime
     Kontonummer = CbKontonummer.Text
@@ -38,8 +39,8 @@ Partial Public Class Überweisungen_Formular
 
     Try
       Try
-        ' Reset so nothing from a failed lookup carries over; on an exception here the fallback
-        ' below is skipped and the ID stays empty.
+        ' Reset so nothing from a failed lookup carries over; on an exception here the handler
+        ' applies the same fallback.
         Konto_ID = ""
 
         '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -89,6 +90,7 @@ Partial Public Class Überweisungen_Formular
         ' Each block passes its own code (HKKAN1 to HKKAN7) so the handler can tell which step
         ' failed.
         Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKKAN", "(Neue Kontoumsätze)", "HKKAN1", ex)
+        If Konto_ID = "" Then Konto_ID = CbBankverbindung.Text
       End Try
 
       Try
@@ -113,7 +115,7 @@ Partial Public Class Überweisungen_Formular
             segment.Value("DatumVon1", 1) = dtVon.Value
             segment.Value("DatumBis1", 1) = dtBis.Value
 
-            GSI_HBCI_HKKAZ_Stand_Datum_bis.Text = Format(dtVon.Value, "dd.MM.yyyy")
+            GSI_HBCI_HKKAN_Stand_Datum_von.Text = Format(dtVon.Value, "dd.MM.yyyy")
           End If
         Catch ex As Exception
           Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKKAN", "(Neue Kontoumsätze)", "HKKAN2", ex)
@@ -181,6 +183,7 @@ Partial Public Class Überweisungen_Formular
           Loop
         Catch ex As Exception
           Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKKAN", "(Neue Kontoumsätze)", "HKKAN3", ex)
+          AbrufFehler = True
         End Try
 
         HelperModul.Info_Zeile("INFO", "Der Kontoauszug ist ermittelt. Jetzt werden die Daten aufbereitet.", "", False)
@@ -226,6 +229,8 @@ Partial Public Class Überweisungen_Formular
       'Jetzt wieder zurück zur HBCINet.dll
       '---------------------------------------------------------------
       Try
+
+        If AbrufFehler Then Exit Try
 
         ' The GUI is updated before txtOut is read, so the saved data matches what is shown.
         UpdateGUI()
@@ -281,6 +286,7 @@ Partial Public Class Überweisungen_Formular
     Dim Konto_ID As String = ""
     Dim Kontonummer As String
     Dim data As String
+    Dim AbrufFehler As Boolean = False
     Dim SatzVorhanden As Boolean
     Dim KontoSaldo_Datum As DateTime
     Kontonummer = CbKontonummer.Text
@@ -337,6 +343,7 @@ Partial Public Class Überweisungen_Formular
 
       Catch ex As Exception
         Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKKAZ", "(Kontoauszug)", "Kontoauszug7", ex)
+        If Konto_ID = "" Then Konto_ID = CbBankverbindung.Text
       End Try
 
       Try
@@ -419,6 +426,7 @@ Partial Public Class Überweisungen_Formular
           Loop
         Catch ex As Exception
           Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKKAZ", "(Kontoauszug)", "Kontoauszug5", ex)
+          AbrufFehler = True
         End Try
 
         HelperModul.Info_Zeile("INFO", "Der Kontoauszug ist ermittelt. Jetzt werden die Daten aufbereitet.", "", False)
@@ -431,7 +439,7 @@ Partial Public Class Überweisungen_Formular
             Kontoauszug.WriteToObject(Kto)
 
 
-            txtOut.Text = txtOut.Text & BuildOutText(Kto)
+            txtOut.Text = BuildOutText(Kto)
 
             For Each line As BACSwiftStatementLine In Kto.StatementLines
               Dim formattedLine As String = FormatMT940Line(line, Kontonummer)
@@ -459,6 +467,8 @@ Partial Public Class Überweisungen_Formular
       'Jetzt wieder zurück zur HBCINet.dll
       '---------------------------------------------------------------
       Try
+
+        If AbrufFehler Then Exit Try
 
         UpdateGUI()
         data = txtOut.Text
