@@ -496,6 +496,7 @@ Public Class Vermoegensspiegel
                 ' the load list therefore follow the culture settings in use when the run was
                 ' made.
                 Dim LStr_Berechnungszeit As String = Now.ToShortDateString & " " & Now.ToShortTimeString
+                MStr_Berechnungszeit = LStr_Berechnungszeit
 
                 Dim LInt_Art As Integer = 0
                 Call Vermögensspiegel_berechnen(LStr_Berechnungszeit)
