@@ -117,7 +117,7 @@ Partial Public Class Vorbuchungen_Verwalten
 
             Text = "Vorbuchen-Liste " & GStr_BuchungsJahr
 
-            ' Values 1 and 2 both select Option11, and 3 selects Option12. Any other value leaves
+            ' Values 0 to 3 select Option10 to Option13. Any other value leaves
             ' the options as they are.
             Select Case FIBU_Modul.GInt_Buchungsart_Ist
                 Case Is = 0
@@ -125,9 +125,9 @@ Partial Public Class Vorbuchungen_Verwalten
                 Case Is = 1
                     Option11.Checked = True
                 Case Is = 2
-                    Option11.Checked = True
-                Case Is = 3
                     Option12.Checked = True
+                Case Is = 3
+                    Option13.Checked = True
             End Select
 
 
@@ -260,7 +260,7 @@ Partial Public Class Vorbuchungen_Verwalten
             ' A change is carried out as a delete followed by a fresh add built from the current
             ' fields. MInt_aendern must still hold the selected NR when the delete runs, so it is
             ' reset to 0 only after both steps.
-            If MInt_aendern > 0 Then
+            If MInt_aendern > 0 And CboKontoSollErstellung.Text <> "" And CboKontoHabenErstellung.Text <> "" And txtBezeichnung.Text <> "" Then
                 Call Vorbuchen_loeschen()
                 Call Vorbuchen_hinzufuegen_Pruefung()
                 Call Vorbuchen_List()
