@@ -332,10 +332,10 @@ Partial Public Class Vorbuchungen_Verwalten
             lblSummeHaben.Text = Str_Summe_Haben
 
             Str_Differenz = ""
-            ' The difference is Soll minus Haben and is shown only when the two Doubles differ
-            ' exactly. For example, Soll 100,00 and Haben 80,00 show 20,00, and the reverse shows
+            ' The difference is Soll minus Haben and is shown only when it is not zero after
+            ' rounding to cents. For example, Soll 100,00 and Haben 80,00 show 20,00, and the reverse shows
             ' -20,00. An empty label means the sides balance.
-            If Dbl_Summe_Soll <> Dbl_Summe_Haben Then
+            If Math.Round(Dbl_Summe_Soll - Dbl_Summe_Haben, 2) <> 0 Then
                 Str_Differenz = Zahlformat(Dbl_Summe_Soll - Dbl_Summe_Haben, 0, False, False, 2)
             Else
                 Str_Differenz = ""
