@@ -263,19 +263,18 @@ Public Class Zugriffsberechtigungen_festlegen2
 
     Private Sub Button1_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles BtnWeiter.Click
 
-        panNeuerBenutzer.Visible = False
-
         If Me.Text4.Text = Me.Text5.Text Then
+            panNeuerBenutzer.Visible = False
             GInt_User_Anzahl = GInt_User_Anzahl + 1
             Zugriffe_Modul.T_Code(GInt_User_Anzahl).BENUTZERNAME = Trim(Me.Text6.Text)
             Zugriffe_Modul.T_Code(GInt_User_Anzahl).VOLLSTAENDIGER_NAME = Trim(Me.Text7.Text)
             Zugriffe_Modul.T_Code(GInt_User_Anzahl).BESCHREIBUNG = Trim(Me.Text8.Text)
             Zugriffe_Modul.T_Code(GInt_User_Anzahl).KENNWORT = Text4.Text
             Call User_Listen()
+            panStart.Visible = True
         Else
             Call HelperModul.Agenten_Speak("Kennwort", "Das Kennwort wurde nicht korrekt bestätigt.", True, True, AgentenSpeakIcons.Information)
         End If
-        panStart.Visible = True
 
     End Sub
     Private Sub roCommand2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles roCommand2.Click
@@ -334,6 +333,9 @@ Public Class Zugriffsberechtigungen_festlegen2
 
         End If
         User_Listen()
+        roCommand1.Enabled = False
+        roCommand3.Enabled = False
+        roCommand4.Enabled = False
 
     End Sub
     Private Sub RadioButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton1.Click
