@@ -563,10 +563,10 @@ Partial Public Class Überweisungen_Formular
         ' Str puts a leading space before positive numbers, which is why every Str result is
         ' trimmed.
         LStr_Aktuelles_Jahr_mn1 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 1))
-        LStr_Aktuelles_Jahr_mn2 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 1))
-        LStr_Aktuelles_Jahr_mn3 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 2))
-        LStr_Aktuelles_Jahr_mn4 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 3))
-        LStr_Aktuelles_Jahr_mn5 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 4))
+        LStr_Aktuelles_Jahr_mn2 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 2))
+        LStr_Aktuelles_Jahr_mn3 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 3))
+        LStr_Aktuelles_Jahr_mn4 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 4))
+        LStr_Aktuelles_Jahr_mn5 = Trim(Str(Val(LStr_Aktuelles_Jahr) - 5))
 
         Try
             'alte Datensätze löschen
