@@ -86,14 +86,16 @@ Partial Public Class Überweisungen_Formular
     End Function
 
     Public Sub Ueberweisung_loeschen()
-        ' Everything below runs even when the user declines the question or the delete fails: the
-        ' selected number is reset to 0 and the form is cleared in every case. On success the list
-        ' is rebuilt twice, once in Ueberweisungen_loeschen and once here.
+        ' The lines below run only when Ueberweisungen_loeschen deleted the record and reset the
+        ' selected number to 0. On success the list is rebuilt twice, once in
+        ' Ueberweisungen_loeschen and once here.
         If MInt_aendern > 0 Then
             Ueberweisungen_loeschen()
-            Ueberweisungen_List(MStr_Sortierung)                            'Liste neu erstellen
-            MInt_aendern = 0
-            Ueberweisung_neu()
+            If MInt_aendern = 0 Then
+                Ueberweisungen_List(MStr_Sortierung)                            'Liste neu erstellen
+                MInt_aendern = 0
+                Ueberweisung_neu()
+            End If
 
         End If
     End Sub
@@ -210,6 +212,7 @@ Partial Public Class Überweisungen_Formular
                     If LUeb.EinzelLoeschen(GSQLServer, FIMANMandant.GMandant) = False Then
                         Fehler.Anzeige("ERROR", "überweisungen_loeschen", "Der Datensatz konnte nicht gelöscht werden", True, True, False)
                     Else
+                        MInt_aendern = 0
                         Ueberweisungen_List(MStr_Sortierung)                            'Liste neu erstellen
                         Ueberweisung_neu()
                     End If
