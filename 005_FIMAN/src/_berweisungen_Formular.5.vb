@@ -67,6 +67,9 @@ Partial Public Class Überweisungen_Formular
                     LStr_Kontonummer = CbBankverbindung.Text
                 End If
             Catch lex As Exception
+                If LStr_Kontonummer = "" Then
+                    LStr_Kontonummer = CbBankverbindung.Text
+                End If
                 Fehler.Anzeige("ERROR", "Kontoauszug_Neue_Umsaetze_aktualisieren6", lex, lex.Message, True, True, False)
             End Try
             Try
@@ -317,8 +320,11 @@ Partial Public Class Überweisungen_Formular
                     LStr_Konto_gefunden = CbBankverbindung.Text
                 End If
             Catch ex As Exception
-                ' A failure here is only reported. Saving below still runs with whatever
-                ' LStr_Konto_gefunden holds, which may be empty.
+                ' A failure here is reported and the bank connection text is used as the
+                ' fallback when no account was found.
+                If LStr_Konto_gefunden = "" Then
+                    LStr_Konto_gefunden = CbBankverbindung.Text
+                End If
                 Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKSAL", "(Kontostand)", "Kontostand_aktualisieren1", ex)
             End Try
 
@@ -330,6 +336,7 @@ Partial Public Class Überweisungen_Formular
             ProgressBar1.Value = 100
             ProgressBar1.Refresh()
             ProgressBar1.Visible = False
+            OKOFF()
         Catch ex As Exception
             Fehler_NichtUnterstuetzerGeschaeftsvorfall_pruefen("HKSAL", "(Kontostand)", "Kontostand_aktualisieren2", ex)
         End Try
