@@ -98,6 +98,7 @@ Partial Public Class Überweisungen_Formular
 
             Dim SAMMEL_UEBERWEISUNGEN_SUMME As Decimal = 0
             Dim SAMMEL_UEBERWEISUNGEN_WAEHRUNG As String = ""
+            Dim LGesendet As New List(Of Integer)
             If UeberweisungsListe.Count > 0 Then
                 For Zeile As Integer = 0 To UeberweisungsListe.Count - 1
                     ' Only entries that are due (TERMIN_DATUM not after now) and flagged for HBCI
@@ -137,11 +138,7 @@ Partial Public Class Überweisungen_Formular
                                 so.Purpose = VZW 'Verwendungszweck
                                 so.ToAccount = recipient
 
-                                LUeberweisung.AUSFUEHREN_HBCI = False
-                                LUeberweisung.UEBERWEISUNG_DURCHGEFUEHRT = 1
-                                UeberweisungsListe(Zeile) = LUeberweisung
-
-                                If LUeberweisung.EinzelAendern(GSQLServer, GMandant) = False Then Agenten_Speak("Fehler beim Sichern", "Die Überweisung kann nicht gesichert werden: " & LUeberweisung.VERWENDUNGSZWECK1, True, True, AgentenSpeakIcons.Info)
+                                LGesendet.Add(Zeile)
 
                                 FIMANLogging.Add("HBCI_Ueberweisung_SEPASammel", "Sammelüberweisung (" & recipient.NameEins & "):" & VZW, "24.04.22.2061", GSQLServer, GMandant)
                             End If
@@ -160,6 +157,14 @@ Partial Public Class Überweisungen_Formular
 
                 Protokoll_ergaenzen(LClass_ReportResult.RueckgabeText)
                 If LClass_ReportResult.RueckgabeStatus Then 'kein Fehler
+                    For Each LZeile As Integer In LGesendet
+                        Dim LUeberweisung As FIMANUeberweisung = UeberweisungsListe(LZeile)
+                        LUeberweisung.AUSFUEHREN_HBCI = False
+                        LUeberweisung.UEBERWEISUNG_DURCHGEFUEHRT = 1
+                        UeberweisungsListe(LZeile) = LUeberweisung
+
+                        If LUeberweisung.EinzelAendern(GSQLServer, GMandant) = False Then Agenten_Speak("Fehler beim Sichern", "Die Überweisung kann nicht gesichert werden: " & LUeberweisung.VERWENDUNGSZWECK1, True, True, AgentenSpeakIcons.Info)
+                    Next
                 Else
                     Agenten_Speak("Fehler beim überweisen", "Die Überweisung kann nicht ausgeführt werden: " & LClass_ReportResult.RueckgabeText, True, True, AgentenSpeakIcons.Info)
                 End If
@@ -348,7 +353,7 @@ Partial Public Class Überweisungen_Formular
         Dim s As String = ""
         Dim n As Integer
         Dim i As Integer
-        ' Slots 0 to 4 receive the first five purpose lines. Lines beyond that are displayed but
+        ' Slots 0 to 5 receive the first six purpose lines. Lines beyond that are displayed but
         ' not stored.
         Dim Zeile(5) As String
         Dim myPurpose As String
@@ -376,11 +381,11 @@ Partial Public Class Überweisungen_Formular
                 n = InStr(1, myPurpose, vbCrLf)
                 If n > 0 Then
                     s &= "                      " & LeftS(myPurpose, n - 1) & vbCrLf
-                    If i < 5 Then Zeile(i) = LeftS(myPurpose, n - 1)
+                    If i <= 5 Then Zeile(i) = LeftS(myPurpose, n - 1)
                     myPurpose = Mid(myPurpose, n + 2)
                 Else
                     s &= "                      " & myPurpose & vbCrLf
-                    If i < 5 Then Zeile(i) = myPurpose
+                    If i <= 5 Then Zeile(i) = myPurpose
                     myPurpose = ""
                 End If
                 i += 1
