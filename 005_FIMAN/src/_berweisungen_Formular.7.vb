@@ -285,8 +285,8 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtEmpfaengerBLZ_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerBLZ.LostFocus
-        If InStr(MCStr_Falsch_Zeichen, txtEmpfaengerBLZ.Text) > 0 Then
-            txtEmpfaengerBLZ.Text = vbNullChar
+        If txtEmpfaengerBLZ.Text.IndexOfAny(MCStr_Falsch_Zeichen.ToCharArray()) >= 0 Then
+            txtEmpfaengerBLZ.Text = ""
         End If
     End Sub
 
@@ -714,8 +714,8 @@ Partial Public Class Überweisungen_Formular
 
 
     Private Sub txtEmpfaengerBIC_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerBIC.LostFocus
-        If InStr(MCStr_Falsch_Zeichen, txtEmpfaengerBIC.Text) > 0 Then
-            txtEmpfaengerBIC.Text = vbNullChar
+        If txtEmpfaengerBIC.Text.IndexOfAny(MCStr_Falsch_Zeichen.ToCharArray()) >= 0 Then
+            txtEmpfaengerBIC.Text = ""
         End If
     End Sub
 End Class
