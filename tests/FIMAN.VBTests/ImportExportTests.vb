@@ -99,4 +99,14 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='USDW01' AND WAEHRUNG='USD'"))
     End Sub
 
+    ' Stockquote ';' with a short closing line (a sum): the rows above it are still imported.
+    <Fact>
+    Public Sub Stockquote_Csv_mit_kurzer_Schlusszeile()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("WPK;Datum;Name;Open;High;Low;Last;Volume" & vbCrLf &
+                    "DE000SQKZ001;02.01.2024;Kurzzeile AG;44,1;45,0;43,9;44,5;900" & vbCrLf &
+                    "Summe;1" & vbCrLf)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000SQKZ001'"))
+    End Sub
+
 End Class
