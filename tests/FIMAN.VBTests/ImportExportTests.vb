@@ -109,4 +109,14 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000SQKZ001'"))
     End Sub
 
+    ' Union: a date line, then the comma header "Fondsname,WKN,Ausgabepreis,...": the fund's price is stored.
+    <Fact>
+    Public Sub Union_Wkn_mit_Datumszeile()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("15.01.2024" & vbCrLf &
+                    "Fondsname,WKN,Ausgabepreis,Rücknahmepreis,Rücknahmepreis Vortag,Zwischengewinn,Ertrag" & vbCrLf &
+                    "UniTest,UNIW01,255.10,243.95,243.10,0,0" & vbCrLf)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='UNIW01'"))
+    End Sub
+
 End Class
