@@ -119,4 +119,15 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='UNIW01'"))
     End Sub
 
+    ' Kurs-Download Aktien.Boerse.de: the end-of-day run rebuilds the day file that an intraday run left.
+    <Fact>
+    Public Sub AktienBoerseDe_Tagesschluss_erneuert_die_Datei_des_Intraday_Laufs()
+        File.WriteAllText(M.Verzeichnis & "configAktienBoerseDE.txt", "AKTIEN.BOERSE.DE-1" & vbCrLf)
+        Dim Datei = M.Verzeichnis & Format(Now, "yyyyMMdd") & ".txt"
+        File.WriteAllText(Datei, "Intraday" & vbCrLf)
+        Dim Protokoll As New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Manueller_Kursimport}
+        Internet_Kurs_Modul.KursDownload_Aktien_Boerse_de(Protokoll, ImportFenster.Aktienkurse, True, False, New ListView, False, M.Server, M.Verzeichnis, True)
+        Assert.StartsWith("Datum;Name;ISIN", File.ReadAllText(Datei))
+    End Sub
+
 End Class
