@@ -500,6 +500,7 @@ Partial Module Aktien_Modul
         If IsNothing(lclsAktienstamm) = True Then
         Else
             If IsNothing(lclsAktienstamm.AKTIE) Then
+                lclsAktienstamm = Nothing
             Else
                 If Helper.Trim(lclsAktienstamm.AKTIE) = "" Then
                     lclsAktienstamm = Nothing
