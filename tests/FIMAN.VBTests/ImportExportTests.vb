@@ -130,4 +130,15 @@ Public Class ImportExportTests
         Assert.StartsWith("Datum;Name;ISIN", File.ReadAllText(Datei))
     End Sub
 
+    ' FIMAN_NEUANLAGE_WKN_V1 (WKN;Datum;Name;Ticker;ISIN;Art;Segment;Kurs;Split) with "Übernahme in
+    ' Stammdaten": the unknown security is created and its quote stored in its currency.
+    <Fact>
+    Public Sub Neuanlage_WKN_legt_Wertpapier_an_und_speichert_Kurs()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("FIMAN_NEUANLAGE_WKN_V1" & vbCrLf &
+                    "WKNV01;02.01.2024;WKN Test AG;WTA;DE000WKNV019;Aktie;Xetra;15,5;1" & vbCrLf, True)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE KENNNR='WKNV01'"))
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='WKNV01' AND WAEHRUNG='EUR' AND KURS=15.5"))
+    End Sub
+
 End Class
