@@ -141,4 +141,16 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='WKNV01' AND WAEHRUNG='EUR' AND KURS=15.5"))
     End Sub
 
+    ' Allianz from 20.05.2019 (a date line, then the header starting "5 Jahre p.a."): a short line is
+    ' counted as invalid, and the next fund gets its redemption price and "Stand" date.
+    <Fact>
+    Public Sub Allianz_2019_kurze_Zeile_und_Ruecknahmepreis()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("02.01.2024" & vbCrLf &
+                    "5 Jahre p.a.;Fondsname;ISIN;Basiswährung;Ausgabepreis;Rücknahmepreis;Stand Ausgabe/Rücknahme;1 Jahr;10 Jahre p.a.;seit Auflegung p.a.;Stand Wertentwicklung" & vbCrLf &
+                    "Kurz;DE000ALZK001;EUR;1,00;2,00;3,00" & vbCrLf &
+                    "3,2;Allianz Test Fonds;DE000ALZT005;EUR;105,20;100,19;02.01.2024;1,0;4,0;5,0;02.01.2024" & vbCrLf)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000ALZT005' AND KURS=100.19"))
+    End Sub
+
 End Class
