@@ -153,4 +153,19 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000ALZT005' AND KURS=100.19"))
     End Sub
 
+    ' A price of ten days ago that raises the 52-week high of a stored security: the high keeps that
+    ' price's date, not the day of the import.
+    <Fact>
+    Public Sub Neues_52_Wochen_Hoch_mit_dem_Datum_des_Kurses()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Hoch Import AG", .WKN = "HOCHI1", .ISIN = "DE000HOCHI19", .WAEHRUNG = "EUR", .SPLITTINGFAKTOR = 1}
+        Assert.True(Aktie.Add(M.Server, M.Mandant))
+        Aktie = Aktien_Modul.Aktienname_readSuchtext("HOCHI1", M.Server)
+        Dim Datum = Today.AddDays(-10)
+        Dim Kurs As New FIMANAktienKurs With {.AKTIENFIRMA = Aktie.AKTIE, .WKN = "HOCHI1", .ISIN = "DE000HOCHI19", .TICKER = "", .Waehrung = "EUR",
+            .KursClose = 50, .KursDatum = Datum, .DATUM = Datum.ToOADate(), .SPLITTINGFAKTOR = 1, .NR_Aktien = Aktie.NR, .PROVIDER = "Test", .Info = "", .ERSATZ1 = "", .ERSATZ2 = ""}
+        Dim Protokoll As New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Manueller_Kursimport}
+        Internet_Kurs_Modul.Import_Kurs(Aktie, Kurs, KURSTYP.Tageskurs, False, Protokoll, New Aktien_Modul.TYPE_AKTIEN_MAXMIN, M.Server)
+        Assert.Equal(CInt(Datum.ToOADate()), Anzahl("SELECT CAST(DATUM_MAX AS INT) AS N FROM AKTIEN WHERE KENNNR='HOCHI1'"))
+    End Sub
+
 End Class
