@@ -185,6 +185,40 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' KALKMAN-OP-Übergabe: a line of FIMAN_RU.DAT with tax key 1 whose credit account carries the tax
+    ' flag books the sales tax from that account to the key's account (here 1200), as a booking does.
+    <Fact>
+    Public Sub KALKMAN_Uebergabe_bucht_die_Umsatzsteuer_auf_die_Steuerkonten()
+        Dim Summen = Function(Nummer As String) As Double()
+                         Assert.True(FIBU_Modul.Kontopruefen("2024", Nummer))
+                         Dim K = FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse)
+                         Return {K.Summe_Soll, K.Summe_Haben}
+                     End Function
+        Dim Steuerkennung = Sub(Wert As Boolean)
+                                Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
+                                FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Steuerkennung = Wert
+                                FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
+                            End Sub
+        Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
+        Steuerkennung(True)
+        FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
+        FIMANParameter.Parameter_Währung_Laden("", M.Server)        ' as a client's load does
+        ' Beleg, date dd.MM, debit, credit, amount, tax key, tax account, three texts, record type
+        File.WriteAllText(FIMANMandant.GMandant.Datenpfad & "FIMAN_RU.DAT", "KALK1    15.031000 8400 " & "119".PadLeft(15) & "1" & Space(15) & "Rechnung".PadRight(120) & "0" & vbCrLf)
+        Try
+            Dim Kasse = Summen("1000"), Bank = Summen("1200")
+            Using Meldung.Antworten(DialogResult.Yes)
+                FIBU_Modul.Check_KALKMAN_Buchungen()
+            End Using
+            Assert.Equal(Kasse(0) + 119, Summen("1000")(0))
+            Assert.Equal(Bank(1) + 19, Summen("1200")(1))
+        Finally
+            FIMANSteuer.GT_STEUERN(1) = Schluessel
+            Steuerkennung(False)
+        End Try
+        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+    End Sub
+
     ' Buchung ändern on one row of a split booking (1000 an 8400 and 1200): a text change keeps the
     ' split's amounts.
     <Fact>
