@@ -175,6 +175,16 @@ Public Class AuswertungenTests
         Assert.Equal(1000.0, FIMANKontenplan.KontoDB(0, 1).Summe_Soll)
     End Sub
 
+    ' The Saldenliste computed for another year of the year box (2023, without bookings) stores its
+    ' sums under that year: the loaded year keeps its stored sums.
+    <Fact>
+    Public Sub Saldenliste_eines_anderen_Jahres_laesst_die_Summen_des_Jahres()
+        FIBU_Modul.SaldenListe_berechnen("2023", FIMANDatenbank.GSQLServer)
+        Dim Kasse = FIBU_Modul.KontenplanDatenbank_laden("2024", 0, 1, FIMANDatenbank.GSQLServer, False)
+        FIMANKontenplan.KontoDB = FIBU_Modul.KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, "2024", "", FIMANDatenbank.GSQLServer)
+        Assert.Equal(1000.0, Kasse.Summe_Soll)
+    End Sub
+
     <Fact>
     Public Sub Report_nennt_das_Buchungsjahr()
         Assert.StartsWith("Report Buchungsjahr 2024", New Report_Anzeige().Report_erstellen())
