@@ -59,8 +59,8 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtIBAN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtIBAN.LostFocus
-        If InStr(MCStr_Falsch_Zeichen, txtIBAN.Text) > 0 Then
-            txtIBAN.Text = Chr(0)
+        If txtIBAN.Text.IndexOfAny(MCStr_Falsch_Zeichen.ToCharArray()) >= 0 Then
+            txtIBAN.Text = ""
         End If
     End Sub
 
@@ -73,8 +73,8 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtEmpfaengerIBAN_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerIBAN.LostFocus
-        If InStr(MCStr_Falsch_Zeichen, txtEmpfaengerIBAN.Text) > 0 Then
-            txtEmpfaengerIBAN.Text = Chr(0)
+        If txtEmpfaengerIBAN.Text.IndexOfAny(MCStr_Falsch_Zeichen.ToCharArray()) >= 0 Then
+            txtEmpfaengerIBAN.Text = ""
         End If
     End Sub
 
@@ -97,32 +97,32 @@ Partial Public Class Überweisungen_Formular
     End Sub
 
     Private Sub txtEmpfaengerKontoNr_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerKontoNr.LostFocus
-        If InStr(MCStr_Falsch_Zeichen, txtEmpfaengerKontoNr.Text) > 0 Then
-            txtEmpfaengerKontoNr.Text = Chr(0)
+        If txtEmpfaengerKontoNr.Text.IndexOfAny(MCStr_Falsch_Zeichen.ToCharArray()) >= 0 Then
+            txtEmpfaengerKontoNr.Text = ""
         End If
     End Sub
 
     Private Sub txtEmpfaengerKreditInstitut_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtEmpfaengerKreditInstitut.LostFocus
         If InStr(MCStr_Falsch_Zeichen, txtEmpfaengerKreditInstitut.Text) > 0 Then
-            txtEmpfaengerKreditInstitut.Text = Chr(0)
+            txtEmpfaengerKreditInstitut.Text = ""
         End If
     End Sub
 
     Private Sub txtVerw1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVerw1.LostFocus
         If InStr(MCStr_Falsch_Zeichen, txtVerw1.Text) > 0 Then
-            txtVerw1.Text = Chr(0)
+            txtVerw1.Text = ""
         End If
     End Sub
 
     Private Sub txtVerw2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVerw2.LostFocus
         If InStr(MCStr_Falsch_Zeichen, txtVerw2.Text) > 0 Then
-            txtVerw2.Text = Chr(0)
+            txtVerw2.Text = ""
         End If
     End Sub
 
     Private Sub txtVerw3_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVerw3.LostFocus
         If InStr(MCStr_Falsch_Zeichen, txtVerw3.Text) > 0 Then
-            txtVerw3.Text = Chr(0)
+            txtVerw3.Text = ""
         End If
     End Sub
     Private Sub cboSortierung_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboSortierung.SelectedIndexChanged
@@ -164,7 +164,7 @@ Partial Public Class Überweisungen_Formular
 
     Private Sub txtVerw4_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtVerw4.LostFocus
         If InStr(MCStr_Falsch_Zeichen, txtVerw4.Text) > 0 Then
-            txtVerw4.Text = Chr(0)
+            txtVerw4.Text = ""
         End If
     End Sub
     Private Sub LvKontoauszug_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LvKontoauszug.Click
