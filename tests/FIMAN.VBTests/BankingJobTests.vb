@@ -481,4 +481,27 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' Bankleitzahl suchen on the transfer form: the bank picked fills the recipient's bank code and
+    ' BIC; the payer's BIC stays as it was.
+    <Fact>
+    Public Sub Bankleitzahl_suchen_fuellt_die_BIC_des_Empfaengers()
+        ' One bank in the client's list, as the bank code import stores the Bundesbank's file.
+        Dim Datei = M.Verzeichnis & "blz2012.csv"
+        File.WriteAllLines(Datei, {"Bankleitzahl;Merkmal;Bezeichnung;PLZ;Ort;Kurzbezeichnung;PAN;BIC;Prüfzifferberechnungs-methode;Datensatz-nummer;Änderungs-kennzeichen;Bankleitzahl-löschung;Nachfolge-Bankleitzahl;Gültig bis",
+                                   "20030040;1;Musterbank Hamburg;20095;Hamburg;Musterbank;;MUSTDEHHXXX;00;1;A;0;00000000;31.12.2099"})
+        Assert.True(New FIMANBankleitzahlen().ImportierenAlle(Datei, M.Server.SQLDatenbankFormat, M.Server, Datei, M.Mandant, True) > 0)
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        F.cboAuftraggeber_BIC.Text = "TESTDEBBXXX"
+        Meldung.MitDialog(Sub(Fo)
+                              Dim B = TryCast(Fo, BankLeitZahlen)
+                              If B Is Nothing Then Exit Sub
+                              B.LvBankleitzahlen.Items(0).Selected = True
+                              Klick(B, "RbUebernehmen_Click")
+                          End Sub, Sub() Klick(F, "Command2_Click"))
+        Assert.Equal({"20030040", "MUSTDEHHXXX", "TESTDEBBXXX"}, {F.txtEmpfaengerBLZ.Text, F.txtEmpfaengerBIC.Text, F.cboAuftraggeber_BIC.Text})
+        F.Close()                                       ' one test opens the screen anew
+    End Sub
+
 End Class
