@@ -504,4 +504,25 @@ Public Class BankingJobTests
         F.Close()                                       ' one test opens the screen anew
     End Sub
 
+    ' Kontoauszug abrufen twice: the statement shown, and stored, is the bank's last one alone.
+    <Fact>
+    Public Sub Kontoauszug_zweimal_abrufen_zeigt_ihn_einmal()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.WindowState = FormWindowState.Maximized
+        F.Show()
+        Try
+            HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
+            HBCINet.BAC.Dialog.BeginDialog(BankingApplicationComponents.BACDialogTypes.bacDialogStandard, HBCINet.BAC.CustomerID, Nothing)
+            F.btnService.PerformClick()
+            F.GetType().GetMethod("UpdateGUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+            F.cmdHKKAZ.PerformClick()
+            F.cmdHKKAZ.PerformClick()
+            Assert.Equal(1, Text.RegularExpressions.Regex.Matches(F.txtOut.Text, "neuer Kontostand").Count)
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            F.Close()                                   ' one test opens the screen anew
+        End Try
+    End Sub
+
 End Class
