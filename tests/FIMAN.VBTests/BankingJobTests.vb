@@ -525,4 +525,29 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' A SEPA batch transfer that the bank does not take (its dialog not begun) stays due: flagged
+    ' for HBCI and not marked done.
+    <Fact>
+    Public Sub Sammelueberweisung_ohne_Antwort_bleibt_offen()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        Dim Auftrag As New FIMANUeberweisung With {.AUFTRAGGEBER_BANK = "Testbank", .AUFTRAGGEBER_KONTO = "4711", .EMPFAENGER_NAME = "Stadtwerke",
+            .EMPFAENGER_IBAN = "DE89370400440532013000", .BETRAG = 95.5, .WAEHRUNG = "EUR", .VERWENDUNGSZWECK1 = "Strom", .TERMIN_DATUM = Today,
+            .BANKMETHODE = "HBCI:" & BankMandant.HBCI_Konto, .AUSFUEHREN_HBCI = True, .AUSFUEHREN_SEPA = True}
+        Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
+        Dim Gespeichert = Function() FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.NR = Auftrag.NR)
+        Try
+            HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
+            F.HBCI_Ueberweisung_SEPASammel(New List(Of FIMANUeberweisung) From {Gespeichert()})
+            Assert.True(Gespeichert().AUSFUEHREN_HBCI)
+            Assert.Equal(0, Gespeichert().UEBERWEISUNG_DURCHGEFUEHRT)
+        Finally
+            HBCINet.BAC.ReleaseDialog()
+            ' The other tests of this class count the transfers, and one opens the screen anew.
+            Auftrag.EinzelLoeschen(M.Server, M.Mandant)
+            F.Close()
+        End Try
+    End Sub
+
 End Class
