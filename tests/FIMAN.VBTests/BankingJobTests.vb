@@ -550,4 +550,19 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' A BIC pasted with an umlaut among its letters is cleared when the field is left; an empty
+    ' BIC field stays empty.
+    <Fact>
+    Public Sub Eingefuegte_BIC_mit_Umlaut_wird_geleert()
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        F.Show()
+        F.txtEmpfaengerBIC.Text = "MÜSTDEHHXXX"
+        Klick(F, "txtEmpfaengerBIC_LostFocus")
+        Assert.Equal("", F.txtEmpfaengerBIC.Text)
+        Klick(F, "txtEmpfaengerBIC_LostFocus")
+        Assert.Equal("", F.txtEmpfaengerBIC.Text)
+        F.Close()                                       ' one test opens the screen anew
+    End Sub
+
 End Class
