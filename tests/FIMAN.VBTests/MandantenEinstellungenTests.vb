@@ -207,4 +207,24 @@ Public Class MandantenEinstellungenTests
         Assert.Contains(Application.OpenForms.Cast(Of Form), Function(Fo) TypeOf Fo Is AssistentAllgemein)
     End Sub
 
+    ' Löschen pressed twice after picking a user removes that user alone.
+    <Fact>
+    Public Sub Benutzer_loeschen_entfernt_nur_den_gewaehlten()
+        Dim Z = F.Zugriffsberechtigungen_festlegen2
+        Z.Show()
+        Z.TabControl1.SelectedTab = Z.TabPage1
+        For Each Name In {"Erster", "Zweiter"}
+            Z.roCommand2.PerformClick()
+            Z.Text6.Text = Name
+            Z.BtnWeiter.PerformClick()
+        Next
+        Dim Anzahl = Zugriffe_Modul.GInt_User_Anzahl
+        Z.LbBenutzer.SelectedIndex = Anzahl - 2
+        Klick(Z, "ListBox1_Click")
+        Z.roCommand1.PerformClick()
+        Z.roCommand1.PerformClick()
+        Assert.Equal(Anzahl - 1, Zugriffe_Modul.GInt_User_Anzahl)
+        Assert.Equal("Zweiter", Zugriffe_Modul.T_Code(Anzahl - 1).BENUTZERNAME)
+    End Sub
+
 End Class
