@@ -176,6 +176,16 @@ Public Class ExtrasTests
         Assert.Equal({"show modAdressen", "show modTermine"}, S.rtfScriptText.Lines.Take(2))
     End Sub
 
+    ' Taschenrechner: a second comma in one number is ignored, 1,,5 stays 1,5.
+    <Fact>
+    Public Sub Taschenrechner_zweites_Komma_wird_ignoriert()
+        ModulAufrufe.TaschenRechner_aufrufen()
+        Dim R = FIMAN.My.MyProject.Forms.TaschenRechner
+        R.btnC.PerformClick()
+        R.Button14.PerformClick() : R.btnKomma.PerformClick() : R.btnKomma.PerformClick() : R.Button18.PerformClick()
+        Assert.Equal("1,5", R.txtDisplay.Text)
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
