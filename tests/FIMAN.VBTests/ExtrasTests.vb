@@ -186,6 +186,16 @@ Public Class ExtrasTests
         Assert.Equal("1,5", R.txtDisplay.Text)
     End Sub
 
+    ' Taschenrechner: 5, +/- and = give -5.
+    <Fact>
+    Public Sub Taschenrechner_Vorzeichenwechsel()
+        ModulAufrufe.TaschenRechner_aufrufen()
+        Dim R = FIMAN.My.MyProject.Forms.TaschenRechner
+        R.btnC.PerformClick()
+        R.Button18.PerformClick() : R.Button10.PerformClick() : R.btnGleich.PerformClick()
+        Assert.Equal("-5", R.txtDisplay.Text)
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
