@@ -196,6 +196,15 @@ Public Class ExtrasTests
         Assert.Equal("-5", R.txtDisplay.Text)
     End Sub
 
+    ' Script Editor: a name typed with the extension in small letters gets no second one.
+    <Fact>
+    Public Sub Script_speichern_mit_kleiner_Endung()
+        Dim Datei = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & ".fis"
+        ScriptEditorModul.GStr_ScriptText = "show modTermine"
+        ScriptEditorModul.ScriptSave(Datei)
+        Assert.True(IO.File.Exists(Datei))
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
