@@ -205,6 +205,20 @@ Public Class ExtrasTests
         Assert.True(IO.File.Exists(Datei))
     End Sub
 
+    ' Termine: once the last appointment is deleted, the calendar shows none.
+    <Fact>
+    Public Sub Termin_geloescht_verschwindet_aus_dem_Kalender()
+        Assert.True(Termine_Modul.Termine_hinzufuegen2(Now.AddDays(1), Now, "Friseur", "", Now.AddDays(1), Now.AddDays(1), 0, False))
+        Termine_Modul.Termine_aufrufen()
+        Dim T = FIMAN.My.MyProject.Forms.TerminVerwaltung
+        Assert.NotEmpty(T.Calendar4.CalendarItems)
+        For Each Termin In FIMANTermin.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+            Assert.True(Termine_Modul.Termine_loeschen2(Termin.NR))
+        Next
+        T.Zeiten_anzeigen(T, Format(Now(), "dd.MM.yyyy"))
+        Assert.Empty(T.Calendar4.CalendarItems)
+    End Sub
+
     <Fact>
     Public Sub Zugriffscode_ueber_10_oeffnet_nichts()
         Zugriffe_Modul.GInt_ZugangsBerechtigungs_Code_Nr = 11
