@@ -197,6 +197,20 @@ Public Class AktienDatenTests
         Assert.Equal(10823, Anzahl("SELECT CAST(Kurs * 10000 AS INT) AS N FROM AKTIENKURSE WHERE KUERZEL = 'EURUSD'"))
     End Sub
 
+    ' Aktien-KI: a close of 200, then 100 after a split 1:2, is no fall over periods of 3 days.
+    <Fact>
+    Public Sub KI_meldet_nach_Splitting_keinen_Kursrueckgang()
+        Assert.True(New FIMANAktienName With {.AKTIE = "KI Split AG", .WKN = "KISP01", .ISIN = "DE000KISP001", .WAEHRUNG = "EUR", .SPLITTINGFAKTOR = 2}.Add(M.Server, M.Mandant))
+        For Each Tag In {2, 1}
+            Assert.True(New FIMANAktienKurs With {.AKTIENFIRMA = "KI Split AG", .ISIN = "DE000KISP001", .WKN = "KISP01", .TICKER = "", .Waehrung = "EUR",
+                .SPLITTINGFAKTOR = 3 - Tag, .KursClose = 100 * Tag, .KursDatum = Today.AddDays(-Tag), .DATUM = Today.AddDays(-Tag).ToOADate()}.Add(M.Server, M.Mandant))
+        Next
+        Assert.True(New FIMANAktienKI With {.Gesellschaft = "KI Split AG", .Pruefungsdatum = Today.AddYears(-1), .KursschwankungPlus = 5, .KursschwankungMinus = 5,
+            .Zeitraum1 = 1, .Zeitraum2 = 1, .Zeitraum3 = 1, .Befehl1 = "", .Befehl2 = "", .Befehl3 = ""}.Add(M.Server, M.Mandant))
+        KI.AktienkurseKI_pruefen(New ListView)
+        Assert.DoesNotContain(FIMANKIAktivitaeten.Liste(M.Server, M.Mandant), Function(A) A.Objekt = "KI Split AG")
+    End Sub
+
 End Class
 
 ' Börse behind the stock licence: Depotverwaltung (buy after a sale, sale price, export, development,
