@@ -498,8 +498,7 @@ Public Class Konten_Info
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles BtnBankname.Click
 
         Try
-            Dim BankLeitZahlenFenster As BankLeitZahlen
-            BankLeitZahlenFenster = New BankLeitZahlen
+            Using BankLeitZahlenFenster As New BankLeitZahlen
 
             BankLeitZahlenFenster.BootVerzeichnis = Konstante.BootPfad()
             BankLeitZahlenFenster.Server = FIMANDatenbank.GSQLServer
@@ -513,6 +512,7 @@ Public Class Konten_Info
                 TxtBIC.Text = BankLeitZahlenFenster.BIC
 
             End If
+            End Using
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "KontenInfo:Button1_Click", ex, ex.Message, True, True, False)
