@@ -267,7 +267,7 @@ Partial Public Class Dauer_Buchungen
 
     Private Sub roCommand2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles roCommand2.Click
         Try
-            Dim LFor_BLZ As New BankLeitZahlen
+            Using LFor_BLZ As New BankLeitZahlen
 
             LFor_BLZ.BootVerzeichnis = BootPfad()
             LFor_BLZ.Server = GSQLServer
@@ -280,6 +280,7 @@ Partial Public Class Dauer_Buchungen
                 txtKreditinstitut.Text = LFor_BLZ.Bankname
                 txtBIC.Text = LFor_BLZ.BIC
             End If
+            End Using
         Catch ex As Exception
             Anzeige("ERROR", "DauerBuchungen:roCommand2_Click", ex, ex.Message, True, True, False)
         End Try
