@@ -505,7 +505,7 @@ Public Class DravenoMANager_Form
 
     Private Sub Command3_Click(sender As Object, e As EventArgs) Handles Command3.Click
         Try
-            Dim LFrm_BLZ As New BankLeitZahlen
+            Using LFrm_BLZ As New BankLeitZahlen
             LFrm_BLZ.BootVerzeichnis = BootPfad()
             LFrm_BLZ.Server = GSQLServer
             LFrm_BLZ.ShowDialog()
@@ -519,6 +519,7 @@ Public Class DravenoMANager_Form
                 txtBIC.Text = LFrm_BLZ.BIC
 
             End If
+            End Using
 
 
         Catch ex As Exception
