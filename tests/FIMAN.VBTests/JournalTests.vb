@@ -24,4 +24,20 @@ Public Class JournalTests
         Programmfenster.Schliessen()
         Assert.StartsWith(Zeile.SubItems(1).Text & ":Test 2", Gewaehlt)
     End Sub
+
+    ' A double-click on a booking sets its check mark in the last column and leaves the tax column beside it.
+    <Fact>
+    Public Sub Doppelklick_setzt_das_Haekchen_der_Buchung()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Zugriffe_Modul.User_Grundanlage()
+        FIBU_Modul.Journal_aufrufen()
+        Dim J = FIMAN.My.MyProject.Forms.Journal_Anzeige
+        Dim Zeile = J.LvJournal.Items.Cast(Of ListViewItem).First(Function(I) I.SubItems(2).Text = "1")
+        Zeile.Selected = True
+        Programmfenster.Klick(J, "LvJournal_DoubleClick")
+        Dim Zellen = {Zeile.SubItems(11).Text, Zeile.SubItems(12).Text}
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Programmfenster.Schliessen()
+        Assert.Equal({"", "X"}, Zellen)
+    End Sub
 End Class
