@@ -130,6 +130,15 @@ Public Class AuswertungenTests
         Assert.Equal({"8400", Betrag(1000)}, {F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(3).Text, F.Kassenbuch_Anzeige.LvKontoauszug.Items(0).SubItems(4).Text})
     End Sub
 
+    ' Day 31 typed with April, a month of 30 days: the cash book lists the month's last day, a day without bookings.
+    <Fact>
+    Public Sub Kassenbuch_31_April_zeigt_den_Monatsletzten()
+        Zeigen(F.Kassenbuch_Anzeige)
+        F.Kassenbuch_Anzeige.txtKonto.Text = "1000" : F.Kassenbuch_Anzeige.Text1.Text = "31" : F.Kassenbuch_Anzeige.Text2.Text = "4"
+        F.Kassenbuch_Anzeige.Kassenbuch_berechnen()
+        Assert.Empty(F.Kassenbuch_Anzeige.LvKontoauszug.Items)
+    End Sub
+
     ' The calendar confirmed with 15 January, then opened again and closed with its close box: the
     ' day typed in between stays.
     <Fact>
