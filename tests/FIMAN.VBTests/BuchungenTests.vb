@@ -106,6 +106,18 @@ Public Class BuchungenTests
         F.Neues_Konto_Ass.Close()
     End Sub
 
+    ' Neues Konto with a number that is already in the chart: the window stays open with its warning and the input.
+    <Fact>
+    Public Sub Neues_Konto_mit_vorhandener_Nummer_bleibt_offen()
+        BuchungsMandant.Konto(1, "1200", "Bank2")
+        Dim N = F.Neues_Konto_Ass
+        Dim Offen = {N.Visible, N.Bezeichnung5.Visible}
+        Dim Nummer = N.txtKontoNummer.Text
+        N.Close()
+        Assert.Equal({True, True}, Offen)
+        Assert.Equal("1200", Nummer)
+    End Sub
+
     <Fact>
     Public Sub Buchen_ohne_Lizenz_oeffnet_nichts_Profi_bucht_ins_Journal()
         FIBU_Modul.Buchen_aufrufen()
