@@ -738,9 +738,10 @@ Partial Public Class Aktien_Kurseverwaltung
         Schrift.MinSize = 8
         Schrift.MaxSize = 20
         If Schrift.ShowDialog() = DialogResult.OK Then
-            ' Only name, size and style are taken over into the selection. The dialog limits the
+            ' Name, size, style and colour are taken over into the selection. The dialog limits the
             ' size to 8 to 20 points.
             RtbAnmerkungen.SelectionFont = New Font(Schrift.Font.Name, Schrift.Font.Size, Schrift.Font.Style)
+            RtbAnmerkungen.SelectionColor = Schrift.Color
         End If
 
     End Sub
@@ -752,9 +753,10 @@ Partial Public Class Aktien_Kurseverwaltung
         Schrift.MinSize = 8
         Schrift.MaxSize = 20
         If Schrift.ShowDialog() = DialogResult.OK Then
-            ' Same rule as for the remarks box: name, size and style only, with size limited to 8
+            ' Same rule as for the remarks box: name, size, style and colour, with size limited to 8
             ' to 20.
             RtbNotizenBemerkungen.SelectionFont = New Font(Schrift.Font.Name, Schrift.Font.Size, Schrift.Font.Style)
+            RtbNotizenBemerkungen.SelectionColor = Schrift.Color
         End If
 
     End Sub
