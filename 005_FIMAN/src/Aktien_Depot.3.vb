@@ -605,14 +605,14 @@ Partial Public Class Aktien_Depot
             If GBoo_Update_Depotverwaltung = True Then
 
                 MInt_Update_Zaehler += 1
-                ' The counter restarts at -1, not 0, so with GInt_Update_Zeit = 5 the first
-                ' refresh comes on tick 5 and each later one every 6 ticks.
+                ' The counter restarts at 0, so with GInt_Update_Zeit = 5 every refresh comes
+                ' after 5 ticks.
                 If MInt_Update_Zaehler >= GInt_Update_Zeit Then
                     Info_Zeile("INFO", "Die Depotverwaltung wird aktualisiert.", "", False)
                     ' This refresh still depends on the loaded flag checked in
                     ' Depotverwaltung_auflisten.
                     Depotverwaltung_auflisten(FIMANDatenbank.GSQLServer, MStr_Sortierung)
-                    MInt_Update_Zaehler = -1
+                    MInt_Update_Zaehler = 0
                 End If
             End If
         Catch ex As Exception
