@@ -615,13 +615,12 @@ Public Class Saldenliste_Anzeige
     Private Sub TimerUpdate_Darstellung_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerUpdate_Darstellung.Tick
         'Zählvariable ins Programm einbauen
         If GBoo_Update_Saldenliste = True Then
-            ' With GInt_Update_Zeit = 5, the first refresh comes after 5 ticks (5 minutes).
-            ' The counter is then set to -1, so each later refresh needs 6 ticks.
+            ' With GInt_Update_Zeit = 5, every refresh comes after 5 ticks (5 minutes).
             MInt_Update_Zaehler = MInt_Update_Zaehler + 1
             If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                 Call Info_Zeile("INFO", "Die Saldenliste wird aktualisiert.", "", False)
                 SaldenListen(MInt_KontenKlasse, False, MStr_Suchbegriff, GSQLServer)
-                MInt_Update_Zaehler = -1
+                MInt_Update_Zaehler = 0
             End If
         End If
     End Sub
