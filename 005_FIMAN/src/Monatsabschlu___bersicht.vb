@@ -895,10 +895,9 @@ Public Class Monatsabschluß_Übersicht
 
                 ' Die Buchungen der Übersicht
                 Me.Währungs_Anzeige_Monatsabschluß_Übersicht_Eingabe_Modul()
-                ' Restarting at -1 means that after the first refresh the next one needs
-                ' GInt_Update_Zeit + 1 ticks. The interval is 60000 ms, so with GInt_Update_Zeit 5
-                ' refreshes come at minutes 5, 11 and 17.
-                MInt_Update_Zaehler = -1
+                ' Restarting at 0 keeps every refresh GInt_Update_Zeit ticks apart. The interval is
+                ' 60000 ms, so with GInt_Update_Zeit 5 refreshes come at minutes 5, 10 and 15.
+                MInt_Update_Zaehler = 0
             End If
         End If
     End Sub
