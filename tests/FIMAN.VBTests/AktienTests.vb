@@ -522,6 +522,24 @@ Public Class DepotTests
         Assert.Equal(3, Grafik.Single(Function(C) C.Series("Kurs").Points.Count > 0).Series("Kurs").Points.Count)
     End Sub
 
+    ' Börse heute: a mini chart of a last price of 52 against a previous close of 50 shows a change of 4 %.
+    <Fact>
+    Public Sub Boerse_heute_Mini_Chart_zeigt_Prozent()
+        Dim Aktie As New FIMANAktienName With {.AKTIE = "Heute AG", .WKN = "HEUT01", .ISIN = "DE000HEUT001", .SPLITTINGFAKTOR = 1}
+        Aktie.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Aktie.ReadISIN("DE000HEUT001", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        For Each Stunde In {9, 15}
+            Dim Kurs As New KursWert With {.NR_AKTIE = Aktie.NR, .AKTIE = "Heute AG", .WKN = "", .ISIN = "", .DATUM = Today.AddHours(Stunde), .KURSCLOSE = If(Stunde = 15, 52, 51), .SPLITTINGFAKTOR = 1}
+            Kurs.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
+        Next
+        Aktien_Modul.Boerse_heute_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim B = FIMAN.My.MyProject.Forms.Aktien_BoerseHeute
+        B.RbChartsGestern.PerformClick()
+        B.Chart_zeichnen_ausDB(1, Aktie.NR, "Heute AG", 1, Today, 50)
+        Dim Texte = B.PanBoerseHeute.Controls.OfType(Of Panel)().SelectMany(Function(P) P.Controls.OfType(Of Label)()).Select(Function(L) L.Text)
+        Assert.Contains("(" & Helper.Zahlformat(4, ZAHLFORMAT_ART.WKN, False, False, 2) & " % )", Texte)
+    End Sub
+
     <Fact>
     Public Sub Export_Wertentwicklung_Uebersicht_oeffnen()
         DepotVerwaltung_Ribbon_Auswertung(Auswahl.E5LVSOFORTANZEIGE)
