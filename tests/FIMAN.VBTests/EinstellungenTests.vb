@@ -73,6 +73,24 @@ Public Class EinstellungenTests
         Assert.True(FIMANParameter.GBoo_Toolbars_Anzeige)
     End Sub
 
+    ' Einstellungen → Kurse: Übernehmen keeps a tax rate of 26,375 % as it is, and stores the chosen average period.
+    <Fact>
+    Public Sub Kurse_Uebernehmen_behaelt_Steuersatz_und_Durchschnitt()
+        FIMANParameter.GDou_Spekulationsteuer_Satz = 26.375
+        FIMANParameter.Parameter_Aktien_speichern(Nothing)
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Kurse", True).Single()
+        Dim K = E.conEinstellungen.Controls.OfType(Of FENROLOR.Einstellungen_Aktienverwaltung)().Single()
+        K.Combo2.SelectedIndex = 2
+        K.btnUebernehmen.PerformClick()
+        FIMANParameter.GDou_Spekulationsteuer_Satz = 0
+        FIMANParameter.GInt_Durchschnitts_Zeiträume_Auswahl = 0
+        FIMANParameter.Parameter_Aktien_laden(FENROLOR.INI.INI_Mandanten_Namen(), Nothing)          ' as the next start reads the settings
+        Assert.Equal(26.375, FIMANParameter.GDou_Spekulationsteuer_Satz)
+        Assert.Equal(2, FIMANParameter.GInt_Durchschnitts_Zeiträume_Auswahl)
+    End Sub
+
     ' Einstellungen: choosing one page after another frees the page that the new one replaces.
     <Fact>
     Public Sub Seitenwechsel_gibt_die_alte_Seite_frei()
