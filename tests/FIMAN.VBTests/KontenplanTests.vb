@@ -168,4 +168,26 @@ Public Class KontenplanTests
         End Try
     End Sub
 
+    ' Bilanzgliederung: the outline's last row, picked, goes with Löschen.
+    <Fact>
+    Public Sub Bilanzgliederung_Loeschen_entfernt_die_letzte_Zeile()
+        Dim Gruppe = FIMANKontenplan.GInt_Konten_Arten_Gruppe
+        Dim Letzte = FIMANKontenplan.GInt_T_KoAnz(Gruppe)
+        Dim Zeile = FIMANKontenplan.T_BilanzGliederung_Art(Letzte, Gruppe)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIBU_Modul.Bilanz_Gliederung_aufrufen(0)
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Dim G = Application.OpenForms.OfType(Of FENROLOR.Bilanz_Gliederung_erstellen)().Single()
+        Try
+            G.LbGliederung.SelectedIndex = G.LbGliederung.Items.Count - 1
+            Programmfenster.Klick(G, "ListBox1_Click")
+            G.BtnLoeschen.PerformClick()
+            Assert.Equal(Letzte, G.LbGliederung.Items.Count)
+        Finally
+            G.Close()
+            FIMANKontenplan.GInt_T_KoAnz(Gruppe) = Letzte
+            FIMANKontenplan.T_BilanzGliederung_Art(Letzte, Gruppe) = Zeile
+        End Try
+    End Sub
+
 End Class
