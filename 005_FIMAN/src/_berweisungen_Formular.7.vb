@@ -261,11 +261,8 @@ Partial Public Class Überweisungen_Formular
 
                     Call Info_Zeile("INFO", "Die Überweisungen werden aktualisiert.", "", False)
                     Call Ueberweisungen_List(MStr_Sortierung)
-                    ' Resetting to -1 rather than 0 means the next refresh comes after
-                    ' GInt_Update_Zeit + 1 ticks. With GInt_Update_Zeit = 5 the counter runs -1, 0
-                    ' … 5, so six ticks pass between refreshes. The very first refresh comes after
-                    ' GInt_Update_Zeit ticks if the counter starts at 0.
-                    MInt_Update_Zaehler = -1
+                    ' The counter restarts at 0, so every refresh comes after GInt_Update_Zeit ticks.
+                    MInt_Update_Zaehler = 0
                 End If
 
             Catch ex As Exception
