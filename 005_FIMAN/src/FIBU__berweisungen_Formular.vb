@@ -196,7 +196,7 @@ Partial Public Class Überweisungen_Formular
     Private Sub Command2_Click(sender As System.Object, e As System.EventArgs) Handles Command2.Click
         Try
             '-------------------------------------------
-            Dim F As New BankLeitZahlen
+            Using F As New BankLeitZahlen
             F.BootVerzeichnis = BootPfad()
             F.Server = GSQLServer
             F.ShowDialog()
@@ -206,6 +206,7 @@ Partial Public Class Überweisungen_Formular
                 txtEmpfaengerKreditInstitut.Text = F.Bankname
                 txtEmpfaengerBIC.Text = F.BIC
             End If
+            End Using
             '-------------------------------------------
         Catch ex As Exception
             Anzeige("ERROR", "ÜberweisungenFormular:Command2_Click", ex, ex.Message, True, True, False)
