@@ -492,7 +492,7 @@ Partial Public Class Überweisungen_Formular
     Private Sub ExButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAuftraggeber_IBAN.Click
         Try
 
-            Dim LokaleBankLeitZahlen As New BankLeitZahlen
+            Using LokaleBankLeitZahlen As New BankLeitZahlen
             LokaleBankLeitZahlen.BootVerzeichnis = BootPfad()
             LokaleBankLeitZahlen.Server = GSQLServer
             LokaleBankLeitZahlen.ShowDialog()
@@ -502,6 +502,7 @@ Partial Public Class Überweisungen_Formular
                 txtBLZAuftraggeber.Text = LokaleBankLeitZahlen.Nummer
                 cboAuftraggeber_BIC.Text = LokaleBankLeitZahlen.BIC
             End If
+            End Using
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "ÜberweisungenFormular:Command2_Click", ex, ex.Message, True, True, False)
         End Try
@@ -695,7 +696,7 @@ Partial Public Class Überweisungen_Formular
     Private Sub btnBICEmpfaenger_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBICEmpfaenger.Click
         Try
 
-            Dim LokaleBankLeitZahlen As New BankLeitZahlen
+            Using LokaleBankLeitZahlen As New BankLeitZahlen
             LokaleBankLeitZahlen.BootVerzeichnis = BootPfad()
             LokaleBankLeitZahlen.Server = GSQLServer
             LokaleBankLeitZahlen.ShowDialog()
@@ -704,6 +705,7 @@ Partial Public Class Überweisungen_Formular
             If LokaleBankLeitZahlen.BankLeitZahlen_übernommen = True Then
                 txtEmpfaengerBIC.Text = LokaleBankLeitZahlen.BIC
             End If
+            End Using
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "btnBICEmpfaenger_Click", ex, ex.Message, True, True, False)
         End Try
