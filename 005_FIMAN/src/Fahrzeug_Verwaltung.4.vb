@@ -601,8 +601,10 @@ Partial Public Class Fahrzeug_Verwaltung
 
     Private Sub BtnAdresseAnschaffung_Click(sender As Object, e As EventArgs) Handles BtnAdresseAnschaffung.Click
 
-        ' This call's return value replaces GSQLServer, which every later Read on this form uses.
-        GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+        ' GSQLServer is restored afterwards, since every later Read on this form uses it.
+        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
+        Draveno_Datenbank_oeffnen(True, True)
+        GSQLServer = LSQLServer_Fuhrpark
 
         ' The chosen address comes back through the INI file, not through the return value. It
         ' must be read after the call above. A missing key gives "", which empties the field.
@@ -612,7 +614,9 @@ Partial Public Class Fahrzeug_Verwaltung
 
     Private Sub BtnAdresseAusgabe_Click(sender As Object, e As EventArgs) Handles BtnAdresseAusgabe.Click
 
-        GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
+        Draveno_Datenbank_oeffnen(True, True)
+        GSQLServer = LSQLServer_Fuhrpark
 
         TxtAusgabeAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
 
@@ -620,7 +624,9 @@ Partial Public Class Fahrzeug_Verwaltung
 
     Private Sub BtnAdresseEinnahmen_Click(sender As Object, e As EventArgs) Handles BtnAdresseEinnahmen.Click
 
-        GSQLServer = Draveno_Datenbank_oeffnen(True, True)
+        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
+        Draveno_Datenbank_oeffnen(True, True)
+        GSQLServer = LSQLServer_Fuhrpark
 
         TxtEinnahmenAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
 
