@@ -151,6 +151,18 @@ Public Class AnlagenJobTests
         MitJa(Sub() Ribbon(Auswahl.löschen))
     End Sub
 
+    ' A meter without its description is not saved: the message asks for it, and what was typed stays.
+    <Fact>
+    Public Sub Zaehler_ohne_Beschreibung_behaelt_die_Eingaben()
+        Dim I = Neue_Immobilie("Haus N")
+        Ribbon(Auswahl.Aktion2, Auswahl.neu)
+        I.TxtZaehlerNummer.Text = "Z7" : I.TxtZaehlerStandNeu.Text = "50"
+        MitJa(Sub() Ribbon(Auswahl.hinzufügen))
+        Assert.Equal({"Z7", "50"}, {I.TxtZaehlerNummer.Text, I.TxtZaehlerStandNeu.Text})
+        Ribbon(Auswahl.Aktion1)                                 ' the class's other tests count the properties
+        MitJa(Sub() Ribbon(Auswahl.löschen))
+    End Sub
+
     <Fact>
     Public Sub Zaehlerstand_vom_31_Dezember_steht_in_der_Jahresliste()
         Dim Ablesung As New Date(2023, 12, 31, 14, 0, 0)
