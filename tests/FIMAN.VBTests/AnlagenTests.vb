@@ -309,6 +309,17 @@ Public Class AnlagenJobTests
         Assert.Empty(FIMANFuhrpark.Liste(M.Server, "Roller", M.Mandant))
     End Sub
 
+    ' A click into the vehicle list where no vehicle stands loads nothing, and Modul beenden still closes it.
+    <Fact>
+    Public Sub Fuhrpark_schliesst_nach_Klick_ins_Leere()
+        Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
+        Dim F = FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung
+        F.LvFahrzeuge.SelectedIndex = -1
+        F.Fuhrpark_auslesen()                                   ' the list's Click
+        MitJa(Sub() F.Modul_beenden())
+        Assert.True(F.IsDisposed)
+    End Sub
+
     <Fact>
     Public Sub Lager_Bewegung_zu_5_Cent_mit_eigenen_Ribbontexten()
         FIMANParameter.Parameter_Währung_Laden("", M.Server)
