@@ -224,6 +224,25 @@ Public Class AuswertungenTests
         Assert.Equal({"15.01.2024", "10.03.2024"}, {Punkte(14).AxisLabel, Punkte(71).AxisLabel})
     End Sub
 
+    ' Statistik → Info on the account picked in the list opens its Konten-Info.
+    <Fact>
+    Public Sub Statistik_Info_zeigt_das_gewaehlte_Konto()
+        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        Try
+            FIBU_Modul.Statistik_aufrufen()
+        Finally
+            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        End Try
+        Dim S = F.Statistik_Grafik
+        S.LvKontoliste.FocusedItem = S.LvKontoliste.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "1000")
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S.LvKontoliste, {EventArgs.Empty})
+        S.Konten_Info_anzeigen()
+        Assert.Equal("", S.Bezeichnung15.Text)
+        Assert.True(F.Konten_Info.Visible)
+    End Sub
+
     ' Bilanzverhältnisse ("bilanzverhaeltnisse"): expenses 300 (4210) and income 1000 (8400); the
     ' balance accounts hold the profit of 700 (cash 800, bank -100), assets less liabilities.
     <Fact>
