@@ -486,9 +486,8 @@ Public Class Vermoegensspiegel
     Private Sub TimerUpdate_Darstellung_Tick(sender As Object, e As EventArgs) Handles TimerUpdate_Darstellung.Tick
         If FIMANParameter.GBoo_Update_Vermoegensuebersicht Then
             MInt_Update_Zaehler = MInt_Update_Zaehler + 1
-            ' Each tick is 60 seconds. With GInt_Update_Zeit = 5, the first refresh runs after 5
-            ' ticks. After a refresh the counter restarts at -1, so each later refresh comes 6
-            ' ticks apart.
+            ' Each tick is 60 seconds. With GInt_Update_Zeit = 5, every refresh runs after 5
+            ' ticks: after a refresh the counter restarts at 0.
             If MInt_Update_Zaehler >= FIMANParameter.GInt_Update_Zeit Then
                 Call Info_Zeile("INFO", "Der Vermögensspiegel wird aktualisiert.", "", False)
 
@@ -502,7 +501,7 @@ Public Class Vermoegensspiegel
                 Call Vermögensspiegel_berechnen(LStr_Berechnungszeit)
                 Call Vermögensspiegel_auflisten(LStr_Berechnungszeit, LInt_Art)
 
-                MInt_Update_Zaehler = -1
+                MInt_Update_Zaehler = 0
             End If
         End If
 
