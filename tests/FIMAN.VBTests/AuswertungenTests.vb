@@ -199,13 +199,8 @@ Public Class AuswertungenTests
         Assert.StartsWith("Report Buchungsjahr 2024", New Report_Anzeige().Report_erstellen())
     End Sub
 
-    ' Statistik: the cash account picked in the list, its year chart runs the balance day by day.
-    <Fact>
-    Public Sub Statistik_zeichnet_den_Kassenverlauf()
-        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
-        ' the program reads the booking year's dates in German
-        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
-        HelperModul.Monate_festlegen()
+    ' Statistik opened (as the Haushaltsbuch licence allows it) with the cash account 1000 clicked in its list.
+    Private Function Statistik_mit_Kasse() As Statistik_Grafik
         Zugriffe_Modul.User_Grundanlage()
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
         Try
@@ -216,6 +211,17 @@ Public Class AuswertungenTests
         Dim S = F.Statistik_Grafik
         S.LvKontoliste.FocusedItem = S.LvKontoliste.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "1000")
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S.LvKontoliste, {EventArgs.Empty})
+        Return S
+    End Function
+
+    ' Statistik: the cash account picked in the list, its year chart runs the balance day by day.
+    <Fact>
+    Public Sub Statistik_zeichnet_den_Kassenverlauf()
+        If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
+        ' the program reads the booking year's dates in German
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        HelperModul.Monate_festlegen()
+        Dim S = Statistik_mit_Kasse()
         S.BtnJahresstatistik.PerformClick()
         Dim Punkte = S.ChChart.Series("Summe").Points
         ' one point per day slot; the day sums keep 31 slots a month (10 March is slot 72)
@@ -228,16 +234,7 @@ Public Class AuswertungenTests
     <Fact>
     Public Sub Statistik_Info_zeigt_das_gewaehlte_Konto()
         If Not F.Hauptmenue_MDIForm.Visible Then F.Hauptmenue_MDIForm.Show()
-        Zugriffe_Modul.User_Grundanlage()
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
-        Try
-            FIBU_Modul.Statistik_aufrufen()
-        Finally
-            Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
-        End Try
-        Dim S = F.Statistik_Grafik
-        S.LvKontoliste.FocusedItem = S.LvKontoliste.Items.Cast(Of ListViewItem).First(Function(I) I.Text = "1000")
-        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(S.LvKontoliste, {EventArgs.Empty})
+        Dim S = Statistik_mit_Kasse()
         S.Konten_Info_anzeigen()
         Assert.Equal("", S.Bezeichnung15.Text)
         Assert.True(F.Konten_Info.Visible)

@@ -162,21 +162,25 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Debit and credit totals of an account in 2024.
+    Private Shared Function Summen(Nummer As String) As Double()
+        Assert.True(FIBU_Modul.Kontopruefen("2024", Nummer))
+        Dim K = FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse)
+        Return {K.Summe_Soll, K.Summe_Haben}
+    End Function
+
+    ' Sets or clears the tax flag of account 8400.
+    Private Shared Sub Steuerkennung(Wert As Boolean)
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
+        FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Steuerkennung = Wert
+        FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
+    End Sub
+
     ' A booking with a tax key whose credit account carries the tax flag: the sales tax is booked
     ' from that account to the key's account (here 1200), and the totals of those two accounts take
     ' it, not those of the booking's own accounts.
     <Fact>
     Public Sub Umsatzsteuer_geht_auf_die_Steuerkonten()
-        Dim Summen = Function(Nummer As String) As Double()
-                         Assert.True(FIBU_Modul.Kontopruefen("2024", Nummer))
-                         Dim K = FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse)
-                         Return {K.Summe_Soll, K.Summe_Haben}
-                     End Function
-        Dim Steuerkennung = Sub(Wert As Boolean)
-                                Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
-                                FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Steuerkennung = Wert
-                                FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
-                            End Sub
         Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
         Steuerkennung(True)
         FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
@@ -201,16 +205,6 @@ Public Class BuchungenTests
     ' flag books the sales tax from that account to the key's account (here 1200), as a booking does.
     <Fact>
     Public Sub KALKMAN_Uebergabe_bucht_die_Umsatzsteuer_auf_die_Steuerkonten()
-        Dim Summen = Function(Nummer As String) As Double()
-                         Assert.True(FIBU_Modul.Kontopruefen("2024", Nummer))
-                         Dim K = FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse)
-                         Return {K.Summe_Soll, K.Summe_Haben}
-                     End Function
-        Dim Steuerkennung = Sub(Wert As Boolean)
-                                Assert.True(FIBU_Modul.Kontopruefen("2024", "8400"))
-                                FIMANKontenplan.KontoDB(FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse).Steuerkennung = Wert
-                                FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
-                            End Sub
         Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
         Steuerkennung(True)
         FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
