@@ -176,22 +176,15 @@ Public Class BuchungenTests
         FIBU_Modul.KontenplanDatenbank_aendern("2024", FIMANParameter.GInt_Konto_Suche_Zeile, FIMANParameter.GInt_Konto_Suche_Klasse, FIMANDatenbank.GSQLServer)
     End Sub
 
-    ' A booking with a tax key whose credit account carries the tax flag: the sales tax is booked
-    ' from that account to the key's account (here 1200), and the totals of those two accounts take
-    ' it, not those of the booking's own accounts.
-    <Fact>
-    Public Sub Umsatzsteuer_geht_auf_die_Steuerkonten()
+    ' With the tax flag on account 8400 and tax key 1 booking 19 % to account 1200, Buchen books 119 from 1000
+    ' to 8400 with key 1: cash takes 119 in debit, and 1200 the 19 tax in credit. Key and flag are reset after.
+    Private Sub Bucht_119_mit_Umsatzsteuer_auf_1200(Buchen As Action)
         Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
         Steuerkennung(True)
         FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
         Try
             Dim Kasse = Summen("1000"), Bank = Summen("1200")
-            FIBU_Modul.Aufrufen_Buchen_Profi()
-            Dim B = F.Buchen_Eingabe
-            B.List5.Visible = True          ' as the Profi setting shows the tax keys
-            Eingeben("11", "119", "1000", "8400")
-            B.List5.SelectedIndex = 1
-            FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+            Buchen()
             Assert.Equal(Kasse(0) + 119, Summen("1000")(0))
             Assert.Equal(Bank(1) + 19, Summen("1200")(1))
         Finally
@@ -201,28 +194,33 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' A booking with a tax key whose credit account carries the tax flag: the sales tax is booked
+    ' from that account to the key's account (here 1200), and the totals of those two accounts take
+    ' it, not those of the booking's own accounts.
+    <Fact>
+    Public Sub Umsatzsteuer_geht_auf_die_Steuerkonten()
+        Bucht_119_mit_Umsatzsteuer_auf_1200(Sub()
+                                                FIBU_Modul.Aufrufen_Buchen_Profi()
+                                                Dim B = F.Buchen_Eingabe
+                                                B.List5.Visible = True          ' as the Profi setting shows the tax keys
+                                                Eingeben("11", "119", "1000", "8400")
+                                                B.List5.SelectedIndex = 1
+                                                FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+                                            End Sub)
+    End Sub
+
     ' KALKMAN-OP-Übergabe: a line of FIMAN_RU.DAT with tax key 1 whose credit account carries the tax
     ' flag books the sales tax from that account to the key's account (here 1200), as a booking does.
     <Fact>
     Public Sub KALKMAN_Uebergabe_bucht_die_Umsatzsteuer_auf_die_Steuerkonten()
-        Dim Schluessel = FIMANSteuer.GT_STEUERN(1)
-        Steuerkennung(True)
-        FIMANSteuer.GT_STEUERN(1).KONTO = "1200" : FIMANSteuer.GT_STEUERN(1).SATZ = 19
         FIMANParameter.Parameter_Währung_Laden("", M.Server)        ' as a client's load does
         ' Beleg, date dd.MM, debit, credit, amount, tax key, tax account, three texts, record type
         File.WriteAllText(FIMANMandant.GMandant.Datenpfad & "FIMAN_RU.DAT", "KALK1    15.031000 8400 " & "119".PadLeft(15) & "1" & Space(15) & "Rechnung".PadRight(120) & "0" & vbCrLf)
-        Try
-            Dim Kasse = Summen("1000"), Bank = Summen("1200")
-            Using Meldung.Antworten(DialogResult.Yes)
-                FIBU_Modul.Check_KALKMAN_Buchungen()
-            End Using
-            Assert.Equal(Kasse(0) + 119, Summen("1000")(0))
-            Assert.Equal(Bank(1) + 19, Summen("1200")(1))
-        Finally
-            FIMANSteuer.GT_STEUERN(1) = Schluessel
-            Steuerkennung(False)
-        End Try
-        Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
+        Bucht_119_mit_Umsatzsteuer_auf_1200(Sub()
+                                                Using Meldung.Antworten(DialogResult.Yes)
+                                                    FIBU_Modul.Check_KALKMAN_Buchungen()
+                                                End Using
+                                            End Sub)
     End Sub
 
     ' Buchung ändern on one row of a split booking (1000 an 8400 and 1200): a text change keeps the
