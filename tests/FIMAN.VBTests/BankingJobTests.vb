@@ -156,6 +156,17 @@ Public Class BankingJobTests
         HBCINet.BAC.ReleaseDialog()
     End Sub
 
+    ' The transfer to Name in the transfer database's archive.
+    Private Function Archiviert(Name As String) As FIMANÜberweisungen
+        Return FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = Name)
+    End Function
+
+    ' A click on the archived transfer to Name in the transfer database's tree.
+    Private Sub Im_Archiv_waehlen(F As FENROLOR.Überweisungs_Datenbank, Name As String)
+        Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiviert(Name).NR.ToString(), True).Single()
+        F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
+    End Sub
+
     ''' <summary>The transfer database as "datenbank" on the banking tab opens it, behind the banking licence.</summary>
     Private Shared Function Datenbank_oeffnen() As FENROLOR.Überweisungs_Datenbank
         Lizenz_Modul.GBoo_Lizenz_Banking = True
@@ -196,18 +207,14 @@ Public Class BankingJobTests
         F.txtVerwendungszweck1.Text = "Strom"
         F.txtDatum.Text = "01.04.2024"
         Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
-        Dim Archiv = Function() FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "Stadtwerke")
-        Dim Waehlen = Sub()
-                          Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single()
-                          F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
-                      End Sub
+        Dim Archiv = Function() Archiviert("Stadtwerke")
         Try
-            Waehlen()
+            Im_Archiv_waehlen(F, "Stadtwerke")
             Assert.Equal("95,50 EUR", F.txtBetrag.Text)
             Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
             Assert.Equal(95.5, Archiv().BETRAG)
 
-            Waehlen()
+            Im_Archiv_waehlen(F, "Stadtwerke")
             Klick(F, "Überweisungs_Datenbank_Activated")
             Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
             Dim Auftrag = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Single(Function(u) u.EMPFAENGER_NAME = "Stadtwerke")
@@ -230,10 +237,9 @@ Public Class BankingJobTests
         F.txtEmpfaengerIBAN.Text = "DE02100200300000004711"
         F.txtDatum.Text = "01.05.2024"
         Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
-        Dim Archiv = Function() FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Single(Function(a) a.EMPF_NAME = "Gaswerk")
+        Dim Archiv = Function() Archiviert("Gaswerk")
         Try
-            Dim Knoten = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single()
-            F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Knoten, MouseButtons.Left, 1, 0, 0)})
+            Im_Archiv_waehlen(F, "Gaswerk")
             F.txtEmpfaengerIBAN.Text = "DE89370400440532013000"
             F.txtEmpfaengerBIC.Text = "COBADEFFXXX"
             Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
