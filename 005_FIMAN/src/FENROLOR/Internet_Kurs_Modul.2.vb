@@ -225,16 +225,16 @@ Partial Module Internet_Kurs_Modul
                                 Dim LSTR_Letztes_import_objeckt As FIMANAktienImportDatum
                                 LSTR_Letztes_import_objeckt = Anzeige_letztes_Import_Datum_auslesen(LSQLServer, False, Helper.Trim(LStr_Anbieter))
 
+                                ' DA: holds the date as yyyyMMdd. It is rebuilt as dd.MM.yyyy for
+                                ' DateValue; for example, "20240115" becomes "15.01.2024". DateValue
+                                ' reads that string using the current culture.
+                                LDou_von_datum = DateValue(Mid(LStr_Börsendatum_von, 7, 2) & "." & Mid(LStr_Börsendatum_von, 5, 2) & "." & Mid(LStr_Börsendatum_von, 1, 4)).ToOADate
+
                                 If LSTR_Letztes_import_objeckt.Anbieter <> "" Then
                                     LDou_letztes_Import_Datum = LSTR_Letztes_import_objeckt.Datum
 
                                     'Ersteinmal das Datum aus dem Request-String übernehmen!
                                     If Val(LStr_Börsendatum_von) > 0 Then
-                                        ' DA: holds the date as yyyyMMdd. It is rebuilt as
-                                        ' dd.MM.yyyy for DateValue; for example, "20240115"
-                                        ' becomes "15.01.2024". DateValue reads that string using
-                                        ' the current culture.
-                                        LDou_von_datum = DateValue(Mid(LStr_Börsendatum_von, 7, 2) & "." & Mid(LStr_Börsendatum_von, 5, 2) & "." & Mid(LStr_Börsendatum_von, 1, 4)).ToOADate
                                         ' Downloading resumes the day after the last stored
                                         ' import, but never before the start date of the block.
                                         ' Example: last import 45300 and start date 45290 give a
@@ -291,7 +291,7 @@ Partial Module Internet_Kurs_Modul
                                     ' is downloaded and only the import log entry is written.
                                     ' The logged value is the day before this block's start
                                     ' date, so the next run downloads from the start date.
-                                    Dim LStr_Datei_Name_Text As String = (DateValue(Mid(LStr_Börsendatum_von, 7, 2) & "." & Mid(LStr_Börsendatum_von, 5, 2) & "." & Mid(LStr_Börsendatum_von, 1, 4)).ToOADate - 1).ToString
+                                    Dim LStr_Datei_Name_Text As String = (LDou_von_datum - 1).ToString
                                     Protokoll_sichern_letzter_Import(LvGitter_ImportListe, LStr_Anbieter, LStr_Datei_Name_Text, True, LSQLServer, 2)
                                 End If
 
