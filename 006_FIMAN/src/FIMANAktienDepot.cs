@@ -462,7 +462,7 @@ namespace FIMAN
     /// </summary>
     private static List<FIMANAktienDepot> Auslesen(int LInt_Währung_Nr, DbCommand cmd, SQLDatenbank LSQLServer, FIMANMandant LMandant)
     {
-      string str1 = "";
+      string LStr_Schluessel_davor = "";
       double LDoub_Tageskurs = 0.0;
       double num1 = 0.0;
       double num2 = 0.0;
@@ -520,10 +520,11 @@ namespace FIMAN
           fimanAktienDepot.KursdatumGestern = 0.0;
           fimanAktienDepot.KurswertHeute = 0.0;
           fimanAktienDepot.KurswertGestern = 0.0;
-          // str1 starts as "", so the first row always triggers a lookup. The key holds every value
-          // the lookup depends on, so holdings that only share a company name get their own prices.
-          string str2 = fimanAktienDepot.Aktienfirma + ";" + fimanAktienDepot.ISIN + ";" + fimanAktienDepot.WKN + ";" + fimanAktienDepot.Kuerzel + ";" + fimanAktienDepot.WAEHRUNG + ";" + fimanAktienDepot.Splittingfaktor.ToString() + ";" + fimanAktienDepot.AKTIEN_ART.ToString();
-          if (str2 != str1)
+          // LStr_Schluessel_davor starts as "", so the first row always triggers a lookup. The key
+          // holds every value the lookup depends on, so holdings that only share a company name get
+          // their own prices.
+          string LStr_Schluessel = fimanAktienDepot.Aktienfirma + ";" + fimanAktienDepot.ISIN + ";" + fimanAktienDepot.WKN + ";" + fimanAktienDepot.Kuerzel + ";" + fimanAktienDepot.WAEHRUNG + ";" + fimanAktienDepot.Splittingfaktor.ToString() + ";" + fimanAktienDepot.AKTIEN_ART.ToString();
+          if (LStr_Schluessel != LStr_Schluessel_davor)
           {
             FIMANAktienKurs fimanAktienKurs1 = new FIMANAktienKurs();
             // Trim is called on ISIN, WKN and Kuerzel. StringMyDataReader must return a non-null
@@ -560,7 +561,7 @@ namespace FIMAN
             fimanAktienDepot.KurswertGestern = num2;
             fimanAktienDepot.KursdatumGestern = num3;
           }
-          str1 = str2;
+          LStr_Schluessel_davor = LStr_Schluessel;
           LDoub_Tageskurs = fimanAktienDepot.KursdatumHeute;
           num1 = fimanAktienDepot.KurswertHeute;
           num2 = fimanAktienDepot.KurswertGestern;
