@@ -88,12 +88,6 @@ namespace FIMAN
                 using (System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Create))
                 {
                     bformatter.Serialize(stream, KursListeExport);
-                    if (stream != null)
-                    {
-                        // The stream is closed here when Serialize succeeds; on an exception the
-                        // using block disposes it.
-                        stream.Close();
-                    }
                 }
             }
             catch (Exception)
@@ -116,13 +110,7 @@ namespace FIMAN
                 using (System.IO.FileStream stream = new System.IO.FileStream(FileName, System.IO.FileMode.Open))
                 {
                     // The cast fails if the file holds anything other than an array of this type.
-                    FIMANKursListeExport[] l = (FIMANKursListeExport[])bformatter.Deserialize(stream);
-                    if (stream != null)
-                    {
-                        stream.Close();
-                    }
-
-                    return l;
+                    return (FIMANKursListeExport[])bformatter.Deserialize(stream);
                 }
             }
             catch (Exception)
