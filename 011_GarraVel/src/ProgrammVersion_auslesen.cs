@@ -92,7 +92,6 @@ namespace GarraVel
                   }
                 }
               }
-              fileXML.Close();
             }
           }
           else
