@@ -33,7 +33,7 @@ namespace FIMAN
                 LNews.Guid = LItem.SelectSingleNode("guid")?.InnerText ?? LNews.Link;
                 LNews.Category = LItem.SelectSingleNode("category")?.InnerText ?? "";
                 LNews.PubDate = LItem.SelectSingleNode("pubDate")?.InnerText ?? "";
-                LNews.Datum = DateTime.TryParse(LNews.PubDate, out DateTime LDat) ? LDat.ToOADate() : DateTime.Now.ToOADate();
+                LNews.Datum = DateTime.TryParse(LNews.PubDate, out DateTime LDat_Datum) ? LDat_Datum.ToOADate() : DateTime.Now.ToOADate();
                 LNews.Reserve3 = ""; LNews.WKN = ""; LNews.ISIN = "";
                 if (LNews.Guid == "" || FIMANNews.ReadGuid(LNews.Guid, LSQLServer, LMandant)) continue;
                 if (LNews.Add(LSQLServer, LMandant)) LInt_Anzahl++;

@@ -160,8 +160,8 @@ namespace FIMAN
         /// <summary>German weekday name of a date ("Montag" ... "Sonntag"); "" when it is no date.</summary>
         public static string GetWochentag(string LStr_Datum)
         {
-            return DateTime.TryParse(LStr_Datum, out DateTime LDat)
-                ? new System.Globalization.CultureInfo("de-DE").DateTimeFormat.GetDayName(LDat.DayOfWeek) : "";
+            return DateTime.TryParse(LStr_Datum, out DateTime LDat_Datum)
+                ? new System.Globalization.CultureInfo("de-DE").DateTimeFormat.GetDayName(LDat_Datum.DayOfWeek) : "";
         }
 
         /// <summary>
@@ -170,10 +170,10 @@ namespace FIMAN
         /// </summary>
         public static string DatumPruefen_Kursdownload(string LStr_Datum)
         {
-            string LStr = (LStr_Datum ?? "").Trim();
-            if (TimeSpan.TryParse(LStr, out TimeSpan LZeit) && LStr.Contains(":") && !LStr.Contains("."))
+            string LStr_Text = (LStr_Datum ?? "").Trim();
+            if (TimeSpan.TryParse(LStr_Text, out TimeSpan LZeit) && LStr_Text.Contains(":") && !LStr_Text.Contains("."))
                 return (LZeit <= DateTime.Now.TimeOfDay ? DateTime.Today : DateTime.Today.AddDays(-1)).ToString("dd.MM.yyyy");
-            return LStr;
+            return LStr_Text;
         }
 
         /// <summary>
