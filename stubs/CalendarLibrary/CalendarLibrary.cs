@@ -46,10 +46,7 @@ namespace CalendarLibrary
             Columns.Clear();
             DateTime first = StartTime.Date;
             for (int d = 0; d < (int)DateMode; d++)
-            {
-                DayColumn column = new DayColumn { StartTime = first.AddDays(d), HeaderText = first.AddDays(d).ToString("ddd dd.MM.") };
-                Columns.Add(column);
-            }
+                Columns.Add(new DayColumn { StartTime = first.AddDays(d), HeaderText = first.AddDays(d).ToString("ddd dd.MM.") });
             for (int slot = 0; slot < 48; slot++)
             {
                 int row = Rows.Add();
