@@ -93,8 +93,7 @@ namespace Kernel32Profile
         {
             lock (Gate)
             {
-                Encoding encoding;
-                List<string> lines = ReadLines(FilePath(lpFileName), out encoding);
+                List<string> lines = ReadLines(FilePath(lpFileName), out _);
                 string value;
                 if (lpAppName == null)
                 {
