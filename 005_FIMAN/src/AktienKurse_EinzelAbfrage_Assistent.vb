@@ -35,7 +35,7 @@ Public Class AktienKurse_EinzelAbfrage_Assistent
         FIMANFarben.Schriftanpassung(RadioButton2, FormArt.Module_normalerText)
         FIMANFarben.Schriftanpassung(RadioButton3, FormArt.Module_normalerText)
         FIMANFarben.SchriftanpassungenLabel(Me, FormArt.Module_normalerText)
-        ' The window is light now: the check box and the links in the title colour of its scheme.
+        ' On the light window the check box and the links take the title colour of its scheme.
         CHKAssistentUnterdruecken.ForeColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Module_normalerText)
         lilAufgabe.LinkColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Module_normalerText)
         lilHilfe.LinkColor = FIMANFarben.Tablet_ForeColor_Titel(FormArt.Module_normalerText)

@@ -2,7 +2,7 @@ Imports System.Data.Common
 
 ''' <summary>
 ''' Manages the stored news: list by date range or search text, show, change and delete one item.
-''' Written from its callers News_verwalten_aufrufen (Aktien_Modul.vb) and News_Ribbon_Auswertung
+''' Opened by News_verwalten_aufrufen (Aktien_Modul.vb) and driven by News_Ribbon_Auswertung
 ''' (Aktien_Modul.8.vb); the list and the display use the module's own News_auflisten and
 ''' NewsInhalt_anzeigen.
 ''' </summary>

@@ -1,8 +1,7 @@
 Partial Class Aktien_Kurseverwaltung
 
     ''' <summary>
-    ''' Creates the controls of the form and then runs the designer parts 2 to 5, which set them up
-    ''' (the first part, which created the controls, is not in the tree; written from those parts).
+    ''' Creates the controls of the form and then runs the designer parts 2 to 5, which set them up.
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()

@@ -273,8 +273,8 @@ Partial Class Aktien_Kurseverwaltung
         Me.TxtHomepage.Name = "TxtHomepage"
         Me.HelpProvider1.SetShowHelp(Me.TxtHomepage, CType(resources.GetObject("TxtHomepage.ShowHelp"), Boolean))
         Me.ToolTip1.SetToolTip(Me.TxtHomepage, resources.GetString("TxtHomepage.ToolTip"))
-        ' The master data's fields, the search and filter fields, the list and the overview's labels had no
-        ' lines here and sat unseen at the top left corner of their pages.
+        ' The master data's fields, the search and filter fields, the list and the overview's labels take
+        ' their places on their pages from the resources.
         resources.ApplyResources(Me.TxtAktie, "TxtAktie")
         resources.ApplyResources(Me.lblGesellschaft, "lblGesellschaft")
         resources.ApplyResources(Me.LblKategorie, "LblKategorie")

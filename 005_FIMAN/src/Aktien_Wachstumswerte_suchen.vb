@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Growth values: the entries of the watch lists (GKla_IntradayKurse_Favoriten_Inhalt), ordered by
-''' their change against the previous price, highest first. Written from its callers
-''' (Aktien_Modul.Wachstumswerte_aufrufen, Wachstumswerte_Ribbon_Auswertung); the controls are built in code.
+''' their change against the previous price, highest first. Opened by Aktien_Modul.Wachstumswerte_aufrufen
+''' and driven by Wachstumswerte_Ribbon_Auswertung; the controls are built in code.
 ''' </summary>
 Public Class Aktien_Wachstumswerte_suchen
     Inherits System.Windows.Forms.Form

@@ -12,7 +12,7 @@ Partial Class DB_Assistent_suchen
 
     ''' <summary>
     ''' Creates the wizard's controls and lays out its pages (the panels Panel_anzeigen shows and
-    ''' hides); written from the code of the form, as its designer part is not in the tree.
+    ''' hides).
     ''' </summary>
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()

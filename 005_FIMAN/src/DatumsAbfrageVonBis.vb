@@ -1,6 +1,6 @@
 ''' <summary>
-''' Asks for a date range (start and end date); written from its callers in Aktien_Kurseverwaltung
-''' (Kurse eines Zeitraums löschen/exportieren). Like DatumsAbfrage the values are Shared, so the
+''' Asks for a date range (start and end date) for Aktien_Kurseverwaltung (Kurse eines Zeitraums
+''' löschen/exportieren). Like DatumsAbfrage the values are Shared, so the
 ''' caller reads them after the dialog is closed.
 ''' </summary>
 Public Class DatumsAbfrageVonBis

@@ -5,8 +5,7 @@ Imports System.Runtime.CompilerServices
 Partial Class Überweisungen_Formular
 
     ''' <summary>
-    ''' Creates the controls that the parts of this form declare (the designer part that created and
-    ''' placed them is not in the tree; written from those parts). Each declared control still
+    ''' Creates the controls that the parts of this form declare. Each declared control still
     ''' Nothing is made through its WithEvents property (and named after it), so its Handles clauses
     ''' are joined. The tab pages go into TabAdresseDokument and the module panels onto the form,
     ''' where Load docks them and the menu switches between them. Each other control sits in rows in
