@@ -117,7 +117,7 @@ Partial Module FIBU_Modul
             KontenPlan(LInt_Zeile, LInt_Klasse).Unterkonto = KontoDB(LInt_Zeile, LInt_Klasse).Unterkonto
             ' Taking only the date part drops the time of day, so a stamp taken at 14:35 comes
             ' back as 00:00 of the same day, independent of the current culture.
-            KontenPlan(LInt_Zeile, LInt_Klasse).Anlegen = CDate(KontoDB(LInt_Zeile, LInt_Klasse).Anlegen).Date
+            KontenPlan(LInt_Zeile, LInt_Klasse).Anlegen = KontoDB(LInt_Zeile, LInt_Klasse).Anlegen.Date
             KontenPlan(LInt_Zeile, LInt_Klasse).Klasse = KontoDB(LInt_Zeile, LInt_Klasse).Klasse
             KontenPlan(LInt_Zeile, LInt_Klasse).Konto_belegt = KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt
 
