@@ -411,8 +411,8 @@ Partial Public Class Buchen_EingabePrivat
         If IsNothing(KontoDB) Then Exit Sub
         Dim LStr_Typ_Soll As String = If(LInt_Kategorie_Soll >= 0 And LInt_Kategorie_Soll <= FIMANOp.GCInt_Max_OP, FIMANOp.Offene_Posten(LInt_Kategorie_Soll).TYP, "")
         Dim LStr_Typ_Haben As String = If(LInt_Kategorie_Haben >= 0 And LInt_Kategorie_Haben <= FIMANOp.GCInt_Max_OP, FIMANOp.Offene_Posten(LInt_Kategorie_Haben).TYP, "")
-        For LInt_Klasse As Integer = 0 To 9
-            For LInt_Zeile As Integer = 0 To 330
+        For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+            For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                 If Not IsNothing(KontoDB(LInt_Zeile, LInt_Klasse)) AndAlso KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 1 Then
                     Dim LInt_Art As Integer = If(GInt_Konten_Arten_Gruppe = 0, KontoDB(LInt_Zeile, LInt_Klasse).Kontenart_Gliederung_einfach, KontoDB(LInt_Zeile, LInt_Klasse).Kontenart_Gliederung_komplex)
                     Dim LStr_Art As String = T_BilanzGliederung_Art(LInt_Art, GInt_Konten_Arten_Gruppe).ART2

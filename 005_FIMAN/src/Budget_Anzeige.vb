@@ -99,10 +99,10 @@ Public Class Budget_Anzeige
             GInt_Budget_Anzahl = 0
             KontoDB = KontenplanDatenbank_laden(KontoDB, GStr_BuchungsJahr, "", FIMANDatenbank.GSQLServer)
             If IsNothing(KontoDB) Then Exit Sub
-            For LInt_Klasse As Integer = 0 To 9
-                For LInt_Zeile As Integer = 0 To 330
+            For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+                For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                     Dim LKonto As FIMANKontenplan = KontoDB(LInt_Zeile, LInt_Klasse)
-                    If Not IsNothing(LKonto) AndAlso LKonto.Konto_belegt = 1 AndAlso GInt_Budget_Anzahl < 3310 Then
+                    If Not IsNothing(LKonto) AndAlso LKonto.Konto_belegt = 1 AndAlso GInt_Budget_Anzahl < GCInt_KontenMax Then
                         Dim LInt_Art As Integer = If(GInt_Konten_Arten_Gruppe = 0, LKonto.Kontenart_Gliederung_einfach, LKonto.Kontenart_Gliederung_komplex)
                         If T_BilanzGliederung_Art(LInt_Art, GInt_Konten_Arten_Gruppe).ABSCHLUSS_AUF = 1 Then
                             GInt_Budget_Anzahl += 1

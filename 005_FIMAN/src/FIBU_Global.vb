@@ -79,8 +79,8 @@ Module FIBU_Global
     ''' 0 to 330, classes 0 to 9), nothing closed, no system accounts and no key figures yet.
     ''' </summary>
     Public Sub Main_Grundwerte_Festlegung_FIBU()
-        GInt_FIMAN_Anzahl_Konten = 330
-        GInt_FIMAN_Anzahl_Klasse = 9
+        GInt_FIMAN_Anzahl_Konten = GCInt_Max_Zeile
+        GInt_FIMAN_Anzahl_Klasse = GCInt_Max_Klasse
         GInt_AbSchluss = 0
         GStr_SystemKonto_EBK = ""
         GStr_SystemKonto_GUV = ""

@@ -417,7 +417,7 @@ Partial Module FIBU_Modul
                     KontenArten_Gewerblich()
                 End If
                 Kontenarten_speichern(FIMANParameter.GStr_BuchungsJahr)
-                For LInt_Klasse As Integer = 0 To 9
+                For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
                     FIMANKontenplan.KontoDB = KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, FIMANParameter.GStr_BuchungsJahr, LInt_Klasse, FIMANDatenbank.GSQLServer)
                 Next
                 KontenplanDatenbank_speichern_komplett_neu(FIMANParameter.GStr_BuchungsJahr, FIMANDatenbank.GSQLServer)
