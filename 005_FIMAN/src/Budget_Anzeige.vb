@@ -19,7 +19,7 @@ Public Class Budget_Anzeige
         Text = "Budgetplanung"
         Dim LPanel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 30}
         CboMonat.DropDownStyle = ComboBoxStyle.DropDownList
-        For LInt_Monat As Integer = 1 To 12
+        For LInt_Monat As Integer = 1 To MonateProJahr
             CboMonat.Items.Add(MonthName(LInt_Monat))
         Next
         LPanel.Controls.Add(New Label With {.Text = "Monat", .AutoSize = True})

@@ -17,7 +17,7 @@ Public Class Budget_GesamtÜbersicht
         LvUebersicht.GridLines = True
         LvUebersicht.Columns.Add("Jahr", 60)
         LvUebersicht.Columns.Add("Konto", 100)
-        For LInt_Monat As Integer = 1 To 12
+        For LInt_Monat As Integer = 1 To MonateProJahr
             LvUebersicht.Columns.Add(MonthName(LInt_Monat, True), 80)
         Next
         LvUebersicht.Columns.Add("Summe", 100)
@@ -47,7 +47,7 @@ Public Class Budget_GesamtÜbersicht
                     Dim LItem As New ListViewItem(LInt_J.ToString)
                     Dim LDou_Summe As Double = 0
                     LItem.SubItems.Add(T_BudgetPlanung(I).Konto)
-                    For LInt_Monat As Integer = 1 To 12
+                    For LInt_Monat As Integer = 1 To MonateProJahr
                         Dim LBudget As New FIMANBudget
                         Dim LDou_Wert As Double = If(LBudget.Read(LInt_J, LInt_Monat, T_BudgetPlanung(I).Konto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant), LBudget.BETRAG_PLANUNG, 0)
                         LDou_Summe += LDou_Wert

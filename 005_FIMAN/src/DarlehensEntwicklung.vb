@@ -46,7 +46,7 @@ Public Class DarlehensEntwicklung
         If LDou_Rate <= LDou_Darlehen * LDou_Zins / 1200 Then Return LListe
         Do While LDou_Rest > 0.005 And LListe.Count < 100
             Dim LDou_Zinsen As Double = 0, LDou_Tilgung As Double = 0
-            For LInt_Monat As Integer = 1 To 12
+            For LInt_Monat As Integer = 1 To MonateProJahr
                 If LDou_Rest <= 0.005 Then Exit For
                 Dim LDou_Z As Double = Math.Round(LDou_Rest * LDou_Zins / 1200, 2)
                 Dim LDou_T As Double = Math.Min(LDou_Rate - LDou_Z, LDou_Rest)

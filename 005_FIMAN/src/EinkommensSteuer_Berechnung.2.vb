@@ -275,7 +275,7 @@ Partial Public Class EinkommensSteuer_Berechnung
         Dim LDou_Einzahlung As Double = LDou_Kapital
         List1.Items.Clear()
         For LInt_Jahr As Integer = 1 To CInt(Math.Min(ConvertToDouble(Text10.Text), MInt_FinanzierungMax))
-            For LInt_Monat As Integer = 1 To 12
+            For LInt_Monat As Integer = 1 To MonateProJahr
                 LDou_Kapital = LDou_Kapital * (1 + ConvertToDouble(Text9.Text) / 1200) + LDou_Rate
                 LDou_Einzahlung += LDou_Rate
             Next
