@@ -408,7 +408,7 @@ Partial Public Class Aktien_Kurseverwaltung
     ''' Enter in the list picks the marked entry, as a click does.
     ''' </summary>
     Private Sub LbAktienliste_KeyPress(sender As Object, e As KeyPressEventArgs) Handles LbAktienliste.KeyPress
-        If Asc(e.KeyChar) = 13 Then LbAktienliste_Click(sender, e)
+        If Asc(e.KeyChar) = Keys.Enter Then LbAktienliste_Click(sender, e)
     End Sub
 
     ' While the list has the focus the search is active, as for the search box.
