@@ -87,11 +87,11 @@ Public Class Einstellungen_Nachrichten
     End Sub
 
     Private Sub Einstellungen_Nachrichten_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        txtNummer.Text = INIFile.Auslesen("Internet", "Internet_News_nächste_Datei", "20000001", 1)
+        txtNummer.Text = INIFile.Auslesen("Internet", "Internet_News_nächste_Datei", "20000001", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
     End Sub
 
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        INIFile.Schreiben("Internet", "Internet_News_nächste_Datei", txtNummer.Text, 1)
+        INIFile.Schreiben("Internet", "Internet_News_nächste_Datei", txtNummer.Text, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         Internet_Modul.GStr_Internet_News_nächste_Datei_DB = txtNummer.Text
         Close()
     End Sub
