@@ -40,7 +40,7 @@ Partial Module FIMAN_Professional
         End If
 
         ' News
-        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(16) Then Download_Internet_Direkt_Update_Nachrichten(LInt_ImportFenster, Browser, Protokoll, LSQLServer)
+        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(TextAnbieter.A16_Internet_Direkt_Update_Nachrichten_durchführen) Then Download_Internet_Direkt_Update_Nachrichten(LInt_ImportFenster, Browser, Protokoll, LSQLServer)
         Download_FENROLOR_Nachrichten_V2(True, LSQLServer, Protokoll, LvGitter_ImportListe)
         Download_Newsanbieter_Adhoc(False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
         Download_RSS(LSQLServer, Protokoll, LvGitter_ImportListe)
@@ -55,7 +55,7 @@ Partial Module FIMAN_Professional
         Download_AktienDividenden_V1(LSQLServer, True, Protokoll, LvGitter_ImportListe)
         Download_Wiki_V1(LSQLServer, True, Protokoll, LvGitter_ImportListe)
         Download_Termine(LInt_ImportFenster, Protokoll, LvGitter_ImportListe, LSQLServer)
-        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(27) And Not GBoo_Berechnungs_Abbruch Then
+        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(TextAnbieter.A27_Bankleitzahlen_Download) And Not GBoo_Berechnungs_Abbruch Then
             Download_Bankleitzahlen_FinTS(False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
             Download_Bankleitzahlen_Custom(False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
         End If
@@ -66,7 +66,7 @@ Partial Module FIMAN_Professional
         Download_FENROLOR_AktienKurs_V1(LSQLServer, True, Protokoll, LvGitter_ImportListe)
         Download_Marketstack(LSQLServer, True, Protokoll, LvGitter_ImportListe)
         Download_Leeway(LSQLServer, True, Protokoll, LvGitter_ImportListe, LInt_ImportFenster, LBoo_Kurse_ueberschreiben, LBoo_Protokoll_sichern)
-        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(18) And Not GBoo_Berechnungs_Abbruch Then
+        If GT_GBoo_InternetOnline_OptionDownload_Anbieter(TextAnbieter.A18_Kurslisten_Download) And Not GBoo_Berechnungs_Abbruch Then
             Download_Kurslisten(False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
         End If
         Download_Kurslisten_von_Aktien_Boerse_de(LInt_ImportFenster, LBoo_Kurse_ueberschreiben, Protokoll, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
