@@ -119,8 +119,7 @@ Public Class AktienNews_verwalten
     ''' Asks for a search term and lists the news whose text holds it.
     ''' </summary>
     Public Sub News_suchen()
-        Dim LStr_Suchbegriff As String = InputBox("Suchbegriff", "Nachrichten suchen", TxtSuchen.Text)
-        TxtSuchen.Text = LStr_Suchbegriff
+        TxtSuchen.Text = InputBox("Suchbegriff", "Nachrichten suchen", TxtSuchen.Text)
         News_auflisten_Abfrage(FIMANDatenbank.GSQLServer)
     End Sub
 

@@ -218,8 +218,7 @@ Partial Public Class Aktien_Kurseverwaltung
         Try
             LbNotizen.Items.Clear()
             For Each Notiz As FIMANAktienInfo In FIMANAktienInfo.ReadListe(MStr_Aktiename_Info, Aktien_Modul.GStr_Aktien_Chart_Nummer, LSQLServer, GMandant)
-                Dim LStr_Text As String = Format(Date.FromOADate(Notiz.Datum), "dd.MM.yyyy") & " " & LeftS(Notiz.Ersatz2, 60)
-                LbNotizen.Items.Add(New ListBoxItem(LStr_Text, Notiz.Nr))
+                LbNotizen.Items.Add(New ListBoxItem(Format(Date.FromOADate(Notiz.Datum), "dd.MM.yyyy") & " " & LeftS(Notiz.Ersatz2, 60), Notiz.Nr))
             Next
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Liste_füllen_AKTIENINFO", ex, ex.Message)
