@@ -247,16 +247,16 @@ Partial Public Class Aktien_BoerseHeute
     End Sub
 
     Public Sub Hilfe_Assistent()
-        Dim const_Assi As New AssistentAllgemein
+        Dim LFor_Hilfe As New AssistentAllgemein
         Dim ModulName As String = "Börse heute"
-        With const_Assi
+        With LFor_Hilfe
             .ModulName = "Assistent für '" & ModulName & "'"
             .ModulVerwendung = "'" & ModulName & "' verwenden"
             .Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & ModulName & "'"
             .Info = "Die Kurse der Favoriten- und Indexlisten des heutigen Tages."
             .OfflineHilfe = "ONLINE_HILFE_BoerseHeute"
             .Show()
-            Vordergrund(const_Assi, VordergrundArt.BringToFront)
+            Vordergrund(LFor_Hilfe, VordergrundArt.BringToFront)
         End With
     End Sub
 #End Region

@@ -62,16 +62,16 @@ Public Class Aktien_Intraday_Menue
     End Sub
 
     Public Sub Hilfe_Assistent()
-        Dim const_Assi As New AssistentAllgemein
+        Dim LFor_Hilfe As New AssistentAllgemein
         Dim ModulName As String = "Kurs-Favoriten"
-        With const_Assi
+        With LFor_Hilfe
             .ModulName = "Assistent für '" & ModulName & "'"
             .ModulVerwendung = "'" & ModulName & "' verwenden"
             .Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & ModulName & "'"
             .Info = "Die Kurs-Charts, die Sie als Favoriten gewählt haben."
             .OfflineHilfe = "ONLINE_HILFE_KursFavoriten"
             .Show()
-            Vordergrund(const_Assi, VordergrundArt.BringToFront)
+            Vordergrund(LFor_Hilfe, VordergrundArt.BringToFront)
         End With
     End Sub
 

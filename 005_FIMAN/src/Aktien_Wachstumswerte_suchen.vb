@@ -48,16 +48,16 @@ Public Class Aktien_Wachstumswerte_suchen
     End Sub
 
     Public Sub Hilfe_Assistent()
-        Dim const_Assi As New AssistentAllgemein
+        Dim LFor_Hilfe As New AssistentAllgemein
         Dim ModulName As String = "Wachstumswerte"
-        With const_Assi
+        With LFor_Hilfe
             .ModulName = "Assistent für '" & ModulName & "'"
             .ModulVerwendung = "'" & ModulName & "' verwenden"
             .Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & ModulName & "'"
             .Info = "Die Werte der Kurslisten, nach ihrem Zuwachs seit dem Vortag geordnet."
             .OfflineHilfe = "ONLINE_HILFE_Wachstumswerte"
             .Show()
-            Vordergrund(const_Assi, VordergrundArt.BringToFront)
+            Vordergrund(LFor_Hilfe, VordergrundArt.BringToFront)
         End With
     End Sub
 End Class

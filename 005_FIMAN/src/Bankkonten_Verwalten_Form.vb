@@ -97,14 +97,14 @@ Public Class Bankkonten_Verwalten_Form
     End Sub
 
     Public Sub Hilfe_Assistent()
-        Dim MSW As New AssistentAllgemein
+        Dim LFor_Hilfe As New AssistentAllgemein
         Dim Modulname As String = "Bankkonten verwalten"
-        MSW.ModulName = "Assistent für '" & Modulname & "'"
-        MSW.ModulVerwendung = "'" & Modulname & "' verwenden"
-        MSW.Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & Modulname & "'"
-        MSW.Info = "Sie sehen hier Ihre eigenen Bankkonten und das Sachkonto, auf das jedes gebucht wird."
-        MSW.OfflineHilfe = "OFFLINE_HILFE_Bankkonten"
-        MSW.Show()
+        LFor_Hilfe.ModulName = "Assistent für '" & Modulname & "'"
+        LFor_Hilfe.ModulVerwendung = "'" & Modulname & "' verwenden"
+        LFor_Hilfe.Titel = My.Resources.SpracheRessource.strAufgabeVon & "'" & Modulname & "'"
+        LFor_Hilfe.Info = "Sie sehen hier Ihre eigenen Bankkonten und das Sachkonto, auf das jedes gebucht wird."
+        LFor_Hilfe.OfflineHilfe = "OFFLINE_HILFE_Bankkonten"
+        LFor_Hilfe.Show()
     End Sub
 
     ''' <summary>The fields go into the record; its other values (DTA, HBCI, PIN) stay as read.</summary>
