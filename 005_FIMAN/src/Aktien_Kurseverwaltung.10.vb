@@ -336,7 +336,7 @@ Partial Public Class Aktien_Kurseverwaltung
         FIMANFarben.HintergrundAnpassungForm(Me, FormArt.Standard)
         FIMANFarben.SchriftanpassungenAlle(Me, FormArt.Standard)
         ' The pages take the window's colour as well: the pass above gives their captions, check boxes
-        ' and buttons the window's dim grey, which can't be read on the dark grey the pages had.
+        ' and buttons the window's dim grey, which can't be read on the dark grey the designer gives the pages.
         For Each Seite As TabPage In TcKursverwaltung.TabPages.Cast(Of TabPage).Concat(TcStammdaten.TabPages.Cast(Of TabPage))
             FIMANFarben.TabPageAnpassung(Seite, False, FormArt.Standard)
         Next
