@@ -298,7 +298,7 @@ Partial Public Class EinkommensSteuer_Berechnung
         Dim LDou_Annuitaet As Double = LDou_Rest * (LDou_Zins + ConvertToDouble(Text25.Text)) / 100
         Dim LInt_Jahre As Integer = If(ConvertToDouble(Text28.Text) > 0, CInt(Math.Min(ConvertToDouble(Text28.Text), MInt_FinanzierungMax)), MInt_FinanzierungMax)
         Text27.Text = Format(LDou_Annuitaet, "#,##0.00")
-        Text40.Text = Format(LDou_Annuitaet / 12, "#,##0.00")
+        Text40.Text = Format(LDou_Annuitaet / MonateProJahr, "#,##0.00")
         List2.Items.Clear()
         For LInt_Jahr As Integer = 1 To LInt_Jahre
             If LDou_Rest <= 0.005 Or LDou_Annuitaet <= LDou_Rest * LDou_Zins / 100 Then Exit For
@@ -329,7 +329,7 @@ Partial Public Class EinkommensSteuer_Berechnung
             If LDou_Rate * (1 - (1 + LDou_i) ^ -LInt_Monate) / LDou_i > LDou_Auszahlung Then LDou_Unten = LDou_i Else LDou_Oben = LDou_i
         Next
         Label67.Text = Format(LDou_Rate, "#,##0.00")
-        Label65.Text = Format(((1 + LDou_Unten) ^ 12 - 1) * 100, "#,##0.00")
+        Label65.Text = Format(((1 + LDou_Unten) ^ MonateProJahr - 1) * 100, "#,##0.00")
     End Sub
 
     ''' <summary>
@@ -372,7 +372,7 @@ Partial Public Class EinkommensSteuer_Berechnung
                     MDou_FinanzierungAfa(LInt_Jahr) = ConvertToDouble(Text41.Text) * ConvertToDouble(LTxt_Afa(LInt_Zeile, 2).Text) / 100
                 End If
             Next
-            MDou_Miete(LInt_Jahr) = ConvertToDouble(Text47.Text) * 12
+            MDou_Miete(LInt_Jahr) = ConvertToDouble(Text47.Text) * MonateProJahr
             JahreAuflisten.Items.Add(LInt_Jahr.ToString)
         Next
         JahreAuflisten.SelectedIndex = 0
