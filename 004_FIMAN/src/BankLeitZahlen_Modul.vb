@@ -1,4 +1,4 @@
-Module BankLeitZahlen_Module1
+Module BankLeitZahlen_Modul
     Public Const GCInt_BLZ_max As Integer = 30000         'Anzahl der Bankleitzahlen,zu denen eine Verbindung zum Kreditinstitut hergestellt werden kann
     Public GInt_BLZ_Anzahl As Integer         'Anzahl der Bankleitzahlen,zu denen eine Verbindung hergestellt werden kann
 
