@@ -50,8 +50,8 @@ Public Class Kontenplan_Export_erstellen
         Using LWriter As New System.IO.StreamWriter(LStr_Datei, False, System.Text.Encoding.UTF8)
             LWriter.WriteLine("Nummer;Kurzzeichen;Name;Klasse;Zeile;Kontenart")
             If IsNothing(KontoDB) Then Return 0
-            For LInt_Klasse As Integer = 0 To 9
-                For LInt_Zeile As Integer = 0 To 330
+            For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+                For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                     Dim LKonto As FIMANKontenplan = KontoDB(LInt_Zeile, LInt_Klasse)
                     If Not IsNothing(LKonto) AndAlso LKonto.Konto_belegt = 1 Then
                         Dim LInt_Art As Integer = If(GInt_Konten_Arten_Gruppe = 0, LKonto.Kontenart_Gliederung_einfach, LKonto.Kontenart_Gliederung_komplex)

@@ -39,8 +39,8 @@ Public Class KontoKorrent_Berechnung
         CboKonto.Items.Clear()
         KontoDB = KontenplanDatenbank_laden(KontoDB, GStr_BuchungsJahr, "", FIMANDatenbank.GSQLServer)
         If IsNothing(KontoDB) Then Exit Sub
-        For LInt_Klasse As Integer = 0 To 9
-            For LInt_Zeile As Integer = 0 To 330
+        For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+            For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                 If Not IsNothing(KontoDB(LInt_Zeile, LInt_Klasse)) AndAlso KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 1 Then CboKonto.Items.Add(Trim(KontoDB(LInt_Zeile, LInt_Klasse).Nummer))
             Next
         Next

@@ -35,8 +35,8 @@ Module SBK_Modul
             Next
             Exit Sub
         End If
-        For LInt_Klasse As Integer = 0 To 9
-            For LInt_Zeile As Integer = 0 To 330
+        For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+            For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                 Dim LKonto As FIMANKontenplan = FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Klasse)
                 If IsNothing(LKonto) = False AndAlso LKonto.Konto_belegt > 0 Then
                     SBK_Merken(LKonto.Nummer, LKonto.Kurzzeichen, LKonto.Summe_Soll, LKonto.Summe_Haben)
@@ -53,7 +53,7 @@ Module SBK_Modul
         While I <= GInt_Jahresabschluss_SBK_Anzahl AndAlso Trim(T_JahresAbschluss_SBK(I).Konto) <> Trim(LStr_Konto)
             I += 1
         End While
-        If I > 3310 Then Exit Sub
+        If I > GCInt_KontenMax Then Exit Sub
         If I > GInt_Jahresabschluss_SBK_Anzahl Then
             GInt_Jahresabschluss_SBK_Anzahl = I
             T_JahresAbschluss_SBK(I) = New TYPE_DEF_JA_SBK With {.Konto = LStr_Konto, .KURZZEICHEN = LStr_Kurzzeichen}

@@ -32,8 +32,8 @@ Public Class Salden_Summen
             LvSalden.Items.Clear()
             KontoDB = KontenplanDatenbank_laden(KontoDB, GStr_BuchungsJahr, "", FIMANDatenbank.GSQLServer)
             If IsNothing(KontoDB) Then Exit Sub
-            For LInt_Klasse As Integer = 0 To 9
-                For LInt_Zeile As Integer = 0 To 330
+            For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+                For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                     If Not IsNothing(KontoDB(LInt_Zeile, LInt_Klasse)) AndAlso KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 1 Then
                         If SaldenListe_Summen_ermitteln(GStr_BuchungsJahr, LInt_Zeile, LInt_Klasse) Then
                             Dim LDou_Werte() As Double = {T_SaldenListe_Saldo.SUMME_SOLL, T_SaldenListe_Saldo.SUMME_HABEN, T_SaldenListe_Saldo.SALDO_SOLL, T_SaldenListe_Saldo.SALDO_HABEN}

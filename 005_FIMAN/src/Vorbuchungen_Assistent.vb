@@ -45,8 +45,8 @@ Public Class Vorbuchungen_Assistent
         CboKontoHaben.Items.Clear()
         KontoDB = KontenplanDatenbank_laden(KontoDB, GStr_BuchungsJahr, "", FIMANDatenbank.GSQLServer)
         If IsNothing(KontoDB) Then Exit Sub
-        For LInt_Klasse As Integer = 0 To 9
-            For LInt_Zeile As Integer = 0 To 330
+        For LInt_Klasse As Integer = 0 To GCInt_Max_Klasse
+            For LInt_Zeile As Integer = 0 To GCInt_Max_Zeile
                 If Not IsNothing(KontoDB(LInt_Zeile, LInt_Klasse)) AndAlso KontoDB(LInt_Zeile, LInt_Klasse).Konto_belegt = 1 Then
                     CboKontoSoll.Items.Add(Kontoanzeige(LInt_Zeile, LInt_Klasse))
                     CboKontoHaben.Items.Add(Kontoanzeige(LInt_Zeile, LInt_Klasse))
