@@ -1019,7 +1019,7 @@ Partial Public Class Immobilien_Verwaltung
     Private Sub BtnAdresseAusgabe_Click(sender As Object, e As EventArgs) Handles BtnAdresseAusgabe.Click
         'Adresse übertragen
         FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
-        TxtAusgabeAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+        TxtAusgabeAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
     End Sub
 
     Private Sub BtnStammdatenBemerkungSchriftGelb_Click(sender As Object, e As EventArgs) Handles BtnStammdatenBemerkungSchriftGelb.Click

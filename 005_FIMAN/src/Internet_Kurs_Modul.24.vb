@@ -67,7 +67,7 @@ Partial Module Internet_Kurs_Modul
     Private Sub KursDownload_Import(LStr_Anbieter As String, LStr_Schalter As String, LStr_Datei As String, LBoo_EOD As Boolean, Protokoll As FIMANProtokoll,
                                     LInt_ImportFenster As ImportFenster, LBoo_Protokoll_sichern As Boolean, LBoo_Kurse_ueberschreiben As Boolean,
                                     LvGitter_ImportListe As ListView, LBoo_UebernahmeInStammdaten As Boolean, LSQLServer As SQLDatenbank)
-        If LStr_Datei <> "" AndAlso LBoo_EOD AndAlso INIFile.Auslesen(INI_Mandanten_Namen() & "Intraday", LStr_Schalter, False, 0) Then
+        If LStr_Datei <> "" AndAlso LBoo_EOD AndAlso INIFile.Auslesen(INI_Mandanten_Namen() & "Intraday", LStr_Schalter, False, INIFile.ENUM_INIPROFIL.LOKAL_0) Then
             Automatik_Erkennung("", LStr_Datei, False, Protokoll, LInt_ImportFenster, LBoo_Protokoll_sichern, LBoo_Kurse_ueberschreiben, LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
         End If
         Hauptprotokoll_anzeigen("Download-" & LStr_Anbieter, Protokoll, LStr_Anbieter & ": Ende Download Liste", AgentenSpeakIcons.SpeakIconMouseUp)

@@ -33,56 +33,56 @@ Public Module Internet_Modul
     Public GStr_Internet_News_nächste_Datei_DB As String = ""
 
     Public Sub Parameter_Proxy_laden()
-        GStr_Internet_ProxyName = INIFile.Auslesen("Internet", "ProxyName", "", 4)
-        GStr_Internet_ProxyPort = INIFile.Auslesen("Internet", "ProxyPort", "", 4)
-        GStr_Internet_ProxyUserName = INIFile.Auslesen("Internet", "ProxyUserName", "", 4)
-        GStr_Internet_ProxyKennwort = INIFile.Auslesen("Internet", "ProxyKennwort", "", 4)
-        GStr_Internet_ProxyDomain = INIFile.Auslesen("Internet", "ProxyDomain", "", 4)
-        GBoo_Internet_Proxy_nutzen = INIFile.Auslesen("Internet", "Proxy_nutzen", False, 4)
-        GBoo_Internet_ProxyKennwort_benutzen = INIFile.Auslesen("Internet", "ProxyKennwort_benutzen", False, 4)
+        GStr_Internet_ProxyName = INIFile.Auslesen("Internet", "ProxyName", "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GStr_Internet_ProxyPort = INIFile.Auslesen("Internet", "ProxyPort", "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GStr_Internet_ProxyUserName = INIFile.Auslesen("Internet", "ProxyUserName", "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GStr_Internet_ProxyKennwort = INIFile.Auslesen("Internet", "ProxyKennwort", "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GStr_Internet_ProxyDomain = INIFile.Auslesen("Internet", "ProxyDomain", "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GBoo_Internet_Proxy_nutzen = INIFile.Auslesen("Internet", "Proxy_nutzen", False, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        GBoo_Internet_ProxyKennwort_benutzen = INIFile.Auslesen("Internet", "ProxyKennwort_benutzen", False, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
     End Sub
 
     Public Sub Parameter_Proxy_speichern()
-        INIFile.Schreiben("Internet", "ProxyName", GStr_Internet_ProxyName, 4)
-        INIFile.Schreiben("Internet", "ProxyPort", GStr_Internet_ProxyPort, 4)
-        INIFile.Schreiben("Internet", "ProxyUserName", GStr_Internet_ProxyUserName, 4)
-        INIFile.Schreiben("Internet", "ProxyKennwort", GStr_Internet_ProxyKennwort, 4)
-        INIFile.Schreiben("Internet", "ProxyDomain", GStr_Internet_ProxyDomain, 4)
-        INIFile.Schreiben("Internet", "Proxy_nutzen", GBoo_Internet_Proxy_nutzen, 4)
-        INIFile.Schreiben("Internet", "ProxyKennwort_benutzen", GBoo_Internet_ProxyKennwort_benutzen, 4)
+        INIFile.Schreiben("Internet", "ProxyName", GStr_Internet_ProxyName, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "ProxyPort", GStr_Internet_ProxyPort, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "ProxyUserName", GStr_Internet_ProxyUserName, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "ProxyKennwort", GStr_Internet_ProxyKennwort, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "ProxyDomain", GStr_Internet_ProxyDomain, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "Proxy_nutzen", GBoo_Internet_Proxy_nutzen, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+        INIFile.Schreiben("Internet", "ProxyKennwort_benutzen", GBoo_Internet_ProxyKennwort_benutzen, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
     End Sub
 
     ''' <summary>Which providers are switched on (the settings page shows only those).</summary>
     Public Sub Parameter_FIMAN_Anbieter_laden()
         For LInt_Nr = 0 To GCInt_Anbieter_Max
-            GT_GBoo_InternetOnline_OptionFreischaltung_Anbieter(LInt_Nr) = INIFile.Auslesen("Internet", "Anbieter_" & LInt_Nr, False, 4)
+            GT_GBoo_InternetOnline_OptionFreischaltung_Anbieter(LInt_Nr) = INIFile.Auslesen("Internet", "Anbieter_" & LInt_Nr, False, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         Next
     End Sub
 
     Public Sub Parameter_FIMAN_Anbieter_speichern()
         For LInt_Nr = 0 To GCInt_Anbieter_Max
-            INIFile.Schreiben("Internet", "Anbieter_" & LInt_Nr, GT_GBoo_InternetOnline_OptionFreischaltung_Anbieter(LInt_Nr), 4)
+            INIFile.Schreiben("Internet", "Anbieter_" & LInt_Nr, GT_GBoo_InternetOnline_OptionFreischaltung_Anbieter(LInt_Nr), INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         Next
     End Sub
 
     Public Sub Optionen_Aktivierung_laden()
-        GBoo_InternetOnline_Option_Online_Kurse_Aktivierung = INIFile.Auslesen("Internet", "Online_Kurse_Aktivierung", False, 4)
+        GBoo_InternetOnline_Option_Online_Kurse_Aktivierung = INIFile.Auslesen("Internet", "Online_Kurse_Aktivierung", False, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
     End Sub
 
     ''' <summary>The saved web pages (name and address) of the program's browser.</summary>
     Public Sub Internet_Pfade_laden()
-        GInt_Internet_Seiten_Anzahl = Math.Min(INIFile.Auslesen("Internet", "Seiten_Anzahl", 0, 4), GCInt_Seiten_Max)
+        GInt_Internet_Seiten_Anzahl = Math.Min(INIFile.Auslesen("Internet", "Seiten_Anzahl", 0, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4), GCInt_Seiten_Max)
         For LInt_Nr = 0 To GCInt_Seiten_Max
-            GT_Internet_Offline_Seiten(LInt_Nr).NAME = If(LInt_Nr <= GInt_Internet_Seiten_Anzahl, INIFile.Auslesen("Internet", "Seite_Name_" & LInt_Nr, "", 4), "")
-            GT_Internet_Offline_Seiten(LInt_Nr).URL = If(LInt_Nr <= GInt_Internet_Seiten_Anzahl, INIFile.Auslesen("Internet", "Seite_URL_" & LInt_Nr, "", 4), "")
+            GT_Internet_Offline_Seiten(LInt_Nr).NAME = If(LInt_Nr <= GInt_Internet_Seiten_Anzahl, INIFile.Auslesen("Internet", "Seite_Name_" & LInt_Nr, "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4), "")
+            GT_Internet_Offline_Seiten(LInt_Nr).URL = If(LInt_Nr <= GInt_Internet_Seiten_Anzahl, INIFile.Auslesen("Internet", "Seite_URL_" & LInt_Nr, "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4), "")
         Next
     End Sub
 
     Public Sub Internet_Pfade_speichern()
-        INIFile.Schreiben("Internet", "Seiten_Anzahl", GInt_Internet_Seiten_Anzahl, 4)
+        INIFile.Schreiben("Internet", "Seiten_Anzahl", GInt_Internet_Seiten_Anzahl, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         For LInt_Nr = 0 To GInt_Internet_Seiten_Anzahl
-            INIFile.Schreiben("Internet", "Seite_Name_" & LInt_Nr, GT_Internet_Offline_Seiten(LInt_Nr).NAME & "", 4)
-            INIFile.Schreiben("Internet", "Seite_URL_" & LInt_Nr, GT_Internet_Offline_Seiten(LInt_Nr).URL & "", 4)
+            INIFile.Schreiben("Internet", "Seite_Name_" & LInt_Nr, GT_Internet_Offline_Seiten(LInt_Nr).NAME & "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
+            INIFile.Schreiben("Internet", "Seite_URL_" & LInt_Nr, GT_Internet_Offline_Seiten(LInt_Nr).URL & "", INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
         Next
     End Sub
 

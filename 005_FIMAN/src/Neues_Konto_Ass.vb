@@ -175,7 +175,7 @@ Public Class Neues_Konto_Ass
         ' saves also use.
         FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
         Text6.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
-        Text6.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", 9)
+        Text6.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
     End Sub
 
     Private Sub Command4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Command4.Click

@@ -3,7 +3,7 @@ Public Class Überweisungs_Datenbank_Assistent
 
         ' Handles every way of closing, so the checkbox state is saved even when the dialog is
         ' closed through the control box.
-        Dim GInt_IniRetVal = INIFile.Schreiben("Assistenten", "Überweisungs_Datenbank_Assistent", CHKAssistentUnterdruecken.Checked, 4)
+        Dim GInt_IniRetVal = INIFile.Schreiben("Assistenten", "Überweisungs_Datenbank_Assistent", CHKAssistentUnterdruecken.Checked, INIFile.ENUM_INIPROFIL.BENUTZER_TEIL_LOKAL_WINDOWS_VERZEICHNIS_4)
 
     End Sub
     Sub FarbenFestlegen()

@@ -14,7 +14,7 @@ Public Class WikiDownload
     Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView) As List(Of FIMANWiki)
         Dim A As New List(Of FIMANWiki)
         Try
-            Dim Max As Integer = INIFile.Auslesen("Aktien", "WikiDownload_Max", 50, 0)
+            Dim Max As Integer = INIFile.Auslesen("Aktien", "WikiDownload_Max", 50, INIFile.ENUM_INIPROFIL.LOKAL_0)
             Dim Data1 As String = Internet_Modul.Internet_Readfile(FIMANMandant.GHomepage.WikiService & "?start=" & StartID.ToString & "&format=json&num=" & Max.ToString)
             If Helper.DataInService(Data1) AndAlso InStr(Data1, "es gibt keine Daten") = 0 Then
                 Dim dict As Dictionary(Of String, Object) = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(Data1)

@@ -89,37 +89,37 @@ Public Module Zugriffe_Modul
 
     ''' <summary>Stores the users 1 to GInt_User_Anzahl with their rights (one 0/1 per right).</summary>
     Public Sub Code_Save()
-        INIFile.Schreiben("Zugriffe", "Anzahl", GInt_User_Anzahl, 1)
+        INIFile.Schreiben("Zugriffe", "Anzahl", GInt_User_Anzahl, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         For LInt_Nr = 1 To GInt_User_Anzahl
-            INIFile.Schreiben("Zugriffe", "Benutzer_" & LInt_Nr, T_Code(LInt_Nr).BENUTZERNAME & "", 1)
-            INIFile.Schreiben("Zugriffe", "Name_" & LInt_Nr, T_Code(LInt_Nr).VOLLSTAENDIGER_NAME & "", 1)
-            INIFile.Schreiben("Zugriffe", "Beschreibung_" & LInt_Nr, T_Code(LInt_Nr).BESCHREIBUNG & "", 1)
-            INIFile.Schreiben("Zugriffe", "Kennwort_" & LInt_Nr, T_Code(LInt_Nr).KENNWORT & "", 1)
+            INIFile.Schreiben("Zugriffe", "Benutzer_" & LInt_Nr, T_Code(LInt_Nr).BENUTZERNAME & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            INIFile.Schreiben("Zugriffe", "Name_" & LInt_Nr, T_Code(LInt_Nr).VOLLSTAENDIGER_NAME & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            INIFile.Schreiben("Zugriffe", "Beschreibung_" & LInt_Nr, T_Code(LInt_Nr).BESCHREIBUNG & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            INIFile.Schreiben("Zugriffe", "Kennwort_" & LInt_Nr, T_Code(LInt_Nr).KENNWORT & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
             Dim LStr_Rechte As String = ""
             For Each LFld In Rechte()
                 LStr_Rechte &= If(CBool(LFld.GetValue(T_Code(LInt_Nr))), "1", "0")
             Next
-            INIFile.Schreiben("Zugriffe", "Rechte_" & LInt_Nr, LStr_Rechte, 1)
+            INIFile.Schreiben("Zugriffe", "Rechte_" & LInt_Nr, LStr_Rechte, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         Next
     End Sub
 
     ''' <summary>Reads the users stored by Code_Save; slot 1 keeps the name and password of the booking year where none is stored.</summary>
     Public Sub Code_Laden()
-        Dim LInt_Anzahl As Integer = INIFile.Auslesen("Zugriffe", "Anzahl", 0, 1)
+        Dim LInt_Anzahl As Integer = INIFile.Auslesen("Zugriffe", "Anzahl", 0, INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         If LInt_Anzahl < 1 Then Exit Sub
         GInt_User_Anzahl = Math.Min(LInt_Anzahl, GCInt_User_Max)
         For LInt_Nr = 1 To GInt_User_Anzahl
             Dim LObj As ValueType = T_Code(LInt_Nr)
-            Dim LStr_Rechte As String = INIFile.Auslesen("Zugriffe", "Rechte_" & LInt_Nr, "", 1)
+            Dim LStr_Rechte As String = INIFile.Auslesen("Zugriffe", "Rechte_" & LInt_Nr, "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
             Dim LArr_Rechte = Rechte()
             For LInt_Recht = 0 To LArr_Rechte.Length - 1
                 If LInt_Recht < LStr_Rechte.Length Then LArr_Rechte(LInt_Recht).SetValue(LObj, LStr_Rechte(LInt_Recht) = "1"c)
             Next
             T_Code(LInt_Nr) = CType(LObj, T_Code_Rechte)
-            T_Code(LInt_Nr).BENUTZERNAME = INIFile.Auslesen("Zugriffe", "Benutzer_" & LInt_Nr, T_Code(LInt_Nr).BENUTZERNAME & "", 1)
-            T_Code(LInt_Nr).VOLLSTAENDIGER_NAME = INIFile.Auslesen("Zugriffe", "Name_" & LInt_Nr, "", 1)
-            T_Code(LInt_Nr).BESCHREIBUNG = INIFile.Auslesen("Zugriffe", "Beschreibung_" & LInt_Nr, "", 1)
-            T_Code(LInt_Nr).KENNWORT = INIFile.Auslesen("Zugriffe", "Kennwort_" & LInt_Nr, T_Code(LInt_Nr).KENNWORT & "", 1)
+            T_Code(LInt_Nr).BENUTZERNAME = INIFile.Auslesen("Zugriffe", "Benutzer_" & LInt_Nr, T_Code(LInt_Nr).BENUTZERNAME & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            T_Code(LInt_Nr).VOLLSTAENDIGER_NAME = INIFile.Auslesen("Zugriffe", "Name_" & LInt_Nr, "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            T_Code(LInt_Nr).BESCHREIBUNG = INIFile.Auslesen("Zugriffe", "Beschreibung_" & LInt_Nr, "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
+            T_Code(LInt_Nr).KENNWORT = INIFile.Auslesen("Zugriffe", "Kennwort_" & LInt_Nr, T_Code(LInt_Nr).KENNWORT & "", INIFile.ENUM_INIPROFIL.SERVER_MANDANT_1)
         Next
     End Sub
 
