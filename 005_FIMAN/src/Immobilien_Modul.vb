@@ -16,7 +16,7 @@ Module Immobilien_Modul
     ''' </summary>
     Public Sub Immobilien_Verwaltung_aufrufen(LvFehler As ListView, LBoo_Neuanlage As Boolean)
         If GBoo_Lizenz_Anlagen Then
-            If GInt_ZugangsBerechtigungs_Code_Nr <= 10 Then
+            If GInt_ZugangsBerechtigungs_Code_Nr <= GCInt_User_Max Then
                 If T_Code(GInt_ZugangsBerechtigungs_Code_Nr).IMMOBILIEN Then
                     Try
                         If FIMAN_DB.GBoo_Datenbank_geoeffnet = False Then

@@ -5,7 +5,7 @@
 Module Stammdat_Modul
 
     Public Sub StammDaten_aufrufen()
-        If GInt_ZugangsBerechtigungs_Code_Nr <= 10 Then
+        If GInt_ZugangsBerechtigungs_Code_Nr <= GCInt_User_Max Then
             If T_Code(GInt_ZugangsBerechtigungs_Code_Nr).STAMMDATEN Then
                 Try
                     Stammdaten_Verwaltung.MdiParent = Hauptmenue_MDIForm
@@ -22,7 +22,7 @@ Module Stammdat_Modul
     End Sub
 
     Public Sub BankkontenVerwalten_aufrufen()
-        If GInt_ZugangsBerechtigungs_Code_Nr <= 10 Then
+        If GInt_ZugangsBerechtigungs_Code_Nr <= GCInt_User_Max Then
             If T_Code(GInt_ZugangsBerechtigungs_Code_Nr).STAMMDATEN Then
                 Try
                     Bankkonten_Verwalten_Form.MdiParent = Hauptmenue_MDIForm

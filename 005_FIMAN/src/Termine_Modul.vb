@@ -15,7 +15,7 @@ Module Termine_Modul
     ''' Opens the appointment screen as a maximized MDI child. Needs the right TERMINE.
     ''' </summary>
     Public Sub Termine_aufrufen()
-        If GInt_ZugangsBerechtigungs_Code_Nr <= 10 Then
+        If GInt_ZugangsBerechtigungs_Code_Nr <= GCInt_User_Max Then
             If T_Code(GInt_ZugangsBerechtigungs_Code_Nr).TERMINE Then
                 Try
                     TerminVerwaltung.MdiParent = Hauptmenue_MDIForm
