@@ -1092,7 +1092,7 @@ Partial Public Class Immobilien_Verwaltung
     Public Sub Darstellen_Immobilien_Abrechnung()
         Try
             Dim LAbr As New FIMANImmobilienAbrechnungen
-            If LAbr.Read(CInt(CStr(LvAbrechnungen.FocusedItem.Tag)), GSQLServer, GMandant) > 0 Then
+            If LAbr.Read(CInt(LvAbrechnungen.FocusedItem.Tag), GSQLServer, GMandant) > 0 Then
                 TxtAbrechnungLieferant.Text = LAbr.Lieferant
                 CbAbrechnungArt.SelectedIndex = LAbr.Art
                 DtpAbrechnungDatumVon.Value = LAbr.DatumVon

@@ -207,7 +207,7 @@ Partial Module Internet_Kurs_Modul
                 If LAktie.ReadISIN(LArr(0).Trim, LSQLServer, GMandant) Then
                     Dim LArr_Spalten() As String = {"SEGMENT", "SEGMENT2", "SEGMENT3"}
                     For LInt_Nr As Integer = 1 To Math.Min(LArr.Length - 1, 3)
-                        LAktie.ChangeSpaltenname(LArr_Spalten(LInt_Nr - 1), Strings.Left(LArr(LInt_Nr).Trim, 50), CInt(LAktie.NR), LSQLServer, GMandant)
+                        LAktie.ChangeSpaltenname(LArr_Spalten(LInt_Nr - 1), Strings.Left(LArr(LInt_Nr).Trim, 50), LAktie.NR, LSQLServer, GMandant)
                     Next
                     LInt_Geaendert += 1
                 Else

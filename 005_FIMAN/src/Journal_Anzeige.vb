@@ -749,7 +749,7 @@ Public Class Journal_Anzeige
             ' With no selection, only the document buttons are hidden and the detail panel keeps
             ' its old text.
             If LvJournal.SelectedItems.Count > 0 Then
-                LInt_Start = CInt(Helper.Get_Tag(LvJournal))
+                LInt_Start = Helper.Get_Tag(LvJournal)
 
                 ' These flags enable "Buchung ändern" and the clipboard action. SetMode must run
                 ' after they are set for the ribbon to show them.

@@ -536,7 +536,7 @@ Module KI
                             ' back one month. For example, TagMonat 15 gives day 15 of last month.
                             ' A day beyond the end of the current month is capped at its last
                             ' day.
-                            Dim LDatLetztesMonatsJahr As Date = New Date(Now.Year, Now.Month, Math.Min(CInt(LVorbuchenKi.TagMonat), Date.DaysInMonth(Now.Year, Now.Month))).AddMonths(-1)
+                            Dim LDatLetztesMonatsJahr As Date = New Date(Now.Year, Now.Month, Math.Min(LVorbuchenKi.TagMonat, Date.DaysInMonth(Now.Year, Now.Month))).AddMonths(-1)
                             For Each LBuchung As FIMANJournal In LLstJournal
                                 LDatLetzteBuchung = LBuchung.Datum
                                 If LDatLetzteBuchung < LDatLetztesMonatsJahr Then 'Nur Buchungen, die älter als ein Monat waren

@@ -68,10 +68,10 @@ Module NachBuchen_Modul
     ''' </summary>
     Public Sub NachBuchen_Optionen_durchfuehren(LJou_Daten As FIMANJournal, LDat_Termin As Date, LBoo_TerminBuchen As Boolean)
         If Not LBoo_TerminBuchen OrElse LJou_Daten Is Nothing Then Exit Sub
-        Termine_hinzufuegen2(LDat_Termin, CDate(GDat_Standard_Uhrzeit),
+        Termine_hinzufuegen2(LDat_Termin, GDat_Standard_Uhrzeit,
                              Trim(LJou_Daten.Text1 & " " & LJou_Daten.Text2),
                              "Buchung:" & LJou_Daten.Beleg,
-                             LDat_Termin, CDate(GDat_Standard_Uhrzeit), 0, True)
+                             LDat_Termin, GDat_Standard_Uhrzeit, 0, True)
     End Sub
 
 End Module
