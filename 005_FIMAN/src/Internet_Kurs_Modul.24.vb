@@ -122,13 +122,13 @@ Partial Module Internet_Kurs_Modul
     ''' <summary>
     ''' FIMAN_NEUANLAGE_ISIN_V1: lines ISIN;Datum;Name;Ticker;WKN;Aktienart;Segment;Kurs;Währung.
     ''' Prices go to the import table of provider "Pflege"; with LBoo_UebernahmeInStammdaten (and
-    ''' Protokoll_Art 0) securities whose ISIN is unknown are created.
+    ''' Protokoll_Art Aktien, the import of the menu) securities whose ISIN is unknown are created.
     ''' </summary>
     Sub Import_FIMAN_ISIN(LStr_File_Name As String, Protokoll As FIMANProtokoll, LInt_ImportFenster As ImportFenster, LBoo_Protokoll_sichern As Boolean, LBoo_Kurse_ueberschreiben As Boolean, LvGitter_ImportListe As ListView, LBoo_UebernahmeInStammdaten As Boolean, LSQLServer As SQLDatenbank)
         Dim LStr_Anbieter As String = "Pflege"
         Dim LInt_Gelesen As Integer = 0
         Dim LDat_ältestesImportDatum As Date
-        GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten And Protokoll.Protokoll_Art = 0
+        GBoo_Import_NeuAnlage = LBoo_UebernahmeInStammdaten And Protokoll.Protokoll_Art = FIMANProtokoll.Art.Aktien
         OKON()
         ProgressbarAnzeige(Protokoll, LInt_ImportFenster, True)
         Try
