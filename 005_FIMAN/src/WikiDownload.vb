@@ -12,15 +12,15 @@ Public Class WikiDownload
     ''' Returns the parsed list (what had been parsed when an error occurs).
     ''' </summary>
     Public Shared Function Download(ByVal StartID As Integer, ByVal LSQLServer As SQLDatenbank, ByVal Protokoll As FIMANProtokoll, ByVal LvGitter_ImportListe As ListView) As List(Of FIMANWiki)
-        Dim A As New List(Of FIMANWiki)
+        Dim WikiListe As New List(Of FIMANWiki)
         Try
             Dim Max As Integer = INIFile.Auslesen("Aktien", "WikiDownload_Max", 50, INIFile.ENUM_INIPROFIL.LOKAL_0)
             Dim Data1 As String = Internet_Modul.Internet_Readfile(FIMANMandant.GHomepage.WikiService & "?start=" & StartID.ToString & "&format=json&num=" & Max.ToString)
             If Helper.DataInService(Data1) AndAlso InStr(Data1, "es gibt keine Daten") = 0 Then
                 Dim dict As Dictionary(Of String, Object) = New JavaScriptSerializer().Deserialize(Of Dictionary(Of String, Object))(Data1)
-                If dict IsNot Nothing Then A = WikiDownloadAendern.RecourseDict(dict, 0)
+                If dict IsNot Nothing Then WikiListe = WikiDownloadAendern.RecourseDict(dict, 0)
                 Dim MaxID As Integer = StartID
-                For Each [single] As FIMANWiki In A
+                For Each [single] As FIMANWiki In WikiListe
                     MaxID = Math.Max(MaxID, [single].NR)
                     Dim W As New FIMANWiki
                     If Not W.ReadUID(Strings.Left([single].UID, 50), LSQLServer, FIMANMandant.GMandant) Then
@@ -33,14 +33,14 @@ Public Class WikiDownload
                         If Wiki_schreiben(W, LSQLServer) Then Hauptprotokoll_anzeigen(NameOf(WikiDownload), Protokoll, " sichere Wiki " & W.Bezeichnung, AgentenSpeakIcons.Information)
                     End If
                 Next
-                If A.Count > 0 Then Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "WikiV1", (MaxID + 1).ToString, True, LSQLServer, 2)
+                If WikiListe.Count > 0 Then Protokoll_sichern_letzter_Import(LvGitter_ImportListe, "WikiV1", (MaxID + 1).ToString, True, LSQLServer, 2)
             Else
                 Hauptprotokoll_anzeigen(NameOf(WikiDownload), Protokoll, " Es wurden keine Wiki gefunden", AgentenSpeakIcons.Information)
             End If
         Catch ex As Exception
             Fehler.Anzeige("ERROR", NameOf(WikiDownload), ex, ex.Message, True, True, False)
         End Try
-        Return A
+        Return WikiListe
     End Function
 
 End Class
