@@ -1,6 +1,6 @@
 ''' <summary>
-''' Shows one news item in its own window; written from its caller NewsFenster_anzeigen
-''' (Aktien_Modul.13.vb), which fills the fields and chooses plain text or HTML.
+''' Shows one news item in its own window; its caller NewsFenster_anzeigen (Aktien_Modul.13.vb)
+''' fills the fields and chooses plain text or HTML.
 ''' </summary>
 Public Class Info_Text
     Inherits System.Windows.Forms.Form
