@@ -339,7 +339,7 @@ Public Class AuswertungenTests
         Assert.Equal(-100.0, F.Statistik_Grafik.ChChart.Series("Summe").Points(71).YValues(0))
     End Sub
 
-    ' Issue 50: Kontenvergleich → a comparison "Vergleich Bank" made with the ribbon's Hinzufügen, the account added
+    ' Kontenvergleich → a comparison "Vergleich Bank" made with the ribbon's Hinzufügen, the account added
     ' with the form's own Hinzufügen button (picked in the short chart of accounts) shows its figures in both views.
     <Fact>
     Public Sub Kontenvergleich_zeigt_das_zugewiesene_Konto()

@@ -144,7 +144,7 @@ Public Module Beschriftung
     End Sub
 End Module
 
-' Issue 46: the bookkeeping, client and settings screens a new user fills in.
+' The bookkeeping, client and settings screens a new user fills in.
 Public Class BuchhaltungsmaskenBeschriftetTests
     Implements IClassFixture(Of TestMandant)
 
@@ -289,7 +289,7 @@ Public Class BuchhaltungsmaskenBeschriftetTests
     End Sub
 End Class
 
-' Issue 47: the banking, address, stock and asset screens.
+' The banking, address, stock and asset screens.
 Public Class BankingmaskenBeschriftetTests
     Implements IClassFixture(Of BankMandant)
 

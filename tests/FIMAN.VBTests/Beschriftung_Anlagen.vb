@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 51: the screens of the Rt Anlagenverwaltung tab that the Fact of issue 47 doesn't reach: Fuhrpark's
+' The screens of the Rt Anlagenverwaltung tab that Eingabefelder_haben_Beschriftungen doesn't reach: Fuhrpark's
 ' areas (as its ribbon's Aktion buttons show them), Lager, and Immobilien's Dokumente area as a whole (the
 ' other Fact looks at its new document's page alone).
 Partial Public Class BankingmaskenBeschriftetTests

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 52: the evaluation and closing screens of the Haushaltsbuch tab (Auf einen Blick, Kontenvergleich,
+' The evaluation and closing screens of the Haushaltsbuch tab (Auf einen Blick, Kontenvergleich,
 ' Saldenliste, Kassenbuch with its date dialog, Monatsabschluss with its month choice, Erfolgskonten,
 ' Zwischenbilanz, Schlussbilanz) and the database assistant the first start opens.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 51: the screens the Rt Online Banking tab opens, and the mail window of Rt Hilfe -> Support.
+' The screens the Rt Online Banking tab opens, and the mail window of Rt Hilfe -> Support.
 Partial Public Class BankingmaskenBeschriftetTests
 
     <Fact>

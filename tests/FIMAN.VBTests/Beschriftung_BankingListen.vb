@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 56: the Online-Banking window's buttons and boxes that its handlers run or its code reads are shown
+' The Online-Banking window's buttons and boxes that its handlers run or its code reads are shown
 ' and captioned, and each heading of its lists reads whole in the list's font (the DTA protocol's too).
 Partial Public Class BankingmaskenBeschriftetTests
 

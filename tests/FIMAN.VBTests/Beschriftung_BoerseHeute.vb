@@ -1,7 +1,7 @@
 Imports System.Text.RegularExpressions
 Imports FIMAN
 
-' Issue 56: Börse heute's ribbon and its Kursliste bearbeiten window, where a new user puts securities into
+' Börse heute's ribbon and its Kursliste bearbeiten window, where a new user puts securities into
 ' Börse heute; two securities put into the Favoriten there are listed in Börse heute's Kurs-Favoriten.
 Partial Public Class BankingmaskenBeschriftetTests
 

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 52: the booking screens — the beginner and expert booking forms, the opening balance, the
+' The booking screens — the beginner and expert booking forms, the opening balance, the
 ' journal and its search, the planned, standing and changed bookings, the open items and the chart of
 ' accounts.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 61: the Dauer Überweisungen page of Dauerbuchungen (each box captioned, each choice reads what
+' The Dauer Überweisungen page of Dauerbuchungen (each box captioned, each choice reads what
 ' its code stores) and the Online-Banking window's Service-Dienste view (each group captioned, each
 ' version and language choice reads what it sets).
 Partial Public Class BankingmaskenBeschriftetTests

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 51, points 4, 5 and 9: the screens the Rt Börse tab opens for the depot, Börse heute and their settings.
+' The screens the Rt Börse tab opens for the depot, Börse heute and their settings.
 Partial Public Class BankingmaskenBeschriftetTests
 
     ' A window the program shows modally, shown here without blocking (Mono's ShowDialog disables the main

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 55: the Journal after a booking was clicked (the search keeps its caption, the booking's
+' The Journal after a booking was clicked (the search keeps its caption, the booking's
 ' number and texts and its split figures stand captioned below the list), Dauerbuchungen with its list
 ' of stored standing bookings inside the window, and the lists of Journal, Saldenliste,
 ' Monatsabschluss and Auf einen Blick with columns wide enough for their headings and figures.

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 55 point 5: Konten-Info, opened as the Saldenliste's ribbon button "Konten-Info" opens it for
+' Konten-Info, opened as the Saldenliste's ribbon button "Konten-Info" opens it for
 ' the picked account, each of its pages as its ribbon buttons show them; the ribbon stays above the
 ' account fields and the pages.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports FIMAN
 
-' Issue 51: the stock price screens a new user reads a security's history and compares securities on.
+' The stock price screens a new user reads a security's history and compares securities on.
 Partial Public Class BankingmaskenBeschriftetTests
 
     <Fact>

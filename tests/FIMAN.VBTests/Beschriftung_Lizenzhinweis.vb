@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 55: the licence notice, as the program shows it at its start while GBoo_Lizenz_Anzeige is set ("lizenzhinweis").
+' The licence notice, as the program shows it at its start while GBoo_Lizenz_Anzeige is set ("lizenzhinweis").
 Partial Public Class BuchhaltungsmaskenBeschriftetTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 52: the settings (Programm → Systemsteuerung), the program's end, and the screens of Extras and Hilfe.
+' The settings (Programm → Systemsteuerung), the program's end, and the screens of Extras and Hilfe.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests
 
     ' Maengel of each modal window that opens while Ablauf runs (each once), then Antwort closes it.

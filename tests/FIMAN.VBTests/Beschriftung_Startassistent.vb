@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 52: the Start-Assistent, the first window a new user sees after the licence terms, and the pages its tiles and buttons show.
+' The Start-Assistent, the first window a new user sees after the licence terms, and the pages its tiles and buttons show.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests
 
     <Fact>

@@ -1,6 +1,6 @@
 Imports FIMAN
 
-' Issue 52: the tax and analysis screens: Steuer- und Zinsrechner (each calculator chosen with its own
+' The tax and analysis screens: Steuer- und Zinsrechner (each calculator chosen with its own
 ' ribbon button), Steuersätze, Steuererklärung, Bilanzkennzahlen, Bilanzverhältnisse, Vermögensspiegel
 ' with its Summenliste, Statistik.
 Partial Public Class BuchhaltungsmaskenBeschriftetTests

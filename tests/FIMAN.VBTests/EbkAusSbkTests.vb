@@ -1,7 +1,7 @@
 Imports System.IO
 Imports FIMAN
 
-' The client of issue 64 in 2024: 1200 Bank, 4000 Lebensmittel and 8400 Erlöse beside the system accounts,
+' A client in 2024: 1200 Bank, 4000 Lebensmittel and 8400 Erlöse beside the system accounts,
 ' booked 1200 an 0800 2.500,00; 4000 an 1200 150,00; 1200 an 8400 300,00.
 Public Class EbkMandant
     Inherits TestMandant
@@ -36,7 +36,7 @@ Public Class EbkAusSbkTests
 
     ' 2024 closed as the Jahresabschluss closes it; the wizard, opened after a start as the Start-Assistent
     ' opens it, makes 2025 with its chart from the closing balance, leaves 2024 closed and closes; run again
-    ' it stops; Benutzer fortsetzen then opens 2025. One run for issue 70.3 and 70.4: the wizard makes the
+    ' it stops; Benutzer fortsetzen then opens 2025. The wizard makes the
     ' next year once per client.
     <Fact>
     Public Sub EBK_aus_SBK_eroeffnet_das_Folgejahr_nur_einmal()
@@ -61,7 +61,7 @@ Public Class EbkAusSbkTests
         Dim Assistent = AuswertungenTests.F.EBK_aus_SBK_Übernahme
         AuswertungenTests.Zeigen(Assistent)
         Assistent.BtnStart.PerformClick()
-        ' Client and year picked in the lists (issue 70.3). The box holds the client's year as Load
+        ' Client and year picked in the lists. The box holds the client's year as Load
         ' writes the current year into it; picking the client empties the box, and picking the year the
         ' box's value already holds changes no value.
         Assistent.Text5.Text = ""
@@ -105,7 +105,7 @@ Public Class EbkAusSbkTests
         Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
         Assistent.Close()
 
-        ' Benutzer fortsetzen in the same session (issue 70.4), with the database the wizard opened:
+        ' Benutzer fortsetzen in the same session, with the database the wizard opened:
         ' Fortsetzen, the client, Weiter, 2025, Öffnen opens 2025 as after a restart.
         Dim Auswahl = AuswertungenTests.F.Mandanten_Auswahl
         Auswahl.Show()
