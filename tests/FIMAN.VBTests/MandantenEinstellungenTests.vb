@@ -160,7 +160,7 @@ Public Class MandantenEinstellungenTests
                       For Each T In Fo.Controls.OfType(Of TextBox)()
                           T.Text = "geheim"
                       Next
-                      DirectCast(Fo.AcceptButton, Button).PerformClick()
+                      Fo.AcceptButton.PerformClick()
                   End Sub, Sub() Z.roCommand4.PerformClick())
         Z.BtnSichern.PerformClick()
         ' The booking year keeps the password that its loading asks for.
