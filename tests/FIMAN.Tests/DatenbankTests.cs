@@ -17,7 +17,6 @@ namespace FIMAN.Tests
             {
                 var server = m.Server;
                 var mandant = m.Mandant;
-                string dir = m.Verzeichnis;
                 Assert.True(FIMANDatenbank.TabelleExist("FiBuJOURNAL", server));
 
                 var buchung = new FENROLORJournal { BUCHUNGSJAHR = "2024", Beleg = "7", Datum = new DateTime(2024, 3, 1), Text1 = "Miete", BetragEinzelbuchung = 750.5, Waehrung = "EUR" };
@@ -34,7 +33,7 @@ namespace FIMAN.Tests
                 Assert.True(setting.Read("Testwert", server, mandant));
                 Assert.Equal("43", setting.Setting_KeyValue);
 
-                Assert.False(FIMANDatenbank.Create_DB_SQLCompact(dir, "FIMAN", server));
+                Assert.False(FIMANDatenbank.Create_DB_SQLCompact(m.Verzeichnis, "FIMAN", server));
             }
         }
 

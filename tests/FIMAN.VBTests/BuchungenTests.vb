@@ -156,8 +156,7 @@ Public Class BuchungenTests
         Dim Vorher = FENROLOR.FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Count
         Eingeben("9", "12,5", "1200", "8400")
         FIMAN_Professional.Buchen_Ribbon_Auswertung(Auswahl.Zwischenspeichern)
-        Dim T = FENROLOR.FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
-        Assert.Equal(Vorher + 1, T.Count)
+        Assert.Equal(Vorher + 1, FENROLOR.FENROLORJournal.ReadListeTemporary(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Count)
         Assert.Equal("", F.Buchen_Eingabe.txtBeleg.Text)
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
