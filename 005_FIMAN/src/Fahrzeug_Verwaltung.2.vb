@@ -250,7 +250,7 @@ Partial Public Class Fahrzeug_Verwaltung
         ' listed.
         MBoo_Fuhrpark_suchen = True
         ' GSQLServer is shared. This call sets the connection that the edit actions below pass on,
-        ' and btnAdresse_Click restores it after using the address database.
+        ' and the address buttons restore it after using the address database.
         GSQLServer = Fuhrpark_Datenbank_oeffnen(False, LvProtokoll, False)
         Dim BooErg As Boolean = Stammdaten_auflisten()
         MBoo_Save = True
@@ -364,13 +364,7 @@ Partial Public Class Fahrzeug_Verwaltung
 
 
     Private Sub btnAdresse_Click(sender As Object, e As EventArgs) Handles btnAdresse.Click
-        ' GSQLServer is restored afterwards, since the fleet edit actions use the same variable.
-        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
-        GSQLServer = Draveno_Datenbank_oeffnen(True, True)
-        GSQLServer = LSQLServer_Fuhrpark
-        ' Takes the key left in the INI section "Draveno_Zwischenspeicher" after the address
-        ' lookup.
-        txtHaendler.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+        txtHaendler.Text = Adressschluessel_auswaehlen()
     End Sub
 
     ''' <summary>

@@ -599,37 +599,29 @@ Partial Public Class Fahrzeug_Verwaltung
 
     End Sub
 
-    Private Sub BtnAdresseAnschaffung_Click(sender As Object, e As EventArgs) Handles BtnAdresseAnschaffung.Click
-
-        ' GSQLServer is restored afterwards, since every later Read on this form uses it.
+    ''' <summary>
+    ''' Opens the address book as a dialog and returns the key of the address chosen there. The
+    ''' key comes back through the INI section "Draveno_Zwischenspeicher", not through the return
+    ''' value of the call; a missing key gives "", which empties the field. GSQLServer is restored
+    ''' afterwards, since every later Read and edit action on this form uses it.
+    ''' </summary>
+    Private Function Adressschluessel_auswaehlen() As String
         Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
         Draveno_Datenbank_oeffnen(True, True)
         GSQLServer = LSQLServer_Fuhrpark
+        Return INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
+    End Function
 
-        ' The chosen address comes back through the INI file, not through the return value. It
-        ' must be read after the call above. A missing key gives "", which empties the field.
-        TxtAnschaffungAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
-
+    Private Sub BtnAdresseAnschaffung_Click(sender As Object, e As EventArgs) Handles BtnAdresseAnschaffung.Click
+        TxtAnschaffungAdresse.Text = Adressschluessel_auswaehlen()
     End Sub
 
     Private Sub BtnAdresseAusgabe_Click(sender As Object, e As EventArgs) Handles BtnAdresseAusgabe.Click
-
-        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
-        Draveno_Datenbank_oeffnen(True, True)
-        GSQLServer = LSQLServer_Fuhrpark
-
-        TxtAusgabeAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
-
+        TxtAusgabeAdresse.Text = Adressschluessel_auswaehlen()
     End Sub
 
     Private Sub BtnAdresseEinnahmen_Click(sender As Object, e As EventArgs) Handles BtnAdresseEinnahmen.Click
-
-        Dim LSQLServer_Fuhrpark As SQLDatenbank = GSQLServer
-        Draveno_Datenbank_oeffnen(True, True)
-        GSQLServer = LSQLServer_Fuhrpark
-
-        TxtEinnahmenAdresse.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
-
+        TxtEinnahmenAdresse.Text = Adressschluessel_auswaehlen()
     End Sub
 
 End Class
