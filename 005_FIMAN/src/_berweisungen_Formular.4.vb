@@ -86,17 +86,10 @@ Partial Public Class Überweisungen_Formular
     End Function
 
     Public Sub Ueberweisung_loeschen()
-        ' The lines below run only when Ueberweisungen_loeschen deleted the record and reset the
-        ' selected number to 0. On success the list is rebuilt twice, once in
-        ' Ueberweisungen_loeschen and once here.
+        ' Ueberweisungen_loeschen asks first. Only when it deleted the record does it reset the
+        ' selected number to 0, rebuild the list and clear the form.
         If MInt_aendern > 0 Then
             Ueberweisungen_loeschen()
-            If MInt_aendern = 0 Then
-                Ueberweisungen_List(MStr_Sortierung)                            'Liste neu erstellen
-                MInt_aendern = 0
-                Ueberweisung_neu()
-            End If
-
         End If
     End Sub
 
