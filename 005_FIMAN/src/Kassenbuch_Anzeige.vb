@@ -88,7 +88,7 @@ Public Class Kassenbuch_Anzeige
             ' the fields themselves keep what was typed.
             If LInt_Tag < 1 Or LInt_Tag > 31 Then LInt_Tag = HelperModul.ConvertToInteger(Format(Now, "dd"))
             If LInt_Monat < 1 Or LInt_Monat > 12 Then LInt_Monat = HelperModul.ConvertToInteger(Format(Now, "MM"))
-            If LInt_Tag > Date.DaysInMonth(HelperModul.ConvertToInteger(FIMANParameter.GStr_BuchungsJahr), LInt_Monat) Then LInt_Tag = Date.DaysInMonth(HelperModul.ConvertToInteger(FIMANParameter.GStr_BuchungsJahr), LInt_Monat)
+            LInt_Tag = Math.Min(LInt_Tag, Date.DaysInMonth(HelperModul.ConvertToInteger(FIMANParameter.GStr_BuchungsJahr), LInt_Monat))
 
 
             ' The date is built as "day.month.year" text, e.g. day 5 and month 3 give "5.3."
