@@ -70,7 +70,6 @@ Module Programm_Update_Modul
                             End Select
                         Loop
 
-                        LClo_XMLReader.Close()
                         End Using
                     Else
                         Info_Zeile("ERROR", "Die Datei " & Helper.QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien) & "fiman.xml ist nicht vorhanden.", "", False)
