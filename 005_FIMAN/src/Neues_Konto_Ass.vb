@@ -174,7 +174,7 @@ Public Class Neues_Konto_Ass
         ' The returned server replaces the global FIMANDatenbank.GSQLServer, which later loads and
         ' saves also use.
         FIMANDatenbank.GSQLServer = Adressen_Modul.Draveno_Datenbank_oeffnen(True, True)
-        Text6.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", 9)
+        Text6.Text = INIFile.Auslesen("Draveno_Zwischenspeicher", "Schluessel", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
         Text6.Tag = INIFile.Auslesen("Draveno_Zwischenspeicher", "nr", "", INIFile.ENUM_INIPROFIL.INI_ABLAGE_9)
     End Sub
 
