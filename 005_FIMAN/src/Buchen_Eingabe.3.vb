@@ -738,8 +738,8 @@ Partial Public Class Buchen_Eingabe
                     0, 0, LTyp_Journal,
                     LStr_Waehrung, LInt_Adresse_Schluessel, LBoo_Steuerrelevanz, LStr_SteuerrelevanzKategorie)
 
-                ' Posts with the account coordinates stored by EinzelBuchen_Nach_Click. Before its
-                ' sales-tax call of this function it sets them again for the tax accounts.
+                ' Posts with the account coordinates stored by EinzelBuchen_Nach_Click. The caller
+                ' sets them again for the tax accounts before it calls this function.
                 LInt_erg = BUCHEN(GStr_BuchungsJahr, 1, GT_BuchungsArt(GInt_Buchungsart_Ist, GInt_Sprache).Code, LInt_eNr, LInt_Buchungsquelle, True, False, GInt_BuchenKoordinaten_oy1, GInt_BuchenKoordinaten_ox1, GInt_BuchenKoordinaten_oy2, GInt_BuchenKoordinaten_ox2, LDou_Betrag, LvLetzteBuchungen, LTyp_Journal)
 
             Catch ex As Exception
