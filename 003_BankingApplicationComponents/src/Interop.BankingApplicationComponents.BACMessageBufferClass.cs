@@ -75,6 +75,9 @@ namespace BankingApplicationComponents
         /// </summary>
         [MethodImpl(MethodImplOptions.InternalCall)]
         extern public virtual void SegmentInfo([In] int lIndex, [In][Out][MarshalAs(UnmanagedType.BStr)] ref string psSegmentType, [In][Out] ref int plSegmentNumber, [In][Out] ref int plSegmentSize);
+        extern int IBACMessageBuffer.SegmentCount { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        extern int IBACMessageBuffer.Length { [MethodImpl(MethodImplOptions.InternalCall)] get; }
+        extern int IBACMessageBuffer.MaxLength { [MethodImpl(MethodImplOptions.InternalCall)] get; [MethodImpl(MethodImplOptions.InternalCall)] [param: In] set; }
         /// <summary>
         /// The hash comes back as a BStr produced entirely by the component. For a choice of method
         /// and signature type, use HashByMethod through IBACMessageBuffer4.

@@ -53,6 +53,19 @@ namespace BankingApplicationComponents
         ]
         void SegmentInfo([System.Runtime.InteropServices.In] int lIndex, [System.Runtime.InteropServices.In, System.Runtime.InteropServices.Out] [System.Runtime.InteropServices.MarshalAs(UnmanagedType.BStr)] ref string psSegmentType, [System.Runtime.InteropServices.In, System.Runtime.InteropServices.Out] ref int plSegmentNumber, [System.Runtime.InteropServices.In, System.Runtime.InteropServices.Out] ref int plSegmentSize);
         [
+            System.Runtime.InteropServices.DispId(0x60010006)
+        ]
+        int SegmentCount { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [
+            System.Runtime.InteropServices.DispId(0x60010007)
+        ]
+        int Length { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
+        [
+            System.Runtime.InteropServices.DispId(0x60010008)
+        ]
+        int MaxLength { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] [param: System.Runtime.InteropServices.In]
+        set; }
+        [
             System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)
         ]
         [
@@ -136,11 +149,11 @@ namespace BankingApplicationComponents
         [
             System.Runtime.InteropServices.DispId(0x60010006)
         ]
-        int SegmentCount { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
+        new int SegmentCount { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
         [
             System.Runtime.InteropServices.DispId(0x60010007)
         ]
-        int Length { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
+        new int Length { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; }
         /// <summary>
         /// Read-write property, so it takes two consecutive slots, getter first and then setter.
         /// Both accessors must stay together in this order.
@@ -148,7 +161,7 @@ namespace BankingApplicationComponents
         [
             System.Runtime.InteropServices.DispId(0x60010008)
         ]
-        int MaxLength { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] [param: System.Runtime.InteropServices.In]
+        new int MaxLength { [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] get; [System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)] [param: System.Runtime.InteropServices.In]
         set; }
         [
             System.Runtime.CompilerServices.MethodImpl(MethodImplOptions.InternalCall)

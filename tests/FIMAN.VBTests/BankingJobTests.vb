@@ -311,6 +311,14 @@ Public Class BankingJobTests
         Assert.Equal(FENROLOR.Konstanten.FinTS_Produktregistrierungsnummer(), Banking("CustomizeUI"))
     End Sub
 
+    ' The message buffer's Hash sits in the same native slot whether it is called through
+    ' IBACMessageBuffer or IBACMessageBuffer2, which derives from it and adds only UpdateHNHBK.
+    <Fact>
+    Public Sub Nachrichtenpuffer_Hash_hat_in_beiden_Schnittstellen_denselben_Platz()
+        Dim Platz = Function(T As Type) Runtime.InteropServices.Marshal.GetComSlotForMethodInfo(T.GetMethod("Hash"))
+        Assert.Equal(Platz(GetType(BankingApplicationComponents.IBACMessageBuffer2)), Platz(GetType(BankingApplicationComponents.IBACMessageBuffer)))
+    End Sub
+
     ' Überweisungen ausführen: a queued SEPA transfer run from the view, as its buttons run it.
     ' In the demo Anmelden Ausführen shows the login view and Ausführen stays off (no dialog can be
     ' opened); with the dialog open as the full version's login opens it, Beleg and Ausführen send
