@@ -111,8 +111,8 @@ Public Class Einstellungen_Oberfläche
             CbRibbonKursvergleich.Checked = GBoo_FensterMDIDarstellung_Kursvergleich
             CbRibbonKursverwaltung.Checked = GBoo_FensterMDIDarstellung_Kursverwaltung
             CbRibbonKursfavoriten.Checked = GBoo_FensterMDIDarstellung_Kursfavoriten
-            GStr_AufEinenBlick_Top_Chart_Name = Combo1.Text
-            GStr_AufEinenBlick_Top_Chart_Nummer = Combo1.ValueMember
+            Combo1.Text = GStr_AufEinenBlick_Top_Chart_Name
+            Combo1.ValueMember = GStr_AufEinenBlick_Top_Chart_Nummer
 
             ' Only 0 and 1 are mapped. Any other value leaves the designer default, RadioButton3,
             ' checked.

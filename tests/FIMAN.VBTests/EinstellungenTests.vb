@@ -91,6 +91,17 @@ Public Class EinstellungenTests
         Assert.Equal(2, FIMANParameter.GInt_Durchschnitts_Zeiträume_Auswahl)
     End Sub
 
+    ' Einstellungen → Oberfläche: opening the page keeps the stored top chart of Auf einen Blick.
+    <Fact>
+    Public Sub Oberflaeche_oeffnen_behaelt_den_Top_Chart()
+        FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name = "Testaktie"
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+        Assert.Equal("Testaktie", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name)
+        Assert.Equal("Testaktie", E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single().Combo1.Text)
+    End Sub
+
     ' Einstellungen: choosing one page after another frees the page that the new one replaces.
     <Fact>
     Public Sub Seitenwechsel_gibt_die_alte_Seite_frei()
