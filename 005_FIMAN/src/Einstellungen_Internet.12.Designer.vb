@@ -18,7 +18,7 @@ Partial Class Einstellungen_Internet
     End Sub
     Private Sub Command1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFIMANKurseStandard.Click
         txtNewsNaechsteDatei.Text = "20000001"
-        txtNewsNaechsteDatei.Text = "50000001"
+        txtTermineNaechsteDatei.Text = "50000001"
         Text19.Text = "anbieter"
     End Sub
     Private Sub Command7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)

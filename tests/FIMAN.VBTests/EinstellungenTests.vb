@@ -102,6 +102,15 @@ Public Class EinstellungenTests
         Assert.Equal("Testaktie", E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single().Combo1.Text)
     End Sub
 
+    ' Einstellungen → Kurs-Abos → FIMAN-Kurse, Standardwerte: the next news and the next dates file start at their first numbers.
+    <Fact>
+    Public Sub Kurs_Abos_Standardwerte_setzen_Nachrichten_und_Termine()
+        Using Abos As New Einstellungen_Internet
+            Programmfenster.Klick(Abos, "Command1_Click")
+            Assert.Equal({"20000001", "50000001"}, {Abos.txtNewsNaechsteDatei.Text, Abos.txtTermineNaechsteDatei.Text})
+        End Using
+    End Sub
+
     ' Einstellungen: choosing one page after another frees the page that the new one replaces.
     <Fact>
     Public Sub Seitenwechsel_gibt_die_alte_Seite_frei()
