@@ -235,7 +235,7 @@ Public Class StartAssistent
 
     ''' <summary>
     ''' The form is hidden, not closed, while Mandanten runs. If that returns False the form closes,
-    ''' otherwise it is shown again. GInt_Mandanten_Auswahl is 1 on this continue path and 0 on the
+    ''' otherwise, as after the notice that a FIBU exists, it is shown again. GInt_Mandanten_Auswahl is 1 on this continue path and 0 on the
     ''' create path.
     ''' </summary>
     Private Sub Command2_Click()
@@ -251,6 +251,7 @@ Public Class StartAssistent
             End If
         Else
             MsgBox("Es existiert bereits eine FIBU !", MsgBoxStyle.Information, "Mitteilung !")
+            Me.Show()
         End If
     End Sub
 

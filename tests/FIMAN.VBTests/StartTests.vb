@@ -122,6 +122,21 @@ Public Class StartTests
         S.Close()
     End Sub
 
+    ' Start-Assistent, Benutzer fortsetzen while a booking year is open: after the notice the assistant is shown again.
+    <Fact>
+    Public Sub StartAssistent_Fortsetzen_bei_offener_FIBU_bleibt_sichtbar()
+        FIBU_Global.StartAssistent_aufrufen()
+        Dim S = FIMAN.My.MyProject.Forms.StartAssistent
+        FIBU_Modul.GBoo_Exist = True
+        Try
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.OK, Sub() Programmfenster.Klick(S, "RbBenutzerFortsetzen_Click"))
+            Assert.True(S.Visible)
+        Finally
+            FIBU_Modul.GBoo_Exist = False
+            S.Close()
+        End Try
+    End Sub
+
     ' The licence notice switched off and opened again by its command word shows its box unticked; Annehmen keeps it off.
     <Fact>
     Public Sub Lizenzhinweis_zeigt_die_gespeicherte_Wahl()
