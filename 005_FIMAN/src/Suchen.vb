@@ -42,16 +42,16 @@ Public Class Suchen
 
     Private Sub btnSuchen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSuchen.Click
         mSuchbegriff = TxtSuchbegriff.Text
-        ' Hiding raises VisibleChanged before Cancel is updated, so a handler of that event still
-        ' sees the previous value.
-        Me.Visible = False
+        ' Cancel is set before hiding, which raises VisibleChanged, so a handler of that event sees
+        ' this click's value.
         mCancel = False
+        Me.Visible = False
     End Sub
 
     Private Sub btnAbbrechen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAbbrechen.Click
         ' Cancelling empties the term so an earlier search term is not handed back.
         mSuchbegriff = ""
-        Me.Visible = False
         mCancel = True
+        Me.Visible = False
     End Sub
 End Class

@@ -40,4 +40,19 @@ Public Class JournalTests
         Programmfenster.Schliessen()
         Assert.Equal({"", "X"}, Zellen)
     End Sub
+
+    ' The search box (Suchen): after a cancel, a search shown again hands back Cancel = False as the box hides.
+    <Fact>
+    Public Sub Suchen_nach_Abbrechen_meldet_kein_Cancel()
+        Using F As New Form, S As New Suchen
+            F.Controls.Add(S)
+            F.Show()
+            Programmfenster.Klick(S, "btnAbbrechen_Click")
+            S.Visible = True
+            Dim Gemeldet As Boolean = True
+            AddHandler S.VisibleChanged, Sub() Gemeldet = S.Cancel
+            Programmfenster.Klick(S, "btnSuchen_Click")
+            Assert.False(Gemeldet)
+        End Using
+    End Sub
 End Class
