@@ -89,7 +89,7 @@ Public Class AktienKurse_EinzelAbfrage_Assistent
     End Sub
     Private Sub lilFunktion2_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles lilFunktion2.LinkClicked
         btnModulVerwenden_Click(sender, e)
-        Aktien_BoerseHeute.Liste_bearbeiten()
+        Aktien_BoerseHeute.ChartsSortieren()
     End Sub
 
 

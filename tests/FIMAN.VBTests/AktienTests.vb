@@ -522,6 +522,20 @@ Public Class DepotTests
         Assert.Equal(3, Grafik.Single(Function(C) C.Series("Kurs").Points.Count > 0).Series("Kurs").Points.Count)
     End Sub
 
+    ' Kurse einrichten: the link "Charts auswählen" opens the chart list, not the list editor.
+    <Fact>
+    Public Sub Kurse_einrichten_Charts_auswaehlen_oeffnet_die_Kurscharts()
+        Dim Geoeffnet As New List(Of String)
+        Using A As New AktienKurse_EinzelAbfrage_Assistent
+            A.Show()
+            Meldung.MitDialog(Sub(Fo)
+                                  Geoeffnet.Add(Fo.Name)
+                                  Fo.Close()
+                              End Sub, Sub() GetType(AktienKurse_EinzelAbfrage_Assistent).GetMethod("lilFunktion2_LinkClicked", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(A, {A.lilFunktion2, Nothing}))
+        End Using
+        Assert.Equal({"Aktien_Intraday_KursCharts_verwalten"}, Geoeffnet)
+    End Sub
+
     ' Börse heute: a mini chart of a last price of 52 against a previous close of 50 shows a change of 4 %.
     <Fact>
     Public Sub Boerse_heute_Mini_Chart_zeigt_Prozent()
