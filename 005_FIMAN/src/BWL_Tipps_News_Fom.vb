@@ -24,8 +24,10 @@ Public Class BWL_Tipps_News_Fom
 
 #Region "Zurück Button"
     Public Sub CreateTravelButton()
-        ' Stays disabled until the browser reports history through CanGoBackChanged.
+        ' Stays disabled until the browser reports history through CanGoBackChanged. Its context menu
+        ' lists the last pages, which brwWebBrowser_Navigated fills.
         LblPfeilZurueck.Enabled = False
+        LblPfeilZurueck.ContextMenuStrip = ContextMenuStrip1
     End Sub
 #End Region
 

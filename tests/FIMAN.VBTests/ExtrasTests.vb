@@ -45,6 +45,19 @@ Public Class ExtrasTests
         Assert.False(Offen("InternetBrowser"))
     End Sub
 
+    ' Tipps und News: a page visited is offered in the back arrow's menu of recent pages.
+    <Fact>
+    Public Sub Tipps_letzte_Seite_im_Menue_des_Zurueck_Pfeils()
+        Dim T = FIMAN.My.MyProject.Forms.BWL_Tipps_News_Fom
+        T.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        T.Show()
+        T.GetType().GetMethod("brwWebBrowser_Navigated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(T, {T.brwWebBrowser, New WebBrowserNavigatedEventArgs(New Uri("http://127.0.0.1/tipp.htm"))})
+        Dim Menue = T.LblPfeilZurueck.ContextMenuStrip
+        Dim Seite = If(Menue Is Nothing, Nothing, Menue.Items(0).Tag)
+        T.Close()
+        Assert.Equal("http://127.0.0.1/tipp.htm", Seite)
+    End Sub
+
     ' Wirtschaftsdatenbank: an instalment added, changed and deleted through the module's ribbon evaluation.
     <Fact>
     Public Sub Ratenzahlung_hinzufuegen_aendern_loeschen()
