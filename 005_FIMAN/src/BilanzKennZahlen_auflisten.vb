@@ -214,19 +214,18 @@ Public Class BilanzKennZahlen_auflisten
 
     Private Sub befehl4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles befehl4.Click
 
-        ' Str always writes a period as decimal separator and a leading space for values that are
-        ' not negative.
+        ' CStr writes the value in the current culture, the one Text1_LostFocus reads it back in.
         Text1.Visible = True
         'Wert der Bilanzkennzahl nach oben schreiben
-        Text1.Text = Str(GDou_BILANZKENNZAHL_altes_Kapital)
+        Text1.Text = CStr(GDou_BILANZKENNZAHL_altes_Kapital)
         Text1.Focus()
 
     End Sub
 
     Private Sub Text1_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles Text1.LostFocus
-        ' The text must parse as a number in the current culture. Empty or non-numeric input
-        ' throws from this handler.
-        GDou_BILANZKENNZAHL_altes_Kapital = Convert.ToDouble(Text1.Text)
+        ' The text is read as a number in the current culture. Empty or non-numeric input keeps
+        ' the capital as it was.
+        If IsNumeric(Text1.Text) Then GDou_BILANZKENNZAHL_altes_Kapital = Convert.ToDouble(Text1.Text)
         Text1.Visible = False
 
         ' Only the main figures are recomputed, and for month 0. The rent_list and liqu_list

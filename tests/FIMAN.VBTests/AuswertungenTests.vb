@@ -121,6 +121,24 @@ Public Class AuswertungenTests
         Assert.True(F.BilanzKennZahlen_auflisten.Picture6.Visible And Not F.BilanzKennZahlen_auflisten.Picture1.Visible)
     End Sub
 
+    ' Kapital ändern in German number format: the capital shown and left as it is, or emptied, keeps its value.
+    <Fact>
+    Public Sub Bilanzkennzahlen_Kapital_ohne_Aenderung_bleibt()
+        Programmfenster.Zeigen()
+        Zugriffe_Modul.User_Grundanlage()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
+        FIBU_Modul.BilanzkennZahlen_aufrufen()
+        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        FIBU_Modul.GDou_BILANZKENNZAHL_altes_Kapital = 1234.5
+        Programmfenster.Klick(F.BilanzKennZahlen_auflisten, "befehl4_Click")
+        Programmfenster.Klick(F.BilanzKennZahlen_auflisten, "Text1_LostFocus")
+        Assert.Equal(1234.5, FIBU_Modul.GDou_BILANZKENNZAHL_altes_Kapital)
+        F.BilanzKennZahlen_auflisten.Text1.Text = ""
+        Programmfenster.Klick(F.BilanzKennZahlen_auflisten, "Text1_LostFocus")
+        Assert.Equal(1234.5, FIBU_Modul.GDou_BILANZKENNZAHL_altes_Kapital)
+    End Sub
+
     ' The cash book of 15 January lists the receipt booked to the cash account that day.
     <Fact>
     Public Sub Kassenbuch_zeigt_den_Tag()
