@@ -376,9 +376,10 @@ Partial Module Internet_Kurs_Modul
                     LStr_Zeile = Stream_Reader.ReadLine.Replace("""", "")
 
                     Dim strArray() As String = LStr_Zeile.Split(Chr(59))
-                    ' Only rows with exactly 142 fields are read. Every other line, including a
-                    ' header or a blank line, is counted as a column error.
-                    If strArray.Length = 142 Then
+                    ' Only rows with the header's 5 fields are read: name, ISIN, WKN, price date and
+                    ' redemption price in euro. The header itself is dropped at its price, which is no
+                    ' number. Every other line, including a blank line, is counted as a column error.
+                    If strArray.Length = 5 Then
                         If LStr_Zeile.IndexOf(LStr_Trennzeichen) >= 0 Then
                             LInt_Anzahl_Import_Erkannt += 1
 
@@ -389,7 +390,7 @@ Partial Module Internet_Kurs_Modul
                             LFIMANAktienKurs.AKTIENFIRMA = strArray(0)
                             LFIMANAktienKurs.ISIN = strArray(1)
                             LFIMANAktienKurs.WKN = strArray(2)
-                            LFIMANAktienKurs.Waehrung = strArray(3)
+                            LFIMANAktienKurs.Waehrung = "EUR"
                             LFIMANAktienKurs.Info = ""
                             LFIMANAktienKurs.TICKER = ""
                             LFIMANAktienKurs.ERSATZ1 = ""

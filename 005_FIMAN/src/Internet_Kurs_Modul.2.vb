@@ -203,7 +203,7 @@ Partial Module Internet_Kurs_Modul
                             Import_Deka_CSV2013_12(LStr_DateiName, LDat_Datum, Protokoll, LInt_ImportFenster, LBoo_Kurse_ueberschreiben,
                                             LvGitter_ImportListe, LBoo_UebernahmeInStammdaten, LSQLServer)
 
-                        ElseIf LStr_Zeile = """Fondsname"";""ISIN"";""WKN"";""Preisdatum"";""Rücknahmepreis in Euro""" Then
+                        ElseIf LStr_Zeile = "Fondsname;ISIN;WKN;Preisdatum;Rücknahmepreis in Euro" Then
                             Hauptprotokoll_anzeigen("Erkennung:DWS", Protokoll, "DWS erkannt: " + strImportDateiname, AgentenSpeakIcons.agsIConGestures)
                             LDat_Datum = Nothing
                             Import_DWS(LStr_DateiName, LDat_Datum, Protokoll, LInt_ImportFenster, LBoo_Kurse_ueberschreiben,

@@ -119,6 +119,15 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE WKN='UNIW01'"))
     End Sub
 
+    ' DWS "Fondsname;ISIN;WKN;Preisdatum;Rücknahmepreis in Euro": the fund's price of that date is stored.
+    <Fact>
+    Public Sub DWS_Preisdatum_und_Ruecknahmepreis()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("""Fondsname"";""ISIN"";""WKN"";""Preisdatum"";""Rücknahmepreis in Euro""" & vbCrLf &
+                    """DWS Testfonds"";""DE000DWST001"";""DWST00"";""15.01.2024"";""123,45""" & vbCrLf)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000DWST001' AND KURS=123.45 AND WAEHRUNG='EUR'"))
+    End Sub
+
     ' Kurs-Download Aktien.Boerse.de: the end-of-day run rebuilds the day file that an intraday run left.
     <Fact>
     Public Sub AktienBoerseDe_Tagesschluss_erneuert_die_Datei_des_Intraday_Laufs()
