@@ -100,7 +100,7 @@ Partial Public Class Buchen_EingabePrivat
 			MOPK.Zahlungen = 0
 			MOPK.Mahnstufe = 0
 			MOPK.Bemerkung = TxtBuchungsText1.Text
-			MOPK.Betrag = Val(TxtBuchungsBetrag.Text)
+			MOPK.Betrag = HelperModul.ConvertToDouble(Me.TxtBuchungsBetrag.Text)
 			MOPK.KD = MStr_OffenePosten_KundenNummer
 			MOPK.Bemerkung = MStr_OffenePosten_Bemerkung
 			MOPK.Adresse_Schluessel = MLng_Adress_Schluessel
