@@ -132,6 +132,7 @@ Partial Public Class Dauer_Buchungen
             LFiba_Dauerbuchung.NurBuchungsjahr = ChkNurBuchungsjahrDauerbuchung.Checked
             LFiba_Dauerbuchung.Steuerrelevanz = ChkSteuerrelevanz.Checked
             LFiba_Dauerbuchung.SteuerrelevanzKategorie = CboSteuerrelevanzKategorie.Text
+            LFiba_Dauerbuchung.Objekt = Get_Tag(CbObjektDB)
             If CbObjektDB.Items.Count > 0 Then
                 For i As Integer = 0 To CbObjektDB.Items.Count - 1
                     Dim item As ObteNix.ListBoxItem = CType(CbObjektDB.Items(i), ObteNix.ListBoxItem)

@@ -421,7 +421,7 @@ Public Class BuchungenTests
     End Sub
 
     ' A standing booking added on its form (monatlich) keeps the clearing accounts typed in its
-    ' Ausgleich boxes.
+    ' Ausgleich boxes and the object chosen in its object box.
     <Fact>
     Public Sub Dauerbuchung_hinzufuegen_speichert_die_Ausgleichskonten()
         Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
@@ -433,11 +433,13 @@ Public Class BuchungenTests
         D.CboDauerbuchungSollErstellung.Text = "4210" : D.CboDauerbuchungHabenErstellung.Text = "1200"
         D.CboDauerbuchungSollAusgleich.Text = "1200" : D.CboDauerbuchungHabenAusgleich.Text = "1000"
         D.rbDauerbuchungMonatlich.PerformClick()
+        D.CbObjektDB.SelectedIndex = D.CbObjektDB.Items.Add(New ObteNix.ListBoxItem("Haus", 7))
         Klick(D, "BtnHinzufuegen_Click")
         Dim B = FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Strom")
         Assert.Equal("1200", B.Konto_Soll_Ausgleich.Trim)
         Assert.Equal("1000", B.Konto_Haben_Ausgleich.Trim)
         Assert.Equal(3, B.FRIST)
+        Assert.Equal(7, B.Objekt)
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
