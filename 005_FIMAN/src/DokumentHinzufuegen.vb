@@ -45,13 +45,14 @@ Public Class DokumentHinzufuegen
 
             ' Quelle and DokumentenlID are never set inside this control, so the host has to
             ' assign them before the user saves.
-            Dokument_Modul.Dokumente_speichern(Quelle, DokumentenlID, lTitel, lBeschreibung, lLink)
-            ' If saving throws, clearing and hiding are skipped, so the inputs stay for another
+            ' If saving fails, clearing and hiding are skipped, so the inputs stay for another
             ' try.
-            FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            If Dokument_Modul.Dokumente_speichern(Quelle, DokumentenlID, lTitel, lBeschreibung, lLink) Then
+                FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
 
-            ' The control only hides itself; showing it again is up to the host.
-            Me.Visible = False
+                ' The control only hides itself; showing it again is up to the host.
+                Me.Visible = False
+            End If
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "DokumentHinzufuegen:BtnDokumentSave_Click", ex, ex.Message, True, True, False)

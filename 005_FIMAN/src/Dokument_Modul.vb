@@ -134,9 +134,9 @@ Module Dokument_Modul
 
     ''' <summary>
     ''' Copies the file into the client's document folder under a new name, then stores the record.
-    ''' The record is only written if the copy succeeded.
+    ''' The record is only written if the copy succeeded. Returns True only when the record was stored.
     ''' </summary>
-    Public Sub Dokumente_speichern(LInt_Quelle As eQuelle, LLon_DBNR As Long, LStr_Titel As String, LStr_Beschreibung As String, LStr_Link As String)
+    Public Function Dokumente_speichern(LInt_Quelle As eQuelle, LLon_DBNR As Long, LStr_Titel As String, LStr_Beschreibung As String, LStr_Link As String) As Boolean
         Try
             If LStr_Link <> "" Then                                                                                                                                                        '---------- Wenn kein Link, dann kein Dokument vorhanden ----------
                 Dim t_Pfad = IO.Path.GetDirectoryName(LStr_Link)                                                                                                                            'Pfad des Dokumentes ermitteln (ohne Dateinamen)
@@ -180,6 +180,7 @@ Module Dokument_Modul
                             HelperModul.Info_Zeile("ERROR", "Die Dokumentenzuweisungen konnte nicht gespeichert werden.", "", False)
                         Else
                             HelperModul.Info_Zeile("INFO", "Das Dokument " & t_Dokument.Titel & " wurde gespeichert.", "", False)
+                            Dokumente_speichern = True
                         End If
                     End If
                 Else
@@ -190,7 +191,7 @@ Module Dokument_Modul
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "NachBuchen_Dokumente_speichern", ex, ex.Message, True, True, False)
         End Try
-    End Sub
+    End Function
 
 #End Region
 

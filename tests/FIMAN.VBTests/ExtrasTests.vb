@@ -110,6 +110,17 @@ Public Class ExtrasTests
         A.Close()
     End Sub
 
+    ' Dokument hinzufügen: a document whose file is not there is not stored, and its title and link stay
+    ' for another try.
+    <Fact>
+    Public Sub Dokument_hinzufuegen_ohne_Datei_behaelt_die_Eingaben()
+        Using D As New DokumentHinzufuegen
+            D.TxtTitel.Text = "Rechnung" : D.TxtLink.Text = IO.Path.Combine(IO.Path.GetTempPath(), "fehlt.pdf")
+            Programmfenster.Klick(D, "BtnDokumentSave_Click")
+            Assert.Equal("Rechnung", D.TxtTitel.Text)
+        End Using
+    End Sub
+
     ' Wiki: an entry added, listed, changed and deleted; the online copy (no browser engine, no portal) holds up none of them.
     <Fact>
     Public Sub Wiki_Eintrag_hinzufuegen_auflisten_aendern_loeschen()
