@@ -75,11 +75,11 @@ Partial Public Class Dauer_Buchungen
         Dim LngQuerverweis As Long = Get_Tag(LbUeberweisungen)
 
 
-        Call Dokumente_speichern(eQuelle.DauerUeberweisung, LngQuerverweis, StrTitel, StrBeschreibung, StrLink)
-
-        ' The title, description and link fields are cleared only after the save call returns. A
+        ' The title, description and link fields are cleared only once the document is stored. A
         ' second click would save whatever is then in the fields.
-        Call Dokumente_leeren(TxtTitelUeberweisung, TxtBeschreibungUeberweisung, TxtLinkUeberweisung)
+        If Dokumente_speichern(eQuelle.DauerUeberweisung, LngQuerverweis, StrTitel, StrBeschreibung, StrLink) Then
+            Call Dokumente_leeren(TxtTitelUeberweisung, TxtBeschreibungUeberweisung, TxtLinkUeberweisung)
+        End If
 
     End Sub
     '============================================================================================
@@ -108,9 +108,9 @@ Partial Public Class Dauer_Buchungen
         ' LbDauerbuchungen.
         Dim LngQuerverweis As Long = Get_Tag(LbDauerbuchungen)
 
-        Call Dokumente_speichern(eQuelle.Dauerbuchung, LngQuerverweis, StrTitel, StrBeschreibung, StrLink)
-
-        Call Dokumente_leeren(TxtTitelDauerbuchung, TxtBeschreibungDauerbuchung, TxtLinkDauerbuchung)
+        If Dokumente_speichern(eQuelle.Dauerbuchung, LngQuerverweis, StrTitel, StrBeschreibung, StrLink) Then
+            Call Dokumente_leeren(TxtTitelDauerbuchung, TxtBeschreibungDauerbuchung, TxtLinkDauerbuchung)
+        End If
 
     End Sub
     '============================================================================================

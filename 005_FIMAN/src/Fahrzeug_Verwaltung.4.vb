@@ -445,8 +445,9 @@ Partial Public Class Fahrzeug_Verwaltung
         ' are being edited.
         LLng_Empfänger_Nr = Helper.Get_Tag(LvFahrzeuge)
 
-        Dokumente_speichern(eQuelle.Fuhrpark, LLng_Empfänger_Nr, LStr_Titel, LStr_Beschreibung, LStr_Link)
-        Call Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+        If Dokumente_speichern(eQuelle.Fuhrpark, LLng_Empfänger_Nr, LStr_Titel, LStr_Beschreibung, LStr_Link) Then
+            Call Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+        End If
 
     End Sub
 

@@ -350,10 +350,10 @@ Partial Public Class Immobilien_Verwaltung
         LInt_Nr_IMMO = Get_Tag(LbImmobilienobjekte)
 
         ' The document is stored under the property number taken from the property list's Tag.
-        ' Afterwards the fields are cleared and the document list is reloaded.
-        Call Dokumente_speichern(eQuelle.Immobilie, LInt_Nr_IMMO, LStr_Titel, LStr_Beschreibung, LStr_Link)
-
-        Call FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+        ' Once it is stored the fields are cleared; the document list is reloaded.
+        If Dokumente_speichern(eQuelle.Immobilie, LInt_Nr_IMMO, LStr_Titel, LStr_Beschreibung, LStr_Link) Then
+            Call FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+        End If
         Call Dokumente_Auflisten()
 
     End Sub

@@ -1082,11 +1082,12 @@ Public Class Journal_Anzeige
         Dim ID As Long = Helper.Get_Tag(LvJournal)
 
 
-        ' The document is attached to the journal ID of the selected row. Afterwards the fields
-        ' are cleared and the panel is hidden.
-        Dokumente_speichern(eQuelle.Buchung, ID, LStr_Titel, LStr_Beschreibung, LStr_Quelle)
-        FIMANDokumente.Dokumente_leeren(Me.TxtTitel, Me.TxtBeschreibung, Me.TxtLink)
-        Me.TabAdresseDokument.Visible = False
+        ' The document is attached to the journal ID of the selected row. Once it is stored the
+        ' fields are cleared and the panel is hidden.
+        If Dokumente_speichern(eQuelle.Buchung, ID, LStr_Titel, LStr_Beschreibung, LStr_Quelle) Then
+            FIMANDokumente.Dokumente_leeren(Me.TxtTitel, Me.TxtBeschreibung, Me.TxtLink)
+            Me.TabAdresseDokument.Visible = False
+        End If
     End Sub
 
     Private Sub Journal_Anzeige_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing

@@ -866,10 +866,11 @@ Public Class Konten_Info
         Dim LLng_Kto_ID As Long = MLon_KontoID
 
         'Offline-Ablage in Tabellen Dokumente und TagsDokumente
-        Dokumente_speichern(eQuelle.Konto, LLng_Kto_ID, LStr_Titel, LStr_Beschreibung, LStr_Text)
+        If Dokumente_speichern(eQuelle.Konto, LLng_Kto_ID, LStr_Titel, LStr_Beschreibung, LStr_Text) Then
 
-        'Alle Felder leeren
-        FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            'Alle Felder leeren
+            FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+        End If
 
         '---------------------------------------------------------------------------------------
 

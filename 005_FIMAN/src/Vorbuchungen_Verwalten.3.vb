@@ -518,11 +518,11 @@ Partial Public Class Vorbuchungen_Verwalten
             ' The document is stored under the tag of the selected row in LvVorbuchen.
             Lng_Schlüssel = Get_Tag(LvVorbuchen)
 
-            Call Dokumente_speichern(9, Lng_Schlüssel, Str_Titel, Str_Beschreibung, Str_Link)
-
-            ' The entry fields are cleared only when saving raised no exception, so a failed save
+            ' The entry fields are cleared only when the document was stored, so a failed save
             ' keeps the input.
-            Call Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            If Dokumente_speichern(9, Lng_Schlüssel, Str_Titel, Str_Beschreibung, Str_Link) Then
+                Call Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            End If
 
         Catch ex As Exception
             Call Fehler.Anzeige("ERROR", "Vorbuchungen_Verwalten:BtnDokumentSave_Click", ex, ex.Message, True, True, False)

@@ -303,11 +303,11 @@ Partial Public Class Überweisungen_Formular
             'Namen und Beschreibung in die Datenbank übertragen
             'also automatisch in der Dokumentenliste speichern:
 
-            Call Dokumente_speichern(eQuelle.Ueberweisung, tagnummer, titel, beschreibung, link)
-
             ' The input fields are cleared only after a successful save. If it fails, the title,
             ' description and link stay in place for another attempt.
-            FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            If Dokumente_speichern(eQuelle.Ueberweisung, tagnummer, titel, beschreibung, link) Then
+                FIMANDokumente.Dokumente_leeren(TxtTitel, TxtBeschreibung, TxtLink)
+            End If
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Überweisungen_Formular:BtnDokumentSave_Click", ex, ex.Message, True, True, False)
         End Try
