@@ -186,4 +186,18 @@ Public Class AdressenJobTests
         Assert.Equal("Ihre Adresse wurde erfolgreich übergeben.", F.Hauptmenue_MDIForm.NotifyIcon1.BalloonTipText)
         D.BtnModul.PerformClick()
     End Sub
+
+    ' Extras → Adressen: Neu after an address was shown leaves no address chosen, so Ändern and Löschen
+    ' are off and the shown address's number is gone (they would overwrite or delete that address).
+    <Fact>
+    Public Sub Neu_nach_einer_gezeigten_Adresse_schaltet_Aendern_und_Loeschen_ab()
+        Programmfenster.Klick(F.Hauptmenue_MDIForm, "rbAdressen_Click")
+        Dim D = F.DravenoMANager_Form
+        D.List1.SelectedIndex = D.List1.FindStringExact("MUELLER")
+        Programmfenster.Klick(D, "List1_Click")
+        D.BtnNeu.PerformClick()
+        Assert.False(D.BtnAendern.Enabled OrElse D.BtnLoeschen.Enabled)
+        Assert.Equal("", D.lblDravenoNummer.Text)
+        D.BtnModul.PerformClick()
+    End Sub
 End Class

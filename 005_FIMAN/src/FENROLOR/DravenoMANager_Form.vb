@@ -627,6 +627,11 @@ Public Class DravenoMANager_Form
             ' MStr_Adresse follows the shown record and only names the address in the delete info
             ' line.
             MStr_Adresse = ""
+            ' No address is shown any more: its number goes, and change and delete stay off until
+            ' Darstellen_DRAVENO shows one again.
+            Me.lblDravenoNummer.Text = ""
+            Me.BtnAendern.Enabled = False
+            Me.BtnLoeschen.Enabled = False
             Me.txtSchluessel.Focus()
 
             MBoo_änderung = False
