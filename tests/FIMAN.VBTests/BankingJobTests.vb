@@ -250,6 +250,23 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' A template kept without a recipient name (listed first) shows in the transfer database's tree.
+    <Fact>
+    Public Sub Ueberweisungs_Datenbank_zeigt_eine_Vorlage_ohne_Empfaengernamen()
+        Dim F = Datenbank_oeffnen()
+        F.txtBetrag.Text = "10,00"
+        F.txtVerwendungszweck1.Text = "Spende"
+        F.txtDatum.Text = "01.06.2024"
+        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
+        Dim Vorlage = Archiviert("")
+        Try
+            Assert.Single(F.trvUeberweisungen.Nodes.Find(Vorlage.NR.ToString(), True))
+        Finally
+            ' The other tests of this class count the archive.
+            FIMANÜberweisungen.Delete(Vorlage.NR, M.Server, M.Mandant)
+        End Try
+    End Sub
+
     ' DTA on the banking tab: the file for the own bank picked in its assistant, and the transfer
     ' archived with that bank's name, BLZ, IBAN and BIC in their columns. Questions answered "Nein".
     <Fact>

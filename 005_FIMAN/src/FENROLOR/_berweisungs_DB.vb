@@ -116,9 +116,9 @@ Public Class Überweisungs_Datenbank
 
                 ' LIntZahler1 and LIntZahler2 hold the index of the last recipient node and the
                 ' last purpose node added. They start at -1 so the first increment points at node
-                ' 0.
+                ' 0; the first record always opens a recipient node, also one without a name.
                 For Each LÜbersatz As FIMANÜberweisungen In LLst_ÜberweisungsListe
-                    If LÜbersatz.EMPF_NAME <> LStr_Empf_Name Then
+                    If LÜbersatz.EMPF_NAME <> LStr_Empf_Name OrElse LIntZahler1 = -1 Then
                         trvUeberweisungen.Nodes.Add(LÜbersatz.EMPF_NAME)
                         LStr_Empf_Name = LÜbersatz.EMPF_NAME
                         LStr_VERW1 = LÜbersatz.VERW1
