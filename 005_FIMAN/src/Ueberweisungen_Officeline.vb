@@ -174,6 +174,7 @@ Partial Public Class Überweisungen_Formular
             'HKKAZ senden. Andernfalls jedesmal aus erfolgreicher Rückantwort gefundene
             'HIKAZS-Segmente übertragen.
 
+            AufSetzpunkt = result.Aufsetzpunkt
             If Len(AufSetzpunkt) = 0 Then Exit Do
 
             ' The loop repeats only while AufSetzpunkt is non-empty; each repeat sends it back in
@@ -417,6 +418,7 @@ Partial Public Class Überweisungen_Formular
             'HKKAZ senden. Andernfalls jedesmal aus erfolgreicher Rückantwort gefundene
             'HIKAZS-Segmente übertragen.
 
+            AufSetzpunkt = result.Aufsetzpunkt
             If Len(AufSetzpunkt) = 0 Then Exit Do
 
             ' Repeats only while AufSetzpunkt is non-empty, resuming where the previous response

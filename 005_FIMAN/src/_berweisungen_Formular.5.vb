@@ -131,6 +131,7 @@ Partial Public Class Überweisungen_Formular
 
                         ' The loop ends as soon as LStr_Aufsetzpunkt is empty. A non-empty value
                         ' is sent back as Aufsetzpunkt1 with the next request.
+                        LStr_Aufsetzpunkt = LSta_Report.Aufsetzpunkt
                         If Len(LStr_Aufsetzpunkt) = 0 Then
                             Exit Do
                         End If

@@ -427,6 +427,7 @@ namespace HBCINet
           }
         }
         report.RueckgabeText = resultText;
+        report.Aufsetzpunkt = cursor;
       }
       catch (Exception ex)
       {

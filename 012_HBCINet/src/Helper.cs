@@ -17,6 +17,8 @@ namespace HBCINet
     {
       public string RueckgabeText;
       public bool RueckgabeStatus;
+      /// <summary>The continuation point (code 3040) of a reply sent in parts, "" when it is complete.</summary>
+      public string Aufsetzpunkt;
     }
   }
 }

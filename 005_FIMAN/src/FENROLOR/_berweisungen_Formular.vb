@@ -176,6 +176,7 @@ Partial Public Class Überweisungen_Formular
             End If
             ' An empty continuation point ends the loop; a non-empty one is written into
             ' Aufsetzpunkt1 so the next pass asks for the next part.
+            sAufsetzpunkt = LHBCI_Ergebnis.Aufsetzpunkt
             If sAufsetzpunkt.Length = 0 Then
                 Exit Do
             End If
