@@ -235,8 +235,8 @@ Public Class StartAssistent
 
     ''' <summary>
     ''' The form is hidden, not closed, while Mandanten runs. If that returns False the form closes,
-    ''' otherwise, as after the notice that a FIBU exists, it is shown again. GInt_Mandanten_Auswahl is 1 on this continue path and 0 on the
-    ''' create path.
+    ''' otherwise, as after the notice that a FIBU exists, it is shown again. GInt_Mandanten_Auswahl
+    ''' is 1 on this continue path and 0 on the create path.
     ''' </summary>
     Private Sub Command2_Click()
 
