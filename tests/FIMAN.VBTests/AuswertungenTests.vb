@@ -119,16 +119,7 @@ Public Class AuswertungenTests
         Assert.True(F.BilanzKennZahlen_auflisten.Picture1.Visible And Not F.BilanzKennZahlen_auflisten.Picture6.Visible And F.Hauptmenue_MDIForm.rpAktionen.Visible)
         F.Hauptmenue_MDIForm.editModul_Name_Ribbon_Click(Auswahl.Aktion5)
         Assert.True(F.BilanzKennZahlen_auflisten.Picture6.Visible And Not F.BilanzKennZahlen_auflisten.Picture1.Visible)
-    End Sub
-
-    ' Kapital ändern in German number format: the capital shown and left as it is, or emptied, keeps its value.
-    <Fact>
-    Public Sub Bilanzkennzahlen_Kapital_ohne_Aenderung_bleibt()
-        Programmfenster.Zeigen()
-        Zugriffe_Modul.User_Grundanlage()
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = True
-        FIBU_Modul.BilanzkennZahlen_aufrufen()
-        Lizenz_Modul.GBoo_Lizenz_Haushaltsbuch = False
+        ' Kapital ändern in German number format: the capital shown and left as it is, or emptied, keeps its value
         Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
         FIBU_Modul.GDou_BILANZKENNZAHL_altes_Kapital = 1234.5
         Programmfenster.Klick(F.BilanzKennZahlen_auflisten, "befehl4_Click")
