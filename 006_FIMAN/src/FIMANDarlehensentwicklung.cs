@@ -247,9 +247,9 @@ namespace FIMAN
             bool blnOK = false;
             try
             {
-                // For the SQL Server Compact format nothing is read, and the method returns false
-                // without touching the properties.
-                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.SQLCompact_5)
+                // Without a database nothing is read, and the method returns false without
+                // touching the properties.
+                if (LSQLServer.SQLDatenbankFormat != DatenbankFormat.keineDatenbank_0)
                 {
 
                     // die Datenbankverbindung holen

@@ -1,5 +1,6 @@
 using System;
 using System.IO;
+using System.Linq;
 using FENROLOR;
 using FIMAN;
 using Xunit;
@@ -34,6 +35,28 @@ namespace FIMAN.Tests
                 Assert.Equal("43", setting.Setting_KeyValue);
 
                 Assert.False(FIMANDatenbank.Create_DB_SQLCompact(m.Verzeichnis, "FIMAN", server));
+            }
+        }
+
+        // In the SQL Compact file a loan row is read back by its number, and a template's lines 5
+        // to 8 and texts 35 to 38 are kept when it is changed.
+        [Fact]
+        public void DarlehenLesenUndVorlageZeilenFuenfBisAchtAendern()
+        {
+            using (var m = new CompactMandant())
+            {
+                Assert.True(new FIMANDarlehensentwicklung { Jahr = "2024", Darlehensgeber = "Bank", Bemerkung = "", Konto = "0800", Waehrung = "EUR", Darlehen = 5000 }.Add(m.Server, m.Mandant));
+                var darlehen = new FIMANDarlehensentwicklung();
+                Assert.True(darlehen.Read(FIMANDarlehensentwicklung.Liste(m.Server, m.Mandant).Single().Nr, m.Server, m.Mandant));
+                Assert.Equal("Bank", darlehen.Darlehensgeber);
+
+                Assert.True(new FIMANDoppelVorbuchen { Bezeichnung = "Miete", Konto_Soll1 = "4210", Konto_Haben1 = "1200", Waehrung = "EUR" }.Add(m.Server, m.Mandant));
+                var vorlage = FIMANDoppelVorbuchen.Liste(m.Server, m.Mandant).Single();
+                vorlage.Konto_Soll5 = "4711"; vorlage.Konto_Haben8 = "1200"; vorlage.Text35 = "Teil"; vorlage.Text38 = "Rest";
+                Assert.True(vorlage.Change(m.Server, m.Mandant));
+                var gelesen = new FIMANDoppelVorbuchen();
+                Assert.True(gelesen.Read(vorlage.NR, m.Server, m.Mandant));
+                Assert.Equal(new[] { "4711", "1200", "Teil", "Rest" }, new[] { gelesen.Konto_Soll5, gelesen.Konto_Haben8, gelesen.Text35, gelesen.Text38 });
             }
         }
 
