@@ -553,16 +553,16 @@ namespace FIMAN
 
             try
             {
-                FtpWebRequest request = (FtpWebRequest)WebRequest.Create(LStr_Server + LStr_VerzeichnisFTP);
-                request.Method = WebRequestMethods.Ftp.UploadFile;
-                request.Credentials = new NetworkCredential(LStr_Benutzer, LStr_Kennwort);
-                request.AuthenticationLevel = System.Net.Security.AuthenticationLevel.MutualAuthRequested;
-                request.EnableSsl = true;
-
-                // Each file is read as text and sent as UTF-8 bytes, all through the request
-                // object created above.
+                // Each file is read as text and sent as UTF-8 bytes, each through its own request
+                // to the FTP folder plus the file's name.
                 foreach (var item in Directory.GetFiles(LStr_Verzeichnis, "*.*"))
                 {
+                    FtpWebRequest request = (FtpWebRequest)WebRequest.Create(LStr_Server + LStr_VerzeichnisFTP + "/" + Path.GetFileName(item));
+                    request.Method = WebRequestMethods.Ftp.UploadFile;
+                    request.Credentials = new NetworkCredential(LStr_Benutzer, LStr_Kennwort);
+                    request.AuthenticationLevel = System.Net.Security.AuthenticationLevel.MutualAuthRequested;
+                    request.EnableSsl = true;
+
                     Byte[] notifyBytes;
                     using (StreamReader streamReader = new StreamReader(item))
                     {
