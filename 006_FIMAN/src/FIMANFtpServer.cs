@@ -553,8 +553,8 @@ namespace FIMAN
 
             try
             {
-                // Each file is read as text and sent as UTF-8 bytes, each through its own request
-                // to the FTP folder plus the file's name.
+                // Each file is sent with its bytes unchanged, through its own request to the FTP
+                // folder plus the file's name.
                 foreach (var item in Directory.GetFiles(LStr_Verzeichnis, "*.*"))
                 {
                     FtpWebRequest request = (FtpWebRequest)WebRequest.Create(LStr_Server + LStr_VerzeichnisFTP + "/" + Path.GetFileName(item));
@@ -564,9 +564,9 @@ namespace FIMAN
                     request.EnableSsl = true;
 
                     Byte[] notifyBytes;
-                    using (StreamReader streamReader = new StreamReader(item))
+                    using (FileStream lStreamReader = File.OpenRead(item))
                     {
-                        notifyBytes = System.Text.Encoding.UTF8.GetBytes(streamReader.ReadToEnd());
+                        notifyBytes = new BinaryReader(lStreamReader).ReadBytes((int)lStreamReader.Length);
                     }
 
                     
