@@ -582,6 +582,7 @@ namespace FIMAN
                         Console.WriteLine("Upload File Complete, status " + uploadResponse.StatusDescription);
                     }
                 }
+                bErg = true;
             }
             catch (System.Exception e)
             {
