@@ -288,6 +288,13 @@ Public Class AnlagenJobTests
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
         Assert.Equal(2, FIMAN.My.MyProject.Forms.Fahrzeug_Verwaltung.LvFahrzeuge.Items.Count)
         Assert.Single(FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
+        ' An income entry, read back and saved with Change, keeps its vehicle.
+        Dim E As New FENROLOR.FENROLORFuhrparkEinnahmen With {.Nr_Fuhrpark = Nr, .Adresse = "Mieter", .Waehrung = "EUR", .DATUM_FORDERUNG = #5/1/2024#, .DATUM_ZAHLUNGSEINGANG = #5/1/2024#}
+        E.Add(M.Server, M.Mandant)
+        E = New FENROLOR.FENROLORFuhrparkEinnahmen
+        E.Read(FENROLOR.FENROLORFuhrparkEinnahmen.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
+        E.Change(M.Server, M.Mandant)
+        Assert.Single(FENROLOR.FENROLORFuhrparkEinnahmen.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
     End Sub
 
     <Fact>

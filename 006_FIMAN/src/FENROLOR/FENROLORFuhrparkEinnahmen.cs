@@ -232,6 +232,7 @@ namespace FENROLOR
             {
 
                 this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");
+                this.Nr_Fuhrpark = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_FUHRPARK");
 
                 this.Waehrung = FIMANDatenbank.StringMyDataReader(myDataReader, "Waehrung");
 
