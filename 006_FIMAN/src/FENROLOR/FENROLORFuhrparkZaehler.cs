@@ -301,8 +301,8 @@ namespace FENROLOR
         }
 
         /// <summary>
-        /// Nr_Fuhrpark is not read from the row, so loaded items keep 0 there; calling Change on
-        /// them writes 0 into NR_Fuhrpark.
+        /// Fills this object from the current row of the reader, Nr_Fuhrpark included, so that
+        /// Change on a loaded item keeps its vehicle.
         /// </summary>
         private bool Auslesen(DbDataReader myDataReader)
         {
@@ -311,6 +311,7 @@ namespace FENROLOR
             try
             {
                 this.Nr = FIMANDatenbank.IntMyDataReader(myDataReader, "NR");               
+                this.Nr_Fuhrpark = FIMANDatenbank.IntMyDataReader(myDataReader, "NR_Fuhrpark");
 
                 this.ZAEHLER_BESCHREIBUNG = FIMANDatenbank.StringMyDataReader(myDataReader, "ZAEHLER_BESCHREIBUNG");
                 this.ANMERKUNGEN = FIMANDatenbank.StringMyDataReader(myDataReader, "ANMERKUNGEN");
