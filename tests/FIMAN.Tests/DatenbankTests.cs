@@ -33,6 +33,11 @@ namespace FIMAN.Tests
                 var setting = new FENROLORSettings();
                 Assert.True(setting.Read("Testwert", server, mandant));
                 Assert.Equal("43", setting.Setting_KeyValue);
+                // A setting written again keeps the number stored with it.
+                FENROLORSettings.SettingAuslesen("Testzahl", new Helper.StringInt("1", 5), "Test", server, mandant);
+                FENROLORSettings.SettingSchreiben("Testzahl", "Test", server, "2", mandant);
+                Assert.True(setting.Read("Testzahl", server, mandant));
+                Assert.Equal(5, setting.Setting_Cachen);
 
                 Assert.False(FIMANDatenbank.Create_DB_SQLCompact(m.Verzeichnis, "FIMAN", server));
             }

@@ -437,6 +437,8 @@ namespace FENROLOR
             try
             {
                 FENROLORSettings FS = new FENROLORSettings();
+                // An existing row keeps its stored number (Setting_Cachen) through the update.
+                FS.Read(Setting_KeyID, LSQLServer, LMandant);
                 FS.Setting_KeyID = Setting_KeyID;
                 FS.Setting_KeyBez = Setting_KeyBez;
                 FS.Setting_KeyValue = Setting_KeyValue;
