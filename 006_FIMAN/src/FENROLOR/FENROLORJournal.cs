@@ -1480,14 +1480,13 @@ namespace FENROLOR
             }
 
             bool booOffen = false;
+            DbDataReader myDataReader = null;
             // SQLServerCE Verbindung öffnen
             FIMANDatenbank.GetTimeout(cmd, LMandant);
-            // The connection is opened outside the try, so if opening or ExecuteReader fails, the
-            // finally close step does not run.
-            booOffen = FIMANDatenbank.conOpen(con);
-            var myDataReader = cmd.ExecuteReader();
             try
             {
+                booOffen = FIMANDatenbank.conOpen(con);
+                myDataReader = cmd.ExecuteReader();
                 // If several rows match, the fields of the last row win.
                 while (myDataReader.Read())
                 {
@@ -1574,6 +1573,7 @@ namespace FENROLOR
             }
             finally
             {
+                if (myDataReader != null) { myDataReader.Close(); }
                 FIMANDatenbank.conClose(booOffen, con);
             }
 
