@@ -295,6 +295,15 @@ Public Class AnlagenJobTests
         E.Read(FENROLOR.FENROLORFuhrparkEinnahmen.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant).Single().Nr, M.Server, M.Mandant)
         E.Change(M.Server, M.Mandant)
         Assert.Single(FENROLOR.FENROLORFuhrparkEinnahmen.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant))
+        ' In DM it keeps its amounts after add, read and change.
+        TestMandant.In_DM(Sub()
+            E = New FENROLOR.FENROLORFuhrparkEinnahmen With {.Nr_Fuhrpark = Nr, .Adresse = "DM", .Waehrung = "DM", .FORDERUNG = 100, .EINGANG = 40, .DATUM_FORDERUNG = #5/1/2024#, .DATUM_ZAHLUNGSEINGANG = #5/1/2024#}
+            E.Add(M.Server, M.Mandant)
+            E.Read(FENROLOR.FENROLORFuhrparkEinnahmen.ReadListeNrFuhrpark(Nr, M.Server, M.Mandant).Single(Function(x) x.Adresse = "DM").Nr, M.Server, M.Mandant)
+            E.Change(M.Server, M.Mandant)
+            E.Read(E.Nr, M.Server, M.Mandant)
+            Assert.Equal({100.0, 40.0}, {Math.Round(E.FORDERUNG, 6), Math.Round(E.EINGANG, 6)})
+        End Sub)
     End Sub
 
     <Fact>

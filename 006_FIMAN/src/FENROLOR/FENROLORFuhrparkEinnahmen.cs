@@ -23,8 +23,8 @@ namespace FENROLOR
         public string Adresse { get; set; }                
         public string ANMERKUNGEN { get; set; }
         /// <summary>
-        /// On read, divided by Helper.WaehrungsFaktor of Waehrung; Add writes the value back
-        /// without multiplying, so a loaded entry saved again keeps that factor in mind.
+        /// On read, divided by Helper.WaehrungsFaktor of Waehrung; Add and Change multiply by it
+        /// again, so a loaded entry saved again keeps its amount.
         /// </summary>
         public Double FORDERUNG { get; set; }
         public Double EINGANG { get; set; }
@@ -107,9 +107,9 @@ namespace FENROLOR
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", DbType.Int32, LSQLServer, Nr_Fuhrpark));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));                     
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND * Helper.WaehrungsFaktor(Waehrung)));
 
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSEINGANG", DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSEINGANG));
@@ -398,9 +398,9 @@ namespace FENROLOR
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@KUNDE", DbType.String, LSQLServer, Adresse));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", DbType.String, LSQLServer, ANMERKUNGEN));
               
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@FORDERUNG", DbType.Double, LSQLServer, FORDERUNG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@FORDERUNG", DbType.Double, LSQLServer, FORDERUNG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@EINGANG", DbType.Double, LSQLServer, EINGANG * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND", DbType.Double, LSQLServer, RÜCKSTAND * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
 
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
