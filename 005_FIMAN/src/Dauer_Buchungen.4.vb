@@ -220,7 +220,8 @@ Partial Public Class Dauer_Buchungen
                                         GInt_BuchenKoordinaten_oy2 = GInt_Konto_Suche_Klasse
                                         ' Only a positive amount is posted. A non-numeric amount
                                         ' has become 0 above and ends in the failure message, as
-                                        ' does a negative amount.
+                                        ' does a negative amount. Where nothing is posted, the due
+                                        ' date is not advanced.
                                         If LDou_Betrag > 0 Then
                                             Dim LFiba_Journal As New FIMANJournal
                                             Dim LStr_Buchungsart As Integer = 0
@@ -255,12 +256,15 @@ Partial Public Class Dauer_Buchungen
                                             Kostenverteilung_buchen(CbKostenartDB.SelectedIndex, LInt_Objekt, CbAusgabeArtDB.SelectedIndex, LFiba_Journal.Waehrung, LDat_Datum, LFiba_Journal.Text1, LFiba_Journal.Text2, LFiba_Journal.Text3, LFiba_Journal.Text4, LFiba_Journal.Text5, LFiba_Journal.Text6, LDou_Betrag, LInt_MandantID, Adresse_Schluessel_ID(LInt_MandantID, GSQLServer, GMandant))
                                         Else
                                             MsgBox("Es ist leider keine Buchung erfolgt !", MsgBoxStyle.Critical, "Dauerbuchungen-Fehler")
+                                            Exit Try
                                         End If
                                     Else
                                         MsgBox("Haben-Konto existiert nicht !", MsgBoxStyle.Information, "Dauerbuchen")
+                                        Exit Try
                                     End If
                                 Else
                                     MsgBox("Soll-Konto existiert nicht !", MsgBoxStyle.Information, "Dauerbuchen")
+                                    Exit Try
                                 End If
 
                                 ' Termin neu setzen
