@@ -413,4 +413,26 @@ Public Class AuswertungenTests
         Assert.Equal(Betrag(410), F.AFA_Verwaltung.txtAFAGrenze.Text)
     End Sub
 
+    ' A payable loaded in OP Kreditoren and changed keeps the supplier address it was stored with.
+    <Fact>
+    Public Sub OP_Kreditoren_aendern_behaelt_die_Adresse()
+        Assert.True(New FIMANAdresse With {.SCHLUESSEL = "HOLZ", .NACHNAME = "Holz", .VORNAME = "", .STRAßE = "", .PLZ1 = "", .ORT1 = "", .ANREDE = "", .TITEL = "", .POSTFACH = "",
+            .PLZ2 = "", .ORT2 = "", .TELEFON = "", .TELEFAX = "", .BERUF = "", .KUNDENNR = "", .ZAHLUNGSZIEL = "", .BANK = "", .BLZ = "", .KONTO = "", .IBAN = "", .BIC = "",
+            .KONTO_FORD = "", .KONTO_ERLÖSE = "", .BRANCHE = "", .RESERVE1 = "", .RESERVE2 = "", .WWW = "", .BEMERKUNG = ""}.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Dim Nr = CInt(FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'HOLZ'", "NR", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Assert.True(New FIMANOpK With {.Beleg = "K1", .KD = "", .Bemerkung = "Bretter", .Forderungsdatum = New Date(2024, 3, 1), .Termindatum = New Date(2024, 4, 1), .Betrag = 100,
+            .Waehrung = "EUR", .KontoSoll_Erstellung = "", .KontoHaben_Erstellung = "", .KontoSoll_Ausgleich = "", .KontoHaben_Ausgleich = "", .Adresse_Schluessel = Nr}.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Dim K = F.OP_Kreditoren_verwalten
+        Zeigen(K)
+        K.Aktualisieren()
+        Dim Zeile = K.LvOPK.Items.Cast(Of ListViewItem).Single(Function(X) X.SubItems(2).Text.Trim = "K1")
+        Zeile.Selected = True : K.LvOPK.FocusedItem = Zeile
+        Programmfenster.Klick(K, "Gitter_Click")
+        K.txtBemerkung.Text = "Bretter und Latten"
+        K.Kreditoren_aendern()
+        Dim Gelesen = FIMANOpK.ReadListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.Beleg.Trim = "K1")
+        Assert.Equal("Bretter und Latten", Gelesen.Bemerkung.Trim)
+        Assert.Equal(Nr, Gelesen.Adresse_Schluessel)
+    End Sub
+
 End Class

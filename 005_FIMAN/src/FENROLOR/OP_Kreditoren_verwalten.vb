@@ -194,11 +194,11 @@ Public Class OP_Kreditoren_verwalten
     Public Sub Kreditoren_hinzufuegen()
         Dim pOPK As FIMANOpK
 
-        ' The seventh argument is taken from txtVorname.Tag, not from a text box. The amounts and
-        ' the Mahnstufe are converted from their text.
+        ' The seventh argument is the address number that loading a row keeps in
+        ' TxtAdresseSchluessel.Tag. The amounts and the Mahnstufe are converted from their text.
         pOPK = Kreditoren_uebernehmen(txtBeleg.Text, dtpRechnungsdatum.Value, dtpTermin.Value,
                                       txtBemerkung.Text, Helper.ConvertToDouble(txtBetrag.Text),
-                                      txtKundennummer.Text, Helper.ConvertToInteger(txtVorname.Tag), Helper.ConvertToDouble(txtZahlungen.Text), Helper.ConvertToInteger(CboMahnstufe.Text))
+                                      txtKundennummer.Text, Helper.ConvertToInteger(TxtAdresseSchluessel.Tag), Helper.ConvertToDouble(txtZahlungen.Text), Helper.ConvertToInteger(CboMahnstufe.Text))
         ' Only on success are the fields cleared and the list reloaded. On failure the input stays
         ' for another attempt.
         If pOPK.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) Then
@@ -222,7 +222,7 @@ Public Class OP_Kreditoren_verwalten
 
         pOPK = Kreditoren_uebernehmen(txtBeleg.Text, dtpRechnungsdatum.Value, dtpTermin.Value,
                                       txtBemerkung.Text, HelperModul.ConvertToDouble(txtBetrag.Text),
-                                      txtKundennummer.Text, Helper.ConvertToInteger(txtVorname.Tag),
+                                      txtKundennummer.Text, Helper.ConvertToInteger(TxtAdresseSchluessel.Tag),
                                       Helper.ConvertToDouble(txtZahlungen.Text), Helper.ConvertToInteger(CboMahnstufe.Text))
         Return pOPK
     End Function
@@ -312,7 +312,7 @@ Public Class OP_Kreditoren_verwalten
     ''' <remarks>
     ''' </remarks>
     Public Sub OPK_neu()
-        ' This clears the address tab and Bezeichnung15 as well.
+        ' This clears the address tab, its address key and Bezeichnung15 as well.
         txtNachname.Text = ""
         txtBeleg.Text = ""
         dtpRechnungsdatum.Value = Now
@@ -331,6 +331,7 @@ Public Class OP_Kreditoren_verwalten
         txtKundennummer.Text = ""
         txtTelefax.Text = ""
         txtBemerkung2.Text = ""
+        FIMANAdresse.Adresse_Schluessel_ID(0, TxtAdresseSchluessel, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
         Bezeichnung15.Text = ""
         MBoo_AenderungsModus = False
         OPK_SetMode()
