@@ -139,6 +139,45 @@ Public Class ImportExportTests
         Assert.StartsWith("Datum;Name;ISIN", File.ReadAllText(Datei))
     End Sub
 
+    ' Kurs-Download Leeway with "Import" ticked and a folder of its own: the day file it writes there is
+    ' the one imported. The service is a server on this machine.
+    <Fact>
+    Public Sub Leeway_importiert_die_Tagesdatei_aus_seinem_Ordner()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Assert.True(New FIMANAktienName With {.AKTIE = "Leeway AG", .WKN = "LEEW01", .ISIN = "DE000LEEW011", .WAEHRUNG = "EUR", .SPLITTINGFAKTOR = 1}.Add(M.Server, M.Mandant))
+        Dim Frei As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        Frei.Start() : Dim Port = CType(Frei.LocalEndpoint, Net.IPEndPoint).Port : Frei.Stop()
+        Dim Dienst As New Net.HttpListener
+        Dienst.Prefixes.Add("http://127.0.0.1:" & Port & "/")
+        Dienst.Start()
+        Dim Faden As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Dim Anfrage = Dienst.GetContext()
+                                                      Dim Inhalt = Text.Encoding.UTF8.GetBytes(If(Anfrage.Request.Url.AbsolutePath.EndsWith("DE000LEEW011"), "[{""Code"":""LEW"",""Exchange"":""XETRA"",""Name"":""Leeway AG"",""Type"":""Common Stock"",""ISIN"":""DE000LEEW011"",""previousClose"":12.5,""previousCloseDate"":""2024-01-05"",""countryName"":""Germany"",""currencyCode"":""EUR""}]", "[]"))
+                                                      Anfrage.Response.OutputStream.Write(Inhalt, 0, Inhalt.Length)
+                                                      Anfrage.Response.Close()
+                                                  Loop
+                                              Catch
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        Faden.Start()
+        Dim Ordner = M.Verzeichnis & "Leeway/"
+        Directory.CreateDirectory(Ordner)
+        INIFile.Schreiben("Intraday", "Leeway_Pfad", Ordner, 1)
+        INIFile.Schreiben("Intraday", "Leeway_Segment", FENROLOR.Konstante.Segment_Standard, 1)
+        INIFile.Schreiben("Intraday", "Leeway_Land", FENROLOR.Konstante.Segment_Standard, 1)
+        INIFile.Schreiben("Intraday", "Leeway_MaximaleAnzahl", "1000", 1)
+        INIFile.Schreiben(FENROLOR.INI.INI_Mandanten_Namen & "Intraday", "Leeway_Import", True, 0)
+        FIMANMandant.GHomepage.LeewayKursService = "http://127.0.0.1:" & Port & "/isin"
+        Try
+            FENROLOR.LeewayDownload.DownloadKurse(1, M.Server, New FIMANProtokoll With {.LvProtokoll = New ListView, .Protokoll_Art = FIMANProtokoll.Art.Manueller_Kursimport}, New ListView, ImportFenster.Aktienkurse, True, False)
+        Finally
+            Dienst.Stop()
+        End Try
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000LEEW011' AND KURS=12.5"))
+    End Sub
+
     ' FIMAN_NEUANLAGE_WKN_V1 (WKN;Datum;Name;Ticker;ISIN;Art;Segment;Kurs;Split) with "Übernahme in
     ' Stammdaten": the unknown security is created and its quote stored in its currency.
     <Fact>

@@ -143,10 +143,9 @@ Public Class LeewayDownload
                 Dim Boo_Import_Download As Boolean = INIFile.Auslesen(INI.INI_Mandanten_Namen & "Intraday", "Leeway_Import", False, 0)
 
                 If Boo_Import_Download = True Then
-                    ' The import looks for today's file in the client's Boot_EigeneDateien folder.
-                    ' It finds the file written above only when the configured path resolves to
-                    ' that folder.
-                    Dim Pfad As String = QualifyPath(FIMANMandant.GMandant.Boot_EigeneDateien)
+                    ' The import reads today's file from the configured Leeway folder, where it
+                    ' was written above.
+                    Dim Pfad As String = Datum_Wandler(Parameter_Intraday_Leeway_Pfad_laden())
                     Dim Dateiname As String = Format(Now, "yyyyMMdd") & ".txt"
                     Dim Datei As String = QualifyPath(Pfad) & Dateiname
 
