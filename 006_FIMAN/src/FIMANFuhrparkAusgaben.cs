@@ -91,11 +91,11 @@ namespace FIMAN
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", System.Data.DbType.Int32, LSQLServer, Nr_Fuhrpark));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", System.Data.DbType.String, LSQLServer, Adresse));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, ANMERKUNGEN));
-				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE));
+				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT));
-				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", System.Data.DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", System.Data.DbType.String, LSQLServer,KONTO_SOLL));
@@ -240,11 +240,11 @@ namespace FIMAN
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR_FUHRPARK", System.Data.DbType.Int32, LSQLServer,Nr_Fuhrpark));
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@QUELLE", System.Data.DbType.String, LSQLServer, Adresse));
 				mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANMERKUNGEN", System.Data.DbType.String, LSQLServer, ANMERKUNGEN));
-                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE));
+                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@AUSGABE", System.Data.DbType.Double, LSQLServer, AUSGABE * Helper.WaehrungsFaktor(Waehrung)));
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT));
-                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT));
-                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT));
+                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@GEZAHLTE_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, GEZAHLTE_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
+                mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@RÜCKSTAND_VERBINDLICHKEIT", System.Data.DbType.Double, LSQLServer, RÜCKSTAND_VERBINDLICHKEIT * Helper.WaehrungsFaktor(Waehrung)));
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_FORDERUNG", System.Data.DbType.DateTime, LSQLServer, DATUM_FORDERUNG));
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@DATUM_ZAHLUNGSAUSGANG", System.Data.DbType.DateTime, LSQLServer, DATUM_ZAHLUNGSAUSGANG));
                 mySQLCommand.Parameters.Add(FIMANDatenbank.Parameter("@KONTO_SOLL", System.Data.DbType.String, LSQLServer, KONTO_SOLL));
@@ -415,8 +415,8 @@ namespace FIMAN
 
                 // Stored amounts are divided by the currency factor of this row's own Waehrung, so
                 // Waehrung has to be read first. With a factor of 100, a stored 2500 comes back as
-                // 25. Add and Change write the property values without multiplying, so a read
-                // followed by Change stores the divided amount.
+                // 25. Add and Change multiply by the same factor, so a read followed by Change
+                // stores the amount unchanged.
                 AUSGABE = FIMANDatenbank.DoubleMyDataReader(myDataReader, "AUSGABE") / Helper.WaehrungsFaktor(Waehrung);
                 VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);
                 GEZAHLTE_VERBINDLICHKEIT = FIMANDatenbank.DoubleMyDataReader(myDataReader, "GEZAHLTE_VERBINDLICHKEIT") / Helper.WaehrungsFaktor(Waehrung);

@@ -306,6 +306,28 @@ Public Class AnlagenJobTests
         End Sub)
     End Sub
 
+    ' A vehicle's acquisition and expense kept in DM (factor 1,95583): the amount entered comes back
+    ' when read, also after the read record is saved again as Ändern does.
+    <Fact>
+    Public Sub Fuhrpark_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Try
+                Assert.True(New FIMANFuhrparkAnschaffungen With {.Nr_Fuhrpark = -7, .Waehrung = "DM", .VERBINDLICHKEIT = 500, .Adresse = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
+                Assert.True(New FIMANFuhrparkAusgaben With {.Nr_Fuhrpark = -7, .Waehrung = "DM", .VERBINDLICHKEIT = 300, .Adresse = "", .ANMERKUNGEN = "", .KONTO_SOLL = "", .KONTO_HABEN = ""}.Add(M.Server, M.Mandant))
+                Dim An = FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(-7, M.Server, M.Mandant).Single()
+                Dim Aus = FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(-7, M.Server, M.Mandant).Single()
+                Assert.Equal({500.0, 300.0}, {Math.Round(An.VERBINDLICHKEIT, 6), Math.Round(Aus.VERBINDLICHKEIT, 6)})
+                Assert.True(An.Change(M.Server, M.Mandant) And Aus.Change(M.Server, M.Mandant))
+                Assert.Equal(500.0, FIMANFuhrparkAnschaffungen.readListeNrFuhrpark(-7, M.Server, M.Mandant).Single().VERBINDLICHKEIT, 6)
+                Assert.Equal(300.0, FIMANFuhrparkAusgaben.ReadListeNrFuhrpark(-7, M.Server, M.Mandant).Single().VERBINDLICHKEIT, 6)
+            Finally
+                For Each Tabelle In {"FuhrparkANSCHAFFUNGEN", "FuhrparkAUSGABEN"}
+                    FIMANDatenbank.Datenbank_Befehl("Delete From " & Tabelle & " WHERE NR_FUHRPARK = -7", M.Server, M.Mandant)
+                Next
+            End Try
+        End Sub)
+    End Sub
+
     <Fact>
     Public Sub Fahrzeug_aendern_und_loeschen_nach_Klick_in_die_Liste()
         Fahrzeug_Modul.Fuhrpark_Verwaltung_aufrufen(Nothing, False)
