@@ -145,8 +145,8 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@kobeleg", DbType.String, LSQLServer, Beleg));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@kodatum", DbType.DateTime, LSQLServer, Datum));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koGegenkonto", DbType.String, LSQLServer, Gegenkonto));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSEinzelbuchung", DbType.Double, LSQLServer, BetragSEinzelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHEinzelbuchung", DbType.Double, LSQLServer, BetragHEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSEinzelbuchung", DbType.Double, LSQLServer, BetragSEinzelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHEinzelbuchung", DbType.Double, LSQLServer, BetragHEinzelbuchung * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
 
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koText1", DbType.String, LSQLServer, Text1));
@@ -184,23 +184,23 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koHaben7Doppelbuchung", DbType.String, LSQLServer, Haben7Doppelbuchung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koHaben8Doppelbuchung", DbType.String, LSQLServer, Haben8Doppelbuchung));
 
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll1Doppelbuchung", DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll2Doppelbuchung", DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll3Doppelbuchung", DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll4Doppelbuchung", DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll5Doppelbuchung", DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll6Doppelbuchung", DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll7Doppelbuchung", DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll8Doppelbuchung", DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll1Doppelbuchung", DbType.Double, LSQLServer, BetragSoll1Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll2Doppelbuchung", DbType.Double, LSQLServer, BetragSoll2Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll3Doppelbuchung", DbType.Double, LSQLServer, BetragSoll3Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll4Doppelbuchung", DbType.Double, LSQLServer, BetragSoll4Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll5Doppelbuchung", DbType.Double, LSQLServer, BetragSoll5Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll6Doppelbuchung", DbType.Double, LSQLServer, BetragSoll6Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll7Doppelbuchung", DbType.Double, LSQLServer, BetragSoll7Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll8Doppelbuchung", DbType.Double, LSQLServer, BetragSoll8Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
 
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben1Doppelbuchung", DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben2Doppelbuchung", DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben3Doppelbuchung", DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben4Doppelbuchung", DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben5Doppelbuchung", DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben6Doppelbuchung", DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben7Doppelbuchung", DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben8Doppelbuchung", DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben1Doppelbuchung", DbType.Double, LSQLServer, BetragHaben1Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben2Doppelbuchung", DbType.Double, LSQLServer, BetragHaben2Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben3Doppelbuchung", DbType.Double, LSQLServer, BetragHaben3Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben4Doppelbuchung", DbType.Double, LSQLServer, BetragHaben4Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben5Doppelbuchung", DbType.Double, LSQLServer, BetragHaben5Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben6Doppelbuchung", DbType.Double, LSQLServer, BetragHaben6Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben7Doppelbuchung", DbType.Double, LSQLServer, BetragHaben7Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben8Doppelbuchung", DbType.Double, LSQLServer, BetragHaben8Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
 
                 FIMANDatenbank.GetTimeout(cmd, LMandant);
 
@@ -279,8 +279,8 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@kobeleg", DbType.String, LSQLServer, Beleg));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@kodatum", DbType.DateTime, LSQLServer, Datum));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koGegenkonto", DbType.String, LSQLServer, Gegenkonto));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSEinzelbuchung", DbType.Double, LSQLServer, BetragSEinzelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHEinzelbuchung", DbType.Double, LSQLServer, BetragHEinzelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSEinzelbuchung", DbType.Double, LSQLServer, BetragSEinzelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHEinzelbuchung", DbType.Double, LSQLServer, BetragHEinzelbuchung * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
 
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koText1", DbType.String, LSQLServer, Text1));
@@ -317,23 +317,23 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koHaben7Doppelbuchung", DbType.String, LSQLServer, Haben7Doppelbuchung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@koHaben8Doppelbuchung", DbType.String, LSQLServer, Haben8Doppelbuchung));
 
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll1Doppelbuchung", DbType.Double, LSQLServer, BetragSoll1Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll2Doppelbuchung", DbType.Double, LSQLServer, BetragSoll2Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll3Doppelbuchung", DbType.Double, LSQLServer, BetragSoll3Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll4Doppelbuchung", DbType.Double, LSQLServer, BetragSoll4Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll5Doppelbuchung", DbType.Double, LSQLServer, BetragSoll5Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll6Doppelbuchung", DbType.Double, LSQLServer, BetragSoll6Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll7Doppelbuchung", DbType.Double, LSQLServer, BetragSoll7Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll8Doppelbuchung", DbType.Double, LSQLServer, BetragSoll8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll1Doppelbuchung", DbType.Double, LSQLServer, BetragSoll1Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll2Doppelbuchung", DbType.Double, LSQLServer, BetragSoll2Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll3Doppelbuchung", DbType.Double, LSQLServer, BetragSoll3Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll4Doppelbuchung", DbType.Double, LSQLServer, BetragSoll4Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll5Doppelbuchung", DbType.Double, LSQLServer, BetragSoll5Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll6Doppelbuchung", DbType.Double, LSQLServer, BetragSoll6Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll7Doppelbuchung", DbType.Double, LSQLServer, BetragSoll7Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragSoll8Doppelbuchung", DbType.Double, LSQLServer, BetragSoll8Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
 
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben1Doppelbuchung", DbType.Double, LSQLServer, BetragHaben1Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben2Doppelbuchung", DbType.Double, LSQLServer, BetragHaben2Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben3Doppelbuchung", DbType.Double, LSQLServer, BetragHaben3Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben4Doppelbuchung", DbType.Double, LSQLServer, BetragHaben4Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben5Doppelbuchung", DbType.Double, LSQLServer, BetragHaben5Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben6Doppelbuchung", DbType.Double, LSQLServer, BetragHaben6Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben7Doppelbuchung", DbType.Double, LSQLServer, BetragHaben7Doppelbuchung));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben8Doppelbuchung", DbType.Double, LSQLServer, BetragHaben8Doppelbuchung));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben1Doppelbuchung", DbType.Double, LSQLServer, BetragHaben1Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben2Doppelbuchung", DbType.Double, LSQLServer, BetragHaben2Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben3Doppelbuchung", DbType.Double, LSQLServer, BetragHaben3Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben4Doppelbuchung", DbType.Double, LSQLServer, BetragHaben4Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben5Doppelbuchung", DbType.Double, LSQLServer, BetragHaben5Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben6Doppelbuchung", DbType.Double, LSQLServer, BetragHaben6Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben7Doppelbuchung", DbType.Double, LSQLServer, BetragHaben7Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@koBetragHaben8Doppelbuchung", DbType.Double, LSQLServer, BetragHaben8Doppelbuchung * Helper.WaehrungsFaktor(Waehrung)));
 
                 FIMANDatenbank.GetTimeout(cmd, LMandant);
 
@@ -1111,8 +1111,8 @@ namespace FIMAN
                 }
                 BetragSEinzelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "koBetragSEinzelbuchung");
                 // The stored value is divided by the currency factor. Example: with a factor of
-                // 100, the stored value 1250 becomes 12.50. Add and Change write the property back
-                // without multiplying by the factor.
+                // 100, the stored value 1250 becomes 12.50. Add and Change multiply it back by the
+                // factor.
                 BetragSEinzelbuchung = BetragSEinzelbuchung / Helper.WaehrungsFaktor(Waehrung);
 
                 BetragHEinzelbuchung = FIMANDatenbank.DoubleMyDataReader(myDataReader, "koBetragHEinzelbuchung");

@@ -246,6 +246,26 @@ Public Class BuchungenTests
         Assert.Equal({100.0, 60.0, 40.0}, {Neu.BetragSoll1Doppelbuchung, Neu.BetragHaben1Doppelbuchung, Neu.BetragHaben2Doppelbuchung})
     End Sub
 
+    ' An account statement row kept in DM (factor 1,95583), as Buchung ändern reads and saves it again:
+    ' the amounts entered come back each time.
+    <Fact>
+    Public Sub Kontoauszug_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim K As New FIMANKontoauszug With {.Buchungsjahr = "2024", .Kontonummer = "1000", .Waehrung = "DM", .Datum = New Date(2024, 3, 15), .BetragSEinzelbuchung = 100, .BetragSoll2Doppelbuchung = 40}
+            Dim ID = K.Add(M.Server, M.Mandant)
+            Try
+                For Each Schritt In {1, 2}
+                    K = New FIMANKontoauszug
+                    Assert.True(K.Read(ID, M.Server, M.Mandant))
+                    Assert.Equal({100.0, 40.0}, {Math.Round(K.BetragSEinzelbuchung, 6), Math.Round(K.BetragSoll2Doppelbuchung, 6)})
+                    Assert.True(K.Change(ID, M.Server, M.Mandant))
+                Next
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From FiBuKONTOAUSZUG WHERE koID = " & ID, M.Server, M.Mandant)
+            End Try
+        End Sub)
+    End Sub
+
     ' Steuerrelevanz, with the program's folder as the working folder (as the program starts there):
     ' the list offers the kinds of income of Steuer/Steuerarten.csv, and a booking marked steuerrelevant
     ' keeps the one chosen.
