@@ -113,10 +113,9 @@ namespace FIMAN
                     cmD.Connection = LConnection;
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@NAME", DbType.String, LSQLServer, NAME));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@VERLAG", DbType.String, LSQLServer, VERLAG));
-                    // BETRAG is written as it stands, without the currency factor that Auslesen
-                    // divides out on reading. A value taken over unchanged from Read is therefore
-                    // stored in a different scale from the one it was read in.
-                    cmD.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                    // BETRAG and JA_BEITRAG are multiplied by the currency factor that Auslesen
+                    // divides out on reading, so a record read and saved again keeps its amounts.
+                    cmD.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@KD", DbType.String, LSQLServer, KD));
@@ -126,7 +125,7 @@ namespace FIMAN
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@INDEX1", DbType.Int32, LSQLServer, INDEX1));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@BEMERKUNG", DbType.String, LSQLServer, BEMERKUNG));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
-                    cmD.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                    cmD.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     cmD.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, NR));
                     bool LBoConClosed = false;
                     try
@@ -198,7 +197,7 @@ namespace FIMAN
                 cmD.Connection = LConnection;
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@NAME", DbType.String, LSQLServer, NAME));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@VERLAG", DbType.String, LSQLServer, VERLAG));
-                cmD.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                cmD.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@Konto", DbType.String, LSQLServer, Konto));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@KD", DbType.String, LSQLServer, KD));
@@ -208,7 +207,7 @@ namespace FIMAN
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@INDEX1", DbType.Int32, LSQLServer, INDEX1));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@BEMERKUNG", DbType.String, LSQLServer, BEMERKUNG));
                 cmD.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", DbType.Int32, LSQLServer, RATE_ART));
-                cmD.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG));
+                cmD.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                 bool LBoConClosed = false;
                 try
                 {
@@ -302,8 +301,8 @@ namespace FIMAN
             catch (Exception ex)
             {
                 // If opening the connection or starting the transaction fails, LTransAction is
-                // still null at this point.
-                LTransAction.Rollback();
+                // still null at this point and there is nothing to roll back.
+                LTransAction?.Rollback();
                 LBoResult = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANZeitschrift_Delete", ex);
                 throw;

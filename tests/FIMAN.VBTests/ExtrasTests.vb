@@ -96,6 +96,22 @@ Public Class ExtrasTests
         End Sub)
     End Sub
 
+    ' A magazine subscription kept in DM: its amounts come back after the read record is saved again.
+    <Fact>
+    Public Sub Zeitschrift_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
+            Dim Heft = Function() FIMANZeitschrift.ReadListe(S, Md).Single(Function(Z) Z.NAME = "Heft DM")
+            Try
+                Assert.True(New FIMANZeitschrift With {.NAME = "Heft DM", .VERLAG = "", .Konto = "", .KD = "", .Nummer = "", .BEMERKUNG = "", .Waehrung = "DM", .BETRAG = 12, .JA_BEITRAG = 144, .VON = Now, .BIS = Now}.Add(S, Md))
+                Assert.True(Heft().Change(S, Md))
+                Assert.Equal({12.0, 144.0}, {Math.Round(Heft().BETRAG, 6), Math.Round(Heft().JA_BEITRAG, 6)})
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From Zeitschrift WHERE NAME = 'Heft DM'", S, Md)
+            End Try
+        End Sub)
+    End Sub
+
     ' Dokument anzeigen: deleting a record's only document leaves the list empty.
     <Fact>
     Public Sub Dokumentanzeige_letztes_Dokument_geloescht_leert_die_Liste()
