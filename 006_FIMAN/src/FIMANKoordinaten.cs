@@ -109,8 +109,9 @@ namespace FIMAN
                         LForm.Left = IS.Left;
                         LForm.Width = IS.Width;
                         LForm.Height = IS.Height;
-                        // The read state in IS.WindowState is never applied to the form in this
-                        // method.
+                        // The stored state is applied after the bounds, so a maximized window
+                        // keeps its normal bounds for when it is restored.
+                        LForm.WindowState = IS.WindowState;
                         LForm.Refresh();
                     }
                     catch (Exception ex)

@@ -54,6 +54,19 @@ Public Class LayoutTests
         Next
     End Sub
 
+    ' A window closed maximized opens maximized again on the same screen (the state as the form holds
+    ' it before it is shown: Xvfb has no window manager to maximize it).
+    <Fact>
+    Public Sub Fenster_maximiert_geschlossen_oeffnet_wieder_maximiert()
+        Using Fenster As New Form With {.WindowState = FormWindowState.Maximized}
+            FIMANKoordinaten.Fenster_Koordinaten_speichern("LayoutTest", Fenster)
+        End Using
+        Using Fenster As New Form
+            FIMANKoordinaten.Fenster_Koordinaten_laden("LayoutTest", Fenster, 400, 300)
+            Assert.Equal(FormWindowState.Maximized, Fenster.WindowState)
+        End Using
+    End Sub
+
     ' Haushaltsbuch → Erfolgskonten and → Zwischenbilanz: each has its own tab that brings it back with its ribbon, whose Modul beenden closes it.
     <Fact>
     Public Sub Erfolgskonten_und_Zwischenbilanz_mit_Reiter_und_Modul_beenden()
