@@ -432,7 +432,7 @@ namespace FIMAN
 
                 // Delete runs inside a transaction. The catch rolls it back, so no partial delete
                 // is committed. If the failure happens before BeginTransaction, myTransaction is
-                // still null at the rollback.
+                // still null and the catch skips the rollback.
                 myTransaction = myConnection.BeginTransaction();
                 cmd.Transaction = myTransaction;
 
@@ -447,7 +447,7 @@ namespace FIMAN
             }
             catch (Exception exbuch)
             {
-                myTransaction.Rollback();
+                myTransaction?.Rollback();
                 booRueckmeldung = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANOpD_delete", exbuch);
                 throw;
