@@ -1571,9 +1571,9 @@ namespace FIMAN
                     Set_Parameter_Mandant_DB("GInt_Währung_Name" + LInt_i.ToString().Trim(), "Währung_Name" + LInt_i.ToString().Trim(), FIMANWaehrung.GStr_Währung_Name[LInt_i], LSQLServer, LFIM_Mandant);
                     Set_Parameter_Mandant_DB("GDou_Währung_Textausgabe_X" + LInt_i.ToString().Trim(), "Währung_Textausgabe_X" + LInt_i.ToString().Trim(), FIMANWaehrung.GDou_Währung_Textausgabe_X[LInt_i], LSQLServer, LFIM_Mandant);
                     Set_Parameter_Mandant_DB("GDou_Währung_Textausgabe_Y" + LInt_i.ToString().Trim(), "Währung_Textausgabe_Y" + LInt_i.ToString().Trim(), FIMANWaehrung.GDou_Währung_Textausgabe_Y[LInt_i], LSQLServer, LFIM_Mandant);
-                    // Writes under "GStr_Währung_Text0". The loader reads the text from
-                    // "GStr_Währung_Textausgabe0".
-                    Set_Parameter_Mandant_DB("GStr_Währung_Text" + LInt_i.ToString().Trim(), "Währung_Text" + LInt_i.ToString().Trim(), FIMANWaehrung.GStr_Währung_Textausgabe[LInt_i], LSQLServer, LFIM_Mandant);
+                    // Writes under "GStr_Währung_Textausgabe0", the key the loader reads the text
+                    // from.
+                    Set_Parameter_Mandant_DB("GStr_Währung_Textausgabe" + LInt_i.ToString().Trim(), "Währung_Text" + LInt_i.ToString().Trim(), FIMANWaehrung.GStr_Währung_Textausgabe[LInt_i], LSQLServer, LFIM_Mandant);
                 }
             }
             catch (Exception ex) { FIMANFehler.Anzeige(NotifyIcon1, Konstanten.ProgrammnameFassade(), "ERROR", "Parameter_Speichern_Währung", ex, ex.Message, true, true, false); throw; }

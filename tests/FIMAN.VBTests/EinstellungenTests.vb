@@ -91,6 +91,22 @@ Public Class EinstellungenTests
         Assert.Equal(2, FIMANParameter.GInt_Durchschnitts_Zeiträume_Auswahl)
     End Sub
 
+    ' Währung: the currency text saved is read back at the next start.
+    <Fact>
+    Public Sub Waehrung_speichern_behaelt_den_Text()
+        Dim Text = FIMANWaehrung.GStr_Währung_Textausgabe(0)
+        Try
+            FIMANWaehrung.GStr_Währung_Textausgabe(0) = "Beträge in DM"
+            FIMANParameter.Parameter_Speichern_Währung(Nothing, Server)
+            FIMANWaehrung.GStr_Währung_Textausgabe(0) = ""
+            FIMANParameter.Parameter_Währung_Laden("", Server)          ' as the next start reads the settings
+            Assert.Equal("Beträge in DM", FIMANWaehrung.GStr_Währung_Textausgabe(0))
+        Finally
+            FIMANWaehrung.GStr_Währung_Textausgabe(0) = Text
+            FIMANParameter.Parameter_Speichern_Währung(Nothing, Server)
+        End Try
+    End Sub
+
     ' Einstellungen → Oberfläche: opening the page keeps the stored top chart of Auf einen Blick.
     <Fact>
     Public Sub Oberflaeche_oeffnen_behaelt_den_Top_Chart()
