@@ -960,9 +960,9 @@ Friend Module Ueberweisungs_Modul
 
         Else
 
-            Dim LUebaDB As New FIMANUeberweisung
+            Dim LUebaDB As FIMANUeberweisung = uw
 
-            If LUebaDB.EinzelLoeschen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = True Then
+            If LUebaDB.EinzelLoeschen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = False Then
                 Agenten_Speak("Löschfehler", "Die Überweisung kann nicht gelöscht werden:" & LUebaDB.VERWENDUNGSZWECK1, True, True, AgentenSpeakIcons.Warnung)
             End If
 
@@ -1004,9 +1004,9 @@ Friend Module Ueberweisungs_Modul
 
                 Else
 
-                    Dim LUebaDB As New FIMANUeberweisung
+                    Dim LUebaDB As FIMANUeberweisung = LList_Überweisungen(LInt_i)
 
-                    If LUebaDB.EinzelLoeschen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = True Then
+                    If LUebaDB.EinzelLoeschen(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant) = False Then
                         Agenten_Speak("Löschfehler", "Die Überweisung kann nicht gelöscht werden:" & LUebaDB.VERWENDUNGSZWECK1, True, True, AgentenSpeakIcons.Warnung)
                     End If
 

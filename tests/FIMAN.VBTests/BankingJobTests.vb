@@ -154,6 +154,9 @@ Public Class BankingJobTests
         Assert.False(Gesendet.AUSFUEHREN_HBCI)
         Assert.Equal(1, Gesendet.UEBERWEISUNG_DURCHGEFUEHRT)
         HBCINet.BAC.ReleaseDialog()
+        ' The executed transfer deleted as done, as the question after the run deletes it.
+        Ueberweisungs_Modul.Überweisungen_löschen(Gesendet, True)
+        Assert.DoesNotContain(FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR"), Function(u) u.NR = Gesendet.NR)
     End Sub
 
     ' The transfer to Name in the transfer database's archive.
