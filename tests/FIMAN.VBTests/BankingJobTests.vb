@@ -224,6 +224,10 @@ Public Class BankingJobTests
             Assert.Equal(95.5, Auftrag.BETRAG)
             Assert.Equal("EUR", Auftrag.WAEHRUNG)               ' the HBCI run refuses an order without EUR
             Assert.Equal("Strom", Auftrag.VERWENDUNGSZWECK1)
+            ' With the date field empty, as Neu leaves it, the transfer is queued for today.
+            F.txtDatum.Text = ""
+            Klick(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm, "rbAktion1_Click")
+            Assert.Contains(FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR"), Function(u) u.EMPFAENGER_NAME = "Stadtwerke" AndAlso u.TERMIN_DATUM = Today)
         Finally
             ' The other tests of this class count the transfers and the archive.
             FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR").Where(Function(u) u.EMPFAENGER_NAME = "Stadtwerke").ToList().ForEach(Sub(u) u.EinzelLoeschen(M.Server, M.Mandant))

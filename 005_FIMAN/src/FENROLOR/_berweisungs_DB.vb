@@ -613,6 +613,10 @@ Public Class Überweisungs_Datenbank
 
         ' A name made only of spaces counts as no recipient.
         If Trim(txtEmpfaengerName.Text) <> "" Then
+            ' An empty date means today, as for the stored template; one that DateValue can't read
+            ' is reported by Datum_Check, and nothing is queued.
+            Dim LStr_Termin As String = Datum_Check(txtDatum.Text, 2, True)
+            If LStr_Termin = "" Then Exit Sub
             OKON()
 
             ' Values are taken straight from the form fields, not from T_ÜberweisungsDatenbank.
@@ -627,9 +631,7 @@ Public Class Überweisungs_Datenbank
                 .AUFTRAGGEBER_IBAN = txtAbsenderIBAN.Text
                 .AUFTRAGGEBER_BIC = txtAbsenderBIC.Text
 
-                ' The date field must hold text DateValue can parse. Unlike the other fields it
-                ' goes through no date check before this.
-                .TERMIN_DATUM = DateValue(txtDatum.Text).Date
+                .TERMIN_DATUM = DateValue(LStr_Termin).Date
                 .TERMIN_DATUM_ENDE = FIBU_Modul.GDat_Standard_DauerbuchungsEnde
                 .EMPFAENGER_NAME = txtEmpfaengerName.Text
                 .EMPFAENGER_KONTO = txtEmpfaengerKonto.Text
