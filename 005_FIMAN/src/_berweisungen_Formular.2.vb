@@ -118,10 +118,8 @@ Partial Public Class Überweisungen_Formular
         LLis_Auszüge = FIMANHbciAuszug.ReadListe(3, LStr_Depotkonto, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
         'vorhandene Auszüge in Auswahlliste übertragen
+        CbDatumDepotauszug.Items.Clear()
         If LLis_Auszüge.Count > 0 Then
-            ' The list is cleared only when statements were found. If none are found, the combo
-            ' keeps whatever entries an earlier call added, which may belong to another account.
-            CbDatumDepotauszug.Items.Clear()
             For Each LAusz_Auszug As FIMANHbciAuszug In LLis_Auszüge
                 ' The displayed text is the statement date in the current culture's short format.
                 ' The statement number NR is carried as the item value, so entries with the same
@@ -146,10 +144,8 @@ Partial Public Class Überweisungen_Formular
         LLis_Auszüge = FIMANHbciAuszug.ReadListe(1, LblKontonummerLetzterAuszug.Text, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)
 
         'vorhandene Auszüge in Auswahlliste übertragen
+        CboDatumslisteKontoauszug.Items.Clear()
         If LLis_Auszüge.Count > 0 Then
-            ' The same rule applies as for the depot statements: with no statements found, old
-            ' entries stay in the combo.
-            CboDatumslisteKontoauszug.Items.Clear()
             For Each LAusz_Auszug As FIMANHbciAuszug In LLis_Auszüge
                 CboDatumslisteKontoauszug.Items.Add(New ObteNix.ListBoxItem(LAusz_Auszug.Datum.ToShortDateString, LAusz_Auszug.NR))
             Next

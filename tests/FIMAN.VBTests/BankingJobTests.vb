@@ -466,6 +466,14 @@ Public Class BankingJobTests
             Assert.Contains("neuer Kontostand (" & Heute & ") EUR " & HBCINet.BAC.FormatAmount(Vorher - 95.5D), F.txtOut.Text)
             Assert.Contains(FIMANBankingKontoauszug.ReadListe(M.Server, M.Mandant), Function(z) z.UeberweisungsName = "Max Muster" AndAlso z.Amount = -95.5 AndAlso z.VerwendungsZweck0 = "Miete")
 
+            ' The view lists the account's stored depot statement; for an account with none it lists nothing.
+            Assert.True(New FIMANHbciAuszug With {.Art = 3, .Konto = "1200", .Datum = Today, .Inhalt = "Depotauszug"}.Add(M.Server, M.Mandant))
+            F.CboBankkonten.Text = BankMandant.HBCI_Konto
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Depotauszug)
+            Assert.NotEmpty(F.CbDatumDepotauszug.Items)
+            F.CboBankkonten.Text = "Sparkonto"
+            Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Depotauszug)
+            Assert.Empty(F.CbDatumDepotauszug.Items)
             Ueberweisungs_Modul.Banking_Ribbon_Auswertung(Auswahl.Depotauszug)
             F.BtnDepotauszugAusfuehren.PerformClick()
             Assert.StartsWith("Depotauszug Nummer 1 Konto 10020030/4711" & vbNewLine & vbNewLine & "WKN/ISIN", F.txtDepotauszug.Text)
