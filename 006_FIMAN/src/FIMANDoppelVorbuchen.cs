@@ -46,7 +46,7 @@ namespace FIMAN
         public int Kategorie_Haben { get; set; }
         /// <summary>
         /// Amounts are held in the unit that Auslesen produces, which is the stored value divided
-        /// by the currency factor.
+        /// by the currency factor; Add and Change multiply them by it again.
         /// </summary>
         public double Betrag_Soll1 { get; set; }
         public double Betrag_Soll2 { get; set; }
@@ -188,22 +188,22 @@ namespace FIMAN
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto_Haben8", DbType.String, LSQLServer, this.Konto_Haben8));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Soll", DbType.Int32, LSQLServer, this.Kategorie_Soll));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Haben", DbType.Int32, LSQLServer, this.Kategorie_Haben));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll1", DbType.Double, LSQLServer, this.Betrag_Soll1));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll2", DbType.Double, LSQLServer, this.Betrag_Soll2));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll3", DbType.Double, LSQLServer, this.Betrag_Soll3));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll4", DbType.Double, LSQLServer, this.Betrag_Soll4));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll5", DbType.Double, LSQLServer, this.Betrag_Soll5));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll6", DbType.Double, LSQLServer, this.Betrag_Soll6));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll7", DbType.Double, LSQLServer, this.Betrag_Soll7));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll8", DbType.Double, LSQLServer, this.Betrag_Soll8));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben1", DbType.Double, LSQLServer, this.Betrag_Haben1));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben2", DbType.Double, LSQLServer, this.Betrag_Haben2));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben3", DbType.Double, LSQLServer, this.Betrag_Haben3));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben4", DbType.Double, LSQLServer, this.Betrag_Haben4));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben5", DbType.Double, LSQLServer, this.Betrag_Haben5));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben6", DbType.Double, LSQLServer, this.Betrag_Haben6));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben7", DbType.Double, LSQLServer, this.Betrag_Haben7));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben8", DbType.Double, LSQLServer, this.Betrag_Haben8));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll1", DbType.Double, LSQLServer, this.Betrag_Soll1 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll2", DbType.Double, LSQLServer, this.Betrag_Soll2 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll3", DbType.Double, LSQLServer, this.Betrag_Soll3 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll4", DbType.Double, LSQLServer, this.Betrag_Soll4 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll5", DbType.Double, LSQLServer, this.Betrag_Soll5 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll6", DbType.Double, LSQLServer, this.Betrag_Soll6 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll7", DbType.Double, LSQLServer, this.Betrag_Soll7 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll8", DbType.Double, LSQLServer, this.Betrag_Soll8 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben1", DbType.Double, LSQLServer, this.Betrag_Haben1 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben2", DbType.Double, LSQLServer, this.Betrag_Haben2 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben3", DbType.Double, LSQLServer, this.Betrag_Haben3 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben4", DbType.Double, LSQLServer, this.Betrag_Haben4 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben5", DbType.Double, LSQLServer, this.Betrag_Haben5 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben6", DbType.Double, LSQLServer, this.Betrag_Haben6 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben7", DbType.Double, LSQLServer, this.Betrag_Haben7 * Helper.WaehrungsFaktor(this.Waehrung)));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben8", DbType.Double, LSQLServer, this.Betrag_Haben8 * Helper.WaehrungsFaktor(this.Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, this.Waehrung));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", DbType.Int32, LSQLServer, this.Adresse_Schluessel));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Text1", DbType.String, LSQLServer, this.Text1));
@@ -406,22 +406,22 @@ namespace FIMAN
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto_Haben8", DbType.String, LSQLServer, this.Konto_Haben8));
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Soll", DbType.Int32, LSQLServer, this.Kategorie_Soll));
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Kategorie_Haben", DbType.Int32, LSQLServer, this.Kategorie_Haben));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll1", DbType.Double, LSQLServer, this.Betrag_Soll1));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll2", DbType.Double, LSQLServer, this.Betrag_Soll2));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll3", DbType.Double, LSQLServer, this.Betrag_Soll3));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll4", DbType.Double, LSQLServer, this.Betrag_Soll4));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll5", DbType.Double, LSQLServer, this.Betrag_Soll5));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll6", DbType.Double, LSQLServer, this.Betrag_Soll6));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll7", DbType.Double, LSQLServer, this.Betrag_Soll7));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll8", DbType.Double, LSQLServer, this.Betrag_Soll8));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben1", DbType.Double, LSQLServer, this.Betrag_Haben1));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben2", DbType.Double, LSQLServer, this.Betrag_Haben2));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben3", DbType.Double, LSQLServer, this.Betrag_Haben3));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben4", DbType.Double, LSQLServer, this.Betrag_Haben4));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben5", DbType.Double, LSQLServer, this.Betrag_Haben5));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben6", DbType.Double, LSQLServer, this.Betrag_Haben6));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben7", DbType.Double, LSQLServer, this.Betrag_Haben7));
-            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben8", DbType.Double, LSQLServer, this.Betrag_Haben8));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll1", DbType.Double, LSQLServer, this.Betrag_Soll1 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll2", DbType.Double, LSQLServer, this.Betrag_Soll2 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll3", DbType.Double, LSQLServer, this.Betrag_Soll3 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll4", DbType.Double, LSQLServer, this.Betrag_Soll4 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll5", DbType.Double, LSQLServer, this.Betrag_Soll5 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll6", DbType.Double, LSQLServer, this.Betrag_Soll6 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll7", DbType.Double, LSQLServer, this.Betrag_Soll7 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Soll8", DbType.Double, LSQLServer, this.Betrag_Soll8 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben1", DbType.Double, LSQLServer, this.Betrag_Haben1 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben2", DbType.Double, LSQLServer, this.Betrag_Haben2 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben3", DbType.Double, LSQLServer, this.Betrag_Haben3 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben4", DbType.Double, LSQLServer, this.Betrag_Haben4 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben5", DbType.Double, LSQLServer, this.Betrag_Haben5 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben6", DbType.Double, LSQLServer, this.Betrag_Haben6 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben7", DbType.Double, LSQLServer, this.Betrag_Haben7 * Helper.WaehrungsFaktor(this.Waehrung)));
+            myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Betrag_Haben8", DbType.Double, LSQLServer, this.Betrag_Haben8 * Helper.WaehrungsFaktor(this.Waehrung)));
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, this.Waehrung));
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", DbType.Int32, LSQLServer, this.Adresse_Schluessel));
             myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Text1", DbType.String, LSQLServer, this.Text1));

@@ -55,13 +55,24 @@ namespace FIMAN.Tests
                 Assert.True(darlehen.Read(FIMANDarlehensentwicklung.Liste(m.Server, m.Mandant).Single().Nr, m.Server, m.Mandant));
                 Assert.Equal("Bank", darlehen.Darlehensgeber);
 
-                Assert.True(new FIMANDoppelVorbuchen { Bezeichnung = "Miete", Konto_Soll1 = "4210", Konto_Haben1 = "1200", Waehrung = "EUR" }.Add(m.Server, m.Mandant));
-                var vorlage = FIMANDoppelVorbuchen.Liste(m.Server, m.Mandant).Single();
-                vorlage.Konto_Soll5 = "4711"; vorlage.Konto_Haben8 = "1200"; vorlage.Text35 = "Teil"; vorlage.Text38 = "Rest";
-                Assert.True(vorlage.Change(m.Server, m.Mandant));
-                var gelesen = new FIMANDoppelVorbuchen();
-                Assert.True(gelesen.Read(vorlage.NR, m.Server, m.Mandant));
-                Assert.Equal(new[] { "4711", "1200", "Teil", "Rest" }, new[] { gelesen.Konto_Soll5, gelesen.Konto_Haben8, gelesen.Text35, gelesen.Text38 });
+                // A template kept in DM (factor 1,95583): its amounts come back after the read template is saved again.
+                string[] namen = (string[])FIMANWaehrung.GStr_Währung_Name.Clone(); var faktoren = Konstanten.EuroFaktor;
+                FIMANWaehrung.GStr_Währung_Name[0] = "DM"; Konstanten.EuroFaktor = Konstanten.Euro_Faktor();
+                try
+                {
+                    Assert.True(new FIMANDoppelVorbuchen { Bezeichnung = "Miete", Konto_Soll1 = "4210", Konto_Haben1 = "1200", Waehrung = "DM", Betrag_Soll1 = 100 }.Add(m.Server, m.Mandant));
+                    var vorlage = FIMANDoppelVorbuchen.Liste(m.Server, m.Mandant).Single();
+                    vorlage.Konto_Soll5 = "4711"; vorlage.Konto_Haben8 = "1200"; vorlage.Text35 = "Teil"; vorlage.Text38 = "Rest";
+                    Assert.True(vorlage.Change(m.Server, m.Mandant));
+                    var gelesen = new FIMANDoppelVorbuchen();
+                    Assert.True(gelesen.Read(vorlage.NR, m.Server, m.Mandant));
+                    Assert.Equal(new[] { "4711", "1200", "Teil", "Rest" }, new[] { gelesen.Konto_Soll5, gelesen.Konto_Haben8, gelesen.Text35, gelesen.Text38 });
+                    Assert.Equal(100.0, Math.Round(gelesen.Betrag_Soll1, 6));
+                }
+                finally
+                {
+                    FIMANWaehrung.GStr_Währung_Name = namen; Konstanten.EuroFaktor = faktoren;
+                }
             }
         }
 
