@@ -428,6 +428,7 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
+    ' Due standing bookings are listed; one posted with amount 0 is not posted, so its due date stays.
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
@@ -438,25 +439,15 @@ Public Class BuchungenTests
         Assert.True(F.Dauer_Buchungen.Visible)
         Assert.True(F.Dauer_Buchungen.Modul_offeneBuchen.Visible)
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
-    End Sub
-
-    ' A due entry posted with amount 0 is not posted, so its due date stays where it was.
-    <Fact>
-    Public Sub Faellige_Dauerbuchung_mit_Betrag_0_behaelt_den_Termin()
-        Dim N As New FIMANDauerbuchung With {.NAME = "Garage", .DATUM = New Date(2024, 1, 1), .BELEG = "D2", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
-            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 60, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 1), .FRIST = 3,
-            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
-        Assert.True(N.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        KI.Chat_Eingabe("dauerauftraege")
-        Dim D = F.Dauer_Buchungen
-        D.fällige_Dauerbuchungen_auflisten()
-        D.LvDauerbuchungen.Items.Cast(Of ListViewItem).Single(Function(X) X.Text.Trim = "Garage").Selected = True
-        Klick(D, "LvDauerbuchungen_Click")
-        D.TxtBeleg.Text = "D2" : D.TxtOffeneBuchung_Betrag.Text = "0"
+        Dim DB = F.Dauer_Buchungen
+        DB.fällige_Dauerbuchungen_auflisten()
+        DB.LvDauerbuchungen.Items.Cast(Of ListViewItem).Single(Function(X) X.Text.Trim = "Miete").Selected = True
+        Klick(DB, "LvDauerbuchungen_Click")
+        DB.TxtBeleg.Text = "D1" : DB.TxtOffeneBuchung_Betrag.Text = "0"
         Using Meldung.Antworten(DialogResult.OK)
-            Klick(D, "RbBuchenFaelligkeiten_Click")
+            Klick(DB, "RbBuchenFaelligkeiten_Click")
         End Using
-        Assert.Equal(New Date(2024, 1, 1), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Garage").TERMIN)
+        Assert.Equal(New Date(2024, 1, 1), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Miete").TERMIN)
     End Sub
 
     ' A standing booking added on its form (monatlich) keeps the clearing accounts typed in its
