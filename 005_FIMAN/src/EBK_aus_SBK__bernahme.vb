@@ -261,8 +261,8 @@ Public Class EBK_aus_SBK_Übernahme
                         Dim LInt_Formel_Nr As Integer = 0
                         Dim LInt_Option_nr As Integer = 12
                         LJou_Dummy = JournalZeile(FIMANParameter.GStr_BuchungsJahr, 0, 0, LStr_Beleg_nr, FIBU_Modul.GStr_Datum, LStr_Habenkonto, LStr_Sollkonto, LStr_Hilfe_01, LStr_Hilfe_02, Math.Abs(LDbl_Betrag), LStr_Beleg_Art, LStr_Beleg_Infotext1, LStr_Beleg_Infotext2, False, False, 0, 0, 0, 0, LInt_Formel_Nr, LInt_Option_nr, LStr_Habenkonto, "", "", "", "", "", "", "",
-                                                LStr_Sollkonto, "", "", "", "", "", "", "", (Math.Abs(LDbl_Betrag)) * (-1), 0, 0, 0, 0, 0, 0, 0, (Math.Abs(LDbl_Betrag)) * (-1), 0, 0, 0, 0, 0, 0, 0, LJou_Dummy, LStr_Kurs_EBK, LInt_Ust_Typ, LBoo_Bruttoerfassung, LStr_Korrekturcode)
-                        BUCHEN(FIMANParameter.GStr_BuchungsJahr, 1, FIBU_Global.GT_BuchungsArt(1, FIMANSprache.GInt_Sprache).Code, LInt_Formel_Nr, LInt_Option_nr, True, False, FIBU_Modul.GInt_BuchenKoordinaten_oy1, FIBU_Modul.GInt_BuchenKoordinaten_ox1, FIBU_Modul.GInt_BuchenKoordinaten_oy2, FIBU_Modul.GInt_BuchenKoordinaten_ox2, (Math.Abs(LDbl_Betrag)) * (-1), LJou_Dummy)
+                                                LStr_Sollkonto, "", "", "", "", "", "", "", Math.Abs(LDbl_Betrag), 0, 0, 0, 0, 0, 0, 0, Math.Abs(LDbl_Betrag), 0, 0, 0, 0, 0, 0, 0, LJou_Dummy, LStr_Kurs_EBK, LInt_Ust_Typ, LBoo_Bruttoerfassung, LStr_Korrekturcode)
+                        BUCHEN(FIMANParameter.GStr_BuchungsJahr, 1, FIBU_Global.GT_BuchungsArt(1, FIMANSprache.GInt_Sprache).Code, LInt_Formel_Nr, LInt_Option_nr, True, False, FIBU_Modul.GInt_BuchenKoordinaten_oy1, FIBU_Modul.GInt_BuchenKoordinaten_ox1, FIBU_Modul.GInt_BuchenKoordinaten_oy2, FIBU_Modul.GInt_BuchenKoordinaten_ox2, Math.Abs(LDbl_Betrag), LJou_Dummy)
                         Info_Zeile(LStr_Sollkonto & "/" & LStr_Habenkonto & " : " & Str(LDbl_Betrag), "", "", False)
                     End If
                 End If

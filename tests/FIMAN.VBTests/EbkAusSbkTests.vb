@@ -81,6 +81,9 @@ Public Class EbkAusSbkTests
         Assert.True(Directory.Exists(Mandant.Verzeichnis & "Test/2025"))
         Assert.Equal(2650.0, Buchungen("2025", "1200").Sum(Function(B) B.BetragSEinzelbuchung - B.BetragHEinzelbuchung))
         Assert.Equal(-2650.0, Buchungen("2025", "0800").Sum(Function(B) B.BetragSEinzelbuchung - B.BetragHEinzelbuchung))
+        ' The liability's opening entry carries its amount as the asset's does, not negated.
+        Dim Eroeffnung = Buchungen("2025", "0800").Single()
+        Assert.Equal({2650.0, 2650.0}, {Eroeffnung.BetragSoll1Doppelbuchung, Eroeffnung.BetragHaben1Doppelbuchung})
         Assert.Equal("0", FIMANBuchungsjahr.ReadListe("2025", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
         Assert.Equal("1", FIMANBuchungsjahr.ReadListe("2024", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant)("AbSchluss"))
         Assert.Equal(Buchungen2024, Buchungen("2024", "1200").Count + Buchungen("2024", "0800").Count)
