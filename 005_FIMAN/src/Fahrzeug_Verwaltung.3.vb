@@ -34,8 +34,7 @@ Partial Public Class Fahrzeug_Verwaltung
                 'Liste anzeigen.................................................
                 Dim LFimanfuhrparkAusgaben As List(Of FIMANFuhrparkAusgaben) = FIMANFuhrparkAusgaben.
                     ReadListeNrFuhrpark(MInt_Fuhrpark_Nummer, LSQLServer, FIMANMandant.GMandant)
-                ' With no records, the sum and year labels keep the values from the previous load,
-                ' while the list has already been emptied.
+                ' With no records, the list stays empty and the labels show a sum of 0.
                 If LFimanfuhrparkAusgaben.Count > 0 Then
                     For Each LAusgaben As FIMANFuhrparkAusgaben In LFimanfuhrparkAusgaben
                         If LBoo_Auflisten Then
@@ -60,16 +59,16 @@ Partial Public Class Fahrzeug_Verwaltung
                             LDbl_Saldo += LDbl_dieser_Saldo
                         End If
                     Next
-                    lblSummeAusgaben.Text = Zahlformat(LDbl_Saldo)
-                    Select Case LStr_Jahr
-                        Case ""
-                            lblJahr_Ausgaben.Text = "(Gesamt)"
-                            LSumme.GesamtAusgaben = LDbl_Saldo
-                        Case Else
-                            lblJahr_Ausgaben.Text = "(" & LStr_Jahr & ")"
-                            LSumme.JahresAusgaben = LDbl_Saldo
-                    End Select
                 End If
+                lblSummeAusgaben.Text = Zahlformat(LDbl_Saldo)
+                Select Case LStr_Jahr
+                    Case ""
+                        lblJahr_Ausgaben.Text = "(Gesamt)"
+                        LSumme.GesamtAusgaben = LDbl_Saldo
+                    Case Else
+                        lblJahr_Ausgaben.Text = "(" & LStr_Jahr & ")"
+                        LSumme.JahresAusgaben = LDbl_Saldo
+                End Select
             End If
             Call Info_Zeile("", "", "", False)
         End If
@@ -546,16 +545,16 @@ Partial Public Class Fahrzeug_Verwaltung
                                 LDbl_Saldo += LDbl_dieser_Saldo
                             End If
                         Next
-                        lblSummeEinnahmen.Text = Zahlformat(LDbl_Saldo)
-                        Select Case LStr_Jahr
-                            Case ""
-                                lblJahr_Einnahmen.Text = "(Gesamt)"
-                                LSumme.GesamtEinnahmen = LDbl_Saldo
-                            Case Else
-                                lblJahr_Einnahmen.Text = "(" & LStr_Jahr & ")"
-                                LSumme.JahresEinnahmen = LDbl_Saldo
-                        End Select
                     End If
+                    lblSummeEinnahmen.Text = Zahlformat(LDbl_Saldo)
+                    Select Case LStr_Jahr
+                        Case ""
+                            lblJahr_Einnahmen.Text = "(Gesamt)"
+                            LSumme.GesamtEinnahmen = LDbl_Saldo
+                        Case Else
+                            lblJahr_Einnahmen.Text = "(" & LStr_Jahr & ")"
+                            LSumme.JahresEinnahmen = LDbl_Saldo
+                    End Select
                 Catch ex As Exception
                     Anzeige("ERROR", "Liste_fuellen_Fuhrpark_Einnahmen2", ex, ex.Message, True)
                 End Try

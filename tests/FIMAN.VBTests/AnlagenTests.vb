@@ -279,6 +279,18 @@ Public Class AnlagenJobTests
         F.TxtAusgabeVerbindlichkeit.Text = "300"
         Ribbon(Auswahl.hinzufügen)
         Assert.Equal(1, F.LvAusgaben.Items.Count)
+        ' A vehicle without expenses (or income) shows an empty list with a sum of 0, not the sum of
+        ' the vehicle loaded before.
+        F.LvFahrzeuge.SelectedIndex = 1
+        F.Fuhrpark_auslesen()
+        Assert.Equal({"0", Helper.Zahlformat(0)}, {CStr(F.LvAusgaben.Items.Count), F.lblSummeAusgaben.Text})
+        Ribbon(Auswahl.Aktion3, Auswahl.neu)                    ' Einnahmen
+        F.TxtEinnahmenAdresse.Text = "Mieter"
+        F.TxtEinnahmenForderung.Text = "200"
+        Ribbon(Auswahl.hinzufügen)
+        F.LvFahrzeuge.SelectedIndex = 0
+        F.Fuhrpark_auslesen()
+        Assert.Equal({"0", Helper.Zahlformat(0)}, {CStr(F.LvEinnahmen.Items.Count), F.lblSummeEinnahmen.Text})
         Ribbon(Auswahl.Aktion2)
         F.LvAnschaffungen.Items(0).Focused = True
         MitJa(Sub() Ribbon(Auswahl.löschen))
