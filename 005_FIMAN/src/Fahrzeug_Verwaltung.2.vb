@@ -514,8 +514,7 @@ Partial Public Class Fahrzeug_Verwaltung
                     LSQLServer,
                     GMandant)
 
-            ' With no purchases, the sum and year labels keep their previous text, and both totals
-            ' stay 0.
+            ' With no purchases, the list stays empty and the labels show a sum of 0.
             If Fuhrparkanschaffungen.Count > 0 Then
                 For Each fa In Fuhrparkanschaffungen
                     ' The year filter compares the four-digit year of DATUM_FORDERUNG with
@@ -544,20 +543,20 @@ Partial Public Class Fahrzeug_Verwaltung
                         LDou_Summe = LDou_Summe + LDou_zeile
                     End If
                 Next
-
-                ' The total is shown with two decimals.
-                lblSummeAnschaffungen.Text = Zahlformat(LDou_Summe, ZAHLFORMAT_ART.Standard, False, False, 2)
-
-                Select Case LStr_Jahr
-                    Case ""
-                        lblJahr_Anschaffungen.Text = "(Gesamt)"
-                        Result.GesamtAnschaffungen = LDou_Summe
-                    Case Else
-                        lblJahr_Anschaffungen.Text = "(" & LStr_Jahr & ")"
-
-                        Result.JahresAnschaffungen = LDou_Summe
-                End Select
             End If
+
+            ' The total is shown with two decimals.
+            lblSummeAnschaffungen.Text = Zahlformat(LDou_Summe, ZAHLFORMAT_ART.Standard, False, False, 2)
+
+            Select Case LStr_Jahr
+                Case ""
+                    lblJahr_Anschaffungen.Text = "(Gesamt)"
+                    Result.GesamtAnschaffungen = LDou_Summe
+                Case Else
+                    lblJahr_Anschaffungen.Text = "(" & LStr_Jahr & ")"
+
+                    Result.JahresAnschaffungen = LDou_Summe
+            End Select
 
         End If
 

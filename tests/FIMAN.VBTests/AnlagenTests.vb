@@ -279,11 +279,13 @@ Public Class AnlagenJobTests
         F.TxtAusgabeVerbindlichkeit.Text = "300"
         Ribbon(Auswahl.hinzufügen)
         Assert.Equal(1, F.LvAusgaben.Items.Count)
-        ' A vehicle without expenses (or income) shows an empty list with a sum of 0, not the sum of
-        ' the vehicle loaded before.
+        ' A vehicle without expenses (or income or purchases) shows an empty list with a sum of 0, not
+        ' the sum of the vehicle loaded before.
         F.LvFahrzeuge.SelectedIndex = 1
         F.Fuhrpark_auslesen()
         Assert.Equal({"0", Helper.Zahlformat(0)}, {CStr(F.LvAusgaben.Items.Count), F.lblSummeAusgaben.Text})
+        Ribbon(Auswahl.Aktion2)
+        Assert.Equal({"0", Helper.Zahlformat(0, ZAHLFORMAT_ART.Standard, False, False, 2)}, {CStr(F.LvAnschaffungen.Items.Count), F.lblSummeAnschaffungen.Text})
         Ribbon(Auswahl.Aktion3, Auswahl.neu)                    ' Einnahmen
         F.TxtEinnahmenAdresse.Text = "Mieter"
         F.TxtEinnahmenForderung.Text = "200"
