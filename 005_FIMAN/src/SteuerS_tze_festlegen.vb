@@ -52,11 +52,11 @@ Public Class SteuerSätze_festlegen
 
 
     ''' <summary>
-    ''' OK stores the values first and then closes the dialog.
+    ''' OK stores the values first and then closes the dialog; a refused account keeps it open.
     ''' </summary>
     Private Sub Command3_Click(sender As Object, e As EventArgs) Handles btnOK.Click
         Call Command2_Click(sender, e)
-        Call Command1_Click(sender, e)
+        If MInt_ok = 1 Then Call Command1_Click(sender, e)
     End Sub
 
     Private Sub Command1_Click(sender As Object, e As EventArgs) Handles btnAbbrechen.Click
@@ -69,8 +69,8 @@ Public Class SteuerSätze_festlegen
 
         ' The rows run from 7 down to 0, so when several accounts fail, focus ends on the
         ' lowest-numbered failing row, which is visited last.
+        MInt_ok = 1
         For I = 7 To 0 Step -1
-            MInt_ok = 1
             Dim MInt_Konto_ok As Integer
             Dim MStr_K As String
             ' The account is padded with fifteen spaces and cut to fifteen characters, so "4000"
@@ -83,6 +83,8 @@ Public Class SteuerSätze_festlegen
                 Bezeichnung4.Text = ""
             Else
                 MInt_Konto_ok = 0 ' beschädigtes LEER-Konto
+                ' An empty row is stored blank below; an account the chart lacks refuses the save.
+                If Trim(MStr_K) <> "" Then MInt_ok = 0
                 Bezeichnung4.Text = "Dieses Konto gibt es nicht !"
                 Kombo1(I).Focus()
             End If
@@ -93,8 +95,8 @@ Public Class SteuerSätze_festlegen
             ' 1.
             For I = 1 To 8
                 FIMANSteuer.GT_STEUERN(I).KONTO = Kombo1(I - 1).Text
-                ' Each account is checked again here. A row whose account does not exist is stored
-                ' fully blank, with rate 0 and no VAT flag, instead of keeping its old values.
+                ' Each account is checked again here. An empty row, the only one that fails here,
+                ' is stored fully blank, with rate 0 and no VAT flag, instead of keeping its old values.
                 If (Kontopruefen(GStr_BuchungsJahr, FIMANSteuer.GT_STEUERN(I).KONTO)) Then
                     FIMANSteuer.GT_STEUERN(I).SATZ = Convert.ToDouble(Text1(I - 1).Text)
                     FIMANSteuer.GT_STEUERN(I).TEXT1 = Text2(I - 1).Text
