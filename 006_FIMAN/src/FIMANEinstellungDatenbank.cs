@@ -243,6 +243,8 @@ namespace FIMAN
                 txtDateiname.Text = Dateiname;
                 txtPfad.Text = DateiPfad;
                 chkDatenbankIntegrierteSicherheit.Checked = SQLServerintegrierteSicherheit;
+                // The radio above checked OK before the boxes were filled; the filled names decide it.
+                Button_Freigabe();
 
                 HelpProvider1.SetHelpKeyword(this, "OFFLINE_HILFE_EinstellungenDatenbanken");
 

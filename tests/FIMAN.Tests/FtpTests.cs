@@ -41,6 +41,12 @@ namespace FIMAN.Tests
         {
             foreach (var typ in new[] { typeof(FIMANMandantenAuswaehlen), typeof(FIMANMandantenAnlegen), typeof(FIMANEinstellungDatenbank), typeof(FIMANEinstellungSQLServer) })
                 using ((System.Windows.Forms.Form)Activator.CreateInstance(typ)) { }
+            // The database settings opened on a client with an SQL server and database allow OK.
+            using (var d = new FIMANEinstellungDatenbank { SQLDatenbankFormat = DatenbankFormat.SQL2005Server_2, SQLServerName = "127.0.0.1", SQLServerDatabaseName = "FIMAN" })
+            {
+                d.Show();
+                Assert.True(d.Controls.Find("btnOK", true).Single().Enabled);
+            }
         }
 
         // The expert view's list shows client slot i in row i: its first row, selected at the start,
