@@ -554,6 +554,7 @@ namespace FIMAN
             {
                 while (myDataReader.Read())
                 {
+                    ID = FIMANDatenbank.IntMyDataReader(myDataReader, "koID");
                     Buchungsjahr = FIMANDatenbank.StringMyDataReader(myDataReader, "koBUCHUNGSJAHR");
                     Kontonummer = FIMANDatenbank.StringMyDataReader(myDataReader, "koKontonummer");
                     Art = FIMANDatenbank.StringMyDataReader(myDataReader, "koART");

@@ -247,7 +247,7 @@ Public Class BuchungenTests
     End Sub
 
     ' An account statement row kept in DM (factor 1,95583), as Buchung ändern reads and saves it again:
-    ' the amounts entered come back each time.
+    ' the row's ID and the amounts entered come back each time.
     <Fact>
     Public Sub Kontoauszug_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
         TestMandant.In_DM(Sub()
@@ -257,6 +257,7 @@ Public Class BuchungenTests
                 For Each Schritt In {1, 2}
                     K = New FIMANKontoauszug
                     Assert.True(K.Read(ID, M.Server, M.Mandant))
+                    Assert.Equal(ID, K.ID)
                     Assert.Equal({100.0, 40.0}, {Math.Round(K.BetragSEinzelbuchung, 6), Math.Round(K.BetragSoll2Doppelbuchung, 6)})
                     Assert.True(K.Change(ID, M.Server, M.Mandant))
                 Next
