@@ -281,6 +281,7 @@ Partial Public Class Mandanten_Auswahl
                 If System.IO.Directory.Exists(LStr_Path & FStr_Jahr(LInt_x)) = True Then
                     If MInt_Jahr_Anzahl < CInt_Jahr_Max Then
                         Try
+                            LbJahreProfi.Items.Add(FStr_Jahr(LInt_x))
                             LbBuchungsjahre.Items.Add(FStr_Jahr(LInt_x))
                             MInt_Jahr_Anzahl += 1
                             ' The counter is raised before storing, so MStr_Jahre is filled from

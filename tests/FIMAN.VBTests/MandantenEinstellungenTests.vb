@@ -28,8 +28,12 @@ Public Class MandantenEinstellungenTests
         Dim A = F.Mandanten_Auswahl
         A.Show()
         A.LbMandantenProfi.SelectedIndex = 1
+        ' Its year folder is offered in the profi year list.
+        Dim Jahr = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "Mandant1", "2024"))
         Klick(A, "List1_Click")
+        Jahr.Delete()
         Assert.Equal("Mandant1", A.TxtBenutzer.Text)
+        Assert.Contains("2024", A.LbJahreProfi.Items.Cast(Of String))
         A.TxtAnmerkungen.Text = "geändert"
         A.BtnProfiAendern.PerformClick()
         FIMANMandant.Mandantenliste_laden()
