@@ -47,11 +47,11 @@ Public Class Einstellungen_allgemeine_Vorgaben
 
         Dim LocInt_Datenbank_Timeout As Integer
 
-        ' A typed, non-numeric combo text throws here. By then the globals above are already
-        ' changed, but nothing has been written yet.
-        LocInt_Datenbank_Timeout = Convert.ToInt32(cboDatenbankTimeout.Text)
-
-        SettingSchreiben("DBTimeOut", "Datenbanktimeout", FIMANDatenbank.GSQLServer, LocInt_Datenbank_Timeout.ToString, GMandant)
+        ' A typed text that is no whole number, or the empty box of a failed Load, leaves the
+        ' stored timeout as it is; the rest of the page is saved all the same.
+        If Integer.TryParse(cboDatenbankTimeout.Text, LocInt_Datenbank_Timeout) Then
+            SettingSchreiben("DBTimeOut", "Datenbanktimeout", FIMANDatenbank.GSQLServer, LocInt_Datenbank_Timeout.ToString, GMandant)
+        End If
 
         Menue_Update()
         Parameter_speichern(Hauptmenue_MDIForm.NotifyIcon1, LocSQLDatenbank)

@@ -91,6 +91,22 @@ Public Class EinstellungenTests
         Assert.Equal(2, FIMANParameter.GInt_Durchschnitts_Zeiträume_Auswahl)
     End Sub
 
+    ' Einstellungen → Vorgaben allgemein: a database timeout typed that is no number; Übernehmen saves the page all the same.
+    <Fact>
+    Public Sub Vorgaben_allgemein_Uebernehmen_mit_getipptem_Timeout()
+        KI.Chat_Eingabe("einstellungen")
+        Dim E = FIMAN.My.MyProject.Forms.Einstellungen_Allgemein_neu
+        E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("VorgabenAllgemein", True).First()
+        Dim V = E.conEinstellungen.Controls.OfType(Of Einstellungen_allgemeine_Vorgaben)().Single()
+        FIMANDatenbank.GSQLServer = Server          ' the client's database (a test's settings reload leaves none)
+        V.ChkBitteWartenAnzeigen.Checked = Not FIMANParameter.GBoo_Bitte_warten_anzeigen
+        V.cboDatenbankTimeout.Text = "lang"
+        V.btnUebernehmen.PerformClick()
+        FIMANParameter.GBoo_Bitte_warten_anzeigen = Not V.ChkBitteWartenAnzeigen.Checked
+        FIMANParameter.Parameter_laden_Standard(Nothing)          ' as the next start reads the settings
+        Assert.Equal(V.ChkBitteWartenAnzeigen.Checked, FIMANParameter.GBoo_Bitte_warten_anzeigen)
+    End Sub
+
     ' Währung: the currency text saved is read back at the next start.
     <Fact>
     Public Sub Waehrung_speichern_behaelt_den_Text()
