@@ -38,7 +38,8 @@ Public Class Einstellungen_Oberfläche
         GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(12) = CbAufEinenBlickTopWerte.Checked
         GBoo_AufEinenBlick_SchnellAnsicht_FensterAnzeige(13) = CbAufEinenBlickAufgaben.Checked
         GStr_AufEinenBlick_Top_Chart_Name = Combo1.Text
-        GStr_AufEinenBlick_Top_Chart_Nummer = Combo1.ValueMember
+        ' The chosen stock's number (NR); without the stock list loaded the stored number stays.
+        GStr_AufEinenBlick_Top_Chart_Nummer = CStr(If(Combo1.SelectedValue, GStr_AufEinenBlick_Top_Chart_Nummer))
         GBoo_FensterMDIDarstellung_BoerseHeute = CbRibbonBoerseHeute.Checked
         GBoo_FensterMDIDarstellung_Depotverwaltung = CbRibbonDepotverwaltung.Checked
         GBoo_FensterMDIDarstellung_Kursvergleich = CbRibbonKursvergleich.Checked
@@ -112,7 +113,8 @@ Public Class Einstellungen_Oberfläche
             CbRibbonKursverwaltung.Checked = GBoo_FensterMDIDarstellung_Kursverwaltung
             CbRibbonKursfavoriten.Checked = GBoo_FensterMDIDarstellung_Kursfavoriten
             Combo1.Text = GStr_AufEinenBlick_Top_Chart_Name
-            Combo1.ValueMember = GStr_AufEinenBlick_Top_Chart_Nummer
+            ' The stock list gives each stock's number as its value.
+            Combo1.ValueMember = "NR"
 
             ' Only 0 and 1 are mapped. Any other value leaves the designer default, RadioButton3,
             ' checked.
@@ -160,7 +162,7 @@ Public Class Einstellungen_Oberfläche
         OKON()
         Liste_füllen_AKTIEN()
         Combo1.Text = GStr_AufEinenBlick_Top_Chart_Name
-        Combo1.ValueMember = GStr_AufEinenBlick_Top_Chart_Nummer
+        Combo1.ValueMember = "NR"
         Combo1.Visible = True
         OKOFF()
     End Sub

@@ -132,6 +132,19 @@ Public Class EinstellungenTests
         E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
         Assert.Equal("Testaktie", FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Name)
         Assert.Equal("Testaktie", E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single().Combo1.Text)
+        ' The stock list loaded (Top Chart), the stored stock chosen and taken over: its stock number is stored,
+        ' and the list loads again on the next visit.
+        FIMANDatenbank.GSQLServer = Server
+        Assert.True(New FIMANAktienName With {.AKTIE = "Testaktie", .WKN = "TOPC01", .ISIN = "DE000TOPC010", .WAEHRUNG = "EUR", .SPLITTINGFAKTOR = 1}.Add(Server, FIMANMandant.GMandant))
+        For Each Besuch In {1, 2}
+            E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find(If(Besuch = 1, "Oberflaeche", "Farbe"), True).First()
+            E.TvMenue.SelectedNode = E.TvMenue.Nodes.Find("Oberflaeche", True).First()
+            Dim O = E.conEinstellungen.Controls.OfType(Of Einstellungen_Oberfläche)().Single()
+            Programmfenster.Klick(O, "Button1_Click")
+            Assert.Equal("Testaktie", O.Combo1.Text)
+            O.btnUebernehmen.PerformClick()
+            Assert.Equal(Aktien_Modul.Aktienname_readSuchtext("TOPC01", Server).NR.ToString(), FIMANAufEinenBlick.GStr_AufEinenBlick_Top_Chart_Nummer)
+        Next
     End Sub
 
     ' Einstellungen → Kurs-Abos → FIMAN-Kurse, Standardwerte: the next news and the next dates file start at their first numbers.
