@@ -327,10 +327,11 @@ Partial Module Internet_Kurs_Modul
                             Dim TempArray() As String = input_line.Split(Char.Parse(Input_Text_M2TZ))
                             LKurs.WKN = TempArray(0)
                             LeseKursTyp = KURSTYP.Tageskurs
-                            ' A date CDate cannot parse, or a line with fewer than seven comma
-                            ' fields, throws here outside any inner Try, so the outer Catch ends
+                            ' The date is read as yyyyMMdd (<DTYYYYMMDD>); the header line's gives
+                            ' today, and its close of 0 skips it below. A line with fewer than seven
+                            ' comma fields throws here outside any inner Try, so the outer Catch ends
                             ' the whole import and the summary lines after the loop are skipped.
-                            LKurs.KursDatum = CDate(TempArray(1))
+                            LKurs.KursDatum = Helper.DatumsPruefung(1, TempArray(1))
                             LKurs.DATUM = LKurs.KursDatum.ToOADate
 
                             LStrMerkmalSplittingfaktor = TempArray(2)
@@ -404,6 +405,9 @@ Partial Module Internet_Kurs_Modul
 
                             Else
                                 If GBoo_Import_NeuAnlage = True Then
+                                    ' The new master record takes the symbol the lookup was made
+                                    ' with; a MetaStock line names no company, so it is the name too.
+                                    AktienName = New FIMANAktienName With {.AKTIE = LKurs.WKN, .WKN = LKurs.WKN, .ISIN = LKurs.ISIN, .TICKER = LKurs.TICKER}
                                     Try
                                         Dim LKursneu As New FIMANAktienKurs
                                         LBoo_Import_Erfolgskennung = LKursneu.ReadAktienfirmaIsinWknKuerzel(LKurs.AKTIENFIRMA, LKurs.NR_Aktien, LKurs.ISIN, LKurs.WKN, LKurs.TICKER, LSQLServer, AktienName.SPLITTINGFAKTOR, AktienName.AKTIENART, FIMANMandant.GMandant)

@@ -75,6 +75,15 @@ Public Class ImportExportTests
         Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIENKURSE WHERE ISIN='DE000D4E5F67' AND KURS=20.2"))
     End Sub
 
+    ' MetaStock CSV with "Übernahme in Stammdaten": the unknown symbol is created as a security.
+    <Fact>
+    Public Sub Metastock_Csv_legt_unbekanntes_Symbol_an()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Importieren("<TICKER>,<DTYYYYMMDD>,<TIME>,<OPEN>,<HIGH>,<LOW>,<CLOSE>" & vbCrLf &
+                    "MSTK01,20240102,1,10,11,9,10" & vbCrLf, True)
+        Assert.Equal(1, Anzahl("SELECT COUNT(*) AS N FROM AKTIEN WHERE KENNNR='MSTK01'"))
+    End Sub
+
     ' Stockquote ';' with "Übernahme in Stammdaten": the unknown security is created, and its quotes
     ' carry its currency, so the Depot's lookup by ISIN and currency finds the last one.
     <Fact>
