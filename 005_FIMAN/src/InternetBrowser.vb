@@ -224,7 +224,7 @@ Public Class InternetBrowser
         browserGoButton_Click(sender, e)
     End Sub
 
-    Private Sub GradientNavigationButton2_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub GradientNavigationButton2_Click(sender As System.Object, e As System.EventArgs) Handles GradientNavigationButton2.Click
         ' Internet-Seiten konfigurieren
         InternetFavoriten_Form.ShowDialog()
 

@@ -41,6 +41,13 @@ Public Class ExtrasTests
         Dim H = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
         Programmfenster.Klick(H, "rbInternet_Click")
         Assert.True(Offen("InternetBrowser"))
+        ' Its "Favoriten" label opens the favourites dialog.
+        Dim Favoriten = False
+        Meldung.MitDialog(Sub(Fo)
+                              Favoriten = Favoriten OrElse TypeOf Fo Is InternetFavoriten_Form
+                              Fo.Close()
+                          End Sub, Sub() GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(FIMAN.My.MyProject.Forms.InternetBrowser.GradientNavigationButton2, {EventArgs.Empty}))
+        Assert.True(Favoriten)
         H.editModul_Name_Ribbon_Click(Auswahl.E0EXIT)
         Assert.False(Offen("InternetBrowser"))
     End Sub
