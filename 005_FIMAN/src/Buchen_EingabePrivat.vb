@@ -289,7 +289,7 @@ Partial Public Class Buchen_EingabePrivat
     End Sub 'Click Liste 1 für Vorbuchung
 
 	''' <summary>
-	''' Loads a split template: up to four debit and eight credit accounts, their amounts and extra
+	''' Loads a split template: up to eight debit and eight credit accounts, their amounts and extra
 	''' texts.
 	''' </summary>
 	Private Sub List2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List2.Click
@@ -314,6 +314,10 @@ Partial Public Class Buchen_EingabePrivat
 				Me.Combo_S1.Text = RTrim(MVBuch.Konto_Soll2)
 				Me.Combo_S2.Text = RTrim(MVBuch.Konto_Soll3)
 				Me.Combo_S3.Text = RTrim(MVBuch.Konto_Soll4)
+				Me.Combo_S4.Text = RTrim(MVBuch.Konto_Soll5)
+				Me.Combo_S5.Text = RTrim(MVBuch.Konto_Soll6)
+				Me.Combo_S6.Text = RTrim(MVBuch.Konto_Soll7)
+				Me.Combo_S7.Text = RTrim(MVBuch.Konto_Soll8)
 				Me.Combo_H0.Text = RTrim(MVBuch.Konto_Haben1)
 				Me.Combo_H1.Text = RTrim(MVBuch.Konto_Haben2)
 				Me.Combo_H2.Text = RTrim(MVBuch.Konto_Haben3)
@@ -329,19 +333,19 @@ Partial Public Class Buchen_EingabePrivat
 				If MVBuch.Betrag_Soll2 > 0 Then Me.Betrag_S1.Text = Zahlformat(MVBuch.Betrag_Soll2, ZAHLFORMAT_ART.Standard, False, False, 2)
 				If MVBuch.Betrag_Soll3 > 0 Then Me.Betrag_S2.Text = Zahlformat(MVBuch.Betrag_Soll3, ZAHLFORMAT_ART.Standard, False, False, 2)
 				If MVBuch.Betrag_Soll4 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll4, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Soll5 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll5, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Soll6 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll6, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Soll7 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll7, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Soll8 > 0 Then Me.Betrag_S3.Text = Zahlformat(MVBuch.Betrag_Soll8, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll5 > 0 Then Me.Betrag_S4.Text = Zahlformat(MVBuch.Betrag_Soll5, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll6 > 0 Then Me.Betrag_S5.Text = Zahlformat(MVBuch.Betrag_Soll6, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll7 > 0 Then Me.Betrag_S6.Text = Zahlformat(MVBuch.Betrag_Soll7, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Soll8 > 0 Then Me.Betrag_S7.Text = Zahlformat(MVBuch.Betrag_Soll8, ZAHLFORMAT_ART.Standard, False, False, 2)
 
 				If MVBuch.Betrag_Haben1 > 0 Then Me.Betrag_H0.Text = Zahlformat(MVBuch.Betrag_Haben1, ZAHLFORMAT_ART.Standard, False, False, 2)
 				If MVBuch.Betrag_Haben2 > 0 Then Me.Betrag_H1.Text = Zahlformat(MVBuch.Betrag_Haben2, ZAHLFORMAT_ART.Standard, False, False, 2)
 				If MVBuch.Betrag_Haben3 > 0 Then Me.Betrag_H2.Text = Zahlformat(MVBuch.Betrag_Haben3, ZAHLFORMAT_ART.Standard, False, False, 2)
 				If MVBuch.Betrag_Haben4 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben4, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Haben5 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben5, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Haben6 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben6, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Haben7 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben7, ZAHLFORMAT_ART.Standard, False, False, 2)
-				If MVBuch.Betrag_Haben8 > 0 Then Me.Betrag_H3.Text = Zahlformat(MVBuch.Betrag_Haben8, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben5 > 0 Then Me.Betrag_H4.Text = Zahlformat(MVBuch.Betrag_Haben5, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben6 > 0 Then Me.Betrag_H5.Text = Zahlformat(MVBuch.Betrag_Haben6, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben7 > 0 Then Me.Betrag_H6.Text = Zahlformat(MVBuch.Betrag_Haben7, ZAHLFORMAT_ART.Standard, False, False, 2)
+				If MVBuch.Betrag_Haben8 > 0 Then Me.Betrag_H7.Text = Zahlformat(MVBuch.Betrag_Haben8, ZAHLFORMAT_ART.Standard, False, False, 2)
 
 				Me.txtText1.Text = RTrim(MVBuch.Text1)
 				Me.txtText2.Text = RTrim(MVBuch.Text2)

@@ -358,12 +358,16 @@ Public Class BuchungenTests
     End Sub
 
     ' Beginner form: the planned bookings are listed, and choosing one books it, also a second time
-    ' after a booking (Weiter is enabled again by the choice).
+    ' after a booking (Weiter is enabled again by the choice); a split template's fifth debit and
+    ' credit rows go to the fifth row of each side, not over the fourth.
     <Fact>
     Public Sub Einsteiger_bucht_Vorbuchung_zweimal()
         Dim V As New FIMANVorbuchen With {.Bezeichnung = "Miete", .Datum = Now, .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200", .Konto_Soll_Ausgleich = "",
             .Konto_Haben_Ausgleich = "", .Betrag = 1234.5, .Text1 = "Miete", .Text2 = "", .Text3 = "", .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
         Assert.True(V.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Dim S As New FIMANDoppelVorbuchen With {.Bezeichnung = "Fuenf", .Text1 = "Fuenf", .Waehrung = "EUR", .Konto_Soll4 = "4210", .Konto_Soll5 = "4211",
+            .Konto_Haben4 = "1200", .Konto_Haben5 = "1000", .Betrag_Soll4 = 40, .Betrag_Soll5 = 50, .Betrag_Haben4 = 40, .Betrag_Haben5 = 50}
+        Assert.True(S.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
         KI.Chat_Eingabe("buchenassistent")
         Dim P = F.Buchen_EingabePrivat
         Dim Vorher = Journal().Count
@@ -377,6 +381,9 @@ Public Class BuchungenTests
         Dim J = Journal()
         Assert.Equal(Vorher + 2, J.Count)
         Assert.Equal(1234.5, J.Last.BetragEinzelbuchung)
+        P.List2.SelectedIndex = P.List2.FindStringExact("Fuenf")
+        Klick(P, "List2_Click")
+        Assert.Equal({"40,00", "4211", "50,00", "40,00", "1000", "50,00"}, {P.Betrag_S3.Text, P.Combo_S4.Text, P.Betrag_S4.Text, P.Betrag_H3.Text, P.Combo_H4.Text, P.Betrag_H4.Text})
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
