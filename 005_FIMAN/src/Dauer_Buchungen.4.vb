@@ -282,11 +282,11 @@ Partial Public Class Dauer_Buchungen
                                 If LFiba_ZeileFisch.FRIST = 5 Then LInt_Monat = LInt_Monat + 6 ' 1/2 Jahr
                                 If LFiba_ZeileFisch.FRIST = 6 Then LInt_Jahr = LInt_Jahr + 1 ' 1 Jahr
                                 If LFiba_ZeileFisch.FRIST = 7 Then LInt_Monat = LInt_Monat + 2 ' 2 Monate
-                                ' One carry is always enough. The largest day step is 14, so the
-                                ' day stays at most 31 + 14 = 45, and one subtraction of 30 leaves
-                                ' at most 15.
-                                If LInt_Tag > 30 Then
-                                    LInt_Tag = LInt_Tag - 30
+                                ' A day step past the end of the due date's month carries by that
+                                ' month's real length. One carry is enough: the largest day step is
+                                ' 14. Month and year steps keep the day, so it never carries here.
+                                If LInt_Tag > Date.DaysInMonth(Year(LFiba_ZeileFisch.TERMIN), Month(LFiba_ZeileFisch.TERMIN)) Then
+                                    LInt_Tag = LInt_Tag - Date.DaysInMonth(Year(LFiba_ZeileFisch.TERMIN), Month(LFiba_ZeileFisch.TERMIN))
                                     LInt_Monat = LInt_Monat + 1
                                 End If
                                 ' One carry is enough here too. The largest month step is 6, so 12
@@ -393,8 +393,8 @@ Partial Public Class Dauer_Buchungen
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 2 Then LInt_Monat = LInt_Monat + 3 ' 1 Quartal
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 1 Then LInt_Monat = LInt_Monat + 6 ' 1/2 Jahr
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 0 Then LInt_Jahr = LInt_Jahr + 1 ' 1 Jahr
-                                    If LInt_Tag > 30 Then
-                                        LInt_Tag = LInt_Tag - 30
+                                    If LInt_Tag > Date.DaysInMonth(Year(LFiba_Dauerueberweisung.TERMIN_DATUM), Month(LFiba_Dauerueberweisung.TERMIN_DATUM)) Then
+                                        LInt_Tag = LInt_Tag - Date.DaysInMonth(Year(LFiba_Dauerueberweisung.TERMIN_DATUM), Month(LFiba_Dauerueberweisung.TERMIN_DATUM))
                                         LInt_Monat = LInt_Monat + 1
                                     End If
                                     If LInt_Monat > 12 Then

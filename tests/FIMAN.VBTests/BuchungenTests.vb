@@ -436,11 +436,12 @@ Public Class BuchungenTests
         Dim Fe = NeueFehler() : Assert.True(Fe = "", Fe)
     End Sub
 
-    ' Due standing bookings are listed; one posted with amount 0 is not posted, so its due date stays.
+    ' Due standing bookings are listed; one posted with amount 0 is not posted, so its due date stays;
+    ' posted with 500, the weekly due date moves from 27 January to 3 February.
     <Fact>
     Public Sub Faellige_Dauerbuchung_zeigt_offene_Buchungen()
         Dim D As New FIMANDauerbuchung With {.NAME = "Miete", .DATUM = New Date(2024, 1, 1), .BELEG = "D1", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
-            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 500, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 1), .FRIST = 1,
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 500, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 27), .FRIST = 1,
             .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
         Assert.True(D.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
         KI.Chat_Eingabe("dauerauftraege")
@@ -455,7 +456,11 @@ Public Class BuchungenTests
         Using Meldung.Antworten(DialogResult.OK)
             Klick(DB, "RbBuchenFaelligkeiten_Click")
         End Using
-        Assert.Equal(New Date(2024, 1, 1), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Miete").TERMIN)
+        Assert.Equal(New Date(2024, 1, 27), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Miete").TERMIN)
+        DB.LvDauerbuchungen.Items.Cast(Of ListViewItem).Single(Function(X) X.Text.Trim = "Miete").Selected = True
+        DB.TxtBeleg.Text = "D1" : DB.TxtOffeneBuchung_Betrag.Text = "500" : DB.DTPicker2.Value = New Date(2024, 1, 27)
+        Klick(DB, "RbBuchenFaelligkeiten_Click")
+        Assert.Equal(New Date(2024, 2, 3), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Miete").TERMIN)
     End Sub
 
     ' A standing booking added on its form (monatlich) keeps the clearing accounts typed in its
