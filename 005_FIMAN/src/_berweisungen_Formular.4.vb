@@ -350,7 +350,11 @@ Partial Public Class Überweisungen_Formular
                                             CboBankkonten.Items.Add(Trim(FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Spalte).BankingHBCI_Text))
                                             LInt_Menge = LInt_Menge + 1
                                             Dim LCur_Kontostand As String = ""
-                                            LCur_Kontostand = KontoAbfrage(LwAusstehendeUeberweisungen, 1, MStr_Sortierung)
+                                            ' The outstanding transfers (the same for every account) are listed once; the balance is the
+                                            ' one stored under this account's number, as Str text.
+                                            If LInt_Menge = 1 Then KontoAbfrage(LwAusstehendeUeberweisungen, 1, MStr_Sortierung)
+                                            Überweisungen_HBCI_Kontoauszug_Grunddatei_auslesen(1, FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Spalte).Nummer)
+                                            LCur_Kontostand = Helper.Zahlformat(Val(GSI_HBCI_HKKAZ_Summe_neu.Text), ZAHLFORMAT_ART.Komma2, True, False, 2)
 
                                             Try
                                                 Dim Item As New ListViewItem(FIMANKontenplan.KontoDB(LInt_Zeile, LInt_Spalte).BankingHBCI_Text)

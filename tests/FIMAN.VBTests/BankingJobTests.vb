@@ -421,6 +421,27 @@ Public Class BankingJobTests
         Assert.Equal(1, Assistenten.Count)
     End Sub
 
+    ' Übersicht: each HBCI account of the chart of accounts is listed with its own stored balance.
+    <Fact>
+    Public Sub Uebersicht_zeigt_den_Kontostand_jedes_Kontos()
+        FIMANKontenplan.KontoDB(1, 1) = New FIMANKontenplan With {.Nummer = "1210", .Kurzzeichen = "Spar", .Namen1 = "Sparkonto", .Konto_belegt = 1, .Klasse = 1,
+            .Bank = "Testbank", .BLZ = "10020030", .Kontonummer = "4712", .BankingHBCI = True, .BankingHBCI_Text = "4712 Testbank"}
+        FIBU_Modul.KontenplanDatenbank_speichern("2024", 1, 1, M.Server)
+        FENROLOR.FENROLORSettings.SettingSchreiben("HSK.1200.HBCI_Summe_neu", "HBCI Summe neu", M.Server, Str(100.5), M.Mandant)
+        FENROLOR.FENROLORSettings.SettingSchreiben("HSK.1210.HBCI_Summe_neu", "HBCI Summe neu", M.Server, Str(-20), M.Mandant)
+        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
+        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
+        Try
+            F.Show()
+            Assert.Equal({"100,50", "-20,00"}, F.LvKontouebersicht.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(5).Text))
+        Finally
+            ' The other tests of this class know the one HBCI account.
+            FIMANKontenplan.KontoDB(1, 1) = New FIMANKontenplan With {.Nummer = "", .Kurzzeichen = ""}
+            FIBU_Modul.KontenplanDatenbank_speichern("2024", 1, 1, M.Server)
+            F.Close()
+        End Try
+    End Sub
+
     <Fact>
     Public Sub IBAN_Pruefziffer()
         Assert.True(Ueberweisungs_Modul.IBANOK("DE89 3704 0044 0532 0130 00"))
