@@ -298,7 +298,8 @@ Partial Public Class Überweisungen_Formular
                 txtEmpfaengerBLZ.Text = BLZ.bzBLZ
             Else
                 txtEmpfaengerKreditInstitut.Text = ""
-                txtEmpfaengerBLZ.Text = ""
+                ' A code still being typed (shorter than the 8 digits) stays for further input.
+                If txtEmpfaengerBLZ.TextLength >= 8 Then txtEmpfaengerBLZ.Text = ""
             End If
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "Überweisungen_Formular:txtEmpfaengerBLZ.TextChanged", ex, ex.Message, True, True, False)

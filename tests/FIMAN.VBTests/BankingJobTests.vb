@@ -568,6 +568,12 @@ Public Class BankingJobTests
                               Klick(B, "RbUebernehmen_Click")
                           End Sub, Sub() Klick(F, "Command2_Click"))
         Assert.Equal({"20030040", "MUSTDEHHXXX", "TESTDEBBXXX"}, {F.txtEmpfaengerBLZ.Text, F.txtEmpfaengerBIC.Text, F.cboAuftraggeber_BIC.Text})
+        ' The bank code typed digit by digit: the bank is found once the code is complete.
+        F.txtEmpfaengerBLZ.Text = ""
+        For Each Ziffer In "20030040"
+            F.txtEmpfaengerBLZ.AppendText(Ziffer)
+        Next
+        Assert.Equal({"20030040", "Musterbank Hamburg"}, {F.txtEmpfaengerBLZ.Text, F.txtEmpfaengerKreditInstitut.Text})
         F.Close()                                       ' one test opens the screen anew
     End Sub
 
