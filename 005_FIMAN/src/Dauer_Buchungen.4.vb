@@ -285,8 +285,9 @@ Partial Public Class Dauer_Buchungen
                                 ' A day step past the end of the due date's month carries by that
                                 ' month's real length. One carry is enough: the largest day step is
                                 ' 14. Month and year steps keep the day, so it never carries here.
-                                If LInt_Tag > Date.DaysInMonth(Year(LFiba_ZeileFisch.TERMIN), Month(LFiba_ZeileFisch.TERMIN)) Then
-                                    LInt_Tag = LInt_Tag - Date.DaysInMonth(Year(LFiba_ZeileFisch.TERMIN), Month(LFiba_ZeileFisch.TERMIN))
+                                Dim LInt_Monatstage As Integer = Date.DaysInMonth(Year(LFiba_ZeileFisch.TERMIN), Month(LFiba_ZeileFisch.TERMIN))
+                                If LInt_Tag > LInt_Monatstage Then
+                                    LInt_Tag = LInt_Tag - LInt_Monatstage
                                     LInt_Monat = LInt_Monat + 1
                                 End If
                                 ' One carry is enough here too. The largest month step is 6, so 12
@@ -393,8 +394,9 @@ Partial Public Class Dauer_Buchungen
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 2 Then LInt_Monat = LInt_Monat + 3 ' 1 Quartal
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 1 Then LInt_Monat = LInt_Monat + 6 ' 1/2 Jahr
                                     If LFiba_Dauerueberweisung.ZEIT_RHYMTMUS = 0 Then LInt_Jahr = LInt_Jahr + 1 ' 1 Jahr
-                                    If LInt_Tag > Date.DaysInMonth(Year(LFiba_Dauerueberweisung.TERMIN_DATUM), Month(LFiba_Dauerueberweisung.TERMIN_DATUM)) Then
-                                        LInt_Tag = LInt_Tag - Date.DaysInMonth(Year(LFiba_Dauerueberweisung.TERMIN_DATUM), Month(LFiba_Dauerueberweisung.TERMIN_DATUM))
+                                    Dim LInt_Monatstage As Integer = Date.DaysInMonth(Year(LFiba_Dauerueberweisung.TERMIN_DATUM), Month(LFiba_Dauerueberweisung.TERMIN_DATUM))
+                                    If LInt_Tag > LInt_Monatstage Then
+                                        LInt_Tag = LInt_Tag - LInt_Monatstage
                                         LInt_Monat = LInt_Monat + 1
                                     End If
                                     If LInt_Monat > 12 Then
