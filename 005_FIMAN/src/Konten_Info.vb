@@ -221,7 +221,7 @@ Public Class Konten_Info
             Try
 
                 'Summentabelle für das FIBU-Konto durchsuchen und passende Daten einsetzen
-                If SaldenListe_Summen_ermitteln(FIMANParameter.GStr_BuchungsJahr, Me.mKontenZeile, Me.mKontenKlasse) = True Then
+                If SaldenListe_Summen_ermitteln(LStr_Buchungsjahr, Me.mKontenZeile, Me.mKontenKlasse) = True Then
 
                     'Die Werte für das Konto sind in der Summentabelle vorhanden
                     LblKontostandSoll.Text = Helper.Zahlformat(T_SaldenListe_Saldo.SUMME_SOLL, ZAHLFORMAT_ART.OHNEVZ, True, False, 2)
@@ -248,7 +248,7 @@ Public Class Konten_Info
                 Me.cboErloesberichtigung.Items.Clear()
                 Me.cboUnterkonto.Items.Add("- kein")
                 Me.cboErloesberichtigung.Items.Add("- kein")
-                FIMANKontenplan.KontoDB = KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, FIMANParameter.GStr_BuchungsJahr, "", FIMANDatenbank.GSQLServer)
+                FIMANKontenplan.KontoDB = KontenplanDatenbank_laden(FIMANKontenplan.KontoDB, LStr_Buchungsjahr, "", FIMANDatenbank.GSQLServer)
 
                 If Not IsNothing(FIMANKontenplan.KontoDB) Then
 

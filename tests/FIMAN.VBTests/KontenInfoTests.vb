@@ -42,4 +42,23 @@ Public Class KontenInfoTests
         Assert.True(Gespeichert.Read(Klasse, Zeile, "2024", M.Server, M.Mandant))
         Assert.Equal(7, Gespeichert.ad_ID)
     End Sub
+
+    ' Choosing another year in the year box shows that year's balance of the account.
+    <Fact>
+    Public Sub Jahr_waehlen_zeigt_den_Kontostand_des_Jahres()
+        Assert.True(FIBU_Modul.Kontopruefen("2024", "1200"))
+        Dim Zeile = FIMANParameter.GInt_Konto_Suche_Zeile, Klasse = FIMANParameter.GInt_Konto_Suche_Klasse
+        Dim Konto As New FIMANKontenplan
+        Assert.True(Konto.Read(Klasse, Zeile, "2024", M.Server, M.Mandant))
+        Konto.Summe_Soll = 987.65
+        FIMANKontenplan.KontoDB(Zeile, Klasse) = Konto
+        Assert.True(Konto.Save(M.Server, M.Mandant, "2025", Zeile, Klasse))
+        Dim K = F.Konten_Info
+        K.KontenZeile = Zeile
+        K.KontenKlasse = Klasse
+        K.Show()
+        K.cboJahr.SelectedItem = "2025"
+        Assert.Contains("987", K.LblKontostandSoll.Text)
+        K.Close()
+    End Sub
 End Class
