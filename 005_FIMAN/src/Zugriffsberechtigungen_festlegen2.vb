@@ -9,7 +9,16 @@ Public Class Zugriffsberechtigungen_festlegen2
 
     Dim MInt_NutzungsRecht As Integer
 
+    'Stand beim Öffnen, den Abbrechen wiederherstellt
+    Dim MArr_Code_alt() As Zugriffe_Modul.T_Code_Rechte
+    Dim MInt_User_Anzahl_alt As Integer
+    Dim MBoo_KennwortAbfrage_alt As Boolean
+
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAbbrechen.Click
+
+        Array.Copy(MArr_Code_alt, Zugriffe_Modul.T_Code, MArr_Code_alt.Length)
+        Zugriffe_Modul.GInt_User_Anzahl = MInt_User_Anzahl_alt
+        Zugriffe_Modul.GBoo_KennwortAbfrage = MBoo_KennwortAbfrage_alt
 
         Me.Close()
 
@@ -98,6 +107,9 @@ Public Class Zugriffsberechtigungen_festlegen2
         '***********************************************************
         Call FIMANFarben.Schriftanpassung(LbBenutzer, FormName.Standard)
         Call HelperModul.Info_Zeile("INFO", "Benutzerkonten verwalten", "", False)
+        MArr_Code_alt = CType(Zugriffe_Modul.T_Code.Clone(), Zugriffe_Modul.T_Code_Rechte())
+        MInt_User_Anzahl_alt = Zugriffe_Modul.GInt_User_Anzahl
+        MBoo_KennwortAbfrage_alt = Zugriffe_Modul.GBoo_KennwortAbfrage
         Call Texte_Anzeigen_Zugriffsberechtigungen_festlegen()
         Select Case Zugriffe_Modul.GBoo_KennwortAbfrage
             Case False

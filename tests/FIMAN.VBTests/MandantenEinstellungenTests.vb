@@ -190,6 +190,23 @@ Public Class MandantenEinstellungenTests
         Assert.Equal("Neuling", INIFile.Auslesen("Zugriffe", "Benutzer_" & Zugriffe_Modul.GInt_User_Anzahl, "", 1))
     End Sub
 
+    ' Abbrechen drops a new user and a switched password option.
+    <Fact>
+    Public Sub Abbrechen_verwirft_neuen_Benutzer_und_Kennwortabfrage()
+        Dim Z = F.Zugriffsberechtigungen_festlegen2
+        Z.Show()
+        Dim Anzahl = Zugriffe_Modul.GInt_User_Anzahl
+        Dim Abfrage = Zugriffe_Modul.GBoo_KennwortAbfrage
+        Z.TabControl1.SelectedTab = Z.TabPage1
+        Z.roCommand2.PerformClick()
+        Z.Text6.Text = "Verworfen"
+        Z.BtnWeiter.PerformClick()
+        Klick(Z, If(Abfrage, "RadioButton2_Click", "RadioButton1_Click"))
+        Z.BtnAbbrechen.PerformClick()
+        Assert.Equal(Anzahl, Zugriffe_Modul.GInt_User_Anzahl)
+        Assert.Equal(Abfrage, Zugriffe_Modul.GBoo_KennwortAbfrage)
+    End Sub
+
     ' Aktualisieren on the Logging tab lists the day's log entries.
     <Fact>
     Public Sub Logging_listet_die_Eintraege_des_Tages()
