@@ -40,7 +40,7 @@ Partial Public Class Mandanten_Auswahl
             Call Mandanten_auflisten()
             Text5.Value = Val(Format(Now, "yyyy"))
             nudJahr.Value = Val(Format(Now, "yyyy"))
-            LStr_MandantName = MandantListe(GInt_Mandanten_NR).MANDANTEN_ZUSATZINFO
+            LStr_MandantName = Trim$(MandantListe(GInt_Mandanten_NR).MANDANTEN_PFAD)
             Call Jahr_Exist(LStr_MandantName, MandantListe(GInt_Mandanten_NR).MANDANTEN_NAME)
             MBoo_Mandanten_Profil = INIFile.Auslesen("Allgemein", "Mandanten_Profil", False, 0)
 

@@ -26,7 +26,11 @@ Public Class MandantenEinstellungenTests
             FIMANMandant.Mandant_speichern(New Mandant_Stamm With {.MANDANTEN_NAME = If(i < 2, "Mandant" & i, ""), .MANDANTEN_PFAD = Path.GetTempPath(), .MANDANTEN_ZUSATZINFO = ""}, i)
         Next
         Dim A = F.Mandanten_Auswahl
+        ' On opening, the year folders of the first client's folder are listed.
+        Dim Jahr0 = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "Mandant0", "2023"))
         A.Show()
+        Jahr0.Delete()
+        Assert.Contains("2023", A.LbJahreProfi.Items.Cast(Of String))
         A.LbMandantenProfi.SelectedIndex = 1
         ' Its year folder is offered in the profi year list.
         Dim Jahr = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "Mandant1", "2024"))
