@@ -283,10 +283,6 @@ Partial Public Class Aktien_Kurseverwaltung
         End Try
         Fenster_ausschalten()
     End Sub
-    ''' <summary>
-    ''' Called from the Suchname menu item but filters column TICKER2. Suchen_nach_Ticker2nummer
-    ''' filters SUCHNAME.
-    ''' </summary>
     Private Sub Suchen_nach_Suchname()
         Dim LStr_SQL As String
         Dim llit_WhereText As String
@@ -295,7 +291,7 @@ Partial Public Class Aktien_Kurseverwaltung
         If Suche.Cancel = False Then
             LStr_SQL = ""
             llit_WhereText = "%" & Suche.Suchbegriff & "%"
-            LStr_SQL = "Select * from AKTIEN where TICKER2 like @Suchbegriff " & Favoriten_auflisten(MInt_Auflisten) & " order by AKTIE"
+            LStr_SQL = "Select * from AKTIEN where SUCHNAME like @Suchbegriff " & Favoriten_auflisten(MInt_Auflisten) & " order by AKTIE"
             Try
 
                 CreateDataTable_AKTIEN(LStr_SQL, 0, FIMANDatenbank.GSQLServer, llit_WhereText, MInt_Auflisten)
@@ -356,9 +352,6 @@ Partial Public Class Aktien_Kurseverwaltung
         End Try
         Fenster_ausschalten()
     End Sub
-    ''' <summary>
-    ''' Called from the Ticker2 menu item but filters column SUCHNAME.
-    ''' </summary>
     Private Sub Suchen_nach_Ticker2nummer()
         Dim LStr_SQL As String
         Dim llit_WhereText As String
@@ -367,7 +360,7 @@ Partial Public Class Aktien_Kurseverwaltung
         If Suche.Cancel = False Then
             LStr_SQL = ""
             llit_WhereText = "%" & Suche.Suchbegriff & "%"
-            LStr_SQL = "Select * from AKTIEN where SUCHNAME like @Suchbegriff " & Favoriten_auflisten(MInt_Auflisten) & " order by AKTIE"
+            LStr_SQL = "Select * from AKTIEN where TICKER2 like @Suchbegriff " & Favoriten_auflisten(MInt_Auflisten) & " order by AKTIE"
             Try
 
                 CreateDataTable_AKTIEN(LStr_SQL, 0, FIMANDatenbank.GSQLServer, llit_WhereText, MInt_Auflisten)

@@ -360,6 +360,25 @@ Public Class DepotTests
         Assert.Equal(0, Anzahl("AKTIEN WHERE ISIN='DE000KURS001'"))
     End Sub
 
+    ' Suchen nach Suchname lists the security whose search name holds the term, Suchen nach Ticker2 the one whose second ticker does.
+    <Fact>
+    Public Sub Kursverwaltung_sucht_nach_Suchname_und_Ticker2()
+        Dim Wert As New FIMANAktienName With {.AKTIE = "Suchname AG", .WKN = "SUCH01", .ISIN = "DE000SUCH001", .SUCHNAME = "Findmich", .TICKER2 = "TZWO", .SPLITTINGFAKTOR = 1}
+        Assert.True(Wert.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        Aktien_Modul.Kursverwaltung_aufrufen(FIMANDatenbank.GSQLServer, New ListView, False)
+        Dim K = FIMAN.My.MyProject.Forms.Aktien_Kurseverwaltung
+        For Each Suche In {("ndmi", K.BtnServiceMenueSuchnameSuchen), ("ZW", K.BtnServiceMenueTicker2Suchen)}
+            K.btnSuchen.PerformClick()
+            Meldung.MitDialog(Sub(Fo)
+                                  Dim S = TryCast(Fo, Global.FIMAN.Suche)
+                                  If S Is Nothing Then Exit Sub
+                                  S.TxtSuchbegriff.Text = Suche.Item1
+                                  S.btnSuchen.PerformClick()
+                              End Sub, Sub() Suche.Item2.PerformClick())
+            Assert.Equal({"Suchname AG"}, K.LbAktienliste.Items.Cast(Of Object).Select(Function(i) K.LbAktienliste.GetItemText(i)))
+        Next
+    End Sub
+
     ' A security whose AKTIEN row holds a 52-week high and low with their dates shows them under
     ' "52 Wochen" on Historische Kurse, saving the security (Ändern) keeps them, and a new one does not take them over.
     <Fact>
