@@ -125,6 +125,7 @@ namespace FIMAN
             if (Pfad.Pfadname != "")
             {
                 txtPfad.Text = Pfad.Pfadname;
+                Button_Freigabe();
             }
         }
 
@@ -149,8 +150,8 @@ namespace FIMAN
 
         /// <summary>
         /// OK is enabled only when both the server and the database name are non-empty. User name
-        /// and password are not required, so integrated security can be used without them. Any
-        /// other format, such as SQLCompact_5, leaves btnOK.Enabled and the info text unchanged.
+        /// and password are not required, so integrated security can be used without them. For
+        /// SQLCompact_5 the file name and path must be non-empty; the info text stays unchanged.
         /// </summary>
         private void Button_Freigabe()
         {
@@ -181,6 +182,10 @@ namespace FIMAN
                     }
 
                     lblInfoProvider.Text = @"Sie müssen im Netzwerk einen SQL-Server haben oder lokal SQL-Server-Express installiert haben.";
+                    break;
+                case DatenbankFormat.SQLCompact_5:
+                    // The Compact database is the file Dateiname in the folder DateiPfad.
+                    btnOK.Enabled = txtDateiname.Text != "" & txtPfad.Text != "";
                     break;
             }
         }

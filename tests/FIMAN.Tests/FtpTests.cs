@@ -47,6 +47,12 @@ namespace FIMAN.Tests
                 d.Show();
                 Assert.True(d.Controls.Find("btnOK", true).Single().Enabled);
             }
+            // So does a Compact client with its file name and path.
+            using (var d = new FIMANEinstellungDatenbank { SQLDatenbankFormat = DatenbankFormat.SQLCompact_5, Dateiname = "FIMAN", DateiPfad = dir })
+            {
+                d.Show();
+                Assert.True(d.Controls.Find("btnOK", true).Single().Enabled);
+            }
         }
 
         // The expert view's list shows client slot i in row i: its first row, selected at the start,
