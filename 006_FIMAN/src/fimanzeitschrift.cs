@@ -293,9 +293,6 @@ namespace FIMAN
                 cmD.CommandText = "Delete from [Zeitschrift] WHERE NR= @Nr";
                 cmD.ExecuteNonQuery();
                 LTransAction.Commit();
-                // The connection is closed here and not in a finally block, so it stays open when
-                // the delete fails and the exception is thrown again.
-                FIMANDatenbank.conClose(LBoConClosed, conn);
                 LBoResult = true;
             }
             catch (Exception ex)
@@ -306,6 +303,10 @@ namespace FIMAN
                 LBoResult = false;
                 FIMANLogging.WriteErrorLog("ERROR", "FIMANZeitschrift_Delete", ex);
                 throw;
+            }
+            finally
+            {
+                FIMANDatenbank.conClose(LBoConClosed, conn);
             }
             return LBoResult;
         }
