@@ -367,17 +367,19 @@ namespace FENROLOR
 
                 LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
-                DbDataReader myDataReader;
-                // The reader is not closed here. The connection is closed in finally through
-                // conClose, and only when this method opened it.
-                myDataReader = cmd.ExecuteReader();
-                while (myDataReader.Read())
+                // The reader is closed here, so a connection the caller opened is free again.
+                // The connection is closed in finally through conClose, and only when this
+                // method opened it.
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 {
-                    if (Auslesen(myDataReader))
+                    while (myDataReader.Read())
                     {
-                        // Auslesen has just set Nr from the row, so the return value is the key of
-                        // the last row read.
-                        LInt_Return = Nr;
+                        if (Auslesen(myDataReader))
+                        {
+                            // Auslesen has just set Nr from the row, so the return value is the
+                            // key of the last row read.
+                            LInt_Return = Nr;
+                        }
                     }
                 }
             }
@@ -520,15 +522,16 @@ namespace FENROLOR
 
                 LBol_OpenConnection = FIMANDatenbank.conOpen(con);
 
-                DbDataReader myDataReader;
-                myDataReader = cmd.ExecuteReader();
-                while (myDataReader.Read())
+                using (DbDataReader myDataReader = cmd.ExecuteReader())
                 {
-                    FENROLORImmobilienAnschaffungen IA = new FENROLORImmobilienAnschaffungen();
-                    if (IA.Auslesen(myDataReader))
+                    while (myDataReader.Read())
                     {
-                        LList_Rückgabe.Add(IA);
+                        FENROLORImmobilienAnschaffungen IA = new FENROLORImmobilienAnschaffungen();
+                        if (IA.Auslesen(myDataReader))
+                        {
+                            LList_Rückgabe.Add(IA);
 
+                        }
                     }
                 }
 
