@@ -49,9 +49,9 @@ namespace FIMAN
         public static string GetIP() //Diese Methode liefert die aktive LokaleIP des Rechners, falls verbunden ist
         {
             string ipAddress;
-            // Only the first address the resolver returns is used; it may be IPv6 or a loopback,
-            // and an empty list throws IndexOutOfRangeException.
-            ipAddress = System.Net.Dns.GetHostEntry(GetHostname()).AddressList[0].ToString();
+            // The first IPv4 address the resolver returns is used; it may be a loopback, and a
+            // list without IPv4 throws InvalidOperationException.
+            ipAddress = System.Net.Dns.GetHostEntry(GetHostname()).AddressList.First(a => a.AddressFamily == System.Net.Sockets.AddressFamily.InterNetwork).ToString();
             return ipAddress;
         }
 
