@@ -1697,9 +1697,8 @@ namespace FIMAN
             catch (Exception ex) { FIMANLogging.WriteErrorLog("ERROR", "FIMANParameter:Parameter_speichern_Intraday_Anbieter", ex); throw; }
         }
         /// <summary>
-        /// Most intraday options go to the settings table. AutoImport, FTP and direct update go to
-        /// profile 0, and the server/workstation role goes to profile 0 under the client-prefixed
-        /// section.
+        /// Most intraday options go to the settings table. Direct update goes to profile 0, and the
+        /// server/workstation role goes to profile 0 under the client-prefixed section.
         /// </summary>
         public static void Parameter_speichern_Intraday(SQLDatenbank LSQLServer)
         {
@@ -1719,10 +1718,8 @@ namespace FIMAN
                 Set_Parameter_Mandant_DB("Intraday_Update_Intervall", "Intraday_Update_Intervall", GInt_Boerse_heute_Update_Intervall_Intraday, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_Intervall_AktualisierungNachrichten", "Intraday_Update_Intervall_AktualisierungNachrichten", GInt_Boerse_heute_Update_Intervall_AktualisierungNachrichten, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_Intervall_AktualisierungKurse", "Intraday_Update_Intervall_AktualisierungKurse", GInt_Boerse_heute_Update_Intervall_AktualisierungKurse, LSQLServer, LFIM_Mandant);
-                // The loader reads AutoImport and FTP from the settings table, not from this
-                // profile.
-                INI.Write("Intraday", "Intraday_Update_AutoImport", GBoo_Boerse_heute_Update_AutoImport, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
-                INI.Write("Intraday", "Intraday_Update_FTP", GBoo_Boerse_heute_Update_FTP, INI.INIPROFIL.LOKAL_Registry_0, LFIM_Mandant);
+                Set_Parameter_Mandant_DB("Intraday_Update_AutoImport", "Intraday_Update_AutoImport", GBoo_Boerse_heute_Update_AutoImport, LSQLServer, LFIM_Mandant);
+                Set_Parameter_Mandant_DB("Intraday_Update_FTP", "Intraday_Update_FTP", GBoo_Boerse_heute_Update_FTP, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_Update_BoersenzeitName", "Intraday_Update_BoersenzeitName", GInt_Boerse_heute_BoersenzeitName, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_BoersenschlussZeit1", "Intraday_BoersenschlussZeit1", GStr_Boerse_heute_BoersenschlussZeit1, LSQLServer, LFIM_Mandant);
                 Set_Parameter_Mandant_DB("Intraday_BoersenschlussZeit2", "Intraday_BoersenschlussZeit2", GStr_Boerse_heute_BoersenschlussZeit2, LSQLServer, LFIM_Mandant);

@@ -123,6 +123,19 @@ Public Class EinstellungenTests
         End Try
     End Sub
 
+    ' Einstellungen → Börse heute: automatic import and FTP upload ticked and OK are still ticked when the page opens again.
+    <Fact>
+    Public Sub Boerse_heute_OK_behaelt_Import_und_FTP()
+        FIMANDatenbank.GSQLServer = Server          ' the client's database (a test's settings reload leaves none)
+        For Each Haken In {True, False}
+            Dim B = FIMAN.My.MyProject.Forms.Einstellungen_Intraday
+            B.Show()
+            Assert.Equal(Not Haken, B.ChkAutomatischerImport.Checked And B.ChkFtpUpload.Checked)
+            B.ChkAutomatischerImport.Checked = Haken : B.ChkFtpUpload.Checked = Haken
+            B.btnOK.PerformClick()
+        Next
+    End Sub
+
     ' Einstellungen → Oberfläche: opening the page keeps the stored top chart of Auf einen Blick.
     <Fact>
     Public Sub Oberflaeche_oeffnen_behaelt_den_Top_Chart()
