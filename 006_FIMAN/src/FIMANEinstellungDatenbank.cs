@@ -125,7 +125,6 @@ namespace FIMAN
             if (Pfad.Pfadname != "")
             {
                 txtPfad.Text = Pfad.Pfadname;
-                Button_Freigabe();
             }
         }
 
@@ -149,9 +148,9 @@ namespace FIMAN
         }
 
         /// <summary>
-        /// OK is enabled only when both the server and the database name are non-empty. User name
-        /// and password are not required, so integrated security can be used without them. For
-        /// SQLCompact_5 the file name and path must be non-empty; the info text stays unchanged.
+        /// For a server, OK is enabled only when both the server and the database name are
+        /// non-empty. User name and password are not required, so integrated security can be used
+        /// without them. For SQLCompact_5 OK is enabled and the info text stays unchanged.
         /// </summary>
         private void Button_Freigabe()
         {
@@ -184,8 +183,9 @@ namespace FIMAN
                     lblInfoProvider.Text = @"Sie müssen im Netzwerk einen SQL-Server haben oder lokal SQL-Server-Express installiert haben.";
                     break;
                 case DatenbankFormat.SQLCompact_5:
-                    // The Compact database is the file Dateiname in the folder DateiPfad.
-                    btnOK.Enabled = txtDateiname.Text != "" & txtPfad.Text != "";
+                    // Its file name and path are typed or chosen in panPfad, which has no server
+                    // to check.
+                    btnOK.Enabled = true;
                     break;
             }
         }
