@@ -754,8 +754,10 @@ Friend Module Ueberweisungs_Modul
 
                                 LInt_Kontenstring = 1
                             Else
-                                ' An account that is not found sets the amount to 0.
+                                ' An account that is not found sets the amount to 0, and the
+                                ' counter, so a count left from the transfer before cannot reach 2.
                                 LDou_Betrag = 0
+                                LInt_Kontenstring = 0
                             End If
 
                             Dim LStr_ZweitesKonto As String = Left(LStr_Konto_Haben & "                                                         ", 15)

@@ -405,6 +405,25 @@ Public Class BankingJobTests
         End Try
     End Sub
 
+    ' Überweisungen buchen (the run's question "buchen?" answered "Ja"): after a transfer booked on
+    ' 1200/1200, one whose accounts are not in the chart is not booked.
+    <Fact>
+    Public Sub Ueberweisungen_buchen_ohne_Konten_bucht_nicht()
+        Dim Auftraege = {"1200", "8888"}.Select(Function(Konto) New FIMANUeberweisung With {.EMPFAENGER_NAME = "Buchen " & Konto, .BETRAG = 20, .WAEHRUNG = "EUR",
+            .TERMIN_DATUM = Today, .Konto_Soll_Erstellung = Konto, .Konto_Haben_Erstellung = Konto, .BUCHEN = True, .UEBERWEISUNG_DURCHGEFUEHRT = 1}).ToList()
+        Auftraege.ForEach(Sub(A) A.NR = A.EinzelHinzufuegen(M.Server, M.Mandant))
+        Try
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = If(Fo.Controls.OfType(Of Button).Count() > 1, DialogResult.Yes, DialogResult.OK),
+                              Sub() Ueberweisungs_Modul.Überweisungen_buchen("B-76", "15.03", New ListView, Today, False))
+            Dim Gespeichert = FIMANUeberweisung.EinzelListe(M.Server, M.Mandant, "NR")
+            Assert.False(Gespeichert.Single(Function(u) u.NR = Auftraege(0).NR).BUCHEN)
+            Assert.True(Gespeichert.Single(Function(u) u.NR = Auftraege(1).NR).BUCHEN)
+        Finally
+            ' The other tests of this class count the transfers.
+            Auftraege.ForEach(Sub(A) A.EinzelLoeschen(M.Server, M.Mandant))
+        End Try
+    End Sub
+
     ' Übersicht -> Neuer Kontakt: one click, one contact wizard (its first question cancelled).
     <Fact>
     Public Sub Neuer_Kontakt_oeffnet_einen_Assistenten()
