@@ -75,8 +75,8 @@ Public Class Überweisungs_Datenbank
             .TextAktion2 = "Zwischenablage"
             .Assistent = True
 
-            ' Change and delete are offered only after a tree click. MenuNeu and every new search
-            ' turn them off again.
+            ' Change and delete are offered only after a click on a transfer's node in the tree.
+            ' MenuNeu and every new search turn them off again.
             If MBoo_AenderungsModus = False Then
                 .GroupEditierenAendern = False
                 .GroupEditierenLoeschen = False
@@ -684,19 +684,22 @@ Public Class Überweisungs_Datenbank
     End Sub
 
     Private Sub trvUeberweisungen_Click(sender As Object, e As EventArgs) Handles trvUeberweisungen.Click
-        MBoo_AenderungsModus = True
+        ' Change and delete are switched on by the node click that reads a record.
         Überweisungs_Datenbank_SetMode()
     End Sub
 
     Private Sub trvUeberweisungen_NodeMouseClick(sender As Object, e As TreeNodeMouseClickEventArgs) Handles trvUeberweisungen.NodeMouseClick
         ' In VB, comparing a string to Nothing with = treats Nothing as empty. Both tests
-        ' therefore ask whether the node has a key, and only date nodes do. A click on a recipient
-        ' or purpose node clears the form instead.
+        ' therefore ask whether the node has a key, and only date nodes do; reading one offers
+        ' change and delete. A click on a recipient or purpose node clears the form instead, and
+        ' MenuNeu turns them off.
         If Not e.Node.Name = Nothing Then
             If e.Node.Name <> "" Then
                 Dim LngNr As Integer = CInt(e.Node.Name)
                 Ueberweisungs_Modul.Ueberweisung_aus_DB_lesen(LngNr, FIMANDatenbank.GSQLServer)
                 Darstellen()
+                MBoo_AenderungsModus = True
+                Überweisungs_Datenbank_SetMode()
             Else
                 MenuNeu()
             End If
