@@ -251,6 +251,12 @@ Public Class BankingJobTests
             F.txtEmpfaengerBIC.Text = "COBADEFFXXX"
             Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern)
             Assert.Equal({"DE89370400440532013000", "COBADEFFXXX"}, {Archiv().EMPF_IBAN.Trim(), Archiv().EMPF_BIC.Trim()})
+            ' A date that is no date: the error is shown and nothing is stored.
+            Im_Archiv_waehlen(F, "Gaswerk")
+            F.txtBetrag.Text = "41,00"
+            F.txtDatum.Text = "31.02.2024"
+            Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.OK, Sub() Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern))
+            Assert.Equal(40.0, Archiv().BETRAG)
         Finally
             ' The other tests of this class count the archive.
             FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)

@@ -256,7 +256,7 @@ Public Class Überweisungs_Datenbank
 
     End Sub
 
-    Public Sub UeberweisungenDatenbank_uebernehmen()
+    Public Function UeberweisungenDatenbank_uebernehmen() As Boolean
 
         Try
             T_ÜberweisungsDatenbank.EMPF_NAME = txtEmpfaengerName.Text
@@ -281,8 +281,7 @@ Public Class Überweisungs_Datenbank
             Dim LStr_Datum As String = txtDatum.Text
             ' The date text goes through Datum_Check (as dd.MM.yyyy, today when empty) and
             ' DateValue and is stored as an OLE Automation date. If DateValue throws, the catch
-            ' below reports it. The fields after this line and UeberweisungenDatenbank_pruefen are
-            ' then skipped, and the record keeps their previous values.
+            ' below reports it and returns False, so the caller stores nothing.
             T_ÜberweisungsDatenbank.DATUM = DateValue(Datum_Check(LStr_Datum, 2, True)).ToOADate()
             T_ÜberweisungsDatenbank.AUSFUHREN_BUCHEN = chkGebucht.Checked
             T_ÜberweisungsDatenbank.AUSFUHREN_DTA = chkDTA.Checked
@@ -299,14 +298,15 @@ Public Class Überweisungs_Datenbank
             T_ÜberweisungsDatenbank.WAEHRUNG = cboWaehrung.Text
 
             UeberweisungenDatenbank_pruefen()
+            Return True
 
         Catch ex As Exception
             Fehler.Anzeige("ERROR", "UeberweisungenDatenbank_uebernehmen", ex, ex.Message, True, True, False)
-
+            Return False
         End Try
 
 
-    End Sub
+    End Function
     Private Sub Sichern_Überweisungen(ByVal LBoo_Art As Boolean)
         Noch_Nicht_Planung("Überweisungen werden noch nicht gesichert")
     End Sub
@@ -333,9 +333,8 @@ Public Class Überweisungs_Datenbank
 
     Public Sub MenuHinzufuegen()
 
-        ' uebernehmen reports its own errors and returns nothing, so the write is attempted
-        ' whatever happened while copying.
-        UeberweisungenDatenbank_uebernehmen()
+        ' uebernehmen reports its own errors; after one nothing is written.
+        If UeberweisungenDatenbank_uebernehmen() = False Then Exit Sub
         If Ueberweisungs_Modul.UeberweisungenDatenbank_schreiben() Then
             ' On success the form is cleared and the tree is rebuilt with the current search text.
             MenuNeu()
@@ -347,7 +346,7 @@ Public Class Überweisungs_Datenbank
     End Sub
     Public Sub MenuAendern()
 
-        UeberweisungenDatenbank_uebernehmen()
+        If UeberweisungenDatenbank_uebernehmen() = False Then Exit Sub
         If Ueberweisungs_Modul.UeberweisungenDatenbank_aendern() Then
             MenuNeu()
             SuchenTextbox_TextChanged()
