@@ -380,7 +380,8 @@ Public Class OP_Kreditoren_verwalten
         Dim uErg As Integer
         uErg = MsgBox("Möchten Sie diese Verbindlichkeit überweisen ?", MsgBoxStyle.YesNo, "Kreditoren")
         If uErg = vbYes Then
-            ' A transfer is stored only when the supplier name is not blank after trimming.
+            ' A transfer is stored only when the supplier name is not blank after trimming; it is
+            ' the transfer's recipient.
             If Trim(Me.txtNachname.Text) <> "" Then
                 OKON()
 
@@ -393,7 +394,7 @@ Public Class OP_Kreditoren_verwalten
                 pUeb.TERMIN_DATUM = Now.Date
                 pUeb.TERMIN_DATUM_ENDE = GDat_Standard_DauerbuchungsEnde
 
-                pUeb.EMPFAENGER_NAME = ""
+                pUeb.EMPFAENGER_NAME = Me.txtNachname.Text
                 pUeb.EMPFAENGER_KONTO = ""
                 pUeb.EMPFAENGER_BLZ = ""
                 pUeb.EMPFAENGER_BANK = ""
