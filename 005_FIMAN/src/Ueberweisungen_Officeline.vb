@@ -198,9 +198,8 @@ Partial Public Class Überweisungen_Formular
             Kontoauszug.WriteToObject(Kto)
 
 
-            ' txtOut is not cleared here, so the new text is appended to whatever it already
-            ' holds, and that whole content is what gets saved.
-            txtOut.Text = txtOut.Text & BuildOutText(Kto)
+            ' The new text replaces what txtOut held, and that is what gets saved.
+            txtOut.Text = BuildOutText(Kto)
 
             For Each line As BACSwiftStatementLine In Kto.StatementLines
               Dim formattedLine As String = FormatMT940Line(line, Kontonummer)
