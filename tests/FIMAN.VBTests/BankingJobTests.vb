@@ -448,8 +448,9 @@ Public Class BankingJobTests
             Assert.False(Gespeichert.Single(Function(u) u.NR = Auftraege(0).NR).BUCHEN)
             Assert.True(Gespeichert.Single(Function(u) u.NR = Auftraege(1).NR).BUCHEN)
         Finally
-            ' The other tests of this class count the transfers.
+            ' The other tests of this class count the transfers and the archive.
             Auftraege.ForEach(Sub(A) A.EinzelLoeschen(M.Server, M.Mandant))
+            FIMANÜberweisungen.ReadListe(M.Server, M.Mandant, "", "EMPF_NAME").Where(Function(a) a.EMPF_NAME.StartsWith("Buchen ")).ToList().ForEach(Sub(a) FIMANÜberweisungen.Delete(a.NR, M.Server, M.Mandant))
         End Try
     End Sub
 
