@@ -388,4 +388,19 @@ Public Class AnlagenJobTests
         Assert.Equal("0,05", L.LvBewegungen.Items(0).SubItems(2).Text)
     End Sub
 
+    ' A stock movement kept in DM (factor 1,95583): its price comes back after the read movement is saved again.
+    <Fact>
+    Public Sub Lager_Bewegung_in_DM_behaelt_Preis_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim Bewegung = Function() FENROLOR.FENROLORLagerBewegung.readListe(M.Server, 4711, M.Mandant).Single()
+            Try
+                Assert.True(New FENROLOR.FENROLORLagerBewegung With {.NR_Bestand = 4711, .Anmerkungen = "", .BewegungMenge = 10, .BewegungPreis = 2.5, .Waehrung = "DM", .BewegungDatum = Now}.Add(M.Server, M.Mandant))
+                Assert.True(Bewegung().Change(Bewegung().NR, M.Server, M.Mandant))
+                Assert.Equal(2.5, Bewegung().BewegungPreis, 6)
+            Finally
+                FENROLOR.FENROLORLagerBewegung.deleteNrBestand(4711, M.Server, M.Mandant)
+            End Try
+        End Sub)
+    End Sub
+
 End Class

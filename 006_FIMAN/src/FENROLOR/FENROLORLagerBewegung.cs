@@ -54,9 +54,9 @@ namespace FENROLOR
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
-                    // The price is written unchanged. The read methods divide it by the currency
-                    // factor, so a value read and then saved again is stored divided once.
-                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                    // The price is multiplied by the currency factor that the read methods divide
+                    // out, so a movement read and then saved again keeps its price.
+                    cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis * Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR", DbType.Int32, LSQLServer, nr));
@@ -126,7 +126,7 @@ namespace FENROLOR
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@NR_Bestand", DbType.Int32, LSQLServer, NR_Bestand));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Anmerkungen", DbType.String, LSQLServer, Anmerkungen));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungMenge", DbType.Double, LSQLServer, BewegungMenge));
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungPreis", DbType.Double, LSQLServer, BewegungPreis * Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@BewegungDatum", DbType.DateTime, LSQLServer, BewegungDatum));
 
