@@ -294,9 +294,9 @@ namespace FENROLOR
             }
             catch (Exception)
             {
-                // If the connection or BeginTransaction fails, tran is still null and this line
-                // throws in place of the first error.
-                tran.Rollback();
+                // If the connection or BeginTransaction fails, tran is still null and there is
+                // nothing to roll back.
+                tran?.Rollback();
                 rueckmeldung = false;
                 throw;
             }
