@@ -92,12 +92,12 @@ namespace FIMAN
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", System.Data.DbType.String, LSQLServer, Konto));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", System.Data.DbType.String, LSQLServer, VertragsNR));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", System.Data.DbType.String, LSQLServer, Vertragsinformationen));
-                    // Amounts are stored as they are, while auslesen divides BETRAG, JA_BEITRAG,
-                    // KREDITSUMME and ANFANGS_TILGUNG by the currency factor. With a factor of 100
-                    // a stored 500 reads back as 5, so values written here must already be scaled.
-                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, BETRAG));
+                    // BETRAG, JA_BEITRAG, KREDITSUMME and ANFANGS_TILGUNG are multiplied by the
+                    // currency factor that auslesen divides out, so a loan read and saved again
+                    // keeps its amounts.
+                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", System.Data.DbType.Double, LSQLServer, JA_BEITRAG));
+                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", System.Data.DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", System.Data.DbType.Int32, LSQLServer, RATE_ART));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", System.Data.DbType.DateTime, LSQLServer, VON));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", System.Data.DbType.DateTime, LSQLServer, BIS));
@@ -105,10 +105,10 @@ namespace FIMAN
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@index1", System.Data.DbType.Int32, LSQLServer, index1));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@index2", System.Data.DbType.Int32, LSQLServer, index2));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@INDEX3", System.Data.DbType.Int32, LSQLServer, INDEX3));
-                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KREDITSUMME", System.Data.DbType.Double, LSQLServer, KREDITSUMME));
+                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KREDITSUMME", System.Data.DbType.Double, LSQLServer, KREDITSUMME * Helper.WaehrungsFaktor(Waehrung)));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NOMINAL_ZINS", System.Data.DbType.Double, LSQLServer, NOMINAL_ZINS));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@EFFEKTIV_ZINS", System.Data.DbType.Double, LSQLServer, EFFEKTIV_ZINS));
-                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANFANGS_TILGUNG", System.Data.DbType.Double, LSQLServer, ANFANGS_TILGUNG));
+                    myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANFANGS_TILGUNG", System.Data.DbType.Double, LSQLServer, ANFANGS_TILGUNG * Helper.WaehrungsFaktor(Waehrung)));
                     myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NR", System.Data.DbType.Int32, LSQLServer, NR));
 
                     Boolean IsOpen = false;
@@ -209,9 +209,9 @@ namespace FIMAN
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Konto", System.Data.DbType.String, LSQLServer, Konto));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VertragsNR", System.Data.DbType.String, LSQLServer, VertragsNR));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Vertragsinformationen", System.Data.DbType.String, LSQLServer, Vertragsinformationen));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, BETRAG));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", System.Data.DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String, LSQLServer, Waehrung));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", System.Data.DbType.Double, LSQLServer, JA_BEITRAG));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@JA_BEITRAG", System.Data.DbType.Double, LSQLServer, JA_BEITRAG * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@RATE_ART", System.Data.DbType.Int32, LSQLServer, RATE_ART));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@VON", System.Data.DbType.DateTime, LSQLServer, VON));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@BIS", System.Data.DbType.DateTime, LSQLServer, BIS));
@@ -219,10 +219,10 @@ namespace FIMAN
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@index1", System.Data.DbType.Int32, LSQLServer, index1));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@index2", System.Data.DbType.Int32, LSQLServer, index2));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@INDEX3", System.Data.DbType.Int32, LSQLServer, INDEX3));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KREDITSUMME", System.Data.DbType.Double, LSQLServer, KREDITSUMME));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@KREDITSUMME", System.Data.DbType.Double, LSQLServer, KREDITSUMME * Helper.WaehrungsFaktor(Waehrung)));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@NOMINAL_ZINS", System.Data.DbType.Double, LSQLServer, NOMINAL_ZINS));
                 myCommand.Parameters.Add(FIMANDatenbank.Parameter("@EFFEKTIV_ZINS", System.Data.DbType.Double, LSQLServer, EFFEKTIV_ZINS));
-                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANFANGS_TILGUNG", System.Data.DbType.Double, LSQLServer, ANFANGS_TILGUNG));
+                myCommand.Parameters.Add(FIMANDatenbank.Parameter("@ANFANGS_TILGUNG", System.Data.DbType.Double, LSQLServer, ANFANGS_TILGUNG * Helper.WaehrungsFaktor(Waehrung)));
 
                 Boolean IsOpen = false;
                 try
