@@ -222,7 +222,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EMPFAENGER_BLZ", DbType.String, LSQLServer, EMPFAENGER_BLZ));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EMPFAENGER_BANK", DbType.String, LSQLServer, EMPFAENGER_BANK));
                 
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, WAEHRUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", DbType.Int32, LSQLServer, Adresse_Schluessel));
 
@@ -418,7 +418,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EMPFAENGER_BLZ", DbType.String, LSQLServer, EMPFAENGER_BLZ));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@EMPFAENGER_BANK", DbType.String, LSQLServer, EMPFAENGER_BANK));
                
-                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG));
+                cmd.Parameters.Add(FIMANDatenbank.Parameter("@BETRAG", DbType.Double, LSQLServer, BETRAG * Helper.WaehrungsFaktor(WAEHRUNG)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", DbType.String, LSQLServer, WAEHRUNG));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", DbType.Int32, LSQLServer, Adresse_Schluessel));
 

@@ -708,4 +708,21 @@ Public Class BankingJobTests
         F.Close()                                       ' one test opens the screen anew
     End Sub
 
+    ' A transfer kept in DM (factor 1,95583): its amount comes back after the read transfer is saved again.
+    <Fact>
+    Public Sub Ueberweisung_in_DM_behaelt_Betrag_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim Auftrag As New FIMANUeberweisung With {.EMPFAENGER_NAME = "DM-Empfänger", .BETRAG = 100, .WAEHRUNG = "DM"}
+            Auftrag.NR = Auftrag.EinzelHinzufuegen(M.Server, M.Mandant)
+            Try
+                Dim Gelesen As New FIMANUeberweisung
+                Assert.True(Gelesen.EinzelLesen(Auftrag.NR, M.Server, M.Mandant) AndAlso Gelesen.EinzelAendern(M.Server, M.Mandant))
+                Assert.True(Gelesen.EinzelLesen(Auftrag.NR, M.Server, M.Mandant))
+                Assert.Equal(100.0, Gelesen.BETRAG, 6)
+            Finally
+                Auftrag.EinzelLoeschen(M.Server, M.Mandant)   ' the other tests of this class count the transfers
+            End Try
+        End Sub)
+    End Sub
+
 End Class
