@@ -153,7 +153,7 @@ namespace FIMAN
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Termindatum", System.Data.DbType.DateTime,
                             LSQLServer, Termindatum));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", System.Data.DbType.Double,
-                            LSQLServer, Betrag));
+                            LSQLServer, Betrag * FIMAN.Helper.WaehrungsFaktor(Waehrung)));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String,
                             LSQLServer, Waehrung));
                 cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32,
@@ -257,7 +257,7 @@ namespace FIMAN
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Termindatum", System.Data.DbType.DateTime,
                                 LSQLServer, Termindatum));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Betrag", System.Data.DbType.Double,
-                                LSQLServer, Betrag));
+                                LSQLServer, Betrag * FIMAN.Helper.WaehrungsFaktor(Waehrung)));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Waehrung", System.Data.DbType.String,
                                 LSQLServer, Waehrung));
                     cmd.Parameters.Add(FIMANDatenbank.Parameter("@Adresse_Schluessel", System.Data.DbType.Int32,
@@ -477,9 +477,8 @@ namespace FIMAN
                 Forderungsdatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "Forderungsdatum");
                 Termindatum = FIMANDatenbank.DatetimeMyDataReader(myDataReader, "Termindatum");
                 // Betrag is divided by the currency factor of the Waehrung read just above, so
-                // Waehrung must be assigned before this line. Add and Change write Betrag
-                // unscaled, so a value read here and written back is stored divided by that factor
-                // unless the factor is 1.
+                // Waehrung must be assigned before this line. Add and Change multiply Betrag by
+                // the same factor, so a value read here and written back keeps its amount.
                 Betrag = FIMANDatenbank.DoubleMyDataReader(myDataReader, "Betrag") / FIMAN.Helper.WaehrungsFaktor(Waehrung);
                 Mahnstufe = FIMANDatenbank.IntMyDataReader(myDataReader, "Mahnstufe");
                 KontoSoll_Erstellung = FIMANDatenbank.StringMyDataReader(myDataReader, "KontoSoll");

@@ -457,4 +457,21 @@ Public Class AuswertungenTests
         Assert.Equal(60.0, Auftrag.BETRAG)
     End Sub
 
+    ' A receivable kept in DM (factor 1,95583): its amount comes back after the read receivable is saved again.
+    <Fact>
+    Public Sub OP_Debitor_in_DM_behaelt_Betrag_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
+            Dim Posten = Function() FIMANOpD.ReadListe(S, Md).Single(Function(X) X.Beleg.Trim = "D-DM")
+            Try
+                Assert.True(New FIMANOpD With {.Adresse = "", .KD = "", .Bemerkung = "", .Beleg = "D-DM", .Forderungsdatum = Now, .Termindatum = Now, .Betrag = 100, .Waehrung = "DM",
+                    .KontoSoll_Erstellung = "", .KontoHaben_Erstellung = "", .KontoSoll_Ausgleich = "", .KontoHaben_Ausgleich = ""}.Add(S, Md))
+                Assert.True(Posten().Change(S, Md))
+                Assert.Equal(100.0, Posten().Betrag, 6)
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From OpD WHERE Beleg = 'D-DM'", S, Md)
+            End Try
+        End Sub)
+    End Sub
+
 End Class
