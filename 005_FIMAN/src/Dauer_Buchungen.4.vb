@@ -296,9 +296,9 @@ Partial Public Class Dauer_Buchungen
                                     LInt_Monat = LInt_Monat - 12
                                     LInt_Jahr = LInt_Jahr + 1
                                 End If
-                                ' DateSerial carries a day beyond the month's real length into the
-                                ' following month. Day 30 in a 28-day February becomes the 2nd of
-                                ' March.
+                                ' A month or year step onto a shorter month keeps the day within
+                                ' it: the 31st of January becomes the last day of February.
+                                If LInt_Tag > Date.DaysInMonth(LInt_Jahr, LInt_Monat) Then LInt_Tag = Date.DaysInMonth(LInt_Jahr, LInt_Monat)
                                 LFiba_ZeileFisch.TERMIN = DateSerial(LInt_Jahr, LInt_Monat, LInt_Tag)
                                 If Not LFiba_ZeileFisch.Change(GSQLServer, GMandant) Then
                                     Fehler.Anzeige("Fehler beim Speichern", "Dauerbuchung_aendern", "Die Dauerbuchung kann nicht gesichert werden.", True, False, False)
@@ -403,6 +403,7 @@ Partial Public Class Dauer_Buchungen
                                         LInt_Monat = LInt_Monat - 12
                                         LInt_Jahr = LInt_Jahr + 1
                                     End If
+                                    If LInt_Tag > Date.DaysInMonth(LInt_Jahr, LInt_Monat) Then LInt_Tag = Date.DaysInMonth(LInt_Jahr, LInt_Monat)
                                     LFiba_Dauerueberweisung.TERMIN_DATUM = DateSerial(LInt_Jahr, LInt_Monat, LInt_Tag)
                                     If Not LFiba_Dauerueberweisung.DauerAendern(GSQLServer, GMandant) Then
                                         Fehler.Anzeige("Fehler beim Speichern", "DUeberweisung_aendern", "Die Überweisung kann nicht gesichert werden.", True, False, False)

@@ -463,6 +463,23 @@ Public Class BuchungenTests
         Assert.Equal(New Date(2024, 2, 3), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Miete").TERMIN)
     End Sub
 
+    ' A monthly standing booking due on 31 January, once posted, is due on the last day of February.
+    <Fact>
+    Public Sub Faellige_Dauerbuchung_vom_31_Januar_ist_Ende_Februar_wieder_faellig()
+        Dim D As New FIMANDauerbuchung With {.NAME = "Rate", .DATUM = New Date(2024, 1, 1), .BELEG = "D2", .Konto_Soll_Erstellung = "4210", .Konto_Haben_Erstellung = "1200",
+            .Konto_Soll_Ausgleich = "", .Konto_Haben_Ausgleich = "", .BETRAG = 100, .TEXT1 = "", .TEXT2 = "", .TEXT3 = "", .TERMIN = New Date(2024, 1, 31), .FRIST = 3,
+            .Waehrung = "EUR", .SteuerrelevanzKategorie = ""}
+        Assert.True(D.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        KI.Chat_Eingabe("dauerauftraege")
+        Dim DB = F.Dauer_Buchungen
+        DB.fällige_Dauerbuchungen_auflisten()
+        DB.LvDauerbuchungen.Items.Cast(Of ListViewItem).Single(Function(X) X.Text.Trim = "Rate").Selected = True
+        Klick(DB, "LvDauerbuchungen_Click")
+        DB.TxtBeleg.Text = "D2" : DB.TxtOffeneBuchung_Betrag.Text = "100" : DB.DTPicker2.Value = New Date(2024, 1, 31)
+        Klick(DB, "RbBuchenFaelligkeiten_Click")
+        Assert.Equal(New Date(2024, 2, 29), FIMANDauerbuchung.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.NAME.Trim = "Rate").TERMIN)
+    End Sub
+
     ' A standing booking added on its form (monatlich) keeps the clearing accounts typed in its
     ' Ausgleich boxes and the object chosen in its object box.
     <Fact>
