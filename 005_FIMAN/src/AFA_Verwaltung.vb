@@ -643,9 +643,10 @@ Public Class AFA_Verwaltung
                                     BuchenAfa(LDou_Betrag_EUR)
 
                                 Case 2 ' Halbjahresabschreibung
-                                    ' The half-year rule halves the entered amount in any posting
-                                    ' year, e.g. 1000 posts 500.
-                                    LDou_Betrag_EUR = LDou_Betrag_EUR / 2
+                                    ' The half-year rule halves the entered amount in the first
+                                    ' and the final year, as the schedule does, e.g. 1000 posts
+                                    ' 500 there and 1000 in the years between.
+                                    If j_Anschaffungsjahr = AFA_Jahr Or j_Anschaffungsjahr = AFA_Ende Then LDou_Betrag_EUR = LDou_Betrag_EUR / 2
                                     BuchenAfa(LDou_Betrag_EUR)
 
                             End Select
