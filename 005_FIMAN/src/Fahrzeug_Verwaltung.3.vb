@@ -612,9 +612,9 @@ Partial Public Class Fahrzeug_Verwaltung
         Dim LInt_NR As Long
         'Begin.............................................................
         Drop = MsgBox("Wollen Sie diesen Ausgaben-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen")
-        If Drop = vbYes Then
-            ' The row's Tag holds the record Nr stored when the list was filled. A row must have
-            ' focus. With none, FocusedItem is Nothing and reading Tag throws before the Try.
+        ' With no row in focus nothing is deleted.
+        If Drop = vbYes AndAlso LvAusgaben.FocusedItem IsNot Nothing Then
+            ' The row's Tag holds the record Nr stored when the list was filled.
             LInt_NR = CLng(CStr(LvAusgaben.FocusedItem.Tag))
             Try
                 ' Str puts a leading space before a non-negative number, and Trim removes it, so
@@ -634,7 +634,7 @@ Partial Public Class Fahrzeug_Verwaltung
     ''' Deletes the chosen purchase from FuhrparkANSCHAFFUNGEN by NR, after a Yes answer.
     ''' </summary>
     Private Sub Anschaffungen_loeschen(ByVal LSQLServer As SQLDatenbank)
-        If MsgBox("Wollen Sie diesen Anschaffungs-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes Then
+        If MsgBox("Wollen Sie diesen Anschaffungs-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes AndAlso LvAnschaffungen.FocusedItem IsNot Nothing Then
             Dim ParameterListe As New List(Of System.Data.Common.DbParameter)
             ParameterListe.Add(FIMANDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, CInt(CStr(LvAnschaffungen.FocusedItem.Tag))))
             FIMANDatenbank.Datenbank_Befehl("Delete From FuhrparkANSCHAFFUNGEN WHERE NR = @Nr", ParameterListe, LSQLServer, GMandant)
@@ -646,7 +646,7 @@ Partial Public Class Fahrzeug_Verwaltung
     ''' Deletes the chosen income from FuhrparkEINNAHMEN by NR, after a Yes answer.
     ''' </summary>
     Private Sub Einnahmen_loeschen(ByVal LSQLServer As SQLDatenbank)
-        If MsgBox("Wollen Sie diesen Einnahmen-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes Then
+        If MsgBox("Wollen Sie diesen Einnahmen-Datensatz wirklich löschen ?", MsgBoxStyle.YesNo, "Datensatz löschen") = vbYes AndAlso LvEinnahmen.FocusedItem IsNot Nothing Then
             Dim ParameterListe As New List(Of System.Data.Common.DbParameter)
             ParameterListe.Add(FIMANDatenbank.Parameter("@Nr", DbType.Int32, LSQLServer, CInt(CStr(LvEinnahmen.FocusedItem.Tag))))
             FIMANDatenbank.Datenbank_Befehl("Delete From FuhrparkEINNAHMEN WHERE NR = @Nr", ParameterListe, LSQLServer, GMandant)

@@ -30,8 +30,8 @@ Partial Public Class Fahrzeug_Verwaltung
         LInt_Returncode = MsgBox("Wollen Sie diesen Zähler-Datensatz wirklich löschen ?", 4, "Datensatz löschen")
 
         ' With 4 (Yes/No buttons), only an explicit Yes deletes. No or closing the dialog does
-        ' nothing.
-        If LInt_Returncode = vbYes Then
+        ' nothing, and so does a Yes with no row in focus.
+        If LInt_Returncode = vbYes AndAlso LvZaehler.FocusedItem IsNot Nothing Then
             'Auf physikalisches Löschen umstellen
             Dim LLng_Zaehler_Nr As Long
             ' The tag of the focused row is the record number. This line runs outside the Try, so

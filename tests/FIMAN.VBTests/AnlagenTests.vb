@@ -279,6 +279,10 @@ Public Class AnlagenJobTests
         F.TxtAusgabeVerbindlichkeit.Text = "300"
         Ribbon(Auswahl.hinzufügen)
         Assert.Equal(1, F.LvAusgaben.Items.Count)
+        ' Deleting with no row in focus keeps the expense.
+        F.LvAusgaben.Items(0).Focused = False
+        MitJa(Sub() F.Edit_Loeschen())
+        Assert.Equal(1, F.LvAusgaben.Items.Count)
         ' A vehicle without expenses (or income or purchases) shows an empty list with a sum of 0, not
         ' the sum of the vehicle loaded before.
         F.LvFahrzeuge.SelectedIndex = 1
