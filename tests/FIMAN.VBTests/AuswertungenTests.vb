@@ -403,25 +403,6 @@ Public Class AuswertungenTests
         Assert.Equal(1, Gelesen.AFA_ART)
     End Sub
 
-    ' Abschreibung: a half-year asset bought in 2022 posts its full yearly amount in 2024, a middle year.
-    <Fact>
-    Public Sub AfA_Halbjahresregel_bucht_im_mittleren_Jahr_den_vollen_Betrag()
-        Dim Anlage As New FIMANAfa With {.BEZEICHNUNG = "Regal", .Konto_Haben_Erstellung = "1000", .AFA_KONTO = "4210", .Anschaffungstag = #3/10/2022#,
-            .AnschaffungsWert_EUR = 2000, .LAUFZEIT = 5, .AFA_Satz_Prozent = 20, .AFA_Betrag_EUR = 400, .AFA_ART = 0, .MONATSAFA = 2, .DATUM_LETZTE_BUCHUNG = #3/10/2022#,
-            .Waehrung = "EUR", .Bemerkung = "", .SteuerrelevanzKategorie = ""}
-        Assert.True(Anlage.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        Zeigen(F.AFA_Verwaltung)
-        Dim A = F.AFA_Verwaltung
-        A.LvAfa.Items.Cast(Of ListViewItem).Single(Function(I) I.Text.Trim = "Regal").Selected = True
-        Programmfenster.Klick(A, "LvAfa_Click")
-        A.txtBeleg.Text = "A1" : A.dtpBuchungsDatum.Value = #6/15/2024#
-        Using Meldung.Antworten(DialogResult.Yes)
-            Programmfenster.Klick(A, "Befehl8_Click")
-        End Using
-        Dim Nr = FIMANAfa.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.BEZEICHNUNG.Trim = "Regal").NR
-        Assert.Equal(400.0, FIMANAfaBuchungen.Liste(Nr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single().joBetragEinzelbuchung)
-    End Sub
-
     ' The other evaluations open over the same data without an error.
     <Fact>
     Public Sub Auswertungen_oeffnen_ohne_Fehler()
@@ -493,4 +474,35 @@ Public Class AuswertungenTests
         End Sub)
     End Sub
 
+End Class
+
+' Abschreibung buchen, on a client of its own: the posting would change the sums the evaluations above read.
+Public Class AfaBuchenTests
+    Implements IClassFixture(Of AuswertungMandant)
+
+    Private Shared ReadOnly Property F As FIMAN.My.MyProject.MyForms = FIMAN.My.MyProject.Forms
+
+    Public Sub New(Mandant As AuswertungMandant)
+        AuswertungMandant.Deutsch()
+    End Sub
+
+    ' Abschreibung: a half-year asset bought in 2022 posts its full yearly amount in 2024, a middle year.
+    <Fact>
+    Public Sub AfA_Halbjahresregel_bucht_im_mittleren_Jahr_den_vollen_Betrag()
+        Dim Anlage As New FIMANAfa With {.BEZEICHNUNG = "Regal", .Konto_Haben_Erstellung = "1000", .AFA_KONTO = "4210", .Anschaffungstag = #3/10/2022#,
+            .AnschaffungsWert_EUR = 2000, .LAUFZEIT = 5, .AFA_Satz_Prozent = 20, .AFA_Betrag_EUR = 400, .AFA_ART = 0, .MONATSAFA = 2, .DATUM_LETZTE_BUCHUNG = #3/10/2022#,
+            .Waehrung = "EUR", .Bemerkung = "", .SteuerrelevanzKategorie = ""}
+        Assert.True(Anlage.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
+        AuswertungenTests.Zeigen(F.AFA_Verwaltung)
+        Dim A = F.AFA_Verwaltung
+        A.Währungs_Anzeige_AFA_Verwaltung()
+        A.LvAfa.Items.Cast(Of ListViewItem).Single(Function(I) I.Text.Trim = "Regal").Selected = True
+        Programmfenster.Klick(A, "LvAfa_Click")
+        A.txtBeleg.Text = "A1" : A.dtpBuchungsDatum.Value = #6/15/2024#
+        Using Meldung.Antworten(DialogResult.Yes)
+            Programmfenster.Klick(A, "Befehl8_Click")
+        End Using
+        Dim Nr = FIMANAfa.Liste(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.BEZEICHNUNG.Trim = "Regal").NR
+        Assert.Equal(400.0, FIMANAfaBuchungen.Liste(Nr, FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single().joBetragEinzelbuchung)
+    End Sub
 End Class
