@@ -641,24 +641,7 @@ Public Class BankingJobTests
             F.cmdHKKAZ.PerformClick()
             F.cmdHKKAZ.PerformClick()
             Assert.Equal(1, Text.RegularExpressions.Regex.Matches(F.txtOut.Text, "neuer Kontostand").Count)
-        Finally
-            HBCINet.BAC.ReleaseDialog()
-            F.Close()                                   ' one test opens the screen anew
-        End Try
-    End Sub
-
-    ' Neue Kontoumsätze (HKKAN) fetched twice: the text shown and stored is the bank's last answer alone.
-    <Fact>
-    Public Sub Neue_Kontoumsaetze_zweimal_holen_zeigt_sie_einmal()
-        Dim F = FIMAN.My.MyProject.Forms.Überweisungen_Formular
-        F.MdiParent = FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm
-        F.WindowState = FormWindowState.Maximized
-        F.Show()
-        Try
-            HBCINet.BAC.NewDialogUI(HBCINet.BAC.Contact)
-            HBCINet.BAC.Dialog.BeginDialog(BankingApplicationComponents.BACDialogTypes.bacDialogStandard, HBCINet.BAC.CustomerID, Nothing)
-            F.btnService.PerformClick()
-            F.GetType().GetMethod("UpdateGUI", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, Nothing)
+            ' Neue Kontoumsätze (HKKAN) fetched twice after it: the same.
             F.Neue_Kontoumsaetze_holen()
             F.Neue_Kontoumsaetze_holen()
             Assert.Equal(1, Text.RegularExpressions.Regex.Matches(F.txtOut.Text, "neuer Kontostand").Count)
