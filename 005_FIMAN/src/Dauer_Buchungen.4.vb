@@ -298,7 +298,7 @@ Partial Public Class Dauer_Buchungen
                                 End If
                                 ' A month or year step onto a shorter month keeps the day within
                                 ' it: the 31st of January becomes the last day of February.
-                                If LInt_Tag > Date.DaysInMonth(LInt_Jahr, LInt_Monat) Then LInt_Tag = Date.DaysInMonth(LInt_Jahr, LInt_Monat)
+                                LInt_Tag = Math.Min(LInt_Tag, Date.DaysInMonth(LInt_Jahr, LInt_Monat))
                                 LFiba_ZeileFisch.TERMIN = DateSerial(LInt_Jahr, LInt_Monat, LInt_Tag)
                                 If Not LFiba_ZeileFisch.Change(GSQLServer, GMandant) Then
                                     Fehler.Anzeige("Fehler beim Speichern", "Dauerbuchung_aendern", "Die Dauerbuchung kann nicht gesichert werden.", True, False, False)
@@ -403,7 +403,7 @@ Partial Public Class Dauer_Buchungen
                                         LInt_Monat = LInt_Monat - 12
                                         LInt_Jahr = LInt_Jahr + 1
                                     End If
-                                    If LInt_Tag > Date.DaysInMonth(LInt_Jahr, LInt_Monat) Then LInt_Tag = Date.DaysInMonth(LInt_Jahr, LInt_Monat)
+                                    LInt_Tag = Math.Min(LInt_Tag, Date.DaysInMonth(LInt_Jahr, LInt_Monat))
                                     LFiba_Dauerueberweisung.TERMIN_DATUM = DateSerial(LInt_Jahr, LInt_Monat, LInt_Tag)
                                     If Not LFiba_Dauerueberweisung.DauerAendern(GSQLServer, GMandant) Then
                                         Fehler.Anzeige("Fehler beim Speichern", "DUeberweisung_aendern", "Die Überweisung kann nicht gesichert werden.", True, False, False)
