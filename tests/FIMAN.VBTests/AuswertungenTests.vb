@@ -413,7 +413,8 @@ Public Class AuswertungenTests
         Assert.Equal(Betrag(410), F.AFA_Verwaltung.txtAFAGrenze.Text)
     End Sub
 
-    ' A payable loaded in OP Kreditoren and changed keeps the supplier address it was stored with.
+    ' A payable loaded in OP Kreditoren and changed keeps the supplier address it was stored with;
+    ' transferred, it goes to the supplier.
     <Fact>
     Public Sub OP_Kreditoren_aendern_behaelt_die_Adresse()
         Assert.True(New FIMANAdresse With {.SCHLUESSEL = "HOLZ", .NACHNAME = "Holz", .VORNAME = "", .STRAßE = "", .PLZ1 = "", .ORT1 = "", .ANREDE = "", .TITEL = "", .POSTFACH = "",
@@ -433,28 +434,15 @@ Public Class AuswertungenTests
         Dim Gelesen = FIMANOpK.ReadListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant).Single(Function(X) X.Beleg.Trim = "K1")
         Assert.Equal("Bretter und Latten", Gelesen.Bemerkung.Trim)
         Assert.Equal(Nr, Gelesen.Adresse_Schluessel)
-    End Sub
-
-    ' A payable loaded in OP Kreditoren and transferred (its question answered "Ja"): the transfer
-    ' goes to the supplier.
-    <Fact>
-    Public Sub OP_Kreditoren_ueberweisen_an_den_Lieferanten()
-        Assert.True(New FIMANAdresse With {.SCHLUESSEL = "SAEGE", .NACHNAME = "Säge", .VORNAME = "", .STRAßE = "", .PLZ1 = "", .ORT1 = "", .ANREDE = "", .TITEL = "", .POSTFACH = "",
-            .PLZ2 = "", .ORT2 = "", .TELEFON = "", .TELEFAX = "", .BERUF = "", .KUNDENNR = "", .ZAHLUNGSZIEL = "", .BANK = "", .BLZ = "", .KONTO = "", .IBAN = "", .BIC = "",
-            .KONTO_FORD = "", .KONTO_ERLÖSE = "", .BRANCHE = "", .RESERVE1 = "", .RESERVE2 = "", .WWW = "", .BEMERKUNG = ""}.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        Dim Nr = CInt(FIMANDatenbank.Read("SELECT NR FROM DRAVENO WHERE schluessel = 'SAEGE'", "NR", FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        Assert.True(New FIMANOpK With {.Beleg = "K2", .KD = "", .Bemerkung = "Sägeblatt", .Forderungsdatum = New Date(2024, 3, 1), .Termindatum = New Date(2024, 4, 1), .Betrag = 60,
-            .Waehrung = "EUR", .KontoSoll_Erstellung = "", .KontoHaben_Erstellung = "", .KontoSoll_Ausgleich = "", .KontoHaben_Ausgleich = "", .Adresse_Schluessel = Nr}.Add(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant))
-        Dim K = F.OP_Kreditoren_verwalten
-        Zeigen(K)
+        ' Loaded again and transferred (its question answered "Ja"): the transfer goes to the supplier.
         K.Aktualisieren()
-        Dim Zeile = K.LvOPK.Items.Cast(Of ListViewItem).Single(Function(X) X.SubItems(2).Text.Trim = "K2")
+        Zeile = K.LvOPK.Items.Cast(Of ListViewItem).Single(Function(X) X.SubItems(2).Text.Trim = "K1")
         Zeile.Selected = True : K.LvOPK.FocusedItem = Zeile
         Programmfenster.Klick(K, "Gitter_Click")
         Meldung.MitDialog(Sub(Fo) Fo.DialogResult = If(Fo.Controls.OfType(Of Button).Count() > 1, DialogResult.Yes, DialogResult.OK), Sub() Programmfenster.Klick(K, "Command1_Click"))
-        Dim Auftrag = FIMANUeberweisung.EinzelListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, "NR").Single(Function(u) u.VERWENDUNGSZWECK1.Trim = "Sägeblatt")
-        Assert.Equal("Säge", Auftrag.EMPFAENGER_NAME.Trim)
-        Assert.Equal(60.0, Auftrag.BETRAG)
+        Dim Auftrag = FIMANUeberweisung.EinzelListe(FIMANDatenbank.GSQLServer, FIMANMandant.GMandant, "NR").Single(Function(u) u.VERWENDUNGSZWECK1.Trim = "Bretter und Latten")
+        Assert.Equal("Holz", Auftrag.EMPFAENGER_NAME.Trim)
+        Assert.Equal(100.0, Auftrag.BETRAG)
     End Sub
 
     ' A receivable kept in DM (factor 1,95583): its amount comes back after the read receivable is saved again.

@@ -257,32 +257,17 @@ Public Class BankingJobTests
             F.txtDatum.Text = "31.02.2024"
             Meldung.MitDialog(Sub(Fo) Fo.DialogResult = DialogResult.OK, Sub() Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Aendern))
             Assert.Equal(40.0, Archiv().BETRAG)
-        Finally
-            ' The other tests of this class count the archive.
-            FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
-        End Try
-    End Sub
-
-    ' A click on the node above an archived transfer (no record) after the transfer was read:
-    ' the form is cleared, and change and delete are not offered.
-    <Fact>
-    Public Sub Ueberweisungs_Datenbank_Gruppenknoten_bietet_kein_Loeschen()
-        Dim F = Datenbank_oeffnen()
-        F.txtEmpfaengerName.Text = "Wasserwerk"
-        F.txtBetrag.Text = "30,00"
-        F.txtDatum.Text = "01.07.2024"
-        Ueberweisungs_Modul.Banking_DB_Ribbon_Auswertung(Auswahl.Hinzufuegen)
-        Dim Vorlage = Archiviert("Wasserwerk")
-        Try
-            Im_Archiv_waehlen(F, "Wasserwerk")
-            Dim Gruppe = F.trvUeberweisungen.Nodes.Find(Vorlage.NR.ToString(), True).Single().Parent
+            ' A click on the node above it after it was read: the form is cleared, and change and
+            ' delete are not offered.
+            Im_Archiv_waehlen(F, "Gaswerk")
+            Dim Gruppe = F.trvUeberweisungen.Nodes.Find(Archiv().NR.ToString(), True).Single().Parent
             F.GetType().GetMethod("trvUeberweisungen_NodeMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {F.trvUeberweisungen, New TreeNodeMouseClickEventArgs(Gruppe, MouseButtons.Left, 1, 0, 0)})
             Klick(F, "trvUeberweisungen_Click")
             Assert.Equal("", F.txtEmpfaengerName.Text)
             Assert.False(FIMAN.My.MyProject.Forms.Hauptmenue_MDIForm.rbLoeschen.Visible)
         Finally
             ' The other tests of this class count the archive.
-            FIMANÜberweisungen.Delete(Vorlage.NR, M.Server, M.Mandant)
+            FIMANÜberweisungen.Delete(Archiv().NR, M.Server, M.Mandant)
         End Try
     End Sub
 

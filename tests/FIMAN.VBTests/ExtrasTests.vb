@@ -119,6 +119,24 @@ Public Class ExtrasTests
         End Sub)
     End Sub
 
+    ' A loan kept in DM: its amounts come back after the read loan is saved again.
+    <Fact>
+    Public Sub Kredit_in_DM_behaelt_Betraege_nach_Lesen_und_Aendern()
+        TestMandant.In_DM(Sub()
+            Dim S = FIMANDatenbank.GSQLServer, Md = FIMANMandant.GMandant
+            Dim Kredit = Function() FIMANKredit.readListe(S, Md).Single(Function(K) K.BANK = "Bank DM")
+            Try
+                Assert.True(New FIMANKredit With {.BANK = "Bank DM", .VERTRAGSART = "", .Vertragsinformationen = "", .Konto = "", .VertragsNR = "", .Waehrung = "DM",
+                    .BETRAG = 500, .JA_BEITRAG = 6000, .KREDITSUMME = 100000, .ANFANGS_TILGUNG = 2000, .VON = Now, .BIS = Now}.Add(S, Md))
+                Assert.True(Kredit().Change(S, Md))
+                Dim Gelesen = Kredit()
+                Assert.Equal({500.0, 6000.0, 100000.0, 2000.0}, {Gelesen.BETRAG, Gelesen.JA_BEITRAG, Gelesen.KREDITSUMME, Gelesen.ANFANGS_TILGUNG}.Select(Function(X) Math.Round(X, 6)))
+            Finally
+                FIMANDatenbank.Datenbank_Befehl("Delete From Kredit WHERE BANK = 'Bank DM'", S, Md)
+            End Try
+        End Sub)
+    End Sub
+
     ' Dokument anzeigen: deleting a record's only document leaves the list empty.
     <Fact>
     Public Sub Dokumentanzeige_letztes_Dokument_geloescht_leert_die_Liste()
